@@ -1,0 +1,4 @@
+Partial Class Quick
+    Inherits System.Windows.Forms.Form
+
+End Class

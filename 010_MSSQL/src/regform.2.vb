@@ -1,0 +1,4 @@
+Partial Public Class regform
+    Inherits System.Windows.Forms.Form
+
+End Class

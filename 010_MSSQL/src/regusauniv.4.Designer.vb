@@ -1,0 +1,4 @@
+Partial Class regusauniv
+    Inherits System.Windows.Forms.Form
+
+End Class

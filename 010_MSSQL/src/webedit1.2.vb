@@ -1,0 +1,4 @@
+Partial Class webedit1
+    Inherits System.Windows.Forms.Form
+
+End Class

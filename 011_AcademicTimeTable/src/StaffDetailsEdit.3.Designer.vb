@@ -1,0 +1,4 @@
+Partial Class StaffDetailsEdit
+    Inherits System.Windows.Forms.Form
+
+End Class

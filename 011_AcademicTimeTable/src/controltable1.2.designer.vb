@@ -1,0 +1,55 @@
+Partial Class controltable1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ControlTablesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgramsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StudyCentresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubjectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TopicsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhaseNamesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhasePlanCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BatchlotDetailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SlotsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BatchDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VenuesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StaffDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FacultyBatchAssociationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActivitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalendarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckLinksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimeTableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents cpname1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents cseq As System.Windows.Forms.ComboBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents cpplot1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cclass1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cplot1 As System.Windows.Forms.ComboBox
+    Friend WithEvents csccode1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+End Class
