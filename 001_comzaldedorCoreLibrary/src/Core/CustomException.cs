@@ -19,7 +19,7 @@ namespace com.zaldedor.CoreLibrary.Core
         /// The values are kept only in private fields. They are not passed to the base constructor,
         /// so the base Message and InnerException keep their defaults.
         /// </summary>
-        public CustomException(CoreLibrary.Enums.levelof_exception exceptionlevel, CoreLibrary.Enums.LogType logtype, System.Exception exception, string CustomeMessage)
+        public CustomException(Enums.levelof_exception exceptionlevel, Enums.LogType logtype, System.Exception exception, string CustomeMessage)
         {
             this.exceptionlevel = exceptionlevel;
             this.logtype = logtype;

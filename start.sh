@@ -1,0 +1,16 @@
+#!/usr/bin/env bash
+# ./start.sh <Part> [args] : start the services and one program under Mono.
+# <Part> is the program's folder or its number (003, 004, 006, 008, 010, 011).
+set -eu
+here=$(cd "$(dirname "$0")" && pwd)
+part=${1:?usage: ./start.sh <Part> [args]}; shift
+dir=$(ls -d "$here"/${part}* 2>/dev/null | head -1)
+[ -d "$dir" ] || { echo "no part $part" >&2; exit 2; }
+proj=$(ls "$dir"/src/*.vbproj | head -1)
+name=$(basename "$proj" .vbproj)
+exe=$(ls "$dir"/src/bin/Debug/net48/*.exe 2>/dev/null | head -1)
+[ -n "$exe" ] || { dotnet build "$proj" -nologo -v q; exe=$(ls "$dir"/src/bin/Debug/net48/*.exe | head -1); }
+"$here/services.sh" start
+export MONO_IOMAP=all
+cd "$(dirname "$exe")"
+exec mono "$exe" "$@"

@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# ./test.sh : build the solution, start the services, run every test under Mono and Xvfb, stop.
+set -eu
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+dotnet build Enterprise.sln -nologo -v q
+./services.sh start
+trap './services.sh stop' EXIT
+xvfb-run -a dotnet test Enterprise.sln --no-build -nologo
