@@ -43,14 +43,79 @@ load_schema() {
   [ -f "$here/db/seed.sql" ] && mariadb --no-defaults -uroot --socket="$data/mysql.sock" <"$here/db/seed.sql"
 }
 
+# port_open N: something listens on 127.0.0.1:N; wait_port N: wait for that (up to 30 s).
+port_open() { (exec 3<>/dev/tcp/127.0.0.1/"$1") 2>/dev/null; }
+wait_port() { for _ in $(seq 1 60); do port_open "$1" && return 0; sleep 0.5; done; echo "port $1 did not open" >&2; return 1; }
+
+# SMTP (127.0.0.1:2525): Debian's python3-aiosmtpd writes each message into the maildir $data/mail
+# (new/ holds one file per message). No STARTTLS or AUTH: the callers' SmtpClient sets no EnableSsl.
+start_smtp() {
+  port_open 2525 && return 0
+  mkdir -p "$data/mail/tmp" "$data/mail/new" "$data/mail/cur"
+  /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$data/mail" >"$data/smtp.log" 2>&1 &
+  echo $! >"$data/smtp.pid"
+  wait_port 2525
+}
+
+# FTP (127.0.0.1:2121): Debian's python3-pyftpdlib, one writable folder $data/ftp. The parts log in
+# under different user names, so every user name and password the callers send is let in to that folder.
+start_ftp() {
+  port_open 2121 && return 0
+  mkdir -p "$data/ftp"
+  /usr/bin/python3 - "$data/ftp" >"$data/ftp.log" 2>&1 <<'PY' &
+import sys
+from pyftpdlib.authorizers import DummyAuthorizer
+from pyftpdlib.handlers import FTPHandler
+from pyftpdlib.servers import FTPServer
+class AnyUser(DummyAuthorizer):
+    def validate_authentication(self, username, password, handler):
+        if not self.has_user(username):
+            self.add_user(username, "", sys.argv[1], perm="elradfmwMT")
+FTPHandler.authorizer = AnyUser()
+FTPServer(("127.0.0.1", 2121), FTPHandler).serve_forever()
+PY
+  echo $! >"$data/ftp.pid"
+  wait_port 2121
+}
+
+# HTTP gateways (127.0.0.1:8081): stubs/Gateways under Mono; SMS in $data/gateways/sms.log,
+# downloads served from $data/gateways/files, 002's uploads joined in $data/gateways/uploads.
+start_gateways() {
+  port_open 8081 && return 0
+  local exe="$here/stubs/Gateways/bin/Debug/net48/Gateways.exe"
+  [ -f "$exe" ] || dotnet build "$here/stubs/Gateways/Gateways.csproj" -nologo -v q >"$data/gateways-build.log" 2>&1
+  mono "$exe" "$data/gateways" >"$data/gateways.log" 2>&1 &
+  echo $! >"$data/gateways.pid"
+  wait_port 8081
+}
+
+# SQL Server (127.0.0.1:1433, SQL Browser UDP 1434): stubs/SqlServer under Mono, a TDS listener that
+# hands each statement, translated from T-SQL, on to MariaDB above.
+start_sqlserver() {
+  port_open 1433 && return 0
+  local exe="$here/stubs/SqlServer/bin/Debug/net48/SqlServer.exe"
+  [ -f "$exe" ] || dotnet build "$here/stubs/SqlServer/SqlServer.csproj" -nologo -v q >"$data/sqlserver-build.log" 2>&1
+  mono "$exe" >"$data/sqlserver.log" 2>&1 &
+  echo $! >"$data/sqlserver.pid"
+  wait_port 1433
+}
+
 stop_pid() { [ -f "$1" ] && kill "$(cat "$1")" 2>/dev/null; rm -f "$1"; }
 
 case "${1:-}" in
   start)
     start_mariadb
+    start_sqlserver
+    start_smtp
+    start_ftp
+    start_gateways
     ;;
   stop)
+    stop_pid "$data/sqlserver.pid"
     stop_pid "$data/mysql.pid"
+    stop_pid "$data/smtp.pid"
+    stop_pid "$data/ftp.pid"
+    stop_pid "$data/gateways.pid"
     ;;
   *) echo "usage: $0 start|stop" >&2; exit 2 ;;
 esac

@@ -11,6 +11,9 @@ name=$(basename "$proj" .vbproj)
 exe=$(ls "$dir"/src/bin/Debug/net48/*.exe 2>/dev/null | head -1)
 [ -n "$exe" ] || { dotnet build "$proj" -nologo -v q; exe=$(ls "$dir"/src/bin/Debug/net48/*.exe | head -1); }
 "$here/services.sh" start
+# The installation's registry key HKLM\Software\Sovereign (centre 11) that the logins of 003 and 008 read.
+reg=/etc/mono/registry/LocalMachine/software/sovereign
+[ -f "$reg/values.xml" ] || { mkdir -p "$reg" && printf '<values>\n<value name="Centre"\ntype="string">11</value>\n</values>\n' >"$reg/values.xml"; }
 export MONO_IOMAP=all
 cd "$(dirname "$exe")"
 exec mono "$exe" "$@"

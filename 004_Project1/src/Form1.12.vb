@@ -388,8 +388,8 @@ err:
                 ' Every WEBPQ row for this student replaces the remote rows, so rerunning the
                 ' upload does not duplicate them. The delete returns no rows, which leaves rss
                 ' closed so the next line can reopen it.
-                rss.Open("Delete from performancetab61 where studentid='" & Replace(rsv.Fields(0).Value & "", "'", "''") & "'", "Provider=SQLOLEDB;Server=203.0.113.10;Database=solrenor;Uid=admin; Pwd=<db-password>;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
-                rss.Open("select * from performancetab61 where studentid='" & Replace(rsv.Fields(0).Value & "", "'", "''") & "'", "Provider=SQLOLEDB;Server=203.0.113.10;Database=solrenor;Uid=admin; Pwd=<db-password>;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                rss.Open("Delete from performancetab61 where studentid='" & Replace(rsv.Fields(0).Value & "", "'", "''") & "'", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                rss.Open("select * from performancetab61 where studentid='" & Replace(rsv.Fields(0).Value & "", "'", "''") & "'", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
                 If rsx.State = 1 Then rsx.Close()
                 rsx.Open("Select * from WEBPQ where studentid='" & Replace(rsv.Fields(0).Value & "", "'", "''") & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                 For i = 0 To rsx.RecordCount - 1

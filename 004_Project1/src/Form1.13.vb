@@ -8,7 +8,6 @@ Imports System.Net.Sockets
 Imports Microsoft.VisualBasic.Compatibility
 Partial Class Form1
     Inherits System.Windows.Forms.Form
-    Public Const CS_NOCLOSE As Int32 = &H200
     Public Sub uqp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles uqp.Click
         Dim m, i, j, h, k As Object
         Dim rssource As New ADOR.Recordset
@@ -36,7 +35,7 @@ Partial Class Form1
         End If
         Dim ex As New ADOR.Recordset
         ex.CursorLocation = ADOR.CursorLocationEnum.adUseClient
-        ex.Open("select * from performancetab61 where Qpcode like '" & UCase(Trim(i1)) & "%' " & " and  centre='" & rssource.Fields(0).Value & "' order by Qpcode", "Provider=SQLOLEDB;Server=" & "203.0.113.10;Database=" & "solrenor;Uid=admin; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+        ex.Open("select * from performancetab61 where Qpcode like '" & UCase(Trim(i1)) & "%' " & " and  centre='" & rssource.Fields(0).Value & "' order by Qpcode", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
         If ex.RecordCount > 0 Then
             k = InputBox("Web data already containg details for the entered Qpcode." & vbCrLf & " If you want to overwrite Please Enter 1 " & vbCrLf & " If you want to append Please Enter 2" & vbCrLf & " If dont want to do anything, Please Enter any other number")
             Select Case k
@@ -45,8 +44,8 @@ Partial Class Form1
                     ProgressBar1.Minimum = 0
                     ProgressBar1.Maximum = ex1.RecordCount
                     ex.Close()
-                    ex.Open("Delete from performancetab61  where Qpcode like '" & UCase(Trim(i1)) & "%' " & " and  centre='" & rssource.Fields(0).Value & "' ", "Provider=SQLOLEDB;Server=" & "203.0.113.10;Database=" & "solrenor;Uid=admin; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
-                    ex.Open("select * from performancetab61 where Qpcode like '" & UCase(Trim(i1)) & "%' " & " and  centre='" & rssource.Fields(0).Value & "' order by Qpcode", "Provider=SQLOLEDB;Server=" & "203.0.113.10;Database=" & "solrenor;Uid=admin; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                    ex.Open("Delete from performancetab61  where Qpcode like '" & UCase(Trim(i1)) & "%' " & " and  centre='" & rssource.Fields(0).Value & "' ", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                    ex.Open("select * from performancetab61 where Qpcode like '" & UCase(Trim(i1)) & "%' " & " and  centre='" & rssource.Fields(0).Value & "' order by Qpcode", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
                     ex1.MoveFirst()
                     For i = 0 To ex1.RecordCount - 1
                         ex.AddNew()
@@ -73,7 +72,7 @@ Partial Class Form1
                     ProgressBar1.Minimum = 0
                     ProgressBar1.Maximum = ex1.RecordCount
                     ex.Close()
-                    ex.Open("select * from performancetab61 where Qpcode like '999' " & " and  centre ='" & rssource.Fields(0).Value & "' order by Qpcode", "Provider=SQLOLEDB;Server=" & "203.0.113.10;Database=" & "solrenor;Uid=admin; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                    ex.Open("select * from performancetab61 where Qpcode like '999' " & " and  centre ='" & rssource.Fields(0).Value & "' order by Qpcode", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
                     ex1.MoveFirst()
                     For i = 0 To ex1.RecordCount - 1
                         ex.AddNew()
@@ -149,8 +148,8 @@ Partial Class Form1
         Change_Resolution(Me, True)
         If MACHINEID = "90FBA610A3B2" Or MACHINEID = "00016C437B25" Then
             machinename = System.Net.Dns.GetHostName.ToString
-            con4 = "Provider=SQLOLEDB;Server=" & machinename & "\SQLEXPRESS;Database=academics;User ID=admin;Password=YOUR_PASSWORD;Trusted_connection=true;"
-            sqlcon = machinename & "\" & "SQLEXPRESS"
+            con4 = My.Settings.AcademicsLocal
+            sqlcon = My.Settings.LocalSqlServer
         Else
             tempserver("select * from security where userid='" & regby.ToString.Substring(0, InStr(regby, "-") - 1) & "'  and activated=1", "cu")
             If offdsMaster2.Tables(0).Rows.Count > 0 Then
@@ -162,8 +161,8 @@ Partial Class Form1
                     End If
                 End If
                 machinename = System.Net.Dns.GetHostName.ToString
-                con4 = "Provider=SQLOLEDB;Server=" & machinename & "\SQLEXPRESS;Database=academics;User ID=admin;Password=YOUR_PASSWORD;Trusted_connection=true;"
-                sqlcon = machinename & "\" & "SQLEXPRESS"
+                con4 = My.Settings.AcademicsLocal
+                sqlcon = My.Settings.LocalSqlServer
             Else
                 Dim str As String = InputBox("Please enter the list of controlling centres seperated by comma.", "Controlling Centres", "")
                 If Trim(str) <> "" Then

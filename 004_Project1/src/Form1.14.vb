@@ -320,7 +320,7 @@ Partial Friend Class Form1
 									If Not IsDBNull(rsmast.Fields(4).Value) Then
 										sub3 = InStr(1, Trim(rsmast.Fields(4).Value), ";")
 									End If
-									If sub0 = 0 And sub2 = 0 And sub3 = 0 Then 'check if the answerkey=right ans then marks else
+									If sub1 = 0 And sub2 = 0 And sub3 = 0 Then 'check if the answerkey=right ans then marks else
 										' Single answer: trimmed and compared ignoring case. A
 										' match gets Fields(3) and anything else gets Fields(4).
 										If UCase(Trim(rsdum.Fields(k + 11).Value)) = UCase(Trim(rscans.Fields(k).Value)) Then
@@ -368,7 +368,7 @@ Partial Friend Class Form1
 								If Not IsDBNull(rsmast.Fields(3).Value) Then
 									sub3 = InStr(1, Trim(rsmast.Fields(3).Value), ";")
 								End If
-								If sub0 = 0 And sub2 = 0 And sub3 = 0 Then
+								If sub1 = 0 And sub2 = 0 And sub3 = 0 Then
 									If rsmast.State = 1 Then rsmast.Close()
 									tmp = "select * from MarkingScheme where " & k & " >= FromQn  AND " & k & "<= ToQn AND Qpcode ='" & Replace(Trim(rsdum.Fields(1).Value), "'", "''") & "'"
 									rsmast.Open(tmp, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
@@ -570,7 +570,7 @@ Partial Friend Class Form1
 									If Not IsDBNull(rsmast.Fields(4).Value) Then
 										sub3 = InStr(1, Trim(rsmast.Fields(4).Value), ";")
 									End If
-									If sub0 = 0 And sub2 = 0 And sub3 = 0 Then
+									If sub1 = 0 And sub2 = 0 And sub3 = 0 Then
 										' Numeric key has the form "value;percent". Example:
 										' "50;10" accepts 45 to 55 inclusive. Val turns a
 										' non-numeric response into 0, and only up to 10

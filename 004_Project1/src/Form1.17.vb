@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports System.Data.SqlClient
 Imports System.Drawing.Printing
 
-Partial Public Class Form1
+Partial Friend Class Form1
 
     Inherits System.Windows.Forms.Form
 
@@ -47,7 +47,7 @@ Partial Public Class Form1
 
 
 
-        constr = "Server=.\sqlexpress;Database=academics;User ID=admin;Password=<sql-password>;Trusted_connection=False;"
+        constr = My.Settings.AcademicsSql
         sqlcon = New SqlConnection()
         dataAdapter1 = New SqlDataAdapter
         sqlcmd1 = New SqlCommand()

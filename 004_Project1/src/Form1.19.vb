@@ -14,7 +14,7 @@ Partial Class Form1
         Dim stcmd As String = "insert into performance (qpcode, Studentid, subject, score, outof, avg1, high, rpi, remarks, mailsenton, pm, nm, zm) select @qp" & "+qpcode, Studentid, subject, score, outof, avg1, high, rpi, remarks, mailsenton, pm, nm, zm FROM OpenDataSource('Microsoft.Jet.OLEDB.4.0', 'Data Source=C:\eval.mdb;Jet OLEDB:Database Password=YOUR_ACCESS_PASSWORD;')...[performance]"
         Dim strConn As String
         'Connection string of the SQL Server database
-        strConn = "Server=.\sqlexpress;Database=academics;User ID=admin;Password=YOUR_SQL_PASSWORD;Trusted_connection=False;"
+        strConn = My.Settings.AcademicsSql
 
         Dim SqlCnt As New SqlConnection
 

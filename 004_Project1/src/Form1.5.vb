@@ -32,8 +32,8 @@ Partial Friend Class Form1
                     If rsnew.State = ADOR.ObjectStateEnum.adStateOpen Then rsnew.Close()
                     ' Deleting the student's server rows first means the copy replaces them rather
                     ' than adding duplicates.
-                    rsnew.Open("Delete from conceptdata where studentid='" & Replace(rs.Fields(0).Value & "", "'", "''") & "'", "Provider=SQLOLEDB;Server=203.0.113.10;Database=solrenor;Uid=admin; Pwd=<PASSWORD>;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
-                    rsnew.Open("select * from conceptdata where studentid='" & Replace(rs.Fields(0).Value & "", "'", "''") & "'", "Provider=SQLOLEDB;Server=203.0.113.10;Database=solrenor;Uid=admin; Pwd=<PASSWORD>;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                    rsnew.Open("Delete from conceptdata where studentid='" & Replace(rs.Fields(0).Value & "", "'", "''") & "'", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+                    rsnew.Open("select * from conceptdata where studentid='" & Replace(rs.Fields(0).Value & "", "'", "''") & "'", My.Settings.WebSolrenor, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
                     If rsold.State = ADOR.ObjectStateEnum.adStateOpen Then rsold.Close()
                     rsold.Open("Select * from conceptdata where studentid='" & Replace(rs.Fields(0).Value & "", "'", "''") & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                     For i = 0 To rsold.RecordCount - 1

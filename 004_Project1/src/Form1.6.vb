@@ -257,7 +257,7 @@ Partial Friend Class Form1
                                                 k = InStr(1, Trim(rstqpc.Fields(4).Value), ";", CompareMethod.Binary)
                                             End If
 
-                                            If arrwithcomma = 0 And j = 0 And k = 0 Then
+                                            If arrwithcomma1 = 0 And j = 0 And k = 0 Then
                                                 If UCase(Trim(qpc.Fields(11 + i).Value)) = UCase(Trim(rstcorrectans.Fields(i).Value)) Then
                                                     rstmarks.Fields(3 + i).Value = rstqpc.Fields(3).Value
                                                 Else
@@ -306,7 +306,7 @@ Partial Friend Class Form1
                                             k = InStr(1, Trim(rstqpc.Fields(3).Value), ";", CompareMethod.Binary)
                                         End If
 
-                                        If arrwithcomma = 0 And j = 0 And k = 0 Then
+                                        If arrwithcomma1 = 0 And j = 0 And k = 0 Then
                                             If rstqpc.State = 1 Then
                                                 rstqpc.Close()
                                             End If
@@ -541,7 +541,7 @@ Partial Friend Class Form1
                                                 k = InStr(1, Trim(rstqpc.Fields(4).Value), ";", CompareMethod.Binary)
                                             End If
 
-                                            If arrwithcomma = 0 And j = 0 And k = 0 Then
+                                            If arrwithcomma1 = 0 And j = 0 And k = 0 Then
                                                 ' A numeric answer is stored as "value;percent".
                                                 ' With "50;10", tolerance(0) = 50 and tolerance(1) =
                                                 ' 10, so any answer from 45 to 55 inclusive gets the

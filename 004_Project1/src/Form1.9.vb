@@ -83,10 +83,10 @@ Partial Friend Class Form1
         rs3.CursorLocation = ADOR.CursorLocationEnum.adUseClient
         ' This first lookup uses the keys of the first row only, and the loop below reopens rs3
         ' for every row, including the first.
-        rs3.Open("Select * from webtest where eno='" & SqlQuote(rs.Fields(0).Value) & "' and batchcode='" & SqlQuote(rs.Fields(1).Value) & "' and qpcode='" & SqlQuote(rs.Fields(2).Value) & "'", "Provider=SQLOLEDB;Server=203.0.113.10;Database=timetable;Uid=examuser; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+        rs3.Open("Select * from webtest where eno='" & SqlQuote(rs.Fields(0).Value) & "' and batchcode='" & SqlQuote(rs.Fields(1).Value) & "' and qpcode='" & SqlQuote(rs.Fields(2).Value) & "'", My.Settings.WebTimetable, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
         Do While rs.EOF = False
             If rs3.State = 1 Then rs3.Close()
-            rs3.Open("Select * from webtest where eno='" & SqlQuote(rs.Fields(0).Value) & "' and batchcode='" & SqlQuote(rs.Fields(1).Value) & "' and qpcode='" & SqlQuote(rs.Fields(2).Value) & "'", "Provider=SQLOLEDB;Server=203.0.113.10;Database=timetable;Uid=examuser; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+            rs3.Open("Select * from webtest where eno='" & SqlQuote(rs.Fields(0).Value) & "' and batchcode='" & SqlQuote(rs.Fields(1).Value) & "' and qpcode='" & SqlQuote(rs.Fields(2).Value) & "'", My.Settings.WebTimetable, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
             If rs2.State = 1 Then rs2.Close()
             rs2.Open("Select * from webtest where eno='" & SqlQuote(rs.Fields(0).Value) & "' and batchcode='" & SqlQuote(rs.Fields(1).Value) & "' and qpcode='" & SqlQuote(rs.Fields(2).Value) & "'", pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             ' When the central database already has a matching row, only the first one is
@@ -126,7 +126,7 @@ Partial Friend Class Form1
         Do While rs.EOF = False
             If rs3.State = 1 Then rs3.Close()
             ' qno goes into the SQL as a number without quotes, so it must hold a numeric value.
-            rs3.Open("Select * from webconcept2 where enrollmentno='" & SqlQuote(rs.Fields(0).Value) & "' and qpcode2='" & SqlQuote(rs.Fields(1).Value) & "' and subject='" & SqlQuote(rs.Fields(2).Value) & "' and qno=" & rs.Fields(3).Value, "Provider=SQLOLEDB;Server=203.0.113.10;Database=timetable;Uid=examuser; Pwd=YOUR_PASSWORD;", ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+            rs3.Open("Select * from webconcept2 where enrollmentno='" & SqlQuote(rs.Fields(0).Value) & "' and qpcode2='" & SqlQuote(rs.Fields(1).Value) & "' and subject='" & SqlQuote(rs.Fields(2).Value) & "' and qno=" & rs.Fields(3).Value, My.Settings.WebTimetable, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
             If rs2.State = 1 Then rs2.Close()
             rs2.Open("Select * from webconcept2 where enrollmentno='" & SqlQuote(rs.Fields(0).Value) & "' and qpcode2='" & SqlQuote(rs.Fields(1).Value) & "' and subject='" & SqlQuote(rs.Fields(2).Value) & "' and qno=" & rs.Fields(3).Value, pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             If rs3.EOF <> True Then
@@ -233,7 +233,7 @@ Partial Friend Class Form1
             If rsresult.State = 1 Then rsresult.Close()
             ' Studycentres is matched as a substring, so any value containing the default centre
             ' code is included.
-            rsresult.Open("Select * from [203.0.113.20].[sovereign].[dbo].[testresults] where joined='" & SqlQuote(rsbatch.Fields(1).Value) & "' and studycentres like '%" & SqlQuote(pmodule.defaultsccode) & "%'", pmodule.con4, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
+            rsresult.Open("Select * from [" & My.Settings.AdmissionTestServer & "].[sovereign].[dbo].[testresults] where joined='" & SqlQuote(rsbatch.Fields(1).Value) & "' and studycentres like '%" & SqlQuote(pmodule.defaultsccode) & "%'", pmodule.con4, ADOR.CursorTypeEnum.adOpenKeyset, ADOR.LockTypeEnum.adLockPessimistic)
             ' results() is called only when this batch has result rows, and it reads the current
             ' rsresult.
             If rsresult.EOF = False Then

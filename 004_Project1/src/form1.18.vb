@@ -43,7 +43,7 @@ Partial Friend Class Form1
 
         ' Connect Timeout limits only how long opening the connection may take. The INSERT itself
         ' runs under SqlCommand.CommandTimeout, which defaults to 30 seconds.
-        constrng = "Server=.\sqlexpress;Database=academics;User ID=admin;Password=PASSWORD_PLACEHOLDER;Trusted_connection=False;Connect Timeout=300"
+        constrng = My.Settings.AcademicsSql
 
 
         Dim cn1 As New SqlConnection
@@ -102,7 +102,7 @@ Partial Friend Class Form1
         ' goes to originallot, remarks to remarkp, and subjectsN to subjectN. class and phase are
         ' always NULL and shared is always '*'. Rows with a NULL papertype are skipped.
         sqlstring = "insert into papercodes (centrecode,	qpcode,	class,	testtype,	papertype,	originallot,	phase,	shared,	maxmarks,	remarkp,	templatecode,	subject1,	subject2,	subject3,	subject4,	subject5,	subject6) select @xp,	@xp+convert(varchar(4),qpcode),	null,	testtype,	papertype,	batchlot,	null,	'*',	maxmarks,	remarks,	templatecode,	subjects1,	subjects2,	subjects3,	subjects4,	subjects5,	subjects6 FROM OpenDataSource( 'Microsoft.Jet.OLEDB.4.0', 'Data Source=C:\eval.mdb;Jet OLEDB:Database Password=PASSWORD_PLACEHOLDER;')...[testschedule]  where papertype is not null"
-        constrng = "Server=.\sqlexpress;Database=academics;User ID=admin;Password=PASSWORD_PLACEHOLDER;Trusted_connection=False;"
+        constrng = My.Settings.AcademicsSql
 
 
         Dim cn1 As New SqlConnection
@@ -151,7 +151,7 @@ Partial Friend Class Form1
         ' remarks in the source goes to remarkt in the target. The convert keeps '+' as text
         ' concatenation, as in the paper codes action. Each run appends the full set again.
         sqlstring = "insert into testschedules (centrecode,qpcode,	testdate,	teststart,	testend,	batchlot,	venue,	examincharge,	remarkt)select @xp,	@xp+ convert(varchar(4),qpcode),	testdate,	teststart,	testend,	batchlot,	venue,	examincharge,	remarks FROM OpenDataSource( 'Microsoft.Jet.OLEDB.4.0', 'Data Source=C:\eval.mdb;Jet OLEDB:Database Password=PASSWORD_PLACEHOLDER;')...[testschedule]"
-        constrng = "Server=.\sqlexpress;Database=academics;User ID=admin;Password=PASSWORD_PLACEHOLDER;Trusted_connection=False;"
+        constrng = My.Settings.AcademicsSql
 
 
         Dim cn1 As New SqlConnection
@@ -212,7 +212,7 @@ Partial Friend Class Form1
         ' used by final. The SELECT list must follow this order exactly. Rows missing either
         ' qpcode or studentid are not copied. The 225 mark columns map one to one by position.
         sqlstring = "insert into marks (StudentID, Name, OMRSheetno, QPCode, mark1, mark2, mark3, mark4, mark5, mark6, mark7, mark8, mark9, mark10, mark11, mark12, mark13, mark14, mark15, mark16, mark17, mark18, mark19, mark20, mark21, mark22, mark23, mark24, mark25, mark26, mark27, mark28, mark29, mark30, mark31, mark32, mark33, mark34, mark35, mark36, mark37, mark38, mark39, mark40, mark41, mark42, mark43, mark44, mark45, mark46, mark47, mark48, mark49, mark50, mark51, mark52, mark53, mark54, mark55, mark56, mark57, mark58, mark59, mark60, mark61, mark62, mark63, mark64, mark65, mark66, mark67, mark68, mark69, mark70, mark71, mark72, mark73, mark74, mark75, mark76, mark77, mark78, mark79, mark80, mark81, mark82, mark83, mark84, mark85, mark86, mark87, mark88, mark89, mark90, mark91, mark92, mark93, mark94, mark95, mark96, mark97, mark98, mark99, mark100, mark101, mark102, mark103, mark104, mark105, mark106, mark107, mark108, mark109, mark110, mark111, mark112, mark113, mark114, mark115, mark116, mark117, mark118, mark119, mark120, mark121, mark122, mark123, mark124, mark125, mark126, mark127, mark128, mark129, mark130, mark131, mark132, mark133, mark134, mark135, mark136, mark137, mark138, mark139, mark140, mark141, mark142, mark143, mark144, mark145, mark146, mark147, mark148, mark149, mark150, mark151, mark152, mark153, mark154, mark155, mark156, mark157, mark158, mark159, mark160, mark161, mark162, mark163, mark164, mark165, mark166, mark167, mark168, mark169, mark170, mark171, mark172, mark173, mark174, mark175, mark176, mark177, mark178, mark179, mark180, mark181, mark182, mark183, mark184, mark185, mark186, mark187, mark188, mark189, mark190, mark191, mark192, mark193, mark194, mark195, mark196, mark197, mark198, mark199, mark200, mark201, mark202, mark203, mark204, mark205, mark206, mark207, mark208, mark209, mark210, mark211, mark212, mark213, mark214, mark215, mark216, mark217, mark218, mark219, mark220, mark221, mark222, mark223, mark224, mark225 ) select StudentID, Name, OMRSheetno, @xp+QPCode, mark1, mark2, mark3, mark4, mark5, mark6, mark7, mark8, mark9, mark10, mark11, mark12, mark13, mark14, mark15, mark16, mark17, mark18, mark19, mark20, mark21, mark22, mark23, mark24, mark25, mark26, mark27, mark28, mark29, mark30, mark31, mark32, mark33, mark34, mark35, mark36, mark37, mark38, mark39, mark40, mark41, mark42, mark43, mark44, mark45, mark46, mark47, mark48, mark49, mark50, mark51, mark52, mark53, mark54, mark55, mark56, mark57, mark58, mark59, mark60, mark61, mark62, mark63, mark64, mark65, mark66, mark67, mark68, mark69, mark70, mark71, mark72, mark73, mark74, mark75, mark76, mark77, mark78, mark79, mark80, mark81, mark82, mark83, mark84, mark85, mark86, mark87, mark88, mark89, mark90, mark91, mark92, mark93, mark94, mark95, mark96, mark97, mark98, mark99, mark100, mark101, mark102, mark103, mark104, mark105, mark106, mark107, mark108, mark109, mark110, mark111, mark112, mark113, mark114, mark115, mark116, mark117, mark118, mark119, mark120, mark121, mark122, mark123, mark124, mark125, mark126, mark127, mark128, mark129, mark130, mark131, mark132, mark133, mark134, mark135, mark136, mark137, mark138, mark139, mark140, mark141, mark142, mark143, mark144, mark145, mark146, mark147, mark148, mark149, mark150, mark151, mark152, mark153, mark154, mark155, mark156, mark157, mark158, mark159, mark160, mark161, mark162, mark163, mark164, mark165, mark166, mark167, mark168, mark169, mark170, mark171, mark172, mark173, mark174, mark175, mark176, mark177, mark178, mark179, mark180, mark181, mark182, mark183, mark184, mark185, mark186, mark187, mark188, mark189, mark190, mark191, mark192, mark193, mark194, mark195, mark196, mark197, mark198, mark199, mark200, mark201, mark202, mark203, mark204, mark205, mark206, mark207, mark208, mark209, mark210, mark211, mark212, mark213, mark214, mark215, mark216, mark217, mark218, mark219, mark220, mark221, mark222, mark223, mark224, mark225 FROM OpenDataSource('Microsoft.Jet.OLEDB.4.0', 'Data Source=C:\eval.mdb;Jet OLEDB:Database Password=PASSWORD_PLACEHOLDER;')...[marks] where qpcode is not null and studentid is not null"
-        constrng = "Server=.\sqlexpress;Database=academics;User ID=admin;Password=PASSWORD_PLACEHOLDER;Trusted_connection=False;"
+        constrng = My.Settings.AcademicsSql
 
         Dim cn1 As New SqlConnection
         Dim cm1 As New SqlCommand

@@ -31,9 +31,9 @@ Public Module pmodule
     Public offcb3 As New OleDb.OleDbCommandBuilder
     Public defaultsccode As String
     Public controlsc As String = ""
-    Public con1 As String = "Server=.\SQLExpress;AttachDbFilename=|DataDirectory|academics.mdf;Database=academics; user id=admin;password=<password>;"
-    Public con2 As String = "Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=centraldb;User Id=admin; Password=<password>;"
-    Public con3 As String = "Provider=SQLOLEDB;Data Source=203.0.113.11;Initial Catalog=academics;User Id=admin; Password=<password>;"
+    Public con1 As String = My.Settings.AcademicsSql
+    Public con2 As String = My.Settings.CentralDb
+    Public con3 As String = My.Settings.CentralAcademics
     Public con4 As String = ""
     ''' <summary>
     ''' Clears input controls at any depth under C. TypeName must match the exact class name, so a

@@ -94,7 +94,7 @@ Public Class ConceptCode
 
             ' Logon details are set on every search, before the formula is applied and the viewer
             ' is bound.
-            report1.DataSourceConnections.Item(0).SetConnection("192.168.1.245", "Examinations", "DB_USER", "DB_PASSWORD")
+            report1.DataSourceConnections.Item(0).SetConnection(My.Settings.ReportServer, "Examinations", "DB_USER", "DB_PASSWORD")
 
             report1.RecordSelectionFormula = filterstring
             CrystalReportViewer1.ReportSource = report1
@@ -206,7 +206,7 @@ Public Class ConceptCode
                 Try
                     report1.Refresh()
 
-                    report1.DataSourceConnections.Item(0).SetConnection("192.168.1.245", "Examinations", "DB_USER", "DB_PASSWORD")
+                    report1.DataSourceConnections.Item(0).SetConnection(My.Settings.ReportServer, "Examinations", "DB_USER", "DB_PASSWORD")
                     report1.RecordSelectionFormula = filterstring
                     CrystalReportViewer1.ReportSource = report1
                     Me.CrystalReportViewer1.Refresh()

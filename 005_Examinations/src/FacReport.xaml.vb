@@ -9,7 +9,7 @@ Class FacReport
         ' The dot resets any record count left from an earlier report.
         label3.Text = "."
         Dim dt As New DataTable
-        Dim cmd As New Data.SqlClient.SqlCommand
+        Dim cmd As New System.Data.SqlClient.SqlCommand
         Dim para As New System.Data.SqlClient.SqlParameter
         'get centres
         para = New System.Data.SqlClient.SqlParameter("@centres", fmodule.applicablecentres)
@@ -33,7 +33,7 @@ Class FacReport
         label3.Text = "."
         If clcentres.Items.Count > 0 And IsNothing(clcentres.SelectedItem) = False Then
             Dim dt As New DataTable
-            Dim cmd As New Data.SqlClient.SqlCommand
+            Dim cmd As New System.Data.SqlClient.SqlCommand
             ' VB array bounds are upper indexes, so (2) holds three parameters, indexes 0 to 2.
             Dim param() As SqlClient.SqlParameter = New SqlClient.SqlParameter(2) {}
             ' Only the text before the first hyphen is sent as the centre code, so an item
@@ -75,7 +75,7 @@ Class FacReport
         label3.Text = "."
         If clcentres.Items.Count > 0 And IsNothing(clcentres.SelectedItem) = False And clbatch.HasItems = True And clbatch.SelectedItems.Count > 0 Then
             Dim dt As New DataTable
-            Dim cmd As New Data.SqlClient.SqlCommand
+            Dim cmd As New System.Data.SqlClient.SqlCommand
             ' Four parameters, indexes 0 to 3; the batch is read from clbatch.SelectedItem, which
             ' is why the guard above requires a selected batch.
             Dim param() As SqlClient.SqlParameter = New SqlClient.SqlParameter(3) {}
@@ -117,7 +117,7 @@ Class FacReport
         ' when no faculty member is picked.
         If cfid.SelectedValue <> "" Then
             Dim dt As New DataTable
-            Dim cmd As New Data.SqlClient.SqlCommand
+            Dim cmd As New System.Data.SqlClient.SqlCommand
             ' Five parameters, indexes 0 to 4; centre, dates and batch are read from the earlier
             ' selections as they stand now.
             Dim param() As SqlClient.SqlParameter = New SqlClient.SqlParameter(4) {}

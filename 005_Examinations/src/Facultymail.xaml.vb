@@ -248,7 +248,7 @@ Partial Public Class Facultymail
                 Else
                     For bvv15 = 0 To dtid1.Rows.Count - 1
                         'send
-                        Dim lnk1 As String = "http://www.mailportal.example/fmail.aspx?E=" & Encrypt_QueryString(dtid1.Rows(bvv15).Item(0).ToString) & "&Q=" & Encrypt_QueryString(qp) & "&B=" & Encrypt_QueryString(bc) & "&C=" & Encrypt_QueryString(cc) & "&t=" & Encrypt_QueryString("F" & bc)
+                        Dim lnk1 As String = My.Settings.MailPortal & "?E=" & Encrypt_QueryString(dtid1.Rows(bvv15).Item(0).ToString) & "&Q=" & Encrypt_QueryString(qp) & "&B=" & Encrypt_QueryString(bc) & "&C=" & Encrypt_QueryString(cc) & "&t=" & Encrypt_QueryString("F" & bc)
                         Dim CN3u As New SqlConnection(CN3)
                         Try
                             CN3u.Open()
@@ -388,7 +388,7 @@ Partial Public Class Facultymail
                 Else
                     For dx = 0 To dtid1.Rows.Count - 1
                         'send
-                        Dim lnk1 As String = "http://www.mailportal.example/fmail.aspx?E=" & Encrypt_QueryString(dtid1.Rows(dx).Item(0).ToString) & "&Q=" & Encrypt_QueryString(qp) & "&B=" & Encrypt_QueryString(bc) & "&C=" & Encrypt_QueryString(cc) & "&t=" & Encrypt_QueryString("H" & bc)
+                        Dim lnk1 As String = My.Settings.MailPortal & "?E=" & Encrypt_QueryString(dtid1.Rows(dx).Item(0).ToString) & "&Q=" & Encrypt_QueryString(qp) & "&B=" & Encrypt_QueryString(bc) & "&C=" & Encrypt_QueryString(cc) & "&t=" & Encrypt_QueryString("H" & bc)
                         Dim CN3u As New SqlConnection(CN3)
                         Try
                             CN3u.Open()
@@ -487,7 +487,7 @@ Partial Public Class Facultymail
             Dim dtid1 = New DataTable()
             Dim daid1 = New SqlDataAdapter()
             'send
-            Dim lnk1 As String = "http://www.mailportal.example/fmail.aspx?E=" & Encrypt_QueryString(emailids) & "&Q=" & Encrypt_QueryString(qp) & "&C=" & Encrypt_QueryString(bc) & "&t=" & Encrypt_QueryString("N" & emailids)
+            Dim lnk1 As String = My.Settings.MailPortal & "?E=" & Encrypt_QueryString(emailids) & "&Q=" & Encrypt_QueryString(qp) & "&C=" & Encrypt_QueryString(bc) & "&t=" & Encrypt_QueryString("N" & emailids)
             Dim CN3u As New SqlConnection(CN3)
             Try
                 CN3u.Open()

@@ -115,7 +115,7 @@ Public Class ImageDetails
     End Function
     Public Function GetImageFromDB(ByRef imgName As String, ByRef storedProc As String) As BitmapImage
         'Retrieving an image from the portfolio
-        Dim connStr As String = "Server=dbserver.example;Database=examdb;User ID=<db-user>;Password=<db-password>;Trusted_connection=false;"
+        Dim connStr As String = My.Settings.ExamDB
 
         Dim ms As MemoryStream = Nothing
         Dim renderedImg As BitmapImage = New BitmapImage

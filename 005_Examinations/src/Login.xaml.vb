@@ -53,7 +53,7 @@ Public Class Login
             dat = getsdata("sp_checkrelease")
             If dat.Rows.Count > 0 Then
                 If dat.Rows(0)(0).ToString = critupdt Then
-                    Dim l As New lmain
+                    Dim l As New Window1
                     If InStr(uname, "11188") > 0 Or InStr(uname, "11221") > 0 Or InStr(uname, "14204") > 0 Or InStr(uname, "14031") > 0 Then
                         l.NAOMenu.Visibility = Windows.Visibility.Visible
                     Else

@@ -50,7 +50,7 @@ Partial Public Class Testschedule
 
             Case "Page2"
                 If page2visted = 0 Then
-                    Dim con As New SqlConnection("Server=examdb.example;Database=eexaminations;User ID=<user>;Password=<password>;Trusted_connection=false;")
+                    Dim con As New SqlConnection(My.Settings.EExaminations)
                     Try
                         con.Open()
                     Catch ex As Exception

@@ -205,7 +205,7 @@ Partial Public Class Window1
 
     Private Sub sbatch_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs)
 
-        Dim a As New batch()
+        Dim a As New k()
         a.Show()
     End Sub
 
@@ -355,7 +355,7 @@ Partial Public Class Window1
     End Sub
 
     Private Sub evalreport_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs)
-        Dim a As New EvalReport()
+        Dim a As New EvalStatus()
         a.Show()
     End Sub
 
@@ -825,7 +825,7 @@ Partial Public Class Window1
 
 #End Region
     Private Sub schedulecopy_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs)
-        Dim a As New CopySchedule()
+        Dim a As New c()
         a.Show()
     End Sub
 
@@ -931,7 +931,7 @@ Partial Public Class Window1
     End Sub
 
     Private Sub SendReport_Click(sender As Object, e As RoutedEventArgs)
-        Dim a As New SendMailReport()
+        Dim a As New n()
         a.Show()
     End Sub
 

@@ -7,7 +7,7 @@ Partial Public Class bulkexport
     ''' <summary>
     ''' Used only by getedatap5, for the evaluation procedures.
     ''' </summary>
-    Dim CN5s As String = "Server=db1.example;Database=eexaminations;User ID=appuser1;Password=YOUR_PASSWORD;Trusted_connection=false;"
+    Dim CN5s As String = My.Settings.EExaminations
     Dim strFilename = ""
     Dim centre As Object = defaultsccode
     Dim qp6 As String
@@ -77,7 +77,7 @@ Partial Public Class bulkexport
     ''' Used by the copy threads and showit through SQLOLEDB; each thread opens its own connection
     ''' from it.
     ''' </summary>
-    Dim cConnectionString As String = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=appuser2;Password=YOUR_PASSWORD;Trusted_connection=false;"
+    Dim cConnectionString As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
 
     ''' <summary>
     ''' Runs a stored procedure on CN5s and returns its first result set. If Fill fails with
@@ -91,7 +91,7 @@ Partial Public Class bulkexport
         cn.Open()
         Dim dta As New System.Data.SqlClient.SqlDataAdapter
         Dim rvdt As New DataTable
-        cmd.CommandType = Data.CommandType.StoredProcedure
+        cmd.CommandType = System.Data.CommandType.StoredProcedure
         cmd.CommandText = sp_name
         cmd.Connection = cn
         ' In seconds, replacing the 30-second default.
@@ -596,7 +596,7 @@ Partial Public Class bulkexport
         Dim cmd As System.Data.SqlClient.SqlCommand
         cmd = New System.Data.SqlClient.SqlCommand
 
-        cmd.CommandType = Data.CommandType.StoredProcedure
+        cmd.CommandType = System.Data.CommandType.StoredProcedure
         cmd.Parameters.Clear()
 
         cmd.CommandText = "check_temp1"

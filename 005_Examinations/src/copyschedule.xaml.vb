@@ -77,7 +77,7 @@ Partial Public Class c
             Exit Sub
 
         End If
-        Dim conntest As New SqlConnection("Server=exam-db.example;Database=examdb;User ID=examuser;Password=YOUR_PASSWORD_HERE;Trusted_connection=false;")
+        Dim conntest As New SqlConnection(My.Settings.ExamDB)
         ' This first open only probes the connection, so a failure shows a message and stops
         ' before any query runs.
         Try

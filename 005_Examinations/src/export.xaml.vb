@@ -8,9 +8,6 @@ Partial Public Class export2
 
     Dim selcentre As Object
 
-    Friend WithEvents clbatch As System.Windows.Controls.ListView
-    Friend WithEvents tqpcode As System.Windows.Controls.TextBox
-    Friend WithEvents datagridView1 As Microsoft.Windows.Controls.DataGrid
 
     Private Function rnocheck() As Integer
         Dim duplicaterow As Integer = 0
@@ -72,7 +69,7 @@ Partial Public Class export2
             Exit Sub
         End If
         Dim strc As String
-        strc = "Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=examinations;User Id=YOUR_USER_ID; Password=YOUR_PASSWORD;"
+        strc = "Provider=SQLOLEDB;" & My.Settings.Examinations
 
         Dim conClientt As New OleDbConnection(strc)
 

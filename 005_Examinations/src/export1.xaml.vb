@@ -45,7 +45,7 @@ Partial Public Class export1
     Private daClients As New OleDbDataAdapter
     Private cmdBuilderClients As New OleDbCommandBuilder
     Private sqlClients As New OleDbCommand
-    Private cConnectionString As String = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=examuser;Password=<password>;Trusted_connection=false;"
+    Private cConnectionString As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
 
     Private pitem2 As String
     Private citem2 As String
@@ -573,7 +573,7 @@ Partial Public Class export1
     ''' </summary>
     Private Function previous_pending() As Integer
         Dim qstring As String = ""
-        Dim cnpend As String = "Provider=SQLOLEDB;Server=203.0.113.20;Database=examinations;User ID=examuser;Password=<password>;Trusted_connection=false;"
+        Dim cnpend As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
         Dim connpend As New OleDbConnection(cnpend)
         Dim dsdel As New DataSet
         Dim con As New SqlClient.SqlConnection(CN3)
@@ -974,7 +974,7 @@ er:
     ''' Passrecord 2 acts as overwrite.
     ''' </summary>
     Private Sub movrec2S()
-        Dim cnresp As String = "Provider=SQLOLEDB;Data Source=203.0.113.20;Initial Catalog=examinations;User Id=examuser; Password=<password>;"
+        Dim cnresp As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
 
         Dim conn1 As New OleDbConnection(cnresp)
         Dim ds As New DataSet
@@ -1409,6 +1409,14 @@ er:
         thread.SetApartmentState(Threading.ApartmentState.STA)
         thread.Start()
 
+    End Sub
+    ''' <summary>
+    ''' The worker's STA thread: marks ProgressBar1 as running through its dispatcher while evaluate
+    ''' holds the UI thread.
+    ''' </summary>
+    Private Sub Process()
+        Dim update As New UpdateProgressBarDelegate(AddressOf ProgressBar1.SetValue)
+        ProgressBar1.Dispatcher.Invoke(update, New Object() {ProgressBar.IsIndeterminateProperty, True})
     End Sub
     ''' <summary>
     ''' Runs the upload as a state machine keyed on ERROR_CODE. The steps go in this order: 0

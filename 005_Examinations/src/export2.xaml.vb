@@ -4,33 +4,6 @@ Imports System.Data.OleDb
 
 Partial Public Class export2
     Inherits System.Windows.Window
-    Friend WithEvents Export_response2 As export2
-    Friend WithEvents clcentres As System.Windows.Controls.ListBox
-    Friend WithEvents busybar As Xceed.Wpf.Toolkit.BusyIndicator
-    Friend WithEvents Button1 As System.Windows.Controls.Button
-    Friend WithEvents Label1 As System.Windows.Controls.Label
-    Friend WithEvents busybar1 As Xceed.Wpf.Toolkit.BusyIndicator
-    Friend WithEvents Movedata As System.Windows.Controls.Button
-    Friend WithEvents Labels As System.Windows.Controls.Label
-    Friend WithEvents Upstat As System.Windows.Controls.TextBlock
-    Friend WithEvents busybar2 As Xceed.Wpf.Toolkit.BusyIndicator
-    Friend WithEvents Button2 As System.Windows.Controls.Button
-    Friend WithEvents checkENo As System.Windows.Controls.CheckBox
-    Friend WithEvents checkQP As System.Windows.Controls.CheckBox
-    Friend WithEvents checkDUp As System.Windows.Controls.CheckBox
-    Friend WithEvents checkALr As System.Windows.Controls.CheckBox
-    Friend WithEvents checkBAt As System.Windows.Controls.CheckBox
-    Friend WithEvents checkMS As System.Windows.Controls.CheckBox
-    Friend WithEvents checkCA As System.Windows.Controls.CheckBox
-    Friend WithEvents checkCC As System.Windows.Controls.CheckBox
-    Friend WithEvents checkPEn As System.Windows.Controls.CheckBox
-    Friend WithEvents checkMOv As System.Windows.Controls.CheckBox
-    Friend WithEvents checkEVa As System.Windows.Controls.CheckBox
-    Friend WithEvents CheckAbs As System.Windows.Controls.CheckBox
-    Friend WithEvents CheckPerf As System.Windows.Controls.CheckBox
-    Friend WithEvents CheckPublish As System.Windows.Controls.CheckBox
-    Friend WithEvents CheckPublish1 As System.Windows.Controls.CheckBox
-    Friend WithEvents CheckBox1 As System.Windows.Controls.CheckBox
 
     Private WithEvents bw As New BackgroundWorker
     Dim strFilename As Object = ""
@@ -170,7 +143,7 @@ Partial Public Class export2
         "ans201", "ans202", "ans203", "ans204", "ans205", "ans206", "ans207", "ans208", "ans209", "ans210",
         "ans211", "ans212", "ans213", "ans214", "ans215", "ans216", "ans217", "ans218", "ans219", "ans220",
         "ans221", "ans222", "ans223", "ans224", "ans225"}
-    Dim cConnectionString As String = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=YOUR_USER;Password=YOUR_PASSWORD;Trusted_connection=false;"
+    Dim cConnectionString As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
     ''' <summary>
     ''' Runs exactly one stage, chosen by evalstatus. Stages 8 and 9 do nothing, and any value above
     ''' 11 ends without work.

@@ -394,7 +394,7 @@ Partial Public Class export2
 
         Dim RegDS As DataSet
         Dim CN_str As String = ""
-        Dim datastr As String = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=YOUR_USER_ID;Password=YOUR_PASSWORD;Trusted_connection=false;"
+        Dim datastr As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
 
         ' These locals hide the fields of the same names. The spreadsheet connection and adapter
         ' fields are not touched here.

@@ -74,7 +74,7 @@ Public Class Exportresponse
 
     'fun to delete from response centre
     Private Sub delete_response(ByVal studentid, ByVal qpin)
-        Dim myConnection = "Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=examinations;User Id=<db_user>; Password=<db_password>;"
+        Dim myConnection = "Provider=SQLOLEDB;" & My.Settings.Examinations
         Dim myConn2 As OleDb.OleDbConnection = New OleDb.OleDbConnection(myConnection)
         Dim ds As New DataSet
         Dim dt As New DataTable
@@ -261,7 +261,7 @@ Public Class Exportresponse
                 Dim str0, myConnection As String
                 Dim result1 As Object
                 str0 = "select count(*) from response where (final_flag is null or evaluate_flag is null) and response_creator=?"
-                myConnection = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=<db_user>;Password=<db_password>;Trusted_connection=false;"
+                myConnection = "Provider=SQLOLEDB;" & My.Settings.Examinations
                 Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(myConnection)
                 Dim ds As New DataSet
                 Dim da As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter(str0, myConnection)
@@ -319,7 +319,7 @@ Public Class Exportresponse
                 ''
                 ''Copying data from excel sheet to response
 
-                Dim myConnectionr As String = "Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=examinations;User Id=<db_user>; Password=<db_password>;"
+                Dim myConnectionr As String = "Provider=SQLOLEDB;" & My.Settings.Examinations
                 Dim myConn2 As OleDb.OleDbConnection = New OleDb.OleDbConnection(myConnectionr)
                 Dim dsr As New DataSet
                 Dim dar As OleDb.OleDbDataAdapter = _
@@ -616,7 +616,7 @@ Public Class Exportresponse
     End Sub
 
     Private Sub refresh2()
-        Dim myConnection = "Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=examinations;User Id=<db_user>; Password=<db_password>;"
+        Dim myConnection = "Provider=SQLOLEDB;" & My.Settings.Examinations
         Dim myConn2 As OleDb.OleDbConnection = New OleDb.OleDbConnection(myConnection)
         Dim ds As New DataSet
         Dim dt As New DataTable
@@ -630,7 +630,7 @@ Public Class Exportresponse
         datagridView2.ItemsSource = dt.DefaultView
     End Sub
     Private Sub refresh3()
-        Dim myConnection = "Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=examinations;User Id=<db_user>; Password=<db_password>;"
+        Dim myConnection = "Provider=SQLOLEDB;" & My.Settings.Examinations
         Dim myConn2 As OleDb.OleDbConnection = New OleDb.OleDbConnection(myConnection)
         Dim ds As New DataSet
         Dim dt As New DataTable

@@ -207,7 +207,7 @@ Public Class markabsentee
         ' fills the cstudy pattern, so the centre code is matched anywhere inside cstudy.
         strsalled = "select count(*) from batchassociation where cstudy like '%' + ? + '%' and batchcode in " & batchcode
         Dim connectionString, SourceURL As String
-        SourceURL = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=<db_user>;Password=<db_password>;Trusted_connection=false;"
+        SourceURL = "Provider=SQLOLEDB;" & My.Settings.Examinations
         Dim sourceConnection As New OleDbConnection(SourceURL)
         Dim tempDataSet As New DataSet()
 
@@ -326,7 +326,7 @@ Public Class markabsentee
         strsalled = "select count(*) from batchassociation where cstudy like '%' + ? + '%' and batchcode in " & batchcode
 
         Dim connectionString, SourceURL As String
-        SourceURL = "Provider=SQLOLEDB;Server=203.0.113.10;Database=examinations;User ID=<db_user>;Password=<db_password>;Trusted_connection=false;"
+        SourceURL = "Provider=SQLOLEDB;" & My.Settings.Examinations
         Dim sourceConnection As New OleDbConnection(SourceURL)
         Dim tempDataSet As New DataSet()
 

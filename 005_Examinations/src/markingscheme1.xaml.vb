@@ -21,7 +21,7 @@ Partial Public Class markingscheme1
         If Trim(Textbox1.Text).Length <> 8 Then
             MsgBox("The qpcode should be entered in XXyyyy.N format")
         Else
-            Dim connection As New SqlConnection("Server=dbserver.example;Database=examdb;User ID=<db-user>;Password=<db-password>;Trusted_connection=false;")
+            Dim connection As New SqlConnection(My.Settings.ExamDB)
             Try
                 connection.Open()
             Catch ex As Exception

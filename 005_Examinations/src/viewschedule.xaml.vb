@@ -13,7 +13,7 @@ Class Viewschedule
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button1.Click
         Dim rscdetails As New testschedule_rpt
-        rscdetails.DataSourceConnections.Item(0).SetConnection("exam-db.example", "EExaminations", "examuser", "<db-password>")
+        rscdetails.DataSourceConnections.Item(0).SetConnection(My.Settings.ReportServer, "EExaminations", "examuser", "<db-password>")
         ' Parameter values are set after Refresh, because Refresh resets them. The connection is
         ' set before Refresh so the report reads from that server.
         rscdetails.Refresh()
@@ -30,7 +30,7 @@ Class Viewschedule
 End Class
 
 Module fmodule
-    Public ip As String = "exam-db.example"
+    Public ip As String = My.Settings.ReportServer
     Public db As String = "eexaminations"
     Public usr As String = "examuser"
     Public sec As String = "<db-password>"
@@ -42,59 +42,33 @@ Module fmodule
     Public defaultsccode As String
     Public defaultuser As String
 
-    Public ip1 As String = "203.0.113.10,21443"
+    Public ip1 As String = My.Settings.ReportServer
     Public db1 As String = "examinations"
     Public usr1 As String = "admuser"
     Public sec1 As String = "<admin-password>"
 
-    Public ip3 As String = "203.0.113.10,21443"
+    Public ip3 As String = My.Settings.ReportServer
     Public db3 As String = "exam15"
     Public usr3 As String = "examuser"
     Public sec3 As String = "<db-password>"
-    Public ip4 As String = "203.0.113.10,21443"
+    Public ip4 As String = My.Settings.ReportServer
     Public db4 As String = "sovereign"
     Public usr4 As String = "admuser"
     Public sec4 As String = "<admin-password>"
     Public imdstat As Object
 
-    Public CN3A As String = "Server=203.0.113.12;Database=examinations;" _
-    & "User ID=examuser;" _
-    & "Password=<db-password>;" _
-& "Trusted_connection=false;"
-    Public CN3 As String = "Server=exam-db.example;Database=eexaminations;" _
-          & "User ID=examuser;" _
-          & "Password=<db-password>;" _
-          & "Trusted_connection=false;"
-    Public CN4 As String = "Server=exam-db.example;Database=eexam15;" _
-        & "User ID=examuser;" _
-        & "Password=<db-password>;" _
-        & "Trusted_connection=false;"
-    Public CN5s As String = "Server=exam-db.example;Database=eexaminations;" _
-      & "User ID=sqladmin;" _
-      & "Password=<sqladmin-password>;" _
-      & "Trusted_connection=false;"
+    Public CN3A As String = My.Settings.Examinations
+    Public CN3 As String = My.Settings.EExaminations
+    Public CN4 As String = My.Settings.EExam15
+    Public CN5s As String = My.Settings.EExaminations
 
-    Public CN1 As String = "Server=203.0.113.10,21443;Database=examinations;" _
-    & "User ID=admuser;" _
-      & "Password=<admin-password>;" _
-    & "Trusted_connection=false;"
-    Public CN1A As String = "Server=203.0.113.10,21443;Database=exam15;" _
-        & "User ID=admuser;" _
-          & "Password=<admin-password>;" _
-        & "Trusted_connection=false;"
-    Public CN5 As String = "Provider=SQLOLEDB;Server=exam-db.example;Database=eexaminations;" _
-          & "User ID=examuser;" _
-          & "Password=<db-password>;" _
-          & "Trusted_connection=false;"
+    Public CN1 As String = My.Settings.Examinations
+    Public CN1A As String = My.Settings.Exam15
+    Public CN5 As String = "Provider=SQLOLEDB;" & My.Settings.EExaminations
 
-    Public cs_sovereign = "Server=203.0.113.10,21443;Database=exam15;" & _
-    "User ID=examuser;" & _
-      "Password=<db-password>;"
+    Public cs_sovereign = My.Settings.Exam15
 
-    Public cs_time As String = "Server=203.0.113.11,21443;Database=timetable;" _
-      & "User ID=admuser;" _
-      & "Password=<admin-password>;" _
-      & "Trusted_connection=false;"
+    Public cs_time As String = My.Settings.TimeTable
     Public subjective_entry As Integer
 
     Public machineid As String

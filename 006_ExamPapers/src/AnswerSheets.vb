@@ -6,7 +6,7 @@ Public Class AnswerSheets
     Dim da2 As New SqlDataAdapter
     Dim ds2 As New DataSet
     Dim selVal As String = ""
-    Public Const conn As String = "Server=203.0.113.10;UID=examuser;PWD=<password>;Database=TimeTable"
+    Public Shared ReadOnly conn As String = My.Settings.TimeTable
     Private connStr As New SqlConnection
     Private stt As String
 

@@ -6,8 +6,8 @@ Imports System.Data.SqlClient
 ''' latest test per centre, and PaperTemp2 holds the queued tests per centre.
 ''' </summary>
 Public Class ExampaperInsert
-    Public Const connString As String = "Server=203.0.113.10;UID=appuser;PWD=<password>;Database=TimeTable"
-    Public Const connString1 As String = "Server=203.0.113.11;UID=admin;PWD=<password>;Database=sovereign"
+    Public Shared ReadOnly connString As String = My.Settings.TimeTable
+    Public Shared ReadOnly connString1 As String = My.Settings.Sovereign
     Dim cmd As New SqlCommand
     Dim da As New SqlDataAdapter
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Public Class FilterOn
-    Public Const conn As String = "Server=203.0.113.10;UID=examuser;PWD=<password>;Database=TimeTable"
-    Public Const conn1 As String = "Server=203.0.113.11;UID=admin;PWD=<password>;Database=sovereign"
+    Public Shared ReadOnly conn As String = My.Settings.TimeTable
+    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
     Dim da1 As New SqlDataAdapter
     Dim ds1 As New DataSet
     Dim da2 As New SqlDataAdapter

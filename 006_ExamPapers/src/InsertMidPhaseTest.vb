@@ -4,8 +4,8 @@ Public Class InsertMidPhaseTest
     ''' <summary>
     ''' conn reaches the phase plan tables. conn1 holds study centres, batch lot details and papers.
     ''' </summary>
-    Public Const conn As String = "Server=203.0.113.10;UID=phaseuser;PWD=<password>;Database=PhasePlan"
-    Public Const conn1 As String = "Server=203.0.113.11;UID=admin;PWD=<password>;Database=sovereign"
+    Public Shared ReadOnly conn As String = My.Settings.PhasePlan
+    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
     Dim dr As SqlDataReader
     Dim cmd As New SqlCommand
     Dim con As New SqlConnection

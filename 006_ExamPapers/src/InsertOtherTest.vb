@@ -6,7 +6,7 @@ Public Class InsertOtherTest
     Dim cmd As SqlCommand = New SqlCommand
     Dim ds As DataSet = New DataSet
     Dim da As SqlDataAdapter = New SqlDataAdapter
-    Public Const conn1 As String = "Server=203.0.113.10;UID=<user>;PWD=<password>;Database=sovereign"
+    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
 
     Private Sub cmdInsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInsert.Click
         Dim i As Integer

@@ -7,8 +7,8 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 
 Public Class InsertPhaseTest
-    Public Const conn As String = "Server=203.0.113.10;UID=<db_user>;PWD=<db_password>;Database=PhasePlan"
-    Public Const conn1 As String = "Server=203.0.113.11;UID=<db_user>;PWD=<db_password>;Database=sovereign"
+    Public Shared ReadOnly conn As String = My.Settings.PhasePlan
+    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
     Dim dr As SqlDataReader
     Dim cmd As New SqlCommand
     Dim con As New SqlConnection

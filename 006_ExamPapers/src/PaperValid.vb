@@ -2,7 +2,7 @@ Public Class PaperValid
     Dim report2 As New CrystalReport2
     Private Sub PaperValidationtProformaRep_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CrystalReportViewer1.ReportSource = Nothing
-        report2.DataSourceConnections.Item(0).SetConnection("203.0.113.10", "TimeTable", "appuser", "<password>")
+        report2.DataSourceConnections.Item(0).SetConnection(My.Settings.TimeTableServer, "TimeTable", "appuser", "<password>")
         ' Shows only the paper whose ID equals FilterOn.txtID. The text goes into the formula
         ' unquoted.
         report2.RecordSelectionFormula = "{Papers.ID}=" & FilterOn.txtID.Text & ""

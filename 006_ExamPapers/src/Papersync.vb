@@ -6,8 +6,8 @@ Public Class PaperSync
     ''' conn is the database the centre's rows are deleted from and inserted into; conn1 is the one
     ''' they are read from.
     ''' </summary>
-    Private Const conn = "Server=203.0.113.10;UID=appuser;PWD=<password>;Database=TimeTable"
-    Private Const conn1 = "Server=203.0.113.11;UID=admin;PWD=<password1>;Database=sovereign"
+    Private Shared ReadOnly conn As String = My.Settings.TimeTable
+    Private Shared ReadOnly conn1 As String = My.Settings.Sovereign
     Dim sda As New SqlDataAdapter()
     Dim ds As New DataSet
     Dim dr As SqlDataReader

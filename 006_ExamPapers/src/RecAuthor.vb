@@ -6,7 +6,7 @@ Public Class RecAuthor
     Dim cmd As New SqlCommand
     Dim ds As New DataSet
     Dim da As New SqlDataAdapter
-    Public Const conn1 As String = "Server=203.0.113.10;UID=admin;PWD=<password>;Database=sovereign"
+    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
     Private Sub cmdShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShow.Click
         ' Only an empty box is rejected. Spaces or an unknown ID reach the query and end in the
         ' not-found message.

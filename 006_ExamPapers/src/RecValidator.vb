@@ -5,7 +5,7 @@ Public Class RecValidator
     Dim cmd As New SqlCommand
     Dim ds As New DataSet
     Dim da As New SqlDataAdapter
-    Public Const conn1 As String = "Server=203.0.113.10;UID=admin;PWD=<password>;Database=sovereign"
+    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
     ''' <summary>
     ''' The details and update groups stay hidden until Show finds a record.
     ''' </summary>

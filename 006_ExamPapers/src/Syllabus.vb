@@ -6,8 +6,8 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class Syllabus
 
-    Dim conn As String = "Server=203.0.113.10;UID=examuser;PWD=<password>;Database=TimeTable"
-    Dim connP As String = "Server=203.0.113.10;UID=examuser;PWD=<password>;Database=PhasePlan"
+    Dim conn As String = My.Settings.TimeTable
+    Dim connP As String = My.Settings.PhasePlan
     Dim st As String
     Dim st1 As String
     Dim ConStr As SqlConnection

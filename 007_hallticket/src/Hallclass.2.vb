@@ -1157,7 +1157,7 @@ Partial Public Class hallclass
         ' The last line is placed without a further step because nothing follows it.
         cb.SetTextMatrix(hsx1, hsy1)
         cb.ShowText(finalreport(7))
-
+        cb.EndText()
         cb.Stroke()
 
         ' Close must come before Process.Start so the PDF is complete on disk before a viewer

@@ -9,9 +9,9 @@ Partial Public Class hallclass
     Public Sub printhalle(ByVal regno As String)
         Dim msg As String = ""
         Dim pdfPath As String
-        ' CodeBase is a file URI, so GetDirectoryName leaves a "file:\" prefix that the next line
-        ' strips. The PDF is written next to the running assembly.
-        pdfPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+        ' CodeBase is a file URI: its LocalPath is a plain file path. The PDF is written next to
+        ' the running assembly.
+        pdfPath = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)
         pdfPath = Replace(pdfPath, "file:\", "") + "\"
         Dim finalpdf As String
         finalpdf = pdfPath + regno + ".pdf"
@@ -378,6 +378,7 @@ Partial Public Class hallclass
         pos = pos - 10
         cb.SetTextMatrix(posy, pos)
         cb.ShowText(mtr(7))
+        cb.EndText()
         cb.Stroke()
         ' Close finishes the PDF and writes it out through the file stream.
         doc.Close()

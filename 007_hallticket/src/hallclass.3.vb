@@ -1024,6 +1024,7 @@ Partial Public Class hallclass
             cb.ShowText(aStringP(6))
             cb.SetTextMatrix(xpos, ypos)
             cb.ShowText(aStringP(7))
+            cb.EndText()
             ' Stroke is what paints the rectangle path started with MoveTo. Building the path
             ' alone leaves nothing visible.
             cb.Stroke()

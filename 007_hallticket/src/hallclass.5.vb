@@ -3,9 +3,8 @@ Partial Public Class hallclass
     Public Sub printhallea(ByVal regno)
         Dim msg As String = ""
         Dim basedir As String
-        ' CodeBase is a file URI. After GetDirectoryName it begins with "file:\", which is removed
-        ' to leave a plain folder path with a trailing separator.
-        basedir = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.CodeBase)
+        ' CodeBase is a file URI: its LocalPath is a plain file path, given a trailing separator.
+        basedir = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.CodeBase).LocalPath)
         basedir = Replace(basedir, "file:\", "") & "\"
 
         Dim FinalPath
@@ -72,6 +71,7 @@ Partial Public Class hallclass
         cb1.ShowText(lines(6))
         cb1.SetTextMatrix(x, y)
         cb1.ShowText(lines(7))
+        cb1.EndText()
         cb1.Stroke()
 
         pageno = pageno + 1
@@ -115,7 +115,7 @@ Partial Public Class hallclass
         cb1.ShowText(lines(6))
         cb1.SetTextMatrix(x, y)
         cb1.ShowText(lines(7))
-
+        cb1.EndText()
         cb1.Stroke()
         ' Close completes the PDF. The file must be complete before it is opened below.
         doc.Close()

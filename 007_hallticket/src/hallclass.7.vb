@@ -9,9 +9,9 @@ Imports System.Data.SqlClient
 
 Partial Public Class hallclass
     Private Shared Sub Addimagef(ByVal table As PdfPTable)
-        Dim actualdir As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
-        ' The CodeBase is a URI, so stripping the "file:\" prefix gives a plain folder path. The
-        ' image files are looked for in the resulting folder.
+        Dim actualdir As String = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)
+        ' The CodeBase is a URI: its LocalPath is a plain file path. The image files are looked
+        ' for in the resulting folder.
         Dim filepath As String = Replace(Replace(actualdir, "file:\", ""), "bin\Debug\", "").ToString
 
         '***********************
@@ -62,7 +62,7 @@ Partial Public Class hallclass
     End Sub
 
     Private Shared Sub Addimagefl(ByVal table As PdfPTable)
-        Dim actualdir As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+        Dim actualdir As String = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)
         Dim filepath As String = Replace(Replace(actualdir, "file:\", ""), "bin\Debug\", "").ToString
         '***********************
         'Create Image

@@ -14,7 +14,7 @@ Partial Public Class hallclass
     Private fpath As String = ""
     Private pageno = 0
     Private supertable As New PdfPTable(1)
-    Private CNS As String = "Server=203.0.113.10,21443;Database=Agent;User ID=your_user;Password=your_password;"
+    Private CNS As String = My.Settings.Agent
     Public Shared reldate = "200118"
     Public Function OpenConnection4() As SqlConnection
         Dim Cn As New SqlConnection(CNS)
@@ -107,7 +107,7 @@ Partial Public Class hallclass
 
     ''' <summary>
     ''' Code 128 with a generated checksum; AltText prints the plain text under the bars. The
-    ''' drawing is saved as GIF bytes so iTextSharp can load it as an image.
+    ''' drawing is saved as PNG bytes so iTextSharp can load it as an image.
     ''' </summary>
     Private Shared Function CreateBarcodeImage(ByVal barcodeText As String) As iTextSharp.text.Image
         Dim bc = New Barcode128()
@@ -118,9 +118,9 @@ Partial Public Class hallclass
         bc.AltText = barcodeText
         bc.GenerateChecksum = True
         bc.BarHeight = 20
-        Dim bmp As New Bitmap(bc.CreateDrawingImage(Color.Black, Color.White))
+        Dim bmp = bc.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White)
         Dim stream = New MemoryStream()
-        bmp.Save(stream, System.Drawing.Imaging.ImageFormat.Gif)
+        bmp.Encode(stream, SkiaSharp.SKEncodedImageFormat.Png, 100)
         Return iTextSharp.text.Image.GetInstance(stream.ToArray())
     End Function
     Private Shared Sub AddBarCode(ByVal table As PdfPTable, ByVal BarcodeText As String, _

@@ -48,11 +48,10 @@ Public Class Additional
         sqlparam(3) = New SqlClient.SqlParameter("@amount", SqlDbType.BigInt)
         sqlparam(3).Direction = ParameterDirection.Input
         Dim amt As Double = Val(tamount.Text.ToString)
-        ' The due is the amount less amt / (1 + amt / STRATE), with each step rounded to a whole
-        ' number. With amt 1000 and STRATE 18, 1000 / 56.56 is 17.68, which rounds to 18, so 982
-        ' is sent. Math.Round rounds halves to even. savepaymentsn repeats this formula for
-        ' @insdue, so the two must change together.
-        sqlparam(3).Value = Math.Round(amt - Math.Round(amt / (1 + (amt / STRATE)), 0), 0)
+        ' The due is the amount without its tax: amt / (1 + STRATE / 100), rounded to a whole
+        ' number. With amt 1180 and STRATE 18 it is 1000. Math.Round rounds halves to even.
+        ' savepaymentsn repeats this formula for @insdue, so the two must change together.
+        sqlparam(3).Value = Math.Round(amt / (1 + (STRATE / 100)), 0)
 
         sqlparam(4) = New SqlClient.SqlParameter("@strate", SqlDbType.Decimal, 15, 2)
         sqlparam(4).Direction = ParameterDirection.Input
@@ -381,13 +380,13 @@ Public Class Additional
             sqlparam(6) = New SqlClient.SqlParameter("@insdue", SqlDbType.BigInt)
             sqlparam(6).Direction = ParameterDirection.Input
             Dim amt As Double = Val(tamount.Text.ToString)
-            Dim insdue = Math.Round(amt - Math.Round(amt / (1 + (amt / STRATE)), 0), 0)
-            sqlparam(6).Value = Math.Round(amt - Math.Round(amt / (1 + (amt / STRATE)), 0), 0)
+            Dim insdue = Math.Round(amt / (1 + (STRATE / 100)), 0)
+            sqlparam(6).Value = Math.Round(amt / (1 + (STRATE / 100)), 0)
 
             sqlparam(7) = New SqlClient.SqlParameter("@instax", SqlDbType.Decimal, 10, 2)
             sqlparam(7).Direction = ParameterDirection.Input
             ' The tax is the remainder, so @instax plus @insdue always equals the amount read by
-            ' Val. In the example above it is 1000 - 982 = 18.
+            ' Val. In the example above it is 1180 - 1000 = 180.
             sqlparam(7).Value = Val(amt) - Val(insdue)
 
 

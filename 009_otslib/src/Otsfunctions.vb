@@ -13,8 +13,8 @@ Public Class Otsfunctions
     Dim scheduleid As String = ""
     Dim pdffname As String
     Dim fpath As String = ""
-    Dim CN3 As String = "Server=203.0.113.10,21443;Database=OnlineTransactions;User ID=<db-user>;Password=<db-password>;"
-    Dim CN4 As String = "Server=203.0.113.11,21443;Database=Agent;User ID=<db-user>;Password=<db-password>;"
+    Dim CN3 As String = My.Settings.OnlineTransactions
+    Dim CN4 As String = My.Settings.Agent
 
 
     Function OpenConnection() As SqlConnection
@@ -770,7 +770,7 @@ Public Class Otsfunctions
                 printnextstep(table)
             End If
 
-            Dim s_path As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+            Dim s_path As String = Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)
             pathx = Replace(Replace(s_path, "file:\", ""), "bin\Debug\", "").ToString
             Addimagef(table, pathx)
 
@@ -783,6 +783,7 @@ Public Class Otsfunctions
                 pdfDoc.Open()
                 pdfDoc.Add(table)
                 pdfDoc.Close()
+                fStream.Close()
                 Dim posx As Integer
                 Dim posy As Integer
                 posx = 0
@@ -833,7 +834,7 @@ Public Class Otsfunctions
                     cont2.ShowText(rt(6))
                     cont2.SetTextMatrix(posx, posy)
                     cont2.ShowText(rt(7))
-
+                    cont2.EndText()
                     cont2.Stroke()
                     doc1.Add(table)
                     doc1.Close()
@@ -883,7 +884,7 @@ Public Class Otsfunctions
                     cont2.ShowText(rt(6))
                     cont2.SetTextMatrix(posx, posy)
                     cont2.ShowText(rt(7))
-
+                    cont2.EndText()
                     cont2.Stroke()
                     doc1.Add(table)
                     doc1.Close()
@@ -905,10 +906,10 @@ Public Class Otsfunctions
         code128.BarHeight = 20
 
         ' convert the barcode to an iTextSharp Image
-        Dim bm As System.Drawing.Bitmap = New System.Drawing.Bitmap(code128.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White))
+        Dim bm As SkiaSharp.SKBitmap = code128.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White)
         Dim BarcodeImage As iTextSharp.text.Image
         Dim ms As MemoryStream = New MemoryStream
-        bm.Save(ms, System.Drawing.Imaging.ImageFormat.Gif)
+        bm.Encode(ms, SkiaSharp.SKEncodedImageFormat.Png, 100)
         BarcodeImage = iTextSharp.text.Image.GetInstance(ms.ToArray())
         Return BarcodeImage
     End Function

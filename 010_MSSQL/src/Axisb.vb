@@ -34,7 +34,7 @@ Public Class Axisb
             ' Column 2 holds the centres. A value of "*" or "99", or employee 90001, lists every
             ' centre.
             If dsMaster1.Tables(0).Rows(0).Item(2) = "*" Or dsMaster1.Tables(0).Rows(0).Item(2) = "99" Or Form1.regby.Text.ToString.Substring(0, 5) = "90001" Then
-                di = gread("Select scode+'$'+piccode from pickupview order by studycentrecode asc", "Server=203.0.113.10,21443;Database=institute_com;User ID=admuser;Password=YOUR_PASSWORD;Trusted_connection=False;")
+                di = gread("Select scode+'$'+piccode from pickupview order by studycentrecode asc", My.Settings.institute_comConnectionString)
 
                 For lp = 0 To di.Rows.Count - 1
                     clstudy.Items.Add(di.Rows(lp).Item(0))
@@ -59,7 +59,7 @@ Public Class Axisb
                     radd1 = Replace(radd1, "*", "%")
                     Do While InStr(radd1, ",") > 0
                         studycode = Mid(radd1, 1, InStr(radd1, ",") - 1)
-                        di = gread("Select scode+'$'+piccode from pickupview  where studycentrecode like '" & Replace(studycode, "'", "''") & "'", "Server=203.0.113.10,21443;Database=institute_com;User ID=admuser;Password=YOUR_PASSWORD;Trusted_connection=False;")
+                        di = gread("Select scode+'$'+piccode from pickupview  where studycentrecode like '" & Replace(studycode, "'", "''") & "'", My.Settings.institute_comConnectionString)
                         For tr = 0 To di.Rows.Count - 1
                             clstudy.Items.Add(di.Rows(tr).Item(0))
                         Next
@@ -135,7 +135,7 @@ Public Class Axisb
     ''' Dates and pickups go in as parameters. Column 0 of each returned row becomes a type entry.
     ''' </summary>
     Private Function fread(ByVal dt1, ByVal dt2, ByVal p) As DataTable
-        Dim dbconnection As New SqlConnection("Server=203.0.113.10,21443;Database=institute_com;User ID=admuser;Password=YOUR_PASSWORD;Trusted_connection=False;")
+        Dim dbconnection As New SqlConnection(My.Settings.institute_comConnectionString)
         Dim dtread As New DataTable
         Dim dbquery As New SqlDataAdapter
         Try
@@ -159,7 +159,7 @@ Public Class Axisb
     ''' and closes the connection itself.
     ''' </summary>
     Private Function fillins(ByVal df, ByVal f, ByVal p) As DataTable
-        Dim dbconnection As New SqlConnection("Server=203.0.113.10,21443;Database=institute_com;User ID=admuser;Password=YOUR_PASSWORD;Trusted_connection=False;")
+        Dim dbconnection As New SqlConnection(My.Settings.institute_comConnectionString)
 
         Dim dbcommand As SqlCommand
         dbcommand = New SqlCommand

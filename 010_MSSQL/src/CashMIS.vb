@@ -213,7 +213,7 @@ Public Class CashMIS
     ''' comma-separated string. Fill opens and closes the connection itself.
     ''' </summary>
     Private Function fillins(ByVal d1, ByVal d2, ByVal f, ByVal p) As DataTable
-        Dim cnx As New SqlConnection("Server=203.0.113.10,21443;Database=cashdb;User ID=<db-user>;Password=<db-password>;Trusted_connection=False;")
+        Dim cnx As New SqlConnection(My.Settings.cashdbConnectionString)
         Dim cty As New SqlCommand
         cty.CommandType = CommandType.StoredProcedure
         cty.CommandText = "readaxisbc"

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Public Class EditTxn
-    Dim CN = "Server=203.0.113.10,21443;UID=admuser;PWD=<DB_PASSWORD>;Database=solrenor_com"
+    Dim CN = My.Settings.solrenor_comConnectionString
     Private Sub EditTxn_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TextBox1.Enabled = False
     End Sub

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Partial Public Class Enroll
-    Dim CN3 As String = "Server=203.0.113.10,21443;Database=sovereign;User ID=<db-user>;Password=<db-password>;"
+    Dim CN3 As String = My.Settings.sovereignConnectionString
     Public Function OpenConnection() As SqlConnection
         ' An exception from Open is discarded and the unopened connection is still returned.
         ' SqlDataAdapter.Fill opens a closed connection itself, so a failure there reaches the

@@ -18,7 +18,7 @@ Partial Public Class Insupdate
         If con.State = ConnectionState.Open Then
             con.Close()
         End If
-        con.ConnectionString = "Server=203.0.113.10,21443;Database=sovereign;Uid=admuser; Pwd=<password>;"
+        con.ConnectionString = My.Settings.sovereignConnectionString
         con.Open()
 
         ' Header clicks give RowIndex -1, so only real rows in the first column start a link.

@@ -5,7 +5,7 @@ Imports System.Data.Sqlclient
 
 
 Public Class NEFTcontrol
-    Public CN1 = "Server=203.0.113.10,1433;Database=<database>;User ID=<user>;Password=<password>;Trusted_connection=false;"
+    Public CN1 = My.Settings.AgentConnectionString
     Private Sub adjustscreen()
         Dim ht, wid As Object
         Dim scrns() As Screen = System.Windows.Forms.Screen.AllScreens

@@ -9,45 +9,6 @@ Imports Microsoft.Office.Interop
 Partial Public Class Quick
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents txtRENO As System.Windows.Forms.TextBox
-    Friend WithEvents CmbMode As System.Windows.Forms.ComboBox
-    Friend WithEvents txtTYPE As System.Windows.Forms.TextBox
-    Friend WithEvents txtTP As System.Windows.Forms.TextBox
-    Friend WithEvents txtRD As System.Windows.Forms.TextBox
-    Friend WithEvents txtDRAWN As System.Windows.Forms.TextBox
-    Friend WithEvents txtINS As System.Windows.Forms.TextBox
-    Friend WithEvents txtAmt As System.Windows.Forms.TextBox
-    Friend WithEvents txtSTR As System.Windows.Forms.TextBox
-    Friend WithEvents txtCD As System.Windows.Forms.TextBox
-    Friend WithEvents txtFee As System.Windows.Forms.TextBox
-    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents smailid As System.Windows.Forms.TextBox
-    Friend WithEvents smobile As System.Windows.Forms.TextBox
-    Friend WithEvents sname As System.Windows.Forms.TextBox
-    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
-    Friend WithEvents RegCentre As System.Windows.Forms.TextBox
-    Friend WithEvents Applicationno As System.Windows.Forms.TextBox
-    Friend WithEvents CmbTestDate As System.Windows.Forms.ComboBox
-    Friend WithEvents CmbTestCentre As System.Windows.Forms.ComboBox
-    Friend WithEvents CmbProgram As System.Windows.Forms.ComboBox
-    Friend WithEvents CmbClass As System.Windows.Forms.ComboBox
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents txtMpin As System.Windows.Forms.TextBox
-    Friend WithEvents txtMadd2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtMcity As System.Windows.Forms.TextBox
-    Friend WithEvents txtMadd1 As System.Windows.Forms.TextBox
-    Friend WithEvents CmbProgram2 As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbProgram3 As System.Windows.Forms.ComboBox
-    Friend WithEvents help1 As System.Windows.Forms.Label
-    Friend WithEvents sidtext As System.Windows.Forms.TextBox
-    Friend WithEvents txtINSDT As System.Windows.Forms.DateTimePicker
-    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
 
     Public Sub PrintHallTicket_printpage(ByVal sender As Object, ByVal ev As PrintPageEventArgs) Handles PrintHallTicket.PrintPage
         Dim linesPerPage As Single = 0

@@ -44,7 +44,7 @@ Partial Public Class Reg15
     End Sub
 
     Private Sub generateslip1(ByVal regno As String)
-        Dim strportalconn As String = "Server=203.0.113.10,21443;Database=Agent;User ID=YOUR_DB_USER;Password=YOUR_DB_PASSWORD;"
+        Dim strportalconn As String = My.Settings.AgentConnectionString
 
         Dim sda As SqlDataAdapter
         Dim ds As DataSet
@@ -303,7 +303,7 @@ Partial Public Class Reg15
     ''' file is read into memory before writing.
     ''' </summary>
     Private Sub ftpmove(ByVal fname, ByVal regno)
-        Dim request1 As System.Net.FtpWebRequest = System.Net.FtpWebRequest.Create("ftp://203.0.113.10/Halltickets/" & regno & ".pdf")
+        Dim request1 As System.Net.FtpWebRequest = System.Net.FtpWebRequest.Create(My.Settings.HallticketFtpUrl & "/Halltickets/" & regno & ".pdf")
 
         request1.Credentials = New Net.NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
         request1.Method = Net.WebRequestMethods.Ftp.UploadFile

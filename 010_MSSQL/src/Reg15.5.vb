@@ -172,15 +172,15 @@ Partial Public Class Reg15
         oBarcode128.GenerateChecksum = True
         ' Bar height is in PDF points, so the bars are 20 pt tall before the cell's own padding.
         oBarcode128.BarHeight = 20
-        Dim bm As New System.Drawing.Bitmap(oBarcode128.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White))
+        Dim bm = oBarcode128.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White)
         Dim ms As New MemoryStream
-        bm.Save(ms, System.Drawing.Imaging.ImageFormat.Gif)
+        bm.Encode(ms, SkiaSharp.SKEncodedImageFormat.Png, 100)
         Dim img As Image = Image.GetInstance(ms.ToArray())
         Return img
     End Function
     'function to get center full name
     Private Function getccfull(ByVal cc As String) As String
-        Dim dynconstr As String = "Server=203.0.113.10,21443;Database=Agent;User ID=<db-user>;Password=<db-password>;"
+        Dim dynconstr As String = My.Settings.AgentConnectionString
         Dim dyncon As New SqlConnection(dynconstr)
         Dim retval(1, 5) As String
         Try
@@ -212,7 +212,7 @@ Partial Public Class Reg15
 
     'function to get registration time
     Private Function getregtime(ByVal rno As String) As String
-        Dim dynconstr As String = "Server=203.0.113.10,21443;Database=Agent;User ID=<db-user>;Password=<db-password>;"
+        Dim dynconstr As String = My.Settings.AgentConnectionString
         Dim dyncon As New SqlConnection(dynconstr)
         Dim retval(1, 5) As String
         Try
@@ -242,7 +242,7 @@ Partial Public Class Reg15
 
     'function to get test centre full name
     Private Function gettcfull(ByVal tcc As String) As String
-        Dim dynconstr As String = "Server=203.0.113.10,21443;Database=Agent;User ID=<db-user>;Password=<db-password>;"
+        Dim dynconstr As String = My.Settings.AgentConnectionString
         Dim dyncon As New SqlConnection(dynconstr)
         Dim retval(1, 5) As String
         Try
@@ -307,7 +307,7 @@ Partial Public Class Reg15
         ' The connection is closed before the hall ticket is generated, and generatecf runs even
         ' when the load failed.
         newreg.CloseConnection(cmd.Connection)
-        generatecf(rno)
+        generateslip1(rno)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click

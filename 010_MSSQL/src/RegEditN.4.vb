@@ -7,7 +7,7 @@ Partial Public Class RegEditN
 
         If Trim(prebno.Text) = "" Then
 
-            Dim con As New SqlClient.SqlConnection(Replace(m1.CN2, "Provider=SQLOLEDB;", ""))
+            Dim con As New SqlClient.SqlConnection(Replace(MSSQL.m1.CN2, "Provider=SQLOLEDB;", ""))
             Dim com As New SqlClient.SqlCommand
             com.CommandType = CommandType.StoredProcedure
             com.CommandText = "sp_pickmax"
@@ -504,7 +504,7 @@ Partial Public Class RegEditN
 
         Try
 
-            Dim retsql As SqlClient.SqlConnection = New SqlClient.SqlConnection(m1.CN3)
+            Dim retsql As SqlClient.SqlConnection = New SqlClient.SqlConnection(MSSQL.m1.CN3)
             retsql.Open()
             nreg = False
             Dim retdta As New DataTable
@@ -521,7 +521,7 @@ Partial Public Class RegEditN
                 retadp.Fill(retdta)
                 nreg = True
             Catch exx As Exception
-                retdta.Columns.Add("desc", Type.GetType("System.String"))
+                retdta.Columns.Add("desc", System.Type.GetType("System.String"))
                 retdta.Rows.Add("Error " & exx.ToString)
             End Try
             newreg.CloseConnection(sqcmd.Connection)
@@ -529,7 +529,7 @@ Partial Public Class RegEditN
 
         End Try
 
-        Dim constr As String = "Server=203.0.113.10,21443;Database=Agent;User ID=<db-user>;Password=<db-password>;"
+        Dim constr As String = My.Settings.AgentConnectionString
         Dim con7 As New SqlClient.SqlConnection
         Dim dst As DataSet
         If Trim(strTble) <> "" Then

@@ -19,9 +19,9 @@ Public Module nmod
     ''' The helpers read these fields on every call, so reassigning one at run time redirects all
     ''' later calls of the matching helpers.
     ''' </summary>
-    Public cs_sovereign = "Server=203.0.113.1,21443;Database=examinations;User ID=admuser;Password=<db-password>;Trusted_connection=false;"
-    Public cs_exam As String = "Server=203.0.113.2;Database=examinations;User ID=examuser;Password=<db-password>;Trusted_connection=false;"
-    Public cs_time As String = "Server=203.0.113.3,21443;Database=timetable;User ID=sqladmin;Password=<db-password>;Trusted_connection=false;"
+    Public cs_sovereign = My.Settings.examinationsConnectionString
+    Public cs_exam As String = My.Settings.examinationsConnectionString
+    Public cs_time As String = My.Settings.TimeTableConnectionString
 
     ''' <summary>
     ''' Runs a parameterless stored procedure on a fresh connection to cs_sovereign. Fill loads only

@@ -32,7 +32,7 @@ Public Class cashMIS1
         Dim a = Val(tamount.Text)
         Dim e1 = eby.Text
         Dim cc1 = Ccode.Text
-        Dim cn1 As New SqlClient.SqlConnection("Server=203.0.113.10,21443;Database=solrenor_com;User ID=admuser;Password=<db-password>;Trusted_connection=False;")
+        Dim cn1 As New SqlClient.SqlConnection(My.Settings.solrenor_comConnectionString)
         Try
             cn1.Open()
         Catch ex As Exception
@@ -48,7 +48,7 @@ Public Class cashMIS1
         ' insert opens a second one.
         tid = cm.ExecuteScalar
         cn1.Close()
-        Dim cn As New SqlClient.SqlConnection("Server=203.0.113.10,21443;Database=solrenor_com;User ID=admuser;Password=<db-password>;Trusted_connection=False;")
+        Dim cn As New SqlClient.SqlConnection(My.Settings.solrenor_comConnectionString)
         dt = New DataTable
         da = New SqlClient.SqlDataAdapter
         Try

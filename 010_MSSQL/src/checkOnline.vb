@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Public Class checkOnline
 
-    Dim cN4 As String = "Server=203.0.113.10,21443;Database=Onlinetransactions;User ID=<db-user>;Password=<db-password>;"
+    Dim cN4 As String = My.Settings.OnlinetransactionsConnectionString
     Public Function OpenConnection4() As SqlConnection
         Dim connection4 As New SqlConnection(cN4)
 

@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Public Class cleanschool
     Public Function OpenConnection() As SqlConnection
         Dim x As String
-        x = "Server=203.0.113.10,21443;Database=sovereign;User ID=appuser;Password=<password>"
+        x = My.Settings.sovereignConnectionString
 
         Dim conn As New SqlConnection(x)
         ' A failed open is swallowed, so the caller receives the connection whatever its state.

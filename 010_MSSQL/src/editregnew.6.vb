@@ -203,7 +203,7 @@ Partial Public Class editregnew
                 Dim sr1 As System.IO.StreamReader
 
                 response = Nothing
-                request = DirectCast(System.Net.WebRequest.Create("http://www.smsintegra.com/smsweb/desktop_sms/chk_credit.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD"), System.Net.HttpWebRequest)
+                request = DirectCast(System.Net.WebRequest.Create(My.Settings.smsIntegraUrl & "/smsweb/desktop_sms/chk_credit.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD"), System.Net.HttpWebRequest)
                 response = DirectCast(request.GetResponse(), System.Net.HttpWebResponse)
                 sr1 = New System.IO.StreamReader(response.GetResponseStream())
                 Dim c As Object = sr1.ReadLine
@@ -232,7 +232,7 @@ Partial Public Class editregnew
                         ' leading zero, e.g. "09876543210" becomes 9876543210.
                         mbvb1 = Val(dsMaster2.Tables(0).Rows(0).Item(10).ToString)
 
-                        Dim SendURL As Object = "http://www.smsintegra.com/smsweb/desktop_sms/desktopsms.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD&mobile=" & mbvb1 & "&msg=" & x1 & "&sid=SOLRENOR&dtNow=" & Format(Today, "dd-MM-yy")
+                        Dim SendURL As Object = My.Settings.smsIntegraUrl & "/smsweb/desktop_sms/desktopsms.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD&mobile=" & mbvb1 & "&msg=" & x1 & "&sid=SOLRENOR&dtNow=" & Format(Today, "dd-MM-yy")
 
                         request = DirectCast(System.Net.WebRequest.Create(SendURL), System.Net.HttpWebRequest)
                         response = DirectCast(request.GetResponse(), System.Net.HttpWebResponse)

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Public Class editschool
-    Dim CN3 As String = "Server=203.0.113.10,21443;Database=sovereign;User ID=<db-user>;Password=<db-password>;"
+    Dim CN3 As String = My.Settings.sovereignConnectionString
     Function OpenConnection() As SqlConnection
         Dim CN As New SqlConnection(CN3)
         Try

@@ -299,11 +299,4 @@ Partial Public Class enrollment3
         Return i
     End Function
 
-    ''' <summary>
-    ''' Concatenating with "" turns Nothing into an empty string before escaping. The result is only
-    ''' valid inside single quotes in SQL.
-    ''' </summary>
-    Private Shared Function sqltext(ByVal value As Object) As String
-        Return MySqlHelper.EscapeString("" & value)
-    End Function
 End Class

@@ -51,7 +51,7 @@ Public Class feeapprove
                         ' columns changes the name and the value sent at Item(6).
                         bod &= "<html><body><p><strong>Dear Mr./Ms. " & dsMaster2.Tables(0).Rows(0).Item(1) & "</strong></p><p><font face='Arial, sans-serif'>Your fee collection request of <font color='#660066'><strong> " & Leno.Text & " has been sent to Approval Authorities. Once Approval/Deinal is given to the request, you will be intimated by mail. </strong></font></font></p>"
                         bod &= "<p><font face='Arial, sans-serif'>Thank you!!!</font></p><p>&nbsp;</p><p><font face='Arial, sans-serif'>Sovereign Admin</font></p></body></html>"
-                        LoginForm1.SendEMail("noreply@campus.example", "YOUR_SMTP_PASSWORD", "mail.campus.example", dsMaster2.Tables(0).Rows(0).Item(6), "Fee collection Request for " & Leno.Text & " Submitted.  " & CStr(Now), bod)
+                        LoginForm1.SendEMail("noreply@campus.example", "YOUR_SMTP_PASSWORD", My.Settings.campusSmtpHost, dsMaster2.Tables(0).Rows(0).Item(6), "Fee collection Request for " & Leno.Text & " Submitted.  " & CStr(Now), bod)
                     Catch ex As Exception
                     End Try
                 End If

@@ -308,7 +308,7 @@ Public Class feeapprove1
                         message = message & "<p><font face='Arial, sans-serif'>Kindly look into it by login to Sovereign.</font></p>"
                         message = message & "<p><font face='Arial, sans-serif'>Thank you!!!</font></p><p>&nbsp;</p><p><font face='Arial, sans-serif'>Sovereign Admin</font></p></body></html>"
 
-                        LoginForm1.SendEMail("admin@campus.example", "YOUR_SMTP_PASSWORD", "mail.campus.example", dsMaster2.Tables(0).Rows(0).Item(6), "Partial fee collection Request Status Updated for " & Leno.Text & " - " & Now, message)
+                        LoginForm1.SendEMail("admin@campus.example", "YOUR_SMTP_PASSWORD", My.Settings.campusSmtpHost, dsMaster2.Tables(0).Rows(0).Item(6), "Partial fee collection Request Status Updated for " & Leno.Text & " - " & Now, message)
                     Catch ex As Exception
                     End Try
                 End If

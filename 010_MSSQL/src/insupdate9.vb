@@ -44,7 +44,7 @@ Partial Public Class Insupdate
 
 
         If CN2New1.State = ConnectionState.Open Then CN2New1.Close()
-        CN2New1.ConnectionString = "Server=203.0.113.10,21443;Database=sovereign;Uid=appuser; Pwd=<password>;"
+        CN2New1.ConnectionString = My.Settings.sovereignConnectionString
         CN2New1.Open()
         'beginning of code block 2
         tempsql51("Select count(*) from paymentsdummyv where rplgroup is null and invoicenumber is null and invoicedate<='" & (Convert.ToDateTime(DateAdd(DateInterval.Day, 0, mydate))).ToString("yyyy-MM-dd") & "'", "in2")

@@ -9,41 +9,41 @@ Module m1
     ''' CN10, CN14, CN15) are for SqlClient, which rejects a Provider keyword. Fields declared
     ''' without As are typed Object.
     ''' </summary>
-    Public CN1 = "Provider=SQLNCLI;Server=203.0.113.10,21443;Database=sovereign;Uid=admuser; Pwd=<password>;"
-    Public CN2 = "Provider=SQLOLEDB;Data Source=203.0.113.10,21443;Initial Catalog=sovereign;User Id=admuser; Password=<password>;"
-    Public CN3 = "Server=203.0.113.10,21443;Database=sovereign;User ID=admuser;Password=<password>;Trusted_connection=False;"
-    Public CN4 = "Provider=SQLOLEDB;Server=203.0.113.10,21443;Database=sovereign;Uid=admuser; Pwd=<password>;"
-    Public Ip = "203.0.113.10,21443"
+    Public CN1 = "Provider=SQLNCLI;" & My.Settings.sovereignConnectionString
+    Public CN2 = "Provider=SQLOLEDB;" & My.Settings.sovereignConnectionString
+    Public CN3 = My.Settings.sovereignConnectionString
+    Public CN4 = "Provider=SQLOLEDB;" & My.Settings.sovereignConnectionString
+    Public Ip = My.Settings.SqlServerHost
     Public Db = "sovereign"
-    Public Usr = "admuser"
-    Public Pas = "<password>"
+    Public Usr = My.Settings.SqlServerUser
+    Public Pas = My.Settings.SqlServerPassword
     Public lev As String
 
-    Public Ip1 = "203.0.113.11,21443"
+    Public Ip1 = My.Settings.SqlServerHost
     Public Db1 = "coachingdb"
-    Public Usr1 = "admuser"
-    Public Pas1 = "<password>"
-    Public usr2 = "admuser"
-    Public pas2 = "<password>"
+    Public Usr1 = My.Settings.SqlServerUser
+    Public Pas1 = My.Settings.SqlServerPassword
+    Public usr2 = My.Settings.SqlServerUser
+    Public pas2 = My.Settings.SqlServerPassword
 
 
-    Public CN5 = "Server=203.0.113.10,21443;UID=admuser;PWD=<password>;Database=sovereign"
+    Public CN5 = My.Settings.sovereignConnectionString
 
     Public regmode = False
     ''' <summary>
     ''' CN6 to CN15 target the second server (Ip1) but use different databases. CN6, CN7 and CN11
     ''' name sovereign, not Db1, and CN15 names master.
     ''' </summary>
-    Public CN6 = "Provider=SQLOLEDB;Data Source=203.0.113.11,21443;Initial Catalog=sovereign;User Id=admuser; Password=<password>;"
-    Public CN7 = "Server=203.0.113.11,21443;Database=sovereign;User ID=admuser;Password=<password>;Trusted_connection=False;"
-    Public CN8 = "Provider=SQLOLEDB;Data Source=203.0.113.11,21443;Initial Catalog=Timetable;User Id=admuser; Password=<password>;"
-    Public CN9 = "Server=203.0.113.11,21443;Database=coachingdb;User ID=admuser;Password=<password>;Trusted_connection=False;"
-    Public CN10 = "Server=203.0.113.11,21443;Database=TimeTable;User ID=admuser;Password=<password>;Trusted_connection=False;"
-    Public CN11 = "Provider=SQLOLEDB;Server=203.0.113.11,21443;Database=sovereign;Uid=admuser; Pwd=<password>;"
-    Public CN12 = "Provider=SQLOLEDB;Server=203.0.113.11,21443;Database=Timetable;Uid=admuser; Pwd=<password>;"
-    Public CN13 = "Provider=SQLOLEDB;Data Source=203.0.113.11,21443;Initial Catalog=coachingdb;User Id=admuser; Password=<password>;"
-    Public CN14 = "Server=203.0.113.11,21443;UID=admuser;PWD=<password>;Database=coachingdb"
-    Public CN15 = "Server=203.0.113.11,21443;UID=admuser;PWD=<password>;Database=master"
+    Public CN6 = "Provider=SQLOLEDB;" & My.Settings.sovereignConnectionString
+    Public CN7 = My.Settings.sovereignConnectionString
+    Public CN8 = "Provider=SQLOLEDB;" & My.Settings.TimeTableConnectionString
+    Public CN9 = My.Settings.coachingdbConnectionString
+    Public CN10 = My.Settings.TimeTableConnectionString
+    Public CN11 = "Provider=SQLOLEDB;" & My.Settings.sovereignConnectionString
+    Public CN12 = "Provider=SQLOLEDB;" & My.Settings.TimeTableConnectionString
+    Public CN13 = "Provider=SQLOLEDB;" & My.Settings.coachingdbConnectionString
+    Public CN14 = My.Settings.coachingdbConnectionString
+    Public CN15 = My.Settings.masterConnectionString
 
     Public PASSCENTRES As String
     Public ROAMING As Boolean

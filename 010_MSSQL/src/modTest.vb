@@ -14,7 +14,7 @@ Module modTest
 
         'online
 
-        Dim Cn As New MySqlConnection("Server=db.onlinehost.example;Port=3306;Database=onlinedb;Uid=onlineusr; Pwd=YOUR_DB_PASSWORD;")
+        Dim Cn As New MySqlConnection(My.Settings.onlinedbConnectionString)
         Dim Cmd As New MySqlCommand(sqlst, Cn)
         Dim Ds As New DataSet
         Dim Da As New MySqlDataAdapter
@@ -39,7 +39,7 @@ Module modTest
 
         'online
 
-        Dim Cn As New MySqlConnection("Server=db.onlinehost.example;Port=3306;Database=onlinedb;Uid=onlineusr; Pwd=YOUR_DB_PASSWORD;")
+        Dim Cn As New MySqlConnection(My.Settings.onlinedbConnectionString)
         Dim Cmd As New MySqlCommand(sqlst, Cn)
         Cn.Open()
         ' The command builder below derives insert, update and delete commands from this select.

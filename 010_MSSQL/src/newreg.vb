@@ -10,8 +10,8 @@ Imports Microsoft.Office.Interop
 
 Module newreg
     Public namelstcnt = 0
-    Private CN3 As String = "Server=203.0.113.10,21443;Database=Agent;User ID=YOUR_USER;Password=YOUR_PASSWORD;"
-    Private cN4 As String = "Server=203.0.113.10,21443;Database=Agent;User ID=YOUR_ADMIN_USER;Password=YOUR_ADMIN_PASSWORD;"
+    Private CN3 As String = My.Settings.AgentConnectionString
+    Private cN4 As String = My.Settings.AgentConnectionString
 
 
     ''' <summary>
@@ -226,7 +226,7 @@ Module newreg
         Try
             ' mob and mesg go into the query string unchanged, so mesg must already be
             ' URL-encoded.
-            Dim x = "http://alerts.prioritysms.com/api/web2sms.php?workingkey=YOUR_WORKING_KEY&sender=SYNEVAN&to=" + mob + "&message=" + mesg
+            Dim x = My.Settings.alertsPrioritySmsUrl & "/api/web2sms.php?workingkey=YOUR_WORKING_KEY&sender=SYNEVAN&to=" + mob + "&message=" + mesg
             Dim objWebReq As HttpWebRequest = CType(WebRequest.Create(x), HttpWebRequest)
             Dim objResp As HttpWebResponse = CType(objWebReq.GetResponse(), HttpWebResponse)
 

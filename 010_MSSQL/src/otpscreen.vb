@@ -110,7 +110,7 @@ Public Class otpscreen
         Dim message As String
         message = "Dear " & uname & "<br> The sovereign OTP is " & otpread.ToString & ", it is valid for today - " & Convert.ToDateTime(Microsoft.VisualBasic.DateAndTime.Today).ToString("dd-MM-yyyy") & " <br> Thank you for using Sovereign. <br> Team SOLRENOR"
         Try
-            LoginForm1.SendEMail("otp@mailer.example", "SMTP_PASSWORD", "smtp.sendgrid.net", cmail, "Sovereign OTP  - " & DateAndTime.Now, message)
+            LoginForm1.SendEMail("otp@mailer.example", "SMTP_PASSWORD", My.Settings.sendgridSmtpHost, cmail, "Sovereign OTP  - " & DateAndTime.Now, message)
         Catch ex As Exception
             flag = 3
         End Try

@@ -45,7 +45,7 @@ Public Class printview
                             ' Column 10 of the row is used as the mobile number. Val keeps only
                             ' the leading digits.
                             Dim mobile As Object = Val(dsMaster2.Tables(0).Rows(0)(10).ToString)
-                            Dim str As Object = "http://bulk.prioritysms.com/instant1/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & mobile & "&sender=REGSMS&message=" & Uri.EscapeDataString(msg.ToString)
+                            Dim str As Object = My.Settings.bulkPrioritySmsUrl & "/instant1/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & mobile & "&sender=REGSMS&message=" & Uri.EscapeDataString(msg.ToString)
                             request = WebRequest.Create(str)
                             response = request.GetResponse
                             streamReader = New StreamReader(response.GetResponseStream)

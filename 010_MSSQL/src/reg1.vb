@@ -9,7 +9,7 @@ Public Class reg1
     Public Shared sflag = ""
     Public Shared sidt = ""
     Public Shared schoolsearch As Integer
-    Dim CN3 As String = "Server=203.0.113.10,21443;Database=Agent;User ID=Agentuser1;Password=<password>;"
+    Dim CN3 As String = My.Settings.AgentConnectionString
     ''' <summary>
     ''' Returns a new connection that the caller owns and must close. An exception from Open is
     ''' swallowed, so the returned connection may still be closed.

@@ -25,7 +25,7 @@ Partial Public Class regedit
                 Dim r1
 
                 Try
-                    reqGET = System.Net.WebRequest.Create("http://www.smsintegra.com/smsweb/desktop_sms/chk_credit.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD")
+                    reqGET = System.Net.WebRequest.Create(My.Settings.smsIntegraUrl & "/smsweb/desktop_sms/chk_credit.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD")
                 Catch ex As Exception
                     MsgBox("SMS could not be send.")
                 End Try
@@ -63,7 +63,7 @@ Partial Public Class regedit
                         ' keeps only its leading numeric part.
                         Dim clientid As Object = Val(dsMaster2.Tables(0).Rows(0).Item(10).ToString())
 
-                        r = "http://www.smsintegra.com/smsweb/desktop_sms/desktopsms.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD&mobile=" & clientid & "&msg=" & message & "&sid=SOLRENOR&dtNow=" & Format(Today, "dd-MM-yy")
+                        r = My.Settings.smsIntegraUrl & "/smsweb/desktop_sms/desktopsms.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD&mobile=" & clientid & "&msg=" & message & "&sid=SOLRENOR&dtNow=" & Format(Today, "dd-MM-yy")
                         reqGET = System.Net.WebRequest.Create(r)
                         resGET = reqGET.GetResponse
                         sr = New System.IO.StreamReader(resGET.GetResponseStream())

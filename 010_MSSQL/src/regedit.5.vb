@@ -149,7 +149,7 @@ Partial Public Class regedit
         y = y + 32
         g.DrawString("Date of Regn.", WSf7, bluebrush, x, y)
         ' txtRD must parse as a date in the current culture, or Convert.ToDateTime throws.
-        g.DrawString(Convert.ToDateTime(txtRD.Text).ToString("dd-MMM-yyyy"), WSf7, bluebrush, y1, y)
+        g.DrawString(System.Convert.ToDateTime(txtRD.Text).ToString("dd-MMM-yyyy"), WSf7, bluebrush, y1, y)
         g.DrawString("Registration Mode ", WSf7, bluebrush, y2, y)
         g.DrawString("Quick1", WSf7, bluebrush, yright, y)
         y = y + 32
@@ -243,7 +243,7 @@ Partial Public Class regedit
         g.DrawString("45 Minutes before the start of first Exam.", WSf7, bluebrush, y1, y)
         y = y + 32
         g.DrawString("Registration Date", WSf7, bluebrush, x, y)
-        g.DrawString(Convert.ToDateTime(txtRD.Text).ToString("dd-MMM-yyyy"), WSf7, bluebrush, y1, y)
+        g.DrawString(System.Convert.ToDateTime(txtRD.Text).ToString("dd-MMM-yyyy"), WSf7, bluebrush, y1, y)
         ' Two lookups: the test centre gives its controlling centre code, and that code then gives
         ' a registration centre name. cc is reused for the name.
         cc = AssignTableServer("Select controlcentre from testcentres where testcentrecode = '" & Replace(tcc, "'", "''") & "'", "TestCentres")
@@ -287,7 +287,7 @@ Partial Public Class regedit
         ' convert style 103 renders testdate as dd/mm/yyyy, so TextBox1 is formatted the same way
         ' for the text comparison. TextBox1 must hold a parseable date, or Convert.ToDateTime
         ' throws.
-        cc = AssignTableServer("Select remarks from schedules where testcentrecode = '" & Replace(tcc, "'", "''") & "' and programcode= '" & Replace(pc, "'", "''") & "' and convert(varchar(10),testdate,103)= '" & Convert.ToDateTime(TextBox1.Text).ToString("dd/MM/yyyy") & "'", "Schedules")
+        cc = AssignTableServer("Select remarks from schedules where testcentrecode = '" & Replace(tcc, "'", "''") & "' and programcode= '" & Replace(pc, "'", "''") & "' and convert(varchar(10),testdate,103)= '" & System.Convert.ToDateTime(TextBox1.Text).ToString("dd/MM/yyyy") & "'", "Schedules")
         ' Blank or whitespace-only remarks print no note at all.
         If Trim(cc) <> "" Then
 

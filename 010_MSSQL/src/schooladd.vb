@@ -90,7 +90,7 @@ Public Class schooladd
 
         Try
 
-            Dim strcon As String = "Server=203.0.113.10,21443;Database=schoolregister;User ID=<user>;Password=<password>;"
+            Dim strcon As String = My.Settings.schoolregisterConnectionString
             Dim con As System.Data.SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection
             If con.State = ConnectionState.Open Then con.Close()
             con.ConnectionString = strcon

@@ -97,7 +97,7 @@ Public Class sendsched
                 tmob.Text = Val(dsMaster2.Tables(0).Rows(ii)(5).ToString)
                 tname.Text = dsMaster2.Tables(0).Rows(ii)(4).ToString
                 Label3.Text = ii + 1
-                str = "http://alerts.prioritysms.com/api/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & Uri.EscapeDataString(tmob.Text) & "&sender=SYNEVAN&message=" & Uri.EscapeDataString(msg)
+                str = My.Settings.alertsPrioritySmsUrl & "/api/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & Uri.EscapeDataString(tmob.Text) & "&sender=SYNEVAN&message=" & Uri.EscapeDataString(msg)
                 WebReq1 = DirectCast(WebRequest.Create(str), HttpWebRequest)
                 WebResp1 = DirectCast(WebReq1.GetResponse(), HttpWebResponse)
                 a1 = New StreamReader(WebResp1.GetResponseStream())
@@ -172,7 +172,7 @@ Public Class sendsched
         If sample1.TextLength > 159 Then
             msg = sample1.Text.Substring(1, 159)
         End If
-        str = "http://alerts.prioritysms.com/api/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=9000000001&sender=SYNEVAN&message=" & Uri.EscapeDataString(If(msg, ""))
+        str = My.Settings.alertsPrioritySmsUrl & "/api/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=9000000001&sender=SYNEVAN&message=" & Uri.EscapeDataString(If(msg, ""))
         WebReq1 = DirectCast(WebRequest.Create(str), HttpWebRequest)
         WebResp1 = DirectCast(WebReq1.GetResponse(), HttpWebResponse)
         a1 = New StreamReader(WebResp1.GetResponseStream())
@@ -190,7 +190,7 @@ Public Class sendsched
         If sample1.TextLength > 159 Then
             msg = sample1.Text.Substring(1, 159)
         End If
-        str = "http://bulk.prioritysms.com/instant1/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & Uri.EscapeDataString(tmob.Text) & "&sender=SYNEVAN&message=" & Uri.EscapeDataString(If(msg, ""))
+        str = My.Settings.bulkPrioritySmsUrl & "/instant1/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & Uri.EscapeDataString(tmob.Text) & "&sender=SYNEVAN&message=" & Uri.EscapeDataString(If(msg, ""))
         WebReq1 = DirectCast(WebRequest.Create(str), HttpWebRequest)
         WebResp1 = DirectCast(WebReq1.GetResponse(), HttpWebResponse)
         a1 = New StreamReader(WebResp1.GetResponseStream())

@@ -13,7 +13,7 @@ Public Class sms
         Dim oResponse As HttpWebResponse = Nothing
         Dim oReader As StreamReader, sHTML As String
         Try
-            Dim sSendURL As String = "http://www.smsintegra.com/smsweb/desktop_sms/desktopsms.asp?uid=demo user&pwd=YOUR_PASSWORD&mobile=9000000000&msg=Don't waste your time.&sid=SOLRENOR&dtNow=2010-09-25"
+            Dim sSendURL As String = My.Settings.smsIntegraUrl & "/smsweb/desktop_sms/desktopsms.asp?uid=demo user&pwd=YOUR_PASSWORD&mobile=9000000000&msg=Don't waste your time.&sid=SOLRENOR&dtNow=2010-09-25"
 
             oRequest = HttpWebRequest.Create(sSendURL)
             oResponse = oRequest.GetResponse()
@@ -36,7 +36,7 @@ Public Class sms
             Try
 
 
-                oRequest = HttpWebRequest.Create("http://promo.chandnas.com/api/credits.php?workingkey=YOUR_WORKING_KEY")
+                oRequest = HttpWebRequest.Create(My.Settings.chandnasSmsUrl & "/api/credits.php?workingkey=YOUR_WORKING_KEY")
                 oResponse = oRequest.GetResponse()
                 oReader = New StreamReader(oResponse.GetResponseStream())
                 sHTML = oReader.ReadLine()
@@ -45,7 +45,7 @@ Public Class sms
                 ' none. This first balance fills the Promotional box.
                 tcredit.Text = Val(Replace(sHTML.ToString, "Your available credits is ", ""))
                 ' The second gateway's balance goes to the Transactional box.
-                oRequest = HttpWebRequest.Create("http://alerts.prioritysms.com/api/credits.php?workingkey=YOUR_WORKING_KEY")
+                oRequest = HttpWebRequest.Create(My.Settings.alertsPrioritySmsUrl & "/api/credits.php?workingkey=YOUR_WORKING_KEY")
                 oResponse = oRequest.GetResponse()
                 oReader = New StreamReader(oResponse.GetResponseStream())
                 sHTML = oReader.ReadLine()
@@ -176,7 +176,7 @@ Public Class sms
 
         ' The second step runs whatever the old-table result was, so a number already cancelled
         ' there is still passed to sp_cancelreg.
-        Dim connStr As String = "Server=203.0.113.10,21443;Database=Agent;User ID=YOUR_USER_ID;Password=YOUR_PASSWORD;"
+        Dim connStr As String = My.Settings.AgentConnectionString
 
         Dim conn As New SqlClient.SqlConnection(connStr)
 

@@ -209,7 +209,7 @@ Partial Public Class str15_each
         imageurl = Replace(imageurl, "file:\", "")
         Dim path As Object = imageurl + current_regno + ".jpg"
         If Not File.Exists(path) Then
-            Dim connection As New SqlConnection("Server=203.0.113.10,21443;Database=sovereign;User ID=admuser;Password=<password>;Trusted_connection=false;")
+            Dim connection As New SqlConnection(My.Settings.sovereignConnectionString)
             ' Parameterised lookup from regno to sid to username to photo, across the sovereign
             ' and solrenor_com databases.
             Dim command As Object = New SqlCommand("select photo from [solrenor_com].[dbo].userpersonaldetails where  username in (select username from [solrenor_com].[dbo].usermaster where  sid in (select sid from sovereign.dbo.registration where regno=@regno))", connection)

@@ -25,7 +25,7 @@ Partial Public Class transmenuc
         reports.GroupBox2.Visible = False
         reporttrans.refresh()
 
-        reporttrans.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "sovereign", "<db-user>", "<db-password>")
+        reporttrans.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "sovereign", My.Settings.SqlServerUser, My.Settings.SqlServerPassword)
         ' sno comes from the first row of whatever query last filled dsMaster2. If that query
         ' returned no rows, this throws.
         reporttrans.RecordSelectionFormula = "{EEXPORTQ1.enrollmentno}= '" & Replace(teno.Text, "'", "''") & "'" & " and  {ptransfers.sno}=" & dsMaster2.Tables(0).Rows(0)(0)

@@ -282,7 +282,7 @@ Partial Public Class webedit1
         ' No mail is sent when the request has no address in column 7. The request is still marked
         ' invalid.
         If IsDBNull(dsMaster7.Tables(0).Rows(x)(7)) = False Then
-            LoginForm1.SendEMail("donotreply@solrenor.example", "YOUR_SMTP_PASSWORD", "mail.solrenor.example", dsMaster7.Tables(0).Rows(x)(7), "Update contact details - reg  - " & Now, bod11)
+            LoginForm1.SendEMail("donotreply@solrenor.example", "YOUR_SMTP_PASSWORD", My.Settings.solrenorSmtpHost, dsMaster7.Tables(0).Rows(x)(7), "Update contact details - reg  - " & Now, bod11)
         End If
         If cntlcentre = "*" Then
             Call mastersql7("select *  from fiitonlinetab where (centrecode='" + DEFAULTRCCODE + "' and (len(rno)=13 or  len(enrolno)=13) and status is null) order by rno,rownum1 desc", "updts1")

@@ -78,7 +78,7 @@ Public Class AbsenteeRepDatewise
             Next
             Report3.Refresh()
 
-            Report3.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "admuser", "<database-password>")
+            Report3.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "admuser", "<database-password>")
 
             ' Both date bounds are inclusive. The batch list is wrapped in parentheses so the date
             ' AND applies to every OR term. For example, batches A and B give "... AND

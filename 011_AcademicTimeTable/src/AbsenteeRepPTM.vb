@@ -14,7 +14,7 @@ Public Class AbsenteeRepPTM
         CRViewer91.Visible = False
         PBox1.Visible = True
         Report38.Refresh()
-        Report38.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<DB_USER>", "<DB_PASSWORD>")
+        Report38.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<DB_USER>", "<DB_PASSWORD>")
         ' Single quotes are doubled so the entered code stays inside the quoted string of the
         ' selection formula.
         Dim code As String = Replace(txtBC.Text, "'", "''")

@@ -14,7 +14,7 @@ Public Class AbsenteeRepStudentwise
         ' The picture shows while the report loads.
         PBox1.Visible = True
         Report14.Refresh()
-        Report14.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "DB_USER", "DB_PASSWORD")
+        Report14.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "DB_USER", "DB_PASSWORD")
         ' The range comes from the two pickers, not the text boxes, and both ends are inclusive.
         ' Single quotes are doubled so the entered code stays inside the formula string, and one
         ' code matches either batch code or enrollment number.

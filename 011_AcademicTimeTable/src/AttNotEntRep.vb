@@ -22,7 +22,7 @@ Public Class AttNotEntRep
             If txtSD.Text <> "" And txtED.Text <> "" And cmbCC.Text <> "" Then
                 Me.PBox1.Visible = True
                 report27.Refresh()
-                report27.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "report_user", "<password>")
+                report27.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "report_user", "<password>")
                 ' Doubling single quotes keeps a quote in the centre code from ending the
                 ' formula's string literal.
                 Dim centre As String = Replace(cmbCC.Text, "'", "''")

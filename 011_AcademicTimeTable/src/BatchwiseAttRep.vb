@@ -40,7 +40,7 @@ Public Class BatchwiseAttRep
         'Report1
         PBox1.Visible = True
         Report32.Refresh()
-        Report32.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "TimeTable", "dbuser", "<password>")
+        Report32.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "dbuser", "<password>")
         ' The insert writes SDat and EDat as the picked start and end dates. That lets this filter
         ' match the rows just written; changing either side's format breaks the match.
         Report32.RecordSelectionFormula = "({BatchwiseRepDrp.SDat} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {BatchwiseRepDrp.EDat} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#) and {BatchwiseRepDrp.BatchCode}='" & Replace(cmbBC.Text, "'", "''") & "'"
@@ -53,7 +53,7 @@ Public Class BatchwiseAttRep
         'Report2
         PBox2.Visible = True
         Report33.Refresh()
-        Report33.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "TimeTable", "dbuser", "<password>")
+        Report33.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "dbuser", "<password>")
         Report33.RecordSelectionFormula = "({BatchwiseRepIrr.SDat} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {BatchwiseRepIrr.EDat} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#) and {BatchwiseRepIrr.BatchCode}='" & Replace(cmbBC.Text, "'", "''") & "'"
         CRViewer92.ReportSource = Report33
         CRViewer92.RefreshReport()
@@ -64,7 +64,7 @@ Public Class BatchwiseAttRep
         'Report3
         PBox3.Visible = True
         Report34.Refresh()
-        Report34.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "TimeTable", "dbuser", "<password>")
+        Report34.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "dbuser", "<password>")
         Report34.RecordSelectionFormula = "({BatchwiseRep.SDat} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {BatchwiseRep.EDat} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#) and {BatchwiseRep.BatchCode}='" & Replace(cmbBC.Text, "'", "''") & "'"
         CRViewer93.ReportSource = Report34
         CRViewer93.RefreshReport()
@@ -75,7 +75,7 @@ Public Class BatchwiseAttRep
         'Report4
         PBox4.Visible = True
         Report35.Refresh()
-        Report35.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "TimeTable", "dbuser", "<password>")
+        Report35.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "dbuser", "<password>")
         ' This report filters on its own Dates column, inclusive at both ends, rather than on
         ' SDat/EDat.
         Report35.RecordSelectionFormula = "({AttNotEntFID.Dates} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {AttNotEntFID.Dates} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#) and {AttNotEntFID.BatchCode}='" & Replace(cmbBC.Text, "'", "''") & "'"

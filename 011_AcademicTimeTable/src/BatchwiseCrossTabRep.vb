@@ -89,7 +89,7 @@ Public Class BatchwiseCrossTabRep
     Public Sub Datewise()
         PBox1.Visible = True
         Report19.Refresh()
-        Report19.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+        Report19.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
         ' Crystal formula syntax: dates go between # marks and * is the like wildcard. Both date
         ' ends are inclusive.
         Report19.RecordSelectionFormula = "({TTCrossTab2.Dates} >= #" + Format(Calendar1.Value, "yyyy-MM-dd") + "# And {TTCrossTab2.Dates} <= #" + Format(Calendar2.Value, "yyyy-MM-dd") + "#)  AND ({TTCrossTab2.CentCode}='" + QuoteText(cmbCC.Text) + "' or {TTCrossTab2.CentCode} like '*" + QuoteText(cmbCC.Text) + "*')"
@@ -158,7 +158,7 @@ Public Class BatchwiseCrossTabRep
         End If
 
         Report19.Refresh()
-        Report19.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+        Report19.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
         ' bc and FDV are joined with AND as two separate OR lists. A record passes when its batch
         ' matches any row and its FDV matches any row, even if those are different rows.
         Report19.RecordSelectionFormula = "({TTCrossTab2.Dates} >= #" + Format(Calendar1.Value, "yyyy-MM-dd") + "# And {TTCrossTab2.Dates} <= #" + Format(Calendar2.Value, "yyyy-MM-dd") + "#)  AND ({TTCrossTab2.CentCode}='" + QuoteText(cmbCC.Text) + "' or {TTCrossTab2.CentCode} like '*" + QuoteText(cmbCC.Text) + "*') AND (" + bc + ") AND (" + FDV + ")"

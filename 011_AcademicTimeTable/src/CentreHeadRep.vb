@@ -27,7 +27,7 @@ Public Class CentreHeadRep
     ' PBox1 stays visible while the report loads.
     PBox1.Visible = True
     Report2.Refresh()
-    Report2.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+    Report2.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
     ' Dates come from the pickers, not the text boxes, and both ends are inclusive. Single quotes
     ' in the centre code are doubled so it stays inside the quoted literal; the * wildcards make
     ' it a substring match on both tables.

@@ -18,7 +18,7 @@ Public Class ClassRearrangedRep
                 ' an empty report.
                 If dsMaster.Tables(0).Rows.Count > 0 Then
                     report4.Refresh()
-                    report4.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+                    report4.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
                     ' Dates are written as yyyy-MM-dd between # marks, so the current regional
                     ' date format does not change them.
                     report4.RecordSelectionFormula = "{TimeTableReArr.CentCode} = '" & cmbCC.Text & "' AND {TimeTableReArr.Dates} >= #" & Format(DF.Value, "yyyy-MM-dd") & "# AND {TimeTableReArr.Dates} <= #" & Format(DT.Value, "yyyy-MM-dd") & "#"

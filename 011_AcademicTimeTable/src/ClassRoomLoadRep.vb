@@ -25,8 +25,8 @@ Public Class ClassRoomLoadRep
                 Report31.Refresh()
                 ' Connections are set by position, so the report's connection order must match
                 ' these two calls.
-                Report31.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db_user>", "<db_password>")
-                Report31.DataSourceConnections.Item(1).SetConnection("203.0.113.11,21443", "Sovereign", "<db_user>", "<db_password>")
+                Report31.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db_user>", "<db_password>")
+                Report31.DataSourceConnections.Item(1).SetConnection(My.Settings.SqlServerHost, "Sovereign", "<db_user>", "<db_password>")
                 Dim CentreText As String = Replace(cmbCC.Text, "'", "''")
                 ' Doubling single quotes keeps a quote in the centre code inside the string
                 ' literal. Dates go in as yyyy-MM-dd, e.g. #2024-03-05#. The centre matches

@@ -23,7 +23,7 @@ Public Class ClassStartLateRep
             PBox1.Visible = True
             If dsMaster.Tables(0).Rows.Count > 0 Then
                 Report6.Refresh()
-                Report6.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<DB_USER>", "<DB_PASSWORD>")
+                Report6.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<DB_USER>", "<DB_PASSWORD>")
                 Report6.RecordSelectionFormula = "{TimeTable.CentCode} = '" & cmbCC.Text & "' AND {TimeTable.Dates} >= #" & Format(DF.Value, "yyyy-MM-dd") & "# AND {TimeTable.Dates} <= #" & Format(DT.Value, "yyyy-MM-dd") & "#"
                 CRViewer91.ReportSource = Report6
                 CRViewer91.RefreshReport()

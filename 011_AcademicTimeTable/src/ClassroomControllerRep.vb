@@ -26,8 +26,8 @@ Public Class ClassRoomControllerRep
         Report5.Refresh()
         ' The report uses two data source connections, the first to TimeTable and the second to
         ' Sovereign.
-        Report5.DataSourceConnections.Item(0).SetConnection("203.0.113.166,21443", "TimeTable", "<db-user>", "<db-password>")
-        Report5.DataSourceConnections.Item(1).SetConnection("203.0.113.165,21443", "Sovereign", "<db-user>", "<db-password>")
+        Report5.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
+        Report5.DataSourceConnections.Item(1).SetConnection(My.Settings.SqlServerHost, "Sovereign", "<db-user>", "<db-password>")
         ' The range covers both end dates and comes from the pickers, not the text boxes. Rows
         ' marked cancelled as Yes, Y or 1 are dropped. The centre matches exactly or as a
         ' substring, and single quotes are doubled so the code stays inside the formula string.

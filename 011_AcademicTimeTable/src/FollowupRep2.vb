@@ -123,7 +123,7 @@ Public Class FollowupRep2
             Next
 
             Report24.Refresh()
-            Report24.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+            Report24.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
             ' The report is filtered to the same inclusive range the table was rebuilt for.
             Report24.RecordSelectionFormula = "({FollowupRep2.Followedon} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {FollowupRep2.Followedon} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#)"
             CRViewer91.ReportSource = Report24

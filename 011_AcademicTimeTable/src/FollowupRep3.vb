@@ -110,7 +110,7 @@ Public Class FollowupRep3
             Next
 
             Report26.Refresh()
-            Report26.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "TimeTable", "report_user", "<db-password>")
+            Report26.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "report_user", "<db-password>")
             ' The selection repeats the range the table was just rebuilt for.
             Report26.RecordSelectionFormula = "({FollowupCons.Dates} >= #" + Format(Calendar1.Value, "yyyy-MM-dd") + "# And {FollowupCons.dates} <= #" + Format(Calendar2.Value, "yyyy-MM-dd") + "#)"
             CRViewer91.ReportSource = Report26

@@ -16,7 +16,7 @@ Public Class LeaveApplicationRep
                 ' the selection formula.
                 If dsMaster.Tables(0).Rows.Count > 0 Then
                     Report1.Refresh()
-                    Report1.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+                    Report1.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
 
                     ' Records are kept only when the whole leave falls inside the range, so one
                     ' starting before the From date is left out. Dates go in as yyyy-MM-dd between

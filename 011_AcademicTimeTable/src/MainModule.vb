@@ -10,12 +10,12 @@ Module MainModule
     Public sccodeapplicable
 
 
-    Public CON3 = "Server=203.0.113.10,21443;Database=CampusData;User ID=appuser;Password=YOUR_PASSWORD;Trusted_connection=false;"
-    Public CON4 = "Server=203.0.113.11,21443;Database=Timetable;User ID=appuser;Password=YOUR_PASSWORD;Trusted_connection=false;"
+    Public CON3 = My.Settings.CampusDataConnectionString
+    Public CON4 = My.Settings.TimeTableConnectionString
 
 
-    Public CON1 = "Server=203.0.113.10,21443;Database=CampusData;User ID=appuser;Password=YOUR_PASSWORD;Trusted_connection=false;"
-    Public CON2 = "Server=203.0.113.11,21443;Database=Academics;User ID=appuser;Password=YOUR_PASSWORD;Trusted_connection=false;"
+    Public CON1 = My.Settings.CampusDataConnectionString
+    Public CON2 = My.Settings.AcademicsConnectionString
 
    
     Public Sub settheme(ByVal frm)

@@ -27,13 +27,6 @@ Partial Public Class Mainfrm
     Dim conn1 As String = CN2
 
     ''' <summary>
-    ''' Win32 class style 0x200, which removes Close from the window's system menu and disables the
-    ''' title-bar close button. The constant alone has no effect. A window shows this behaviour only
-    ''' when its creation parameters include the bit in the class style.
-    ''' </summary>
-    Public Const CS_NOCLOSE As Integer = &H200
-
-    ''' <summary>
     ''' InitializeComponent must run before any other constructor code, because every control field
     ''' above is Nothing until it does. Assigning those WithEvents fields is what attaches the
     ''' Handles-clause event handlers. Code that touches a control, or expects its events to fire,

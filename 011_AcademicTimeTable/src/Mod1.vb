@@ -9,12 +9,12 @@ Module Mod1
     ''' connectMasterrDatabase below reads only CN2. Each string names its server, login and
     ''' database, so changing one moves every routine that reads it.
     ''' </summary>
-    Public CN1 = "Server=203.0.113.166,21443;UID=admuser;PWD=YOUR_PASSWORD;Database=TimeTable"    'all connection strings
-    Public CN2 = "Server=203.0.113.165,21443;UID=admuser;PWD=YOUR_PASSWORD;Database=sovereign"
-    Public CN3 = "Server=203.0.113.166,21443;UID=admuser;PWD=YOUR_PASSWORD;Database=solrenor"
-    Public CN4 = "Server=203.0.113.166,21443;UID=admuser;PWD=YOUR_PASSWORD;Database=Academics"
-    Public CN5 = "Server=203.0.113.166,21443;UID=admuser;PWD=YOUR_PASSWORD;Database=sovereign"
-    Public CN6 = "Server=203.0.113.166,21443;UID=admuser;PWD=YOUR_PASSWORD;Database=TimeTable"
+    Public CN1 = My.Settings.TimeTableConnectionString    'all connection strings
+    Public CN2 = My.Settings.SovereignConnectionString
+    Public CN3 = My.Settings.SolrenorConnectionString
+    Public CN4 = My.Settings.AcademicsConnectionString
+    Public CN5 = My.Settings.SovereignConnectionString
+    Public CN6 = My.Settings.TimeTableConnectionString
     ''' <summary>
     ''' SuccessUp and SuccessView hold the outcome of the last masterStaffDetUp or
     ''' masterStaffDetViewUp call: 1 when Fill returned, 0 when it threw. These Subs return
@@ -351,6 +351,158 @@ Module Mod1
             daMaster1_4.Fill(dsMaster1_4, tn)
         Catch ex As Exception
             MsgBox("Ex1_4:" + ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The connection, adapter and dataset of each mastersql<X> routine above. Like conMasterR,
+    ''' each connect routine closes its connection, points it at its database and reopens it:
+    ''' the 1_x family and masterStaffDetUp reach sovereign (CN2: Security, StaffDetails, StudentID,
+    ''' GeneralFollowup), the others TimeTable (CN1).
+    ''' </summary>
+    Public conMaster As New SqlConnection()
+    Public daMaster As New SqlDataAdapter()
+    Public dsMaster As New DataSet()
+    Public conMasterStaffDetUp As New SqlConnection()
+    Public daMasterStaffDetUp As New SqlDataAdapter()
+    Public dsMasterStaffDetUp As New DataSet()
+    Public conMasterStaffDetViewUp As New SqlConnection()
+    Public daMasterStaffDetViewUp As New SqlDataAdapter()
+    Public dsMasterStaffDetViewUp As New DataSet()
+    Public conMaster0 As New SqlConnection()
+    Public daMaster0 As New SqlDataAdapter()
+    Public dsMaster0 As New DataSet()
+    Public conMasterBat As New SqlConnection()
+    Public daMasterBat As New SqlDataAdapter()
+    Public dsMasterBat As New DataSet()
+    Public conMaster1 As New SqlConnection()
+    Public daMaster1 As New SqlDataAdapter()
+    Public dsMaster1 As New DataSet()
+    Public conMaster2 As New SqlConnection()
+    Public daMaster2 As New SqlDataAdapter()
+    Public dsMaster2 As New DataSet()
+    Public conMaster3 As New SqlConnection()
+    Public daMaster3 As New SqlDataAdapter()
+    Public dsMaster3 As New DataSet()
+    Public conMaster4 As New SqlConnection()
+    Public daMaster4 As New SqlDataAdapter()
+    Public dsMaster4 As New DataSet()
+    Public conMaster5 As New SqlConnection()
+    Public daMaster5 As New SqlDataAdapter()
+    Public dsMaster5 As New DataSet()
+    Public conMaster6 As New SqlConnection()
+    Public daMaster6 As New SqlDataAdapter()
+    Public dsMaster6 As New DataSet()
+    Public conMaster7 As New SqlConnection()
+    Public daMaster7 As New SqlDataAdapter()
+    Public dsMaster7 As New DataSet()
+    Public conMaster71 As New SqlConnection()
+    Public daMaster71 As New SqlDataAdapter()
+    Public dsMaster71 As New DataSet()
+    Public conMaster8 As New SqlConnection()
+    Public daMaster8 As New SqlDataAdapter()
+    Public dsMaster8 As New DataSet()
+    Public conMaster9 As New SqlConnection()
+    Public daMaster9 As New SqlDataAdapter()
+    Public dsMaster9 As New DataSet()
+    Public conMaster10 As New SqlConnection()
+    Public daMaster10 As New SqlDataAdapter()
+    Public dsMaster10 As New DataSet()
+    Public conMaster11 As New SqlConnection()
+    Public daMaster11 As New SqlDataAdapter()
+    Public dsMaster11 As New DataSet()
+    Public conMaster1_1 As New SqlConnection()
+    Public daMaster1_1 As New SqlDataAdapter()
+    Public dsMaster1_1 As New DataSet()
+    Public conMaster1_11 As New SqlConnection()
+    Public daMaster1_11 As New SqlDataAdapter()
+    Public dsMaster1_11 As New DataSet()
+    Public conMaster1_2 As New SqlConnection()
+    Public daMaster1_2 As New SqlDataAdapter()
+    Public dsMaster1_2 As New DataSet()
+    Public conMaster1_3 As New SqlConnection()
+    Public daMaster1_3 As New SqlDataAdapter()
+    Public dsMaster1_3 As New DataSet()
+    Public conMaster1_4 As New SqlConnection()
+    Public daMaster1_4 As New SqlDataAdapter()
+    Public dsMaster1_4 As New DataSet()
+    Sub connectMasterDatabase()
+        OpenMaster(conMaster, CN1)
+    End Sub
+    Sub connectMasterStaffDetUp()
+        OpenMaster(conMasterStaffDetUp, CN2)
+    End Sub
+    Sub connectMasterStaffDetViewUp()
+        OpenMaster(conMasterStaffDetViewUp, CN1)
+    End Sub
+    Sub connectMaster0Database()
+        OpenMaster(conMaster0, CN1)
+    End Sub
+    Sub connectMasterBatDatabase()
+        OpenMaster(conMasterBat, CN1)
+    End Sub
+    Sub connectMaster1Database()
+        OpenMaster(conMaster1, CN1)
+    End Sub
+    Sub connectMaster2Database()
+        OpenMaster(conMaster2, CN1)
+    End Sub
+    Sub connectMaster3Database()
+        OpenMaster(conMaster3, CN1)
+    End Sub
+    Sub connectMaster4Database()
+        OpenMaster(conMaster4, CN1)
+    End Sub
+    Sub connectMaster5Database()
+        OpenMaster(conMaster5, CN1)
+    End Sub
+    Sub connectMaster6Database()
+        OpenMaster(conMaster6, CN1)
+    End Sub
+    Sub connectMaster7Database()
+        OpenMaster(conMaster7, CN1)
+    End Sub
+    Sub connectMaster71Database()
+        OpenMaster(conMaster71, CN1)
+    End Sub
+    Sub connectMaster8Database()
+        OpenMaster(conMaster8, CN1)
+    End Sub
+    Sub connectMaster9Database()
+        OpenMaster(conMaster9, CN1)
+    End Sub
+    Sub connectMaster10Database()
+        OpenMaster(conMaster10, CN1)
+    End Sub
+    Sub connectMaster11Database()
+        OpenMaster(conMaster11, CN1)
+    End Sub
+    Sub connectMaster1_1Database()
+        OpenMaster(conMaster1_1, CN2)
+    End Sub
+    Sub connectMaster1_11Database()
+        OpenMaster(conMaster1_11, CN2)
+    End Sub
+    Sub connectMaster1_2Database()
+        OpenMaster(conMaster1_2, CN2)
+    End Sub
+    Sub connectMaster1_3Database()
+        OpenMaster(conMaster1_3, CN2)
+    End Sub
+    Sub connectMaster1_4Database()
+        OpenMaster(conMaster1_4, CN2)
+    End Sub
+    Private Sub OpenMaster(ByVal con As SqlConnection, ByVal cs As String)
+        Try
+            If con.State = ConnectionState.Open Then
+                con.Close()
+            End If
+            con.ConnectionString = cs
+            con.Open()
+            If con.State <> ConnectionState.Open Then
+                MsgBox("Error connecting to the Master database.")
+            End If
+        Catch ex As Exception
         End Try
     End Sub
 End Module

@@ -49,8 +49,8 @@ Public Class NoticeBoardRep
             Next
         End If
         Report11.Refresh()
-        Report11.DataSourceConnections.Item(0).SetConnection("203.0.113.166,21443", "TimeTable", "admuser", "<password>")
-        Report11.DataSourceConnections.Item(1).SetConnection("203.0.113.165,21443", "Sovereign", "admuser", "<password>")
+        Report11.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "admuser", "<password>")
+        Report11.DataSourceConnections.Item(1).SetConnection(My.Settings.SqlServerHost, "Sovereign", "admuser", "<password>")
         ' Dates come from the pickers, not the text boxes, and are written as #yyyy-MM-dd#
         ' literals.
         Report11.RecordSelectionFormula = "({TimeTable.Dates} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {TimeTable.Dates} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#) AND {TimeTable.IfCancelled}<>'Yes' AND ((" & cc1 & ") or {TimeTable.CentCode}='" & Replace(cmbCC.Text, "'", "''") & "' or {TimeTable.CentCode} like '*" & Replace(cmbCC.Text, "'", "''") & "*') AND {TimeTable.Descriptions}<>'Invigilation' AND  {TimeTable.Descriptions}<>'No Class'  AND {TimeTable.Descriptions}<>'Weekly Off' "

@@ -33,7 +33,7 @@ Public Class PTMScheduleRep
 
                 Report20.Refresh()
 
-                Report20.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "<db-user>", "<db-password>")
+                Report20.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
                 ' The filter reads the pickers' values, not the text boxes, so typed dates are
                 ' never parsed. Quotes are doubled to keep the centre text one formula string; it
                 ' matches that exact code or any code containing it.

@@ -92,7 +92,7 @@ ChkErr:
                     txtCircular.Text = txtFile.Text
                     ' The folder name is the time to the minute, day first, as twelve digits
                     ' (ddMMyyyyHHmm).
-                    FilePath = "ftp://203.0.113.10/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm") & "/" & Filename
+                    FilePath = My.Settings.StaffFtpServer & "/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm") & "/" & Filename
                 End If
             Next
             ' The flag is 1 here, so clear() leaves the file path in the circular box. Save needs
@@ -174,14 +174,14 @@ ChkErr:
                     Dim reqFTP As FtpWebRequest = Nothing
                     Dim stmFTP As Stream = Nothing
 
-                    Dim url As String = "ftp://203.0.113.10/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm")
+                    Dim url As String = My.Settings.StaffFtpServer & "/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm")
                     Dim listRequest = CType(WebRequest.Create(url), FtpWebRequest)
                     listRequest.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
                     listRequest.Method = "NLST"
                     Try
                         ' This first MakeDirectory attempt ignores any failure, for example when
                         ' the folder already exists.
-                        reqFTP = CType(FtpWebRequest.Create(New Uri("ftp://203.0.113.10/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm"))), FtpWebRequest)
+                        reqFTP = CType(FtpWebRequest.Create(New Uri(My.Settings.StaffFtpServer & "/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm"))), FtpWebRequest)
                         reqFTP.Method = WebRequestMethods.Ftp.MakeDirectory
                         reqFTP.UseBinary = True
                         reqFTP.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
@@ -197,7 +197,7 @@ ChkErr:
                     Dim reqFTP1 As FtpWebRequest = Nothing
                     Dim stmFTP1 As Stream = Nothing
 
-                    Dim url1 As String = "ftp://203.0.113.10/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm")
+                    Dim url1 As String = My.Settings.StaffFtpServer & "/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm")
                     Dim listRequest1 = CType(WebRequest.Create(url1), FtpWebRequest)
                     listRequest1.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
                     listRequest1.Method = "NLST"
@@ -213,7 +213,7 @@ ChkErr:
 
                             'Directory does not exist, create it
                             Try
-                                reqFTP1 = CType(FtpWebRequest.Create(New Uri("ftp://203.0.113.10/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm"))), FtpWebRequest)
+                                reqFTP1 = CType(FtpWebRequest.Create(New Uri(My.Settings.StaffFtpServer & "/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm"))), FtpWebRequest)
                                 reqFTP1.Method = WebRequestMethods.Ftp.MakeDirectory
                                 reqFTP1.UseBinary = True
                                 reqFTP1.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
@@ -232,7 +232,7 @@ ChkErr:
 
 
                     ' GET THE OBJECT USED TO COMMUNICATE WITH THE SERVER.
-                    Dim request As FtpWebRequest = WebRequest.Create("ftp://203.0.113.10/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm") & "/" & Filename)
+                    Dim request As FtpWebRequest = WebRequest.Create(My.Settings.StaffFtpServer & "/StaffDomain/Circular/" & Format(Now, "ddMMyyyyHHmm") & "/" & Filename)
                     request.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
                     request.Method = WebRequestMethods.Ftp.UploadFile
 

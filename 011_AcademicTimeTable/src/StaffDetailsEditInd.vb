@@ -22,7 +22,7 @@ Partial Public Class StaffDetailsEditInd
     ''' Sets the form's starting state: the details tabs are hidden, every detail field is locked,
     ''' and edit and delete are off until a record is chosen.
     ''' </summary>
-    Private Sub StaffDetailsEditInd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StaffDetailsEditInd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Runs before any control state is set, so the later steps act on the controls as
         ' Change_Resolution leaves them.

@@ -175,53 +175,53 @@ Partial Public Class StaffDetailsEntry
         Return Replace(value, "'", "''")
     End Function
 
-    Private Sub DobA_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DobA_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DobA.ValueChanged
         txtDobA.Text = Format(DobA.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub DobP_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DobP_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DobP.ValueChanged
         txtDobP.Text = Format(DobP.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub DoJC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DoJC_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoJC.ValueChanged
         txtDoJC.Text = Format(DoJC.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub DoJF_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DoJF_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoJF.ValueChanged
         txtDoJF.Text = Format(DoJF.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub DueProb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DueProb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DueProb.ValueChanged
         txtDueProb.Text = Format(DueProb.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub LTO_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTO_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTO.ValueChanged
         txtLTO.Text = Format(LTO.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub ActProb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActProb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActProb.ValueChanged
         txtActProb.Text = Format(ActProb.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub ActCon_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActCon_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActCon.ValueChanged
         txtActCon.Text = Format(ActCon.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub DueCon_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DueCon_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DueCon.ValueChanged
         txtDueCon.Text = Format(DueCon.Value, "dd-MMM-yyyy")
     End Sub
 
-    Private Sub OptMa_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OptMa_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptMa.CheckedChanged
         If OptMa.Checked = True Then
             Panel1.Visible = True
         Else
             Panel1.Visible = False
         End If
     End Sub
-    Private Sub StaffDetailsEntry_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub StaffDetailsEntry_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
     End Sub
-    Private Sub StaffDetailsEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StaffDetailsEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Change_Resolution(Me, True)
         optUn.Checked = True 'ensures that unmarried option is checked by default
         Panel1.Visible = False 'visibility of a panel to true/false
@@ -270,7 +270,7 @@ Partial Public Class StaffDetailsEntry
         txtCh4LL1.Text = ""
         txtCh4LL2.Text = ""
     End Sub
-    Private Sub optUn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optUn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optUn.CheckedChanged
         If optUn.Checked = True Then ClearPanel1()
     End Sub
     Private Sub ClearAll()
@@ -350,31 +350,31 @@ Partial Public Class StaffDetailsEntry
         txtCh4LL2.Text = ""
     End Sub
 
-    Private Sub txtEID_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtEID_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEID.GotFocus
         txtEID.BackColor = Color.White
     End Sub
 
-    Private Sub txtEID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtEID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEID.LostFocus
         If txtEID.Text = "" Then txtEID.BackColor = Color.Red
     End Sub
 
-    Private Sub txtEC_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtEC_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEC.GotFocus
         txtEC.BackColor = Color.White
     End Sub
 
-    Private Sub txtEC_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtEC_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEC.LostFocus
         If txtEC.Text = "" Then txtEC.BackColor = Color.Red
     End Sub
 
-    Private Sub txtCCentre_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCCentre_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCCentre.GotFocus
         txtCCentre.BackColor = Color.White
     End Sub
 
-    Private Sub txtCCentre_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCCentre_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCCentre.LostFocus
         If txtCCentre.Text = "" Then txtCCentre.BackColor = Color.Red
     End Sub
 
-    Private Sub txtSSA_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSSA_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSSA.LostFocus
         Dim IP1 As String
         Dim IP2 As String
         Dim Ch As String
@@ -424,7 +424,7 @@ Partial Public Class StaffDetailsEntry
         End If
     End Sub
 
-    Private Sub StaffDetailsEntry_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub StaffDetailsEntry_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Call formback(Me, e)
     End Sub
 End Class

@@ -27,7 +27,7 @@ Public Class StaffIORep
                 CRViewer91.Visible = False
                 PBox1.Visible = True
                 Report23.Refresh()
-                Report23.DataSourceConnections(0).SetConnection("203.0.113.10,21443", "TimeTable", "admuser", "<db-password>")
+                Report23.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "admuser", "<db-password>")
 
                 ' The filter reads the calendar values, not the text boxes, so a typed date is
                 ' ignored. Single quotes are doubled to keep the centre code inside the formula's

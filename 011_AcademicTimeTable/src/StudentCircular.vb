@@ -56,7 +56,7 @@ Error1:
             Dim j As Integer
             For j = 0 To UBound(s)
                 If j = UBound(s) Then
-                    txtCircular.Text = "https://www.circularportal.example/Circular/" & s(j)
+                    txtCircular.Text = My.Settings.CircularPortal & "/Circular/" & s(j)
                 End If
             Next
         Else
@@ -115,7 +115,7 @@ Error1:
         Dim ftpStream As IO.Stream = Nothing
         Try
             Dim filesource As String
-            filesource = "ftp://203.0.113.25/Circular_Files/" & FileName
+            filesource = My.Settings.CircularFtpServer & "/Circular_Files/" & FileName
             ftp = System.Net.WebRequest.Create(filesource)
             ftp.Credentials = New System.Net.NetworkCredential("<ftp-user>", "<ftp-password>")
             ftp.Method = System.Net.WebRequestMethods.Ftp.UploadFile

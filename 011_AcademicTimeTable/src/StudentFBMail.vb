@@ -160,7 +160,7 @@ Public Class StudentFBMail
 
                 ' The reply is already saved by this point, so a failed send still leaves it in
                 ' the thread.
-                SendEMail("donotreply@solrenor.com", "SMTP.sendgrid.net", MailID, "Online FeedBack - " & Now(), msg)
+                SendEMail("donotreply@solrenor.com", My.Settings.SmtpServer, MailID, "Online FeedBack - " & Now(), msg)
                 MsgBox("EMail has successfully been sent.")
             Else
                 MsgBox("Sorry,EMail ID can't be empty. Unable to send Mail.")
@@ -183,6 +183,7 @@ Public Class StudentFBMail
         MyMailMessage.Subject = Subject
         MyMailMessage.Body = Message
         smtp.Host = SMTPServer
+        smtp.Port = My.Settings.SmtpPort
         Dim nwl As New System.Net.NetworkCredential("SMTP_USERNAME", "SMTP_PASSWORD")
         smtp.Credentials = nwl
         smtp.Send(MyMailMessage)

@@ -30,7 +30,7 @@ Public Class StudentListRep
                 ' zero rows a message is shown and focus goes back to the batch box.
                 If dsMaster.Tables(0).Rows.Count > 0 Then
                     Report21.Refresh()
-                    Report21.DataSourceConnections.Item(0).SetConnection("203.0.113.10,21443", "TimeTable", "DB_USER", "DB_PASSWORD")
+                    Report21.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "DB_USER", "DB_PASSWORD")
                     ' The quote doubling matches the SQL filter, so the report selects the same
                     ' batch code that was just checked.
                     Report21.RecordSelectionFormula = "{Atts.BatchCode} = '" + cmbBC.Text.Replace("'", "''") + "'"

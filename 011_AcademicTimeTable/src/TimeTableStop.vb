@@ -11,6 +11,7 @@ Public Class TimeTableStop
     Public cc As String
     Public BatchStr As String
     Public st2 As String
+    Dim TempBC As String
 
     Private Sub TimeTableStop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim n As Integer

@@ -10,7 +10,7 @@ Public Class UploadPerformanceInterviewRep
     Dim da As SqlDataAdapter
     Dim Str As String
     Dim SqlConn As New SqlConnection
-    Dim Conn As String = "Server=203.0.113.10,21443;DataBase=TimeTable;UID=your_db_user;PWD=your_db_password"
+    Dim Conn As String = My.Settings.TimeTableConnectionString
 
     Private Sub cmdBrows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrows.Click
         Dim dlg As New OpenFileDialog
@@ -139,7 +139,7 @@ Public Class UploadPerformanceInterviewRep
         Dim requestDir As FtpWebRequest = Nothing
         Dim stream As Stream = Nothing
         If txtBN.Text <> "" Then
-            Dim folder As String = "ftp://203.0.113.10/PerformanceIntRep/" & FolderName.ToString() & "/"
+            Dim folder As String = My.Settings.StaffFtpServer & "/PerformanceIntRep/" & FolderName.ToString() & "/"
             Dim requestFTP As Object = DirectCast(FtpWebRequest.Create(folder), FtpWebRequest)
             requestFTP.Credentials = New NetworkCredential("ftp_user", "ftp_password")
             requestFTP.Method = "NLST"
@@ -151,7 +151,7 @@ Public Class UploadPerformanceInterviewRep
                 Dim responde As FtpWebResponse = DirectCast(errord.Response, FtpWebResponse)
                 If responde.StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable Then
                     Try
-                        requestDir = DirectCast(FtpWebRequest.Create(New Uri("ftp://203.0.113.10/PerformanceIntRep/" + FolderName.ToString())), FtpWebRequest)
+                        requestDir = DirectCast(FtpWebRequest.Create(New Uri(My.Settings.StaffFtpServer & "/PerformanceIntRep/" + FolderName.ToString())), FtpWebRequest)
                         requestDir.Method = "MKD"
                         requestDir.UseBinary = True
                         requestDir.Credentials = New NetworkCredential("ftp_user", "ftp_password")
@@ -179,7 +179,7 @@ Public Class UploadPerformanceInterviewRep
                     While InStr(filename, "\") > 0
                         filename = Replace(filename, filename.Substring(0, InStr(filename, "\")), "", 1, 1)
                     End While
-                    Dim destinationdirectory As String = ("ftp://203.0.113.10/PerformanceIntRep/" + FolderName.ToString() & "/") & filename
+                    Dim destinationdirectory As String = (My.Settings.StaffFtpServer & "/PerformanceIntRep/" + FolderName.ToString() & "/") & filename
                     Dim ftprequest As FtpWebRequest = DirectCast(FtpWebRequest.Create(destinationdirectory), FtpWebRequest)
                     ftprequest.Credentials = New NetworkCredential("ftp_user", "ftp_password")
                     ftprequest.Method = WebRequestMethods.Ftp.UploadFile
@@ -225,7 +225,7 @@ Public Class UploadPerformanceInterviewRep
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
-            Dim path As String = "ftp://www.institute.example/PerformanceIntRep/PerformIntRep.xls"
+            Dim path As String = My.Settings.InstituteFtpServer & "/PerformanceIntRep/PerformIntRep.xls"
 
             Dim request As FtpWebRequest = DirectCast(DirectCast(FtpWebRequest.Create(path), FtpWebRequest), FtpWebRequest)
             request.Credentials = New NetworkCredential("ftp_user", "ftp_password")
@@ -256,7 +256,7 @@ Public Class UploadPerformanceInterviewRep
 
         Catch ex As Exception
 
-            System.Diagnostics.Process.Start("http://www.institute.example/PerformanceInterviewRep/PerformIntRep.xls")
+            System.Diagnostics.Process.Start(My.Settings.InstituteWebSite & "/PerformanceInterviewRep/PerformIntRep.xls")
         End Try
 
     End Sub

@@ -99,7 +99,7 @@ Partial Public Class checktable1
         ' state unchanged.
         Select Case CheckedListBox1.CheckedItems.Item(0)
             Case "Batchlot"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage1)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -142,7 +142,7 @@ Partial Public Class checktable1
                 sqlstring6 = "select  * from batchcontrolsv where [study centre code]='" & SqlText(Main.sccode.Text) & "'"
             Case "Batchcode"
 
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage2)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -158,7 +158,7 @@ Partial Public Class checktable1
                 GroupBox2.Text = "Not in batch details -table"
 
             Case "Class"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage3)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -190,7 +190,7 @@ Partial Public Class checktable1
                 editTable2(sqlstring3, "edit8", dgbatch3)
                 GroupBox3.Text = "Not in Programs -table"
             Case "Phasename"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage4)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -207,7 +207,7 @@ Partial Public Class checktable1
                 editTable1(sqlstring2, "edit10", dgbatch2)
                 GroupBox2.Text = "Not in Phase Name -table"
             Case "Phaseplanlot"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage5)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -225,7 +225,7 @@ Partial Public Class checktable1
                 editTable1(sqlstring2, "edit12", dgbatch2)
                 GroupBox2.Text = "Not in Batchlot detail -table"
             Case "Programcode"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage6)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -243,7 +243,7 @@ Partial Public Class checktable1
                 editTable1(sqlstring2, "edit14", dgbatch2)
                 GroupBox2.Text = "Not in Programs -table"
             Case "Slotlot"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage7)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -261,7 +261,7 @@ Partial Public Class checktable1
                 editTable1(sqlstring2, "edit16", dgbatch2)
                 GroupBox2.Text = "Not in slotlot -table"
             Case "Subjectcode"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage8)
                 Button19.Enabled = True
                 Button20.Enabled = True
@@ -303,7 +303,7 @@ Partial Public Class checktable1
                 ' GroupBox28 is enabled only after the subjects grid has been filled.
                 GroupBox28.Enabled = True
             Case "Venue"
-                remtabs()
+                remtabs1()
                 TabControl1.TabPages.Add(TabPage9)
                 Button19.Enabled = True
                 Button20.Enabled = True

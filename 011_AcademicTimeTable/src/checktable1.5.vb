@@ -187,9 +187,9 @@ Partial Public Class checktable1
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         Try
             Cursor = Cursors.WaitCursor
-            ' Sends the pending grid edits held in the dsedit table "subjects" back through
-            ' ttc1.daedit. Rows the user didn't change are not sent.
-            ttc1.daedit.Update(dsedit, "subjects")
+            ' Sends the pending grid edits held in ttc1's dsedit table "subjects" (filled by
+            ' ttc1.editTable) back through ttc1.daedit. Rows the user didn't change are not sent.
+            ttc1.daedit.Update(ttc1.dsedit, "subjects")
             MsgBox("Successfully saved")
             DataGridView1.Refresh()
             Cursor = Cursors.Default

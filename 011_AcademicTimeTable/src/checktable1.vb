@@ -117,4 +117,119 @@ Partial Public Class checktable1
     Private dsClient6 As DataSet
     Private dsrClient6 As DataRow
     Private cbc6 As SqlClient.SqlCommandBuilder
+    ''' <summary>
+    ''' Lists the first column of sqlst in the combo box cb.
+    ''' </summary>
+    Sub Loadcontrol(ByVal sqlst, ByVal tn, ByVal cb)
+        Try
+            Dim dt As New DataTable(CStr(tn))
+            Dim da As New SqlClient.SqlDataAdapter(CStr(sqlst), CStr(CON1))
+            da.Fill(dt)
+            cb.Items.Clear()
+            For Each r As DataRow In dt.Rows
+                cb.Items.Add(r(0).ToString)
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsClient2 with sqlst as table tn through daClient2, on the time-table views (CON1).
+    ''' </summary>
+    Sub clientsql2(ByVal sqlst, ByVal tn)
+        Try
+            conClient2 = New SqlClient.SqlConnection(CStr(CON1))
+            daClient2 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient2)
+            dsClient2 = New DataSet
+            daClient2.Fill(dsClient2, tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsClient3 with sqlst as table tn through daClient3, on the time-table views (CON1).
+    ''' </summary>
+    Sub clientsql3(ByVal sqlst, ByVal tn)
+        Try
+            conClient3 = New SqlClient.SqlConnection(CStr(CON1))
+            daClient3 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient3)
+            dsClient3 = New DataSet
+            daClient3.Fill(dsClient3, tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsClient6 with sqlst as table tn through daClient6, on the time-table views (CON1).
+    ''' </summary>
+    Sub clientsql6(ByVal sqlst, ByVal tn)
+        Try
+            conClient6 = New SqlClient.SqlConnection(CStr(CON1))
+            daClient6 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient6)
+            dsClient6 = New DataSet
+            daClient6.Fill(dsClient6, tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsedit with sqlst as table tn and shows it editable in dg; daedit saves the edits.
+    ''' </summary>
+    Sub editTable(ByVal sqlst, ByVal tn, ByVal dg)
+        Try
+            conedit = New SqlClient.SqlConnection(CStr(CON1))
+            daedit = New SqlClient.SqlDataAdapter(CStr(sqlst), conedit)
+            cbsedit = New SqlClient.SqlCommandBuilder(daedit)
+            dsedit = New DataSet
+            daedit.Fill(dsedit, tn)
+            dg.DataSource = dsedit.Tables(tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsedit1 with sqlst as table tn and shows it editable in dg; daedit1 saves the edits.
+    ''' </summary>
+    Sub editTable1(ByVal sqlst, ByVal tn, ByVal dg)
+        Try
+            conedit1 = New SqlClient.SqlConnection(CStr(CON1))
+            daedit1 = New SqlClient.SqlDataAdapter(CStr(sqlst), conedit1)
+            cbsedit1 = New SqlClient.SqlCommandBuilder(daedit1)
+            dsedit1 = New DataSet
+            daedit1.Fill(dsedit1, tn)
+            dg.DataSource = dsedit1.Tables(tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsedit2 with sqlst as table tn and shows it editable in dg; daedit2 saves the edits.
+    ''' </summary>
+    Sub editTable2(ByVal sqlst, ByVal tn, ByVal dg)
+        Try
+            conedit2 = New SqlClient.SqlConnection(CStr(CON1))
+            daedit2 = New SqlClient.SqlDataAdapter(CStr(sqlst), conedit2)
+            cbsedit2 = New SqlClient.SqlCommandBuilder(daedit2)
+            dsedit2 = New DataSet
+            daedit2.Fill(dsedit2, tn)
+            dg.DataSource = dsedit2.Tables(tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsedit5 with sqlst as table tn and shows it editable in dg; daedit5 saves the edits.
+    ''' </summary>
+    Sub editTable5(ByVal sqlst, ByVal tn, ByVal dg)
+        Try
+            conedit5 = New SqlClient.SqlConnection(CStr(CON1))
+            daedit5 = New SqlClient.SqlDataAdapter(CStr(sqlst), conedit5)
+            cbsedit5 = New SqlClient.SqlCommandBuilder(daedit5)
+            dsedit5 = New DataSet
+            daedit5.Fill(dsedit5, tn)
+            dg.DataSource = dsedit5.Tables(tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 End Class

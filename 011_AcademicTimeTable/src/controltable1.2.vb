@@ -83,4 +83,33 @@ Partial Public Class controltable1
         End If
         MyBase.Dispose(disposing)
     End Sub
+    ''' <summary>
+    ''' Lists the first column of sqlst in the combo box cb.
+    ''' </summary>
+    Sub Loadcontrol(ByVal sqlst, ByVal tn, ByVal cb)
+        Try
+            Dim dt As New DataTable(CStr(tn))
+            Dim da As New SqlClient.SqlDataAdapter(CStr(sqlst), CStr(CON1))
+            da.Fill(dt)
+            cb.Items.Clear()
+            For Each r As DataRow In dt.Rows
+                cb.Items.Add(r(0).ToString)
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsClient3 with sqlst as table tn through daClient3, on the time-table views (CON1).
+    ''' </summary>
+    Sub clientsql3(ByVal sqlst, ByVal tn)
+        Try
+            conClient3 = New SqlClient.SqlConnection(CStr(CON1))
+            daClient3 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient3)
+            dsClient3 = New DataSet
+            daClient3.Fill(dsClient3, tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 End Class

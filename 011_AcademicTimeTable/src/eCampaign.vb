@@ -7,8 +7,8 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class eCampaign
     Dim dt As Date
-    Dim con As String = "Server=203.0.113.10,21443;database=TimeTable;UID=<db-user>;PWD=<db-password>"
-    Dim con1 As String = "Server=203.0.113.11,21443;database=Sovereign;UID=<db-user>;PWD=<db-password>"
+    Dim con As String = My.Settings.TimeTableConnectionString
+    Dim con1 As String = My.Settings.SovereignConnectionString
     Dim ds As DataSet
     Dim da As New SqlDataAdapter
     Dim ds1 As DataSet

@@ -357,4 +357,46 @@ Partial Public Class ttblack
     End Sub
 
 
+    Private conClient1 As SqlClient.SqlConnection
+    Private daClient1 As SqlClient.SqlDataAdapter
+    Private conClient2 As SqlClient.SqlConnection
+    Private daClient2 As SqlClient.SqlDataAdapter
+    Private cbc2 As SqlClient.SqlCommandBuilder
+    Private dsrClient2 As DataRow
+    ''' <summary>
+    ''' Fills dsClient1 with sqlst as table tn through daClient1, on the time-table views (CON1).
+    ''' </summary>
+    Sub clientsql1(ByVal sqlst, ByVal tn)
+        Try
+            conClient1 = New SqlClient.SqlConnection(CStr(CON1))
+            daClient1 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient1)
+            dsClient1 = New DataSet
+            daClient1.Fill(dsClient1, tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills dsClient2 with sqlst as table tn through daClient2, on the time-table views (CON1).
+    ''' </summary>
+    Sub clientsql2(ByVal sqlst, ByVal tn)
+        Try
+            conClient2 = New SqlClient.SqlConnection(CStr(CON1))
+            daClient2 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient2)
+            dsClient2 = New DataSet
+            daClient2.Fill(dsClient2, tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Shows the same first batch column in the seven day grids as in src.
+    ''' </summary>
+    Private Sub syncvscroll(ByVal src)
+        For Each g As DataGridView In New DataGridView() {dgbatch1, dgbatch2, dgbatch3, dgbatch4, dgbatch5, dgbatch6, dgbatch7}
+            If g IsNot src AndAlso g.ColumnCount > src.FirstDisplayedScrollingColumnIndex AndAlso src.FirstDisplayedScrollingColumnIndex >= 0 Then
+                g.FirstDisplayedScrollingColumnIndex = src.FirstDisplayedScrollingColumnIndex
+            End If
+        Next
+    End Sub
 End Class

@@ -33,7 +33,7 @@ Partial Public Class ttblack
             ' The value 00:00 marks that no row of this day has been read yet, so the first row
             ' skips the overlap test.
             Dim bkhrs As DateTime = Convert.ToDateTime("00:00:00")
-            Dim formtime = bkhrs.ToString("HH:mm")
+            Dim formtime As Object = bkhrs.ToString("HH:mm")
             Dim totime
             Dim prevfrom
             Dim prevto

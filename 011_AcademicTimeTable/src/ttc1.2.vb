@@ -68,4 +68,19 @@ Partial Public Class ttc1
         MyBase.Dispose(disposing)
     End Sub
 
+    ''' <summary>
+    ''' Fills dsedit with sqlst as table tn and shows it editable in dg; daedit saves the edits.
+    ''' </summary>
+    Sub editTable(ByVal sqlst, ByVal tn, ByVal dg)
+        Try
+            conedit = New SqlClient.SqlConnection(CStr(CON1))
+            daedit = New SqlClient.SqlDataAdapter(CStr(sqlst), conedit)
+            cbsedit = New SqlClient.SqlCommandBuilder(daedit)
+            dsedit = New DataSet
+            daedit.Fill(dsedit, tn)
+            dg.DataSource = dsedit.Tables(tn)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 End Class

@@ -309,7 +309,7 @@ namespace com.zaldedor.CoreLibrary.Core
         }
 
         /// <summary>
-        /// Fills one ChunkFiles from the rows of dulsp_chunk_files_select_queueid. Only the last
+        /// Fills one ChunkFiles from the rows of dulsp_chunk_files_select_Individual. Only the last
         /// row read is kept, and no rows leaves the defaults.
         /// </summary>
         public ChunkFiles GetChunkDataIndividual(int chunk_id)
@@ -321,7 +321,7 @@ namespace com.zaldedor.CoreLibrary.Core
 
                 Param[0] = new SqlParameter("@p_chunk_id", chunk_id);
 
-                DataTable dt = DBHandler.ExecuteDatasetSp("dulsp_chunk_files_select_queueid", Param).Tables[0];
+                DataTable dt = DBHandler.ExecuteDatasetSp("dulsp_chunk_files_select_Individual", Param).Tables[0];
                 foreach (DataRow dr in dt.Rows)
                 {
                     chunkdata.chunk_id = Convert.ToInt32(dr["chunk_id"]);
@@ -881,7 +881,8 @@ namespace com.zaldedor.CoreLibrary.Core
             byte[] bytes = null;
             try
             {
-                filestream = new FileStream(filepath, FileMode.Open, FileAccess.Read);
+                // Opened for read and write: Mono locks a range only on a stream that may write.
+                filestream = new FileStream(filepath, FileMode.Open, FileAccess.ReadWrite);
                 bytes = new byte[filestream.Length];
                 // The range locked here is unlocked in finally with the same length before the
                 // stream is closed.

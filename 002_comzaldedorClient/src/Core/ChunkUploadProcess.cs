@@ -31,7 +31,7 @@ namespace com.zaldedor.Client.Core
                     count++;
                     if (count > 30)
                     {
-                        Logs.Write("ChunkUploadProcess", "StartThread(object chunk)", com.zaldedor.CoreLibrary.Core.Enums.LogType.Information, "Service Connection failed");
+                        Logs.Write("ChunkUploadProcess", "StartThread(object chunk)", com.zaldedor.CoreLibrary.Core.Enums.LogType.Info, "Service Connection failed");
                         return;
                     }
                 }
@@ -124,7 +124,7 @@ namespace com.zaldedor.Client.Core
             Service service = new Service();
             if (service.UploadingCompleted(chunkfile.chunk_id) == true)
             {
-                new CoreLibrary.Core.CommonFunction().UpdateChunk(CoreLibrary.Core.Enums.ChunkStatus.COMPLETED, chunk.chunk_id);
+                new CoreLibrary.Core.CommonFunction().UpdateChunk(CoreLibrary.Core.Enums.ChunkStatus.UPLOADEDCOMPLETED, chunk.chunk_id);
                 System.IO.File.Delete(chunk.file_path);
                 if (new CoreLibrary.Core.CommonFunction().IsUploadCompleted(chunkfile.queue_id) == true)
                 {
@@ -132,7 +132,7 @@ namespace com.zaldedor.Client.Core
                     // succeeds.
                     if (service.ConsolidateFiles(chunkfile.queue_id) == true)
                     {
-                        new CoreLibrary.Core.CommonFunction().UpdateQueue(CoreLibrary.Core.Enums.QueueStatus.UPLOADED, chunk.queue_id);
+                        new CoreLibrary.Core.CommonFunction().UpdateQueue(CoreLibrary.Core.Enums.QueueStatus.UPLOADINGPROCESSCOMPLETED, chunk.queue_id);
                         completed.Invoke(this, new EventArgs());
                     }
                     else
@@ -144,7 +144,7 @@ namespace com.zaldedor.Client.Core
         }
         private void ProcessCompleted(int chunk_id)
         {
-            new CoreLibrary.Core.CommonFunction().UpdateChunk(CoreLibrary.Core.Enums.ChunkStatus.COMPLETED, chunk_id);
+            new CoreLibrary.Core.CommonFunction().UpdateChunk(CoreLibrary.Core.Enums.ChunkStatus.UPLOADEDCOMPLETED, chunk_id);
         }
 
     }

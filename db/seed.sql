@@ -1,0 +1,62 @@
+-- 011_AcademicTimeTable
+-- user ttadmin/tt2012 with all of the part's rights; the launcher's versions of 'Academics' are 3 and 7:
+-- ./start.sh 011 ttadmin tt2012 3 7
+INSERT INTO sovereign.passpass (username, Password, centres, Active, TimeTable) VALUES ('ttadmin', 'tt2012', '*', '1', '1');
+INSERT INTO sovereign.`release` (softname, criticalver, noncriticalver) VALUES ('Academics', '3', '7');
+INSERT INTO sovereign.studycentres (studycentrecode) VALUES ('SC01'), ('SC02');
+INSERT INTO sovereign.Security (userid, Rights) VALUES ('ttadmin', 'TTM'), ('ttadmin', 'TCM'), ('ttadmin', 'TFB'), ('ttadmin', 'TEF'),
+  ('ttadmin', 'TFM'), ('ttadmin', 'TSM'), ('ttadmin', 'TST'), ('ttadmin', 'TED');
+INSERT INTO timetable.Security (UserId, Rights) VALUES ('ttadmin', 'TSE');
+-- end 011_AcademicTimeTable
+-- 008_MiveZa and 003_Enrollment
+-- user 14031/home123 (all of Home's rights, every centre); the installation's centre is 11
+-- (HKLM\Software\Sovereign\Centre); the version the login checks ('Admissions' 121215):
+-- ./start.sh 008 14031 home123 ; ./start.sh 003 14031 home123
+INSERT INTO sovereign.passpass (username, Password, centres, Active, actype, splr, spls)
+  VALUES ('14031', 'home123', '*', '1', 'L3', 'XED,XAO,XID,BAX,FUP', 'A1');
+INSERT INTO sovereign.softversion (softname, version) VALUES ('Admissions', '121215');
+-- end 008_MiveZa and 003_Enrollment
+-- 006_ExamPapers
+-- user epadmin/ep2012 (every centre); 004 starts it with the user and password: ./start.sh 006 epadmin ep2012
+INSERT INTO sovereign.passpass (username, Password, centres, Active) VALUES ('epadmin', 'ep2012', '*', '1');
+-- end 006_ExamPapers
+-- 007_hallticket and 009_otslib
+-- one registration with its online account and centres, to print a hall ticket (008 Print Hallticket,
+-- 010 RegEditN) or a slip for: 2017041234567890009
+INSERT INTO agent.registrations (regno, ackno, cname, taddress, mailid, tsid, pname, rcname, strno, dateregd, regtime,
+  regmode, regby, feepart, taxpart, testfee, taxstatus, tcsname, mode, tcshortname, tcname, sscentre, cc, ccname, tdate,
+  testplan, testtype, samplelink, hmessage, fcd, bcd, company)
+  VALUES ('2017041234567890009', 'INV-1009', 'SAMPLE STUDENT', '1 Main Road, New Delhi', 'student@example.org', 'S1009',
+  'Two-year classroom programme', 'New Delhi Centre', '07AAAAA0000A1Z5', '2018-01-20', '10:30', 'Online', 'web', 1000, 180,
+  1180, 'CGST+SGST', 'Delhi', 'Net banking', 'DEL-1', 'New Delhi Test Centre', 'New Delhi Study Centre', 'C01',
+  'New Delhi Control Centre', '2018-02-11', 'Paper 1 and 2', 'Scholarship', 'www.example.org/samples', '', '1001200900',
+  '1001200901', 'FL');
+INSERT INTO agent.onlineaccounts (regno, username, password, profilestatus) VALUES ('2017041234567890009', 'student9', 'pw1009', 'Complete');
+INSERT INTO agent.testcentres (tccode, testcentrefull) VALUES ('DEL', 'New Delhi Test Centre');
+INSERT INTO agent.controlcentres (cc, ccentrefull) VALUES ('C01', 'New Delhi Control Centre');
+-- end 007_hallticket and 009_otslib
+-- 010_MSSQL
+-- user reg010/reg2010 (empcode 90001, every centre, all of the part's rights); the installation's centre
+-- is 11 (HKLM\Software\Sovereign\Centre, as start.sh writes it); the login asks a one-time code
+-- (by mail to admin010@example.org, through the SMTP stand-in, or read from master.sovereignotps):
+-- ./start.sh 010
+INSERT INTO sovereign.passpass (username, Password, centres, Active, actype, empcode, sname, admissions, candidatemobile, candidatemailid)
+  VALUES ('reg010', 'reg2010', '*', '1', 'L3', '90001', 'ADMIN', '1', '9000000001', 'admin010@example.org');
+INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUES ('90001', 'UCD', '*', '1'), ('90001', 'AORU', '*', '1'),
+  ('90001', 'RNO', '*', '1'), ('90001', 'XTA', '*', '1'), ('90001', 'XED', '*', '1'), ('90001', 'AID', '*', '1');
+INSERT INTO sovereign.regaddresses (regcentrename, regcentrecode, shortname) VALUES ('New Delhi Registration Centre', '11', 'DEL');
+INSERT INTO sovereign.stregnos (strno, regcode) VALUES ('07AAAAA0000A1Z5', '11');
+-- end 010_MSSQL
+-- 004_Project1
+-- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;
+-- the launcher passes user and password, which the Exam Papers item hands on to 006:
+-- ./start.sh 004 epadmin ep2012
+INSERT INTO academics.security (userid, rights, applicablecent, applicablemenu, activated) VALUES ('epadmin', 'R,W,X', 'C01', '*', '1');
+-- end 004_Project1
+-- 005_Examinations
+-- user 14031/exam2012 (every centre), centres 08 and 11, the release the launcher passes as its
+-- third argument (290717): Examinations.exe 14031 exam2012 290717 211111 (WPF: not run under Mono)
+INSERT INTO exam15.examusers (userid, password, uname, centres) VALUES ('14031', 'exam2012', 'Exam Admin', '*');
+INSERT INTO exam15.centres (centrecode, centrename) VALUES ('08', 'Corporate'), ('11', 'Centre 11');
+INSERT INTO exam15.examrelease (releasecode) VALUES ('290717');
+-- end 005_Examinations

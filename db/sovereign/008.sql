@@ -1,0 +1,263 @@
+-- 008_MiveZa (and 003_Enrollment's login): what Sovereign Home reads and writes in the Sovereign
+-- database, derived from the callers. Procedure parameters carry the callers' names without the @.
+
+-- Users: the login's rights (splr), centres, account type and the approval rights (spls).
+CREATE TABLE IF NOT EXISTS passpass (
+  username varchar(50) NOT NULL,
+  Password varchar(50) NULL
+);
+ALTER TABLE passpass ADD COLUMN IF NOT EXISTS centres varchar(4000) NULL;
+ALTER TABLE passpass ADD COLUMN IF NOT EXISTS Active varchar(1) NULL;
+ALTER TABLE passpass ADD COLUMN IF NOT EXISTS actype varchar(10) NULL;
+ALTER TABLE passpass ADD COLUMN IF NOT EXISTS splr varchar(500) NULL;
+ALTER TABLE passpass ADD COLUMN IF NOT EXISTS spls varchar(500) NULL;
+
+CREATE TABLE IF NOT EXISTS softversion (softname varchar(50) NOT NULL PRIMARY KEY, version varchar(20));
+
+-- One row per registration/enrollment: what the lookups of Home read.
+CREATE TABLE IF NOT EXISTS students (
+  regno varchar(20) NOT NULL PRIMARY KEY, eno varchar(25), sid varchar(20), name varchar(100),
+  centre varchar(10), program varchar(25), study varchar(100), feeacno varchar(50), zfeeacno varchar(50),
+  onlineuser varchar(50), batch varchar(100), emailstat varchar(10), htstate varchar(50));
+
+-- Fee plans and the fee calculator's sheet.
+CREATE TABLE IF NOT EXISTS feeplan (plancode varchar(100) NOT NULL, centrecode varchar(10), programcode varchar(10),
+  validfrom date, validtill date);
+CREATE TABLE IF NOT EXISTS feeplandet (plancode varchar(100) NOT NULL, feehead varchar(15), amount bigint,
+  stax decimal(15,2), insdated varchar(10), mode varchar(15), category varchar(100), favour varchar(200), tabcode varchar(100));
+CREATE TABLE IF NOT EXISTS feecalc (centrecode varchar(10), programcode varchar(10), testdate date, plancode varchar(100),
+  feehead varchar(15), feedues bigint, stax decimal(15,2), insdated varchar(10), mode varchar(15), category varchar(100),
+  favour varchar(200), scholarship varchar(500), scholvalue bigint);
+CREATE TABLE IF NOT EXISTS feecalct (regno varchar(25), sc varchar(10), prog varchar(10), fpcode varchar(500), uname varchar(10),
+  batch varchar(500), frmdate varchar(10), reason varchar(500), say varchar(10), taboption varchar(50));
+CREATE TABLE IF NOT EXISTS TestResultsNew (regno varchar(20), testname varchar(100), marks int, result varchar(50));
+CREATE TABLE IF NOT EXISTS scholarships (centre varchar(10), program varchar(25), feehead varchar(15), percent decimal(5,2),
+  validtill date);
+CREATE TABLE IF NOT EXISTS tabexception (centre varchar(10), say varchar(10), program varchar(10));
+
+-- Dues, payments, instruments and wallets of enrollments.
+CREATE TABLE IF NOT EXISTS dues (regno varchar(25), scholtype varchar(500), feehead varchar(15), amount bigint,
+  strate decimal(15,2), insdate varchar(50), mode varchar(15), feecategory varchar(500), scholper decimal(15,2),
+  favour varchar(1000), refundable varchar(15), clubid int, splitid int);
+CREATE TABLE IF NOT EXISTS payments (insid int AUTO_INCREMENT PRIMARY KEY, eno varchar(25), mode varchar(10),
+  insno varchar(10), dated varchar(50), drawnfrom varchar(200), insamount bigint, insdue bigint, instax decimal(10,2),
+  cat varchar(200), grem varchar(200), eby varchar(100), ccode varchar(10), enteron varchar(10), fav varchar(200),
+  receiptid varchar(30), copied int DEFAULT 0);
+CREATE TABLE IF NOT EXISTS wallet (id int AUTO_INCREMENT PRIMARY KEY, user varchar(25), who varchar(500), mode varchar(15),
+  insno varchar(20), insdate varchar(10), drawn varchar(100), amt int, vtill varchar(10), usedfor varchar(100),
+  centre varchar(10), acc varchar(50), splfee int, refno varchar(50) UNIQUE);
+CREATE TABLE IF NOT EXISTS bank (bankname varchar(100));
+CREATE TABLE IF NOT EXISTS additionalfee (company varchar(100), category varchar(100), feehead varchar(15));
+CREATE TABLE IF NOT EXISTS neft (slno bigint, regno varchar(50), amt bigint, usedfor varchar(200));
+
+-- Collections of the MIS-Finance reports (mode Cash/Wallet/Card/NEFT/Tab) and the export tables.
+CREATE TABLE IF NOT EXISTS collections (centre varchar(10), paydate date, mode varchar(20), amount bigint,
+  regno varchar(20), insno varchar(30), status varchar(30));
+CREATE TABLE IF NOT EXISTS transfers (eno varchar(25), fromcentre varchar(10), tocentre varchar(10), tdate date,
+  amount bigint, kind varchar(20));
+
+CREATE OR REPLACE VIEW t_ecountv AS
+  SELECT s.centre, s.program, COUNT(s.eno) AS enrollments FROM students s WHERE s.eno IS NOT NULL GROUP BY s.centre, s.program;
+CREATE OR REPLACE VIEW batchtv AS
+  SELECT s.centre, s.batch, COUNT(*) AS strength FROM students s WHERE s.eno IS NOT NULL GROUP BY s.centre, s.batch;
+CREATE OR REPLACE VIEW strfollowv AS
+  SELECT d.regno, d.feehead, d.amount, d.insdate FROM dues d WHERE d.feehead = 'STR';
+CREATE OR REPLACE VIEW transfersdatav AS SELECT * FROM transfers WHERE kind = 'transfer';
+CREATE OR REPLACE VIEW pfeedues1datav AS SELECT * FROM transfers WHERE kind = 'upgrade';
+CREATE OR REPLACE VIEW tpaymentsv AS SELECT * FROM transfers WHERE kind = 'payment';
+
+DELIMITER //
+CREATE OR REPLACE PROCEDURE sp_login(IN userid varchar(50), IN pass varchar(50), IN centre varchar(10))
+BEGIN
+  IF EXISTS (SELECT 1 FROM passpass p WHERE p.username = userid AND p.Password = pass AND p.Active = '1'
+             AND (p.centres = '*' OR INSTR(p.centres, centre) > 0)) THEN
+    SELECT '1' AS ok, p.splr, p.centres, p.actype FROM passpass p WHERE p.username = userid LIMIT 1;
+  ELSE
+    SELECT '0' AS ok;
+  END IF;
+END//
+CREATE OR REPLACE PROCEDURE ES_checkver(IN softname varchar(50))
+  SELECT v.version FROM softversion v WHERE v.softname = softname//
+CREATE OR REPLACE PROCEDURE sp_Egetspls(IN userid varchar(20))
+  SELECT IFNULL(p.spls, '') FROM passpass p WHERE p.username = userid//
+
+CREATE OR REPLACE PROCEDURE sp_Check_HallticketAvailability(IN regno varchar(20))
+  SELECT s.htstate FROM students s WHERE s.regno = regno//
+CREATE OR REPLACE PROCEDURE sp_getemailstat(IN regno varchar(20))
+  SELECT s.emailstat FROM students s WHERE s.regno = regno//
+CREATE OR REPLACE PROCEDURE sp_getenoreport(IN eno varchar(25))
+  SELECT s.eno, s.regno, s.name, s.sid, s.study, s.batch, s.centre, s.program FROM students s WHERE s.eno = eno//
+CREATE OR REPLACE PROCEDURE sp_getpnr(IN regno varchar(20))
+  SELECT s.study, s.program, s.name FROM students s WHERE s.regno = regno//
+CREATE OR REPLACE PROCEDURE sp_findsource1(IN searchtext varchar(250))
+  SELECT s.sid FROM students s WHERE searchtext IN (s.eno, s.regno, s.sid)//
+CREATE OR REPLACE PROCEDURE sp_getdirectdetails(IN regno varchar(20))
+  SELECT s.regno, s.name, s.feeacno, s.zfeeacno, s.onlineuser FROM students s WHERE s.regno = regno//
+CREATE OR REPLACE PROCEDURE sp_AcNotoEno(IN AcNo varchar(100))
+  SELECT s.eno, s.regno, s.name, s.centre, s.program FROM students s WHERE AcNo IN (s.feeacno, s.zfeeacno)//
+CREATE OR REPLACE PROCEDURE sp_fpeerror(IN regno varchar(20))
+  SELECT s.regno FROM students s WHERE s.regno = regno//
+
+-- Exports: the fill procedures refresh the rows their views show; the export procedures return them.
+CREATE OR REPLACE PROCEDURE sp_getecount(IN centres varchar(200))
+  SELECT COUNT(*) FROM t_ecountv v WHERE centres = '*' OR INSTR(centres, v.centre) > 0//
+CREATE OR REPLACE PROCEDURE sp_getbatchstrength(IN centres varchar(200))
+  SELECT COUNT(*) FROM batchtv v WHERE centres = '*' OR INSTR(centres, v.centre) > 0//
+CREATE OR REPLACE PROCEDURE sp_strfollow(IN centre varchar(200))
+  SELECT COUNT(*) FROM strfollowv//
+CREATE OR REPLACE PROCEDURE sp_gettrans(IN startdate varchar(10), IN enddate varchar(10))
+  SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
+CREATE OR REPLACE PROCEDURE sp_getupgdue(IN startdate varchar(10), IN enddate varchar(10))
+  SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
+CREATE OR REPLACE PROCEDURE sp_gettranspay(IN startdate varchar(10), IN enddate varchar(10))
+  SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
+CREATE OR REPLACE PROCEDURE sp_exportasrar(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
+BEGIN
+  SET @q = CONCAT('SELECT * FROM `', REPLACE(dbname, '`', ''), '`.`', REPLACE(viewname, '`', ''), '`');
+  PREPARE st FROM @q; EXECUTE st; DEALLOCATE PREPARE st;
+END//
+CREATE OR REPLACE PROCEDURE sp_exportasrare(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
+  CALL sp_exportasrar(dbname, viewname, filename, rarname)//
+CREATE OR REPLACE PROCEDURE sp_exportconfirmationdata(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
+  CALL sp_exportasrar(dbname, viewname, filename, rarname)//
+CREATE OR REPLACE PROCEDURE sp_fillpreresult3(IN testdate varchar(10))
+  SELECT COUNT(*) FROM TestResultsNew//
+
+-- Fee calculator.
+CREATE OR REPLACE PROCEDURE sp_getfeeplans(IN centre varchar(10), IN program varchar(10), IN testdate varchar(10))
+  SELECT f.plancode FROM feeplan f WHERE f.centrecode = centre AND f.programcode = program
+    AND testdate BETWEEN f.validfrom AND f.validtill//
+CREATE OR REPLACE PROCEDURE sp_feecalcsheet(IN centre varchar(10), IN program varchar(10), IN testdate varchar(10), IN feeplan varchar(500))
+  SELECT c.feehead, c.feedues, c.stax, c.insdated, c.mode, c.category, c.favour, c.scholarship, c.scholvalue
+  FROM feecalc c WHERE c.centrecode = centre AND c.programcode = program AND c.testdate = testdate AND c.plancode = feeplan//
+CREATE OR REPLACE PROCEDURE sp_createfeecal(IN centre varchar(10), IN program varchar(10), IN testdate varchar(10), IN feeplan varchar(500))
+BEGIN
+  DELETE FROM feecalc WHERE centrecode = centre AND programcode = program AND feecalc.testdate = testdate AND plancode = feeplan;
+  INSERT INTO feecalc SELECT centre, program, testdate, feeplan, d.feehead, d.amount, ROUND(d.amount * d.stax / 100),
+    d.insdated, d.mode, d.category, d.favour, '', 0 FROM feeplandet d WHERE d.plancode = feeplan;
+  CALL sp_feecalcsheet(centre, program, testdate, feeplan);
+END//
+CREATE OR REPLACE PROCEDURE sp_applyschol(IN centre varchar(10), IN program varchar(10), IN testdate varchar(10), IN feeplan varchar(500),
+  IN scholname varchar(500), IN fh varchar(10), IN sp varchar(10), IN code varchar(10))
+BEGIN
+  UPDATE feecalc c JOIN feeplandet d ON d.plancode = c.plancode AND d.feehead = c.feehead
+    SET c.scholarship = scholname, c.scholvalue = IF(code = 'P', ROUND(d.amount * sp / 100), sp),
+        c.feedues = d.amount - IF(code = 'P', ROUND(d.amount * sp / 100), sp),
+        c.stax = ROUND((d.amount - IF(code = 'P', ROUND(d.amount * sp / 100), sp)) * d.stax / 100)
+    WHERE c.centrecode = centre AND c.programcode = program AND c.testdate = testdate AND c.plancode = feeplan AND c.feehead = fh;
+  CALL sp_feecalcsheet(centre, program, testdate, feeplan);
+END//
+
+-- Fee sheet of an enrollment (fcalc1): Favour, Category, Insdate, Mode, Feehead, Fee, stax, Refundable, tobe, scholtype, scholper.
+CREATE OR REPLACE PROCEDURE sp_feecalc1(IN fpcode varchar(1000))
+  SELECT d.favour, d.category, d.insdated, d.mode, d.feehead, d.amount, d.stax, NULL, NULL, NULL, NULL
+  FROM feeplandet d WHERE d.plancode = fpcode AND IFNULL(d.tabcode, '') = ''//
+CREATE OR REPLACE PROCEDURE sp_feecalctab(IN fpcode varchar(1000), IN tabcode varchar(100))
+  SELECT d.favour, d.category, d.insdated, d.mode, d.feehead, d.amount, d.stax, NULL, NULL, NULL, NULL
+  FROM feeplandet d WHERE d.plancode = fpcode AND IFNULL(d.tabcode, '') IN ('', tabcode)//
+CREATE OR REPLACE PROCEDURE sp_feecalctab1(IN fpcode varchar(1000), IN tabcode varchar(100))
+  CALL sp_feecalctab(fpcode, tabcode)//
+CREATE OR REPLACE PROCEDURE defaultclub2(IN eno varchar(50))
+  SELECT d.favour, d.feecategory, d.insdate, d.mode, d.feehead, d.amount, d.strate, d.refundable, NULL, d.scholtype, d.scholper
+  FROM dues d WHERE d.regno = eno//
+CREATE OR REPLACE PROCEDURE sp_getschols3(IN regno varchar(25), IN dcentre varchar(10), IN program varchar(25), IN validtill varchar(10))
+  SELECT s.centre, s.program, s.validtill, s.feehead, s.percent FROM scholarships s
+  WHERE s.centre = dcentre AND s.program = program AND s.validtill >= validtill//
+CREATE OR REPLACE PROCEDURE sp_tabexception(IN centre varchar(10), IN say varchar(10), IN program varchar(10))
+  SELECT IF(EXISTS (SELECT 1 FROM tabexception t WHERE t.centre = centre AND t.say = say AND t.program = program), 'Yes', 'No')//
+CREATE OR REPLACE PROCEDURE sp_checktabN2(IN regno varchar(25), IN centre varchar(20), IN say int)
+  SELECT IFNULL((SELECT CONCAT('TAB Payment found @', c.insno) FROM collections c WHERE c.regno = regno AND c.mode = 'Tab' LIMIT 1),
+    'TAB Payment not found')//
+CREATE OR REPLACE PROCEDURE sp_insertfeecalctt(IN regno varchar(25), IN sc varchar(10), IN prog varchar(10), IN fpcode varchar(500),
+  IN uname varchar(10), IN batch varchar(500), IN frmdate varchar(10), IN reason varchar(500), IN say varchar(10), IN taboption varchar(50))
+BEGIN
+  INSERT INTO feecalct VALUES (regno, sc, prog, fpcode, uname, batch, frmdate, reason, say, taboption);
+  SELECT 'Saved';
+END//
+CREATE OR REPLACE PROCEDURE sp_collection2(IN eno varchar(25))
+BEGIN
+  DELETE FROM dues WHERE dues.regno = eno;
+  SELECT 'Cleared';
+END//
+CREATE OR REPLACE PROCEDURE sp_insertduesR(IN regno varchar(25), IN scholtype varchar(500), IN feehead varchar(15), IN amount bigint,
+  IN strate decimal(15,2), IN insdate varchar(50), IN mode varchar(15), IN feecategory varchar(500), IN scholper decimal(15,2),
+  IN favour varchar(1000), IN refundable varchar(15))
+BEGIN
+  INSERT INTO dues (regno, scholtype, feehead, amount, strate, insdate, mode, feecategory, scholper, favour, refundable)
+    VALUES (regno, scholtype, feehead, amount, strate, insdate, mode, feecategory, scholper, favour, refundable);
+  SELECT 'Saved';
+END//
+
+-- Additional fee of an enrollment.
+CREATE OR REPLACE PROCEDURE sp_getadditional()
+  SELECT a.company, a.category, a.feehead FROM additionalfee a//
+CREATE OR REPLACE PROCEDURE sp_getbank()
+  SELECT b.bankname FROM bank b ORDER BY b.bankname//
+CREATE OR REPLACE PROCEDURE sp_insertduesRe(IN regno varchar(25), IN scholtype varchar(500), IN feehead varchar(15), IN amount bigint,
+  IN strate decimal(15,2), IN insdate varchar(50), IN mode varchar(15), IN feecategory varchar(500), IN scholper decimal(15,2),
+  IN favour varchar(1000), IN refundable varchar(15), IN clubid int, IN splitid int)
+BEGIN
+  INSERT INTO dues VALUES (regno, scholtype, feehead, amount, strate, insdate, mode, feecategory, scholper, favour, refundable, clubid, splitid);
+  SELECT 'Saved';
+END//
+CREATE OR REPLACE PROCEDURE sp_insertpaymentsn(IN eno varchar(25), IN mode varchar(10), IN insno varchar(10), IN dated varchar(50),
+  IN drawnfrom varchar(200), IN insamount bigint, IN insdue bigint, IN instax decimal(10,2), IN cat varchar(200), IN grem varchar(200),
+  IN eby varchar(100), IN ccode varchar(10), IN enteron varchar(10), IN payid int, IN splitid int, IN fav varchar(200))
+BEGIN
+  INSERT INTO payments (eno, mode, insno, dated, drawnfrom, insamount, insdue, instax, cat, grem, eby, ccode, enteron, fav)
+    VALUES (eno, mode, insno, dated, drawnfrom, insamount, insdue, instax, cat, grem, eby, ccode, enteron, fav);
+  SELECT 'Saved';
+END//
+CREATE OR REPLACE PROCEDURE NEFT_update_usedforremark(IN regno varchar(50), IN amt bigint, IN slno bigint)
+BEGIN
+  UPDATE neft n SET n.usedfor = CONCAT('Additional ', regno) WHERE n.slno = slno;
+  SELECT 'Updated', n.slno, n.regno, n.amt FROM neft n WHERE n.slno = slno;
+END//
+-- A row back means failure (the caller stops); nothing back means done. The instrument ids are the
+-- payments' own keys.
+CREATE OR REPLACE PROCEDURE sp_generateinsidA(IN regno varchar(25))
+  SELECT p.insid FROM payments p WHERE p.eno = regno AND p.insid IS NULL//
+CREATE OR REPLACE PROCEDURE sp_generatereceiptidA(IN regno varchar(25))
+  UPDATE payments p SET p.receiptid = CONCAT('R', p.insid) WHERE p.eno = regno AND p.receiptid IS NULL//
+CREATE OR REPLACE PROCEDURE sp_copypaymentsA(IN regno varchar(25))
+BEGIN
+  UPDATE payments p SET p.copied = 1 WHERE p.eno = regno;
+  SELECT CONCAT(ROW_COUNT(), ' payment(s) copied');
+END//
+CREATE OR REPLACE PROCEDURE sp_getinstrumentids(IN eno varchar(1000))
+  SELECT p.insid, p.receiptid, p.mode, p.insno, p.dated, p.insamount FROM payments p WHERE p.eno = eno//
+CREATE OR REPLACE PROCEDURE sp_insertwallet(IN user varchar(25), IN who varchar(500), IN mode varchar(15), IN insno varchar(20),
+  IN insdate varchar(10), IN drawn varchar(100), IN amt int, IN vtill varchar(10), IN usedfor varchar(100), IN centre varchar(10),
+  IN acc varchar(50), IN splfee int, IN refno varchar(50))
+BEGIN
+  IF EXISTS (SELECT 1 FROM wallet w WHERE w.refno = refno) THEN
+    SELECT 'Wallet Not Created';
+  ELSE
+    INSERT INTO wallet (user, who, mode, insno, insdate, drawn, amt, vtill, usedfor, centre, acc, splfee, refno)
+      VALUES (user, who, mode, insno, insdate, drawn, amt, vtill, usedfor, centre, acc, splfee, refno);
+    SELECT CONCAT('W', LAST_INSERT_ID());
+  END IF;
+END//
+
+-- MIS-Finance: collections per centre, bound grids, and the export procedures (sixth result: row count).
+CREATE OR REPLACE PROCEDURE spf_regcollection(IN mode varchar(20), IN startdate varchar(10), IN enddate varchar(10))
+  SELECT c.centre, SUM(c.amount) AS amount FROM collections c WHERE c.mode = mode AND c.paydate BETWEEN startdate AND enddate
+  GROUP BY c.centre ORDER BY c.centre//
+CREATE OR REPLACE PROCEDURE spf_regCashcollection(IN startdate varchar(10), IN enddate varchar(10))
+  CALL spf_regcollection('Cash', startdate, enddate)//
+CREATE OR REPLACE PROCEDURE spf_regInscollection(IN startdate varchar(10), IN enddate varchar(10))
+  CALL spf_regcollection('Wallet', startdate, enddate)//
+CREATE OR REPLACE PROCEDURE spf_regCardcollection(IN startdate varchar(10), IN enddate varchar(10))
+  CALL spf_regcollection('Card', startdate, enddate)//
+CREATE OR REPLACE PROCEDURE spf_regNEFTcollection(IN startdate varchar(10), IN enddate varchar(10))
+  CALL spf_regcollection('NEFT', startdate, enddate)//
+CREATE OR REPLACE PROCEDURE spf_ZaldedorSales(IN startdate varchar(10), IN enddate varchar(10))
+  SELECT c.centre, c.paydate, c.regno, c.insno, c.status, c.mode, '', '', '', '', '', '', c.amount FROM collections c
+  WHERE c.mode = 'Tab' AND c.paydate BETWEEN startdate AND enddate//
+CREATE OR REPLACE PROCEDURE spf_tabCollection(IN startdate varchar(10), IN enddate varchar(10))
+  SELECT c.centre, c.paydate, c.regno, c.insno, c.status, c.mode, '', '', '', '', '', '', '', c.amount FROM collections c
+  WHERE c.mode = 'Tab' AND c.paydate BETWEEN startdate AND enddate//
+CREATE OR REPLACE PROCEDURE spf_neftmodifydetails(IN startdate varchar(10), IN enddate varchar(10))
+  SELECT c.centre, c.paydate, c.regno, c.insno, c.amount, c.status FROM collections c
+  WHERE c.mode = 'NEFT' AND c.paydate BETWEEN startdate AND enddate//
+DELIMITER ;

@@ -1,0 +1,80 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Academic_TimeTable
+Imports Xunit
+
+' The start of 011 as its launcher makes it: Login with user, password and the two versions,
+' then Mainfrm with the menus that the user's rights switch on. Needs the MariaDB of services.sh
+' (db/seed.sql: ttadmin/tt2012, versions 3 and 7) and the SQL Server stand-in.
+Public Class LoginTests
+
+    ' Runs body on an STA thread (the forms' default instances belong to it), closing every
+    ' message box it shows and recording the texts.
+    Friend Shared Function RunUi(ByVal body As Action) As List(Of String)
+        Dim boxes As New List(Of String)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+                                AddHandler timer.Tick, Sub()
+                                                           For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                               If f.GetType().Name = "MessageBoxForm" Then
+                                                                   Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                                   boxes.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                                                                   f.Close()
+                                                               End If
+                                                           Next
+                                                       End Sub
+                                timer.Start()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                                timer.Stop()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception("UI thread failed; messages: " & String.Join(" | ", boxes), failure)
+        Return boxes
+    End Function
+
+    ' What Login_Load does with the launcher's four arguments.
+    Private Shared Sub LauncherLogin(ByVal user As String, ByVal pass As String)
+        Dim login = Academic_TimeTable.My.MyProject.Forms.Login
+        login.txtLogin.Text = user
+        login.txtPass.Text = pass
+        Mod1.CritUpdt = "3"
+        Mod1.NoncritUpdt = "7"
+        GetType(Login).GetMethod("login2012", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(login, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub LauncherLoginOpensMainfrmWithTheUsersMenusAndCentres()
+        RunUi(Sub()
+                  LauncherLogin("ttadmin", "tt2012")
+                  Dim main = Academic_TimeTable.My.MyProject.Forms.Mainfrm
+                  Assert.True(main.Visible)
+                  Assert.Equal("ttadmin", main.txtLogby.Text)
+                  Assert.Equal("SC01,SC02", main.txtCC.Text)
+                  Assert.Equal(8, main.MenuStrip1.Items.Count)
+                  Assert.True(main.TimeTableManagementToolStripMenuItem.Enabled)
+                  Assert.True(main.FacultyManagementToolStripMenuItem.Enabled)
+                  Assert.True(main.StaffShiftTimingMechanismToolStripMenuItem.Enabled)
+                  ' Control Tables > Programs: the current centre, then the table editor.
+                  main.ViewEditAddToolStripMenuItem.PerformClick()
+                  Assert.Equal("SC01", Academic_TimeTable.My.MyProject.Forms.Main.sccode.Text)
+                  Assert.Equal("Programs", CStr(Glob.edittablename))
+                  Assert.True(Academic_TimeTable.My.MyProject.Forms.controltable1.Visible)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordKeepsMainfrmClosed()
+        Dim boxes = RunUi(Sub()
+                              LauncherLogin("ttadmin", "wrong")
+                              Assert.False(Academic_TimeTable.My.MyProject.Forms.Mainfrm.Visible)
+                          End Sub)
+        Assert.Contains("Please Check your Username And password", boxes)
+    End Sub
+End Class

@@ -1,0 +1,94 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+Imports Microsoft.Win32
+Imports Xunit
+
+' The start of 010: LoginForm1 checks the user, otpscreen asks the day's one-time code (asked for
+' by SMS here; the test reads it from master.sovereignotps as the user reads the SMS), then Form1
+' opens with the user and centre, and its menu opens the screens. Needs the MariaDB of services.sh
+' (db/seed.sql: reg010/reg2010) and the SQL Server stand-in.
+Public Class LoginTests
+
+    ' Runs body on an STA thread as the user would: closes message boxes (recording their
+    ' texts) and answers the one-time-code dialog. The installation's centre is set first.
+    Private Shared Function RunUi(ByVal body As Action) As List(Of String)
+        Registry.LocalMachine.CreateSubKey("Software\Sovereign").SetValue("Centre", "11")
+        Dim boxes As New List(Of String)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+                                AddHandler timer.Tick, Sub()
+                                                           For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                               If f.GetType().Name = "MessageBoxForm" Then
+                                                                   Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                                   boxes.Add(CStr(fi.GetValue(f)))
+                                                                   f.Close()
+                                                               ElseIf TypeOf f Is MSSQL.otpscreen AndAlso f.Visible Then
+                                                                   AnswerOtp(CType(f, MSSQL.otpscreen))
+                                                               End If
+                                                           Next
+                                                       End Sub
+                                timer.Start()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                                timer.Stop()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    f.Dispose()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception("UI thread failed: " & String.Join(" | ", boxes), failure)
+        Return boxes
+    End Function
+
+    Private Shared Sub AnswerOtp(ByVal otp As MSSQL.otpscreen)
+        If otp.GroupBox1.Visible Then
+            otp.RadioButton1.Checked = True
+            otp.Button1.PerformClick()
+        End If
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=master;User ID=sa;Password=sa")
+            Dim cmd As New SqlCommand("select otp from sovereignotps where username='reg010-ADMIN'", cn)
+            cn.Open()
+            otp.Totp.Text = CStr(cmd.ExecuteScalar())
+        End Using
+        otp.Button2.PerformClick()
+    End Sub
+
+    Private Shared Sub Login(ByVal user As String, ByVal pass As String)
+        Dim login = MSSQL.My.MyProject.Forms.LoginForm1
+        login.Show()
+        login.UsernameTextBox.Text = user
+        login.PasswordTextBox.Text = pass
+        login.OK.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub LoginWithOneTimeCodeOpensForm1WhoseMenuOpensAScreen()
+        RunUi(Sub()
+                  Login("reg010", "reg2010")
+                  Dim main = MSSQL.My.MyProject.Forms.Form1
+                  Assert.True(main.Visible)
+                  Assert.Equal("90001-ADMIN", main.regby.Text)
+                  Assert.Equal("11", main.RegCentreCode.Text)
+                  Assert.Equal("New Delhi Registration Centre", main.RegCentre.Text)
+                  Assert.Equal("rc like '%'", MSSQL.My.MyProject.Forms.LoginForm1.controlcentres)
+                  main.mnuGeneralChangePassword.PerformClick()
+                  Assert.True(MSSQL.My.MyProject.Forms.changepass.Visible)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordKeepsForm1Closed()
+        Dim boxes = RunUi(Sub()
+                              Login("reg010", "wrong")
+                              Assert.False(MSSQL.My.MyProject.Forms.Form1.Visible)
+                          End Sub)
+        Assert.Contains("Invalid user/Password.", boxes)
+    End Sub
+End Class

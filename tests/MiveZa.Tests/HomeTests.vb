@@ -1,0 +1,281 @@
+Imports System.IO
+Imports MiveZa
+Imports Xunit
+
+' The jobs of Sovereign Home from its start (login as the seeded user 14031), through Home's menu
+' items and the screens they host. Needs the services of services.sh and the SQL Server stand-in.
+Public Class HomeTests
+    Const Regno As String = "3000041101501180001"
+    Const Eno As String = "E110000000001"
+
+    Shared Sub New()
+        Sql("sovereign", "DELETE FROM students WHERE regno = @p0", Regno)
+        Sql("sovereign", "INSERT INTO students (regno, eno, sid, name, centre, program, study, feeacno, zfeeacno, onlineuser, batch, emailstat, htstate) VALUES (@p0, @p1, 'S0001', 'Asha Rao', '11', 'P1', 'Central', 'AC100', 'AC200', 'asha', 'B1', 'Yes', 'Exists')", Regno, Eno)
+        Sql("onlinetransactions", "DELETE FROM onlineac WHERE sid = 'S0001'")
+        Sql("onlinetransactions", "INSERT INTO onlineac (sid, username, password, remark) VALUES ('S0001', 'asha1', 'pw1', '')")
+        Sql("sovereign", "DELETE FROM feeplan WHERE plancode = 'FP1'")
+        Sql("sovereign", "DELETE FROM feeplandet WHERE plancode = 'FP1'")
+        Sql("sovereign", "INSERT INTO feeplan VALUES ('FP1', '11', 'P1', '2018-01-01', '2018-12-31')")
+        Sql("sovereign", "INSERT INTO feeplandet (plancode, feehead, amount, stax, insdated, mode, category, favour) VALUES ('FP1', 'TF', 10000, 18, '2018-02-01', 'PDC', 'Course Fee', 'Institute'), ('FP1', 'BF', 2000, 18, '2018-02-01', 'PDC', 'Course Fee', 'Institute')")
+        Sql("sovereign", "DELETE FROM collections WHERE centre = 'T9'")
+        Sql("sovereign", "INSERT INTO collections (centre, paydate, mode, amount) VALUES ('T9', '2018-03-05', 'Cash', 1500), ('T9', '2018-03-06', 'Cash', 500)")
+        Sql("sovereign", "DELETE FROM TestResultsNew WHERE regno = @p0", Regno)
+        Sql("sovereign", "INSERT INTO TestResultsNew VALUES (@p0, 'Aptitude', 71, 'Qualified')", Regno)
+        Sql("agent", "DELETE FROM registrations WHERE regno = @p0", Regno)
+        Sql("agent", "DELETE FROM emailhalltickets WHERE regno = @p0", Regno)
+        Sql("agent", "INSERT INTO registrations (regno, ackno, cname, taddress, mailid, tsid, pname, rcname, strno, dateregd, feepart, taxpart, testfee, taxstatus, tcsname, mode, tcname, sscentre, tdate, testplan, testtype, ccname, samplelink, hmessage, fcd, bcd, company) " &
+            "VALUES (@p0, 'INV-11', 'Asha Rao', '1 Main Road', 'asha@example.org', 'S0001', 'Foundation', 'Centre 11', '32AAAAA0000A1Z5', '2018-01-10', 1000, 180, 1180, 'CGST+SGST', 'Kerala', 'Cash', 'Test Centre', 'Study Centre', '2018-01-15', 'Paper 1', 'Scholarship', 'Control Centre', '', '', '1', '2', 'FL')", Regno)
+        Sql("sovereign", "DELETE FROM transfers WHERE eno = @p0", Eno)
+        Sql("sovereign", "INSERT INTO transfers VALUES (@p0, '11', '12', '2018-03-05', 4000, 'transfer')", Eno)
+        Sql("sovereign", "DELETE FROM dues WHERE regno = @p0", Eno)
+        Sql("sovereign", "DELETE FROM payments WHERE eno = @p0", Eno)
+        Sql("sovereign", "DELETE FROM additionalfee")
+        Sql("sovereign", "INSERT INTO additionalfee VALUES ('Institute', 'Course Fee', 'AF')")
+        Sql("sovereign", "DELETE FROM wallet WHERE refno = 'REF-T1'")
+        Sql("sovereign", "DELETE FROM dues WHERE regno = @p0", Regno)
+        Sql("sovereign", "DELETE FROM feecalct WHERE regno = @p0", Regno)
+        Sql("sovereign", "DELETE FROM tabexception WHERE centre = '11'")
+        Sql("sovereign", "INSERT INTO tabexception VALUES ('11', '2018', 'P1')")
+    End Sub
+
+    <Fact>
+    Public Sub LoginOpensHomeWithTheUsersRights()
+        RunUi({}, Sub()
+                      Dim home = LoginHome()
+                      Assert.True(home.Visible)
+                      Assert.False(MiveZa.My.MyProject.Forms.login.Visible)
+                      Assert.Equal("XED,XAO,XID,BAX,FUP", global1.SPLR)
+                      Assert.True(home.ManagerToolStripMenuItem.Enabled)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordIsRefused()
+        Dim boxes = RunUi({}, Sub()
+                                  Dim login = MiveZa.My.MyProject.Forms.login
+                                  login.Show()
+                                  login.Tuname.Text = "14031"
+                                  login.Tpass.Text = "wrong"
+                                  login.Blogin.PerformClick()
+                                  Assert.False(MiveZa.My.MyProject.Forms.Home.Visible)
+                              End Sub)
+        Assert.Contains("Sorry! Authorisation failed.", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub FeeCalculatorProceedsAppliesScholarshipAndPrints()
+        RunUi({}, Sub()
+                      Dim home = LoginHome()
+                      home.FeecalculatorToolStripMenuItem.PerformClick()
+                      Dim f = MiveZa.My.MyProject.Forms.feecalc
+                      f.t_study.Text = "11"
+                      f.t_program.Text = "P1"
+                      f.t_testdate.Text = "15012018"
+                      GetType(feecalc).GetMethod("Cmbplan_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.Cmbplan, EventArgs.Empty})
+                      f.Cmbplan.SelectedIndex = 0
+                      f.B_proceed.PerformClick()
+                      Assert.Equal("10000", f.feecaldg.Rows(0).Cells(1).Value.ToString)
+                      f.TextBox2.Text = "TF"
+                      f.TextBox1.Text = "10"
+                      f.TextBox3.Text = "Merit"
+                      f.RadioButton1.Checked = True
+                      f.Button4.PerformClick()
+                      Assert.Equal("9000", f.feecaldg.Rows(0).Cells(1).Value.ToString)
+                      Assert.Equal("Merit", f.feecaldg.Rows(0).Cells(7).Value.ToString)
+                      f.Button2.PerformClick()
+                      Assert.IsType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)(f.Panel10.Controls(0))
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnrollmentCountIsExportedToASheet()
+        Dim sheet = Path.GetTempPath() & "SovereignFTP/enocount.xls"
+        RunUi({}, Sub() LoginHome().CountToolStripMenuItem1.PerformClick())
+        Assert.Contains(vbTab & "P1" & vbTab, File.ReadAllText(sheet))
+    End Sub
+
+    <Fact>
+    Public Sub OnlineAccountStatusShowsTheUserAndPassword()
+        Dim boxes = RunUi({Eno}, Sub() LoginHome().OnlineAcStatusToolStripMenuItem1.PerformClick())
+        Assert.Contains(boxes, Function(b) b.Contains("UserName asha1 and Password pw1"))
+    End Sub
+
+    <Fact>
+    Public Sub NeftAccountDetailsOfARegistration()
+        Dim boxes = RunUi({Regno}, Sub() LoginHome().NEFTACDetailsToolStripMenuItem.PerformClick())
+        Assert.Contains("Name Asha Rao, Course Fee A/c No AC100, Zaldedor Fee A/c No AC200, Online UserName asha", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub EnoFromAccountNumber()
+        RunUi({"AC200"}, Sub()
+                             LoginHome().GetToolStripMenuItem.PerformClick()
+                             Assert.Equal(Eno, MiveZa.My.MyProject.Forms.AcEno.t1.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HallticketAdminItems()
+        Dim boxes = RunUi({Regno, Regno}, Sub()
+                                              Dim home = LoginHome()
+                                              home.HallticketUserPassToolStripMenuItem.PerformClick()
+                                              home.MissingHallticketToolStripMenuItem.PerformClick()
+                                          End Sub)
+        Assert.Contains("Successfully Updated", boxes)
+        Assert.Contains("Out Msg:" & Regno & " queued for hall ticket", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub MisCashCollectionPerCentre()
+        RunUi({}, Sub()
+                      Dim home = LoginHome()
+                      home.NewReportsToolStripMenuItem.PerformClick()
+                      Dim eform = CType(home.Panel7.Controls(0), Eform1)
+                      Dim misf = CType(eform.SplitContainer1.Panel1.Controls(0), MISF)
+                      misf.RegistrationToolStripMenuItem.DropDownItems(0).PerformClick()
+                      Dim r = CType(eform.SplitContainer1.Panel2.Controls(0), MISF1)
+                      r.t_date1.Text = "01032018"
+                      r.t_date2.Text = "31032018"
+                      r.Button1.PerformClick()
+                      Assert.StartsWith("OTAT-Cash [2018-03-01 to 2018-03-31] is", r.Label1.Text)
+                      Assert.Contains("2,000", r.Label1.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HallticketIsPrintedThrough007()
+        Dim pdf = Path.Combine(Path.GetTempPath(), Regno & ".Pdf")
+        File.Delete(pdf)
+        RunUi({Regno}, Sub() LoginHome().PrintHallticketToolStripMenuItem.PerformClick())
+        Assert.True(File.Exists(pdf))
+    End Sub
+
+    <Fact>
+    Public Sub TransfersAreExportedForADateRange()
+        RunUi({}, Sub()
+                      Dim home = LoginHome()
+                      home.ExportTransferDetailsToolStripMenuItem.PerformClick()
+                      Dim f = MiveZa.My.MyProject.Forms.expupgd
+                      f.t_date1.Text = "01032018"
+                      f.t_date2.Text = "31032018"
+                      f.B_proceed.PerformClick()
+                      Assert.True(f.Button3.Enabled)
+                  End Sub)
+        Assert.Contains(Eno & vbTab & "11" & vbTab & "12", File.ReadAllText(Path.GetTempPath() & "SovereignFTP/transferdata.xls"))
+    End Sub
+
+    ' Additional, as the enrollment screen hosts it in Eform1: the extra fee splits into due and tax.
+    <Fact>
+    Public Sub AdditionalFeeIsCollectedWithItsTaxSplit()
+        Dim insids As Integer
+        Dim boxes = RunUi({}, Sub()
+                                  Dim home = LoginHome()
+                                  home.NewReportsToolStripMenuItem.PerformClick()
+                                  global1.current_eno = Eno
+                                  global1.current_centre = "11"
+                                  Dim eform = CType(home.Panel7.Controls(0), Eform1)
+                                  Dim f As New Additional With {.TopLevel = False}
+                                  eform.SplitContainer1.Panel2.Controls.Add(f)
+                                  f.Show()
+                                  f.cmbco.SelectedIndex = 0
+                                  f.cmbcat.SelectedIndex = 0
+                                  GetType(Additional).GetMethod("cmbco_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.cmbco, EventArgs.Empty})
+                                  f.cmbreason.Text = "Late fee"
+                                  f.cmbmode.Text = "CASH"
+                                  f.tinsno.Text = "1"
+                                  f.tinsdate.Text = "05032018"
+                                  f.tamount.Text = "1180"
+                                  f.bend.PerformClick()
+                                  Dim ins As New Insids With {.TopLevel = False}
+                                  eform.SplitContainer2.Panel2.Controls.Add(ins)
+                                  ins.Show()
+                                  insids = CType(ins.dgschol1.DataSource, DataTable).Rows.Count
+                              End Sub)
+        Dim due = Sql("sovereign", "SELECT feehead, amount FROM dues WHERE regno = @p0", Eno)
+        Assert.Equal("AF", due.Rows(0)(0).ToString)
+        Assert.Equal(1000L, CLng(due.Rows(0)(1)))
+        Dim pay = Sql("sovereign", "SELECT insdue, instax, receiptid FROM payments WHERE eno = @p0", Eno)
+        Assert.Equal(180D, CDec(pay.Rows(0)(1)))
+        Assert.StartsWith("R", pay.Rows(0)(2).ToString)
+        Assert.Contains("Please go to Enrollment Report to view this collection. ", boxes)
+        Assert.Equal(1, insids)
+    End Sub
+
+    ' fcalc1, as the enrollment screen hosts it in Eform1: the plan's sheet becomes the dues of the
+    ' registration, and Print Feecalc Sheet prints it.
+    <Fact>
+    Public Sub FeeSheetIsSavedAsDuesAndPrinted()
+        Dim pdf = Path.GetTempPath() & "FeeCalc.pdf"
+        File.Delete(pdf)
+        Dim boxes = RunUi({Regno}, Sub()
+                                       Dim home = LoginHome()
+                                       home.NewReportsToolStripMenuItem.PerformClick()
+                                       global1.current_screen = "Enrollment"
+                                       global1.current_regno = Regno
+                                       global1.current_centre = "11"
+                                       global1.current_program = "P1"
+                                       global1.current_feeplan = "FP1"
+                                       global1.current_formdate = "2018-01-15"
+                                       global1.current_say = "2018"
+                                       global1.current_batch = "B1"
+                                       global1.way = "Fee"
+                                       Dim eform = CType(home.Panel7.Controls(0), Eform1)
+                                       Dim f As New fcalc1 With {.TopLevel = False}
+                                       eform.SplitContainer1.Panel2.Controls.Add(f)
+                                       f.Show()
+                                       f.Button4.PerformClick()
+                                       Assert.IsType(Of feecalc3)(eform.SplitContainer2.Panel2.Controls(0))
+                                       Try
+                                           home.PrintFeecalcSheetToolStripMenuItem.PerformClick()
+                                       Catch ex As ComponentModel.Win32Exception
+                                           ' Opening the PDF needs a viewer, which this machine has not.
+                                       End Try
+                                   End Sub)
+        Assert.Contains("Saved 2 records", boxes)
+        Assert.Equal(2, Sql("sovereign", "SELECT feehead FROM dues WHERE regno = @p0", Regno).Rows.Count)
+        Assert.Equal("FP1", Sql("sovereign", "SELECT fpcode FROM feecalct WHERE regno = @p0", Regno).Rows(0)(0).ToString)
+        Assert.True(File.Exists(pdf))
+    End Sub
+
+    <Fact>
+    Public Sub WalletIsCreatedOnceForARefNo()
+        Dim boxes = RunUi({}, Sub()
+                                  LoginHome()
+                                  Dim w As New AddWallet
+                                  w.Show()
+                                  w.cmbmode.Text = "CASH"
+                                  w.tinsno.Text = "77"
+                                  w.tinsdate.Text = "05032018"
+                                  w.tamount.Text = "2500"
+                                  w.tvalid.Text = "31122018"
+                                  w.cmbusedfor.Text = "ENROLL"
+                                  w.tcentre.Text = "11"
+                                  w.cmbcat.Text = "fees"
+                                  w.trefno.Text = "REF-T1"
+                                  w.OK_Button.PerformClick()
+                                  Dim again As New AddWallet
+                                  again.Show()
+                                  For Each c In {"cmbmode", "tinsno", "tinsdate", "tamount", "tvalid", "cmbusedfor", "tcentre", "cmbcat", "trefno"}
+                                      again.Controls.Find(c, True)(0).Text = w.Controls.Find(c, True)(0).Text
+                                  Next
+                                  again.OK_Button.PerformClick()
+                              End Sub)
+        Assert.Equal(1, Sql("sovereign", "SELECT id FROM wallet WHERE refno = 'REF-T1' AND amt = 2500").Rows.Count)
+        Assert.Contains(boxes, Function(b) b.StartsWith("The wallet is created! Please note down the ID W"))
+        Assert.Contains("The reference id REF-T1 is already exist. Please check your ref.id", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub TestResultIsPrintedToPdf()
+        Dim pdf = Path.GetTempPath() & "TestResult.pdf"
+        File.Delete(pdf)
+        RunUi({Regno}, Sub()
+                           Try
+                               LoginHome().TestResultToolStripMenuItem.PerformClick()
+                           Catch ex As ComponentModel.Win32Exception
+                               ' Opening the PDF needs a viewer, which this machine has not.
+                           End Try
+                       End Sub)
+        Assert.True(File.Exists(pdf))
+    End Sub
+End Class
