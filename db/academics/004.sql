@@ -960,8 +960,7 @@ CREATE TABLE IF NOT EXISTS markingscheme (
   correctmarks varchar(50) NULL,
   wrongmarks varchar(50) NULL,
   group1 varchar(50) NULL,
-  sno int NULL,
-  PRIMARY KEY (qpcode, fromqn)
+  sno int NULL
 );
 CREATE TABLE IF NOT EXISTS attendance (
   StudentID varchar(20) NOT NULL, Name varchar(100) NULL, OMRSheetno varchar(20) NULL, Qpcode varchar(20) NOT NULL,
@@ -1002,8 +1001,8 @@ CREATE OR REPLACE VIEW testschedulesv AS
   FROM testschedules t JOIN papercodes p ON p.qpcode = t.qpcode;
 -- A marking template: per position, (3) the section's name, (5) the question type, (6..7) from/to.
 CREATE TABLE IF NOT EXISTS template (
-  templatecode varchar(20) NOT NULL, position int NOT NULL, id varchar(20) NULL, section varchar(50) NULL,
-  marks varchar(20) NULL, qtype varchar(20) NULL, fromqn int NULL, toqn int NULL, PRIMARY KEY (templatecode, position)
+  templatecode varchar(20) NOT NULL, position int NULL, id varchar(20) NULL, section varchar(50) NULL,
+  marks varchar(20) NULL, qtype varchar(20) NULL, fromqn int NULL, toqn int NULL
 );
 CREATE TABLE IF NOT EXISTS concepts (levels varchar(50) NOT NULL PRIMARY KEY);
 CREATE TABLE IF NOT EXISTS concept (level1 varchar(50) NOT NULL PRIMARY KEY);

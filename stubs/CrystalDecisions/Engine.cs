@@ -14,6 +14,7 @@ namespace CrystalDecisions.CrystalReports.Engine
     {
         private readonly Subreports subreports;
         internal ReportDocument Parent;
+        internal string SubreportName;
 
         public ReportDocument()
         {
@@ -50,7 +51,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         }
 
         /// <summary>The report's name as a title: the layout's file name, or the class name.</summary>
-        internal virtual string Title => GetType().Name;
+        internal virtual string Title => SubreportName ?? GetType().Name;
     }
 
     public class ReportClass : ReportDocument
@@ -75,7 +76,8 @@ namespace CrystalDecisions.CrystalReports.Engine
         {
             get
             {
-                while (items.Count <= index) items.Add(new ReportDocument { Parent = owner });
+                while (items.Count <= index)
+                    items.Add(new ReportDocument { Parent = owner, SubreportName = "Subreport " + (items.Count + 1) });
                 return items[index];
             }
         }

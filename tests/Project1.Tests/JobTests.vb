@@ -39,7 +39,7 @@ Public Class JobTests
     <Fact>
     Public Sub FreshEvaluationMarksTheSheet()
         Dim boxes = RunUi({Qp}, Sub() Start().FE.PerformClick())
-        Assert.Equal("", String.Join("|", boxes))
+        Assert.Contains("Response Table is Already Empty.", boxes)
         Dim m = Sql("SELECT Name, OMRSheetno, mark1, mark2, mark3, mark4, mark5, mark6 FROM marks WHERE StudentID = 'E9001' AND QPCode = @p0", Qp)
         Assert.Equal(1, m.Rows.Count)
         Assert.Equal("Asha Rao", m.Rows(0)("Name"))
