@@ -21,7 +21,7 @@ Partial Public Class Vital
     Friend WithEvents y3 As System.Windows.Forms.TextBox
     Friend WithEvents y1 As System.Windows.Forms.TextBox
 
-    Dim report1 As Halltcket
+    Dim report1 As New Halltcket
     Public tdate As Date
     Public tc As String
     Public pc As String

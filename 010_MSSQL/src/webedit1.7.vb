@@ -369,10 +369,6 @@ Public Enum ReadyState
     Complete
 End Enum
 
-Public Module backl
-    Public backD As Date
-End Module
-
 Public Enum FontSize
     One 'Font size 'one'. The smallest font.
     Two 'Font size 'two'.
@@ -390,31 +386,6 @@ Public Enum SelectionType
     Control
     None
 End Enum
-
-Module deposit
-    Public axis_v As Integer
-    Public OTATr As Integer
-    Public SLIPNO1 As Integer
-    Public cts_chk As Object
-End Module
-
-Module enrollGlob
-    Public FOUNDSCH As Object
-    Public SCHOLCODE As Object
-    Public NEWENR As Object
-    Public REG As Object
-End Module
-
-Module replmod
-    Public rpldv As Integer
-    Public revstins As Short
-End Module
-
-Module tg
-    Public enrdate1 As String
-    Public xit As Integer
-    Public penr As Integer
-End Module
 
 Namespace WebReference
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.17929")> _

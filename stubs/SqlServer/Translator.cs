@@ -22,6 +22,7 @@ namespace SqlServerStandIn
         readonly HashSet<Rw> active = new HashSet<Rw>();
         readonly Dictionary<string, (string db, string table)> tables = new Dictionary<string, (string, string)>(StringComparer.OrdinalIgnoreCase);
         public readonly List<FunctionCallRef> Functions = new List<FunctionCallRef>();
+        readonly HashSet<Identifier> plain = new HashSet<Identifier>();
         public bool Discard;
 
         public Translator(Session s, Dictionary<string, object> p) { session = s; pars = p; }
@@ -367,8 +368,18 @@ namespace SqlServerStandIn
 
             public override void Visit(FunctionCall f)
             {
+                t.plain.Add(f.FunctionName);
                 t.Add(f, () => t.Function(f) ?? t.Emit(f));
             }
+
+            // Names are quoted, so that words MariaDB reserves (release, key, rank...) stay names; function and type names stay as written.
+            public override void Visit(Identifier id)
+            {
+                if (!t.plain.Contains(id)) t.Add(id, () => Q(id));
+            }
+
+            public override void ExplicitVisit(SqlDataTypeReference d) { }
+            public override void ExplicitVisit(UserDataTypeReference d) { }
 
             public override void Visit(ConvertCall c) => t.Add(c, () => t.Convert(c.DataType, c.Parameter, c.Style));
             public override void Visit(TryConvertCall c) => t.Add(c, () => t.Convert(c.DataType, c.Parameter, c.Style));

@@ -1,0 +1,104 @@
+Imports System.Data.SqlClient
+
+Partial Public Class Vital
+
+    ' The programme and class digit boxes (programs.vb fills them) and the candidate and payment
+    ' fields the save (Vital.2.vb) reads: declared here, as the screen's designer holds only part
+    ' of its controls.
+    Friend WithEvents p1 As System.Windows.Forms.TextBox
+    Friend WithEvents p2 As System.Windows.Forms.TextBox
+    Friend WithEvents p3 As System.Windows.Forms.TextBox
+    Friend WithEvents p4 As System.Windows.Forms.TextBox
+    Friend WithEvents c1 As System.Windows.Forms.TextBox
+    Friend WithEvents c2 As System.Windows.Forms.TextBox
+    Friend WithEvents cname As System.Windows.Forms.TextBox
+    Friend WithEvents fname As System.Windows.Forms.TextBox
+    Friend WithEvents s As System.Windows.Forms.TextBox
+    Friend WithEvents email As System.Windows.Forms.TextBox
+    Friend WithEvents pmob As System.Windows.Forms.TextBox
+    Friend WithEvents add1 As System.Windows.Forms.TextBox
+    Friend WithEvents add2 As System.Windows.Forms.TextBox
+    Friend WithEvents ccity As System.Windows.Forms.TextBox
+    Friend WithEvents state As System.Windows.Forms.ComboBox
+    Friend WithEvents cmode As System.Windows.Forms.ComboBox
+    Friend WithEvents cbank As System.Windows.Forms.ComboBox
+    Friend WithEvents tform As System.Windows.Forms.TextBox
+
+    ' What club joins from the digit boxes and check works out, for saver.
+    Public sc, cl, cmob, spin, cpin, acname, insno, reason As String
+    Public schid As Integer
+    Public insdt As Date
+    Public saved As Boolean
+
+    ''' <summary>Locks the entry while a registration is saved.</summary>
+    Private Sub disable()
+        For Each c As Control In Controls
+            c.Enabled = False
+        Next
+    End Sub
+
+    ''' <summary>Unlocks the entry again after a refused or failed save.</summary>
+    Private Sub enable()
+        For Each c As Control In Controls
+            c.Enabled = True
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Joins the digit boxes: programme (p1-p4), class (c1-c2), study centre (s1-s2), school PIN
+    ''' (sp1-sp6); the school is the one schooladd or the zone boxes name. A missing programme or
+    ''' candidate name sets ecode.
+    ''' </summary>
+    Private Sub club()
+        pc = p1.Text & p2.Text & p3.Text & p4.Text
+        cl = c1.Text & c2.Text
+        sc = s1.Text & s2.Text
+        spin = sp1.Text & sp2.Text & sp3.Text & sp4.Text & sp5.Text & sp6.Text
+        cmob = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text & i1.Text & i2.Text & i5.Text & i6.Text
+        cpin = ""
+        schid = Val(szonecode.Text)
+        insno = ""
+        acname = ""
+        reason = ""
+        If Trim(pc).Length <> 4 Or Trim(cname.Text) = "" Then
+            MsgBox("Please fill in the Program code and the Candidate name.")
+            ecode = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Takes the schedule's test fee and caution deposit and the next number of its sequence
+    ''' (programme, centre, test centre, test date ddMMyy, four digits, as the registration screen
+    ''' numbers them), then saves the registration. No schedule, or a failed save, sets ecode.
+    ''' </summary>
+    Private Sub check()
+        Dim t As New DataTable
+        Using cn As New SqlConnection(CN3)
+            Dim cmd As New SqlCommand("select sequence, testfee, cautiondep from schedules where programcode=@pc and testcentrecode=@tc and testdate=@td", cn)
+            cmd.Parameters.AddWithValue("@pc", pc)
+            cmd.Parameters.AddWithValue("@tc", tc)
+            cmd.Parameters.AddWithValue("@td", tdate.ToString("yyyy-MM-dd"))
+            cn.Open()
+            Dim tr As SqlTransaction = cn.BeginTransaction()
+            cmd.Transaction = tr
+            t.Load(cmd.ExecuteReader())
+            If t.Rows.Count = 0 Then
+                tr.Rollback()
+                MsgBox("Schedule is not available for this Program, Test centre and Test date.")
+                ecode = True
+                Exit Sub
+            End If
+            Dim sq As Integer = Val(t.Rows(0)(0).ToString) + 1
+            tf = t.Rows(0)(1)
+            cd = t.Rows(0)(2)
+            regno = Trim(pc) & Trim(DEFAULTRCCODE) & Trim(tc) & tdate.ToString("ddMMyy") & Format(sq, "0000")
+            cmd.CommandText = "update schedules set sequence=@seq where programcode=@pc and testcentrecode=@tc and testdate=@td"
+            cmd.Parameters.AddWithValue("@seq", sq)
+            cmd.ExecuteNonQuery()
+            tr.Commit()
+        End Using
+        saved = True
+        saver()
+        If Not saved Then ecode = True
+    End Sub
+End Class
