@@ -46,6 +46,11 @@ INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUE
   ('90001', 'RNO', '*', '1'), ('90001', 'XTA', '*', '1'), ('90001', 'XED', '*', '1'), ('90001', 'AID', '*', '1');
 INSERT INTO sovereign.regaddresses (regcentrename, regcentrecode, shortname) VALUES ('New Delhi Registration Centre', '11', 'DEL');
 INSERT INTO sovereign.stregnos (strno, regcode) VALUES ('07AAAAA0000A1Z5', '11');
+-- the centre's test centre and the lists the registration screens pick from; the school register's first row
+INSERT INTO sovereign.testcentres (testcentrecode, testcentrename, controlcentre) VALUES ('101', 'New Delhi Test Centre', '11');
+INSERT INTO sovereign.states (statename) VALUES ('Delhi');
+INSERT INTO schoolregister.states (statename) VALUES ('Delhi');
+INSERT INTO schoolregister.clean_schools (id, schoolname, schoolcity, schoolstate, schoolpin, board) VALUES (1, 'Model School', 'New Delhi', 'Delhi', '110001', 'Cbse');
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;

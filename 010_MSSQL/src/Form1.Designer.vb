@@ -395,7 +395,7 @@ Partial Class Form1
         '
         Me.mnuEnrollmentStCollection.Name = "mnuEnrollmentStCollection"
         Me.mnuEnrollmentStCollection.Text = "ST Collection"
-        Me.mnuEnrollmentStCollection.Tag = "str15_1"
+        Me.mnuEnrollmentStCollection.Tag = "st15collection"
         '
         'mnuEnrollmentStCollectSingle
         '
@@ -695,7 +695,7 @@ Partial Class Form1
         '
         Me.mnuConsignmentMgmtConsignments.Name = "mnuConsignmentMgmtConsignments"
         Me.mnuConsignmentMgmtConsignments.Text = "Consignments"
-        Me.mnuConsignmentMgmtConsignments.Tag = "Consignment1"
+        Me.mnuConsignmentMgmtConsignments.Tag = "consignment1"
         '
         'mnuConsignmentMgmt
         '

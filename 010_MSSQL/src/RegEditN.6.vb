@@ -13,8 +13,7 @@ Partial Public Class RegEditN
     End Sub
 
     ''' <summary>
-    ''' Loads the lists the screen picks from: states (the four address blocks), banks and boards;
-    ''' then the registration whose number is typed in prno, when one is, becomes regno.
+    ''' Loads the lists the screen picks from: states (the four address blocks), banks and boards.
     ''' </summary>
     Private Sub pload()
         For Each c As ComboBox In New ComboBox() {state, pstate, lstate, sstate}
@@ -22,6 +21,10 @@ Partial Public Class RegEditN
         Next
         LoadTableServer("Select bankname from banks order by bankname", "banks", cbank)
         LoadTableServer("Select board from boards", "boards", cboard)
-        If Trim(prno.Text) <> "" Then regno = Trim(prno.Text)
+    End Sub
+
+    ''' <summary>The registration number typed in prno is the one the screen edits, reprints and mails.</summary>
+    Private Sub prno_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prno.TextChanged
+        regno = Trim(prno.Text)
     End Sub
 End Class

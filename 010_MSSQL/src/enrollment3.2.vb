@@ -9,6 +9,7 @@ Imports System.Drawing
 Imports System.Web.UI.WebControls
 Imports System.Web
 Imports System.Drawing.Color
+Imports Color = System.Drawing.Color
 Imports System.IO.StringWriter
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ProgressBar
 

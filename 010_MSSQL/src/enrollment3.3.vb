@@ -132,7 +132,7 @@ Partial Public Class enrollment3
             Next
             splitm.given = 0
 
-            split.Show()
+            My.Forms.split.Show()
         End If
 
     End Sub

@@ -30,7 +30,7 @@ Partial Public Class enrollment3
         eback = False
         ' A back-dated enrolment is one with an unfinalised backdates row. It skips the date
         ' checks and runs only the receipt-number check.
-        tempsql("select enrollmentno,enrollmentdate,remark from backdates where isnull(finalised,'')='' and enrollmentno='" & Replace(teno, "'", "''") & "'", "nb")
+        tempsql("select enrollmentno,enrollmentdate,remark from backdates where isnull(finalised,'')='' and enrollmentno='" & Replace(eno, "'", "''") & "'", "nb")
         If dsMaster2.Tables(0).Rows.Count > 0 Then
             backD = dsMaster2.Tables(0).Rows(0).Item(1)
             eback = True

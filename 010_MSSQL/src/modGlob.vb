@@ -19,6 +19,7 @@ Module modGlob
     Public TABLENO As Integer
     Public CrRepEntry As Integer
     Public offline As Boolean
+    Public SERVERALIVE As Boolean
     Public TRANSFERM As Integer
     Public TRANSBUT As Integer
     Public transferfeecat As String

@@ -57,7 +57,7 @@ Partial Public Class schedules1
                 For i = 0 To datatable.Rows.Count - 1
                     ' Source column x lands in board column x - 1, so source column 0 and the last
                     ' three columns are not shown.
-                    For x = 1 To datatable.Columns.Count - 4
+                    For x As Integer = 1 To datatable.Columns.Count - 4
                         If datatable.Rows(i).Item(x).ToString = "" Then
                             ' Empty values become an empty string in columns 15 and 16 and Nothing
                             ' in columns 2 and 4 to 12.
@@ -121,7 +121,7 @@ Partial Public Class schedules1
                     Next
                 Next
                 For i = 0 To board.Rows.Count - 1
-                    For x = 0 To board.Columns.Count - 1
+                    For x As Integer = 0 To board.Columns.Count - 1
                         If Not IsDBNull(board.Item(x, i).value) Then
 
                         End If

@@ -36,7 +36,7 @@ Partial Public Class str15_each
         '---path below for total fee---
         If dtd.Rows.Count > 0 Then
             For i = 0 To mtxt.Length - 1
-                cell = New PdfPCell(New Phrase(mtxt(i), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.DARK_GRAY)))
+                cell = New PdfPCell(New Phrase(mtxt(i), FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 cell.Border = 1
                 cell.BorderWidth = 0.25
                 cell.BorderWidthBottom = 0.25
@@ -51,18 +51,18 @@ Partial Public Class str15_each
                 ' "Grand" must be tested before "Total" because a grand-total label also contains
                 ' "Total" and would otherwise get the dark gray style.
                 If InStr(dtd.Rows(i)(0).ToString, "Grand") > 0 Then
-                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK)))
+                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                     k = 1
                 Else
                     If InStr(dtd.Rows(i)(0).ToString, "Total") > 0 Then
-                        cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.DARK_GRAY)))
+                        cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                         k = 2
                     Else
                         If InStr(dtd.Rows(i)(0).ToString, "%") > 0 Then
-                            cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.RED)))
+                            cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.RED)))
                             k = 3
                         Else
-                            cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLUE)))
+                            cell = New PdfPCell(New Phrase(dtd.Rows(i)(0).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.BLUE)))
                             k = 4
                         End If
                     End If
@@ -88,13 +88,13 @@ Partial Public Class str15_each
                 End If
                 tb.AddCell(cell)
                 If k = 1 Then
-                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK)))
+                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                 ElseIf k = 2 Then
-                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 ElseIf k = 3 Then
-                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.RED)))
+                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.RED)))
                 Else
-                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLUE)))
+                    cell = New PdfPCell(New Phrase(dtd.Rows(i)(1).ToString, FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.NORMAL, Color.BLUE)))
                 End If
                 If k = 1 Or k = 2 Then
                     cell.Border = 1
@@ -134,12 +134,12 @@ Partial Public Class str15_each
         For i = (40 - duecont) + 1 To 44
             For j = 0 To rowtot.Length - 1
                 If j = 5 Then
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 Else
                     If j = 4 Then
-                        cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                        cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                     Else
-                        cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                        cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                     End If
                 End If
                 cell.Border = 1
@@ -165,7 +165,7 @@ Partial Public Class str15_each
         myt0.SpacingBefore = 5
         myt0.SpacingAfter = 5
         For i = 0 To rowtot.Length - 1
-            cell = New PdfPCell(New Phrase(rowtot(i), FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+            cell = New PdfPCell(New Phrase(rowtot(i), FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
             cell.Border = 1
             cell.BorderWidth = 0.25
             cell.BorderWidthBottom = 0.25
@@ -179,11 +179,11 @@ Partial Public Class str15_each
         For i = 0 To 40 - duecont
             For j = 0 To rowtot.Length - 1
                 If j = 5 Then
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 ElseIf j = 4 Then
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 Else
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 End If
                 cell.Border = 1
                 cell.BorderWidth = 0.25
@@ -212,11 +212,11 @@ Partial Public Class str15_each
         For i = 45 To paycont - 1
             For j = 0 To rowtot.Length - 1
                 If j = 5 Then
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 ElseIf j = 4 Then
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 Else
-                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.DARK_GRAY)))
+                    cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
                 End If
 
                 cell.Border = 1
@@ -237,7 +237,7 @@ Partial Public Class str15_each
             Next
         Next
         '---checking and appending to fee total and add. payment amount total---
-        cell = New PdfPCell(New Phrase(dt.Rows(i)(4).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.BLUE)))
+        cell = New PdfPCell(New Phrase(dt.Rows(i)(4).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.BLUE)))
         ' The label spans the first five columns so that its value falls under Amount.
         cell.Colspan = 5
         cell.Border = 1
@@ -248,7 +248,7 @@ Partial Public Class str15_each
         cell.HorizontalAlignment = 2
         myt.AddCell(cell)
 
-        cell = New PdfPCell(New Phrase(dt.Rows(i)(5).ToString, FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.BLUE)))
+        cell = New PdfPCell(New Phrase(dt.Rows(i)(5).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.BLUE)))
         cell.Border = 1
         cell.BorderWidth = 0.25
         cell.BorderWidthBottom = 0.25
@@ -263,7 +263,7 @@ Partial Public Class str15_each
         Dim abc As Int16 = paycont - 43
         Dim abcd As Int16 = 36 - duecont
         For n = abc To abcd
-            cell = New PdfPCell(New Phrase(" ", FontFactory.GetFont("calibri", 6, Font.NORMAL, Color.BLUE)))
+            cell = New PdfPCell(New Phrase(" ", FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.BLUE)))
             cell.Colspan = 6
             cell.Border = 0
             cell.BorderWidth = 0

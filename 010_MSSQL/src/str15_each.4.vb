@@ -12,7 +12,7 @@ Partial Class str15_each
         Dim fftable = New iTextSharp.text.pdf.PdfPTable(2)
         ' Once the table is scaled to WidthPercentage, these widths act as proportions: left 40,
         ' right 60.
-        fftable.SetTotalWidth(New Integer() {40, 60})
+        fftable.SetTotalWidth(New Single() {40, 60})
         fftable.WidthPercentage = 90
         fftable.SpacingBefore = 5
         fftable.SpacingAfter = 5
@@ -22,7 +22,7 @@ Partial Class str15_each
         fftable.DefaultCell.BorderWidth = 0
 
         Dim ftable = New iTextSharp.text.pdf.PdfPTable(2)
-        ftable.SetTotalWidth(New Integer() {75, 25})
+        ftable.SetTotalWidth(New Single() {75, 25})
         ftable.WidthPercentage = 100
         ftable.SpacingBefore = 5
         ftable.SpacingAfter = 5
@@ -136,7 +136,7 @@ Partial Class str15_each
         fftable.AddCell(ftable)
 
         Dim dtable = New iTextSharp.text.pdf.PdfPTable(6)
-        dtable.SetTotalWidth(New Integer() {10, 10, 15, 15, 40, 10})
+        dtable.SetTotalWidth(New Single() {10, 10, 15, 15, 40, 10})
         dtable.WidthPercentage = 100
         dtable.SpacingBefore = 5
         dtable.SpacingAfter = 5

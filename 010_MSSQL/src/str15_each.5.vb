@@ -193,7 +193,7 @@ Partial Public Class str15_each
                             table.LockedWidth = True
                             ' Column 6 is taken by position, so it depends on the column order
                             ' returned by sp_getpayreport.
-                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, Font.NORMAL, Color.BLACK)))
+                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
                             iTextCell.VerticalAlignment = Element.ALIGN_CENTER
@@ -278,7 +278,7 @@ Partial Public Class str15_each
                             table.FlushContent()
                             table.SetTotalWidth(New Single() {540})
                             table.LockedWidth = True
-                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, Font.NORMAL, Color.BLACK)))
+                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
                             iTextCell.VerticalAlignment = Element.ALIGN_CENTER
@@ -357,7 +357,7 @@ Partial Public Class str15_each
                             table.FlushContent()
                             table.SetTotalWidth(New Single() {540})
                             table.LockedWidth = True
-                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, Font.NORMAL, Color.BLACK)))
+                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
                             iTextCell.VerticalAlignment = Element.ALIGN_CENTER
@@ -432,7 +432,7 @@ Partial Public Class str15_each
                             table.FlushContent()
                             table.SetTotalWidth(New Single() {540})
                             table.LockedWidth = True
-                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, Font.NORMAL, Color.BLACK)))
+                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
                             iTextCell.VerticalAlignment = Element.ALIGN_CENTER
@@ -509,7 +509,7 @@ Partial Public Class str15_each
                             table.FlushContent()
                             table.SetTotalWidth(New Single() {540})
                             table.LockedWidth = True
-                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, Font.NORMAL, Color.BLACK)))
+                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
                             iTextCell.VerticalAlignment = Element.ALIGN_CENTER
@@ -584,7 +584,7 @@ Partial Public Class str15_each
                             table.FlushContent()
                             table.SetTotalWidth(New Single() {540})
                             table.LockedWidth = True
-                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, Font.NORMAL, Color.BLACK)))
+                            iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
                             iTextCell.VerticalAlignment = Element.ALIGN_CENTER

@@ -39,3 +39,35 @@ CREATE OR REPLACE PROCEDURE EE_getlevels(IN class VARCHAR(20))
 
 CREATE OR REPLACE PROCEDURE EE_getsubjects(IN class VARCHAR(20), IN level VARCHAR(20))
   SELECT DISTINCT c.subject FROM conceptmaster c WHERE c.class = class AND c.level = level ORDER BY c.subject;
+
+-- Enter Correct Answers (correctanswers.xaml): a question paper's sections come from its paper's
+-- template; the key holds one row a question, created empty, then filled answer by answer.
+CREATE TABLE IF NOT EXISTS papercodes (
+  paper_id VARCHAR(30) NOT NULL PRIMARY KEY,
+  qpcode VARCHAR(20) NOT NULL,
+  templatecode VARCHAR(20)
+);
+CREATE TABLE IF NOT EXISTS correctanswers (
+  qpcode VARCHAR(20) NOT NULL,
+  qno INT NOT NULL,
+  cans VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (qpcode, qno)
+);
+
+CREATE OR REPLACE PROCEDURE fn_correctview1(IN qpcode VARCHAR(20))
+  SELECT t.group1, t.sectionname, t.fromqn, t.toqn FROM papercodes p
+  JOIN templates t ON t.templatecode = p.templatecode
+  WHERE p.qpcode = qpcode ORDER BY t.group1;
+
+CREATE OR REPLACE PROCEDURE insert_correctanswer(IN qpcode VARCHAR(20))
+  INSERT INTO correctanswers (qpcode, qno)
+  WITH RECURSIVE q (n) AS (SELECT 1 UNION ALL SELECT n + 1 FROM q
+    WHERE n < (SELECT MAX(t.toqn) FROM papercodes p JOIN templates t ON t.templatecode = p.templatecode WHERE p.qpcode = qpcode))
+  SELECT qpcode, n FROM q;
+
+CREATE OR REPLACE PROCEDURE fn_correctview(IN qpcode VARCHAR(20), IN cstart INT, IN cend INT)
+  SELECT c.qpcode AS Qpcode, c.qno AS Qno, c.cans FROM correctanswers c
+  WHERE c.qpcode = qpcode AND c.qno BETWEEN cstart AND cend;
+
+CREATE OR REPLACE PROCEDURE update_correctanswer(IN qpcode VARCHAR(20), IN qno INT, IN val VARCHAR(20))
+  UPDATE correctanswers c SET c.cans = val WHERE c.qpcode = qpcode AND c.qno = qno;

@@ -128,7 +128,8 @@ namespace SqlServerStandIn
             using (var r = Command("CALL `" + (f.Db ?? Db) + "`.`" + f.Name + "`(" + string.Join(", ", f.Args) + ")").ExecuteReader())
             {
                 var cols = new List<string>();
-                for (int i = 0; i < r.FieldCount; i++) cols.Add("`" + r.GetName(i) + "` " + SqlType(r.GetFieldType(i)));
+                var schema = r.GetSchemaTable();
+                for (int i = 0; i < r.FieldCount; i++) cols.Add("`" + r.GetName(i) + "` " + SqlType(r.GetFieldType(i), schema.Rows[i]));
                 create = "CREATE TEMPORARY TABLE `" + f.Temp + "` (" + string.Join(", ", cols) + ")";
                 while (r.Read()) { var v = new object[r.FieldCount]; r.GetValues(v); rows.Add(v); }
                 while (r.NextResult()) { }
@@ -138,9 +139,9 @@ namespace SqlServerStandIn
                 Command("INSERT INTO `" + f.Temp + "` VALUES (" + string.Join(", ", v.Select(Literal)) + ")").ExecuteNonQuery();
         }
 
-        static string SqlType(Type t) =>
+        static string SqlType(Type t, System.Data.DataRow col) =>
             t == typeof(bool) ? "TINYINT(1)" : t == typeof(int) || t == typeof(short) || t == typeof(sbyte) || t == typeof(byte) ? "INT" :
-            t == typeof(long) || t == typeof(uint) || t == typeof(ulong) ? "BIGINT" : t == typeof(decimal) ? "DECIMAL(38,6)" :
+            t == typeof(long) || t == typeof(uint) || t == typeof(ulong) ? "BIGINT" : t == typeof(decimal) ? "DECIMAL(" + col["NumericPrecision"] + "," + col["NumericScale"] + ")" :
             t == typeof(double) || t == typeof(float) ? "DOUBLE" : t == typeof(DateTime) ? "DATETIME(6)" : t == typeof(TimeSpan) ? "TIME" :
             t == typeof(byte[]) ? "LONGBLOB" : "LONGTEXT";
     }

@@ -69,7 +69,7 @@ namespace SqlServerStandIn
                       else if (n == 8) v = DateTime8(r);
                       break; }
                 case 0x6A: case 0x6C:
-                    { r.U8(); r.U8(); int scale = r.U8(); int n = r.U8(); c.Kind = ColKind.Decimal; c.Scale = (byte)scale;
+                    { r.U8(); c.Precision = r.U8(); int scale = r.U8(); int n = r.U8(); c.Kind = ColKind.Decimal; c.Scale = (byte)scale;
                       if (n > 0)
                       {
                           bool pos = r.U8() == 1;

@@ -258,6 +258,8 @@ namespace SqlServerStandIn
                 {
                     c.Kind = ColKind.Decimal;
                     c.Scale = (byte)(row["NumericScale"] is DBNull ? 0 : Convert.ToInt32(row["NumericScale"]));
+                    int precision = row["NumericPrecision"] is DBNull ? 0 : Convert.ToInt32(row["NumericPrecision"]);
+                    c.Precision = (byte)(precision > c.Scale && precision <= 38 ? precision : 38);
                     if (c.Scale == 0 && string.IsNullOrEmpty(baseTable)) { c.Kind = ColKind.Int; c.Size = 9; }
                 }
                 else if (t == typeof(float) || t == typeof(double)) c.Kind = ColKind.Float;

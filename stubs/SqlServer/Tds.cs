@@ -14,7 +14,7 @@ namespace SqlServerStandIn
         public string Name;
         public ColKind Kind;
         public int Size = 4;         // Int: 1/2/4/8; NVarChar: characters
-        public byte Scale;
+        public byte Scale, Precision = 38;
         public bool Identity;
         public int Table;            // 1-based index in the TABNAME list, 0 when an expression
         public string BaseColumn;
@@ -160,7 +160,7 @@ namespace SqlServerStandIn
                 case ColKind.Int: w.Write((byte)0x26); w.Write((byte)c.Size); break;
                 case ColKind.Bit: w.Write((byte)0x68); w.Write((byte)1); break;
                 case ColKind.Float: w.Write((byte)0x6D); w.Write((byte)8); break;
-                case ColKind.Decimal: w.Write((byte)0x6A); w.Write((byte)17); w.Write((byte)38); w.Write(c.Scale); break;
+                case ColKind.Decimal: w.Write((byte)0x6A); w.Write((byte)17); w.Write(c.Precision); w.Write(c.Scale); break;
                 case ColKind.DateTime: w.Write((byte)0x6F); w.Write((byte)8); break;
                 case ColKind.Time: w.Write((byte)0x29); w.Write((byte)7); break;
                 case ColKind.Guid: w.Write((byte)0x24); w.Write((byte)16); break;

@@ -69,4 +69,35 @@ Public Class ExaminationsTests
         Dim staff = db.getTimeTDataP("ET_getbatch", {New SqlParameter("@centre", "11 "), New SqlParameter("@batch", "B05TEST")})
         Assert.Equal("A Teacher", staff.Rows(0)("staffname"))
     End Sub
+
+    ' Enter Correct Answers: the screen's statements, in its order, on fmodule.CN3.
+    <Fact>
+    Public Sub AnswerKeyIsCreatedPerQuestionAndFilledBySection()
+        Exec("eexaminations", "DELETE FROM templates WHERE templatecode = 'T05KEY'")
+        Exec("eexaminations", "INSERT INTO templates VALUES ('T05KEY', 1, 'Maths', 'A', 'MCQ', 1, 3), ('T05KEY', 2, 'Maths', 'B', 'MCQ', 4, 5)")
+        Exec("eexaminations", "DELETE FROM papercodes WHERE qpcode = '05KEY1.1'")
+        Exec("eexaminations", "INSERT INTO papercodes VALUES ('P05KEY', '05KEY1.1', 'T05KEY')")
+        Exec("eexaminations", "DELETE FROM correctanswers WHERE qpcode = '05KEY1.1'")
+        Using conn As New SqlConnection(fmodule.CN3)
+            Dim sections As New DataTable
+            Dim a As New SqlDataAdapter("SELECT * FROM fn_correctview1(@qpcode)", conn)
+            a.SelectCommand.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
+            a.Fill(sections)
+            Assert.Equal(2, sections.Rows.Count)
+            conn.Open()
+            Dim ins As New SqlCommand("insert_correctanswer", conn) With {.CommandType = CommandType.StoredProcedure}
+            ins.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
+            ins.ExecuteNonQuery()
+            Dim upd As New SqlCommand("update_correctanswer", conn) With {.CommandType = CommandType.StoredProcedure}
+            upd.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
+            upd.Parameters.Add("@qno", SqlDbType.Int).Value = 4
+            upd.Parameters.Add("@val", SqlDbType.VarChar).Value = "C"
+            upd.ExecuteNonQuery()
+            Dim second As New DataTable
+            a = New SqlDataAdapter("SELECT Qpcode,Qno,cans FROM fn_correctview (@qpcode,'" & Val(sections.Rows(1)("fromqn").ToString) & "','" & Val(sections.Rows(1)("toqn").ToString) & "')order by qno", conn)
+            a.SelectCommand.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
+            a.Fill(second)
+            Assert.Equal({"4:C", "5:"}, second.AsEnumerable().Select(Function(r) r("Qno").ToString & ":" & r("cans").ToString).ToArray())
+        End Using
+    End Sub
 End Class

@@ -12,7 +12,7 @@ Public Class LoginTests
 
     ' Runs body on an STA thread as the user would: closes message boxes (recording their
     ' texts) and answers the one-time-code dialog. The installation's centre is set first.
-    Private Shared Function RunUi(ByVal body As Action) As List(Of String)
+    Friend Shared Function RunUi(ByVal body As Action) As List(Of String)
         Registry.LocalMachine.CreateSubKey("Software\Sovereign").SetValue("Centre", "11")
         Dim boxes As New List(Of String)
         Dim failure As Exception = Nothing
@@ -60,7 +60,7 @@ Public Class LoginTests
         otp.Button2.PerformClick()
     End Sub
 
-    Private Shared Sub Login(ByVal user As String, ByVal pass As String)
+    Friend Shared Sub Login(ByVal user As String, ByVal pass As String)
         Dim login = MSSQL.My.MyProject.Forms.LoginForm1
         login.Show()
         login.UsernameTextBox.Text = user

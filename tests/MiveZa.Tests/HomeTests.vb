@@ -241,24 +241,20 @@ Public Class HomeTests
     Public Sub WalletIsCreatedOnceForARefNo()
         Dim boxes = RunUi({}, Sub()
                                   LoginHome()
-                                  Dim w As New AddWallet
-                                  w.Show()
-                                  w.cmbmode.Text = "CASH"
-                                  w.tinsno.Text = "77"
-                                  w.tinsdate.Text = "05032018"
-                                  w.tamount.Text = "2500"
-                                  w.tvalid.Text = "31122018"
-                                  w.cmbusedfor.Text = "ENROLL"
-                                  w.tcentre.Text = "11"
-                                  w.cmbcat.Text = "fees"
-                                  w.trefno.Text = "REF-T1"
-                                  w.OK_Button.PerformClick()
-                                  Dim again As New AddWallet
-                                  again.Show()
-                                  For Each c In {"cmbmode", "tinsno", "tinsdate", "tamount", "tvalid", "cmbusedfor", "tcentre", "cmbcat", "trefno"}
-                                      again.Controls.Find(c, True)(0).Text = w.Controls.Find(c, True)(0).Text
+                                  For i = 1 To 2
+                                      Dim w As New AddWallet
+                                      w.Show()
+                                      w.cmbmode.Text = "CASH"
+                                      w.tinsno.Text = "77"
+                                      w.tinsdate.Text = "05032018"
+                                      w.tamount.Text = "2500"
+                                      w.tvalid.Text = "31122018"
+                                      w.cmbusedfor.Text = "Enrollment"
+                                      w.tcentre.Text = "11"
+                                      w.cmbcat.Text = "Course Fee"
+                                      w.trefno.Text = "REF-T1"
+                                      w.OK_Button.PerformClick()
                                   Next
-                                  again.OK_Button.PerformClick()
                               End Sub)
         Assert.Equal(1, Sql("sovereign", "SELECT id FROM wallet WHERE refno = 'REF-T1' AND amt = 2500").Rows.Count)
         Assert.Contains(boxes, Function(b) b.StartsWith("The wallet is created! Please note down the ID W"))

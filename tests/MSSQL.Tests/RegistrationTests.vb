@@ -1,0 +1,115 @@
+Imports System.Data.SqlClient
+Imports Xunit
+
+' The registration screens of 010, each opened from Form1's menu after the login, on rows the
+' test puts in (the databases of services.sh through the SQL Server stand-in).
+Public Class RegistrationTests
+
+    Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
+            Dim cmd As New SqlCommand(text, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub Digits(ByVal text As String, ByVal ParamArray boxes() As TextBox)
+        For i = 0 To boxes.Length - 1
+            boxes(i).Text = text.Substring(i, 1)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationTypeNewCandidateOpensTheRegistrationForm()
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.reg1
+                             r.rbnew.Checked = True
+                             r.Button1.PerformClick()
+                             Assert.Equal("N", MSSQL.reg1.sflag)
+                             Assert.True(MSSQL.My.MyProject.Forms.Reg15.Visible)
+                             Assert.Equal("11", MSSQL.My.MyProject.Forms.Reg15.sregcentre.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OfflineEntryNumbersAndSavesTheRegistration()
+        Dim td As Date = Today.AddDays(20)
+        Sql("sovereign", "delete from schedules where programcode='7001'")
+        Sql("sovereign", "delete from registration where regno like '7001%'")
+        Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7001', '701', @p0, 41, 500, 0)", td)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
+                             Dim v = MSSQL.My.MyProject.Forms.Vital
+                             Digits("7001", v.p1, v.p2, v.p3, v.p4)
+                             Digits("701", v.t1, v.t2, v.t3)
+                             Digits(td.ToString("ddMMyyyy"), v.d1, v.d2, v.m1, v.m2, v.y1, v.y2, v.y3, v.y4)
+                             Digits("11", v.s1, v.s2)
+                             v.szonename.Text = "Model School"
+                             v.cname.Text = "asha rao"
+                             v.famount.Text = "500"
+                             v.Button1.PerformClick()
+                         End Sub)
+        Dim regno As String = "7001" & "11" & "701" & td.ToString("ddMMyy") & "0042"
+        Assert.Equal("Asha Rao", Sql("sovereign", "select candidatename from registration where regno=@p0", regno))
+        Assert.Equal(42, CInt(Sql("sovereign", "select sequence from schedules where programcode='7001'")))
+        Assert.NotNull(Sql("sovereign", "select studid from studentid where studid=(select sid from registration where regno=@p0)", regno))
+    End Sub
+
+    <Fact>
+    Public Sub EditRegistrationQueuesTheHallTicketMail()
+        Const regno As String = "1001041010101260001"
+        Sql("sovereign", "delete from registration where regno=@p0", regno)
+        Sql("agent", "delete from emailhalltickets where regno=@p0", regno)
+        Sql("sovereign", "insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Ravi Kumar', '101', 1)", regno)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
+                                         Dim r = MSSQL.My.MyProject.Forms.RegEditN
+                                         r.prno.Text = regno
+                                         r.email.Text = "ravi@example.org"
+                                         r.Button12.PerformClick()
+                                     End Sub)
+        Assert.Contains("Data saved. The hallticket will be sent within 24 hrs.", boxes)
+        Assert.Equal("ravi@example.org", Sql("agent", "select sendto from emailhalltickets where regno=@p0", regno))
+    End Sub
+
+    <Fact>
+    Public Sub SearchFindsARegistrationByNumber()
+        Const regno As String = "1001111010101260077"
+        Sql("sovereign", "delete from registration where regno=@p0", regno)
+        Sql("sovereign", "insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Meera Das', '101', 1)", regno)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationSearchRegistration.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.Search
+                             s.tnum.Text = regno
+                             s.Button1.PerformClick()
+                             Assert.Equal("1 Record(s) Found", s.Label4.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddSchoolWritesTheSchoolRegister()
+        Sql("schoolregister", "delete from clean_schools where schoolname='Lake View School'")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAddSchool.PerformClick()
+                                         Dim a = MSSQL.My.MyProject.Forms.schooladd
+                                         a.sname.Text = "lake view school"
+                                         a.sadd.Text = "1 Lake Road"
+                                         a.scity.Text = "delhi"
+                                         a.spin.Text = "110001"
+                                         a.sboard.Text = "CBSE"
+                                         a.sstate.Text = "Delhi"
+                                         a.Button12.PerformClick()
+                                     End Sub)
+        Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
+        Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
+    End Sub
+End Class
