@@ -44,6 +44,8 @@ INSERT INTO sovereign.passpass (username, Password, centres, Active, actype, emp
   VALUES ('reg010', 'reg2010', '*', '1', 'L3', '90001', 'ADMIN', '1', '9000000001', 'admin010@example.org');
 INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUES ('90001', 'UCD', '*', '1'), ('90001', 'AORU', '*', '1'),
   ('90001', 'RNO', '*', '1'), ('90001', 'XTA', '*', '1'), ('90001', 'XED', '*', '1'), ('90001', 'AID', '*', '1');
+-- the rights of the control screens (Controlsview): centres in applicablecent, programmes in applicablemenu
+INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, activated) VALUES ('90001', 'AOR', '*', '*', '1');
 INSERT INTO sovereign.regaddresses (regcentrename, regcentrecode, shortname) VALUES ('New Delhi Registration Centre', '11', 'DEL');
 INSERT INTO sovereign.stregnos (strno, regcode) VALUES ('07AAAAA0000A1Z5', '11');
 -- the centre's test centre and the lists the registration screens pick from; the school register's first row

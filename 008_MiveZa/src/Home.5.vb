@@ -77,7 +77,7 @@ Partial Public Class Home
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Dim error_msg As String = ""
         Try
-            Dim sUrl As String = "https://www.youtube.com/channel/EXAMPLE_CHANNEL_ID"
+            Dim sUrl As String = My.Settings.TutorialsUrl
             System.Diagnostics.Process.Start(sUrl)
         Catch ex As Exception
             error_msg = "Error"
@@ -87,7 +87,7 @@ Partial Public Class Home
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim error_msg As String = ""
         Try
-            Dim sUrl As String = "http://www.solrenor.com/downloads/qs.rar"
+            Dim sUrl As String = My.Settings.QsUrl
             System.Diagnostics.Process.Start(sUrl)
         Catch ex As Exception
             error_msg = "Error"

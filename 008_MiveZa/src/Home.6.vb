@@ -36,7 +36,7 @@ Public Class sms1
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Dim relno As String = ""
         Try
-            relno = "http://updates.example/ReleaseNotes.txt"
+            relno = My.Settings.ReleaseNotesUrl
             Process.Start(relno)
         Catch ex As Exception
             relno = "Error"

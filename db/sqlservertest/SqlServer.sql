@@ -19,5 +19,5 @@ BEGIN
   SELECT t.name, t.amount FROM t WHERE t.name = name;
 END //
 CREATE OR REPLACE PROCEDURE f_codes(IN prefix VARCHAR(10))
-  SELECT name, code FROM t WHERE code LIKE CONCAT(prefix, '%') //
+  SELECT name, code, amount FROM t WHERE code LIKE CONCAT(prefix, '%') //
 DELIMITER ;

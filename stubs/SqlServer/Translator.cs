@@ -477,7 +477,7 @@ namespace SqlServerStandIn
                         ? t.tables.Values.Distinct().SelectMany(x => t.session.TableColumns(x.db, x.table).Where(c => CharTypes.Contains(c.Value)).Select(c => Q(c.Key)))
                         : p.Columns.Select(t.Emit);
                     var term = "REPLACE(REPLACE(" + t.Emit(p.Value) + ", '\"', ''), '*', '')";
-                    return "(CONCAT_WS(' ', " + string.Join(", ", cols) + ") LIKE CONCAT('%', " + term + ", '%'))";
+                    return "(CONCAT_WS(' ', " + string.Join(", ", cols.DefaultIfEmpty("NULL")) + ") LIKE CONCAT('%', " + term + ", '%'))";
                 });
             }
 

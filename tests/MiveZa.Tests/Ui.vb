@@ -20,10 +20,13 @@ Public Module Ui
                                                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    boxes.Add(CStr(fi.GetValue(f)))
                                                                    f.Close()
-                                                               ElseIf f.Modal AndAlso queue.Count > 0 Then
-                                                                   Dim box = Controls(f).OfType(Of TextBox).First()
-                                                                   box.Text = queue.Dequeue()
-                                                                   Controls(f).OfType(Of Button).First(Function(b) b.Text.Contains("OK")).PerformClick()
+                                                               ElseIf f.Modal AndAlso f.Visible AndAlso queue.Count > 0 Then
+                                                                   Dim box = Controls(f).OfType(Of TextBox).FirstOrDefault()
+                                                                   Dim ok = Controls(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Contains("OK"))
+                                                                   If box IsNot Nothing AndAlso ok IsNot Nothing Then
+                                                                       box.Text = queue.Dequeue()
+                                                                       ok.PerformClick()
+                                                                   End If
                                                                End If
                                                            Next
                                                        End Sub

@@ -58,7 +58,7 @@ public class SqlServerTests
         {
             var r = Fill(new SqlCommand(
                 "SELECT [n] = ISNULL(NULL, N'x') + name, convert(varchar(10), testdate, 103) AS d103, CAST(amount AS int) AS amt, " +
-                "DATEDIFF(d, testdate, DATEADD(day, 3, testdate)) AS dd, DATEPART(m, testdate) AS mon, LEN(name + '  ') AS ln, " +
+                "DATEDIFF(d, testdate, DATEADD(day, 3, testdate)) AS dd, DATEPART(m, testdate) AS mon, datepart(d,testdate) AS dy, LEN(name + '  ') AS ln, " +
                 "CHARINDEX('p', name) AS ci, SUBSTRING(name, 2, 3) AS sub, YEAR(GETDATE()) AS yr, code + name AS cn " +
                 "FROM sqlservertest.dbo.[t] WHERE testdate < '01/01/2016' AND name LIKE 'al%'", c));
             var row = r.Rows[0];
@@ -67,12 +67,20 @@ public class SqlServerTests
             Assert.Equal(10, row["amt"]);
             Assert.Equal(3, row["dd"]);
             Assert.Equal(12, row["mon"]);
+            Assert.Equal(31, row["dy"]);
             Assert.Equal(5, row["ln"]);
             Assert.Equal(3, row["ci"]);
             Assert.Equal("lph", row["sub"]);
             Assert.Equal(DateTime.Now.Year, row["yr"]);
             Assert.Equal("A1alpha", row["cn"]);
         }
+    }
+
+    [Fact]
+    public void NamesMariaDbReservesStayNames()
+    {
+        using (var c = Open())
+            Assert.Equal("A1", Scalar(c, "Select release.code from t release where release.name = 'alpha'"));
     }
 
     [Fact]
@@ -95,6 +103,7 @@ public class SqlServerTests
         using (var c = Open())
         {
             Assert.Equal("beta", Scalar(c, "select f.name from dbo.f_codes('B') f"));
+            Assert.Equal("20.00", ((decimal)Scalar(c, "select amount from dbo.f_codes('B') f")).ToString(System.Globalization.CultureInfo.InvariantCulture));
             Assert.Equal("gamma", Scalar(c, "select name from t where CONTAINS((*), '\"gam*\"')"));
             var ds = new DataSet();
             new SqlDataAdapter("DECLARE @c varchar(10); EXEC sp_getcode @code = @c OUTPUT, @name = 'gamma'; SELECT @c", c).Fill(ds);

@@ -109,6 +109,33 @@ Namespace My
                 Return CType(Me("FTPPass"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8081/tutorials")>  _
+        Public ReadOnly Property TutorialsUrl() As String
+            Get
+                Return CType(Me("TutorialsUrl"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8081/downloads/qs.rar")>  _
+        Public ReadOnly Property QsUrl() As String
+            Get
+                Return CType(Me("QsUrl"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8081/ReleaseNotes.txt")>  _
+        Public ReadOnly Property ReleaseNotesUrl() As String
+            Get
+                Return CType(Me("ReleaseNotesUrl"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
