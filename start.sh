@@ -8,8 +8,9 @@ dir=$(ls -d "$here"/${part}* 2>/dev/null | head -1)
 [ -d "$dir" ] || { echo "no part $part" >&2; exit 2; }
 proj=$(ls "$dir"/src/*.vbproj | head -1)
 name=$(basename "$proj" .vbproj)
-exe=$(ls "$dir"/src/bin/Debug/net48/*.exe 2>/dev/null | head -1)
-[ -n "$exe" ] || { dotnet build "$proj" -nologo -v q; exe=$(ls "$dir"/src/bin/Debug/net48/*.exe | head -1); }
+asm=$(sed -n "s:.*<AssemblyName>\(.*\)</AssemblyName>.*:\1:p" "$proj"); asm=${asm:-$name}
+exe=$(ls "$dir"/src/bin/Debug/net48/$asm.exe 2>/dev/null | head -1)
+[ -n "$exe" ] || { dotnet build "$proj" -nologo -v q; exe="$dir/src/bin/Debug/net48/$asm.exe"; }
 "$here/services.sh" start
 # The installation's registry key HKLM\Software\Sovereign (centre 11) that the logins of 003 and 008 read.
 reg=/etc/mono/registry/LocalMachine/software/sovereign

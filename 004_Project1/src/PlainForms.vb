@@ -100,6 +100,15 @@ Public Class Form14
         Me.ClientSize = New System.Drawing.Size(300, 46)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Label3})
     End Sub
+
+    ' The duplicate check Pass Records reads: the number of sheets read more than once into response
+    ' (same student and QP code).
+    Private Sub Form14_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim rs As New ADOR.Recordset
+        rs.Open("Select count(*) from (Select studentid, qpcode from response group by studentid, qpcode having count(*) > 1) d", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+        Label3.Text = rs.Fields(0).Value
+        rs.Close()
+    End Sub
 End Class
 
 Public Class Form16

@@ -2,13 +2,15 @@ Imports System.Data.OleDb
 Partial Public Class axis
     Inherits System.Windows.Forms.Form
 
-    Dim dsClient1 As System.Data.DataSet
-    Dim conClient1 As OleDb.OleDbConnection
-    Dim daClient1 As OleDb.OleDbDataAdapter
+    Dim dsClient1 As New System.Data.DataSet
+    Dim conClient1 As New OleDb.OleDbConnection
+    Dim daClient1 As New OleDb.OleDbDataAdapter
     Dim sqlClient1 As OleDb.OleDbCommand
     Dim strFileName As String
     Dim item As String
     Dim rcnt1 As Object
+    Dim strfilenamep As String
+    Dim tcount As Object
 
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
@@ -251,7 +253,7 @@ Partial Public Class axis
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
 
     End Sub
 
@@ -263,7 +265,7 @@ Partial Public Class axis
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
 
     End Sub
 

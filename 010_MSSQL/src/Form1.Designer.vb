@@ -55,7 +55,6 @@ Partial Class Form1
         Me.mnuEnrollmentFeeCollectionApproval = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentAdminCharges = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentTransfer = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentFinaliseTransfer = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentProgrammeTransferFees = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentScholarship = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentAddScholarship = New System.Windows.Forms.ToolStripMenuItem()
@@ -349,12 +348,6 @@ Partial Class Form1
         Me.mnuEnrollmentTransfer.Text = "Transfer"
         Me.mnuEnrollmentTransfer.Tag = "transmenuc"
         '
-        'mnuEnrollmentFinaliseTransfer
-        '
-        Me.mnuEnrollmentFinaliseTransfer.Name = "mnuEnrollmentFinaliseTransfer"
-        Me.mnuEnrollmentFinaliseTransfer.Text = "Finalise Transfer"
-        Me.mnuEnrollmentFinaliseTransfer.Tag = "transmenu"
-        '
         'mnuEnrollmentProgrammeTransferFees
         '
         Me.mnuEnrollmentProgrammeTransferFees.Name = "mnuEnrollmentProgrammeTransferFees"
@@ -459,7 +452,7 @@ Partial Class Form1
         '
         'mnuEnrollment
         '
-        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeDuesAndCollection, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeApprovalRequest, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentFinaliseTransfer, Me.mnuEnrollmentProgrammeTransferFees, Me.mnuEnrollmentScholarship, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentStCollectSingle, Me.mnuEnrollmentStInstruments, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
+        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeDuesAndCollection, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeApprovalRequest, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentProgrammeTransferFees, Me.mnuEnrollmentScholarship, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentStCollectSingle, Me.mnuEnrollmentStInstruments, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
         Me.mnuEnrollment.Name = "mnuEnrollment"
         Me.mnuEnrollment.Text = "Enrollment"
         '
@@ -801,7 +794,6 @@ Partial Class Form1
     Friend WithEvents mnuEnrollmentFeeCollectionApproval As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentAdminCharges As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentTransfer As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentFinaliseTransfer As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentProgrammeTransferFees As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentScholarship As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentAddScholarship As System.Windows.Forms.ToolStripMenuItem

@@ -1,5 +1,6 @@
 ' The plainest view of axis: its form layout (designer) is not in the checkout, so each control
 ' the code declares or uses is created here and shown in one scrolling flow, named after itself.
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class axis
 
     Friend WithEvents Button1 As System.Windows.Forms.Button
@@ -202,87 +203,10 @@ Partial Class axis
         Me.TextBox9 = New System.Windows.Forms.TextBox()
         Me.TextBox9.Name = "TextBox9"
         view.Controls.Add(Me.TextBox9)
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label1.Text = "Label1"
-        Me.Label1.Name = "Label1"
-        view.Controls.Add(Me.Label1)
-        Me.Panel8 = New System.Windows.Forms.Panel()
-        Me.Panel8.Name = "Panel8"
-        view.Controls.Add(Me.Panel8)
-        Me.clfilter = New System.Windows.Forms.CheckedListBox()
-        Me.clfilter.Name = "clfilter"
-        view.Controls.Add(Me.clfilter)
-        Me.Label4 = New System.Windows.Forms.Label()
-        Me.Label4.Text = "Label4"
-        Me.Label4.Name = "Label4"
-        view.Controls.Add(Me.Label4)
-        Me.cltype = New System.Windows.Forms.CheckedListBox()
-        Me.cltype.Name = "cltype"
-        view.Controls.Add(Me.cltype)
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label3.Text = "Label3"
-        Me.Label3.Name = "Label3"
-        view.Controls.Add(Me.Label3)
-        Me.crdate2 = New System.Windows.Forms.DateTimePicker()
-        Me.crdate2.Name = "crdate2"
-        view.Controls.Add(Me.crdate2)
-        Me.crdate1 = New System.Windows.Forms.DateTimePicker()
-        Me.crdate1.Name = "crdate1"
-        view.Controls.Add(Me.crdate1)
-        Me.teno = New System.Windows.Forms.TextBox()
-        Me.teno.Name = "teno"
-        view.Controls.Add(Me.teno)
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label2.Text = "Label2"
-        Me.Label2.Name = "Label2"
-        view.Controls.Add(Me.Label2)
-        Me.Label24 = New System.Windows.Forms.Label()
-        Me.Label24.Text = "Label24"
-        Me.Label24.Name = "Label24"
-        view.Controls.Add(Me.Label24)
-        Me.Panel5 = New System.Windows.Forms.Panel()
-        Me.Panel5.Name = "Panel5"
-        view.Controls.Add(Me.Panel5)
-        Me.Panel4 = New System.Windows.Forms.Panel()
-        Me.Panel4.Name = "Panel4"
-        view.Controls.Add(Me.Panel4)
-        Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.Panel3.Name = "Panel3"
-        view.Controls.Add(Me.Panel3)
-        Me.eby = New System.Windows.Forms.TextBox()
-        Me.eby.Name = "eby"
-        view.Controls.Add(Me.eby)
-        Me.cc = New System.Windows.Forms.TextBox()
-        Me.cc.Name = "cc"
-        view.Controls.Add(Me.cc)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button1.Text = "Button1"
         Me.Button1.Name = "Button1"
         view.Controls.Add(Me.Button1)
-        Me.clstudy = New System.Windows.Forms.CheckedListBox()
-        Me.clstudy.Name = "clstudy"
-        view.Controls.Add(Me.clstudy)
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.Label5.Text = "Label5"
-        Me.Label5.Name = "Label5"
-        view.Controls.Add(Me.Label5)
-        Me.Panel6 = New System.Windows.Forms.Panel()
-        Me.Panel6.Name = "Panel6"
-        view.Controls.Add(Me.Panel6)
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
-        Me.DataGridView1.Name = "DataGridView1"
-        view.Controls.Add(Me.DataGridView1)
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.Label6.Text = "Label6"
-        Me.Label6.Name = "Label6"
-        view.Controls.Add(Me.Label6)
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel1.Text = "LinkLabel1"
-        Me.LinkLabel1.Name = "LinkLabel1"
-        view.Controls.Add(Me.LinkLabel1)
-        Me.Panel7 = New System.Windows.Forms.Panel()
-        Me.Panel7.Name = "Panel7"
-        view.Controls.Add(Me.Panel7)
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.GroupBox1.Text = "GroupBox1"
         Me.GroupBox1.Name = "GroupBox1"

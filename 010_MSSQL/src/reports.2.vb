@@ -8,13 +8,24 @@ Partial Public Class reports
     ''' Set from CheckBox1 when it loses focus.
     ''' </summary>
     Dim includedt
-    Dim report12 As edate
-    Dim report13 As Enrollment_Count21
-    Dim report14 As Enrollment_Count22
-    Dim report15 As enrollmentcount
-    Dim report16 As centrevsprog
-    Dim report17 As progvscentre
-    Dim report19 As receipttrans
+    Dim report12 As New edate
+    Dim report13 As New Enrollment_Count21
+    Dim report14 As New Enrollment_Count22
+    Dim report15 As New enrollmentcount
+    Dim report16 As New centrevsprog
+    Dim report17 As New progvscentre
+    Dim report19 As New receipttrans
+    ' The bill and receipt reports of the enrollment (their report classes and layouts are not in
+    ' the checkout): 6 pending holdings, 11 the full enrollment, 10 and 28 the fee bills, 18 the
+    ' receipt of an account category, 21 the additional-payment receipt.
+    Dim report6 As New ReportDocument
+    Dim report10 As New ReportDocument
+    Dim report11 As New ReportDocument
+    Dim report18 As New ReportDocument
+    Dim report21 As New ReportDocument
+    Dim report28 As New ReportDocument
+    ''' <summary>The programme and centre of the enrollment shown, cleared with it on Close.</summary>
+    Dim prog, centre As Object
     ''' <summary>
     ''' Reset to an empty string at the start of each centre-count branch before clauses are
     ''' appended.

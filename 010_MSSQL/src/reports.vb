@@ -1,4 +1,3 @@
-Imports System.IO.File
 Imports MySql.Data.MySqlClient
 Imports Microsoft.Office.Interop
 Imports System.Net.Mail
@@ -59,7 +58,7 @@ Partial Public Class reports
     ''' REPORTNO picks the path: 6 shows the pending report, 11 the full report, 10 shows nothing,
     ''' and any other value fills the filter lists.
     ''' </summary>
-    Private Sub reports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub reports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Change_Resolution(Me, True)
         If REPORTNO = 6 Then
             report6.Refresh()
@@ -94,10 +93,10 @@ Partial Public Class reports
                 LoadTableServer("Select distinct programname from Programs order by programname asc", "program", cmbprog)
                 'Load Registration Centre
                 LoadTableServer("Select distinct regcentrename from regaddresses  order by regcentrename asc", "Regaddresses", Cmbreg)
-                ' controlcentres is a where-clause fragment; passpass keeps centres in a column
-                ' named centres, not regcentre.
-                Dim regcent As String = Replace(LoginForm1.controlcentres, "regcentre", "centres")
-                LoadTableServer("select distinct username+'-'+sname from passpass where" & regcent, "passpass", clregby)
+                ' controlcentres is a where-clause fragment on rc; passpass keeps centres in a
+                ' column named centres.
+                Dim regcent As String = Replace(LoginForm1.controlcentres, "rc", "centres")
+                LoadTableServer("select distinct username+'-'+sname from passpass where " & regcent, "passpass", clregby)
             Else
                 Dim ccen As String = LoginForm1.controlcentres
 

@@ -37,7 +37,7 @@ Partial Public Class transmenuc
         End If
     End Sub
 
-    Private Sub transmenuc_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub transmenuc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Change_Resolution(Me, True)
         Button5.Visible = False
     End Sub

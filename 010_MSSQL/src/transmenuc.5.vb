@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class transmenuc
     Inherits System.Windows.Forms.Form
 
-    Public reporttrans
+    Public reporttrans As New CrystalDecisions.CrystalReports.Engine.ReportDocument
     Private Sub Cmbplan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmbplan.Click
         ' Cleared on every click so plans from a previously chosen programme don't linger.
         Cmbplan.Items.Clear()

@@ -119,5 +119,42 @@ Partial Public Class transmenuc
         End If
     End Sub
 
+    ''' <summary>
+    ''' Proceed: for an enrollment of the user's centres, shows its current details, the totals
+    ''' paid and the centres to move to, and the transfer request still open for it (who raised and
+    ''' approved it, its status and reply): Finalise Transfer shows once that request is approved
+    ''' (valid 3), Cancel Request and Reprint Report once there is one.
+    ''' </summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        If Trim(teno.Text) = "" Then Exit Sub
+        If chkrights(Trim(teno.Text)) = False Then Exit Sub
+        display()
+        filltable()
+        loadpc()
+        cmbstudy.Enabled = True
+        Cmbplan.Enabled = True
+        cmbbatch.Enabled = True
+        Button6.Enabled = True
+        Button8.Enabled = True
+        ' Finalise Transfer (Button5) reads the open request from dsMaster1.
+        mastersql1("select * from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and finalised=0", "tcheck")
+        allow = False
+        If dsMaster1.Tables(0).Rows.Count > 0 Then
+            With dsMaster1.Tables(0).Rows(0)
+                lrby.Text = .Item(13).ToString
+                lstat.Text = .Item(14).ToString
+                Label61.Text = .Item(15).ToString
+                lddate.Text = .Item(16).ToString
+                ldreply.Text = .Item(17).ToString
+                allow = (Val(.Item(18).ToString) = 3)
+            End With
+            Button12.Visible = True
+            Button12.Enabled = True
+            Button7.Visible = True
+            ' Reprint Report reads the request's sno from dsMaster2.
+            tempsql("select sno from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and finalised=0", "tsno")
+        End If
+        Button5.Visible = allow
+    End Sub
 
 End Class

@@ -4,6 +4,7 @@
 
 -- Scanned OMR sheets as read (response) and as passed for evaluation (final): columns 12..236 are
 -- the answers to questions 1..225. Pass Records copies every response column but the last into final.
+-- A sheet may be read twice, or with no number (Remove Absentees): response rows are numbered by id.
 CREATE TABLE IF NOT EXISTS final (
   StudentID varchar(20) NOT NULL,
   Qpcode varchar(20) NOT NULL,
@@ -248,8 +249,8 @@ CREATE TABLE IF NOT EXISTS final (
   PRIMARY KEY (StudentID, Qpcode)
 );
 CREATE TABLE IF NOT EXISTS response (
-  StudentID varchar(20) NOT NULL,
-  Qpcode varchar(20) NOT NULL,
+  StudentID varchar(20) NULL,
+  Qpcode varchar(20) NULL,
   Name varchar(100) NULL,
   Dob varchar(20) NULL,
   omrno varchar(20) NULL,
@@ -485,8 +486,7 @@ CREATE TABLE IF NOT EXISTS response (
   ans223 varchar(20) CHARACTER SET latin1 NULL,
   ans224 varchar(20) CHARACTER SET latin1 NULL,
   ans225 varchar(20) CHARACTER SET latin1 NULL,
-  id int NULL,
-  PRIMARY KEY (StudentID, Qpcode)
+  id int NOT NULL AUTO_INCREMENT PRIMARY KEY
 );
 -- Marks per question (columns 4..228), with the sheet's remarks (229, 230).
 CREATE TABLE IF NOT EXISTS marks (
@@ -953,14 +953,16 @@ CREATE TABLE IF NOT EXISTS correctanswers (
   Cans224 text NULL,
   Cans225 text NULL
 );
+-- Marks per range of questions of a QP; sno numbers the rows as entered (Form4 copies in its order).
 CREATE TABLE IF NOT EXISTS markingscheme (
   qpcode varchar(20) NOT NULL,
-  fromqn int NULL,
+  fromqn int NOT NULL,
   toqn int NULL,
   correctmarks varchar(50) NULL,
   wrongmarks varchar(50) NULL,
   group1 varchar(50) NULL,
-  sno int NULL
+  sno int NOT NULL AUTO_INCREMENT UNIQUE,
+  PRIMARY KEY (qpcode, fromqn)
 );
 CREATE TABLE IF NOT EXISTS attendance (
   StudentID varchar(20) NOT NULL, Name varchar(100) NULL, OMRSheetno varchar(20) NULL, Qpcode varchar(20) NOT NULL,
@@ -1001,8 +1003,8 @@ CREATE OR REPLACE VIEW testschedulesv AS
   FROM testschedules t JOIN papercodes p ON p.qpcode = t.qpcode;
 -- A marking template: per position, (3) the section's name, (5) the question type, (6..7) from/to.
 CREATE TABLE IF NOT EXISTS template (
-  templatecode varchar(20) NOT NULL, position int NULL, id varchar(20) NULL, section varchar(50) NULL,
-  marks varchar(20) NULL, qtype varchar(20) NULL, fromqn int NULL, toqn int NULL
+  templatecode varchar(20) NOT NULL, position int NOT NULL, id varchar(20) NULL, section varchar(50) NULL,
+  marks varchar(20) NULL, qtype varchar(20) NULL, fromqn int NULL, toqn int NULL, PRIMARY KEY (templatecode, position)
 );
 CREATE TABLE IF NOT EXISTS concepts (levels varchar(50) NOT NULL PRIMARY KEY);
 CREATE TABLE IF NOT EXISTS concept (level1 varchar(50) NOT NULL PRIMARY KEY);
@@ -1061,3 +1063,10 @@ CREATE TABLE IF NOT EXISTS security (
   userid varchar(20) NOT NULL, rights varchar(50) NULL, applicablecent varchar(500) NULL,
   applicablemenu varchar(500) NULL, activated varchar(1) NULL
 );
+-- Performance as published on the web (Publish on Web > Performance Data), copied by position into
+-- solrenor's performancetab61: (5) the test date, (15) the centre (replaced by the centre of foot).
+CREATE OR REPLACE VIEW WEBPQ AS
+  SELECT p.qpcode AS Qpcode, p.Studentid AS studentid, s.name, b.batchcode, p.subject, t.testdate, p.score, p.outof,
+         p.avg1, p.high, p.rpi, p.remarks, p.pm, p.nm, p.zm, t.centrecode AS centre
+  FROM performance p LEFT JOIN studeval s ON s.enrollmentno = p.Studentid LEFT JOIN batchassociation b ON b.eno = p.Studentid
+  LEFT JOIN testschedules t ON p.qpcode LIKE CONCAT(t.qpcode, '%');

@@ -85,3 +85,40 @@ CREATE OR REPLACE PROCEDURE ES_getsbatch(IN centre VARCHAR(10), IN class VARCHAR
 
 CREATE OR REPLACE PROCEDURE ES_getsbatch1(IN eno VARCHAR(30))
   SELECT s.enrollmentno, s.name, s.centrecode, s.class, s.batchcode FROM students s WHERE s.enrollmentno = eno;
+
+-- View Challenges: students' challenges to a set's key, by subject and question, accepted or
+-- denied with a remark.
+CREATE TABLE IF NOT EXISTS challenges (
+  qpcode VARCHAR(20) NOT NULL, studentid VARCHAR(30) NOT NULL, subject VARCHAR(50) NOT NULL, qno INT NOT NULL,
+  challenge VARCHAR(500), remarks VARCHAR(500), status TINYINT(1),
+  PRIMARY KEY (qpcode, studentid, subject, qno)
+);
+CREATE OR REPLACE PROCEDURE ES_getchallengesub(IN qpcode VARCHAR(20))
+  SELECT DISTINCT c.subject FROM challenges c WHERE c.qpcode = qpcode ORDER BY c.subject;
+CREATE OR REPLACE PROCEDURE ES_getchallengesubqno(IN qpcode VARCHAR(20), IN subject VARCHAR(50))
+  SELECT DISTINCT c.qno FROM challenges c WHERE c.qpcode = qpcode AND c.subject = subject ORDER BY c.qno;
+CREATE OR REPLACE PROCEDURE ES_challengeupdate(IN qpcode VARCHAR(20), IN sub VARCHAR(50), IN qno INT, IN rem VARCHAR(500), IN status TINYINT)
+  UPDATE challenges c SET c.remarks = rem, c.status = status WHERE c.qpcode = qpcode AND c.subject = sub AND c.qno = qno;
+
+-- Send Report: a set's result reports for a centre (or one student), queued for the mail job.
+CREATE TABLE IF NOT EXISTS reportmails (
+  qpcode VARCHAR(20), centrecode VARCHAR(10), studentid VARCHAR(30), queuedon DATETIME DEFAULT CURRENT_TIMESTAMP
+);
+DELIMITER //
+CREATE OR REPLACE PROCEDURE EE_sendReport(IN qpc VARCHAR(20), IN centre VARCHAR(10), IN eno VARCHAR(30))
+BEGIN
+  INSERT INTO reportmails (qpcode, centrecode, studentid)
+  SELECT DISTINCT p.qplink, p.centre, p.studentid FROM eexaminations.performancetab61 p
+  WHERE p.qplink = qpc AND p.centre = centre AND (eno IS NULL OR p.studentid = eno);
+  SELECT CONCAT(ROW_COUNT(), ' reports queued') AS result;
+END//
+DELIMITER ;
+
+-- Faculty Batchwise: the centre's batches that wrote tests between two dates, and their faculty.
+CREATE OR REPLACE PROCEDURE sp_getbatch(IN centre VARCHAR(10), IN date1 VARCHAR(20), IN date2 VARCHAR(20))
+  SELECT DISTINCT p.batchlot AS batchcode FROM eexaminations.performancetab61 p
+  JOIN eexaminations.testschedules s ON s.qpcode = p.qpcode AND s.centrecode = p.centre
+  WHERE p.centre = TRIM(centre) AND s.testdate BETWEEN date1 AND date2 ORDER BY 1;
+CREATE OR REPLACE PROCEDURE sp_getfaculty(IN batch VARCHAR(30), IN centre VARCHAR(10), IN date1 VARCHAR(20), IN date2 VARCHAR(20))
+  SELECT f.staffid, f.staffname, f.subject FROM timetable.batchfaculty f
+  WHERE f.centrecode = TRIM(centre) AND f.batchcode = batch ORDER BY f.staffname;

@@ -32,6 +32,14 @@ namespace AxMSDataGridLib
             Controls.Add(grid);
             grid.DataBindingComplete += (s, e) => Columns.Apply();
             grid.RowValidated += (s, e) => Save();
+            // Mono's DataGridView leaves a bound row in edit and raises no RowValidated when the
+            // user moves on: an edited cell of a stored row is committed when its edit ends.
+            grid.CellEndEdit += (s, e) =>
+            {
+                if (e.RowIndex < 0 || grid.Rows[e.RowIndex].IsNewRow || !(grid.Rows[e.RowIndex].DataBoundItem is DataRowView v) || v.IsNew) return;
+                v.EndEdit();
+                Save();
+            };
             grid.UserDeletedRow += (s, e) => Save();
             grid.CellClick += (s, e) =>
             {

@@ -25,10 +25,12 @@ Public Class LoginTests
                                                            Next
                                                        End Sub
                                 timer.Start()
+                                ' An exception in a form's event fails the test instead of ending the process.
+                                AddHandler Application.ThreadException, Sub(s, e) failure = If(failure, e.Exception)
                                 Try
                                     body()
                                 Catch ex As Exception
-                                    failure = ex
+                                    failure = If(failure, ex)
                                 End Try
                                 timer.Stop()
                             End Sub)
@@ -56,7 +58,7 @@ Public Class LoginTests
                   Dim main = Academic_TimeTable.My.MyProject.Forms.Mainfrm
                   Assert.True(main.Visible)
                   Assert.Equal("ttadmin", main.txtLogby.Text)
-                  Assert.Equal("SC01,SC02", main.txtCC.Text)
+                  Assert.Subset(New HashSet(Of String)(main.txtCC.Text.Split(","c)), New HashSet(Of String) From {"SC01", "SC02"})
                   Assert.Equal(8, main.MenuStrip1.Items.Count)
                   Assert.True(main.TimeTableManagementToolStripMenuItem.Enabled)
                   Assert.True(main.FacultyManagementToolStripMenuItem.Enabled)

@@ -112,4 +112,18 @@ Public Class ScreenTests
         Assert.Contains("Successfully Cleared your Student and Parent Passwords.", boxes)
         Assert.IsType(Of DBNull)(Run(Mod1.CN1, "Select spass from StudentData where EnrollmentNo='TEN1'"))
     End Sub
+    <Fact>
+    Public Sub LeaveApplicationIsSavedForTheCentre()
+        Run(Mod1.CN1, "Delete from LeaveApps where ENo='TEN2'")
+        LoginTests.RunUi(Sub()
+                             OpenMainfrm().LeaveApplicationEntryToolStripMenuItem1.PerformClick()
+                             Dim f = Academic_TimeTable.My.MyProject.Forms.LeaveApplication
+                             f.cmbCC.Text = "SC02"
+                             f.txtENo.Text = "TEN2"
+                             f.DF.Value = New Date(2030, 3, 4)
+                             f.txtGround.Text = "Fever"
+                             f.cmdSubmit.PerformClick()
+                         End Sub)
+        Assert.Equal("SC02", Run(Mod1.CN1, "Select CentCode from LeaveApps where ENo='TEN2' and DatF='2030-03-04' and OnGrOf='Fever'"))
+    End Sub
 End Class

@@ -70,34 +70,84 @@ Public Class ExaminationsTests
         Assert.Equal("A Teacher", staff.Rows(0)("staffname"))
     End Sub
 
-    ' Enter Correct Answers: the screen's statements, in its order, on fmodule.CN3.
+    ' Enter Correct Answers: the screen's statements, in its order, on fmodule.CN3; the sections are
+    ' the set's marking scheme ranges (Create Marking Scheme's insert_marking).
     <Fact>
     Public Sub AnswerKeyIsCreatedPerQuestionAndFilledBySection()
-        Exec("eexaminations", "DELETE FROM templates WHERE templatecode = 'T05KEY'")
-        Exec("eexaminations", "INSERT INTO templates VALUES ('T05KEY', 1, 'Maths', 'A', 'MCQ', 1, 3), ('T05KEY', 2, 'Maths', 'B', 'MCQ', 4, 5)")
-        Exec("eexaminations", "DELETE FROM papercodes WHERE qpcode = '05KEY1.1'")
-        Exec("eexaminations", "INSERT INTO papercodes VALUES ('P05KEY', '05KEY1.1', 'T05KEY')")
+        Exec("eexaminations", "DELETE FROM markingscheme WHERE qpcode = '05KEY1.1'")
         Exec("eexaminations", "DELETE FROM correctanswers WHERE qpcode = '05KEY1.1'")
         Using conn As New SqlConnection(fmodule.CN3)
+            conn.Open()
+            For Each r In {({"1", "3", "Maths-A:1::MCQ"}), ({"4", "5", "Maths-B:1::MCQ"})}
+                Proc(conn, "insert_marking", "@qpcode", "05KEY1.1", "@correctmarks", "4", "@wrongmarks", "-1", "@group1", r(2),
+                     "@markingcreator", "14031 - Exam Admin", "@markingcreatedon", "2024-01-01 10:00", "@fromqn", r(0), "@toqn", r(1))
+            Next
             Dim sections As New DataTable
             Dim a As New SqlDataAdapter("SELECT * FROM fn_correctview1(@qpcode)", conn)
             a.SelectCommand.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
             a.Fill(sections)
             Assert.Equal(2, sections.Rows.Count)
-            conn.Open()
-            Dim ins As New SqlCommand("insert_correctanswer", conn) With {.CommandType = CommandType.StoredProcedure}
-            ins.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
-            ins.ExecuteNonQuery()
-            Dim upd As New SqlCommand("update_correctanswer", conn) With {.CommandType = CommandType.StoredProcedure}
-            upd.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
-            upd.Parameters.Add("@qno", SqlDbType.Int).Value = 4
-            upd.Parameters.Add("@val", SqlDbType.VarChar).Value = "C"
-            upd.ExecuteNonQuery()
+            Proc(conn, "insert_correctanswer", "@qpcode", "05KEY1.1")
+            Proc(conn, "update_correctanswer", "@qpcode", "05KEY1.1", "@qno", 4, "@val", "C")
             Dim second As New DataTable
             a = New SqlDataAdapter("SELECT Qpcode,Qno,cans FROM fn_correctview (@qpcode,'" & Val(sections.Rows(1)("fromqn").ToString) & "','" & Val(sections.Rows(1)("toqn").ToString) & "')order by qno", conn)
             a.SelectCommand.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
             a.Fill(second)
             Assert.Equal({"4:C", "5:"}, second.AsEnumerable().Select(Function(r) r("Qno").ToString & ":" & r("cans").ToString).ToArray())
+        End Using
+    End Sub
+
+    Private Shared Function Proc(conn As SqlConnection, name As String, ParamArray args() As Object) As Object
+        Dim cmd As New SqlCommand(name, conn) With {.CommandType = CommandType.StoredProcedure}
+        For i = 0 To args.Length - 1 Step 2
+            cmd.Parameters.AddWithValue(CStr(args(i)), args(i + 1))
+        Next
+        Return cmd.ExecuteScalar()
+    End Function
+
+    ' Create Schedule: the wizard's four procedures in order give a paper the centre's schedule and
+    ' copy it to another centre; Copy Schedule's qpcode_status then finds it.
+    <Fact>
+    Public Sub ScheduleIsCreatedAndCopiedToAnotherCentre()
+        Exec("eexaminations", "DELETE FROM testschedules WHERE centrecode IN ('77', '78')")
+        Exec("eexaminations", "DELETE FROM examtable WHERE centrecode = '77'")
+        Using conn As New SqlConnection(fmodule.CN3)
+            conn.Open()
+            Dim cmd As New SqlCommand("spexam_createqp", conn) With {.CommandType = CommandType.StoredProcedure}
+            cmd.Parameters.AddWithValue("@centrecode", "77")
+            cmd.Parameters.AddWithValue("@examcreator", "14031 - Exam Admin")
+            Dim qpcode As Object = Nothing, examid As Object = Nothing
+            Using dr = cmd.ExecuteReader()
+                dr.Read() : qpcode = dr.GetValue(0) : examid = dr.GetValue(1)
+            End Using
+            Assert.Equal("770001", qpcode)
+            Proc(conn, "spexam_createpaperid", "@class", "XI", "@testtype", "UNIT TEST", "@papertype", "Objective", "@originallot", "L1",
+                 "@phase", "1", "@shared", "78", "@maxmarks", "20", "@remarkp", "", "@templatecode", "T05KEY", "@subject1", "Maths",
+                 "@subject2", "", "@subject3", "", "@subject4", "", "@subject5", "", "@subject6", "", "@paper_creator", "14031", "@qpcode", qpcode, "@examid", examid)
+            Proc(conn, "spexam_createscheduleid", "@testdate", "2024-02-01", "@teststart", "10:00", "@testend", "11:00", "@batchlot", "L1",
+                 "@venue", "Hall", "@examincharge", "X", "@remarkt", "", "@schedule_creator", "14031", "@examid", examid, "@qpcode", qpcode)
+            Proc(conn, "spexam_copyid", "@centrecode", "78", "@examid", examid)
+            Assert.Equal("0", Proc(conn, "qpcode_status", "@userid", "14031", "@shared", "78", "@qpcode", "770001"))
+        End Using
+    End Sub
+
+    ' Evaluation (spevaluationuser, as export1 runs it after the import): a right answer scores the
+    ' correct marks, a wrong one the wrong marks, a blank nothing; Finalise makes the result final.
+    <Fact>
+    Public Sub ResponsesAreEvaluatedAgainstTheKeyAndFinalised()
+        Exec("eexaminations", "DELETE FROM markingscheme WHERE qpcode = '05EVA1.1'")
+        Exec("eexaminations", "DELETE FROM correctanswers WHERE qpcode = '05EVA1.1'")
+        Exec("eexaminations", "DELETE FROM response WHERE qpcode = '05EVA1.1'")
+        Exec("eexaminations", "DELETE FROM performancetab61 WHERE qplink = '05EVA1.1'")
+        Exec("eexaminations", "INSERT INTO markingscheme (qpcode, fromqn, toqn, correctmarks, wrongmarks, group1) VALUES ('05EVA1.1', 1, 3, '4', '-1', 'Physics-A:1::MCQ')")
+        Exec("eexaminations", "INSERT INTO correctanswers VALUES ('05EVA1.1', 1, 'A'), ('05EVA1.1', 2, 'B'), ('05EVA1.1', 3, 'C')")
+        Exec("eexaminations", "INSERT INTO response (studentid, qpcode, ans1, ans2, centrecode, response_creator) VALUES ('E05EVA', '05EVA1.1', 'A', 'C', '11', 'evaluser')")
+        Using conn As New SqlConnection(fmodule.CN3)
+            conn.Open()
+            Proc(conn, "spevaluationuser", "@userid", "evaluser")
+            Assert.Equal(3D, CDec(New SqlCommand("SELECT marks FROM performancetab61 WHERE qplink = '05EVA1.1' AND studentid = 'E05EVA'", conn).ExecuteScalar()))
+            Proc(conn, "finaliseQP1", "@creator", "14031", "@qpcode", "05EVA1")
+            Assert.Equal("Y", New SqlCommand("SELECT final_flag FROM response WHERE qpcode = '05EVA1.1'", conn).ExecuteScalar())
         End Using
     End Sub
 End Class

@@ -54,4 +54,58 @@ Public Class FeesTests
                              Assert.Equal("16T0001", rows(0)("eno"))
                          End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TransferRequestIsRaisedForANewCentreAndFinaliseShowsOnceApproved()
+        Sql("delete from eexportqq where enrollmentno=@p0", "16E0001")
+        Sql("delete from enrollments where enrollmentno=@p0", "16E0001")
+        Sql("delete from ptransfers where enrollmentno=@p0", "16E0001")
+        Sql("insert into eexportqq (enrollmentno, feeplancode, cstudycentre, cprogram, admissionbatch, candidatename) values (@p0, 'FP1', '16', 'JE16', 'B1', 'RAVI KUMAR')", "16E0001")
+        Sql("insert into enrollments (enrollmentno, feeplancode, cstudycentre, cprogram) values (@p0, 'FP1', '16', 'JE16')", "16E0001")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentTransfer.PerformClick()
+                                         Dim s = MSSQL.My.MyProject.Forms.transmenuc
+                                         s.teno.Text = "16E0001"
+                                         s.Button4.PerformClick()
+                                         Assert.Equal("RAVI KUMAR", s.Label28.Text)
+                                         Assert.False(s.Button5.Visible)
+                                         s.cmbstudy.Text = "T17 17"
+                                         s.cmbprog.Text = "JEE 2Y JE16"
+                                         s.Cmbplan.Text = "FP1"
+                                         s.cmbbatch.Text = "B1"
+                                         s.Button8.PerformClick()
+                                         Sql("update ptransfers set valid='3', approvedby='HEAD' where enrollmentno=@p0", "16E0001")
+                                         s.Button4.PerformClick()
+                                         Assert.Equal("HEAD", s.Label61.Text)
+                                         Assert.True(s.Button5.Visible)
+                                     End Sub)
+        Assert.Contains("Request raised for centre change.", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub EnrollmentReportsListTheProgrammes()
+        Sql("delete from programs where programcode='16RP'")
+        Sql("insert into programs (programcode, programname) values ('16RP', 'REPORT PROGRAMME 16')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsEnrollmentReports.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.reports
+                             Assert.Contains("REPORT PROGRAMME 16", s.cmbprog.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                             Assert.Contains("reg010-ADMIN", s.clregby.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AxisApplicationsScreenCountsTheImportedForms()
+        Sql("delete from axisbank")
+        Sql("insert into axisbank (formnumber, registeredon) values ('F1', @p0), ('F2', null)", Today)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankApplications.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.axis
+                             Assert.Equal("2", s.abcount.Text)
+                             Assert.Equal("1", s.regcount.Text)
+                         End Sub)
+    End Sub
 End Class

@@ -3,28 +3,39 @@ Imports Project1
 
 ' The jobs of the exam evaluation program from its start (login as the seeded user epadmin, Form1
 ' behind the central security check), through Form1's menu items. Needs the services of services.sh
-' and the SQL Server stand-in.
+' and the SQL Server stand-in. Paper 901001 (subjects Physics...), sets .1 to .3 with the same key
+' and scheme, student E9001 of batch B901 with one sheet per set.
 Public Class JobTests
-    Const Qp As String = "T901.1"
+    Const Qp As String = "901001.1"
 
     Shared Sub New()
-        Sql("DELETE FROM final WHERE Qpcode LIKE 'T901%'")
-        Sql("DELETE FROM marks WHERE QPCode LIKE 'T901%'")
-        Sql("DELETE FROM correctanswers WHERE Qpcode LIKE 'T901%'")
-        Sql("DELETE FROM markingscheme WHERE qpcode LIKE 'T901%'")
-        Sql("DELETE FROM performance WHERE qpcode LIKE 'T901%'")
-        Sql("DELETE FROM testschedules WHERE qpcode LIKE 'T901%'")
-        Sql("DELETE FROM papercodes WHERE qpcode LIKE 'T901%'")
+        For Each t In {"final", "marks", "correctanswers", "markingscheme", "performance", "testschedules", "papercodes", "newreport2"}
+            Sql("DELETE FROM " & t & " WHERE qpcode LIKE '901001%'")
+        Next
+        Sql("DELETE FROM performance WHERE qpcode LIKE '9020%'")
+        Sql("DELETE FROM solrenor.dbo.performancetab61 WHERE Qpcode LIKE '901001%'")
         Sql("DELETE FROM studeval WHERE enrollmentno = 'E9001'")
+        Sql("DELETE FROM batchassociation WHERE eno = 'E9001'")
         Sql("INSERT INTO studeval (enrollmentno, batchcode, name) VALUES ('E9001', 'B901', 'Asha Rao')")
-        Sql("INSERT INTO papercodes (centrecode, qpcode, subject1, subject2, subject3, subject4, subject5, subject6) VALUES ('', @p0, 'Physics', 'Chemistry', 'Maths', 'Biology', 'English', 'Aptitude')", Qp)
-        Sql("INSERT INTO testschedules (centrecode, qpcode, testdate) VALUES ('', @p0, NOW())", Qp)
-        ' Questions 1-225 score +4 right and -1 wrong; the key: 1 A, 2 B, 3 C, 4 alternatives "A B", 5 anyone scores.
-        Sql("INSERT INTO markingscheme (qpcode, fromqn, toqn, correctmarks, wrongmarks, group1) VALUES (@p0, 1, 225, '4', '-1', 'G1')", Qp)
-        Sql("INSERT INTO correctanswers (Qpcode, Cans1, Cans2, Cans3, Cans4, Cans5) VALUES (@p0, 'A', 'B', 'C', 'A B', '*')", Qp)
-        ' One small sheet: 1 right, 2 wrong, 3 blank, 4 one of the alternatives, 5 wrong but for everyone.
-        Sql("INSERT INTO final (StudentID, Qpcode, Name, omrno, ans1, ans2, ans3, ans4, ans5) VALUES ('E9001', @p0, 'ASHA', '77', 'A', 'C', '', 'B', 'D')", Qp)
+        Sql("INSERT INTO batchassociation (eno, batchcode, valid) VALUES ('E9001', 'B901', 1)")
+        Sql("INSERT INTO papercodes (centrecode, qpcode, subject1, subject2, subject3, subject4, subject5, subject6) VALUES ('', '901001', 'Physics', 'Chemistry', 'Maths', 'Biology', 'English', 'Aptitude')")
+        Sql("INSERT INTO testschedules (centrecode, qpcode, testdate) VALUES ('', '901001', NOW())")
+        For Each q In {"901001.1", "901001.2", "901001.3"}
+            ' Questions 1-225 score +4 right and -1 wrong; the key: 1 A, 2 B, 3 C, 4 alternatives "A B", 5 anyone scores.
+            Sql("INSERT INTO markingscheme (qpcode, fromqn, toqn, correctmarks, wrongmarks, group1) VALUES (@p0, 1, 225, '4', '-1', 'Physics')", q)
+            Sql("INSERT INTO correctanswers (Qpcode, Cans1, Cans2, Cans3, Cans4, Cans5) VALUES (@p0, 'A', 'B', 'C', 'A B', '*')", q)
+            ' One small sheet: 1 right, 2 wrong, 3 blank, 4 one of the alternatives, 5 wrong but for everyone.
+            Sql("INSERT INTO final (StudentID, Qpcode, Name, omrno, ans1, ans2, ans3, ans4, ans5) VALUES ('E9001', @p0, 'ASHA', '77', 'A', 'C', '', 'B', 'D')", q)
+        Next
+        Sql("INSERT INTO marks (StudentID, Name, OMRSheetno, QPCode, mark1, mark2, mark3, mark4, mark5) VALUES ('E9001', 'Asha Rao', '77', '901001.2', 0, 0, 0, 0, 0), ('E9001', 'Asha Rao', '77', '901001.3', 4, -1, 0, 4, 4)")
     End Sub
+
+    Private Shared Function Marks(ByVal qp As String) As Double()
+        Dim m = Sql("SELECT mark1, mark2, mark3, mark4, mark5, mark6 FROM marks WHERE StudentID = 'E9001' AND QPCode = @p0", qp)
+        Assert.Equal(1, m.Rows.Count)
+        Assert.True(IsDBNull(m.Rows(0)("mark6")))
+        Return {m.Rows(0)("mark1"), m.Rows(0)("mark2"), m.Rows(0)("mark3"), m.Rows(0)("mark4"), m.Rows(0)("mark5")}.Select(Function(x) CDbl(x)).ToArray()
+    End Function
 
     <Fact>
     Public Sub StartOpensForm1WithTheNotEvaluatedCounts()
@@ -39,21 +50,116 @@ Public Class JobTests
     <Fact>
     Public Sub FreshEvaluationMarksTheSheet()
         Dim boxes = RunUi({Qp}, Sub() Start().FE.PerformClick())
-        Assert.Contains("Response Table is Already Empty.", boxes)
-        Dim m = Sql("SELECT Name, OMRSheetno, mark1, mark2, mark3, mark4, mark5, mark6 FROM marks WHERE StudentID = 'E9001' AND QPCode = @p0", Qp)
-        Assert.Equal(1, m.Rows.Count)
-        Assert.Equal("Asha Rao", m.Rows(0)("Name"))
-        Assert.Equal({4.0, -1.0, 0.0, 4.0, 4.0, 0.0}, {m.Rows(0)("mark1"), m.Rows(0)("mark2"), m.Rows(0)("mark3"), m.Rows(0)("mark4"), m.Rows(0)("mark5"), m.Rows(0)("mark6")}.Select(Function(x) CDbl(x)).ToArray())
+        Assert.Contains("Fresh Evaluation Completed. ", boxes)
+        Assert.Equal("Asha Rao", Sql("SELECT Name FROM marks WHERE StudentID = 'E9001' AND QPCode = @p0", Qp).Rows(0)(0))
+        ' A question without a key stays unmarked.
+        Assert.Equal({4.0, -1.0, 0.0, 4.0, 4.0}, Marks(Qp))
+    End Sub
+
+    <Fact>
+    Public Sub ReEvaluationRemarksTheSheet()
+        RunUi({"901001.2"}, Sub() Start().feq.PerformClick())
+        Assert.Equal({4.0, -1.0, 0.0, 4.0, 4.0}, Marks("901001.2"))
     End Sub
 
     <Fact>
     Public Sub RecalculateAveragesWritesAverageAndHigh()
-        Sql("INSERT INTO performance (qpcode, Studentid, subject, score) VALUES ('T901.2', 'E9001', 'Physics', 40), ('T901.2', 'E9002', 'Physics', 20)")
-        Dim boxes = RunUi({"T901"}, Sub() Start().cam.PerformClick())
+        Sql("INSERT INTO performance (qpcode, Studentid, subject, score) VALUES ('9020.1', 'E9001', 'Physics', 40), ('9020.1', 'E9002', 'Physics', 20)")
+        Dim boxes = RunUi({"9020"}, Sub() Start().cam.PerformClick())
         Assert.Contains("completed", boxes)
-        Dim p = Sql("SELECT DISTINCT avg1, high FROM performance WHERE qpcode = 'T901.2'")
+        Dim p = Sql("SELECT DISTINCT avg1, high FROM performance WHERE qpcode = '9020.1'")
         Assert.Equal(1, p.Rows.Count)
         Assert.Equal(30.0, CDbl(p.Rows(0)("avg1")))
         Assert.Equal(40.0, CDbl(p.Rows(0)("high")))
+    End Sub
+
+    <Fact>
+    Public Sub MarkingSchemeGridEditIsWrittenBack()
+        RunUi({}, Sub()
+                      Start().mst.PerformClick()
+                      Dim f = Project1.My.MyProject.Forms.Form4
+                      f.Text1.Text = "901001.3"
+                      f.Command1.PerformClick()
+                      EditCell(f.DataGrid1, 0, 4, "-2")
+                  End Sub)
+        Assert.Equal("-2", Sql("SELECT wrongmarks FROM markingscheme WHERE qpcode = '901001.3'").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub QuestionwiseMarksEntryIsWrittenBack()
+        RunUi({}, Sub()
+                      Start().meme.PerformClick()
+                      Dim f = Project1.My.MyProject.Forms.Form38
+                      f.Combo1.Text = "B901"
+                      f.Text4.Text = "901001.3"
+                      f.Command4.PerformClick()
+                      f.subjs.Text = "Physics"
+                      f.Command1.PerformClick()
+                      EditCell(f.DataGrid1, Row(f.DataGrid1, 3, "901001.3"), 5, "2")
+                  End Sub)
+        Assert.Equal(2.0, CDbl(Sql("SELECT mark2 FROM marks WHERE QPCode = '901001.3'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub TotalsEntryAddsTheBatchAndTakesTheScore()
+        RunUi({}, Sub()
+                      Start().te.PerformClick()
+                      Dim f = Project1.My.MyProject.Forms.Form39
+                      f.Combo1.Text = "B901"
+                      f.Text4.Text = "901001.3"
+                      f.Command4.PerformClick()
+                      f.subjs.Text = "Physics"
+                      f.Command1.PerformClick()
+                      EditCell(f.DataGrid1, 0, 3, "55")
+                  End Sub)
+        Assert.Equal(55.0, CDbl(Sql("SELECT score FROM performance WHERE qpcode = '901001.3' AND Studentid = 'E9001' AND subject = 'Physics'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub DetailedBatchReportShowsTheAnsweredQuestions()
+        RunUi({}, Sub()
+                      Start().trst.PerformClick()
+                      Dim f = Project1.My.MyProject.Forms.Form35
+                      f.Text2.Text = "901001.3"
+                      f.Combo1.Text = "B901"
+                      f.Command1.PerformClick()
+                      Dim grid = f.CRviewer91.Controls.OfType(Of DataGridView).Single()
+                      Assert.Equal(5, grid.Rows.Count)
+                  End Sub)
+        Assert.Equal("A/A/", Sql("SELECT keyans FROM newreport2 WHERE QPcode = '901001.3' AND qno IS NULL ORDER BY mark DESC LIMIT 1").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ExportMarksWritesTheWorkbook()
+        Dim file = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location), "download", "marks901001.3.xls")
+        Dim boxes = RunUi({"901001.3"}, Sub() Start().mdt.PerformClick())
+        Assert.Empty(boxes)
+        ' Field names in row 1, the marks row under them.
+        Dim book As Object = CreateObject("Excel.Application").Workbooks.Open(file)
+        Assert.Equal("QPCode", CStr(book.Worksheets(1).Cells(1, 4).Value))
+        Assert.Equal("901001.3", CStr(book.Worksheets(1).Cells(2, 4).Value))
+    End Sub
+
+    <Fact>
+    Public Sub PassRecordsStopsOnASheetReadTwice()
+        Sql("DELETE FROM response")
+        Sql("INSERT INTO response (StudentID, Qpcode, ans1) VALUES ('E9001', '901001.1', 'A'), ('E9001', '901001.1', 'B')")
+        Dim boxes = RunUi({}, Sub()
+                                  Start().pcr.PerformClick()
+                                  Assert.Equal("1", Project1.My.MyProject.Forms.Form14.Label3.Text)
+                              End Sub)
+        Sql("DELETE FROM response")
+        Assert.Contains("There are some Duplicate Records, Please Check. ", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub PublishPerformanceCopiesToTheWebServer()
+        Sql("DELETE FROM foot")
+        Sql("INSERT INTO foot (centre) VALUES ('C01')")
+        Sql("INSERT INTO performance (qpcode, Studentid, subject, score, outof) VALUES ('901001.4', 'E9001', 'Physics', 40, 100)")
+        Dim boxes = RunUi({"901001.4"}, Sub() Start().uqp.PerformClick())
+        Assert.Contains("Uploading Completed.", boxes)
+        Dim w = Sql("SELECT name, score, centre FROM solrenor.dbo.performancetab61 WHERE Qpcode = '901001.4'")
+        Assert.Equal({"Asha Rao", "40", "C01"}, w.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
     End Sub
 End Class

@@ -45,6 +45,22 @@ Friend Module Ui
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Controls(x)))
     End Function
 
+    ' Types a value into a cell of an ActiveX grid as the user would, then leaves the row.
+    Public Sub EditCell(ByVal grid As Control, ByVal row As Integer, ByVal column As Integer, ByVal value As String)
+        Dim g = grid.Controls.OfType(Of DataGridView).First()
+        g.CurrentCell = g(column, row)
+        g.BeginEdit(True)
+        g.EditingControl.Text = value
+        g.EndEdit()
+        g.CurrentCell = Nothing
+    End Sub
+
+    ' The row of an ActiveX grid whose column holds the value.
+    Public Function Row(ByVal grid As Control, ByVal column As Integer, ByVal value As String) As Integer
+        Dim g = grid.Controls.OfType(Of DataGridView).First()
+        Return g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(column).Value) = value).Index
+    End Function
+
     ' Statements on academics through the SQL Server stand-in; values go as @p0, @p1...
     Public Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As DataTable
         Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=academics;User ID=sa;Password=sa")
