@@ -197,6 +197,12 @@ Public Class additional
 
     End Sub
 
+    ' Save and Print: the due of the additional payment, then its payment row.
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        insertdue()
+        savehpay()
+    End Sub
+
 
     Sub savehpay()
         Dim oCB As OleDbCommandBuilder
@@ -254,7 +260,7 @@ Public Class additional
     Private Sub teno_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles teno.TextChanged
         ' Runs on every keystroke. The lookup starts only once the trimmed number is exactly 13
         ' characters.
-        dated.Text = Today
+        dated.Value = Today
         If Trim(teno.Text).Length = 13 Then
             If chkrights(teno.Text) = False Then
                 MsgBox("Sorry! you can not edit this Enrollment number.")

@@ -4,7 +4,7 @@ Partial Public Class enrollment3
 
     Dim walletamount As Object
     Dim walletcode As Object
-    Dim c10 As DataGridViewComboBoxColumn
+    Dim c10 As New DataGridViewComboBoxColumn
     Dim ecount As Object
     Dim exitsum As Object
 

@@ -172,6 +172,20 @@ Partial Public Class str15_each
 
     Public current_regno As String
 
+    ' Lists the instruments of the enrollment typed in st15collection.
+    Private Sub str15_each_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        current_regno = Trim(st15collection.steno.Text)
+        Dim param(0) As SqlParameter
+        param(0) = New SqlParameter("@eno", SqlDbType.NVarChar, 25)
+        param(0).Value = current_regno
+        dgpay.DataSource = enrcheck("sp_getpayreport", param)
+    End Sub
+
+    ' Proceed: the service tax acknowledgement of the enrollment.
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
+        createACK(current_regno)
+    End Sub
+
 
     Private Function openconnection() As SqlConnection
 

@@ -237,7 +237,7 @@ ChkErr:
                     request.Method = WebRequestMethods.Ftp.UploadFile
 
                     ' READ THE FILE INTO A BYTE ARRAY.
-                    Dim bytes() As Byte = System.IO.File.ReadAllBytes(Filename)
+                    Dim bytes() As Byte = System.IO.File.ReadAllBytes(txtFile.Text)
                     ' WRITE THE CONTENTS OF THE FILE TO THE REQUEST STREAM.
                     Dim requestStream As Stream = request.GetRequestStream()
 

@@ -119,7 +119,7 @@ Error1:
             ftp = System.Net.WebRequest.Create(filesource)
             ftp.Credentials = New System.Net.NetworkCredential("<ftp-user>", "<ftp-password>")
             ftp.Method = System.Net.WebRequestMethods.Ftp.UploadFile
-            Dim buffer() As Byte = System.IO.File.ReadAllBytes(FileName)
+            Dim buffer() As Byte = System.IO.File.ReadAllBytes(FilePath)
             ftpStream = ftp.GetRequestStream()
             ' The MiB count is rounded to nearest, not truncated: 1.6 MiB gives 2 chunks, files
             ' under 0.5 MiB give 0 and take the single write.

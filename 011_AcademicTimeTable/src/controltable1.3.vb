@@ -13,7 +13,7 @@ Partial Public Class controltable1
         Return Replace(value, "'", "''")
     End Function
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         ' Disabled while saving so a second click cannot queue another insert of the same row. It
         ' is enabled again after both success and failure.
         Button8.Enabled = False
@@ -244,15 +244,15 @@ Partial Public Class controltable1
         Button12.Enabled = True
     End Sub
 
-    Private Sub csname_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csname_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csname.Click
         Loadcontrol("Select distinct [name of the subject] from subjectsv  order by [name of the subject]", "l3", csname)
     End Sub
 
-    Private Sub csname_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csname_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csname.SelectedIndexChanged
 
     End Sub
 
-    Private Sub csccode2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csccode2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csccode2.Click
         If Trim(csname.Text) <> "" Then
             Loadcontrol("select distinct [subject code] from  subjectsv where [name of the subject]='" & EscapeSqlValue(Trim(csname.Text)) & "'", "l4", csccode2)
         Else
@@ -260,11 +260,11 @@ Partial Public Class controltable1
         End If
     End Sub
 
-    Private Sub csccode2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csccode2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csccode2.SelectedIndexChanged
 
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Button13.Enabled = False
         Try
             ' Reads the whole subjectsv view just to build the new row and its insert.

@@ -165,38 +165,37 @@ Partial Public Class controltable1
         changetable()
         DataGridView1.DataSource = Nothing
 
-        ' These cases use names without spaces, such as "Phaseplancode" and "Batchdetails". A name
-        ' stored with spaces, such as "Phase Plan Code", matches no case here, so no tab page is
-        ' added for it.
-        Select Case Glob.edittablename
-            Case "Phasenames"
+        ' Mainfrm names the tables without spaces ("Phaseplancode"), this form's own menu with
+        ' spaces ("Phase Plan Code"): both give the same case.
+        Select Case LCase(Replace(Glob.edittablename, " ", ""))
+            Case "phasenames"
 
                 TabControl1.TabPages.Add(TabPage1)
-            Case "Phaseplancode"
+            Case "phaseplancode"
                 TabControl1.TabPages.Add(TabPage2)
-            Case "Batchlotdetail"
+            Case "batchlotdetail"
                 TabControl1.TabPages.Add(TabPage3)
-            Case "Slots", "Slot"
+            Case "slots", "slot"
                 TabControl1.TabPages.Add(TabPage4)
-            Case "Slotlot"
+            Case "slotlot"
                 TabControl1.TabPages.Add(TabPage4)
-            Case "Batchdetails"
+            Case "batchdetails"
 
                 TabControl1.TabPages.Add(TabPage5)
-            Case "Venues"
+            Case "venues"
 
                 TabControl1.TabPages.Add(TabPage6)
-            Case "Staffdetails"
+            Case "staffdetails"
                 TabControl1.TabPages.Add(TabPage7)
-            Case "Facultybatchassociation"
+            Case "facultybatchassociation"
                 TabControl1.TabPages.Add(TabPage8)
-            Case "Activities"
+            Case "activities"
                 TabControl1.TabPages.Add(TabPage9)
-            Case "Batchcontrols"
+            Case "batchcontrols"
                 TabControl1.TabPages.Add(TabPage10)
-            Case "Subjects"
+            Case "subjects"
                 TabControl1.TabPages.Add(TabPage11)
-            Case "Topics"
+            Case "topics"
                 TabControl1.TabPages.Add(TabPage12)
         End Select
 
@@ -216,7 +215,7 @@ Partial Public Class controltable1
     ''' The delete goes ahead only after a Yes answer and with exactly one selected row. Any other
     ''' answer or selection count leaves before the grid or the database is touched.
     ''' </summary>
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
 
 
         Try
@@ -253,7 +252,7 @@ Partial Public Class controltable1
     End Sub
 
 
-    Private Sub SlotlotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SlotlotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SlotlotToolStripMenuItem.Click
         sccodeapplicable = True
         Glob.edittablename = "Slotlot"
         phasequery = Replace(Trim(Glob.edittablename), " ", "") + "v "
@@ -267,7 +266,7 @@ Partial Public Class controltable1
         lstudy3.Text = Main.sccode.Text
     End Sub
 
-    Private Sub ComboBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.Click
 
         ' The list is reloaded from slotv on each click, so it shows the slot codes as of that
         ' click.
@@ -276,7 +275,7 @@ Partial Public Class controltable1
 
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
     End Sub
 

@@ -39,10 +39,20 @@ CREATE TABLE IF NOT EXISTS tabexception (centre varchar(10), say varchar(10), pr
 CREATE TABLE IF NOT EXISTS dues (regno varchar(25), scholtype varchar(500), feehead varchar(15), amount bigint,
   strate decimal(15,2), insdate varchar(50), mode varchar(15), feecategory varchar(500), scholper decimal(15,2),
   favour varchar(1000), refundable varchar(15), clubid int, splitid int);
-CREATE TABLE IF NOT EXISTS payments (insid int AUTO_INCREMENT PRIMARY KEY, eno varchar(25), mode varchar(10),
-  insno varchar(10), dated varchar(50), drawnfrom varchar(200), insamount bigint, insdue bigint, instax decimal(10,2),
-  cat varchar(200), grem varchar(200), eby varchar(100), ccode varchar(10), enteron varchar(10), fav varchar(200),
-  receiptid varchar(30), copied int DEFAULT 0);
+-- payments is one table shared with 010 (its fee screens read it by name, and 010's additional writes
+-- a new row by position, so the columns stand in that order: 0 instrument id ... 29 collected on);
+-- sno is the row's own key, fav and copied are 008's.
+CREATE TABLE IF NOT EXISTS payments (
+  instrumentid varchar(40), enrollmentno varchar(25), receiptno varchar(100), mode varchar(15),
+  instrumentno varchar(30), insdated datetime, drawnfrom varchar(200), insamount decimal(12,2),
+  insdue decimal(12,2), instax decimal(12,2), clearingtype varchar(20), accountcat varchar(100),
+  accountname varchar(100), status varchar(30), gremark varchar(500), paymentsid varchar(40),
+  parentcode varchar(10), enteredby varchar(100), enteredon varchar(20), payfor varchar(200),
+  adminc decimal(12,2), programcode varchar(10), currentcode varchar(10), adminst decimal(12,2),
+  insertnow int, updatenow int, splitid varchar(20), replaced varchar(25), changedby varchar(60),
+  collectedon datetime);
+ALTER TABLE payments ADD COLUMN IF NOT EXISTS sno int AUTO_INCREMENT UNIQUE KEY,
+  ADD COLUMN IF NOT EXISTS fav varchar(200), ADD COLUMN IF NOT EXISTS copied int DEFAULT 0;
 CREATE TABLE IF NOT EXISTS wallet (id int AUTO_INCREMENT PRIMARY KEY, user varchar(25), who varchar(500), mode varchar(15),
   insno varchar(20), insdate varchar(10), drawn varchar(100), amt int, vtill varchar(10), usedfor varchar(100),
   centre varchar(10), acc varchar(50), splfee int, refno varchar(50) UNIQUE);
@@ -204,7 +214,8 @@ CREATE OR REPLACE PROCEDURE sp_insertpaymentsn(IN eno varchar(25), IN mode varch
   IN drawnfrom varchar(200), IN insamount bigint, IN insdue bigint, IN instax decimal(10,2), IN cat varchar(200), IN grem varchar(200),
   IN eby varchar(100), IN ccode varchar(10), IN enteron varchar(10), IN payid int, IN splitid int, IN fav varchar(200))
 BEGIN
-  INSERT INTO payments (eno, mode, insno, dated, drawnfrom, insamount, insdue, instax, cat, grem, eby, ccode, enteron, fav)
+  INSERT INTO payments (enrollmentno, mode, instrumentno, insdated, drawnfrom, insamount, insdue, instax, accountcat, gremark,
+    enteredby, currentcode, enteredon, fav)
     VALUES (eno, mode, insno, dated, drawnfrom, insamount, insdue, instax, cat, grem, eby, ccode, enteron, fav);
   SELECT 'Saved';
 END//
@@ -214,18 +225,19 @@ BEGIN
   SELECT 'Updated', n.slno, n.regno, n.amt FROM neft n WHERE n.slno = slno;
 END//
 -- A row back means failure (the caller stops); nothing back means done. The instrument ids are the
--- payments' own keys.
+-- payments' own keys (sno) after the centre.
 CREATE OR REPLACE PROCEDURE sp_generateinsidA(IN regno varchar(25))
-  SELECT p.insid FROM payments p WHERE p.eno = regno AND p.insid IS NULL//
+  UPDATE payments p SET p.instrumentid = CONCAT(IFNULL(p.currentcode, ''), '/AD/', p.sno)
+  WHERE p.enrollmentno = regno AND p.instrumentid IS NULL//
 CREATE OR REPLACE PROCEDURE sp_generatereceiptidA(IN regno varchar(25))
-  UPDATE payments p SET p.receiptid = CONCAT('R', p.insid) WHERE p.eno = regno AND p.receiptid IS NULL//
+  UPDATE payments p SET p.receiptno = CONCAT('R', p.sno) WHERE p.enrollmentno = regno AND p.receiptno IS NULL//
 CREATE OR REPLACE PROCEDURE sp_copypaymentsA(IN regno varchar(25))
 BEGIN
-  UPDATE payments p SET p.copied = 1 WHERE p.eno = regno;
+  UPDATE payments p SET p.copied = 1 WHERE p.enrollmentno = regno;
   SELECT CONCAT(ROW_COUNT(), ' payment(s) copied');
 END//
 CREATE OR REPLACE PROCEDURE sp_getinstrumentids(IN eno varchar(1000))
-  SELECT p.insid, p.receiptid, p.mode, p.insno, p.dated, p.insamount FROM payments p WHERE p.eno = eno//
+  SELECT p.instrumentid, p.receiptno, p.mode, p.instrumentno, p.insdated, p.insamount FROM payments p WHERE p.enrollmentno = eno//
 CREATE OR REPLACE PROCEDURE sp_insertwallet(IN user varchar(25), IN who varchar(500), IN mode varchar(15), IN insno varchar(20),
   IN insdate varchar(10), IN drawn varchar(100), IN amt int, IN vtill varchar(10), IN usedfor varchar(100), IN centre varchar(10),
   IN acc varchar(50), IN splfee int, IN refno varchar(50))

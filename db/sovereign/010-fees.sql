@@ -90,14 +90,8 @@ ALTER TABLE enrollments
   ADD COLUMN IF NOT EXISTS transdate varchar(20), ADD COLUMN IF NOT EXISTS cstudycentre varchar(10),
   ADD COLUMN IF NOT EXISTS inductionvenue varchar(100);
 
--- Payments as the fee screens read them (receipt number, amount, admin charges, account category).
-CREATE TABLE IF NOT EXISTS payments (insid int AUTO_INCREMENT PRIMARY KEY, eno varchar(25));
-ALTER TABLE payments
-  ADD COLUMN IF NOT EXISTS enrollmentno varchar(25), ADD COLUMN IF NOT EXISTS receiptno varchar(50),
-  ADD COLUMN IF NOT EXISTS insamount decimal(12,2), ADD COLUMN IF NOT EXISTS adminc decimal(12,2),
-  ADD COLUMN IF NOT EXISTS currentcode varchar(20), ADD COLUMN IF NOT EXISTS replaced varchar(25),
-  ADD COLUMN IF NOT EXISTS accountcat varchar(100), ADD COLUMN IF NOT EXISTS collectedon datetime,
-  ADD COLUMN IF NOT EXISTS insdated datetime, ADD COLUMN IF NOT EXISTS changedby varchar(60);
+-- Payments: one table shared with 008, defined in db/sovereign/008.sql in the column order that
+-- additional's insert by position needs.
 
 -- Fee plans per centre and programme, and the batches of a centre, programme and year.
 CREATE TABLE IF NOT EXISTS feedetails (feeplancode varchar(20), programcode varchar(10));
@@ -117,3 +111,175 @@ CREATE TABLE IF NOT EXISTS axisbank (
   courier varchar(60)
 );
 CREATE TABLE IF NOT EXISTS aapps (tregno varchar(25));
+
+-- Fee dues and collection (enrollment3). feedues holds an enrollment's dues; the screen copies them
+-- into feeduesN, defaultclub groups them into instalments in feeduesM (clubid, one per due date,
+-- category, favour, mode, tax and refundable; rstatus 1 the shown ones), saveduesM writes the grid
+-- back; insertpay stores each instrument, the bill then numbers the receipts (receiptschedule) and
+-- the instruments (insidschedule).
+CREATE TABLE IF NOT EXISTS feedues (eno varchar(25), scholtype varchar(500), feehead varchar(15), amt decimal(12,2),
+  st decimal(6,2), duedate varchar(20), mode varchar(15), feecategory varchar(100), scholper decimal(6,2),
+  favour varchar(200), refundable varchar(15), duestatus varchar(20));
+CREATE TABLE IF NOT EXISTS feeduesn (eno varchar(25), scholtype varchar(500), feehead varchar(15), amt decimal(12,2),
+  st decimal(6,2), duedate varchar(20), mode varchar(15), feecategory varchar(100), scholper decimal(6,2),
+  favour varchar(200), refundable varchar(15), duestatus varchar(20), clubid int, splitid varchar(20),
+  rstatus int DEFAULT 1);
+CREATE TABLE IF NOT EXISTS feeduesm (eno varchar(25), feecategory varchar(100), favour varchar(200), duedate varchar(20),
+  mode varchar(15), amt decimal(12,2), st decimal(6,2), refundable varchar(15), clubid int, splitid varchar(20),
+  rstatus int DEFAULT 1);
+CREATE TABLE IF NOT EXISTS insidschedule (centrecode varchar(10), accategory varchar(100), insdate varchar(20), insidseq int);
+CREATE TABLE IF NOT EXISTS receiptschedule (centrecode varchar(10), accategory varchar(100), fyend varchar(10), receiptseq int);
+CREATE TABLE IF NOT EXISTS backdates (enrollmentno varchar(25), enrollmentdate datetime, remark varchar(200), finalised datetime);
+CREATE TABLE IF NOT EXISTS pending_enrs (regno varchar(25), enrolmentno varchar(25), status1 int, resolvedon varchar(20));
+-- Ledger accounts: accname the favour of a due, accnicname its ledger, centres '*' or a list, acccat.
+CREATE TABLE IF NOT EXISTS accounts (accname varchar(200), accnicname varchar(100), centres varchar(400), acccat varchar(100));
+ALTER TABLE feedetails ADD COLUMN IF NOT EXISTS tobecollected varchar(20);
+ALTER TABLE enrollments ADD COLUMN IF NOT EXISTS exit1 int;
+CREATE TABLE IF NOT EXISTS paymentfor (heads varchar(100));
+
+-- Fee approval requests (feeapprove raises, feeapprove1 decides): read by position, 0 sno ...
+-- 7 raisedon, 10 approvalstatus (0 open, 1 approved, 2 denied); open while approvedon is null.
+CREATE TABLE IF NOT EXISTS fee_approval (sno int AUTO_INCREMENT PRIMARY KEY, eno varchar(25), centrecode varchar(10),
+  programcode varchar(10), feeplancode varchar(20), raiserremark varchar(500), raisedby varchar(60), raisedon datetime,
+  approvedby varchar(60), approverremark varchar(500), approvalstatus int DEFAULT 0, approvedon datetime);
+
+-- Enroll: the centres a selected result may join, their programmes and the fee waivers, from the
+-- scholarships the result holds (schols: regno, centre, programme, waiver head, valid till).
+CREATE TABLE IF NOT EXISTS resultscholarships (regno varchar(25), centre varchar(10), programcode varchar(10),
+  waiverhead varchar(100), validtill date);
+
+-- Service tax 2015: the difference of tax an enrollment owes (st15demand) and its collection
+-- (st15collections); companies hold the favour and category of a centre's collection.
+CREATE TABLE IF NOT EXISTS st15demand (eno varchar(25), cstudy varchar(10), candidatename varchar(100),
+  totins int, amount int, lastdate date, batch varchar(50));
+CREATE TABLE IF NOT EXISTS st15collections (sno int AUTO_INCREMENT PRIMARY KEY, eno varchar(25), study varchar(10),
+  mode varchar(10), insno varchar(15), insdated date, insbank varchar(150), insamt int, ccode varchar(10),
+  cat varchar(50), fav varchar(100), enteredby varchar(60), enteredon datetime);
+CREATE TABLE IF NOT EXISTS st15companies (centrecode varchar(10), cat varchar(50), fav varchar(100));
+
+DELIMITER //
+-- Groups the working dues (feeduesN) into instalments: one clubid per due date, category, favour,
+-- mode, tax and refundable; returns the enrollment's centre.
+CREATE OR REPLACE PROCEDURE defaultclub(IN eno varchar(25))
+BEGIN
+  DELETE FROM feeduesm WHERE feeduesm.eno = eno;
+  UPDATE feeduesn n JOIN (SELECT DISTINCT duedate, feecategory, favour, mode, st, refundable,
+      DENSE_RANK() OVER (ORDER BY duedate, feecategory, favour, mode, st, refundable) AS c
+      FROM feeduesn WHERE feeduesn.eno = eno) g
+    ON n.duedate <=> g.duedate AND n.feecategory <=> g.feecategory AND n.favour <=> g.favour AND n.mode <=> g.mode
+      AND n.st <=> g.st AND n.refundable <=> g.refundable
+    SET n.clubid = g.c, n.rstatus = 1 WHERE n.eno = eno;
+  INSERT INTO feeduesm (eno, feecategory, favour, duedate, mode, amt, st, refundable, clubid, splitid, rstatus)
+    SELECT n.eno, n.feecategory, n.favour, n.duedate, n.mode, SUM(n.amt), n.st, n.refundable, n.clubid, NULL, 1
+    FROM feeduesn n WHERE n.eno = eno GROUP BY n.eno, n.feecategory, n.favour, n.duedate, n.mode, n.st, n.refundable, n.clubid;
+  SELECT e.cstudycentre FROM enrollments e WHERE e.enrollmentno = eno LIMIT 1;
+END //
+-- The same for the rows added while the older ones are hidden (rstatus 0): their clubs follow
+-- the highest one.
+CREATE OR REPLACE PROCEDURE defaultclub1(IN eno varchar(25))
+BEGIN
+  DECLARE top int;
+  SELECT IFNULL(MAX(clubid), 0) INTO top FROM feeduesm WHERE feeduesm.eno = eno;
+  DELETE FROM feeduesm WHERE feeduesm.eno = eno AND rstatus = 1;
+  UPDATE feeduesn n JOIN (SELECT DISTINCT duedate, feecategory, favour, mode, st, refundable,
+      DENSE_RANK() OVER (ORDER BY duedate, feecategory, favour, mode, st, refundable) AS c
+      FROM feeduesn WHERE feeduesn.eno = eno AND IFNULL(rstatus, 1) = 1) g
+    ON n.duedate <=> g.duedate AND n.feecategory <=> g.feecategory AND n.favour <=> g.favour AND n.mode <=> g.mode
+      AND n.st <=> g.st AND n.refundable <=> g.refundable
+    SET n.clubid = top + g.c, n.rstatus = 1 WHERE n.eno = eno AND IFNULL(n.rstatus, 1) = 1;
+  INSERT INTO feeduesm (eno, feecategory, favour, duedate, mode, amt, st, refundable, clubid, splitid, rstatus)
+    SELECT n.eno, n.feecategory, n.favour, n.duedate, n.mode, SUM(n.amt), n.st, n.refundable, n.clubid, NULL, 1
+    FROM feeduesn n WHERE n.eno = eno AND n.rstatus = 1
+    GROUP BY n.eno, n.feecategory, n.favour, n.duedate, n.mode, n.st, n.refundable, n.clubid;
+  SELECT e.cstudycentre FROM enrollments e WHERE e.enrollmentno = eno LIMIT 1;
+END //
+CREATE OR REPLACE PROCEDURE saveduesM(IN eno varchar(25), IN clubid varchar(20), IN feecategory varchar(100),
+  IN favour varchar(200), IN duedate varchar(20), IN mode varchar(15), IN amt varchar(20), IN st varchar(10),
+  IN refundable varchar(15), IN splitid varchar(20))
+BEGIN
+  INSERT INTO feeduesm (eno, feecategory, favour, duedate, mode, amt, st, refundable, clubid, splitid, rstatus)
+    VALUES (eno, feecategory, favour, duedate, mode, amt, st, refundable, clubid, splitid, 1);
+  SELECT 0;
+END //
+-- One instrument of a collection; 0 back when saved. Several parameter names end in a space, as the
+-- caller (enrollment3's savehpay) sends them and SQL Server matches them.
+CREATE OR REPLACE PROCEDURE insertpay(IN `paymentsid ` varchar(40), IN `instrumentid ` varchar(40),
+  IN enrollmentno varchar(25), IN receiptno varchar(100), IN `mode ` varchar(15), IN instrumentno varchar(30),
+  IN insdated varchar(20), IN `drawnfrom ` varchar(200), IN `insamount ` varchar(20), IN insdue varchar(20),
+  IN instax varchar(20), IN clearingtype varchar(20), IN `accountcat ` varchar(100), IN accountname varchar(100),
+  IN status varchar(30), IN gremark varchar(500), IN `enteredby ` varchar(100), IN `parentcode ` varchar(10),
+  IN `currentcode ` varchar(10), IN enteredon varchar(20), IN adminc varchar(20), IN `adminst ` varchar(20),
+  IN `collectedon ` varchar(20), IN `insertnow ` varchar(5), IN updatenow varchar(5), IN `splitid ` varchar(20))
+BEGIN
+  INSERT INTO payments (instrumentid, enrollmentno, receiptno, mode, instrumentno, insdated, drawnfrom, insamount, insdue,
+      instax, clearingtype, accountcat, accountname, status, gremark, paymentsid, parentcode, enteredby, enteredon, adminc,
+      currentcode, adminst, insertnow, updatenow, splitid, collectedon)
+    VALUES (`instrumentid `, enrollmentno, receiptno, `mode `, instrumentno, insdated, `drawnfrom `, `insamount `, insdue,
+      instax, clearingtype, `accountcat `, accountname, status, gremark, `paymentsid `, `parentcode `, `enteredby `,
+      enteredon, adminc, `currentcode `, `adminst `, `insertnow `, updatenow, `splitid `, IFNULL(`collectedon `, NOW()));
+  SELECT 0;
+END //
+-- Numbers the enrollment's instruments that have no payment id yet (eno:n, after the highest).
+CREATE OR REPLACE PROCEDURE sp_updatepaymentsid(IN eno varchar(25))
+BEGIN
+  SET @n = (SELECT IFNULL(MAX(CAST(SUBSTRING_INDEX(p.paymentsid, ':', -1) AS int)) + 1, 0) FROM payments p
+            WHERE p.enrollmentno = eno AND IFNULL(p.paymentsid, '') <> '');
+  UPDATE payments p SET p.paymentsid = CONCAT(eno, ':', (@n := @n + 1) - 1)
+    WHERE p.enrollmentno = eno AND IFNULL(p.paymentsid, '') = '' ORDER BY p.sno;
+END //
+
+CREATE OR REPLACE PROCEDURE feeapprovalreq(IN eno varchar(25), IN centrecode varchar(10), IN programcode varchar(10),
+  IN feeplancode varchar(20), IN raiserremark varchar(500), IN raisedby varchar(60))
+  INSERT INTO fee_approval (eno, centrecode, programcode, feeplancode, raiserremark, raisedby, raisedon)
+    VALUES (eno, centrecode, programcode, feeplancode, raiserremark, raisedby, NOW()) //
+CREATE OR REPLACE PROCEDURE feeapprovalupdt(IN sno varchar(20), IN status varchar(5), IN appby varchar(60),
+  IN appremark varchar(500))
+  UPDATE fee_approval f SET f.approvalstatus = status, f.approvedby = appby, f.approverremark = appremark,
+    f.approvedon = NOW() WHERE f.sno = sno //
+
+-- Enroll: centres (code, "code name") of the result's scholarships valid till the date, the
+-- centre's programmes ("code name"), and the waivers of the programme.
+CREATE OR REPLACE PROCEDURE sp_getscholcentre(IN regno varchar(50), IN dcentre varchar(10), IN validtill varchar(10))
+  SELECT DISTINCT s.centre, CONCAT(s.centre, ' ', IFNULL(c.shortname, '')) FROM resultscholarships s
+  LEFT JOIN studycentres c ON c.studycentrecode = s.centre
+  WHERE s.regno = regno AND s.validtill = validtill ORDER BY s.centre //
+CREATE OR REPLACE PROCEDURE sp_getprograms(IN regno varchar(50), IN validtill varchar(10), IN centre varchar(10))
+  SELECT DISTINCT CONCAT(s.programcode, ' ', IFNULL(p.programname, '')) FROM resultscholarships s
+  LEFT JOIN programs p ON p.programcode = s.programcode
+  WHERE s.regno = regno AND s.validtill = validtill AND s.centre = centre //
+CREATE OR REPLACE PROCEDURE sp_getwaiverheads(IN regno varchar(50), IN validtill varchar(10), IN centre varchar(10),
+  IN program varchar(10))
+  SELECT s.waiverhead FROM resultscholarships s
+  WHERE s.regno = regno AND s.validtill = validtill AND s.centre = centre AND s.programcode = program //
+
+-- Service tax 2015 (st15collection: str15_1, str15_2, str15_each).
+CREATE OR REPLACE PROCEDURE st2015_getfull(IN eno varchar(25))
+  SELECT d.eno, d.cstudy, d.candidatename, d.totins,
+    d.amount - IFNULL((SELECT SUM(c.insamt) FROM st15collections c WHERE c.eno = d.eno), 0)
+  FROM st15demand d WHERE d.eno = eno //
+CREATE OR REPLACE PROCEDURE st2015_getcompany(IN eno varchar(25))
+  SELECT d.cstudy, c.cat, c.fav FROM st15demand d JOIN st15companies c ON c.centrecode = d.cstudy WHERE d.eno = eno //
+CREATE OR REPLACE PROCEDURE st2015_getbank(IN cat varchar(25))
+  SELECT DISTINCT b.bankname FROM banks b ORDER BY b.bankname //
+CREATE OR REPLACE PROCEDURE st2015_checkdate(IN eno varchar(25))
+  SELECT d.lastdate FROM st15demand d WHERE d.eno = eno AND d.lastdate IS NOT NULL //
+CREATE OR REPLACE PROCEDURE st2015_insertfull(IN eno varchar(25), IN study varchar(5), IN mode varchar(10),
+  IN insno varchar(15), IN insdated varchar(10), IN insbank varchar(150), IN insamt int, IN ccode varchar(10),
+  IN cat varchar(50), IN fav varchar(100), IN user varchar(50))
+BEGIN
+  INSERT INTO st15collections (eno, study, mode, insno, insdated, insbank, insamt, ccode, cat, fav, enteredby, enteredon)
+    VALUES (eno, study, mode, insno, insdated, insbank, insamt, ccode, cat, fav, user, NOW());
+  SELECT LAST_INSERT_ID();
+END //
+-- The instruments an enrollment has paid with (str15_each lists them; its acknowledgement reads them).
+CREATE OR REPLACE PROCEDURE sp_getpayreport(IN eno varchar(25))
+  SELECT p.instrumentid, p.mode, p.instrumentno, p.insdated, p.drawnfrom, p.insamount, p.insdue, p.instax,
+    p.accountcat, p.receiptno FROM payments p WHERE p.enrollmentno = eno ORDER BY p.insdated //
+-- Old instruments and the service tax collections of an enrollment (the acknowledgements' tables).
+CREATE OR REPLACE PROCEDURE st2015_getoldpay1(IN eno varchar(25))
+  SELECT p.instrumentid, p.mode, p.instrumentno, DATE_FORMAT(p.insdated, '%d-%m-%Y'), p.drawnfrom, p.insamount, p.instax
+  FROM payments p WHERE p.enrollmentno = eno ORDER BY p.insdated //
+CREATE OR REPLACE PROCEDURE st2015_getoldpay2(IN eno varchar(25))
+  SELECT c.sno, c.mode, c.insno, DATE_FORMAT(c.insdated, '%d-%m-%Y'), c.insbank, c.insamt, c.fav
+  FROM st15collections c WHERE c.eno = eno ORDER BY c.sno //
+DELIMITER ;

@@ -55,9 +55,12 @@ CREATE TABLE IF NOT EXISTS calendaractivity (
   sno int NOT NULL AUTO_INCREMENT PRIMARY KEY, BatchCode varchar(50), Activity varchar(200), StartDate date,
   EndDate date, centcode varchar(20), remarks varchar(200)
 );
+-- StaffWHLeave: columns in the order StaffWkOffEntry's grid and ttblack read them (5 IsFulDay, 10 the key);
+-- WkStartOn is the week's Monday as the screen writes it (dd-MMM-yyyy).
 CREATE TABLE IF NOT EXISTS StaffWHLeave (
-  Dates date, EmpID varchar(50), OffType varchar(50), IsFulDay varchar(5), WkStartOn date, CentCode varchar(20),
-  Category varchar(50)
+  Dates date, EmpID varchar(50), OffType varchar(50), TimeF varchar(10), TimeT varchar(10), IsFulDay varchar(5),
+  Reason varchar(200), WkStartOn varchar(20), CentCode varchar(20), Category varchar(50),
+  SNo int NOT NULL AUTO_INCREMENT PRIMARY KEY
 );
 CREATE TABLE IF NOT EXISTS InAndOut (
   Empcode varchar(50), Venue varchar(50), Dates date, TimeIn varchar(10), TimeOut varchar(10), Centcode varchar(20),

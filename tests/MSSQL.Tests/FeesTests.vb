@@ -108,4 +108,205 @@ Public Class FeesTests
                              Assert.Equal("1", s.regcount.Text)
                          End Sub)
     End Sub
+    Private Shared Function Scalar(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
+            Dim cmd As New SqlCommand(text, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub Invoke(ByVal target As Object, ByVal handler As String)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
+    End Sub
+
+    ' Fee Dues and Collection on an enrollment (Label6, as the enrollment screens hand it on): Button6
+    ' lays the dues out as instruments, Button7 collects: the payment row lands with its tax split
+    ' and receipt number.
+    <Fact>
+    Public Sub FeeDueIsCollectedIntoAPaymentRowWithItsReceipt()
+        Const Eno = "16F0011160001"
+        For Each t In {"feedues", "feeduesn", "feeduesm"}
+            Sql("delete from " & t & " where eno=@p0", Eno)
+        Next
+        Sql("delete from payments where enrollmentno=@p0", Eno)
+        Sql("delete from accounts where accname='SOLRENOR Limited'")
+        Sql("insert into accounts (accname, accnicname, centres) values ('SOLRENOR Limited', 'SOLLTD', '*')")
+        Sql("delete from banks where bankname='BANK 16'")
+        Sql("insert into banks (bankname) values ('BANK 16')")
+        Sql("insert into feedues (eno, scholtype, feehead, amt, st, duedate, mode, feecategory, favour, refundable) values (@p0, 'Course', 'TF', 1000, 18, @p1, 'DD', 'Course Fee', 'SOLRENOR Limited', '')", Eno, Today.ToString("yyyy-MM-dd"))
+        Dim boxes = LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             Dim s = MSSQL.My.MyProject.Forms.enrollment3
+                             s.Label6.Text = Eno
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeDuesAndCollection.PerformClick()
+                             Assert.Equal(1, s.dgdetails.RowCount)
+                             s.Button6.PerformClick()
+                             s.dgdetails1.Item(5, 0).Value = "1180"
+                             s.dgdetails1.Item(7, 0).Value = Today.ToString("yyyy-MM-dd")
+                             s.dgdetails1.Item(8, 0).Value = "123456"
+                             s.dgdetails1.Item(9, 0).Value = "BANK 16"
+                             s.Button7.PerformClick()
+                         End Sub)
+        Assert.Contains("Finalised.", boxes)
+        Dim pay = Scalar("sovereign", "select concat(insamount, '|', insdue, '|', instax, '|', accountname, '|', receiptno, '|', paymentsid) from payments where enrollmentno=@p0", Eno)
+        Assert.Matches("^1180\.00\|1000\.00\|180\.00\|SOLLTD\|11/Course/\d{4}/B\d{4}\|16F0011160001:0$", CStr(pay))
+    End Sub
+
+    ' Additional payment, Save and Print: the extra due and its payment row (the payments columns
+    ' by position, as 008 shares the table).
+    <Fact>
+    Public Sub AdditionalPaymentSavesItsDueAndPaymentRow()
+        Const Eno = "16A0111600001"
+        Sql("delete from feedues where eno=@p0", Eno)
+        Sql("delete from payments where enrollmentno=@p0", Eno)
+        Sql("delete from enrollments where enrollmentno=@p0", Eno)
+        Sql("delete from eexportqq where enrollmentno=@p0", Eno)
+        Sql("insert into enrollments (enrollmentno) values (@p0)", Eno)
+        Sql("insert into eexportqq (enrollmentno, programcode, cstudycentre, candidatename) values (@p0, 'JE16', '16', 'MEERA')", Eno)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAdditionalPayment.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.additional
+                             s.teno.Text = Eno
+                             Assert.Equal("MEERA", s.tcname.Text)
+                             s.pfor.Text = "Late fee"
+                             s.acccat.Text = "Course Fee"
+                             s.insmode.Text = "DD"
+                             s.insno.Text = "654321"
+                             s.stt.Text = "18"
+                             s.insamt.Text = "1180"
+                             s.Button3.PerformClick()
+                         End Sub)
+        Assert.Equal("1000.00", CStr(Scalar("sovereign", "select amt from feedues where eno=@p0 and scholtype='Additional -Late fee'", Eno)))
+        Assert.Equal("654321|1180.00|180.00|JE16|16|-Late fee", CStr(Scalar("sovereign", "select concat(instrumentno, '|', insamount, '|', instax, '|', programcode, '|', currentcode, '|', payfor) from payments where enrollmentno=@p0", Eno)))
+    End Sub
+
+    ' ST Collection: the enrollment's service tax difference (str15_1) collected in one (str15_2).
+    <Fact>
+    Public Sub ServiceTaxDifferenceIsCollectedInOne()
+        Const Eno = "16S0011160001"
+        Sql("delete from st15demand where eno=@p0", Eno)
+        Sql("delete from st15collections where eno=@p0", Eno)
+        Sql("delete from st15companies where centrecode='16'")
+        Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount, lastdate) values (@p0, '16', 'KIRAN', 3, 450, @p1)", Eno, Today.AddDays(30))
+        Sql("insert into st15companies values ('16', 'Course Fee', 'SOLRENOR Limited')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.st15collection
+                             s.steno.Text = Eno
+                             s.Button1.PerformClick()
+                             Dim one = CType(s.SplitContainer1.Panel1.Controls(0), MSSQL.str15_1)
+                             Assert.Equal("450", one.tamt.Text)
+                             one.Button2.PerformClick()
+                             Dim two = CType(s.SplitContainer1.Panel2.Controls(0), MSSQL.str15_2)
+                             Assert.Equal("SOLRENOR Limited", two.tacc.Text)
+                             two.cmbbank.Text = "BANK 16"
+                             two.cmbmode.Text = "CDC"
+                             two.tinsno.Text = "777777"
+                             two.tdated.Text = Today.ToString("yyyy-MM-dd")
+                             two.tamt.Text = "450"
+                             two.Button1.PerformClick()
+                         End Sub)
+        Assert.Equal("450|SOLRENOR Limited", CStr(Scalar("sovereign", "select concat(insamt, '|', fav) from st15collections where eno=@p0", Eno)))
+    End Sub
+
+    <Fact>
+    Public Sub NeftControlListsTheSuccessfulPaymentsOfTheCheckedAccount()
+        Scalar("agent", "delete from nefttransactions where acno like '16%'")
+        Scalar("agent", "delete from neftaccounts where acno like '16%'")
+        Scalar("agent", "insert into neftaccounts values ('16001', 'COLLECTION 16'), ('16002', 'OTHER 16')")
+        Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, paymentstatus) values ('16001', 'R1', 500, @p0, 'S'), ('16001', 'R2', 600, @p0, 'U'), ('16002', 'R3', 700, @p0, 'S')", Today)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentNeftControl.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.NEFTcontrol
+                             s.clac.SetItemChecked(s.clac.Items.IndexOf("16001 COLLECTION 16"), True)
+                             s.rbsuccess.Checked = True
+                             s.Button1.PerformClick()
+                             Dim rows = CType(s.dgschol1.DataSource, DataTable).Rows
+                             Assert.Equal(1, rows.Count)
+                             Assert.Equal("R1", rows(0)("regno"))
+                         End Sub)
+    End Sub
+
+    ' Cash MIS: an adjustment added for a centre (cashMIS1) shows among the adjustment entries.
+    <Fact>
+    Public Sub CashMisListsTheAdjustmentAddedForTheCentre()
+        Scalar("solrenor_com", "delete from axisbcash where mappedcentrecode='16'")
+        Sql("delete from studycentres where studycentrecode='16'")
+        Sql("insert into studycentres (studycentrecode, shortname) values ('16', 'T16')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsCashMis.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.CashMIS
+                             Dim i = s.clstudy.Items.IndexOf("16:T16")
+                             s.clstudy.SetItemChecked(i, True)
+                             s.clstudy.SelectedIndex = i
+                             GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.LinkLabel3, {New LinkLabelLinkClickedEventArgs(s.LinkLabel3.Links(0))})
+                             Dim a = MSSQL.My.MyProject.Forms.cashMIS1
+                             a.Ccode.Text = "SOLRENOR"
+                             a.tdate.Text = Today.ToString("ddMMyyyy")
+                             a.tamount.Text = "250"
+                             a.trem.Text = "short deposit"
+                             a.Button1.PerformClick()
+                             s.RadioButton1.Checked = True
+                             s.Button10.PerformClick()
+                             Dim rows = CType(s.DataGridView1.DataSource, DataTable).Rows
+                             Assert.Equal(1, rows.Count)
+                             Assert.Equal("short deposit", rows(0)("Fremarks"))
+                         End Sub)
+    End Sub
+
+    ' Fee approval: a request raised (feeapprove) is approved in Fee Collection Approval (feeapprove1).
+    <Fact>
+    Public Sub FeeApprovalRequestIsRaisedAndApproved()
+        Sql("delete from fee_approval")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             Dim main = MSSQL.My.MyProject.Forms.Form1
+                             main.mnuEnrollmentFeeApprovalRequest.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.feeapprove
+                             r.Leno.Text = "16R0001" : r.Lprogram.Text = "JE16" : r.Lplan.Text = "FP1" : r.Luser.Text = main.regby.Text
+                             r.tremark.Text = "pays in two parts"
+                             r.Button1.PerformClick()
+                             main.mnuEnrollmentFeeCollectionApproval.PerformClick()
+                             Dim a = MSSQL.My.MyProject.Forms.feeapprove1
+                             a.Button6.PerformClick()
+                             Assert.Equal("16R0001", a.Leno.Text)
+                             a.RadioButton1.Checked = True
+                             a.tremark.Text = "approved"
+                             a.Button1.PerformClick()
+                         End Sub)
+        Assert.Equal("1|90001-ADMIN", CStr(Scalar("sovereign", "select concat(approvalstatus, '|', approvedby) from fee_approval where eno='16R0001'")))
+    End Sub
+
+    ' Enrollment screen: a validity date lists the centres of the result's scholarships, a centre its
+    ' programmes, a programme its waivers.
+    <Fact>
+    Public Sub EnrollmentScreenListsCentresProgrammesAndWaiversOfTheValidity()
+        Dim till = Today.AddDays(10)
+        Sql("delete from testresults where regno='16T0002'")
+        Sql("delete from resultscholarships where regno='16T0002'")
+        Sql("insert into testresults (regno, candidatename, validity1, validity2, validity3) values ('16T0002', 'DEV', @p0, '1900-01-01', '1900-01-01')", till)
+        Sql("insert into resultscholarships values ('16T0002', '16', 'JE16', 'Tuition 50%', @p0), ('16T0002', '17', 'JE16', 'Hostel', @p1)", till, till.AddDays(1))
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentEnrollmentScreen.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.Enroll
+                             s.trno.Text = "16T0002"
+                             s.Button4.PerformClick()
+                             s.rbvalid1.Checked = True
+                             Assert.Equal(1, s.clcentres.Items.Count)
+                             s.clcentres.SetItemChecked(0, True)
+                             Invoke(s, "clcentres_LostFocus")
+                             s.clprograms.SetItemChecked(0, True)
+                             Invoke(s, "clprograms_LostFocus")
+                             Assert.Equal("Tuition 50%", s.clwaivers.Items(0))
+                         End Sub)
+    End Sub
 End Class

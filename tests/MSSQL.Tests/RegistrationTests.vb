@@ -42,7 +42,7 @@ Public Class RegistrationTests
         Sql("sovereign", "delete from schedules where programcode='7001'")
         Sql("sovereign", "delete from registration where regno like '7001%'")
         Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7001', '701', @p0, 41, 500, 0)", td)
-        LoginTests.RunUi(Sub()
+        Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
                              Dim v = MSSQL.My.MyProject.Forms.Vital
@@ -56,6 +56,7 @@ Public Class RegistrationTests
                              v.Button1.PerformClick()
                          End Sub)
         Dim regno As String = "7001" & "11" & "701" & td.ToString("ddMMyy") & "0042"
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal("Asha Rao", Sql("sovereign", "select candidatename from registration where regno=@p0", regno))
         Assert.Equal(42, CInt(Sql("sovereign", "select sequence from schedules where programcode='7001'")))
         Assert.NotNull(Sql("sovereign", "select studid from studentid where studid=(select sid from registration where regno=@p0)", regno))
