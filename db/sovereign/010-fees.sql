@@ -201,22 +201,22 @@ BEGIN
     VALUES (eno, feecategory, favour, duedate, mode, amt, st, refundable, clubid, splitid, 1);
   SELECT 0;
 END //
--- One instrument of a collection; 0 back when saved. Several parameter names end in a space, as the
--- caller (enrollment3's savehpay) sends them and SQL Server matches them.
-CREATE OR REPLACE PROCEDURE insertpay(IN `paymentsid ` varchar(40), IN `instrumentid ` varchar(40),
-  IN enrollmentno varchar(25), IN receiptno varchar(100), IN `mode ` varchar(15), IN instrumentno varchar(30),
-  IN insdated varchar(20), IN `drawnfrom ` varchar(200), IN `insamount ` varchar(20), IN insdue varchar(20),
-  IN instax varchar(20), IN clearingtype varchar(20), IN `accountcat ` varchar(100), IN accountname varchar(100),
-  IN status varchar(30), IN gremark varchar(500), IN `enteredby ` varchar(100), IN `parentcode ` varchar(10),
-  IN `currentcode ` varchar(10), IN enteredon varchar(20), IN adminc varchar(20), IN `adminst ` varchar(20),
-  IN `collectedon ` varchar(20), IN `insertnow ` varchar(5), IN updatenow varchar(5), IN `splitid ` varchar(20))
+-- One instrument of a collection; 0 back when saved (savehpay sends some names with a trailing space,
+-- which the SQL Server stand-in drops as SQL Server does).
+CREATE OR REPLACE PROCEDURE insertpay(IN paymentsid varchar(40), IN instrumentid varchar(40),
+  IN enrollmentno varchar(25), IN receiptno varchar(100), IN mode varchar(15), IN instrumentno varchar(30),
+  IN insdated varchar(20), IN drawnfrom varchar(200), IN insamount varchar(20), IN insdue varchar(20),
+  IN instax varchar(20), IN clearingtype varchar(20), IN accountcat varchar(100), IN accountname varchar(100),
+  IN status varchar(30), IN gremark varchar(500), IN enteredby varchar(100), IN parentcode varchar(10),
+  IN currentcode varchar(10), IN enteredon varchar(20), IN adminc varchar(20), IN adminst varchar(20),
+  IN collectedon varchar(20), IN insertnow varchar(5), IN updatenow varchar(5), IN splitid varchar(20))
 BEGIN
   INSERT INTO payments (instrumentid, enrollmentno, receiptno, mode, instrumentno, insdated, drawnfrom, insamount, insdue,
       instax, clearingtype, accountcat, accountname, status, gremark, paymentsid, parentcode, enteredby, enteredon, adminc,
       currentcode, adminst, insertnow, updatenow, splitid, collectedon)
-    VALUES (`instrumentid `, enrollmentno, receiptno, `mode `, instrumentno, insdated, `drawnfrom `, `insamount `, insdue,
-      instax, clearingtype, `accountcat `, accountname, status, gremark, `paymentsid `, `parentcode `, `enteredby `,
-      enteredon, adminc, `currentcode `, `adminst `, `insertnow `, updatenow, `splitid `, IFNULL(`collectedon `, NOW()));
+    VALUES (instrumentid, enrollmentno, receiptno, mode, instrumentno, insdated, drawnfrom, insamount, insdue,
+      instax, clearingtype, accountcat, accountname, status, gremark, paymentsid, parentcode, enteredby,
+      enteredon, adminc, currentcode, adminst, insertnow, updatenow, splitid, IFNULL(collectedon, NOW()));
   SELECT 0;
 END //
 -- Numbers the enrollment's instruments that have no payment id yet (eno:n, after the highest).

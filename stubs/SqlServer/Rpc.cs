@@ -202,7 +202,7 @@ namespace SqlServerStandIn
             int pos = 0, retSlot = formal.FindIndex(f => f.name.Equals("RETURN_VALUE", StringComparison.OrdinalIgnoreCase));
             foreach (var a in args)
             {
-                int i = a.name == null ? pos++ : formal.FindIndex(f => f.name.Equals(a.name.TrimStart('@'), StringComparison.OrdinalIgnoreCase));
+                int i = a.name == null ? pos++ : formal.FindIndex(f => f.name.Equals(a.name.TrimStart('@').TrimEnd(), StringComparison.OrdinalIgnoreCase));
                 if (i < 0 || i >= formal.Count)
                 {
                     if (a.name == null) throw new SqlError(8144, "Procedure or function " + proc + " has too many arguments specified.");

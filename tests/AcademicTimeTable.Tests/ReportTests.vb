@@ -255,4 +255,116 @@ Public Class ReportTests
                              Assert.Equal({"E1", "E2"}, Column(Shown(r.CRViewer91), "ENo"))
                          End Sub)
     End Sub
+
+    <Fact>
+    Public Sub WeeklyOffsAreGeneratedOnEachStaffsDayOfTheWeek()
+        Run(Mod1.CN2, "Delete from StaffDetails where EmpID in ('W1','W2','W3')")
+        Run(Mod1.CN1, "Delete from StaffWHLeave where CentCode='SC02'")
+        Run(Mod1.CN2, "Insert into StaffDetails(EmpID,ECode,EName,CCentre,Cat,WeekOff,ContinueF) values" &
+            "('W1','EW1','Uma','SC02','FACULTY','MONDAY','Yes'),('W2','EW2','Ravi','SC02','ADMIN','WEDNESDAY','Yes'),('W3','EW3','Old','SC02','FACULTY','FRIDAY','No')")
+        LoginTests.RunUi(Sub()
+                             OpenMainfrm().WeeklyOffEntryToolStripMenuItem1.PerformClick()
+                             Dim f = Screens.StaffWkOffEntry
+                             f.cmbCC.Text = "SC02"
+                             f.cmbYr.Text = "2030"
+                             f.cmbMon.Text = "MARCH"
+                             Assert.Equal("04-Mar-2030", f.cmbDat.Items(0))
+                             f.cmbDat.Text = "04-Mar-2030"
+                             f.cmbSubmit.PerformClick()
+                             Assert.Equal(2, f.DataGrid1.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                             f.DataGrid1.Rows(0).Cells("Reason").Value = "Shift"
+                             f.DataGrid1.EndEdit()
+                             f.cmdUpdate.PerformClick()
+                         End Sub)
+        Assert.Equal(New Date(2030, 3, 4), CDate(Run(Mod1.CN1, "Select Dates from StaffWHLeave where EmpID='W1'")))
+        Assert.Equal(New Date(2030, 3, 6), CDate(Run(Mod1.CN1, "Select Dates from StaffWHLeave where EmpID='W2'")))
+        Assert.Equal("Shift", Run(Mod1.CN1, "Select Reason from StaffWHLeave where EmpID='W1'"))
+    End Sub
+
+    <Fact>
+    Public Sub FacultyMovementIsProcessedIntoInAndOutAndReported()
+        Classes()
+        Run(Mod1.CN2, "Delete from StaffDetails where EmpID='F1'")
+        Run(Mod1.CN2, "Insert into StaffDetails(EmpID,ECode,EName,CCentre) values('F1','EC1','Kala','SC01')")
+        Run(Mod1.CN1, "Delete from StaffDetailsView where EmpID='F1'")
+        Run(Mod1.CN1, "Insert into StaffDetailsView(EmpID,ECode,EName,CCentre) values('F1','EC1','Kala','SC01')")
+        Run(Mod1.CN1, "Delete from ClassStartLate where ClassID=9901")
+        Run(Mod1.CN1, "Insert into ClassStartLate(ClassID,ActualTS,ActualTE) values(9901,'09:10','10:05')")
+        LoginTests.RunUi(Sub()
+                             Dim main = OpenMainfrm()
+                             main.ProcessFacultyMovementToolStripMenuItem.PerformClick()
+                             Dim p = Screens.DatewiseClassData
+                             p.cmbCC.Text = "SC01"
+                             p.Calendar1.Value = New Date(2030, 1, 1)
+                             p.Calendar2.Value = New Date(2030, 1, 31)
+                             p.cmbSubmit.PerformClick()
+                             main.InAndOutViewToolStripMenuItem1.PerformClick()
+                             Dim v = Screens.InAndOutView
+                             v.cmbCC.Text = "SC01"
+                             v.Calendar1.Value = New Date(2030, 1, 1)
+                             v.Calendar2.Value = New Date(2030, 1, 31)
+                             v.cmbSubmit.PerformClick()
+                             Assert.Equal(2, v.DataGrid1.Rows.Cast(Of DataGridViewRow)().Count(Function(x) Not x.IsNewRow))
+                             main.StaffInAndOutReportToolStripMenuItem.PerformClick()
+                             Dim r = Screens.StaffIORep
+                             r.cmbCC.Text = "SC01"
+                             r.Calendar1.Value = New Date(2030, 1, 1)
+                             r.Calendar2.Value = New Date(2030, 1, 31)
+                             r.cmdProceed.PerformClick()
+                             Assert.Equal({"09:10"}, Column(Shown(r.CRViewer91), "TimeIn"))
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WebMeetingIsPublishedAndEdited()
+        Run(Mod1.CN1, "Delete from WebConTT where Class='XT'")
+        LoginTests.RunUi(Sub()
+                             Dim main = OpenMainfrm()
+                             main.PublishScheduleToolStripMenuItem.PerformClick()
+                             Dim p = Screens.ScheduleOLWMeet
+                             p.Calendar1.Value = New Date(2030, 5, 6)
+                             p.txtTS.Text = "10:30"
+                             p.txtClass.Text = "XT"
+                             p.txtDurHr.Text = "2"
+                             p.cmbMeetType.Text = "Web Meeting"
+                             p.txtDet.Text = "Physics doubts"
+                             p.cmdSubmit.PerformClick()
+                             main.EditToolStripMenuItem1.PerformClick()
+                             Dim ed = Screens.ScheduleOLWMeetEdit
+                             Dim row = ed.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Class").Value) = "XT")
+                             row.Cells("DurHr").Value = "3"
+                             ed.DataGrid1.EndEdit()
+                             ed.cmdUpdate.PerformClick()
+                         End Sub)
+        Assert.Equal("3", Run(Mod1.CN1, "Select DurHr from WebConTT where Class='XT' and SchedDat='2030-05-06'"))
+    End Sub
+
+    <Fact>
+    Public Sub StudentCircularWithAFileIsUploadedAndSaved()
+        Run(Mod1.CN1, "Delete from Circular where BatchCode='RB9'")
+        IO.Directory.CreateDirectory("circtest")
+        IO.File.WriteAllText("circtest/c9.pdf", "%PDF-1.4 circular")
+        Try
+            Dim mk = CType(Net.WebRequest.Create(Academic_TimeTable.My.Settings.CircularFtpServer & "/Circular_Files"), Net.FtpWebRequest)
+            mk.Method = Net.WebRequestMethods.Ftp.MakeDirectory
+            mk.GetResponse().Close()
+        Catch ex As Net.WebException
+        End Try
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().StudentCircularToolStripMenuItem1.PerformClick()
+                                         Dim f = Screens.StudentCircular
+                                         f.optY.PerformClick()
+                                         f.txtFile.Text = "circtest\c9.pdf"
+                                         f.cmdProceed.PerformClick()
+                                         f.txtCC.Text = "SC01"
+                                         f.txtBC.Text = "RB9"
+                                         f.cmbSubject.Text = "Holiday"
+                                         f.cmdSave.PerformClick()
+                                     End Sub)
+        Assert.Contains("Circular has successfully been sent to the students.", boxes)
+        Assert.EndsWith("/Circular/c9.pdf", CStr(Run(Mod1.CN1, "Select Circular from Circular where BatchCode='RB9'")))
+        Using w As New Net.WebClient()
+            Assert.Equal("%PDF-1.4 circular", w.DownloadString(Academic_TimeTable.My.Settings.CircularFtpServer & "/Circular_Files/c9.pdf"))
+        End Using
+    End Sub
 End Class
