@@ -3,6 +3,7 @@
 #   MariaDB (127.0.0.1:3307), holding one database per SQL Server database the code names;
 #   the schema (db/<database>/*.sql) and db/seed.sql are loaded when the data folder is new.
 set -u
+export LC_ALL=C
 here=$(cd "$(dirname "$0")" && pwd)
 data=${SERVICES_DATA:-$here/.services}
 mkdir -p "$data"

@@ -225,7 +225,7 @@ Partial Public Class ttblack
     End Sub
 
 
-    Private Sub dgbatch1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgbatch1.CellContentClick
+    Private Sub dgbatch1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgbatch1.CellContentClick, dgbatch2.CellContentClick, dgbatch3.CellContentClick
 
     End Sub
 

@@ -70,3 +70,9 @@ CREATE OR REPLACE VIEW batchcontrolsv AS SELECT studycentrecode AS `study centre
 
 -- Upload to Central: the tables offered, for sccode 1.
 CREATE TABLE IF NOT EXISTS localtocentral (tablename varchar(50), sccode int);
+INSERT INTO localtocentral (tablename, sccode)
+SELECT t, 1 FROM (SELECT 'Programs' t UNION ALL SELECT 'Studycentres' UNION ALL SELECT 'Subjects' UNION ALL SELECT 'Topics'
+  UNION ALL SELECT 'Phasenames' UNION ALL SELECT 'Phaseplancode' UNION ALL SELECT 'Batchlotdetail' UNION ALL SELECT 'Slot'
+  UNION ALL SELECT 'Slotlot' UNION ALL SELECT 'batchdetails' UNION ALL SELECT 'Venues' UNION ALL SELECT 'Staffdetails'
+  UNION ALL SELECT 'Facultybatchassociation' UNION ALL SELECT 'Activities' UNION ALL SELECT 'Batchcontrols') n
+WHERE NOT EXISTS (SELECT 1 FROM localtocentral);

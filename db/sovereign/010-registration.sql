@@ -7,6 +7,7 @@ CREATE TABLE IF NOT EXISTS registration (
   nationality varchar(50), candidatephone varchar(20), candidatemobile varchar(20), candidatemailid varchar(100),
   schoolname varchar(200), schooladdress varchar(200), schoolcity varchar(50), schoolstate varchar(50), schoolpin varchar(10),
   mailingaddress1 varchar(200), mailingaddress2 varchar(200), mailingcity varchar(50), mailingstate varchar(50), mailingpin varchar(10),
+  mailingcountry varchar(50),
   permanentaddress1 varchar(200), permanentaddress2 varchar(200), permanentcity varchar(50), permanentstate varchar(50), permanentpin varchar(10),
   localaddress1 varchar(200), localaddress2 varchar(200), localcity varchar(50), localstate varchar(50), localpin varchar(10),
   category varchar(50), hostel varchar(10), previous varchar(50), pregnos varchar(100), enrolled varchar(10), enrollnos varchar(100),

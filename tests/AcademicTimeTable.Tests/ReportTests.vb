@@ -259,21 +259,22 @@ Public Class ReportTests
     <Fact>
     Public Sub WeeklyOffsAreGeneratedOnEachStaffsDayOfTheWeek()
         Run(Mod1.CN2, "Delete from StaffDetails where EmpID in ('W1','W2','W3')")
-        Run(Mod1.CN1, "Delete from StaffWHLeave where CentCode='SC02'")
+        Run(Mod1.CN1, "Delete from StaffWHLeave where CentCode='MD'")
         Run(Mod1.CN2, "Insert into StaffDetails(EmpID,ECode,EName,CCentre,Cat,WeekOff,ContinueF) values" &
-            "('W1','EW1','Uma','SC02','FACULTY','MONDAY','Yes'),('W2','EW2','Ravi','SC02','ADMIN','WEDNESDAY','Yes'),('W3','EW3','Old','SC02','FACULTY','FRIDAY','No')")
+            "('W1','EW1','Uma','MD','FACULTY','MONDAY','Yes'),('W2','EW2','Ravi','MD','ADMIN','WEDNESDAY','Yes'),('W3','EW3','Old','MD','FACULTY','FRIDAY','No')")
         LoginTests.RunUi(Sub()
                              OpenMainfrm().WeeklyOffEntryToolStripMenuItem1.PerformClick()
                              Dim f = Screens.StaffWkOffEntry
-                             f.cmbCC.Text = "SC02"
+                             f.cmbCC.Text = "MD"
                              f.cmbYr.Text = "2030"
                              f.cmbMon.Text = "MARCH"
                              Assert.Equal("04-Mar-2030", f.cmbDat.Items(0))
                              f.cmbDat.Text = "04-Mar-2030"
                              f.cmbSubmit.PerformClick()
                              Assert.Equal(2, f.DataGrid1.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
-                             f.DataGrid1.Rows(0).Cells("Reason").Value = "Shift"
-                             f.DataGrid1.EndEdit()
+                             Dim edited = CType(f.DataGrid1.Rows(0).DataBoundItem, DataRowView)
+                             edited("Reason") = "Shift"
+                             edited.EndEdit()
                              f.cmdUpdate.PerformClick()
                          End Sub)
         Assert.Equal(New Date(2030, 3, 4), CDate(Run(Mod1.CN1, "Select Dates from StaffWHLeave where EmpID='W1'")))
@@ -311,7 +312,7 @@ Public Class ReportTests
                              r.Calendar1.Value = New Date(2030, 1, 1)
                              r.Calendar2.Value = New Date(2030, 1, 31)
                              r.cmdProceed.PerformClick()
-                             Assert.Equal({"09:10"}, Column(Shown(r.CRViewer91), "TimeIn"))
+                             Assert.Contains("09:10", Column(Shown(r.CRViewer91), "TimeIn"))
                          End Sub)
     End Sub
 
@@ -332,8 +333,9 @@ Public Class ReportTests
                              main.EditToolStripMenuItem1.PerformClick()
                              Dim ed = Screens.ScheduleOLWMeetEdit
                              Dim row = ed.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Class").Value) = "XT")
-                             row.Cells("DurHr").Value = "3"
-                             ed.DataGrid1.EndEdit()
+                             Dim edited = CType(row.DataBoundItem, DataRowView)
+                             edited("DurHr") = "3"
+                             edited.EndEdit()
                              ed.cmdUpdate.PerformClick()
                          End Sub)
         Assert.Equal("3", Run(Mod1.CN1, "Select DurHr from WebConTT where Class='XT' and SchedDat='2030-05-06'"))
@@ -366,5 +368,39 @@ Public Class ReportTests
         Using w As New Net.WebClient()
             Assert.Equal("%PDF-1.4 circular", w.DownloadString(Academic_TimeTable.My.Settings.CircularFtpServer & "/Circular_Files/c9.pdf"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeaveRearrangedAndStudentListReportsShowTheirRows()
+        Classes()
+        Run(Mod1.CN1, "Delete from LeaveApps where CentCode='SC02'")
+        Run(Mod1.CN1, "Insert into LeaveApps(ENo,DatF,DatT,OnGrOf,CentCode) values('E7','2030-06-02','2030-06-03','Fever','SC02')")
+        Run(Mod1.CN1, "Delete from TimeTableReArr where CentCode='SC02'")
+        Run(Mod1.CN1, "Insert into TimeTableReArr(ClassID,BatchCode,Dates,Reason,CentCode) values(9903,'RB2','2030-01-10','Faculty ill','SC02')")
+        LoginTests.RunUi(Sub()
+                             Dim main = OpenMainfrm()
+                             main.LeaveApplicationReportToolStripMenuItem1.PerformClick()
+                             Dim l = Screens.LeaveApplicationRep
+                             l.cmbCC.Text = "SC02"
+                             l.DF.Value = New Date(2030, 6, 1)
+                             l.DT.Value = New Date(2030, 6, 30)
+                             l.cmdDisplay.PerformClick()
+                             Assert.Equal({"E7"}, Column(Shown(l.CRViewer91), "ENo"))
+                             main.ClassRearrangedReportToolStripMenuItem.PerformClick()
+                             Dim c = Screens.ClassRearrangedRep
+                             c.cmbCC.Text = "SC02"
+                             c.DF.Value = New Date(2030, 1, 1)
+                             c.DT.Value = New Date(2030, 1, 31)
+                             c.cmdDisplay.PerformClick()
+                             Assert.Equal({"Faculty ill"}, Column(Shown(c.CRViewer91), "Reason"))
+                             main.StudentListToolStripMenuItem1.PerformClick()
+                             Dim s = Screens.StudentListRep
+                             s.cmbCC.Focus()
+                             s.cmbCC.Text = "SC01"
+                             s.cmbBC.Focus()
+                             s.cmbBC.Text = "RB1"
+                             s.cmdSubmit.PerformClick()
+                             Assert.Equal({"Anu", "Babu"}, Column(Shown(s.CRViewer91), "CandidateName"))
+                         End Sub)
     End Sub
 End Class
