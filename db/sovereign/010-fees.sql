@@ -283,3 +283,7 @@ CREATE OR REPLACE PROCEDURE st2015_getoldpay2(IN eno varchar(25))
   SELECT c.sno, c.mode, c.insno, DATE_FORMAT(c.insdated, '%d-%m-%Y'), c.insbank, c.insamt, c.fav
   FROM st15collections c WHERE c.eno = eno ORDER BY c.sno //
 DELIMITER ;
+
+-- Deposit slips: the sequence of the slip each instrument was deposited with (EditTxn matches the
+-- bank's transactions to payments through it).
+CREATE TABLE IF NOT EXISTS dbsdepositslip (instrumentid varchar(40), dbssequence varchar(20));
