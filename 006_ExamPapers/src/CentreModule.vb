@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Whether a screen may work on a centre: 1 when code is one of the logged-in user's centres
-''' (Mainfrm.txtCC: a comma list, "*" for all); otherwise a message and 0.
+''' (Mainfrm.txtCC: a comma list, "*" for all); otherwise 0 (the callers then do nothing).
 ''' </summary>
 Module CentreModule
     Public Function CentreChecking(ByVal code As String) As Integer
@@ -8,7 +8,6 @@ Module CentreModule
         For Each cc As String In Split(Mainfrm.txtCC.Text, ",")
             If String.Compare(Trim(cc), Trim(code), True) = 0 Then Return 1
         Next
-        MsgBox("Sorry, you are not authorised for the centre " & code & ".")
         Return 0
     End Function
 End Module

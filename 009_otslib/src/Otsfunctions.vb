@@ -455,7 +455,7 @@ Public Class Otsfunctions
 
     Private Sub ftpmove(fname, regno)
 
-        Dim ftpRequest As FtpWebRequest = WebRequest.Create("ftp://192.168.182.11/Halltickets/" & regno & ".pdf")
+        Dim ftpRequest As FtpWebRequest = WebRequest.Create(My.Settings.HallticketFtp & regno & ".pdf")
         ftpRequest.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
         ftpRequest.Method = System.Net.WebRequestMethods.Ftp.UploadFile
         Dim bytes() As Byte = File.ReadAllBytes(fname)

@@ -23,6 +23,8 @@ Partial Public Class Vital
     Friend WithEvents cmode As System.Windows.Forms.ComboBox
     Friend WithEvents cbank As System.Windows.Forms.ComboBox
     Friend WithEvents tform As System.Windows.Forms.TextBox
+    Friend WithEvents i3 As System.Windows.Forms.TextBox
+    Friend WithEvents i4 As System.Windows.Forms.TextBox
 
     ' What club joins from the digit boxes and check works out, for saver.
     Public sc, cl, cmob, spin, cpin, acname, insno, reason As String
@@ -46,18 +48,20 @@ Partial Public Class Vital
 
     ''' <summary>
     ''' Joins the digit boxes: programme (p1-p4), class (c1-c2), study centre (s1-s2), school PIN
-    ''' (sp1-sp6); the school is the one schooladd or the zone boxes name. A missing programme or
-    ''' candidate name sets ecode.
+    ''' (sp1-sp6), the instrument's number (n1-n6) and date (i1-i8, ddMMyyyy); the school is the one
+    ''' schooladd or the zone boxes name. A missing programme or candidate name sets ecode.
     ''' </summary>
     Private Sub club()
         pc = p1.Text & p2.Text & p3.Text & p4.Text
         cl = c1.Text & c2.Text
         sc = s1.Text & s2.Text
         spin = sp1.Text & sp2.Text & sp3.Text & sp4.Text & sp5.Text & sp6.Text
-        cmob = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text & i1.Text & i2.Text & i5.Text & i6.Text
+        cmob = ""
         cpin = ""
         schid = Val(szonecode.Text)
-        insno = ""
+        insno = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text
+        Dim idate As String = i1.Text & i2.Text & i3.Text & i4.Text & i5.Text & i6.Text & i7.Text & i8.Text
+        If idate.Length = 8 Then insdt = Date.ParseExact(idate, "ddMMyyyy", System.Globalization.CultureInfo.CurrentCulture)
         acname = ""
         reason = ""
         If Trim(pc).Length <> 4 Or Trim(cname.Text) = "" Then
@@ -100,5 +104,17 @@ Partial Public Class Vital
         saved = True
         saver()
         If Not saved Then ecode = True
+    End Sub
+    ''' <summary>A filled digit box hands the focus on to the next box of its number.</summary>
+    Private Sub digit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles i1.TextChanged, i2.TextChanged, i5.TextChanged, i6.TextChanged, i7.TextChanged, i8.TextChanged, n1.TextChanged, n2.TextChanged, n3.TextChanged, n4.TextChanged, n5.TextChanged, n6.TextChanged, sp1.TextChanged, sp2.TextChanged, sp3.TextChanged, sp4.TextChanged, sp5.TextChanged, sp6.TextChanged
+        NextDigit(sender)
+    End Sub
+
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+        Me.Close()
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        printhallticket1("Normal", regno, sender, ev)
     End Sub
 End Class

@@ -276,6 +276,12 @@ Partial Class Vital
         Me.tform = New System.Windows.Forms.TextBox()
         Me.tform.Name = "tform"
         view.Controls.Add(Me.tform)
+        Me.i3 = New System.Windows.Forms.TextBox()
+        Me.i3.Name = "i3"
+        view.Controls.Add(Me.i3)
+        Me.i4 = New System.Windows.Forms.TextBox()
+        Me.i4.Name = "i4"
+        view.Controls.Add(Me.i4)
         Me.Controls.Add(view)
         Me.Text = "Vital"
     End Sub

@@ -345,23 +345,23 @@ Partial Public Class editregnew
     End Sub
 
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         TabControl1.SelectedTab = TabPage7
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         TabControl1.SelectedTab = TabPage8
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         TabControl1.SelectedTab = TabPage9
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         TabControl1.SelectedTab = TabPage3
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         TabControl1.SelectedTab = TabPage5
     End Sub
 
@@ -369,7 +369,7 @@ Partial Public Class editregnew
 
     End Sub
 
-    Private Sub TabPage3_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TabPage3_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage3.Enter
         Dim pre1, pre2 As String
         Dim pre, suf, suf1, test
 

@@ -75,7 +75,7 @@ Partial Public Class regedit
             TabControl1.SelectedTab = TabPage4
         End If
     End Sub
-    Private Sub save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save.Click
         Dim con As SqlConnection
         Dim com As SqlCommand
         Dim trans As SqlTransaction
@@ -200,7 +200,7 @@ Lock1:
             save.Enabled = True
         End If
     End Sub
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim Input As Object
         Dim Input1 As Object
         TabControl1.SelectedTab = TabPage6
@@ -217,7 +217,7 @@ Lock1:
             End If
         End If
     End Sub
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Dim Input As Object
         Dim Input1 As Object
         TabControl1.SelectedTab = TabPage3
@@ -232,20 +232,20 @@ Lock1:
             End If
         End If
     End Sub
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         TabControl1.SelectedTab = TabPage7
 
     End Sub
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         TabControl1.SelectedTab = TabPage8
     End Sub
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         TabControl1.SelectedTab = TabPage9
     End Sub
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         TabControl1.SelectedTab = TabPage3
     End Sub
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         TabControl1.SelectedTab = TabPage5
     End Sub
 
@@ -357,7 +357,7 @@ Lock1:
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Click
         ' The preview is shown only when exactly one registration row with this number exists. If
         ' the preview is already visible, only the zoom changes.
         tempsql("Select * from registration where regno='" & Replace(Trim(txtRENO.Text), "'", "''") & "'", "Check")

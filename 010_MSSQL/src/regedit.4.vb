@@ -9,7 +9,7 @@ Partial Public Class regedit
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         editb = 1
         ' Printing and SMS go ahead only when exactly one row holds this registration number.
         tempsql("Select * from registration where regno='" & Replace(Trim(txtRENO.Text), "'", "''") & "'", "Check")

@@ -262,4 +262,19 @@ Partial Public Class regedit
             eappssaved = False
         End Try
     End Sub
+
+    ''' <summary>Next / Back: the wizard's next or previous tab.</summary>
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        If TabControl1.SelectedIndex < TabControl1.TabCount - 1 Then TabControl1.SelectedIndex += 1
+    End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        If TabControl1.SelectedIndex > 0 Then TabControl1.SelectedIndex -= 1
+    End Sub
+
+    ''' <summary>Reset All: clears every entry and starts again at the first tab.</summary>
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
+        ClearAll(Me)
+        TabControl1.SelectedIndex = 0
+    End Sub
 End Class

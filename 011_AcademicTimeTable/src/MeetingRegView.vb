@@ -257,7 +257,7 @@ Public Class MeetingRegView
                 Next
                 ' Every export writes to the same path, whether it is the confirmed export or the
                 ' All export.
-                filename = "c:\WebConference.xls"
+                filename = My.Settings.WebConferenceFile
                 .ActiveCell.Worksheet.SaveAs(filename)
                 ProgressBar1.Visible = False
                 ' Excel is made visible only after the save, and the instance is left open for the
@@ -368,7 +368,7 @@ Public Class MeetingRegView
                     Next
                     cnt1 = cnt1 + 1
                 Next
-                filename = "c:\WebConference.xls"
+                filename = My.Settings.WebConferenceFile
                 .ActiveCell.Worksheet.SaveAs(filename)
                 ProgressBar1.Visible = False
                 .Visible = True

@@ -2,16 +2,6 @@
 ' commit holds (none stands under another name): a window with its caption and only the members
 ' that callers use. They have no job to run.
 
-Public Class Ttwizard1
-    Inherits System.Windows.Forms.Form
-    ''' <summary>The batches chosen for the time table, as an SQL condition such as [BatchCode] in ('B1','B2').</summary>
-    Public sbatch As String = ""
-
-    Public Sub New()
-        Me.Text = "Time Table Creation"
-    End Sub
-End Class
-
 Public Class wizard1
     Inherits System.Windows.Forms.Form
 

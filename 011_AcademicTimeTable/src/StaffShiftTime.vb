@@ -80,8 +80,8 @@ Public Class StaffShiftTime
 
             Next
 
-            filename = "D:\StaffIO.xls"
-            ' The file is saved to this fixed path before Excel is made visible.
+            filename = My.Settings.StaffIOFile
+            ' The file is saved to the path of the StaffIOFile setting before Excel is made visible.
             .ActiveCell.Worksheet.SaveAs(filename)
 
             ProgressBar1.Visible = False

@@ -287,3 +287,48 @@ DELIMITER ;
 -- Deposit slips: the sequence of the slip each instrument was deposited with (EditTxn matches the
 -- bank's transactions to payments through it).
 CREATE TABLE IF NOT EXISTS dbsdepositslip (instrumentid varchar(40), dbssequence varchar(20));
+
+-- Service Tax Revision 2015 circulars (str15_demand): the companies (code, name, address, logo) a
+-- centre collects for (studycentres.companycode), and the lookups of the circular.
+CREATE TABLE IF NOT EXISTS companies (companycode varchar(10), companyname varchar(200), address varchar(500),
+  logo longblob);
+ALTER TABLE studycentres ADD COLUMN IF NOT EXISTS companycode varchar(10);
+
+DELIMITER //
+-- The centres ("code-name") with service tax demands that the user (empcode) may see.
+CREATE OR REPLACE PROCEDURE st2015_getstudy(IN user varchar(50))
+  SELECT DISTINCT CONCAT(d.cstudy, '-', IFNULL(c.shortname, '')) FROM st15demand d
+  LEFT JOIN studycentres c ON c.studycentrecode = d.cstudy
+  WHERE EXISTS (SELECT 1 FROM passpass p WHERE p.empcode = user AND p.active = 1
+    AND (p.centres = '*' OR INSTR(p.centres, d.cstudy) > 0))
+  ORDER BY 1 //
+-- The batches of the centres given ("16,17,") and the enrollments of the batches given ("B1,B2,").
+CREATE OR REPLACE PROCEDURE st2015_getbatch(IN study varchar(2000))
+  SELECT DISTINCT d.batch FROM st15demand d WHERE FIND_IN_SET(d.cstudy, study) > 0 ORDER BY d.batch //
+CREATE OR REPLACE PROCEDURE st2015_getstud(IN batch varchar(5000))
+  SELECT d.eno FROM st15demand d WHERE FIND_IN_SET(d.batch, batch) > 0 ORDER BY d.eno //
+-- A centre's name and the company it collects for.
+CREATE OR REPLACE PROCEDURE sp_getstudy(IN sc varchar(20))
+  SELECT IFNULL(c.shortname, ''), IFNULL(c.companycode, '') FROM studycentres c WHERE c.studycentrecode = sc //
+-- A company's name and address (the circular's footer); its address alone (the acknowledgement's).
+CREATE OR REPLACE PROCEDURE sp_getcompanyaddress1(IN ccode varchar(20))
+  SELECT c.companyname, c.address FROM companies c WHERE c.companycode = ccode //
+CREATE OR REPLACE PROCEDURE sp_getcompanyaddress(IN ccode varchar(20))
+  SELECT c.address FROM companies c WHERE c.companycode = ccode //
+-- An enrollment as the circular and acknowledgements read it: 0 name, 1 father, 2 father's mobile,
+-- 3 mobile, 4 fee plan, 5 study centre, 6 programme, 7 studying batch.
+CREATE OR REPLACE PROCEDURE sp_checkenr9e(IN regno varchar(25))
+  SELECT e.candidatename, e.fathername, e.fathermobile, e.candidatemobile, e.feeplancode, e.cstudycentre,
+    e.programcode, e.studybatch
+  FROM eexportqq e WHERE e.enrollmentno = regno LIMIT 1 //
+-- The payee of the enrollment's service tax (its centre's company favour).
+CREATE OR REPLACE PROCEDURE st2015_getoldpay4(IN eno varchar(25))
+  SELECT c.fav FROM st15demand d JOIN st15companies c ON c.centrecode = d.cstudy WHERE d.eno = eno LIMIT 1 //
+-- The taxed instalments due after 31 May 2015: slno, due date, fee, the 12.36% tax already in the
+-- instrument and the 1.64% more now due.
+CREATE OR REPLACE PROCEDURE st2015_getoldpay3(IN eno varchar(25))
+  SELECT ROW_NUMBER() OVER (ORDER BY f.duedate), DATE_FORMAT(f.duedate, '%d-%m-%Y'), SUM(f.amt),
+    ROUND(SUM(f.amt) * 12.36 / 100, 2), ROUND(SUM(f.amt) * 1.64 / 100, 2)
+  FROM feedues f WHERE f.eno = eno AND f.duedate > '2015-05-31' AND f.st > 0
+  GROUP BY f.duedate ORDER BY f.duedate //
+DELIMITER ;

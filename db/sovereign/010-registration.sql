@@ -45,3 +45,19 @@ CREATE TABLE IF NOT EXISTS boards (board varchar(100));
 -- sp_pickmax: the highest reference number (field5) given at a registration centre, for the next one.
 CREATE OR REPLACE PROCEDURE sp_pickmax(IN centrecode varchar(10), IN machineid varchar(50))
   SELECT IFNULL(MAX(CAST(field5 AS DECIMAL(20,0))), 0) FROM registration WHERE LEFT(field5, LENGTH(centrecode)) = centrecode;
+ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS mailingaddress1 varchar(200);
+ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS mailingaddress2 varchar(200);
+ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS mailingcity varchar(50);
+ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS mailingstate varchar(50);
+ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS mailingpin varchar(10);
+
+-- AlterReg's look-ups (table-valued functions on SQL Server; the stand-in reads a procedure of the
+-- same name as the function's rows): a registration's or an enrolment's SID, a SID's details.
+CREATE OR REPLACE PROCEDURE fn_reg(IN rno varchar(20))
+  SELECT r.regno, r.sid FROM registration r WHERE r.regno = rno;
+CREATE OR REPLACE PROCEDURE fn_eno(IN eno varchar(20))
+  SELECT e.enrollmentno, e.enrollmentno AS eno, e.sid FROM enrollments e WHERE e.enrollmentno = eno;
+CREATE OR REPLACE PROCEDURE fn_sid(IN p_sid varchar(20))
+  SELECT s.studid, s.candidatename, s.fathername, s.dateofbirth, s.sex, s.candidatemobile, s.candidatemailid,
+         s.mailingaddress1, s.mailingaddress2, s.mailingcity, s.mailingstate, s.mailingpin
+  FROM StudentID s WHERE s.studid = p_sid;

@@ -21,7 +21,7 @@ CREATE TABLE IF NOT EXISTS TimeTableF (
 );
 CREATE TABLE IF NOT EXISTS ClassStartLate (
   ClassID int, TimeStart varchar(10), TimeEnd varchar(10), ActualTS varchar(10), ActualTE varchar(10),
-  LateStartBy varchar(10), LateEndBy varchar(10)
+  LateStartBy varchar(30), LateEndBy varchar(30)
 );
 CREATE TABLE IF NOT EXISTS BatchDetails (
   BatchCode varchar(50) NOT NULL, CentCode varchar(20), EndDat date NULL, CPFID varchar(50), CCFID varchar(50),

@@ -9,8 +9,8 @@ Imports Xunit
 Public Class LoginTests
 
     ' Runs body on an STA thread (the forms' default instances belong to it), closing every
-    ' message box it shows and recording the texts.
-    Friend Shared Function RunUi(ByVal body As Action) As List(Of String)
+    ' message box it shows and recording the texts; with answerYes, a Yes/No box is answered Yes.
+    Friend Shared Function RunUi(ByVal body As Action, Optional ByVal answerYes As Boolean = False) As List(Of String)
         Dim boxes As New List(Of String)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
@@ -20,7 +20,12 @@ Public Class LoginTests
                                                                If f.GetType().Name = "MessageBoxForm" Then
                                                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    boxes.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
-                                                                   f.Close()
+                                                                   Dim kind = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                                   If answerYes AndAlso kind IsNot Nothing AndAlso kind.GetValue(f).ToString().StartsWith("YesNo") Then
+                                                                       f.DialogResult = DialogResult.Yes
+                                                                   Else
+                                                                       f.Close()
+                                                                   End If
                                                                End If
                                                            Next
                                                        End Sub

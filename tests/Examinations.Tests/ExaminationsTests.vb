@@ -90,8 +90,10 @@ Public Class ExaminationsTests
             Proc(conn, "insert_correctanswer", "@qpcode", "05KEY1.1")
             Proc(conn, "update_correctanswer", "@qpcode", "05KEY1.1", "@qno", 4, "@val", "C")
             Dim second As New DataTable
-            a = New SqlDataAdapter("SELECT Qpcode,Qno,cans FROM fn_correctview (@qpcode,'" & Val(sections.Rows(1)("fromqn").ToString) & "','" & Val(sections.Rows(1)("toqn").ToString) & "')order by qno", conn)
+            a = New SqlDataAdapter("SELECT Qpcode,Qno,cans FROM fn_correctview (@qpcode,@fromqn,@toqn)order by qno", conn)
             a.SelectCommand.Parameters.Add("@qpcode", SqlDbType.VarChar).Value = "05KEY1.1"
+            a.SelectCommand.Parameters.AddWithValue("@fromqn", Val(sections.Rows(1)("fromqn").ToString))
+            a.SelectCommand.Parameters.AddWithValue("@toqn", Val(sections.Rows(1)("toqn").ToString))
             a.Fill(second)
             Assert.Equal({"4:C", "5:"}, second.AsEnumerable().Select(Function(r) r("Qno").ToString & ":" & r("cans").ToString).ToArray())
         End Using

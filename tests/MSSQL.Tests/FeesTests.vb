@@ -126,18 +126,25 @@ Public Class FeesTests
     ' Fee Dues and Collection on an enrollment (Label6, as the enrollment screens hand it on): Button6
     ' lays the dues out as instruments, Button7 collects: the payment row lands with its tax split
     ' and receipt number.
+    ' One due of 1000 at 18% tax, payable today, for an enrollment of registration 16R<eno's end>.
+    Private Shared Sub DueOf(ByVal eno As String)
+        For Each t In {"feedues", "feeduesn", "feeduesm"}
+            Sql("delete from " & t & " where eno=@p0", eno)
+        Next
+        Sql("delete from payments where enrollmentno=@p0", eno)
+        Sql("delete from enrollments where enrollmentno=@p0", eno)
+        Sql("insert into enrollments (enrollmentno, regno) values (@p0, @p1)", eno, "16R" & eno.Substring(6))
+        Sql("delete from accounts where accname='SOLRENOR Limited'")
+        Sql("insert into accounts (accname, accnicname, centres) values ('SOLRENOR Limited', 'SOLLTD', '*')")
+        Sql("delete from banks where bankname in ('BANK 16', 'Axis Bank')")
+        Sql("insert into banks (bankname) values ('BANK 16'), ('Axis Bank')")
+        Sql("insert into feedues (eno, scholtype, feehead, amt, st, duedate, mode, feecategory, favour, refundable) values (@p0, 'Course', 'TF', 1000, 18, @p1, 'DD', 'Course Fee', 'SOLRENOR Limited', '')", eno, Today.ToString("yyyy-MM-dd"))
+    End Sub
+
     <Fact>
     Public Sub FeeDueIsCollectedIntoAPaymentRowWithItsReceipt()
         Const Eno = "16F0011160001"
-        For Each t In {"feedues", "feeduesn", "feeduesm"}
-            Sql("delete from " & t & " where eno=@p0", Eno)
-        Next
-        Sql("delete from payments where enrollmentno=@p0", Eno)
-        Sql("delete from accounts where accname='SOLRENOR Limited'")
-        Sql("insert into accounts (accname, accnicname, centres) values ('SOLRENOR Limited', 'SOLLTD', '*')")
-        Sql("delete from banks where bankname='BANK 16'")
-        Sql("insert into banks (bankname) values ('BANK 16')")
-        Sql("insert into feedues (eno, scholtype, feehead, amt, st, duedate, mode, feecategory, favour, refundable) values (@p0, 'Course', 'TF', 1000, 18, @p1, 'DD', 'Course Fee', 'SOLRENOR Limited', '')", Eno, Today.ToString("yyyy-MM-dd"))
+        DueOf(Eno)
         Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              Dim s = MSSQL.My.MyProject.Forms.enrollment3
@@ -154,6 +161,31 @@ Public Class FeesTests
         Assert.Contains("Finalised.", boxes)
         Dim pay = Scalar("sovereign", "select concat(insamount, '|', insdue, '|', instax, '|', accountname, '|', receiptno, '|', paymentsid) from payments where enrollmentno=@p0", Eno)
         Assert.Matches("^1180\.00\|1000\.00\|180\.00\|SOLLTD\|11/Course/\d{4}/B\d{4}\|16F0011160001:0$", CStr(pay))
+    End Sub
+
+    ' Fee Dues and Collection, mode NEFT: the registration's open credit fills the instrument, and
+    ' collecting it takes the credit (agent's nefttransactions) for the instrument.
+    <Fact>
+    Public Sub NeftInstrumentTakesTheOpenCreditOfTheRegistration()
+        Const Eno = "16N0011160002"
+        DueOf(Eno)
+        Scalar("agent", "delete from nefttransactions where regno='16R1160002'")
+        Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, utr) values ('100115', '16R1160002', 1185, @p0, 'UTR16N'), ('100115', '16R1160002', 900, @p0, 'UTR16B')", Today)
+        Dim boxes = LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             Dim s = MSSQL.My.MyProject.Forms.enrollment3
+                             s.Label6.Text = Eno
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeDuesAndCollection.PerformClick()
+                             s.Button6.PerformClick()
+                             s.dgdetails1.Item(6, 0).Value = "NEFT"
+                             s.dgdetails1.CurrentCell = s.dgdetails1.Item(6, 0)
+                             s.GetType().GetMethod("dgdetails1_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {s.dgdetails1, New DataGridViewCellEventArgs(6, 0)})
+                             Assert.Equal("UTR16N", s.dgdetails1.Item(8, 0).Value)
+                             s.Button7.PerformClick()
+                         End Sub)
+        Assert.Contains("Finalised.", boxes)
+        Dim insid = CStr(Scalar("sovereign", "select instrumentid from payments where enrollmentno=@p0 and mode='NEFT' and status='RECONCILED' and insamount=1185", Eno))
+        Assert.Equal("S|" & insid, CStr(Scalar("agent", "select concat(paymentstatus, '|', insid) from nefttransactions where utr='UTR16N'")))
     End Sub
 
     ' Additional payment, Save and Print: the extra due and its payment row (the payments columns
@@ -232,6 +264,72 @@ Public Class FeesTests
                              Assert.Equal(1, rows.Count)
                              Assert.Equal("R1", rows(0)("regno"))
                          End Sub)
+    End Sub
+
+    ' Axis Bank Transactions: a transaction left for a hand (Manual) opens EditTxn from its row; sent
+    ' for reprocessing, it is matched to the payment of its deposit slip (same instrument, amount).
+    <Fact>
+    Public Sub AxisTransactionSentForReprocessingMatchesThePaymentOfItsSlip()
+        Scalar("solrenor_com", "delete from axisbtxn where pickuplocation='P16'")
+        Scalar("institute_com", "delete from pickupview where piccode='P16'")
+        Scalar("institute_com", "insert into pickupview values ('16', 'P16', '16')")
+        Sql("delete from payments where instrumentid='16/CF/X/0001'")
+        Sql("delete from dbsdepositslip where instrumentid='16/CF/X/0001'")
+        Sql("insert into payments (instrumentid, instrumentno, insamount, status) values ('16/CF/X/0001', '000777', 1180, 'ACCOUNTED')")
+        Sql("insert into dbsdepositslip values ('16/CF/X/0001', '4216')")
+        Scalar("solrenor_com", "insert into axisbtxn (pickuplocation, txntype, txndate, realdate, instrumentamount, insadditionalinformation1, instno, dataflag, remarktype) values ('P16', 'Col', @p0, @p0, '1180.00', 'SLIP-4216', '777', 'NoMatch', 'Manual')", Today)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankTransactions.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.Axisb
+                             s.clstudy.SetItemChecked(s.clstudy.Items.IndexOf("16$P16"), True)
+                             Invoke(s, "clstudy_LostFocus")
+                             s.Button10.PerformClick()
+                             Assert.Equal("Click to Edit", s.DataGridView1.Item(0, 0).Value)
+                             s.GetType().GetMethod("DataGridView1_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {s.DataGridView1, New DataGridViewCellEventArgs(0, 0)})
+                             Dim t = MSSQL.My.MyProject.Forms.EditTxn
+                             t.checkbox2.Checked = True
+                             t.Button1.PerformClick()
+                         End Sub)
+        Assert.Equal("RecoMatch|16/CF/X/0001", CStr(Scalar("solrenor_com", "select concat(dataflag, '|', mappedinstrumentid) from axisbtxn where pickuplocation='P16'")))
+    End Sub
+
+    ' Service Tax Revision 2015 Circular: the checked centre's batches, and one letter a student of
+    ' the checked batch in the PDF (its payee and the 1.64% more of the instalments due).
+    <Fact>
+    Public Sub ServiceTaxCircularHasALetterForEachStudentOfTheBatch()
+        Const Eno = "16C0011160001"
+        Dim pdf = IO.Path.Combine(IO.Path.GetTempPath(), "Strd2015.pdf")
+        IO.File.Delete(pdf)
+        Sql("delete from st15demand where cstudy='16'")
+        Sql("delete from st15companies where centrecode='16'")
+        Sql("delete from studycentres where studycentrecode='16'")
+        Sql("delete from eexportqq where enrollmentno=@p0", Eno)
+        Sql("delete from feedues where eno=@p0", Eno)
+        Sql("insert into st15demand (eno, cstudy, candidatename, batch) values (@p0, '16', 'NISHA', 'B16')", Eno)
+        Sql("insert into st15companies values ('16', 'Course Fee', 'SOLRENOR Limited')")
+        Sql("insert into studycentres (studycentrecode, shortname) values ('16', 'T16')")
+        Sql("insert into eexportqq (enrollmentno, candidatename, cstudycentre, programcode, studybatch) values (@p0, 'NISHA', '16', 'JE16', 'B16')", Eno)
+        Sql("insert into feedues (eno, amt, st, duedate) values (@p0, 1000, 12.36, '2015-07-01'), (@p0, 500, 12.36, '2015-04-01')", Eno)
+        Dim boxes = LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentServiceTaxRevision2015Circular.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.str15_demand
+                             s.lstudy.SelectedItem = "16-T16"
+                             s.lstudy.SetItemChecked(s.lstudy.SelectedIndex, True)
+                             Invoke(s, "lstudy_LostFocus")
+                             s.lbatch.SetItemChecked(s.lbatch.Items.IndexOf("B16"), True)
+                             s.Button2.PerformClick()
+                         End Sub)
+        Assert.Empty(boxes)
+        ' Mono's Process.Start, handing the PDF to a viewer, keeps it locked in this process: a copy is read.
+        Process.Start("cp", pdf & " " & pdf & ".16").WaitForExit()
+        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf & ".16")
+        Assert.Equal(1, reader.NumberOfPages)
+        Dim page = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
+        Assert.Contains("(NISHA)", page)
+        Assert.Contains("INR 16.4/-", page)
+        Assert.Contains("SOLRENOR Limited", page)
     End Sub
 
     ' Cash MIS: an adjustment added for a centre (cashMIS1) shows among the adjustment entries.

@@ -37,6 +37,23 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub RegistrationTypeListsTheRegistrationsOfAMobileNumber()
+        Sql("sovereign", "delete from registration where candidatemobile='9811177001'")
+        Sql("sovereign", "insert into registration (regno, candidatename, candidatemobile, sid) values ('1001111010101260079', 'Nina Roy', '9811177001', '77002')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.reg1
+                             r.rbreg.Checked = True
+                             r.tmobile.Text = "9811177001"
+                             r.Button1.PerformClick()
+                             Dim found = CType(MSSQL.My.MyProject.Forms.selectstudent.DataGridView1.DataSource, DataTable)
+                             Assert.Equal("Nina Roy", found.Rows(0)("candidatename"))
+                             Assert.Equal("R", MSSQL.reg1.sflag)
+                         End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OfflineEntryNumbersAndSavesTheRegistration()
         Dim td As Date = Today.AddDays(20)
         Sql("sovereign", "delete from schedules where programcode='7001'")
@@ -112,5 +129,22 @@ Public Class RegistrationTests
                                      End Sub)
         Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
         Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
+    End Sub
+    <Fact>
+    Public Sub AlterRegistrationFindsTheCandidateOfARegistration()
+        Const regno As String = "1001111010101260078"
+        Sql("sovereign", "delete from studentid where studid='77001'")
+        Sql("sovereign", "delete from registration where regno=@p0", regno)
+        Sql("sovereign", "insert into studentid (studid, candidatename, fathername, mailingcity) values ('77001', 'Kiran Shah', 'Anil Shah', 'Pune')")
+        Sql("sovereign", "insert into registration (regno, sid, live) values (@p0, '77001', 1)", regno)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAlterRegistration.PerformClick()
+                             Dim a = MSSQL.My.MyProject.Forms.AlterReg
+                             a.pmob.Text = regno
+                             a.Button1.PerformClick()
+                             Assert.Equal("Kiran Shah", a.cname.Text)
+                             Assert.Equal("Pune", a.ccity.Text)
+                         End Sub)
     End Sub
 End Class

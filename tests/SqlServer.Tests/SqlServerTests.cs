@@ -93,7 +93,7 @@ public class SqlServerTests
             Assert.Equal("A1x", Scalar(c, "SELECT code FROM #w WHERE name = 'alpha'"));
             var id = Convert.ToInt32(Scalar(c, "INSERT INTO t (name) VALUES ('ident'); SELECT SCOPE_IDENTITY()"));
             Assert.Equal(id, Convert.ToInt32(Scalar(c, "SELECT @@IDENTITY")));
-            Assert.Equal(1, new SqlCommand("DELETE t WHERE id = " + id, c).ExecuteNonQuery());
+            Assert.Equal(1, new SqlCommand("DELETE t WHERE id = @id", c) { Parameters = { new SqlParameter("@id", id) } }.ExecuteNonQuery());
         }
     }
 

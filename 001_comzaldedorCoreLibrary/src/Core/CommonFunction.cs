@@ -119,7 +119,7 @@ namespace com.zaldedor.CoreLibrary.Core
             System.Net.NetworkInformation.Ping ping = new System.Net.NetworkInformation.Ping();
             try
             {
-                System.Net.NetworkInformation.PingReply pingreply = ping.Send("www.google.com");
+                System.Net.NetworkInformation.PingReply pingreply = ping.Send(System.Configuration.ConfigurationManager.AppSettings["InternetHost"] ?? "127.0.0.1");
                 if (pingreply.Status != System.Net.NetworkInformation.IPStatus.Success)
                 {
                     return false;

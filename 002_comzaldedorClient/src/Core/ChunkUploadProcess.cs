@@ -128,7 +128,7 @@ namespace com.zaldedor.Client.Core
                 System.IO.File.Delete(chunk.file_path);
                 if (new CoreLibrary.Core.CommonFunction().IsUploadCompleted(chunkfile.queue_id) == true)
                 {
-                    // The queue is marked UPLOADED and completed is raised only after the merge
+                    // The queue is marked UPLOADINGPROCESSCOMPLETED and completed is raised only after the merge
                     // succeeds.
                     if (service.ConsolidateFiles(chunkfile.queue_id) == true)
                     {

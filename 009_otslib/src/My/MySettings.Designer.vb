@@ -4,7 +4,8 @@ Option Explicit On
 Namespace My
 
     'Settings of the library: the two SQL Server databases it reads (read from the caller's
-    'app.config, connectionStrings "otslib.My.MySettings.<name>").
+    'app.config, connectionStrings "otslib.My.MySettings.<name>") and the FTP folder of the hall
+    'tickets (applicationSettings section "otslib.My.MySettings").
     <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "11.0.0.0"), _
      Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
@@ -36,6 +37,15 @@ Namespace My
         Public ReadOnly Property Agent() As String
             Get
                 Return CType(Me("Agent"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1:2121/Halltickets/")> _
+        Public ReadOnly Property HallticketFtp() As String
+            Get
+                Return CType(Me("HallticketFtp"), String)
             End Get
         End Property
     End Class

@@ -184,6 +184,24 @@ Namespace My
                 Return CType(Me("SmtpPort"),Integer)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("StaffIO.xls")>  _
+        Public ReadOnly Property StaffIOFile() As String
+            Get
+                Return CType(Me("StaffIOFile"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("WebConference.xls")>  _
+        Public ReadOnly Property WebConferenceFile() As String
+            Get
+                Return CType(Me("WebConferenceFile"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _

@@ -1,0 +1,190 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports Academic_TimeTable
+Imports Xunit
+
+' The staff, student follow-up, feedback, meeting and import/export screens of 011, each opened
+' from Mainfrm's menu after the launcher's login, on rows each test puts in; asserting on the
+' databases, the FTP stand-in, the SMTP maildir or the workbook written.
+Public Class StaffStudentTests
+    Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
+        Get
+            Return Academic_TimeTable.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Function Run(ByVal cn As String, ByVal sql As String) As Object
+        Using con As New SqlConnection(cn)
+            con.Open()
+            Dim cmd As New SqlCommand(sql, con)
+            If sql.StartsWith("Select") Then Return cmd.ExecuteScalar()
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Private Shared Function OpenMainfrm() As Mainfrm
+        Dim login = Screens.Login
+        login.txtLogin.Text = "ttadmin"
+        login.txtPass.Text = "tt2012"
+        Mod1.CritUpdt = "3"
+        Mod1.NoncritUpdt = "7"
+        GetType(Login).GetMethod("login2012", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(login, Nothing)
+        Screens.Mainfrm.txtCC.Text = "SC01,SC02"
+        Return Screens.Mainfrm
+    End Function
+
+    ' A click on a control that has no PerformClick (a grid row), as the mouse gives it.
+    Private Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub StaffTransferMovesTheEmployeeInBothDatabasesAfterYes()
+        Run(Mod1.CN2, "Delete from StaffDetails where EmpID='T960'")
+        Run(Mod1.CN1, "Delete from StaffDetailsView where EmpID='T960'")
+        Run(Mod1.CN2, "Insert into StaffDetails(EmpID,ECode,EName,CCentre) values('T960','960','Vijay','SC01')")
+        Run(Mod1.CN1, "Insert into StaffDetailsView(EmpID,ECode,EName,CCentre) values('T960','960','Vijay','SC01')")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().StaffTransferToolStripMenuItem.PerformClick()
+                                         Dim f = Screens.StaffTransfer
+                                         f.txtEC.Text = "960"
+                                         f.cmdProceed.PerformClick()
+                                         f.txtTCC.Text = "SC02"
+                                         f.Calendar1.Value = New Date(2030, 7, 1)
+                                         f.cmdTransfer.PerformClick()
+                                     End Sub, answerYes:=True)
+        Assert.Contains("The Employee Mr/Ms Vijay - (960) has successfully been transferred from SC01 to SC02 centre(s).", boxes)
+        Assert.Equal("SC02", Run(Mod1.CN2, "Select CCentre from StaffDetails where EmpID='T960'"))
+        Assert.StartsWith("2030-07-01", CStr(Run(Mod1.CN2, "Select dojC from StaffDetails where EmpID='T960'")))
+        Assert.Equal("SC02", Run(Mod1.CN1, "Select CCentre from StaffDetailsView where EmpID='T960'"))
+    End Sub
+
+    <Fact>
+    Public Sub FollowUpOfAnAbsenteeIsSavedWithTheStaffName()
+        Run(Mod1.CN1, "Delete from BatchDetails where BatchCode='FB1'")
+        Run(Mod1.CN1, "Delete from TimeTable where BatchCode='FB1'")
+        Run(Mod1.CN1, "Delete from Attendance where BatchCode='FB1'")
+        Run(Mod1.CN1, "Delete from StudentData where EnrollmentNo='FE1'")
+        Run(Mod1.CN1, "Delete from AbsentReason where Reason='Sick leave'")
+        Run(Mod1.CN1, "Delete from StaffDetailsView where ECode='ttadmin'")
+        Run(Mod1.CN2, "Delete from StudentID where studID='FS1'")
+        Run(Mod1.CN1, "Insert into BatchDetails(BatchCode,CentCode) values('FB1','SC01')")
+        Run(Mod1.CN1, "Insert into TimeTable(ClassID,BatchCode,TimeStart,TimeEnd,Dates,FacultyID,CentCode) values(9951,'FB1','09:00','10:00','2030-04-02','F1','SC01')")
+        Run(Mod1.CN1, "Insert into Attendance(ClassID,EnrollNo,Attendance,BatchCode,Dates) values(9951,'FE1','A','FB1','2030-04-02'),(9951,'FE2','P','FB1','2030-04-02')")
+        Run(Mod1.CN1, "Insert into StudentData(StudID,CandidateName,EnrollmentNo) values('FS1','Kiran','FE1')")
+        Run(Mod1.CN1, "Insert into AbsentReason(Reason) values('Sick leave')")
+        Run(Mod1.CN1, "Insert into StaffDetailsView(EmpID,ECode,EName,CCentre) values('T950','ttadmin','Admin One','SC01')")
+        Run(Mod1.CN2, "Insert into StudentID(studID,FatherName,FatherMobile) values('FS1','Ramesh','9000000001')")
+        LoginTests.RunUi(Sub()
+                             OpenMainfrm().EnrollmentWiseToolStripMenuItem2.PerformClick()
+                             Dim f = Screens.FollowUpStud
+                             f.cmbCC.Text = "SC01"
+                             f.Calendar1.Value = New Date(2030, 4, 2)
+                             f.cmdProceed.PerformClick()
+                             Assert.Equal("1", f.lblCnt.Text)
+                             f.DataGrid1.Rows(0).Selected = True
+                             Click(f.DataGrid1)
+                             f.cmdStart.PerformClick()
+                             Assert.Equal({"FE1"}, f.cmbENo.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
+                             f.cmbENo.SelectedIndex = 0
+                             Assert.Equal("Ramesh", f.txtFN.Text)
+                             Assert.Equal("1", f.lblCntAbsent.Text)
+                             f.cmbFollowup.SelectedItem = "Sick leave"
+                             f.cmdUpdate.PerformClick()
+                         End Sub)
+        Assert.Equal("Sick leave / Admin One", Run(Mod1.CN1, "Select FollowUp from Attendance where EnrollNo='FE1'"))
+        Assert.Equal("Admin One", Run(Mod1.CN1, "Select FollowedBy from Attendance where EnrollNo='FE1'"))
+    End Sub
+    ' An FTP folder of the stand-in, made as the server's would stand (MKD fails once it exists).
+    Private Shared Sub FtpFolder(ByVal url As String)
+        Try
+            Dim mk = CType(Net.WebRequest.Create(url), Net.FtpWebRequest)
+            mk.Method = Net.WebRequestMethods.Ftp.MakeDirectory
+            mk.GetResponse().Close()
+        Catch ex As Net.WebException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StaffCircularWithAFileIsUploadedAndSaved()
+        Run(Mod1.CN1, "Delete from StaffCircular where cencode='SC02'")
+        IO.File.WriteAllText("staffc8.pdf", "%PDF-1.4 staff circular")
+        FtpFolder(Academic_TimeTable.My.Settings.StaffFtpServer & "/StaffDomain")
+        FtpFolder(Academic_TimeTable.My.Settings.StaffFtpServer & "/StaffDomain/Circular")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().CircularToolStripMenuItem.PerformClick()
+                                         Dim f = Screens.StaffCircular
+                                         f.optY.PerformClick()
+                                         f.txtFile.Text = "staffc8.pdf"
+                                         f.cmdProceed.PerformClick()
+                                         f.txtCC.Text = "SC02"
+                                         f.cmbTW.SelectedItem = "FACULTY"
+                                         f.txtEID.Text = "F1"
+                                         f.cmbSubject.Text = "Meeting"
+                                         f.cmdSave.PerformClick()
+                                     End Sub)
+        Assert.Contains("Circular has successfully been sent to the staff domain.", boxes)
+        Dim path = CStr(Run(Mod1.CN1, "Select filepath from StaffCircular where cencode='SC02' and FID='F1' and Subject='Meeting - NOTICE'"))
+        Assert.EndsWith("/staffc8.pdf", path)
+        Using w As New Net.WebClient()
+            Assert.Equal("%PDF-1.4 staff circular", w.DownloadString(path))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InAndOutImportCopiesTheSheetIntoIAO1()
+        Run(Mod1.CN1, "Delete from IAO1 where EnNo='IO970'")
+        Dim sheet As New OfficeStandIn.SheetData("sheet1")
+        sheet.Rows.Add({"SNo", "TMNo", "EnNo", "Name", "GMNo", "Mode", "DateTime", "Dates", "Times"})
+        sheet.Rows.Add({1, 1, "IO970", "Vijay", 1, "In", New Date(2030, 7, 2, 9, 5, 0), New Date(2030, 7, 2), "09:05"})
+        sheet.Rows.Add({2, 1, "IO970", "Vijay", 1, "Out", New Date(2030, 7, 2, 17, 30, 0), New Date(2030, 7, 2), "17:30"})
+        OfficeStandIn.SheetFile.Write("punches970.xls", {sheet})
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().InAndOutImportToolStripMenuItem.PerformClick()
+                                         Dim f = Screens.ImportStaffInAndOut
+                                         f.txtFileName.Text = "C:\Punches\punches970.xls"
+                                         f.cmdSubmit.PerformClick()
+                                     End Sub)
+        Assert.Contains("You have successfully Imported. Thank You.", boxes)
+        Assert.Equal(2L, CLng(Run(Mod1.CN1, "Select count(*) from IAO1 where EnNo='IO970' and Dates='2030-07-02'")))
+        Assert.Equal("17:30", Run(Mod1.CN1, "Select Times from IAO1 where EnNo='IO970' and Mode='Out'"))
+    End Sub
+
+    ' The export ends the program (End) once its last message is closed: the UI thread is stopped
+    ' at that message, before End, and the workbook it wrote is read.
+    <Fact>
+    Public Sub StaffShiftTimingExportWritesTheMonthsShiftsBeforeTheProgramEnds()
+        Run(Mod1.CN1, "Delete from TimeTable where FacultyID='F980'")
+        Run(Mod1.CN1, "Insert into TimeTable(BatchCode,TimeStart,TimeEnd,Dates,FacultyID,CentCode) values" &
+            "('SB1','09:00','10:00','2030-09-03','F980','SC01'),('SB1','14:00','15:30','2030-09-03','F980','SC01'),('SB1','09:00','10:00','2030-10-01','F980','SC01')")
+        Dim file = Academic_TimeTable.My.Settings.StaffIOFile
+        IO.File.Delete(file)
+        Dim ex = Assert.Throws(Of Exception)(Sub() LoginTests.RunUi(Sub()
+                                                                        Application.AddMessageFilter(New StopAtMessageBox())
+                                                                        OpenMainfrm().StaffShiftTimingMechanismToolStripMenuItem.PerformClick()
+                                                                        Dim f = Screens.StaffShiftTime
+                                                                        f.Calendar1.Value = New Date(2030, 9, 1)
+                                                                        f.Calendar2.Value = New Date(2030, 9, 30)
+                                                                        f.cmdSubmit.PerformClick()
+                                                                    End Sub))
+        Assert.IsType(Of Threading.ThreadAbortException)(ex.InnerException)
+        Dim rows = OfficeStandIn.SheetFile.Read(file)(0).Rows.Where(Function(r) Convert.ToString(r(0)) = "F980").ToList()
+        Assert.Single(rows)
+        Assert.Equal({"09:00", "15:30"}, {Convert.ToString(rows(0)(4)), Convert.ToString(rows(0)(5))})
+    End Sub
+
+    ' Stops the UI thread at the first message box, before the code after it runs.
+    Private Class StopAtMessageBox
+        Implements IMessageFilter
+        Private stopped As Boolean
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            IO.File.AppendAllText("/tmp/trace.txt", "f " & Application.OpenForms.Count & vbLf)
+            If Not stopped AndAlso Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then
+                stopped = True
+                IO.File.AppendAllText("/tmp/trace.txt", "abort " & IO.File.Exists(Academic_TimeTable.My.Settings.StaffIOFile) & vbLf)
+                Threading.Thread.CurrentThread.Abort()
+            End If
+            Return False
+        End Function
+    End Class
+End Class
