@@ -202,7 +202,7 @@ Partial Public Class enrollment3
                                         If (walletamount - dgdetails1.Item(1, row).Value) >= 0 Then
                                             walletamount = walletamount - dgdetails1.Item(1, row).Value
                                             walletcode = wc
-                                            dgdetails1.Item(5, row).Value = dgdetails1.Item(1, row).Value
+                                            dgdetails1.Item(5, row).Value = dgdetails1.Item(1, row).Value.ToString
                                             dgdetails1.Item(7, row).Value = dgdetails1.Item(3, row).Value
                                             dgdetails1.Item(8, row).Value = walletcode
                                             dgdetails1.Item(9, row).Value = dfrom
@@ -236,7 +236,7 @@ Partial Public Class enrollment3
                                 If walletcode = Trim(wc) Then
                                     If (walletamount - dgdetails1.Item(1, row).Value) >= 0 Then
                                         walletamount = walletamount - dgdetails1.Item(1, row).Value
-                                        dgdetails1.Item(5, row).Value = dgdetails1.Item(1, row).Value
+                                        dgdetails1.Item(5, row).Value = dgdetails1.Item(1, row).Value.ToString
                                         dgdetails1.Item(7, row).Value = dgdetails1.Item(3, row).Value
                                         dgdetails1.Item(8, row).Value = walletcode
                                         dgdetails1.Item(9, row).Value = dfrom

@@ -120,4 +120,67 @@ Public Class ClassTests
         Assert.Contains("Successfully Updated.", boxes)
         Assert.Equal("new", Run("Select remarks from calendaractivity where BatchCode='TCB1'"))
     End Sub
+    Private Shared Sub Local(ByVal sql As String)
+        Using con As New SqlConnection(MainModule.CON1)
+            con.Open()
+            Dim cmd As New SqlCommand(sql, con)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' Creation Module: the wizard's week and batch open ttblack; a faculty member is put into the
+    ' batch's Monday slot through its menu, Save writes the week and Excel exports it.
+    <Fact>
+    Public Sub CreationModuleMakesTheWeekSavesAndExportsIt()
+        Local("Delete from timestemp where BatchCode='TTW1'")
+        Local("Delete from batchdetails0 where batchcode='TTW1'")
+        Local("Delete from slott where slotcode='TS9'")
+        Local("Delete from facultybatchassociationt where batchcode='TTW1'")
+        Local("Delete from batchcontrolst where batchlot='TTL9'")
+        Local("Insert into batchdetails0(centrecode,batchlot,batchcode,venue) values('SC01','TTL9','TTW1','R9')")
+        Local("Insert into slott(studycentrecode,daycode,starttime,endtime,slotcode) values('SC01','Mon','09:00','10:00','TS9')")
+        Local("Insert into facultybatchassociationt(centrecode,batchcode,subjectcode,employeecode,classestakenat) values('SC01','TTW1','S9','E9','SC01')")
+        Local("Insert into batchcontrolst(studycentrecode,batchlot,activity,startdateplanned,enddateplanned,phaseplanlot) values('SC01','TTL9','Class','2026-05-01','2026-05-31','P1')")
+        Dim xls = IO.Path.Combine(IO.Path.GetTempPath(), "ttw1.xls")
+        IO.File.Delete(xls)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().CreationModuleToolStripMenuItem.PerformClick()
+                                         Dim w = Academic_TimeTable.My.MyProject.Forms.Ttwizard1
+                                         w.dtfrom.Value = New Date(2026, 5, 4)
+                                         w.clbatch.SetItemChecked(w.clbatch.Items.IndexOf("TTW1"), True)
+                                         w.Button1.PerformClick()
+                                         Dim f = Academic_TimeTable.My.MyProject.Forms.ttblack
+                                         Assert.Equal("09:00-10:00", f.dgslot1(0, 0).Value)
+                                         f.dgbatch1.CurrentCell = f.dgbatch1(0, 0)
+                                         ' A right click on the grid: the menu's source control, then Opening.
+                                         GetType(ContextMenuStrip).GetField("source_control", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f.ContextMenuStrip2, f.dgbatch1)
+                                         f.ContextMenuStrip2.Show(f.dgbatch1, New Point(5, 5))
+                                         f.ContextMenuStrip2.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "E9").PerformClick()
+                                         f.ContextMenuStrip2.Close()
+                                         Assert.Equal("E9", f.dgbatch1(0, 0).Value)
+                                         f.Button5.PerformClick()
+                                         f.SaveFileDialog1.FileName = xls
+                                         Dim t As New Timer With {.Interval = 300}
+                                         AddHandler t.Tick, Sub()
+                                                                If f.SaveFileDialog1 IsNot Nothing AndAlso Application.OpenForms.Count > 0 Then
+                                                                    Dim b = GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                                    If b IsNot Nothing Then CType(b.GetValue(f.SaveFileDialog1), Button).PerformClick()
+                                                                End If
+                                                            End Sub
+                                         t.Start()
+                                         f.Button6.PerformClick()
+                                         t.Stop()
+                                     End Sub)
+        Assert.Contains("Completed,", boxes)
+        Using con As New SqlConnection(MainModule.CON1)
+            con.Open()
+            Dim r = New SqlCommand("Select FacultyID,Venue,Phase,Dates from timestemp where BatchCode='TTW1' and TimeStart='09:00'", con).ExecuteReader()
+            Assert.True(r.Read())
+            Assert.Equal({"E9", "R9", "Class"}, {r(0), r(1), r(2)})
+            Assert.Equal(New Date(2026, 5, 4), r(3))
+        End Using
+        ' The sheet: headers, the date's row, then the slot's row with the batch's faculty.
+        Dim sheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(xls).Worksheets(1)
+        Assert.Equal({"TTW1", "09:00-10:00", "E9"}, {CStr(sheet.Cells(1, 4).Value), CStr(sheet.Cells(3, 2).Value), CStr(sheet.Cells(3, 4).Value)})
+    End Sub
 End Class

@@ -10,7 +10,8 @@ Public Class LoginTests
 
     ' Runs body on an STA thread (the forms' default instances belong to it), closing every
     ' message box it shows and recording the texts; with answerYes, a Yes/No box is answered Yes.
-    Friend Shared Function RunUi(ByVal body As Action, Optional ByVal answerYes As Boolean = False) As List(Of String)
+    ' A job that ends the program (End) after a box is stopped at the box whose text is stopAt.
+    Friend Shared Function RunUi(ByVal body As Action, Optional ByVal answerYes As Boolean = False, Optional ByVal stopAt As String = Nothing) As List(Of String)
         Dim boxes As New List(Of String)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
@@ -20,6 +21,7 @@ Public Class LoginTests
                                                                If f.GetType().Name = "MessageBoxForm" Then
                                                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    boxes.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                                                                   If boxes.Last() = stopAt Then Thread.CurrentThread.Abort()
                                                                    Dim kind = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    If answerYes AndAlso kind IsNot Nothing AndAlso kind.GetValue(f).ToString().StartsWith("YesNo") Then
                                                                        f.DialogResult = DialogResult.Yes
@@ -34,6 +36,9 @@ Public Class LoginTests
                                 AddHandler Application.ThreadException, Sub(s, e) failure = If(failure, e.Exception)
                                 Try
                                     body()
+                                Catch ex As ThreadAbortException When stopAt IsNot Nothing
+                                    Thread.ResetAbort()
+                                    failure = Nothing
                                 Catch ex As Exception
                                     failure = If(failure, ex)
                                 End Try

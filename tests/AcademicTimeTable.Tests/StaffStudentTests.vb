@@ -150,8 +150,7 @@ Public Class StaffStudentTests
         Assert.Equal("17:30", Run(Mod1.CN1, "Select Times from IAO1 where EnNo='IO970' and Mode='Out'"))
     End Sub
 
-    ' The export ends the program (End) once its last message is closed: the UI thread is stopped
-    ' at that message, before End, and the workbook it wrote is read.
+    ' The export ends the program (End) once its last message is closed: the test stops there.
     <Fact>
     Public Sub StaffShiftTimingExportWritesTheMonthsShiftsBeforeTheProgramEnds()
         Run(Mod1.CN1, "Delete from TimeTable where FacultyID='F980'")
@@ -159,32 +158,15 @@ Public Class StaffStudentTests
             "('SB1','09:00','10:00','2030-09-03','F980','SC01'),('SB1','14:00','15:30','2030-09-03','F980','SC01'),('SB1','09:00','10:00','2030-10-01','F980','SC01')")
         Dim file = Academic_TimeTable.My.Settings.StaffIOFile
         IO.File.Delete(file)
-        Dim ex = Assert.Throws(Of Exception)(Sub() LoginTests.RunUi(Sub()
-                                                                        Application.AddMessageFilter(New StopAtMessageBox())
-                                                                        OpenMainfrm().StaffShiftTimingMechanismToolStripMenuItem.PerformClick()
-                                                                        Dim f = Screens.StaffShiftTime
-                                                                        f.Calendar1.Value = New Date(2030, 9, 1)
-                                                                        f.Calendar2.Value = New Date(2030, 9, 30)
-                                                                        f.cmdSubmit.PerformClick()
-                                                                    End Sub))
-        Assert.IsType(Of Threading.ThreadAbortException)(ex.InnerException)
+        LoginTests.RunUi(Sub()
+                             OpenMainfrm().StaffShiftTimingMechanismToolStripMenuItem.PerformClick()
+                             Dim f = Screens.StaffShiftTime
+                             f.Calendar1.Value = New Date(2030, 9, 1)
+                             f.Calendar2.Value = New Date(2030, 9, 30)
+                             f.cmdSubmit.PerformClick()
+                         End Sub, stopAt:="Your Excel file is ready to view")
         Dim rows = OfficeStandIn.SheetFile.Read(file)(0).Rows.Where(Function(r) Convert.ToString(r(0)) = "F980").ToList()
         Assert.Single(rows)
         Assert.Equal({"09:00", "15:30"}, {Convert.ToString(rows(0)(4)), Convert.ToString(rows(0)(5))})
     End Sub
-
-    ' Stops the UI thread at the first message box, before the code after it runs.
-    Private Class StopAtMessageBox
-        Implements IMessageFilter
-        Private stopped As Boolean
-        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-            IO.File.AppendAllText("/tmp/trace.txt", "f " & Application.OpenForms.Count & vbLf)
-            If Not stopped AndAlso Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then
-                stopped = True
-                IO.File.AppendAllText("/tmp/trace.txt", "abort " & IO.File.Exists(Academic_TimeTable.My.Settings.StaffIOFile) & vbLf)
-                Threading.Thread.CurrentThread.Abort()
-            End If
-            Return False
-        End Function
-    End Class
 End Class

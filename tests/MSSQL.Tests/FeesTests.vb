@@ -170,7 +170,7 @@ Public Class FeesTests
         Const Eno = "16N0011160002"
         DueOf(Eno)
         Scalar("agent", "delete from nefttransactions where regno='16R1160002'")
-        Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, utr) values ('100115', '16R1160002', 1185, @p0, 'UTR16N'), ('100115', '16R1160002', 900, @p0, 'UTR16B')", Today)
+        Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, utr) values ('100115', '16R1160002', 1185, @p0, 'UTIBN16000123456'), ('100115', '16R1160002', 900, @p0, 'UTIBN16000654321')", Today)
         Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              Dim s = MSSQL.My.MyProject.Forms.enrollment3
@@ -180,12 +180,46 @@ Public Class FeesTests
                              s.dgdetails1.Item(6, 0).Value = "NEFT"
                              s.dgdetails1.CurrentCell = s.dgdetails1.Item(6, 0)
                              s.GetType().GetMethod("dgdetails1_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {s.dgdetails1, New DataGridViewCellEventArgs(6, 0)})
-                             Assert.Equal("UTR16N", s.dgdetails1.Item(8, 0).Value)
+                             Assert.Equal("UTIBN16000123456", s.dgdetails1.Item(8, 0).Value)
                              s.Button7.PerformClick()
                          End Sub)
         Assert.Contains("Finalised.", boxes)
         Dim insid = CStr(Scalar("sovereign", "select instrumentid from payments where enrollmentno=@p0 and mode='NEFT' and status='RECONCILED' and insamount=1185", Eno))
-        Assert.Equal("S|" & insid, CStr(Scalar("agent", "select concat(paymentstatus, '|', insid) from nefttransactions where utr='UTR16N'")))
+        Assert.Equal("S|" & insid, CStr(Scalar("agent", "select concat(paymentstatus, '|', insid) from nefttransactions where utr='UTIBN16000123456'")))
+    End Sub
+
+    ' Fee Dues and Collection, mode Wallet: the wallet code asked for pays the instrument, and
+    ' collecting it leaves the wallet its balance less the instrument.
+    <Fact>
+    Public Sub WalletInstrumentIsPaidFromTheWalletBalance()
+        Const Eno = "16W0011160003"
+        DueOf(Eno)
+        Sql("update feedues set mode='PDC' where eno=@p0", Eno)
+        Scalar("agent", "delete from wallets where wcode=160003")
+        Scalar("agent", "insert into wallets values (160003, 5000, 'BANK 16', @p0, @p0)", Today)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         Dim answer As New Timer With {.Interval = 100}
+                                         AddHandler answer.Tick, Sub()
+                                                                     For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Wallet code").ToList()
+                                                                         f.Controls.OfType(Of TextBox).First().Text = "160003"
+                                                                         f.Controls.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+                                                                     Next
+                                                                 End Sub
+                                         answer.Start()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         Dim s = MSSQL.My.MyProject.Forms.enrollment3
+                                         s.Label6.Text = Eno
+                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeDuesAndCollection.PerformClick()
+                                         s.Button6.PerformClick()
+                                         s.dgdetails1.Item(6, 0).Value = "Wallet"
+                                         s.dgdetails1.CurrentCell = s.dgdetails1.Item(6, 0)
+                                         s.GetType().GetMethod("dgdetails1_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {s.dgdetails1, New DataGridViewCellEventArgs(6, 0)})
+                                         answer.Stop()
+                                         Assert.Equal("160003", s.dgdetails1.Item(8, 0).Value)
+                                         s.Button7.PerformClick()
+                                     End Sub)
+        Assert.Contains("Finalised.", boxes)
+        Assert.Equal("3820", CStr(Scalar("agent", "select balance from wallets where wcode=160003")))
     End Sub
 
     ' Additional payment, Save and Print: the extra due and its payment row (the payments columns
