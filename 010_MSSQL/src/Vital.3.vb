@@ -72,8 +72,8 @@ Partial Public Class Vital
 
     ''' <summary>
     ''' Takes the schedule's test fee and caution deposit and the next number of its sequence
-    ''' (programme, centre, test centre, test date ddMMyy, four digits, as the registration screen
-    ''' numbers them), then saves the registration. No schedule, or a failed save, sets ecode.
+    ''' (programme, "04" for a printed ticket or "01", test centre, test date ddMMyy, four digits, as
+    ''' reguniv's regnoc numbers them), then saves the registration. No schedule, or a failed save, sets ecode.
     ''' </summary>
     Private Sub check()
         Dim t As New DataTable
@@ -95,7 +95,7 @@ Partial Public Class Vital
             Dim sq As Integer = Val(t.Rows(0)(0).ToString) + 1
             tf = t.Rows(0)(1)
             cd = t.Rows(0)(2)
-            regno = Trim(pc) & Trim(DEFAULTRCCODE) & Trim(tc) & tdate.ToString("ddMMyy") & Format(sq, "0000")
+            regno = Trim(pc) & If(button = 1, "04", "01") & Trim(tc) & tdate.ToString("ddMMyy") & Format(sq, "0000")
             cmd.CommandText = "update schedules set sequence=@seq where programcode=@pc and testcentrecode=@tc and testdate=@td"
             cmd.Parameters.AddWithValue("@seq", sq)
             cmd.ExecuteNonQuery()
@@ -105,6 +105,32 @@ Partial Public Class Vital
         saver()
         If Not saved Then ecode = True
     End Sub
+    ''' <summary>
+    ''' Registers the entry of the older application form (regform's Print) through this screen's
+    ''' numbering and save: its boxes and fields of the same names are handed in first, then check
+    ''' runs. The caller reads regno and ecode back.
+    ''' </summary>
+    Friend Shared Function register(ByVal entry As Form) As Vital
+        Dim v As New Vital
+        Const all = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        Dim boxes As New Stack(Of Control)(entry.Controls.Cast(Of Control))
+        While boxes.Count > 0
+            Dim c = boxes.Pop()
+            For Each inner As Control In c.Controls
+                boxes.Push(inner)
+            Next
+            Dim p = GetType(Vital).GetProperty(c.Name, all)
+            If (TypeOf c Is TextBox Or TypeOf c Is ComboBox) AndAlso p IsNot Nothing AndAlso TypeOf p.GetValue(v, Nothing) Is Control Then CType(p.GetValue(v, Nothing), Control).Text = c.Text
+        End While
+        For Each f In entry.GetType().GetFields(all)
+            Dim vf = GetType(Vital).GetField(f.Name, all)
+            Dim plain = f.FieldType.IsValueType OrElse f.FieldType Is GetType(String) OrElse f.FieldType Is GetType(Object)
+            If vf IsNot Nothing AndAlso plain AndAlso vf.FieldType.IsAssignableFrom(f.FieldType) Then vf.SetValue(v, f.GetValue(entry))
+        Next
+        v.ecode = False
+        v.check()
+        Return v
+    End Function
     ''' <summary>A filled digit box hands the focus on to the next box of its number.</summary>
     Private Sub digit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles i1.TextChanged, i2.TextChanged, i5.TextChanged, i6.TextChanged, i7.TextChanged, i8.TextChanged, n1.TextChanged, n2.TextChanged, n3.TextChanged, n4.TextChanged, n5.TextChanged, n6.TextChanged, sp1.TextChanged, sp2.TextChanged, sp3.TextChanged, sp4.TextChanged, sp5.TextChanged, sp6.TextChanged
         NextDigit(sender)

@@ -7,7 +7,7 @@ Partial Public Class changepass
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         tempsql51("select * from passpass where empcode='" + Form1.regby.Text.Substring(0, 5) + "'", "Pa1")
         If dsMaster51.Tables(0).Rows.Count > 0 Then
-            If dsMaster51.Tables(0).Rows(0).Item(8) = passT.Text Then
+            If dsMaster51.Tables(0).Rows(0).Item("password") = passT.Text Then
                 If np1.Text <> "" And np2.Text <> "" Then
 
                     If np1.Text = np2.Text Then

@@ -7,7 +7,8 @@ Module digitbox
 
     Sub NextDigit(ByVal sender As Object)
         Dim box As TextBox = CType(sender, TextBox)
-        If Trim(box.Text).Length = 0 Then Exit Sub
+        ' The designer sets texts before the boxes sit on their form: nothing to hand on then.
+        If Trim(box.Text).Length = 0 OrElse box.FindForm() Is Nothing Then Exit Sub
         Dim stem As String = box.Name.TrimEnd("0"c, "1"c, "2"c, "3"c, "4"c, "5"c, "6"c, "7"c, "8"c, "9"c)
         Dim n As Integer = CInt(box.Name.Substring(stem.Length)) + 1
         Dim found() As Control = box.FindForm().Controls.Find(stem & n, True)

@@ -23,6 +23,7 @@ Public Class printview
                     Dim request As HttpWebRequest = Nothing
                     Dim response As HttpWebResponse = Nothing
                     Try
+                        request = WebRequest.Create(My.Settings.smsIntegraUrl & "/smsweb/desktop_sms/chk_credit.asp?uid=YOUR_SMS_USER&pwd=YOUR_SMS_PASSWORD")
                     Catch ex As Exception
                         MsgBox("Sms could not be send.")
                     End Try

@@ -15,7 +15,7 @@ Partial Public Class regform
         schools.Show()
 
     End Sub
-    Private Sub cmode_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmode_LostFocus(sender As Object, e As EventArgs) Handles cmode.LostFocus
         ' Any mode other than CASH, compared case-insensitively, counts as an instrument payment
         ' and unlocks the bank and instrument fields.
         If UCase(Trim(cmode.Text)) <> "CASH" And Trim(cmode.Text) <> "" Then
@@ -61,37 +61,37 @@ Partial Public Class regform
     ''' <summary>
     ''' Each digit box passes focus on once it holds text. The last box, n6, moves on to i1.
     ''' </summary>
-    Private Sub n1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n1_TextChanged(sender As Object, e As EventArgs) Handles n1.TextChanged
         If Trim(n1.Text).ToString.Length > 0 Then
             n2.Focus()
         End If
     End Sub
 
-    Private Sub n2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n2_TextChanged(sender As Object, e As EventArgs) Handles n2.TextChanged
         If Trim(n2.Text).ToString.Length > 0 Then
             n3.Focus()
         End If
     End Sub
 
-    Private Sub n3_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n3_TextChanged(sender As Object, e As EventArgs) Handles n3.TextChanged
         If Trim(n3.Text).ToString.Length > 0 Then
             n4.Focus()
         End If
     End Sub
 
-    Private Sub n4_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n4_TextChanged(sender As Object, e As EventArgs) Handles n4.TextChanged
         If Trim(n4.Text).ToString.Length > 0 Then
             n5.Focus()
         End If
     End Sub
 
-    Private Sub n5_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n5_TextChanged(sender As Object, e As EventArgs) Handles n5.TextChanged
         If Trim(n5.Text).ToString.Length > 0 Then
             n6.Focus()
         End If
     End Sub
 
-    Private Sub n6_TextChanged(sender As Object, e As EventArgs)
+    Private Sub n6_TextChanged(sender As Object, e As EventArgs) Handles n6.TextChanged
         If Trim(n6.Text).ToString.Length > 0 Then
             i1.Focus()
         End If
@@ -101,7 +101,7 @@ Partial Public Class regform
     ''' Saves a new registration and prints its receipt, or only reprints when regno is already set.
     ''' An empty amount stops both paths before any other check.
     ''' </summary>
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         If famount.Text = "" Then
             MsgBox("Please fill in the amount collected.")
         Else
@@ -221,7 +221,7 @@ Partial Public Class regform
         End If
     End Sub
 
-    Private Sub ttelno_LostFocus(sender As Object, e As EventArgs)
+    Private Sub ttelno_LostFocus(sender As Object, e As EventArgs) Handles ttelno.LostFocus
         ' A blank entry or the placeholder skips the check, so this number is optional.
         If Trim(ttelno.Text) <> "" And Trim(ttelno.Text) <> "Res / Other Tel Nos." Then
             ' IsNumeric rejects spaces, dashes and other separators.
@@ -238,7 +238,7 @@ Partial Public Class regform
         End If
     End Sub
 
-    Private Sub Button21_Click(sender As Object, e As EventArgs)
+    Private Sub Button21_Click(sender As Object, e As EventArgs) Handles Button21.Click
         Me.Close()
     End Sub
 End Class

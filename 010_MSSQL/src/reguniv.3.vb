@@ -25,7 +25,7 @@ Partial Public Class reguniv
     Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
     Friend WithEvents ts1 As System.Windows.Forms.TextBox
 
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         printhallticket1("Normal", regno, sender, ev) 'called from modglob.vb
 
     End Sub
@@ -44,7 +44,7 @@ Partial Public Class reguniv
     End Sub
 
    
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         enable()
         ' MSSQL is written out because this form has its own text box field named m1, which would
         ' otherwise hide the module's m1.

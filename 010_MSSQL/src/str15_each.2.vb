@@ -231,7 +231,7 @@ Partial Public Class str15_each
                     Dim returnImage As Object = System.Drawing.Image.FromStream(a1, True)
                     Dim path1 As String = System.IO.Path.GetTempPath()
                     path1 = Replace(path1, "file:\", "")
-                    Dim path2 As Object = path1 + "\" + current_regno + ".jpg"
+                    Dim path2 As Object = path1 + current_regno + ".jpg"
                     returnImage.Save(path2)
                     Dim im As Object = iTextSharp.text.Image.GetInstance(path2)
                     Dim stuphoto As Object = New PdfPCell(im, True)
@@ -267,7 +267,7 @@ Partial Public Class str15_each
                         Dim returnImage As Object = System.Drawing.Image.FromStream(a1, True)
                         Dim path1 As String = System.IO.Path.GetTempPath()
                         path1 = Replace(path1, "file:\", "")
-                        Dim path2 As Object = path1 + "\" + current_regno + ".jpg"
+                        Dim path2 As Object = path1 + current_regno + ".jpg"
                         returnImage.Save(path2)
                         Dim im As Object = iTextSharp.text.Image.GetInstance(path2)
 

@@ -124,7 +124,7 @@ Partial Public Class str15_each
                     ' the cached file exists.
                     If (Not System.IO.File.Exists(Path_str1)) Then
                         Dim con1 As New SqlClient.SqlConnection
-                        con1.ConnectionString = CN1
+                        con1.ConnectionString = CN3
                         Dim cmd As New SqlClient.SqlCommand("select logo from companies where companycode='FF'")
                         cmd.Connection = con1
                         cmd.CommandType = CommandType.Text
@@ -237,7 +237,7 @@ Partial Public Class str15_each
 
                     If (Not System.IO.File.Exists(Path_str1)) Then
                         Dim con1 As New SqlClient.SqlConnection
-                        con1.ConnectionString = CN1
+                        con1.ConnectionString = CN3
                         Dim cmd As New SqlClient.SqlCommand("select logo from companies where companycode='SU'")
                         cmd.Connection = con1
                         cmd.CommandType = CommandType.Text
@@ -318,7 +318,7 @@ Partial Public Class str15_each
 
                     If (Not System.IO.File.Exists(Path_str1)) Then
                         Dim con1 As New SqlClient.SqlConnection
-                        con1.ConnectionString = CN1
+                        con1.ConnectionString = CN3
                         Dim cmd As New SqlClient.SqlCommand("select logo from companies where companycode='HC'")
                         cmd.Connection = con1
                         cmd.CommandType = CommandType.Text
@@ -393,7 +393,7 @@ Partial Public Class str15_each
 
                     If (Not System.IO.File.Exists(Path_str1)) Then
                         Dim con1 As New SqlClient.SqlConnection
-                        con1.ConnectionString = CN1
+                        con1.ConnectionString = CN3
                         Dim cmd As New SqlClient.SqlCommand("select logo from companies where companycode='RC'")
                         cmd.Connection = con1
                         cmd.CommandType = CommandType.Text
@@ -470,7 +470,7 @@ Partial Public Class str15_each
 
                     If (Not System.IO.File.Exists(Path_str1)) Then
                         Dim con1 As New SqlClient.SqlConnection
-                        con1.ConnectionString = CN1
+                        con1.ConnectionString = CN3
                         Dim cmd As New SqlClient.SqlCommand("select logo from companies where companycode='UQ'")
                         cmd.Connection = con1
                         cmd.CommandType = CommandType.Text
@@ -545,7 +545,7 @@ Partial Public Class str15_each
                     Dim Path_str1 As Object = temp_dir & "FL.png"
                     If (Not System.IO.File.Exists(Path_str1)) Then
                         Dim con1 As New SqlClient.SqlConnection
-                        con1.ConnectionString = CN1
+                        con1.ConnectionString = CN3
                         Dim cmd As New SqlClient.SqlCommand("select logo from companies where companycode='FL'")
                         cmd.Connection = con1
                         cmd.CommandType = CommandType.Text

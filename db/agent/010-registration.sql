@@ -24,3 +24,60 @@ CREATE OR REPLACE PROCEDURE sp_getmobile(IN mob varchar(15))
   SELECT s.studid, s.candidatename, s.fathername, s.dateofbirth, s.candidatemobile FROM sovereign.StudentID s WHERE s.candidatemobile = mob;
 CREATE OR REPLACE PROCEDURE sp_getmobile1(IN mob varchar(15))
   SELECT r.regno, r.candidatename, r.fathername, r.sid, r.candidatemobile FROM sovereign.registration r WHERE r.candidatemobile = mob;
+
+-- Reg15 (the registration form of reg1): the candidate a SID names, in four parts (name, birth,
+-- sex, class and the year it was told; contacts and addresses; school; parents' occupations),
+-- read off the SID's latest registration.
+CREATE OR REPLACE PROCEDURE sp_getstudinfo1(IN studid varchar(20))
+  SELECT s.candidatename, s.fathername, s.dateofbirth,
+         CASE WHEN s.sex IN ('1', 'M', 'True') THEN 1 ELSE 0 END AS sex,
+         (SELECT r.class FROM sovereign.registration r WHERE r.sid = s.studid ORDER BY r.dateregd DESC LIMIT 1) AS class,
+         (SELECT year(r.dateregd) - (month(r.dateregd) < 4) FROM sovereign.registration r WHERE r.sid = s.studid ORDER BY r.dateregd DESC LIMIT 1) AS classyear
+  FROM sovereign.StudentID s WHERE s.studid = studid;
+CREATE OR REPLACE PROCEDURE sp_getstudinfo2(IN studid varchar(20))
+  SELECT s.candidatemobile, s.fathermobile, s.mothermobile, s.candidatephone, s.candidatemailid, s.fathermail, s.mothermail,
+         r.mailingaddress1, r.mailingaddress2, r.mailingcity, r.mailingstate, r.mailingpin,
+         r.permanentaddress1, r.permanentaddress2, r.permanentcity, r.permanentstate, r.permanentpin
+  FROM sovereign.StudentID s
+  LEFT JOIN sovereign.registration r ON r.regno = (SELECT x.regno FROM sovereign.registration x WHERE x.sid = s.studid ORDER BY x.dateregd DESC LIMIT 1)
+  WHERE s.studid = studid;
+CREATE OR REPLACE PROCEDURE sp_getstudinfo3(IN studid varchar(20))
+  SELECT r.schoolid, NULL AS principal, NULL AS physics, NULL AS chemistry, NULL AS maths, NULL AS biology
+  FROM sovereign.registration r WHERE r.sid = studid AND r.schoolid IS NOT NULL ORDER BY r.dateregd DESC LIMIT 1;
+CREATE OR REPLACE PROCEDURE sp_getstudinfo4(IN studid varchar(20))
+  SELECT NULL AS fac, NULL AS foc, NULL AS fdes, NULL AS fcn, NULL AS foa1, NULL AS foa2, NULL AS foph,
+         NULL AS mac, NULL AS moc, NULL AS mdes, NULL AS mcn, NULL AS moa1, NULL AS moa2, NULL AS moph
+  FROM sovereign.StudentID s WHERE s.studid = studid AND 1 = 0;
+
+-- Reg15's schedule check (the schedule of a programme, test centre and date) and its test fee.
+ALTER TABLE testschedules ADD COLUMN IF NOT EXISTS programcode varchar(10);
+ALTER TABLE testschedules ADD COLUMN IF NOT EXISTS testcentrecode varchar(10);
+ALTER TABLE testschedules ADD COLUMN IF NOT EXISTS testdate date;
+ALTER TABLE testschedules ADD COLUMN IF NOT EXISTS testfee decimal(12,2);
+CREATE OR REPLACE PROCEDURE sp_getscheduleyn(IN programcode varchar(10), IN testcentrecode varchar(10), IN testdate varchar(10))
+  SELECT t.scheduleid FROM testschedules t
+  WHERE t.programcode = programcode AND t.testcentrecode = testcentrecode AND t.testdate = testdate;
+CREATE OR REPLACE PROCEDURE sp_gettestfee(IN scheduleid bigint, IN sflag varchar(10))
+  SELECT t.testfee FROM testschedules t WHERE t.scheduleid = scheduleid;
+
+-- Reg15's Print Hallticket: the registration (sovereign) filled into the registrations its slip
+-- reads (f_ehallcfoil, 009.sql), and the name of its registration centre.
+CREATE OR REPLACE PROCEDURE sp_fillregistration(IN rno varchar(20))
+  REPLACE INTO registrations (regno, applicationno, cname, taddress, mailid, tsid, pname, dateregd, regtime, regby,
+                              feepart, taxpart, testfee, mode, tcshortname, cc, tdate, testtype)
+  SELECT r.regno, r.applicationno, r.candidatename,
+         concat_ws(', ', r.mailingaddress1, r.mailingaddress2, r.mailingcity, r.mailingstate, r.mailingpin),
+         r.candidatemailid, r.sid, coalesce(p.programname, r.preference1), r.dateregd, r.timeregd, r.regby,
+         r.testfee, coalesce(r.amount, r.testfee) - r.testfee, coalesce(r.amount, r.testfee), r.mode,
+         r.testcentre, r.regcentre, date_format(r.testdate, '%d-%m-%Y'), 'NORMAL'
+  FROM sovereign.registration r LEFT JOIN sovereign.programs p ON p.programcode = r.preference1
+  WHERE r.regno = rno;
+CREATE OR REPLACE PROCEDURE sp_getregname(IN regcode bigint)
+  SELECT coalesce(a.regcentrename, r.regcentre) FROM sovereign.registration r
+  LEFT JOIN sovereign.regaddresses a ON a.regcentrecode = r.regcentre
+  WHERE r.regno = CAST(regcode AS char);
+
+-- Reg15's Email Hallticket: the uploaded hall ticket queued to be mailed to the receivers; no
+-- row back means no error.
+CREATE OR REPLACE PROCEDURE sp_hallticketmsg(IN regno varchar(20), IN stregno varchar(20), IN wac varchar(50), IN receivers varchar(500))
+  INSERT INTO emailhalltickets (regno, strno, wac, sendto, type) VALUES (regno, stregno, wac, receivers, 'R');

@@ -53,3 +53,8 @@ BEGIN
   SELECT IF(ROW_COUNT() > 0, 'Matched forcibly.', 'No payment of this deposit slip matches the amount.');
 END //
 DELIMITER ;
+
+-- The online accounts of students (usermaster: the account of a SID) and their photos
+-- (userpersonaldetails; username 'dummy' holds the placeholder): str15_each's acknowledgement.
+CREATE TABLE IF NOT EXISTS usermaster (username varchar(100), sid varchar(20));
+CREATE TABLE IF NOT EXISTS userpersonaldetails (username varchar(100), photo longblob);

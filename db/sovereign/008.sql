@@ -95,8 +95,23 @@ CREATE OR REPLACE PROCEDURE sp_Check_HallticketAvailability(IN regno varchar(20)
   SELECT s.htstate FROM students s WHERE s.regno = regno//
 CREATE OR REPLACE PROCEDURE sp_getemailstat(IN regno varchar(20))
   SELECT s.emailstat FROM students s WHERE s.regno = regno//
+-- An enrollment as Home's Edit (0 eno, 1 regno, 6 centre, 7 program) and 010's acknowledgement
+-- (str15_each: 2 sid, 3 fee plan, 5 enrolled by, 8 admission batch, 9 induction, 10 commencement,
+-- 12 enrollment date, 13 name, 14 father, 15 mother, 16 mailing address, 17 birth date, 18 sex,
+-- 19 mobile, 20 email; 4 and 11 no caller reads) read it: Home's students row or 010's
+-- enrollments row, with the student's details (StudentID) and the mother of the registration.
 CREATE OR REPLACE PROCEDURE sp_getenoreport(IN eno varchar(25))
-  SELECT s.eno, s.regno, s.name, s.sid, s.study, s.batch, s.centre, s.program FROM students s WHERE s.eno = eno//
+  SELECT k.eno, COALESCE(s.regno, e.regno) AS regno, COALESCE(s.sid, e.sid) AS sid, e.feeplancode, s.study,
+    e.enrolledby, COALESCE(s.centre, e.cstudycentre) AS centre, COALESCE(s.program, e.cprogram) AS program,
+    COALESCE(e.batch, s.batch) AS admissionbatch, e.inductionvenue,
+    DATE_FORMAT(e.commencedate, '%d-%b-%Y') AS commencement, s.batch, e.enrollmentdate,
+    COALESCE(s.name, e.candidatename, d.candidatename) AS name, d.fathername,
+    (SELECT r.mothername FROM registration r WHERE r.regno = COALESCE(s.regno, e.regno) LIMIT 1) AS mothername,
+    CONCAT_WS(', ', d.mailingaddress1, d.mailingaddress2, d.mailingcity, d.mailingstate, d.mailingpin) AS address,
+    d.dateofbirth, d.sex, d.candidatemobile, d.candidatemailid
+  FROM (SELECT eno AS eno) k LEFT JOIN students s ON s.eno = k.eno LEFT JOIN enrollments e ON e.enrollmentno = k.eno
+    LEFT JOIN StudentID d ON d.studID = COALESCE(s.sid, e.sid)
+  WHERE s.eno IS NOT NULL OR e.enrollmentno IS NOT NULL LIMIT 1//
 CREATE OR REPLACE PROCEDURE sp_getpnr(IN regno varchar(20))
   SELECT s.study, s.program, s.name FROM students s WHERE s.regno = regno//
 CREATE OR REPLACE PROCEDURE sp_findsource1(IN searchtext varchar(250))
@@ -121,17 +136,35 @@ CREATE OR REPLACE PROCEDURE sp_getupgdue(IN startdate varchar(10), IN enddate va
   SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
 CREATE OR REPLACE PROCEDURE sp_gettranspay(IN startdate varchar(10), IN enddate varchar(10))
   SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
+-- The server's export job: its steps are results with one column exportjob, which global1 carries
+-- out as the server's shell does (the old archive goes, the view's rows become the sheet, packed
+-- under the .rar name and put on the FTP area): five results.
 CREATE OR REPLACE PROCEDURE sp_exportasrar(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
 BEGIN
+  SELECT CONCAT('del ', rarname) AS exportjob;
   SET @q = CONCAT('SELECT * FROM `', REPLACE(dbname, '`', ''), '`.`', REPLACE(viewname, '`', ''), '`');
   PREPARE st FROM @q; EXECUTE st; DEALLOCATE PREPARE st;
+  SELECT CONCAT('bcp ', filename) AS exportjob;
+  SELECT CONCAT('rar ', rarname) AS exportjob;
+  SELECT CONCAT('ftp ', rarname) AS exportjob;
 END//
 CREATE OR REPLACE PROCEDURE sp_exportasrare(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
   CALL sp_exportasrar(dbname, viewname, filename, rarname)//
 CREATE OR REPLACE PROCEDURE sp_exportconfirmationdata(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
   CALL sp_exportasrar(dbname, viewname, filename, rarname)//
+-- Pre-result analysis of a test date ('' = all; the regno holds it as ddMMyy at 10-15): per centre
+-- and program the registrations and those with a result, exported as preresult.xls.
 CREATE OR REPLACE PROCEDURE sp_fillpreresult3(IN testdate varchar(10))
-  SELECT COUNT(*) FROM TestResultsNew//
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS preresult;
+  CREATE TEMPORARY TABLE preresult AS
+    SELECT STR_TO_DATE(SUBSTRING(s.regno, 10, 6), '%d%m%y') AS tdate, s.centre, s.program,
+      COUNT(DISTINCT s.regno) AS registered, COUNT(DISTINCT r.regno) AS results
+    FROM students s LEFT JOIN TestResultsNew r ON r.regno = s.regno
+    WHERE LENGTH(s.regno) = 19 AND (testdate = '' OR SUBSTRING(s.regno, 10, 6) = DATE_FORMAT(testdate, '%d%m%y'))
+    GROUP BY 1, s.centre, s.program;
+  CALL spf_export('preresult', 'preresult.xls', 'preresult.rar');
+END//
 
 -- Fee calculator.
 CREATE OR REPLACE PROCEDURE sp_getfeeplans(IN centre varchar(10), IN program varchar(10), IN testdate varchar(10))
@@ -272,4 +305,94 @@ CREATE OR REPLACE PROCEDURE spf_tabCollection(IN startdate varchar(10), IN endda
 CREATE OR REPLACE PROCEDURE spf_neftmodifydetails(IN startdate varchar(10), IN enddate varchar(10))
   SELECT c.centre, c.paydate, c.regno, c.insno, c.amount, c.status FROM collections c
   WHERE c.mode = 'NEFT' AND c.paydate BETWEEN startdate AND enddate//
+-- Export reports: the rows are copied into a session table, exported by the server's job (five
+-- results), then the number of rows copied (the sixth). flag 'Ins' dates a PDC by its instrument
+-- date, otherwise by its collection.
+CREATE OR REPLACE PROCEDURE spf_export(IN tname varchar(100), IN xls varchar(100), IN rar varchar(100))
+BEGIN
+  CALL sp_exportasrar('Sovereign', tname, CONCAT('F:\\sovereignFTP\\', xls), rar);
+  SET @q = CONCAT('SELECT COUNT(*) AS copied FROM `', tname, '`');
+  PREPARE st FROM @q; EXECUTE st; DEALLOCATE PREPARE st;
+END//
+CREATE OR REPLACE PROCEDURE spf_PDCStatus(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS pdcstatusc;
+  CREATE TEMPORARY TABLE pdcstatusc AS
+    SELECT p.currentcode AS centre, p.enrollmentno, p.instrumentid, p.instrumentno, p.insdated, p.drawnfrom, p.insamount, p.status
+    FROM payments p WHERE p.mode = 'PDC' AND DATE(IF(flag = 'Ins', p.insdated, p.collectedon)) BETWEEN startdate AND enddate;
+  CALL spf_export('pdcstatusc', 'Pdcstatusc.xls', 'Pdcstatusc.rar');
+END//
+CREATE OR REPLACE PROCEDURE spf_PDCStatusRet(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS pdcstatusr;
+  CREATE TEMPORARY TABLE pdcstatusr AS
+    SELECT p.currentcode AS centre, p.enrollmentno, p.instrumentid, p.instrumentno, p.insdated, p.drawnfrom, p.insamount, p.status
+    FROM payments p WHERE p.mode = 'PDC' AND p.status = 'Returned'
+      AND DATE(IF(flag = 'Ins', p.insdated, p.collectedon)) BETWEEN startdate AND enddate;
+  CALL spf_export('pdcstatusr', 'Pdcstatusr.xls', 'Pdcstatusr.rar');
+END//
+CREATE OR REPLACE PROCEDURE spf_PDCStatusRR(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS pdcstatusrr;
+  CREATE TEMPORARY TABLE pdcstatusrr AS
+    SELECT p.currentcode AS centre, p.enrollmentno, p.instrumentid, p.instrumentno, p.insdated, p.insamount,
+      r.instrumentid AS newinstrumentid, r.instrumentno AS newinstrumentno, r.insdated AS newinsdated, r.status AS newstatus
+    FROM payments p LEFT JOIN payments r ON r.instrumentid = p.replaced
+    WHERE p.mode = 'PDC' AND p.status = 'Returned' AND IFNULL(p.replaced, '') <> ''
+      AND DATE(IF(flag = 'Ins', p.insdated, p.collectedon)) BETWEEN startdate AND enddate;
+  CALL spf_export('pdcstatusrr', 'Pdcstatusrr.xls', 'Pdcstatusrr.rar');
+END//
+-- Registration collections offline (cash, wallet, NEFT) and by card (OTATc).
+CREATE OR REPLACE PROCEDURE spf_offlineRcol(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS offlinercol;
+  CREATE TEMPORARY TABLE offlinercol AS
+    SELECT c.centre, c.paydate, c.regno, c.mode, c.insno, c.amount, c.status FROM collections c
+    WHERE c.mode IN ('Cash', 'Wallet', 'NEFT') AND c.paydate BETWEEN startdate AND enddate;
+  CALL spf_export('offlinercol', 'offlinercol.xls', 'offlinercol.rar');
+END//
+CREATE OR REPLACE PROCEDURE spf_onlineRcol(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS onlinercol;
+  CREATE TEMPORARY TABLE onlinercol AS
+    SELECT c.centre, c.paydate, c.regno, c.mode, c.insno, c.amount, c.status FROM collections c
+    WHERE c.mode = 'Card' AND c.paydate BETWEEN startdate AND enddate;
+  CALL spf_export('onlinercol', 'onlinercol.xls', 'onlinercol.rar');
+END//
+ALTER TABLE students ADD COLUMN IF NOT EXISTS enrdate date//
+CREATE OR REPLACE PROCEDURE spf_enrreport(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS enrollmentr;
+  CREATE TEMPORARY TABLE enrollmentr AS
+    SELECT s.eno, s.regno, s.name, s.centre, s.program, s.batch, s.enrdate FROM students s
+    WHERE s.eno IS NOT NULL AND s.enrdate BETWEEN startdate AND enddate;
+  CALL spf_export('enrollmentr', 'enrollmentr.xls', 'enrollmentr.rar');
+END//
+-- Transfers from centre to centre (transCC) and the transfer payments (transPP).
+CREATE OR REPLACE PROCEDURE spf_transcc(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS transcc;
+  CREATE TEMPORARY TABLE transcc AS
+    SELECT t.eno, t.fromcentre, t.tocentre, t.tdate, t.amount FROM transfers t
+    WHERE t.kind = 'transfer' AND t.tdate BETWEEN startdate AND enddate;
+  CALL spf_export('transcc', 'transcc.xls', 'transcc.rar');
+END//
+CREATE OR REPLACE PROCEDURE spf_transpp(IN startdate varchar(10), IN enddate varchar(10), IN flag varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS transpp;
+  CREATE TEMPORARY TABLE transpp AS
+    SELECT t.eno, t.fromcentre, t.tocentre, t.tdate, t.amount FROM transfers t
+    WHERE t.kind = 'payment' AND t.tdate BETWEEN startdate AND enddate;
+  CALL spf_export('transpp', 'transpp.xls', 'transpp.rar');
+END//
+-- Bank reconciliation: the instruments collected in the range with their clearing and status.
+CREATE OR REPLACE PROCEDURE spf_BankRC(IN startdate varchar(10), IN enddate varchar(10))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS bankrc;
+  CREATE TEMPORARY TABLE bankrc AS
+    SELECT p.currentcode AS centre, p.enrollmentno, p.receiptno, p.mode, p.instrumentno, p.insdated, p.drawnfrom,
+      p.insamount, p.clearingtype, p.status, p.collectedon
+    FROM payments p WHERE DATE(p.collectedon) BETWEEN startdate AND enddate;
+  CALL spf_export('bankrc', 'bankRC.xls', 'bankrc.rar');
+END//
 DELIMITER ;

@@ -135,6 +135,8 @@ CREATE TABLE IF NOT EXISTS pending_enrs (regno varchar(25), enrolmentno varchar(
 CREATE TABLE IF NOT EXISTS accounts (accname varchar(200), accnicname varchar(100), centres varchar(400), acccat varchar(100));
 ALTER TABLE feedetails ADD COLUMN IF NOT EXISTS tobecollected varchar(20);
 ALTER TABLE enrollments ADD COLUMN IF NOT EXISTS exit1 int;
+-- Who enrolled, and when the course commences (the service tax acknowledgement prints them).
+ALTER TABLE enrollments ADD COLUMN IF NOT EXISTS enrolledby varchar(100), ADD COLUMN IF NOT EXISTS commencedate datetime;
 CREATE TABLE IF NOT EXISTS paymentfor (heads varchar(100));
 
 -- Fee approval requests (feeapprove raises, feeapprove1 decides): read by position, 0 sno ...
@@ -272,9 +274,42 @@ BEGIN
   SELECT LAST_INSERT_ID();
 END //
 -- The instruments an enrollment has paid with (str15_each lists them; its acknowledgement reads them).
+-- The acknowledgement reads them by position per company (cn: the company whose name is the
+-- favour of the instrument's ledger, accounts.accnicname): 0 S.No, 1 mode, 2 dated, 3 instrument
+-- number, 4 bank, 5 amount, 6 the reference (receipt number); each company's rows end in its total
+-- row (4 'Total', 5 the sum).
 CREATE OR REPLACE PROCEDURE sp_getpayreport(IN eno varchar(25))
-  SELECT p.instrumentid, p.mode, p.instrumentno, p.insdated, p.drawnfrom, p.insamount, p.insdue, p.instax,
-    p.accountcat, p.receiptno FROM payments p WHERE p.enrollmentno = eno ORDER BY p.insdated //
+  WITH x AS (SELECT p.*, (SELECT c.companycode FROM accounts a JOIN companies c ON c.companyname = a.accname
+      WHERE a.accnicname = p.accountname LIMIT 1) AS cn FROM payments p WHERE p.enrollmentno = eno)
+  SELECT sno, mode, dated, insno, bank, amount, ref, cn FROM (
+    SELECT ROW_NUMBER() OVER (PARTITION BY x.cn ORDER BY x.insdated, x.sno) AS sno, x.mode,
+      DATE_FORMAT(x.insdated, '%d-%m-%Y') AS dated, x.instrumentno AS insno, x.drawnfrom AS bank,
+      x.insamount AS amount, x.receiptno AS ref, x.cn, 0 AS t, x.insdated AS d FROM x
+    UNION ALL
+    SELECT NULL, NULL, NULL, NULL, 'Total', SUM(x.insamount), NULL, x.cn, 1, NULL FROM x GROUP BY x.cn) r
+  ORDER BY cn, t, d, sno //
+-- The dues of an enrollment per company (cn: the company named in the due's favour), as the
+-- acknowledgement prints them in feehead1 order: 0 the particulars (each fee head, Total, the tax
+-- at each rate, Grand Total), 1 the amount.
+CREATE OR REPLACE PROCEDURE sp_getduesreport(IN eno varchar(25))
+  WITH x AS (SELECT c.companycode AS cn, f.feehead, f.amt, f.st, ROUND(f.amt * f.st / 100) AS tax
+      FROM feedues f JOIN companies c ON c.companyname = f.favour WHERE f.eno = eno)
+  SELECT x.feehead AS particulars, SUM(x.amt) AS amount, x.cn, CONCAT('1', x.feehead) AS feehead1 FROM x GROUP BY x.cn, x.feehead
+  UNION ALL
+  SELECT 'Total', SUM(x.amt), x.cn, '2' FROM x GROUP BY x.cn
+  UNION ALL
+  SELECT CONCAT('Service Tax @ ', CAST(x.st AS double), '%'), SUM(x.tax), x.cn, CONCAT('3', LPAD(x.st, 8, '0')) FROM x
+    WHERE x.st > 0 GROUP BY x.cn, x.st
+  UNION ALL
+  SELECT 'Grand Total', SUM(x.amt + x.tax), x.cn, '4' FROM x GROUP BY x.cn
+  ORDER BY 3, 4 //
+-- The names of a study centre, a programme and the printing (registration) centre.
+CREATE OR REPLACE PROCEDURE sp_getscnamef(IN sc varchar(20))
+  SELECT IFNULL(c.studycentrename, c.shortname) AS name FROM studycentres c WHERE c.studycentrecode = sc //
+CREATE OR REPLACE PROCEDURE sp_getpcnamef(IN pc varchar(20))
+  SELECT p.programname FROM programs p WHERE p.programcode = pc //
+CREATE OR REPLACE PROCEDURE sp_getscname(IN sc varchar(20))
+  SELECT r.regcentrename FROM regaddresses r WHERE r.regcentrecode = sc //
 -- Old instruments and the service tax collections of an enrollment (the acknowledgements' tables).
 CREATE OR REPLACE PROCEDURE st2015_getoldpay1(IN eno varchar(25))
   SELECT p.instrumentid, p.mode, p.instrumentno, DATE_FORMAT(p.insdated, '%d-%m-%Y'), p.drawnfrom, p.insamount, p.instax
@@ -293,6 +328,7 @@ CREATE TABLE IF NOT EXISTS dbsdepositslip (instrumentid varchar(40), dbssequence
 CREATE TABLE IF NOT EXISTS companies (companycode varchar(10), companyname varchar(200), address varchar(500),
   logo longblob);
 ALTER TABLE studycentres ADD COLUMN IF NOT EXISTS companycode varchar(10);
+ALTER TABLE studycentres ADD COLUMN IF NOT EXISTS studycentrename varchar(100);
 
 DELIMITER //
 -- The centres ("code-name") with service tax demands that the user (empcode) may see.

@@ -281,6 +281,54 @@ Public Class FeesTests
         Assert.Equal("450|SOLRENOR Limited", CStr(Scalar("sovereign", "select concat(insamt, '|', fav) from st15collections where eno=@p0", Eno)))
     End Sub
 
+    ' ST Collection, instrument by instrument (str15_each): Proceed writes the acknowledgement, a page
+    ' a company with the enrollment's details, its dues with the tax and its instruments.
+    <Fact>
+    Public Sub ServiceTaxAcknowledgementListsTheDuesAndInstrumentsOfTheCompany()
+        Const Eno = "16K0011160001"
+        Dim pdf = IO.Path.Combine(IO.Path.GetTempPath(), Eno & "_st.pdf")
+        IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), Eno & ".jpg"))
+        Dim png As New IO.MemoryStream
+        Dim bmp As New Drawing.Bitmap(4, 4)
+        bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
+        For Each t In {"st15demand|eno", "enrollments|enrollmentno", "feedues|eno", "payments|enrollmentno"}
+            Sql("delete from " & t.Split("|"c)(0) & " where " & t.Split("|"c)(1) & "=@p0", Eno)
+        Next
+        Sql("delete from StudentID where studID='S16K'")
+        Sql("delete from companies where companycode='FF'")
+        Sql("delete from accounts where accnicname='FF16'")
+        Scalar("solrenor_com", "delete from userpersonaldetails where username='dummy'")
+        Scalar("solrenor_com", "insert into userpersonaldetails values ('dummy', @p0)", png.ToArray())
+        Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount) values (@p0, '16', 'RAVI', 1, 0)", Eno)
+        Sql("insert into enrollments (enrollmentno, sid, regno, cstudycentre, cprogram, enrollmentdate) values (@p0, 'S16K', '16R0011160001', '16', 'JE16', '2015-04-10')", Eno)
+        Sql("insert into StudentID (studID, CandidateName, FatherName, sex) values ('S16K', 'RAVI', 'MOHAN', 'M')")
+        Sql("insert into companies values ('FF', 'SOLRENOR Foundation 16', 'Road 16', @p0)", png.ToArray())
+        Sql("insert into accounts (accname, accnicname, centres) values ('SOLRENOR Foundation 16', 'FF16', '*')")
+        Sql("insert into feedues (eno, feehead, amt, st, favour) values (@p0, 'TF', 1000, 14, 'SOLRENOR Foundation 16'), (@p0, 'BF', 500, 14, 'SOLRENOR Foundation 16')", Eno)
+        Sql("insert into payments (enrollmentno, mode, instrumentno, insdated, drawnfrom, insamount, accountname, receiptno) values (@p0, 'CHQ', '161616', '2015-07-01', 'BANK 16', 1710, 'FF16', 'R16/1')", Eno)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.st15collection
+                             s.steno.Text = Eno
+                             s.Button1.PerformClick()
+                             CType(s.SplitContainer1.Panel1.Controls(0), MSSQL.str15_1).Button1.PerformClick()
+                             Try
+                                 CType(s.SplitContainer2.Panel1.Controls(0), MSSQL.str15_each).Button3.PerformClick()
+                             Catch ex As ComponentModel.Win32Exception
+                                 ' Opening the PDF needs a viewer, which this machine has not.
+                             End Try
+                         End Sub)
+        ' Mono's Process.Start, handing the PDF to a viewer, keeps it locked in this process: a copy is read.
+        Process.Start("cp", pdf & " " & pdf & ".16").WaitForExit()
+        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf & ".16")
+        Assert.Equal(1, reader.NumberOfPages)
+        Dim page = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
+        For Each shown In {"(RAVI)", "(MOHAN)", "(Service Tax @ 14%)", "(210.00)", "(Grand Total)", "(1710.00)", "(BANK 16)", "(Ref : R16/1)", "(Road 16)"}
+            Assert.Contains(shown, page)
+        Next
+    End Sub
+
     <Fact>
     Public Sub NeftControlListsTheSuccessfulPaymentsOfTheCheckedAccount()
         Scalar("agent", "delete from nefttransactions where acno like '16%'")

@@ -10,7 +10,7 @@ Public Class HomeTests
 
     Shared Sub New()
         Sql("sovereign", "DELETE FROM students WHERE regno = @p0", Regno)
-        Sql("sovereign", "INSERT INTO students (regno, eno, sid, name, centre, program, study, feeacno, zfeeacno, onlineuser, batch, emailstat, htstate) VALUES (@p0, @p1, 'S0001', 'Asha Rao', '11', 'P1', 'Central', 'AC100', 'AC200', 'asha', 'B1', 'Yes', 'Exists')", Regno, Eno)
+        Sql("sovereign", "INSERT INTO students (regno, eno, sid, name, centre, program, study, feeacno, zfeeacno, onlineuser, batch, emailstat, htstate, enrdate) VALUES (@p0, @p1, 'S0001', 'Asha Rao', '11', 'P1', 'Central', 'AC100', 'AC200', 'asha', 'B1', 'Yes', 'Exists', '2018-03-04')", Regno, Eno)
         Sql("onlinetransactions", "DELETE FROM onlineac WHERE sid = 'S0001'")
         Sql("onlinetransactions", "INSERT INTO onlineac (sid, username, password, remark) VALUES ('S0001', 'asha1', 'pw1', '')")
         Sql("sovereign", "DELETE FROM feeplan WHERE plancode = 'FP1'")
@@ -18,7 +18,11 @@ Public Class HomeTests
         Sql("sovereign", "INSERT INTO feeplan VALUES ('FP1', '11', 'P1', '2018-01-01', '2018-12-31')")
         Sql("sovereign", "INSERT INTO feeplandet (plancode, feehead, amount, stax, insdated, mode, category, favour) VALUES ('FP1', 'TF', 10000, 18, '2018-02-01', 'PDC', 'Course Fee', 'Institute'), ('FP1', 'BF', 2000, 18, '2018-02-01', 'PDC', 'Course Fee', 'Institute')")
         Sql("sovereign", "DELETE FROM collections WHERE centre = 'T9'")
-        Sql("sovereign", "INSERT INTO collections (centre, paydate, mode, amount) VALUES ('T9', '2018-03-05', 'Cash', 1500), ('T9', '2018-03-06', 'Cash', 500)")
+        Sql("sovereign", "INSERT INTO collections (centre, paydate, mode, amount) VALUES ('T9', '2018-03-05', 'Cash', 1500), ('T9', '2018-03-06', 'Cash', 500), ('T9', '2018-03-07', 'Card', 700)")
+        Sql("sovereign", "DELETE FROM payments WHERE enrollmentno = 'E110000000002'")
+        Sql("sovereign", "INSERT INTO payments (instrumentid, enrollmentno, mode, instrumentno, insdated, insamount, status, replaced, currentcode, collectedon) VALUES " &
+            "('T9/1', 'E110000000002', 'PDC', '600001', '2018-03-10', 5000, 'Pending', NULL, 'T9', '2018-02-20'), ('T9/2', 'E110000000002', 'PDC', '600002', '2018-03-12', 5000, 'Returned', 'T9/3', 'T9', '2018-02-20'), " &
+            "('T9/3', 'E110000000002', 'DD', '600003', '2018-03-20', 5000, 'Cleared', NULL, 'T9', '2018-03-20')")
         Sql("sovereign", "DELETE FROM TestResultsNew WHERE regno = @p0", Regno)
         Sql("sovereign", "INSERT INTO TestResultsNew VALUES (@p0, 'Aptitude', 71, 'Qualified')", Regno)
         Sql("agent", "DELETE FROM registrations WHERE regno = @p0", Regno)
@@ -26,7 +30,7 @@ Public Class HomeTests
         Sql("agent", "INSERT INTO registrations (regno, ackno, cname, taddress, mailid, tsid, pname, rcname, strno, dateregd, feepart, taxpart, testfee, taxstatus, tcsname, mode, tcname, sscentre, tdate, testplan, testtype, ccname, samplelink, hmessage, fcd, bcd, company) " &
             "VALUES (@p0, 'INV-11', 'Asha Rao', '1 Main Road', 'asha@example.org', 'S0001', 'Foundation', 'Centre 11', '32AAAAA0000A1Z5', '2018-01-10', 1000, 180, 1180, 'CGST+SGST', 'Kerala', 'Cash', 'Test Centre', 'Study Centre', '2018-01-15', 'Paper 1', 'Scholarship', 'Control Centre', '', '', '1', '2', 'FL')", Regno)
         Sql("sovereign", "DELETE FROM transfers WHERE eno = @p0", Eno)
-        Sql("sovereign", "INSERT INTO transfers VALUES (@p0, '11', '12', '2018-03-05', 4000, 'transfer')", Eno)
+        Sql("sovereign", "INSERT INTO transfers VALUES (@p0, '11', '12', '2018-03-05', 4000, 'transfer'), (@p0, '11', '12', '2018-03-08', 900, 'payment')", Eno)
         Sql("sovereign", "DELETE FROM dues WHERE regno = @p0", Eno)
         Sql("sovereign", "DELETE FROM payments WHERE enrollmentno = @p0", Eno)
         Sql("sovereign", "DELETE FROM additionalfee")
@@ -140,6 +144,43 @@ Public Class HomeTests
                       Assert.StartsWith("OTAT-Cash [2018-03-01 to 2018-03-31] is", r.Label1.Text)
                       Assert.Contains("2,000", r.Label1.Text)
                   End Sub)
+    End Sub
+
+    ' The export reports of MIS > Finance: the server's export job puts each sheet on the FTP area, and
+    ' the report fetches and unpacks it where Export opens it.
+    <Fact>
+    Public Sub MisExportReportsAreFetchedAsSheets()
+        Dim reports = {({"PDCStatus-I", "Pdcstatusc.xls", "600001"}), ({"PDCStatusRet-I", "Pdcstatusr.xls", "600002"}),
+            ({"PDCStatusRR-I", "Pdcstatusrr.xls", "600003"}), ({"OTATo", "offlinercol.xls", "Cash"}),
+            ({"OTATc", "onlinercol.xls", "Card"}), ({"EnrData", "enrollmentr.xls", Eno}), ({"transCC", "transcc.xls", "4000"}),
+            ({"transPP", "transpp.xls", "900"}), ({"View Reconc", "bankRC.xls", "600003"})}
+        Dim sheets As New List(Of String)
+        Dim boxes = RunUi({}, Sub()
+                                  Dim home = LoginHome()
+                                  home.FinanceToolStripMenuItem2.PerformClick()
+                                  Dim eform = CType(home.Panel7.Controls(0), Eform1)
+                                  Dim misf = CType(eform.SplitContainer1.Panel1.Controls(0), MISF)
+                                  For Each r In reports
+                                      misf.FinanceToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Concat(misf.RegistrationToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)).
+                                          Concat(misf.EnrollmentToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)).First(Function(i) i.Text = r(0)).PerformClick()
+                                      Dim f = CType(eform.SplitContainer1.Panel2.Controls(0), MISF1)
+                                      f.t_date1.Text = "01032018"
+                                      f.t_date2.Text = "31032018"
+                                      f.Button1.PerformClick()
+                                      Assert.True(f.Button3.Enabled, r(0))
+                                      sheets.Add(File.ReadAllText(Path.Combine(Path.GetTempPath(), "SovereignFTP", r(1))))
+                                  Next
+                              End Sub)
+        For i = 0 To reports.Length - 1
+            Assert.Contains(reports(i)(2), sheets(i))
+        Next
+        Assert.Contains("2 rows copied, Presss any key to continue.", boxes)
+    End Sub
+
+    <Fact>
+    Public Sub PreResultAnalysisIsFetchedAsASheet()
+        RunUi({"15012018"}, Sub() LoginHome().PreResultAnalysisToolStripMenuItem.PerformClick())
+        Assert.Contains(vbTab & "11" & vbTab & "P1" & vbTab & "1" & vbTab & "1", File.ReadAllText(Path.GetTempPath() & "SovereignFTP/preresult.xls"))
     End Sub
 
     <Fact>

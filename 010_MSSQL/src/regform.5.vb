@@ -1,0 +1,116 @@
+Imports System.Drawing.Printing
+
+' The members of regform that its Print (regform.4.vb) calls and no file of the first commit holds:
+' club, check, enable, disable; and the handlers of its buttons and boxes that nothing joined.
+Partial Public Class regform
+
+    ''' <summary>Locks the entry while a registration is saved.</summary>
+    Private Sub disable()
+        For Each c As Control In Controls
+            If c IsNot Panel10 Then c.Enabled = False
+        Next
+    End Sub
+
+    ''' <summary>Unlocks the entry again after a refused or failed save.</summary>
+    Private Sub enable()
+        For Each c As Control In Controls
+            c.Enabled = True
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Joins the digit boxes: programme (p), class (c), study centre (s), test centre (t), test date
+    ''' (d, m, y: ddMMyyyy), date of birth (b), school, mailing and permanent PIN (sp, ap, pp), mobile
+    ''' (mob), the instrument's number (n) and date (i). A missing programme, test centre, test date
+    ''' or candidate name sets ecode.
+    ''' </summary>
+    Private Sub club()
+        pc = p1.Text & p2.Text & p3.Text & p4.Text
+        cl = c1.Text & c2.Text
+        sc = s1.Text & s2.Text
+        tc = t1.Text & t2.Text & t3.Text
+        rc = DEFAULTRCCODE
+        spin = sp1.Text & sp2.Text & sp3.Text & sp4.Text & sp5.Text & sp6.Text
+        cpin = ap1.Text & ap2.Text & ap3.Text & ap4.Text & ap5.Text & ap6.Text
+        ppin = pp1.Text & pp2.Text & pp3.Text & pp4.Text & pp5.Text & pp6.Text
+        cmob = mob1.Text & mob2.Text & mob3.Text & mob4.Text & mob5.Text & mob6.Text & mob7.Text & mob8.Text & mob9.Text & mob10.Text
+        insno = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text
+        Dim ci = System.Globalization.CultureInfo.InvariantCulture
+        Dim idate = i1.Text & i2.Text & i3.Text & i4.Text & i5.Text & i6.Text & i7.Text & i8.Text
+        If idate.Length = 8 Then Date.TryParseExact(idate, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, insdt)
+        Dim bdate = b1.Text & b2.Text & b3.Text & b4.Text & b5.Text & b6.Text & b7.Text & b8.Text
+        If bdate.Length = 8 Then Date.TryParseExact(bdate, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, dob)
+        Dim ok = Date.TryParseExact(d1.Text & d2.Text & m1.Text & m2.Text & y1.Text & y2.Text & y3.Text & y4.Text, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, tdate)
+        If Trim(pc).Length <> 4 Or Trim(tc).Length <> 3 Or Not ok Or Trim(cname.Text) = "" Then
+            MsgBox("Please fill in the Program code, Test centre, Test date and the Candidate name.")
+            ecode = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Numbers and saves the registration through the offline entry's save (Vital: the schedule's
+    ''' sequence, the insert into registration, the SID), shows the number in the r boxes and keeps
+    ''' what the SMS of printview tells (regno1, type1, wc1). A refused save sets ecode.
+    ''' </summary>
+    Private Sub check()
+        QuickMod.dob = dob
+        Dim v = Vital.register(Me)
+        If v.ecode = True Or Trim(v.regno) = "" Then
+            ecode = True
+        Else
+            regno = v.regno
+            Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
+            For i = 0 To Math.Min(r.Length, regno.Length) - 1
+                r(i).Text = regno.Substring(i, 1)
+            Next
+            regno1 = regno
+            type1 = pc
+            wc1 = webcode(regno)
+        End If
+        v.Dispose()
+    End Sub
+
+    ''' <summary>PRINT, SMS &amp; EMail: saves as Print does, then shows the ticket in printview, whose
+    ''' Print sends the SMS (button 1).</summary>
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
+        If famount.Text = "" Then
+            MsgBox("Please fill in the amount collected.")
+            Exit Sub
+        End If
+        button = 1
+        If Trim(regno) = "" Then
+            disable()
+            ecode = False
+            club()
+            If ecode = False Then check()
+            If ecode = True Then
+                ecode = False
+                enable()
+                Exit Sub
+            End If
+        End If
+        printview.PrintPreviewControl1.Document = PrintDocument1
+        printview.Show()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
+        programs.Show()
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button6.Click
+        testcents.Show()
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button7.Click
+        studycentres.Show()
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        printhallticket1("Normal", regno, sender, ev)
+    End Sub
+
+    ''' <summary>A filled digit box hands the focus on to the next box of its number.</summary>
+    Private Sub digit_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ap1.TextChanged, ap2.TextChanged, ap3.TextChanged, ap4.TextChanged, ap5.TextChanged, ap6.TextChanged, d1.TextChanged, d2.TextChanged, m1.TextChanged, m2.TextChanged, mob1.TextChanged, mob2.TextChanged, mob3.TextChanged, mob4.TextChanged, mob5.TextChanged, mob6.TextChanged, mob7.TextChanged, mob8.TextChanged, mob9.TextChanged, mob10.TextChanged, p1.TextChanged, p2.TextChanged, p3.TextChanged, p4.TextChanged, pp1.TextChanged, pp2.TextChanged, pp3.TextChanged, pp4.TextChanged, pp5.TextChanged, pp6.TextChanged, t1.TextChanged, t2.TextChanged, t3.TextChanged
+        NextDigit(sender)
+    End Sub
+End Class
