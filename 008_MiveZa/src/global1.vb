@@ -102,64 +102,7 @@ Public Module global1
         If ds.Tables.Count = 0 Then ds.Tables.Add()
         cmd.Parameters.Clear()
         CloseConnection(cmd.Connection)
-        exportjob(ds)
         Return ds
-    End Function
-
-    ''' <summary>
-    ''' The server's export job (sp_exportasrar: its shell steps write a view as a sheet, pack it under
-    ''' the .rar name and put it on the FTP area), carried out here as the server would: each step is a
-    ''' result with one column exportjob, "del|bcp|rar|ftp name"; bcp writes the rows of the result
-    ''' before it as a tab-separated sheet SovereignFTP\name, rar packs that in a zip archive. A failed
-    ''' step leaves its error in its result, as the server's shell output would.
-    ''' </summary>
-    Private Sub exportjob(ByVal ds As DataSet)
-        Dim sheet As String = "", sheetname As String = ""
-        Dim archive As MemoryStream = Nothing
-        For i As Integer = 0 To ds.Tables.Count - 1
-            Dim st As DataTable = ds.Tables(i)
-            If st.Columns.Count <> 1 OrElse st.Columns(0).ColumnName <> "exportjob" OrElse st.Rows.Count = 0 Then Continue For
-            Dim arg As String = Mid(st.Rows(0)(0).ToString, 5)
-            Try
-                Select Case Left(st.Rows(0)(0).ToString, 3)
-                    Case "del"
-                        Try
-                            ftprequest(arg, WebRequestMethods.Ftp.DeleteFile).GetResponse().Close()
-                        Catch ex As WebException
-                        End Try
-                    Case "bcp"
-                        Dim t As DataTable = ds.Tables(i - 1)
-                        Dim sb As New Text.StringBuilder
-                        sb.AppendLine(String.Join(vbTab, t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
-                        For Each r As DataRow In t.Rows
-                            sb.AppendLine(String.Join(vbTab, r.ItemArray.Select(Function(v) v.ToString)))
-                        Next
-                        sheet = sb.ToString
-                        sheetname = Path.GetFileName(Replace(arg, "\", "/"))
-                    Case "rar"
-                        archive = New MemoryStream
-                        Using z As New ZipArchive(archive, ZipArchiveMode.Create, True)
-                            Using w As New StreamWriter(z.CreateEntry("SovereignFTP/" & sheetname).Open())
-                                w.Write(sheet)
-                            End Using
-                        End Using
-                    Case "ftp"
-                        Dim up As FtpWebRequest = ftprequest(arg, WebRequestMethods.Ftp.UploadFile)
-                        Using s = up.GetRequestStream()
-                            archive.WriteTo(s)
-                        End Using
-                        up.GetResponse().Close()
-                End Select
-            Catch ex As Exception
-                st.Rows.Add(ex.Message)
-            End Try
-        Next
-    End Sub
-    Private Function ftprequest(ByVal filename As String, ByVal method As String) As FtpWebRequest
-        Dim req As FtpWebRequest = WebRequest.Create(My.Settings.FTP & filename)
-        req.Method = method
-        req.Credentials = New NetworkCredential(My.Settings.FTPUser, My.Settings.FTPPass)
-        Return req
     End Function
 
     Public Sub clearpanel11()
@@ -193,9 +136,8 @@ Public Module global1
     End Sub
 
     ''' <summary>
-    ''' Has the server export a view as a sheet packed in rarname on its FTP area (the export
-    ''' procedure's job, see exportjob), then fetches and unpacks it, so that the temp folder's
-    ''' SovereignFTP\&lt;sheet&gt; exists.
+    ''' Has the server export a view as a sheet packed in rarname on its FTP area, then fetches and
+    ''' unpacks it, so that the temp folder's SovereignFTP\&lt;sheet&gt; exists.
     ''' </summary>
     Public Sub prepareexcel(ByVal db As String, ByVal viewname As String, ByVal serverfile As String, ByVal spname As String, ByVal rarname As String)
         Dim p(3) As SqlParameter
@@ -219,7 +161,9 @@ Public Module global1
 
     ''' <summary>Fetches a file of the server's FTP area into dir.</summary>
     Public Sub Download(ByVal dir As String, ByVal filename As String)
-        Dim req As FtpWebRequest = ftprequest(filename, WebRequestMethods.Ftp.DownloadFile)
+        Dim req As FtpWebRequest = WebRequest.Create(My.Settings.FTP & filename)
+        req.Method = WebRequestMethods.Ftp.DownloadFile
+        req.Credentials = New NetworkCredential(My.Settings.FTPUser, My.Settings.FTPPass)
         Using resp = req.GetResponse(), s = resp.GetResponseStream(), f = File.Create(dir & filename)
             s.CopyTo(f)
         End Using

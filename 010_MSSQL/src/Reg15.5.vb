@@ -271,7 +271,7 @@ Partial Public Class Reg15
     End Function
     Public Shared Sub Addimage(ByVal table As PdfPTable, BarcodeText As String, ByVal colspan As Integer, ByVal bordersize As Integer)
         ' The relative path resolves against the process's working directory, two levels up.
-        Dim barcodeimage As Image = iTextSharp.text.Image.GetInstance("..\..\resources\logoff.png")
+        Dim barcodeimage As Image = iTextSharp.text.Image.GetInstance(IO.Path.GetFullPath(Replace("..\..\resources\logoff.png", "\", IO.Path.DirectorySeparatorChar)))
         Dim cell As New PdfPCell(barcodeimage)
         cell.FixedHeight = 40
         cell.Border = bordersize

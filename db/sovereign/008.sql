@@ -136,17 +136,17 @@ CREATE OR REPLACE PROCEDURE sp_getupgdue(IN startdate varchar(10), IN enddate va
   SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
 CREATE OR REPLACE PROCEDURE sp_gettranspay(IN startdate varchar(10), IN enddate varchar(10))
   SELECT COUNT(*) FROM transfers t WHERE t.tdate BETWEEN startdate AND enddate//
--- The server's export job: its steps are results with one column exportjob, which global1 carries
--- out as the server's shell does (the old archive goes, the view's rows become the sheet, packed
--- under the .rar name and put on the FTP area): five results.
+-- The server's export job: its shell steps are results with one column xp_cmdshell, which the SQL
+-- Server stand-in carries out as xp_cmdshell, returning their output (the old archive goes, the
+-- view's rows become the sheet, packed under the .rar name and put on the FTP area): five results.
 CREATE OR REPLACE PROCEDURE sp_exportasrar(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
 BEGIN
-  SELECT CONCAT('del ', rarname) AS exportjob;
+  SELECT CONCAT('del ', rarname) AS xp_cmdshell;
   SET @q = CONCAT('SELECT * FROM `', REPLACE(dbname, '`', ''), '`.`', REPLACE(viewname, '`', ''), '`');
   PREPARE st FROM @q; EXECUTE st; DEALLOCATE PREPARE st;
-  SELECT CONCAT('bcp ', filename) AS exportjob;
-  SELECT CONCAT('rar ', rarname) AS exportjob;
-  SELECT CONCAT('ftp ', rarname) AS exportjob;
+  SELECT CONCAT('bcp ', filename) AS xp_cmdshell;
+  SELECT CONCAT('rar ', rarname) AS xp_cmdshell;
+  SELECT CONCAT('ftp ', rarname) AS xp_cmdshell;
 END//
 CREATE OR REPLACE PROCEDURE sp_exportasrare(IN dbname varchar(100), IN viewname varchar(100), IN filename varchar(500), IN rarname varchar(100))
   CALL sp_exportasrar(dbname, viewname, filename, rarname)//

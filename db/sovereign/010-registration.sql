@@ -61,3 +61,10 @@ CREATE OR REPLACE PROCEDURE fn_sid(IN p_sid varchar(20))
   SELECT s.studid, s.candidatename, s.fathername, s.dateofbirth, s.sex, s.candidatemobile, s.candidatemailid,
          s.mailingaddress1, s.mailingaddress2, s.mailingcity, s.mailingstate, s.mailingpin
   FROM StudentID s WHERE s.studid = p_sid;
+
+-- The pickers of the application form (programs: code, name, the class it is for in column 2;
+-- testcents: the test centre's code in column 1), through the typed DataSets' programsQ and testcentresQ.
+CREATE OR REPLACE VIEW programsQ AS
+  SELECT programcode AS ProgramCode, programname AS ProgramName, eligibility AS Eligibility, shortname, NULL AS PCL FROM programs;
+CREATE OR REPLACE VIEW testcentresQ AS
+  SELECT testcentrename, testcentrecode, controlcentre FROM testcentres;

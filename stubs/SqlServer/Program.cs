@@ -1,6 +1,6 @@
 // Stand-in for SQL Server: a TDS listener on 127.0.0.1 that Mono's SqlClient connects to, handing each
 // statement, translated from T-SQL, on to MariaDB; and a SQL Browser answer (UDP 1434) for named instances.
-// Settings (SqlServer.exe.config appSettings): Port, BrowserPort, MariaDb.
+// Settings (SqlServer.exe.config appSettings): Port, BrowserPort, MariaDb; Ftp, FtpUser, FtpPassword (XpCmdShell).
 using System;
 using System.Configuration;
 using System.Linq;

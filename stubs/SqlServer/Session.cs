@@ -42,6 +42,7 @@ namespace SqlServerStandIn
         int doneToken = 0xFD;
         readonly Dictionary<int, string> prepared = new Dictionary<int, string>();
         readonly Dictionary<string, Dictionary<string, string>> columns = new Dictionary<string, Dictionary<string, string>>();
+        readonly XpCmdShell shell = new XpCmdShell();
 
         public Session(TcpClient c) { client = c; }
 
@@ -220,6 +221,7 @@ namespace SqlServerStandIn
                     var cols = Columns(r, out var tables);
                     var rows = new List<object[]>();
                     while (r.Read()) { var v = new object[r.FieldCount]; r.GetValues(v); rows.Add(v); }
+                    if (!fmtOnly) rows = shell.Result(cols, rows);
                     LastCount = rows.Count;
                     if (!results) continue;
                     Narrow(cols, rows);

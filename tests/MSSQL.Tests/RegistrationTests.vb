@@ -72,7 +72,7 @@ Public Class RegistrationTests
                              v.famount.Text = "500"
                              v.Button1.PerformClick()
                          End Sub)
-        Dim regno As String = "7001" & "11" & "701" & td.ToString("ddMMyy") & "0042"
+        Dim regno As String = "7001" & "04" & "701" & td.ToString("ddMMyy") & "0042"
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal("Asha Rao", Sql("sovereign", "select candidatename from registration where regno=@p0", regno))
         Assert.Equal(42, CInt(Sql("sovereign", "select sequence from schedules where programcode='7001'")))
