@@ -6,4 +6,5 @@ export MONO_IOMAP=all
 dotnet build Enterprise.sln -nologo -v q
 ./services.sh start
 trap './services.sh stop' EXIT
-xvfb-run -a dotnet test Enterprise.sln --no-build -nologo
+# One test project at a time (they share the services' data); a hung run is ended after an hour.
+timeout -k 60 3600 xvfb-run -a dotnet test Enterprise.sln --no-build -nologo -m:1

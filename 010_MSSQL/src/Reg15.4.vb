@@ -257,7 +257,7 @@ Partial Public Class Reg15
             printfooter(objtable)
             a.Open()
             Dim currdir As String
-            currdir = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)
+            currdir = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)
             fname = Replace(currdir & "\" & Replace(sdt1.Rows(0).Item("regno").ToString, " ", "") & ".pdf", "file:\", "")
 
             ' File.Create replaces any earlier ticket saved under the same registration number.

@@ -69,10 +69,11 @@ Public Class OnlineRegTests
                                          q.Button9.PerformClick()
                                          q.CmbProgram.Text = "Quick Test Programme"
                                          q.CmbTestCentre.Text = "Quick Test Centre"
-                                         q.CmbTestDate.Text = td.ToString("yyyy-MM-dd")
+                                         ' The dates list as the centre's LostFocus fills it (no focus moves under Xvfb).
+                                         q.CmbTestDate.Items.Add(td.ToString("yyyy-MM-dd"))
+                                         q.CmbTestDate.SelectedIndex = 0
                                          q.Button8.PerformClick()
                                          q.CmbMode.Text = "Cash"
-                                         Console.WriteLine("DBG [" & CStr(MSSQL.QuickMod.pc) & "][" & CStr(MSSQL.QuickMod.tcc) & "][" & CStr(MSSQL.QuickMod.td1) & "]")
                                          q.save.PerformClick()
                                          reno = q.txtRENO.Text
                                      End Sub)
