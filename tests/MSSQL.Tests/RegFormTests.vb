@@ -95,9 +95,9 @@ Public Class RegFormTests
                                          Catch ex As System.ComponentModel.Win32Exception
                                              ' Mono has no viewer to hand the PDF to; the slip is written before that.
                                          End Try
-                                         pdf = Path.Combine(Path.GetDirectoryName(GetType(MSSQL.Reg15).Assembly.Location), regno & ".pdf")
+                                         pdf = Path.Combine(Path.GetDirectoryName(New Uri(GetType(MSSQL.Reg15).Assembly.CodeBase).LocalPath), regno & ".pdf")
                                      End Sub)
-        Assert.True(File.Exists(pdf), String.Join(" | ", boxes))
+        Assert.True(File.Exists(pdf), pdf & ": " & String.Join(" | ", boxes))
         Assert.True(New FileInfo(pdf).Length > 0)
         Assert.Equal("Kiran Das", Sql("agent", "select cname from registrations where regno=@p0", regno))
     End Sub
