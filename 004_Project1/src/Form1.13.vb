@@ -159,6 +159,8 @@ Partial Class Form1
                     Else
                         controlsc = "('" & Replace(offdsMaster2.Tables(0).Rows(0).Item(2), ",", "','") & "')"
                     End If
+                    ' The user's controlling centres are known: the centre box lists them (Ccentre_Click).
+                    Ccentre.Enabled = True
                 End If
                 machinename = System.Net.Dns.GetHostName.ToString
                 con4 = My.Settings.AcademicsLocal

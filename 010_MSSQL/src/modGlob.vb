@@ -97,8 +97,9 @@ Module modGlob
         OpenSql(conMaster5, "sovereign")
     End Sub
 
+    ' webedit's queue fiitonlinetab (mastersql7, temppub1) is in coachingdb, as m1's CN13 names it.
     Sub connectMaster7Database()
-        OpenSql(conMaster7, "sovereign")
+        OpenSql(conMaster7, "coachingdb")
     End Sub
 
     Sub DisconnectMaster7Database()
@@ -114,7 +115,7 @@ Module modGlob
     End Sub
 
     Sub connectMaster9Database()
-        OpenSql(conMaster9, "sovereign")
+        OpenSql(conMaster9, "coachingdb")
     End Sub
 
     Sub DisconnectMaster9Database()
@@ -210,8 +211,9 @@ Module modGlob
         CloseConnection(conMaster13)
     End Sub
 
+    ' webedit2 reads the batch associations here (mastersql15) that its save updates through CN8.
     Sub connectMaster15Database()
-        OpenOleDb(conMaster15, "sovereign")
+        OpenOleDb(conMaster15, "TimeTable")
     End Sub
 
     Sub DisconnectMaster15Database()

@@ -88,7 +88,8 @@ ChkErr:
             Dim i As Integer
             For i = 0 To UBound(f)
                 If i = UBound(f) Then
-                    Filename = f(i)
+                    ' A path of this machine may use "/" between its folders.
+                    Filename = Path.GetFileName(f(i))
                     txtCircular.Text = txtFile.Text
                     ' The folder name is the time to the minute, day first, as twelve digits
                     ' (ddMMyyyyHHmm).

@@ -179,6 +179,8 @@ Public Class UploadPerformanceInterviewRep
                     While InStr(filename, "\") > 0
                         filename = Replace(filename, filename.Substring(0, InStr(filename, "\")), "", 1, 1)
                     End While
+                    ' A path of this machine may use "/" between its folders.
+                    filename = System.IO.Path.GetFileName(filename)
                     Dim destinationdirectory As String = (My.Settings.StaffFtpServer & "/PerformanceIntRep/" + FolderName.ToString() & "/") & filename
                     Dim ftprequest As FtpWebRequest = DirectCast(FtpWebRequest.Create(destinationdirectory), FtpWebRequest)
                     ftprequest.Credentials = New NetworkCredential("ftp_user", "ftp_password")

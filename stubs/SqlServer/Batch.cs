@@ -92,6 +92,7 @@ namespace SqlServerStandIn
             var t = new Translator(this, pars);
             var sql = t.Translate(s);
             foreach (var f in t.Functions) Materialize(f);
+            foreach (var a in t.AdHoc) OpenDataSource(a);
             Exec(sql, !t.Discard);
         }
 

@@ -9,7 +9,7 @@ using Microsoft.SqlServer.TransactSql.ScriptDom;
 
 namespace SqlServerStandIn
 {
-    class Translator
+    partial class Translator
     {
         public class FunctionCallRef { public string Db, Name, Temp; public List<string> Args; }
 
@@ -316,7 +316,7 @@ namespace SqlServerStandIn
             return -1;
         }
 
-        class Collector : TSqlFragmentVisitor
+        partial class Collector : TSqlFragmentVisitor
         {
             readonly Translator t;
             public Collector(Translator t) { this.t = t; }

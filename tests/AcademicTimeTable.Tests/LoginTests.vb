@@ -21,7 +21,12 @@ Public Class LoginTests
                                                                If f.GetType().Name = "MessageBoxForm" Then
                                                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    boxes.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
-                                                                   If boxes.Last() = stopAt Then Thread.CurrentThread.Abort()
+                                                                   If boxes.Last() = stopAt Then
+                                                                       ' Left open: another thread stops this one in the box's loop.
+                                                                       Dim ui = Thread.CurrentThread
+                                                                       Call New Thread(Sub() ui.Abort()).Start()
+                                                                       Continue For
+                                                                   End If
                                                                    Dim kind = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    If answerYes AndAlso kind IsNot Nothing AndAlso kind.GetValue(f).ToString().StartsWith("YesNo") Then
                                                                        f.DialogResult = DialogResult.Yes
@@ -39,6 +44,7 @@ Public Class LoginTests
                                 Catch ex As ThreadAbortException When stopAt IsNot Nothing
                                     Thread.ResetAbort()
                                     failure = Nothing
+                                    Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList().ForEach(Sub(f) f.Dispose())
                                 Catch ex As Exception
                                     failure = If(failure, ex)
                                 End Try

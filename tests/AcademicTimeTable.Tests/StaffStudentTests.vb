@@ -57,6 +57,8 @@ Public Class StaffStudentTests
         Assert.Equal("SC02", Run(Mod1.CN2, "Select CCentre from StaffDetails where EmpID='T960'"))
         Assert.StartsWith("2030-07-01", CStr(Run(Mod1.CN2, "Select dojC from StaffDetails where EmpID='T960'")))
         Assert.Equal("SC02", Run(Mod1.CN1, "Select CCentre from StaffDetailsView where EmpID='T960'"))
+        Run(Mod1.CN2, "Delete from StaffDetails where EmpID='T960'")
+        Run(Mod1.CN1, "Delete from StaffDetailsView where EmpID='T960'")
     End Sub
 
     <Fact>
@@ -94,6 +96,7 @@ Public Class StaffStudentTests
                          End Sub)
         Assert.Equal("Sick leave / Admin One", Run(Mod1.CN1, "Select FollowUp from Attendance where EnrollNo='FE1'"))
         Assert.Equal("Admin One", Run(Mod1.CN1, "Select FollowedBy from Attendance where EnrollNo='FE1'"))
+        Run(Mod1.CN1, "Delete from StaffDetailsView where ECode='ttadmin'")
     End Sub
     ' An FTP folder of the stand-in, made as the server's would stand (MKD fails once it exists).
     Private Shared Sub FtpFolder(ByVal url As String)
@@ -115,7 +118,7 @@ Public Class StaffStudentTests
                                          OpenMainfrm().CircularToolStripMenuItem.PerformClick()
                                          Dim f = Screens.StaffCircular
                                          f.optY.PerformClick()
-                                         f.txtFile.Text = "staffc8.pdf"
+                                         f.txtFile.Text = IO.Path.GetFullPath("staffc8.pdf")
                                          f.cmdProceed.PerformClick()
                                          f.txtCC.Text = "SC02"
                                          f.cmbTW.SelectedItem = "FACULTY"
@@ -168,5 +171,175 @@ Public Class StaffStudentTests
         Dim rows = OfficeStandIn.SheetFile.Read(file)(0).Rows.Where(Function(r) Convert.ToString(r(0)) = "F980").ToList()
         Assert.Single(rows)
         Assert.Equal({"09:00", "15:30"}, {Convert.ToString(rows(0)(4)), Convert.ToString(rows(0)(5))})
+    End Sub
+    ' The folder of the services (services.sh: .services beside it, or SERVICES_DATA).
+    Private Shared Function ServicesData() As String
+        If Environment.GetEnvironmentVariable("SERVICES_DATA") <> "" Then Return Environment.GetEnvironmentVariable("SERVICES_DATA")
+        Dim d = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(IO.Path.Combine(d.FullName, "services.sh"))
+            d = d.Parent
+        End While
+        Return IO.Path.Combine(d.FullName, ".services")
+    End Function
+
+    Private Shared Sub Registrations()
+        Run(Mod1.CN3, "Delete from webconference where dateconf='2030-11-05'")
+        Run(Mod1.CN3, "Insert into webconference(nameofstudent,class,nameofschool,schooladdress,fathername,mailingadd1,city,pin,state1,mobile,contactno,email,dateconf,TimeConf,TypeConf,Seats,confirm) values" &
+            "('Anu','10','GHS','Main Rd','Ravi','1 Main Rd','Pune','411001','MH','91','20','anu@parents.test','2030-11-05','10:00','PTM',2,'Yes')," &
+            "('Babu','9','GHS','Main Rd','Mohan','2 Main Rd','Pune','411001','MH','92','21','babu@parents.test','2030-11-05','10:00','PTM',3,'No')")
+    End Sub
+
+    <Fact>
+    Public Sub ViewRegistrationsCountsConfirmedSeatsAndExportsThem()
+        Registrations()
+        Dim file = Academic_TimeTable.My.Settings.WebConferenceFile
+        IO.File.Delete(file)
+        LoginTests.RunUi(Sub()
+                             OpenMainfrm().ViewRegistrationsToolStripMenuItem1.PerformClick()
+                             Dim f = Screens.MeetingRegView
+                             f.cmbMD.Text = "05-Nov-2030"
+                             f.cmdConfirmed.PerformClick()
+                             Assert.Equal("1", f.lblCnt.Text)
+                             Assert.Equal("2", f.lblSeatCnt.Text)
+                             f.cmdExport.PerformClick()
+                         End Sub)
+        Dim rows = OfficeStandIn.SheetFile.Read(file)(0).Rows
+        Assert.Equal(2, rows.Count)
+        Assert.Equal({"nameofstudent", "Anu"}, {Convert.ToString(rows(0)(0)), Convert.ToString(rows(1)(0))})
+    End Sub
+
+    <Fact>
+    Public Sub MeetingFollowUpConfirmsARegistrationAndPreparesTheReply()
+        Registrations()
+        Run(Mod1.CN1, "Delete from WebConTT where SchedDat='2030-11-05'")
+        Run(Mod1.CN1, "Insert into WebConTT(SchedDat,TS,Class,MeetType) values('2030-11-05','10:00','10','PTM')")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().FollowUpToolStripMenuItem1.PerformClick()
+                                         Dim f = Screens.MeetingFollowup
+                                         Assert.Contains("05-Nov-2030", f.cmbMD.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                         f.cmbMD.Text = "05-Nov-2030"
+                                         f.cmdSubmit.PerformClick()
+                                         Assert.Equal("2", f.txtMoveCnt.Text)
+                                         Assert.Equal("Babu", f.txtName.Text)
+                                         f.chkYes.Checked = True
+                                         f.txtRem.Text = "Called back"
+                                         f.cmdConfirm.PerformClick()
+                                         f.cmdReply.PerformClick()
+                                     End Sub)
+        Assert.Contains(boxes, Function(b) b.EndsWith(" has been Confirmed."))
+        Assert.Equal("Called back", Run(Mod1.CN3, "Select Remarks from webconference where nameofstudent='Babu' and confirm='Yes'"))
+    End Sub
+
+    ' The feedback screens read and write dates day first, as the institute's machines are set
+    ' (en-IN).
+    Private Shared Sub Feedback(ByVal toNationalAO As String)
+        Run(Mod1.CN1, "Delete from SFeedBack where centcode='SC02'")
+        Run(Mod1.CN1, "Delete from fbthread where eno='FBE1'")
+        Run(Mod1.CN1, "Insert into SFeedBack(eno,sname,batchcode,centcode,subject,dates,email,fbmsg,ToNationalAO) values" &
+            "('FBE1','Kavya','RB1','SC02','Classes','2030-03-04 10:15:00','kavya@students.test','More tests please','" & toNationalAO & "')")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-IN")
+    End Sub
+
+    <Fact>
+    Public Sub StudentFeedbackActionIsSavedAndTheReplyMailed()
+        Dim box = IO.Path.Combine(ServicesData(), "mail", "new")
+        Dim before = IO.Directory.GetFiles(box)
+        LoginTests.RunUi(Sub()
+                             Feedback("0")
+                             OpenMainfrm().ToCentreToolStripMenuItem.PerformClick()
+                             Dim f = Screens.StudentFeedBack
+                             f.cmbCC.Text = "SC02"
+                             f.cmdProceed.PerformClick()
+                             Assert.Equal("Kavya", f.txtName.Text)
+                             f.txtActMsg.Text = "Extra tests from May"
+                             f.cmdSub.PerformClick()
+                             f.cmdMail.PerformClick()
+                             Dim m = Screens.StudentFBMail
+                             m.txtRepMsg.Focus()
+                             m.txtRepMsg.Text = "Tests start on 5 May."
+                             m.cmdMail.PerformClick()
+                         End Sub)
+        Assert.Equal("Extra tests from May", Run(Mod1.CN1, "Select actionMsg from SFeedBack where eno='FBE1'"))
+        Assert.Equal("Tests start on 5 May.", Run(Mod1.CN1, "Select ThreadMessage from fbthread where eno='FBE1' and ThreadFrom='F'"))
+        Dim sent = IO.File.ReadAllText(IO.Directory.GetFiles(box).Except(before).Single())
+        Assert.Contains("To: kavya@students.test", sent)
+        Assert.Contains("Tests start on 5 May.", sent)
+    End Sub
+
+    <Fact>
+    Public Sub FeedbackToTheNationalOfficeRecordsTheAction()
+        LoginTests.RunUi(Sub()
+                             Feedback("1")
+                             OpenMainfrm().ToNationalAOToolStripMenuItem.PerformClick()
+                             Dim f = Screens.StudentFBNAO
+                             f.cmbCC.Text = "SC02"
+                             f.cmdProceed.PerformClick()
+                             Assert.Equal("More tests please", f.txtFBMSG.Text)
+                             f.txtActMsg.Text = "Referred to the academic head"
+                             f.cmdSub.PerformClick()
+                         End Sub)
+        Assert.Equal("Referred to the academic head", Run(Mod1.CN1, "Select actionMsg from SFeedBack where eno='FBE1'"))
+    End Sub
+
+    <Fact>
+    Public Sub ECampaignMatchesTheCallBacksToStudentsAndExports()
+        Run(Mod1.CN1, "Delete from ECampaignCallBack where EMailID like '%@campaign.test'")
+        Run(Mod1.CN1, "Insert into ECampaignCallBack(EMailID,AccessTime,CallBackMsg) values('mom@campaign.test','2030-12-01 10:00','Crash course'),('x@campaign.test','2030-12-01 23:00','Crash course')")
+        Run(Mod1.CN2, "Delete from StudentID where studID='EC1'")
+        Run(Mod1.CN2, "Insert into StudentID(studID,CandidateName,FatherName,MotherMail,MotherMobile) values('EC1','Nila','Raman','mom@campaign.test','93')")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().DownloadToolStripMenuItem.PerformClick()
+                                         Dim f = Screens.eCampaign
+                                         f.Calendar1.Value = New Date(2030, 12, 1)
+                                         f.Calendar2.Value = New Date(2030, 12, 1)
+                                         f.cmdSubject.PerformClick()
+                                         f.EMailSubjects.SetItemChecked(f.EMailSubjects.Items.IndexOf("Crash course"), True)
+                                         f.cmdSubmit.PerformClick()
+                                         Assert.Equal(1, f.DG1.RowCount)
+                                         f.cmdExport.PerformClick()
+                                     End Sub)
+        Assert.Empty(boxes)
+        Assert.Equal("Nila", Run(Mod1.CN1, "Select SName from ECampaignStudentDetails where EMailID='mom@campaign.test' and MMob='93'"))
+    End Sub
+
+    <Fact>
+    Public Sub PerformanceInterviewImportSavesTheSheetAndUploadsTheFolder()
+        Dim sheet As New OfficeStandIn.SheetData("sheet1")
+        sheet.Rows.Add({"Enrollment/Subject/Description", "ImgFileName"})
+        sheet.Rows.Add({"PE1/Physics/Good grasp", "pe1.jpg"})
+        OfficeStandIn.SheetFile.Write("pir991.xls", {sheet})
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "pir991")
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "pe1.jpg"), "jpeg of PE1")
+        FtpFolder(Academic_TimeTable.My.Settings.StaffFtpServer & "/PerformanceIntRep")
+        Dim cwd = Environment.CurrentDirectory
+        Dim n As String = Nothing
+        Try
+            LoginTests.RunUi(Sub()
+                                 OpenMainfrm().ImportToolStripMenuItem1.PerformClick()
+                                 Dim f = Screens.UploadPerformanceInterviewRep
+                                 f.txtFileName.Text = "D:\Reports\pir991.xls"
+                                 f.cmdImport.PerformClick()
+                                 n = f.txtBN.Text
+                                 ' The user picks the folder of the pictures and presses OK.
+                                 f.FolderBrowserDialog1.SelectedPath = folder
+                                 Dim ok = CType(GetType(FolderBrowserDialog).GetField("okButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.FolderBrowserDialog1), Button)
+                                 Dim answer As New Timer With {.Interval = 100}
+                                 AddHandler answer.Tick, Sub()
+                                                             If ok.Visible Then
+                                                                 answer.Stop()
+                                                                 ok.PerformClick()
+                                                             End If
+                                                         End Sub
+                                 answer.Start()
+                                 f.cmdImportFolder.PerformClick()
+                             End Sub)
+        Finally
+            Environment.CurrentDirectory = cwd
+        End Try
+        Assert.Equal("Good grasp", Run(Mod1.CN1, "Select Descriptions from PerformIntRepT where Enrollment='PE1' and Folder=" & CInt(n)))
+        Using w As New Net.WebClient()
+            Assert.Equal("jpeg of PE1", w.DownloadString(Academic_TimeTable.My.Settings.StaffFtpServer & "/PerformanceIntRep/" & n & "/pe1.jpg"))
+        End Using
     End Sub
 End Class

@@ -81,4 +81,98 @@ Public Class OnlineRegTests
         Assert.Equal("7101" & "04" & "711" & td.ToString("ddMMyy") & "0006", reno)
         Assert.Equal(6, CInt(Sql("select sequence from schedules where programcode='7101'")))
     End Sub
+
+    <Fact>
+    Public Sub ResultViewingStatusListsTheDatesCentresAndWhoViewed()
+        Dim td As Date = Today.AddDays(-3)
+        Sql("delete from schedules where programcode='7201'")
+        Sql("delete from registration where regno='RV7201'")
+        Sql("delete from testcentres where testcentrecode='721'")
+        Sql("delete from visitorlog where regno='RV7201'")
+        Sql("insert into testcentres (testcentrecode, testcentrename, controlcentre) values ('721', 'RV Test Centre', '11')")
+        Sql("insert into schedules (programcode, testcentrecode, testdate) values ('7201', '721', @p0)", td)
+        Sql("insert into registration (regno, candidatename, testdate, testcentre) values ('RV7201', 'Ria Verma', @p0, '721')", td)
+        Sql("insert into visitorlog (regno, viewedon) values ('RV7201', @p0), ('RV7201', @p0)", Now)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultResultViewingStatus.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.rvstatus
+                             Dim d = r.cltestdate.Items.Cast(Of Object).First(Function(i) CDate(i.ToString) = td)
+                             r.cltestdate.SetItemChecked(r.cltestdate.Items.IndexOf(d), True)
+                             Dim c = r.clcontrolcentre.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("11 "))
+                             r.clcontrolcentre.SetItemChecked(r.clcontrolcentre.Items.IndexOf(c), True)
+                             r.Button2.PerformClick()
+                             Dim row = CType(r.dgdetails.DataSource, DataTable).Select("regno='RV7201'").Single()
+                             Assert.Equal(2, CInt(row("views")))
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationNumberScreensCheckTheRightAndListTheExams()
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=coachingdb;User ID=sa;Password=sa")
+            cn.Open()
+            Call New SqlCommand("delete from regnoupdate where examname='Olympiad 77'; insert into regnoupdate (sid, candidatename, examname, regno) values ('77102', 'Om Rao', 'Olympiad 77', null)", cn).ExecuteNonQuery()
+        End Using
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuReportsRegistrationNumberExport.PerformClick()
+                                         Assert.Contains("Olympiad 77", MSSQL.My.MyProject.Forms.rno1.ListBox1.Items.Cast(Of String))
+                                         MSSQL.My.MyProject.Forms.Form1.mnuReportsRegistrationNumberUpdate.PerformClick()
+                                         Assert.True(MSSQL.My.MyProject.Forms.regupr.Visible)
+                                     End Sub)
+        Assert.Empty(boxes)
+    End Sub
+
+    <Fact>
+    Public Sub OnlineUpdateRequestsListTheQueuedRequests()
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=coachingdb;User ID=sa;Password=sa")
+            cn.Open()
+            Call New SqlCommand("delete from fiitonlinetab; insert into fiitonlinetab (rno, candidatename, rownum1) values ('E771110000001', 'Tara Sen', 1), ('2017047110000000001', 'Om Rao', 2); insert into fiitonlinetab (rno, status, rownum1) values ('E771110000002', 'UPDATED', 3)", cn).ExecuteNonQuery()
+        End Using
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequests.PerformClick()
+                             Assert.Equal("Total Record(s) Found - 2", MSSQL.My.MyProject.Forms.webedit.ltot.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BatchChangeRequestShowsTheRequestBesideTheCurrentBatch()
+        Sql("delete from enrollments where enrollmentno='E771110000009'")
+        Sql("insert into enrollments (enrollmentno, sid, cprogram, cstudycentre) values ('E771110000009', '77109', '7101', '11')")
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=TimeTable;User ID=sa;Password=sa")
+            cn.Open()
+            Call New SqlCommand("delete from newstuddata; delete from batchassociation where eno='E771110000009'; " &
+                                "insert into newstuddata (eno, candidatename, batchcode, cstudy, programcode) values ('E771110000009', 'Tara Sen', 'B2', '11', '7101'); " &
+                                "insert into batchassociation (eno, batchcode, cstudy) values ('E771110000009', 'B1', '11')", cn).ExecuteNonQuery()
+        End Using
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBatchChangeRequests.PerformClick()
+                             Dim w = MSSQL.My.MyProject.Forms.webedit2
+                             Assert.Equal("Total Record(s) Found - 1", w.ltot.Text)
+                             w.Button2.PerformClick()
+                             Assert.Equal("B1", w.tbcode.Text)
+                             Assert.Equal("B2", w.ntbcode.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OnlinePaymentStatusFindsAPaymentByReceipt()
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=Onlinetransactions;User ID=sa;Password=sa")
+            cn.Open()
+            Dim cmd As New SqlCommand("delete from onlinepayments where receiptno in ('OR7701', 'OR7702'); insert into onlinepayments (fref, cname, receiptno, amount, paidon) values ('F1', 'Tara Sen', 'OR7701', 500, @d), ('F2', 'Om Rao', 'OR7702', 700, @d)", cn)
+            cmd.Parameters.AddWithValue("@d", Now)
+            cmd.ExecuteNonQuery()
+        End Using
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlinePaymentStatus.PerformClick()
+                             Dim c = MSSQL.My.MyProject.Forms.checkOnline
+                             c.treceipt.Text = "OR7701"
+                             c.Button2.PerformClick()
+                             Dim t = CType(c.dgdetails.DataSource, DataTable)
+                             Assert.Equal("Tara Sen", t.Rows.Cast(Of DataRow).Single()("cname"))
+                         End Sub)
+    End Sub
 End Class

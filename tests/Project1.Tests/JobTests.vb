@@ -153,6 +153,44 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub ImportAdmissionTestResultWritesThePapers()
+        Sql("DELETE FROM performance WHERE qpcode = '1000.0' AND Studentid = 'E9001'")
+        Sql("DELETE FROM sovereign.dbo.testresults WHERE regno = 'AT9001'")
+        Sql("INSERT INTO sovereign.dbo.testresults (regno, theory, paper, practical, joined, rpi, studycentres) VALUES ('AT9001', 'Physics,Maths', '100,50', '70,30', 'B901', '1.2', 'C01')")
+        Dim boxes = RunUi({}, Sub() Start().iat.PerformClick())
+        Assert.Contains("Completed.", boxes)
+        Dim p = Sql("SELECT subject, score, outof, rpi, remarks FROM performance WHERE qpcode = '1000.0' AND Studentid = 'E9001' ORDER BY subject")
+        Assert.Equal({"Paper1Physics|70|100|1.2|AT9001", "Paper2Maths|30|50|1.2|AT9001"}, p.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub MigrateOldPerformanceCopiesFromTheAccessFile()
+        ' C:\eval.mdb of the SQL Server's machine: drives/C of the services' data, an .mdb being a SQLite file here.
+        Dim root As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until IO.File.Exists(IO.Path.Combine(root.FullName, "services.sh"))
+            root = root.Parent
+        Loop
+        Dim file = IO.Path.Combine(If(Environment.GetEnvironmentVariable("SERVICES_DATA"), IO.Path.Combine(root.FullName, ".services")), "drives", "C", "eval.mdb")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.Delete(file)
+        Using db = OfficeStandIn.JetDatabase.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file), c = db.Connection.CreateCommand()
+            c.CommandText = "CREATE TABLE performance (qpcode text, Studentid text, subject text, score double, outof double, avg1 double, high double, rpi text, remarks text, mailsenton datetime, pm double, nm double, zm double);" &
+                            "INSERT INTO performance (qpcode, Studentid, subject, score, outof) VALUES ('9030.1', 'E9001', 'Physics', 35, 50)"
+            c.ExecuteNonQuery()
+        End Using
+        Sql("DELETE FROM performance WHERE qpcode = 'C019030.1'")
+        Dim boxes = RunUi({}, Sub()
+                                  Dim f = Start()
+                                  ' A click on the centre box lists the user's centres and shows the first (C01).
+                                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Ccentre, {EventArgs.Empty})
+                                  f.PerformanceToolStripMenuItem.PerformClick()
+                                  Assert.Equal("Completed converting Performance table.", f.Label1.Text)
+                              End Sub)
+        Assert.Empty(boxes)
+        Assert.Equal(35.0, CDbl(Sql("SELECT score FROM performance WHERE qpcode = 'C019030.1' AND Studentid = 'E9001' AND subject = 'Physics'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub PublishPerformanceCopiesToTheWebServer()
         Sql("DELETE FROM foot")
         Sql("INSERT INTO foot (centre) VALUES ('C01')")
