@@ -7,4 +7,4 @@ dotnet build Enterprise.sln -nologo -v q
 ./services.sh start
 trap './services.sh stop' EXIT
 # One test project at a time (they share the services' data); a hung run is ended after an hour.
-timeout -k 60 3600 xvfb-run -a dotnet test Enterprise.sln --no-build -nologo -m:1
+timeout -k 60 3600 xvfb-run -a -s "-screen 0 1366x768x24" dotnet test Enterprise.sln --no-build -nologo -m:1

@@ -14,22 +14,28 @@ namespace SqlServerStandIn
     {
         static readonly Regex SessionSet = new Regex(@"\bSET\s+(FMTONLY|NO_BROWSETABLE)\s+(ON|OFF)\s*;?", RegexOptions.IgnoreCase);
 
-        public void RunBatch(string text, List<Param> ps)
+        public void RunBatch(string text, List<Param> ps, bool scoped = false)
         {
             var pars = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             foreach (var p in ps)
                 if (p.Output) Command("SET " + OutVar(p.Name) + " = " + Literal(p.Value)).ExecuteNonQuery();
                 else pars["@" + p.Name.TrimStart('@')] = p.Value;
             // SqlClient's browse and schema-only options arrive around the command text: they take effect in order.
-            int at = 0;
-            foreach (Match m in SessionSet.Matches(text))
+            // Set inside sp_executesql (scoped), they end with it, as SQL Server's SET options do.
+            bool fmt = fmtOnly, browse = noBrowse;
+            try
             {
-                RunText(text.Substring(at, m.Index - at), pars);
-                bool on = m.Groups[2].Value.Equals("ON", StringComparison.OrdinalIgnoreCase);
-                if (m.Groups[1].Value.Equals("FMTONLY", StringComparison.OrdinalIgnoreCase)) fmtOnly = on; else noBrowse = on;
-                at = m.Index + m.Length;
+                int at = 0;
+                foreach (Match m in SessionSet.Matches(text))
+                {
+                    RunText(text.Substring(at, m.Index - at), pars);
+                    bool on = m.Groups[2].Value.Equals("ON", StringComparison.OrdinalIgnoreCase);
+                    if (m.Groups[1].Value.Equals("FMTONLY", StringComparison.OrdinalIgnoreCase)) fmtOnly = on; else noBrowse = on;
+                    at = m.Index + m.Length;
+                }
+                RunText(text.Substring(at), pars);
             }
-            RunText(text.Substring(at), pars);
+            finally { if (scoped) { fmtOnly = fmt; noBrowse = browse; } }
         }
 
         void RunText(string text, Dictionary<string, object> pars)

@@ -149,16 +149,16 @@ namespace SqlServerStandIn
                 if (sys.EndsWith("sp_execute")) procId = 12;
                 if (sys.EndsWith("sp_unprepare")) procId = 15;
                 if (sys.EndsWith("sp_prepare")) procId = 11;
-                if (procId == 10) RunBatch((string)ps[0].Value, ps.Skip(2).ToList());
+                if (procId == 10) RunBatch((string)ps[0].Value, ps.Skip(2).ToList(), true);
                 else if (procId == 13 || procId == 11)
                 {
                     int h = prepared.Count + 1;
                     prepared[h] = (string)ps[2].Value;
                     ps[0].Value = h; ps[0].Type = new Column();
                     outs.Add((0, ps[0]));
-                    if (procId == 13) RunBatch(prepared[h], ps.Skip(3).ToList());
+                    if (procId == 13) RunBatch(prepared[h], ps.Skip(3).ToList(), true);
                 }
-                else if (procId == 12) RunBatch(prepared[Convert.ToInt32(ps[0].Value)], ps.Skip(1).ToList());
+                else if (procId == 12) RunBatch(prepared[Convert.ToInt32(ps[0].Value)], ps.Skip(1).ToList(), true);
                 else if (procId == 15) { }
                 else if (procId != 0) throw new SqlError(2812, "System procedure " + procId + " is not supported.");
                 else status = Call(name, ps.Select(p => (p.Name, p.Output ? p.Name : null, Literal(p.Value))).ToList());

@@ -180,7 +180,9 @@ public class SqlServerTests
         using (var c = Open())
         {
             new SqlCommand("INSERT INTO t (name, code) VALUES ('builder', 'b0')", c).ExecuteNonQuery();
-            var da = new SqlDataAdapter("SELECT id, name, code FROM t WHERE name = 'builder'", c);
+            // With a parameter, Mono asks for the key information in a request of its own (a lone SET FMTONLY ON).
+            var da = new SqlDataAdapter("SELECT id, name, code FROM t WHERE name = @name", c);
+            da.SelectCommand.Parameters.AddWithValue("@name", "builder");
             new SqlCommandBuilder(da);
             var t = new DataTable();
             da.FillSchema(t, SchemaType.Source);
