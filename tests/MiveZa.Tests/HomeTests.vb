@@ -187,8 +187,8 @@ Public Class HomeTests
     Public Sub HallticketIsPrintedThrough007()
         Dim pdf = Path.Combine(Path.GetTempPath(), Regno & ".Pdf")
         File.Delete(pdf)
-        RunUi({Regno}, Sub() LoginHome().PrintHallticketToolStripMenuItem.PerformClick())
-        Assert.True(File.Exists(pdf))
+        Dim boxes = RunUi({Regno}, Sub() LoginHome().PrintHallticketToolStripMenuItem.PerformClick())
+        Assert.True(File.Exists(pdf), String.Join(" | ", boxes))
     End Sub
 
     <Fact>
