@@ -27,6 +27,8 @@ Public Class HomeTests
         Sql("sovereign", "INSERT INTO TestResultsNew VALUES (@p0, 'Aptitude', 71, 'Qualified')", Regno)
         Sql("agent", "DELETE FROM registrations WHERE regno = @p0", Regno)
         Sql("agent", "DELETE FROM emailhalltickets WHERE regno = @p0", Regno)
+        Sql("agent", "DELETE FROM onlineaccounts WHERE regno = @p0", Regno)
+        Sql("agent", "INSERT INTO onlineaccounts (regno, username, password, profilestatus) VALUES (@p0, 'asha', 'pw1', 'Complete')", Regno)
         Sql("agent", "INSERT INTO registrations (regno, ackno, cname, taddress, mailid, tsid, pname, rcname, strno, dateregd, feepart, taxpart, testfee, taxstatus, tcsname, mode, tcname, sscentre, tdate, testplan, testtype, ccname, samplelink, hmessage, fcd, bcd, company) " &
             "VALUES (@p0, 'INV-11', 'Asha Rao', '1 Main Road', 'asha@example.org', 'S0001', 'Foundation', 'Centre 11', '32AAAAA0000A1Z5', '2018-01-10', 1000, 180, 1180, 'CGST+SGST', 'Kerala', 'Cash', 'Test Centre', 'Study Centre', '2018-01-15', 'Paper 1', 'Scholarship', 'Control Centre', '', '', '1', '2', 'FL')", Regno)
         Sql("sovereign", "DELETE FROM transfers WHERE eno = @p0", Eno)
