@@ -23,12 +23,36 @@ CREATE TABLE IF NOT EXISTS registration (
   remark varchar(500), live int, percentage varchar(10), field1 varchar(1000), field2 varchar(100), field3 varchar(100),
   field4 varchar(100), field5 varchar(20), field6 varchar(100)
 );
+-- StudentID in the column order studedit, webedit and webedit1 read and write it by position
+-- ("select * from studentid": 1 name, 2 father, 3 birth, 4 sex, 7/8 mobile/mail, 16-21 mailing,
+-- 22-27 permanent, 28-33 local address, 35 mother, 36-47 father's and 48-59 mother's details as
+-- webedit copies them from fiitonlinetab, 60 school id, 63 the SID, 64 regby, 65-80 percentages
+-- and boards, 81-85); the other parts read it by name. studdetailchanged keeps a row's old values.
 CREATE TABLE IF NOT EXISTS StudentID (
-  studID varchar(50), CandidateName varchar(100), FatherName varchar(100), CandidatePhone varchar(20),
-  FatherPhone varchar(20), MotherPhone varchar(20), CandidateMobile varchar(20), FatherMobile varchar(20),
-  MotherMobile varchar(20), CandidateMailID varchar(100), FatherMail varchar(100), MotherMail varchar(100),
-  dateofbirth datetime, sex varchar(10)
+  srno int AUTO_INCREMENT, CandidateName varchar(100), FatherName varchar(100), dateofbirth datetime, sex varchar(10),
+  nationality varchar(50), CandidatePhone varchar(20), CandidateMobile varchar(20), CandidateMailID varchar(100),
+  col9 varchar(100), col10 varchar(100), schoolname varchar(200), schooladdress varchar(200), schoolcity varchar(50),
+  col14 varchar(100), col15 varchar(100),
+  mailingaddress1 varchar(200), mailingaddress2 varchar(200), mailingcity varchar(50), mailingstate varchar(50),
+  mailingcountry varchar(50), mailingpin varchar(10),
+  permanentaddress1 varchar(200), permanentaddress2 varchar(200), permanentcity varchar(50), permanentstate varchar(50),
+  permanentcountry varchar(50), permanentpin varchar(10),
+  localaddress1 varchar(200), localaddress2 varchar(200), localcity varchar(50), localstate varchar(50),
+  localcountry varchar(50), localpin varchar(10), col34 varchar(100), mothername varchar(100),
+  fatherqualification varchar(100), fatheroccupation varchar(100), fatherdesignation varchar(100),
+  fatherorganisation varchar(200), fatheroffaddress1 varchar(200), fatheroffaddress2 varchar(200), fatheroffcity varchar(50),
+  FatherPhone varchar(20), fatheroffphone varchar(20), fatherfax varchar(20), FatherMobile varchar(20), FatherMail varchar(100),
+  motherqualification varchar(100), motheroccupation varchar(100), motherdesignation varchar(100),
+  motherorganisation varchar(200), motheroffaddress1 varchar(200), motheroffaddress2 varchar(200), motheroffcity varchar(50),
+  MotherPhone varchar(20), motheroffphone varchar(20), motherfax varchar(20), MotherMobile varchar(20), MotherMail varchar(100),
+  schoolid varchar(20), col61 varchar(100), col62 varchar(100), studID varchar(50), regby varchar(100),
+  p5 decimal(6,2), p6 decimal(6,2), p7 decimal(6,2), p8 decimal(6,2), p9 decimal(6,2), p10 decimal(6,2), p11 decimal(6,2), p12 decimal(6,2),
+  c5 varchar(100), c6 varchar(100), c7 varchar(100), c8 varchar(100), c9 varchar(100), c10 varchar(100), c11 varchar(100), c12 varchar(100),
+  pt varchar(100), ct varchar(100), mt varchar(100), bt varchar(100), pr varchar(100),
+  PRIMARY KEY (srno)
 );
+CREATE TABLE IF NOT EXISTS studdetailchanged LIKE StudentID;
+ALTER TABLE studdetailchanged MODIFY srno int, DROP INDEX IF EXISTS `PRIMARY`;
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS dateofbirth datetime;
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS sex varchar(10);
 CREATE TABLE IF NOT EXISTS schedules (

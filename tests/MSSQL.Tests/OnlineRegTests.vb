@@ -137,6 +137,30 @@ Public Class OnlineRegTests
     End Sub
 
     <Fact>
+    Public Sub OnlineUpdateRequestIsAppliedToTheStudentRecord()
+        Sql("delete from studentid where studid='77111'")
+        Sql("insert into studentid (studid, candidatename, candidatemobile) values ('77111', 'Tara Sen', '900')")
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=coachingdb;User ID=sa;Password=sa")
+            cn.Open()
+            Call New SqlCommand("delete from fiitonlinetab; insert into fiitonlinetab (rno, candidatename, rownum1) values ('E771110000011', 'Tara Sen', 1)", cn).ExecuteNonQuery()
+        End Using
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequests.PerformClick()
+                                         Dim w = MSSQL.My.MyProject.Forms.webedit
+                                         w.lsid.Text = "77111"
+                                         w.CheckBox4.Checked = True
+                                         w.ntsmo.Text = "9811122233"
+                                         w.CheckBox10.Checked = True
+                                         w.ntmc.Text = "Agra"
+                                         w.ntmp.Text = "282001"
+                                         w.Button7.PerformClick()
+                                     End Sub)
+        Assert.Equal({"Updated Successfully."}, boxes.ToArray())
+        Assert.Equal("9811122233|Agra|282001", CStr(Sql("select concat(candidatemobile, '|', mailingcity, '|', mailingpin) from studentid where studid='77111'")))
+    End Sub
+
+    <Fact>
     Public Sub BatchChangeRequestShowsTheRequestBesideTheCurrentBatch()
         Sql("delete from enrollments where enrollmentno='E771110000009'")
         Sql("insert into enrollments (enrollmentno, sid, cprogram, cstudycentre) values ('E771110000009', '77109', '7101', '11')")
