@@ -2,6 +2,33 @@ Imports System.Data.OleDb
 Partial Public Class editregnew
     Inherits System.Windows.Forms.Form
 
+    ' The twin screen (regedit) whose entries a save through saveeapps(twin) takes.
+    Private twinform As Form
+
+    ''' <summary>
+    ''' regedit's save: its entries (controls of the same names) and fields are taken onto this
+    ''' instance, saved by the one saveeapps, and the outcome handed back to it.
+    ''' </summary>
+    Public Sub saveeapps(ByVal twin As regedit)
+        twinform = twin
+        takeentries(Me, twin)
+        bno = twin.bno : dob9 = twin.dob9 : mydate = twin.mydate : ein = twin.ein
+        saveeapps()
+        twin.eappssaved = eappssaved
+    End Sub
+
+    Private Shared Sub takeentries(ByVal into As Control, ByVal src As Form)
+        For Each c As Object In into.Controls
+            Dim s() As Control = src.Controls.Find(c.Name, True)
+            If c.Name <> "" AndAlso s.Length > 0 AndAlso s(0).GetType() Is c.GetType() Then
+                If TypeOf c Is DateTimePicker Then c.Value = CObj(s(0)).Value Else c.Text = s(0).Text
+                If TypeOf c Is CheckBox OrElse TypeOf c Is RadioButton Then c.Checked = CObj(s(0)).Checked
+                c.Enabled = s(0).Enabled
+            End If
+            takeentries(c, src)
+        Next
+    End Sub
+
     Public Sub saveeapps()
         ' This starts True, and every failure path below sets it False, so callers can read it
         ' after the call returns.
@@ -24,7 +51,7 @@ Partial Public Class editregnew
             If dsClient.Tables(0).Rows.Count > 0 Then
                 MsgBox("Registration number already exists.")
                 eappssaved = False
-                Me.Close()
+                If twinform Is Nothing Then Me.Close() Else twinform.Close()
                 Exit Sub
             End If
 

@@ -46,11 +46,11 @@ Partial Class enquiry
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         GroupBox5.Visible = True
         GroupBox6.Visible = False
         GroupBox7.Visible = False
@@ -68,7 +68,7 @@ Partial Class enquiry
     ''' Searches enrolments, then registrations, for the candidate or either parent. A non-blank
     ''' e-mail takes priority, and the mobile box is only read when the e-mail box is blank.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' The order of these columns matters because the display routines read fields by position.
         ' In rdisp, index 0 to 9 run from Regno to mailingpin.
         Dim fstring As Object = "Enrollmentno,enrollmentdate,candidatename,fathername,candidatemobile,candidatemailid,mailingaddress1,mailingaddress2,mailingcity,mailingpin,Regno,sid,cprogram,testdate"
@@ -190,5 +190,44 @@ Partial Class enquiry
         End If
 
 
+    End Sub
+    ' The 0-based rows of dsMaster2 shown in the enrolment (erecno) and registration (rrecno) panels.
+    Private erecno, rrecno As Integer
+    ' The enquiry grid's columns and condition (showgp6): every column of every enquiry.
+    Private forder As String = "*"
+    Private upd As String = "1=1"
+
+    ''' <summary>Shows row erecno of dsMaster2 in the enrolment fields, as rdisp does for registrations.</summary>
+    Private Sub edisp()
+        Dim boxes() As TextBox = {teno, tedt, tename, tefather, temobile, temailid, tea1, tea2, tecity, tepin}
+        For k = 0 To boxes.Length - 1
+            boxes(k).Text = ""
+            If IsDBNull(dsMaster2.Tables(0).Rows(erecno)(k)) = False Then boxes(k).Text = dsMaster2.Tables(0).Rows(erecno)(k)
+        Next
+    End Sub
+
+    ' The record buttons of the two panels: <<, <, > and >> (first, previous, next, last).
+    Private Sub rmove(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button17.Click, Button16.Click, Button15.Click, Button14.Click
+        Dim last As Integer = dsMaster2.Tables(0).Rows.Count - 1
+        If sender Is Button17 Then rrecno = 0
+        If sender Is Button16 And rrecno > 0 Then rrecno = rrecno - 1
+        If sender Is Button15 And rrecno < last Then rrecno = rrecno + 1
+        If sender Is Button14 Then rrecno = last
+        trrec.Text = rrecno + 1
+        rdisp()
+    End Sub
+
+    Private Sub emove(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button19.Click, Button18.Click, Button13.Click, Button11.Click
+        Dim last As Integer = dsMaster2.Tables(0).Rows.Count - 1
+        If sender Is Button19 Then erecno = 0
+        If sender Is Button18 And erecno > 0 Then erecno = erecno - 1
+        If sender Is Button13 And erecno < last Then erecno = erecno + 1
+        If sender Is Button11 Then erecno = last
+        terec.Text = erecno + 1
+        edisp()
+    End Sub
+
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+        Me.Close()
     End Sub
 End Class

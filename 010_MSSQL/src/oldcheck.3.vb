@@ -18,4 +18,19 @@ Partial Public Class oldcheck
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         Me.Close()
     End Sub
+    ' How many server records dsClient1 holds for the comparison; nothing in this screen fills it
+    ' yet (it has no Load), so it stays 0 and Next leaves the page as it is.
+    Private orecfound As Integer
+
+    ''' <summary>
+    ''' Shows server record many of dsClient1 in the "Available in Server" boxes, by column position
+    ''' in the order of the screen's rows; does nothing while no record is found.
+    ''' </summary>
+    Private Sub dispnext()
+        If orecfound = 0 Then Exit Sub
+        Dim boxes() As TextBox = {tsname, tfname, tmname, tsmo, tfmo, tmmo, tsma, tfma, tmma, tma1, tma2, tmc, tmp, tms, tpa1, tpa2, tpc, tpp, tps, tph, tdob}
+        For k = 0 To Math.Min(boxes.Length, dsClient1.Tables(0).Columns.Count) - 1
+            boxes(k).Text = dsClient1.Tables(0).Rows(many)(k).ToString
+        Next
+    End Sub
 End Class

@@ -182,7 +182,9 @@ Partial Public Class regedit
         ' Set before the call so that saveeapps can clear it on failure. Only its value after the
         ' call decides the outcome.
         eappssaved = True
-        saveeapps()
+        Using twin As New editregnew
+            twin.saveeapps(Me)
+        End Using
         If eappssaved = False Then
             MsgBox("Error in saving the Registration Data. Please contact Ixretor Team.")
         Else

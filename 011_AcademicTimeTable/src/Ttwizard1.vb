@@ -23,9 +23,12 @@ Public Class Ttwizard1
 
     ''' <summary>The centre's batches that have not ended.</summary>
     Private Sub Ttwizard1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ttc1.mastersql("Select [batch code] from batchdetailsv where [study centre code]='" & Replace(Main.sccode.Text, "'", "''") & "' and [ended on] is null order by [batch code]", "wb")
+        Dim da As New SqlClient.SqlDataAdapter("Select [batch code] from batchdetailsv where [study centre code]=@sc and [ended on] is null order by [batch code]", CStr(CON1))
+        da.SelectCommand.Parameters.AddWithValue("@sc", Main.sccode.Text)
+        Dim t As New DataTable
+        da.Fill(t)
         clbatch.Items.Clear()
-        For Each r As DataRow In ttc1.dsMaster.Tables(0).Rows
+        For Each r As DataRow In t.Rows
             clbatch.Items.Add(r(0).ToString)
         Next
     End Sub

@@ -118,12 +118,15 @@ Partial Public Class checktable1
     Private dsrClient6 As DataRow
     Private cbc6 As SqlClient.SqlCommandBuilder
     ''' <summary>
-    ''' Lists the first column of sqlst in the combo box cb.
+    ''' Lists the first column of sqlst in the combo box cb; p holds the values of @p0, @p1...
     ''' </summary>
-    Sub Loadcontrol(ByVal sqlst, ByVal tn, ByVal cb)
+    Sub Loadcontrol(ByVal sqlst As Object, ByVal tn As Object, ByVal cb As Object, ByVal ParamArray p() As Object)
         Try
             Dim dt As New DataTable(CStr(tn))
             Dim da As New SqlClient.SqlDataAdapter(CStr(sqlst), CStr(CON1))
+            For i As Integer = 0 To UBound(p)
+                da.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+            Next
             da.Fill(dt)
             cb.Items.Clear()
             For Each r As DataRow In dt.Rows
@@ -147,12 +150,15 @@ Partial Public Class checktable1
         End Try
     End Sub
     ''' <summary>
-    ''' Fills dsClient3 with sqlst as table tn through daClient3, on the time-table views (CON1).
+    ''' Fills dsClient3 with sqlst (values p in @p0, @p1...) as table tn through daClient3, on the time-table views (CON1).
     ''' </summary>
-    Sub clientsql3(ByVal sqlst, ByVal tn)
+    Sub clientsql3(ByVal sqlst As Object, ByVal tn As Object, ByVal ParamArray p() As Object)
         Try
             conClient3 = New SqlClient.SqlConnection(CStr(CON1))
             daClient3 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient3)
+            For i As Integer = 0 To UBound(p)
+                daClient3.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+            Next
             dsClient3 = New DataSet
             daClient3.Fill(dsClient3, tn)
         Catch ex As Exception

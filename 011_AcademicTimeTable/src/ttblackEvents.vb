@@ -26,10 +26,12 @@ Partial Public Class ttblack
             drops1(i) = New ToolStripDropDownButton
             AddHandler drops1(i).Click, AddressOf OnButton2_Click
         Next
-        Dim sc As String = Replace(Main.sccode.Text, "'", "''")
         Dim batches() As String = Split(Replace(Replace(Replace(Replace(Ttwizard1.sbatch, "[Batch Code] in ", ""), "(", ""), ")", ""), "'", ""), ",")
-        ttc1.mastersql("select distinct [Employee Code] from facultybatchassociationv where [Study Centre Code]='" & sc & "' and [Ended On] is null and [employee code] is not null and " & Ttwizard1.sbatch & " order by [Employee Code]", "fac")
-        If ttc1.dsMaster.Tables(0).Rows.Count = 0 Then
+        Dim da As New SqlClient.SqlDataAdapter("select distinct [Employee Code] from facultybatchassociationv where [Study Centre Code]=@sc and [Ended On] is null and [employee code] is not null and " & Ttwizard1.sbatch & " order by [Employee Code]", CStr(CON1))
+        da.SelectCommand.Parameters.AddWithValue("@sc", Main.sccode.Text)
+        Dim fac As New DataTable
+        da.Fill(fac)
+        If fac.Rows.Count = 0 Then
             MsgBox("No faculty is associated with the selected batches.")
             Exit Sub
         End If
@@ -42,7 +44,7 @@ Partial Public Class ttblack
             For Each b As String In batches
                 batchGrids(d).Columns.Add(b, b)
             Next
-            For Each r As DataRow In ttc1.dsMaster.Tables(0).Rows
+            For Each r As DataRow In fac.Rows
                 facGrids(d).Columns.Add(r(0).ToString, r(0).ToString)
             Next
         Next
@@ -50,7 +52,11 @@ Partial Public Class ttblack
         For d As Integer = 0 To 6
             Dim day As Date = ttfrom.AddDays(d)
             dayLabels(d).Text = Format(day, "dddd") & " " & Format(day, "dd-MMM-yy")
-            ttc1.mastersql1("Select [study centre code],[day code],[start time],[end time] from slotv where [study centre code]='" & sc & "' and [day code]='" & Format(day, "ddd") & "' order by [start time]", "slots")
+            da = New SqlClient.SqlDataAdapter("Select [study centre code],[day code],[start time],[end time] from slotv where [study centre code]=@sc and [day code]=@dc order by [start time]", CStr(CON1))
+            da.SelectCommand.Parameters.AddWithValue("@sc", Main.sccode.Text)
+            da.SelectCommand.Parameters.AddWithValue("@dc", Format(day, "ddd"))
+            ttc1.dsMaster1.Reset()
+            da.Fill(ttc1.dsMaster1, "slots")
             For k As Integer = 0 To ttc1.dsMaster1.Tables(0).Rows.Count - 1
                 slotset(slotGrids(d), k, batchGrids(d), facGrids(d))
             Next

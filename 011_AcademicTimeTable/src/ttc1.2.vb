@@ -69,12 +69,15 @@ Partial Public Class ttc1
     End Sub
 
     ''' <summary>
-    ''' Fills dsedit with sqlst as table tn and shows it editable in dg; daedit saves the edits.
+    ''' Fills dsedit with sqlst (values p in @p0, @p1...) as table tn and shows it editable in dg; daedit saves the edits.
     ''' </summary>
-    Sub editTable(ByVal sqlst, ByVal tn, ByVal dg)
+    Sub editTable(ByVal sqlst As Object, ByVal tn As Object, ByVal dg As Object, ByVal ParamArray p() As Object)
         Try
             conedit = New SqlClient.SqlConnection(CStr(CON1))
             daedit = New SqlClient.SqlDataAdapter(CStr(sqlst), conedit)
+            For i As Integer = 0 To UBound(p)
+                daedit.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+            Next
             cbsedit = New SqlClient.SqlCommandBuilder(daedit)
             dsedit = New DataSet
             daedit.Fill(dsedit, tn)

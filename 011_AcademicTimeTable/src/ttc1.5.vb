@@ -1,7 +1,7 @@
 Partial Public Class ttc1
     Inherits System.Windows.Forms.Form
 
-    Sub viewTable(ByVal sqlst, ByVal tn, ByVal dg)
+    Sub viewTable(ByVal sqlst As Object, ByVal tn As Object, ByVal dg As Object, ByVal ParamArray p() As Object)
 
         Dim com1
         Dim ds11 As DataSet
@@ -20,6 +20,9 @@ Partial Public Class ttc1
         End Try
 
         com1 = New SqlClient.SqlCommand(sqlst, conedit)
+        For i As Integer = 0 To UBound(p)
+            com1.Parameters.AddWithValue("@p" & i, p(i))
+        Next
         daedit.Dispose()
         daedit = New SqlClient.SqlDataAdapter
 

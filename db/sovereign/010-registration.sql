@@ -1,27 +1,42 @@
 -- 010_MSSQL registration screens (issue 15): the tables and procedures reg1, Reg15, RegEditN,
 -- Vital, regedit/editregnew, Search, studedit, AlterReg and schooladd read and write, derived from
--- their callers (column names from the statements and the registrationQ list).
+-- their callers (column names from the statements and the registrationQ list). registration in the
+-- column order saveeapps writes it by position (0-115 as the registrationQ list, then 116-120 the
+-- school's teachers and principal that Agent's sp_getstudinfo names).
 CREATE TABLE IF NOT EXISTS registration (
   rc varchar(10), testcentre varchar(10), studycentre varchar(10), testdate datetime,
   candidatename varchar(100), fathername varchar(100), dateofbirth datetime, sex varchar(10),
-  nationality varchar(50), candidatephone varchar(20), candidatemobile varchar(20), candidatemailid varchar(100),
-  schoolname varchar(200), schooladdress varchar(200), schoolcity varchar(50), schoolstate varchar(50), schoolpin varchar(10),
-  mailingaddress1 varchar(200), mailingaddress2 varchar(200), mailingcity varchar(50), mailingstate varchar(50), mailingpin varchar(10),
-  mailingcountry varchar(50),
-  permanentaddress1 varchar(200), permanentaddress2 varchar(200), permanentcity varchar(50), permanentstate varchar(50), permanentpin varchar(10),
-  localaddress1 varchar(200), localaddress2 varchar(200), localcity varchar(50), localstate varchar(50), localpin varchar(10),
-  category varchar(50), hostel varchar(10), previous varchar(50), pregnos varchar(100), enrolled varchar(10), enrollnos varchar(100),
-  sources varchar(100), sourcedetails varchar(200), preference1 varchar(50), preference2 varchar(50), preference3 varchar(50),
-  mothername varchar(100), fatherphone varchar(20), fathermobile varchar(20), fathermail varchar(100), fatheroffphone varchar(20),
-  motherphone varchar(20), mothermobile varchar(20), mothermail varchar(100), motheroffphone varchar(20),
-  tregno varchar(20), dateregd datetime, timeregd varchar(10), schoolid int, class varchar(10), regcentre varchar(10),
-  alterregcentre varchar(10), testfee decimal(12,2), cautiondeposit decimal(12,2), amount decimal(12,2), mode varchar(20),
-  instrumentnumber varchar(50), instrumentdate datetime, billdate datetime, accountname varchar(100), regno varchar(20),
-  drawnfrom varchar(100), photo varchar(200), filename1 varchar(200), rcdown int, tcdown int, centdown int,
-  roomno varchar(10), seatno varchar(10), omrno varchar(20), omrno1 varchar(20), omrno2 varchar(20), sid varchar(20),
-  strate decimal(6,2), regby varchar(100), board varchar(100), applicationno varchar(50), cdreturnfavour varchar(100),
-  remark varchar(500), live int, percentage varchar(10), field1 varchar(1000), field2 varchar(100), field3 varchar(100),
-  field4 varchar(100), field5 varchar(20), field6 varchar(100)
+  nationality varchar(50), candidatephone varchar(20), candidatemobile varchar(20),
+  candidatemailid varchar(100), schoolphone varchar(20), schoolpin varchar(10), schoolname varchar(200),
+  schooladdress varchar(200), schoolcity varchar(50), schoolstate varchar(50), schoolcountry varchar(50),
+  mailingaddress1 varchar(200), mailingaddress2 varchar(200), mailingcity varchar(50),
+  mailingstate varchar(50), mailingcountry varchar(50), mailingpin varchar(10),
+  permanentaddress1 varchar(200), permanentaddress2 varchar(200), permanentcity varchar(50),
+  permanentstate varchar(50), permanentcountry varchar(50), permanentpin varchar(10),
+  localaddress1 varchar(200), localaddress2 varchar(200), localcity varchar(50), localstate varchar(50),
+  localcountry varchar(50), localpin varchar(10), category varchar(50), hostel varchar(10),
+  previous varchar(50), pregnos varchar(100), enrolled varchar(10), enrollnos varchar(100),
+  sources varchar(100), sourcedetails varchar(200), preference1 varchar(50), preference2 varchar(50),
+  preference3 varchar(50), fahername varchar(100), mothername varchar(100), fatheracademic varchar(100),
+  fatheroccupation varchar(100), fatherdesignation varchar(100), fatherorganization varchar(100),
+  fatherofficeaddress1 varchar(200), fatherofficeaddress2 varchar(200),
+  fatherofficeaddress3 varchar(200), fatherphone varchar(20), fatheroffphone varchar(20),
+  fatheroffphoneextn varchar(20), fathermobile varchar(20), fathermail varchar(100),
+  motheracademic varchar(100), motheroccupation varchar(100), motherdesignation varchar(100),
+  motherorganization varchar(100), motherofficeaddress1 varchar(200), motherofficeaddress2 varchar(200),
+  motherofficeaddress3 varchar(200), motherphone varchar(20), motheroffphone varchar(20),
+  motheroffphoneextn varchar(20), mothermobile varchar(20), mothermail varchar(100), tregno varchar(20),
+  dateregd datetime, timeregd varchar(10), schoolid int, class varchar(10), regcentre varchar(10),
+  alterregcentre varchar(10), testfee decimal(12,2), cautiondeposit decimal(12,2), amount decimal(12,2),
+  mode varchar(20), instrumentnumber varchar(50), instrumentdate datetime, billdate datetime,
+  accountname varchar(100), regno varchar(20), drawnfrom varchar(100), photo varchar(200),
+  filename1 varchar(200), rcdown int, tcdown int, centdown int, roomno varchar(10), seatno varchar(10),
+  omrno varchar(20), omrno1 varchar(20), omrno2 varchar(20), sid varchar(20), strate decimal(6,2),
+  regby varchar(100), board varchar(100), applicationno varchar(50), cdreturnfavour varchar(100),
+  remark varchar(500), live int, percentage varchar(10), field1 varchar(1000), field2 varchar(100),
+  field3 varchar(100), field4 varchar(100), field5 varchar(20), field6 varchar(100),
+  physics varchar(100), chemistry varchar(100), maths varchar(100), biology varchar(100),
+  principal varchar(100)
 );
 -- StudentID in the column order studedit, webedit and webedit1 read and write it by position
 -- ("select * from studentid": 1 name, 2 father, 3 birth, 4 sex, 7/8 mobile/mail, 16-21 mailing,
@@ -55,9 +70,15 @@ CREATE TABLE IF NOT EXISTS studdetailchanged LIKE StudentID;
 ALTER TABLE studdetailchanged MODIFY srno int, DROP INDEX IF EXISTS `PRIMARY`;
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS dateofbirth datetime;
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS sex varchar(10);
+-- schedules in the column order reguniv, regedit and editregnew read it by position and sms's
+-- import writes it (4 caution deposit, 5 fee till enddate, 17/19 fees till enddate1/enddate2, 15 the
+-- ENM/EXM restriction).
 CREATE TABLE IF NOT EXISTS schedules (
-  programcode varchar(10), testcentrecode varchar(10), testdate datetime, sequence int, testfee decimal(12,2),
-  cautiondep decimal(12,2), restrict1 varchar(20), stopall int, stopexceptl3 int, remarks varchar(200)
+  programcode varchar(10), testcentrecode varchar(10), testdate datetime, registrationcentre varchar(10),
+  cautiondep decimal(12,2), testfee decimal(12,2), acname varchar(100), sequence int, plancode varchar(20),
+  typeoftest varchar(20), remarks varchar(200), limits int, tccount int, stopall int, stopexceptl3 int,
+  restrict1 varchar(20), enddate datetime, fee1 decimal(12,2), enddate1 datetime, fee2 decimal(12,2),
+  enddate2 datetime, created datetime, samples tinyint(1)
 );
 CREATE TABLE IF NOT EXISTS testcentres (testcentrecode varchar(10), testcentrename varchar(100), controlcentre varchar(10));
 CREATE TABLE IF NOT EXISTS programs (programcode varchar(10), programname varchar(100), eligibility varchar(10), shortname varchar(20));

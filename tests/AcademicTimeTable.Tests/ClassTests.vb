@@ -17,11 +17,7 @@ Public Class ClassTests
     End Function
 
     Private Shared Function OpenMainfrm() As Mainfrm
-        Dim main = Academic_TimeTable.My.MyProject.Forms.Mainfrm
-        main.txtCC.Text = "SC01,SC02"
-        main.txtLogby.Text = "ttadmin"
-        main.Show()
-        Return main
+        Return LoginTests.OpenMainfrm()
     End Function
 
     ' What a user's click or leaving a box raises on a control.

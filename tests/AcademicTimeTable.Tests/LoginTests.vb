@@ -67,6 +67,15 @@ Public Class LoginTests
         GetType(Login).GetMethod("login2012", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(login, Nothing)
     End Sub
 
+    ' The launcher's login of the seeded user with every right, then the user's centres.
+    Friend Shared Function OpenMainfrm() As Mainfrm
+        LauncherLogin("ttadmin", "tt2012")
+        Dim main = Academic_TimeTable.My.MyProject.Forms.Mainfrm
+        main.txtCC.Text = "SC01,SC02"
+        main.Show()
+        Return main
+    End Function
+
     <Fact>
     Public Sub LauncherLoginOpensMainfrmWithTheUsersMenusAndCentres()
         RunUi(Sub()

@@ -16,11 +16,7 @@ Public Class TimetableTests
     End Function
 
     Private Shared Function OpenMainfrm() As Mainfrm
-        Dim main = Academic_TimeTable.My.MyProject.Forms.Mainfrm
-        main.txtCC.Text = "SC01,SC02"
-        main.txtLogby.Text = "ttadmin"
-        main.Show()
-        Return main
+        Return LoginTests.OpenMainfrm()
     End Function
 
     <Fact>
