@@ -80,6 +80,28 @@ CREATE TABLE IF NOT EXISTS schedules (
   restrict1 varchar(20), enddate datetime, fee1 decimal(12,2), enddate1 datetime, fee2 decimal(12,2),
   enddate2 datetime, created datetime, samples tinyint(1)
 );
+-- reguniv's save: the USA-university questions of a registration (usauniv, its uno kept in the
+-- registration's field2) and the application forms already used (cform).
+CREATE TABLE IF NOT EXISTS usauniv (
+  uno int AUTO_INCREMENT, mark5 varchar(10), mark6 varchar(10), mark7 varchar(10), mark8 varchar(10),
+  mark9 varchar(10), mark10 varchar(10), mark11 varchar(10), mark12 varchar(10), stream varchar(50),
+  sib1_name varchar(100), sib1_class varchar(10), sib2_name varchar(100), sib2_class varchar(10),
+  fincome varchar(50), mincome varchar(50), sat_reason_score varchar(10), sat_subj_score varchar(10),
+  toefl_score varchar(10), ap_score varchar(10), since_yr varchar(10), other_coaching varchar(100),
+  other_rank varchar(50), regno varchar(20), PRIMARY KEY (uno)
+);
+CREATE TABLE IF NOT EXISTS cform (applicationno varchar(50));
+-- eapps: the online applications; saveeapps marks the one it registered taken (centdown).
+CREATE TABLE IF NOT EXISTS eapps (tregno varchar(20), centdown int);
+-- The registration wizard's (regedit's) lists: birth day, month and year, categories, newspapers,
+-- the schools of a PIN, and the test plans whose details a hall ticket prints.
+CREATE TABLE IF NOT EXISTS dobdates (dobdate varchar(2));
+CREATE TABLE IF NOT EXISTS dobmonths (monthname varchar(10));
+CREATE TABLE IF NOT EXISTS dobyears (dobyear varchar(4));
+CREATE TABLE IF NOT EXISTS categories (category varchar(50));
+CREATE TABLE IF NOT EXISTS newspapers (paper varchar(100));
+CREATE TABLE IF NOT EXISTS schools (schoolname varchar(200), schoolpin int);
+CREATE TABLE IF NOT EXISTS testplans (testplancode varchar(20), testplandetails varchar(500));
 CREATE TABLE IF NOT EXISTS testcentres (testcentrecode varchar(10), testcentrename varchar(100), controlcentre varchar(10));
 CREATE TABLE IF NOT EXISTS programs (programcode varchar(10), programname varchar(100), eligibility varchar(10), shortname varchar(20));
 CREATE TABLE IF NOT EXISTS enrollments (enrollmentno varchar(20), sid varchar(20));

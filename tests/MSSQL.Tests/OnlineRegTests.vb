@@ -199,4 +199,54 @@ Public Class OnlineRegTests
                              Assert.Equal("Tara Sen", t.Rows.Cast(Of DataRow).Single()("cname"))
                          End Sub)
     End Sub
+    <Fact>
+    Public Sub RegistrationWizardSavesTheOnlineApplicationAsARegistration()
+        Sql("delete from registration where regno='RW7301'")
+        Sql("delete from eapps where tregno='T7301'")
+        Sql("insert into eapps (tregno, centdown) values ('T7301', 0)")
+        Dim boxes = LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationWizard.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.regedit
+                             r.ein = "T7301"
+                             r.txtRENO.Text = "RW7301"
+                             r.sname.Text = "ASHA RAO"
+                             r.txtPrincipal.Text = "Dr Sen"
+                             r.TabControl1.SelectedTab = r.TabPage5
+                             r.Button2.PerformClick()
+                         End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.Equal("Asha Rao", Sql("select candidatename from registration where regno='RW7301'"))
+        Assert.Equal("Dr Sen", Sql("select principal from registration where regno='RW7301'"))
+        Assert.Equal(1, Sql("select centdown from eapps where tregno='T7301'"))
+    End Sub
+    <Fact>
+    Public Sub UsaUniversityRegistrationSavesTheRegistrationAndItsAnswers()
+        Dim td As Date = Today.AddDays(20)
+        Sql("delete from schedules where programcode='7302'")
+        Sql("delete from registration where regno like '7302%'")
+        Sql("delete from usauniv where regno like '7302%'")
+        Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, cautiondep, testfee, plancode, typeoftest, enddate, enddate2) values ('7302', '732', @p0, 4, 100, 400, 'P1', 'OTHR', @p1, @p1)", td, Today.AddDays(5))
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationUsaUniversityRegistration.PerformClick()
+                                         Dim f = MSSQL.My.MyProject.Forms.reguniv
+                                         f.p1.Text = "7" : f.p2.Text = "3" : f.p3.Text = "0" : f.p4.Text = "2"
+                                         f.t1.Text = "7" : f.t2.Text = "3" : f.t3.Text = "2"
+                                         Dim d() As TextBox = {f.d1, f.d2, f.m1, f.m2, f.y1, f.y2, f.y3, f.y4}
+                                         For i = 0 To 7
+                                             d(i).Text = td.ToString("ddMMyyyy").Substring(i, 1)
+                                         Next
+                                         f.s1.Text = "1" : f.s2.Text = "1"
+                                         f.cname.Text = "dev sharma" : f.s.Text = "M"
+                                         f.cmode.Text = "CASH" : f.famount.Text = "500"
+                                         f.lclass.Text = "10" : f.lmark.Text = "91"
+                                         RegFormTests.CancelPrintDialogs()
+                                         f.Button1.PerformClick()
+                                     End Sub)
+        Dim regno As String = "7302" & "04" & "732" & td.ToString("ddMMyy") & "0005"
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.Equal("Dev Sharma", Sql("select candidatename from registration where regno=@p0", regno))
+        Assert.Equal("91", Sql("select u.mark10 from usauniv u join registration r on r.field2 = u.uno where r.regno=@p0", regno))
+    End Sub
 End Class

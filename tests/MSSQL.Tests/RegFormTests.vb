@@ -46,7 +46,7 @@ Public Class RegFormTests
     End Function
 
     ' Closes the print dialog the way a user cancels it.
-    Private Shared Sub CancelPrintDialogs()
+    Friend Shared Sub CancelPrintDialogs()
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
