@@ -61,7 +61,12 @@ Public Class LoginForm1
         controlcentres = CentreFragment(PASSCENTRES)
         Form1.regby.Text = user("empcode").ToString & "-" & user("sname").ToString
         Form1.RegCentreCode.Text = DEFAULTRCCODE
-        Form1.RegCentre.Text = CStr(AssignTableServer("select regcentrename from regaddresses where regcentrecode='" & Replace(DEFAULTRCCODE, "'", "''") & "'", "RegAddresses"))
+        Using cn As New SqlConnection(SqlConnectionString("sovereign"))
+            Dim cmd As New SqlCommand("select regcentrename from regaddresses where regcentrecode=@rc", cn)
+            cmd.Parameters.AddWithValue("@rc", DEFAULTRCCODE)
+            cn.Open()
+            Form1.RegCentre.Text = CStr(cmd.ExecuteScalar())
+        End Using
         Form1.Show()
         Me.Hide()
     End Sub

@@ -304,7 +304,7 @@ Partial Public Class Reg15
             dt.Columns.Add("desc", Type.GetType("System.String"))
             dt.Rows.Add("Error " & ex.ToString)
         End Try
-        ' The connection is closed before the hall ticket is generated, and generatecf runs even
+        ' The connection is closed before the hall ticket is generated, and generateslip1 runs even
         ' when the load failed.
         newreg.CloseConnection(cmd.Connection)
         generateslip1(rno)

@@ -21,7 +21,7 @@ Partial Public Class editregnew
         For Each c As Object In into.Controls
             Dim s() As Control = src.Controls.Find(c.Name, True)
             If c.Name <> "" AndAlso s.Length > 0 AndAlso s(0).GetType() Is c.GetType() Then
-                If TypeOf c Is DateTimePicker Then c.Value = CObj(s(0)).Value Else c.Text = s(0).Text
+                If TypeOf c Is DateTimePicker Then c.MinDate = CObj(s(0)).MinDate : c.Value = CObj(s(0)).Value Else c.Text = s(0).Text
                 If TypeOf c Is CheckBox OrElse TypeOf c Is RadioButton Then c.Checked = CObj(s(0)).Checked
                 c.Enabled = s(0).Enabled
             End If

@@ -137,7 +137,11 @@ Partial Public Class transmenuc
         Button6.Enabled = True
         Button8.Enabled = True
         ' Finalise Transfer (Button5) reads the open request from dsMaster1.
-        mastersql1("select * from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and finalised=0", "tcheck")
+        connectMaster1Database()
+        daMaster1 = New OleDb.OleDbDataAdapter("select * from ptransfers where enrollmentno=? and finalised=0", conMaster1)
+        daMaster1.SelectCommand.Parameters.AddWithValue("@eno", Trim(teno.Text))
+        dsMaster1.Reset()
+        daMaster1.Fill(dsMaster1, "tcheck")
         allow = False
         If dsMaster1.Tables(0).Rows.Count > 0 Then
             With dsMaster1.Tables(0).Rows(0)
@@ -152,7 +156,11 @@ Partial Public Class transmenuc
             Button12.Enabled = True
             Button7.Visible = True
             ' Reprint Report reads the request's sno from dsMaster2.
-            tempsql("select sno from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and finalised=0", "tsno")
+            connectMaster2Database()
+            daMaster2 = New SqlClient.SqlDataAdapter("select sno from ptransfers where enrollmentno=@eno and finalised=0", conMaster2)
+            daMaster2.SelectCommand.Parameters.AddWithValue("@eno", Trim(teno.Text))
+            dsMaster2.Reset()
+            daMaster2.Fill(dsMaster2, "tsno")
         End If
         Button5.Visible = allow
     End Sub

@@ -20,23 +20,6 @@ Public Class FeesTests
     End Sub
 
     <Fact>
-    Public Sub EnrollmentScreenShowsTheTestResultAndItsOpenValidities()
-        Sql("delete from testresults where regno=@p0", "16T0001")
-        Sql("insert into testresults (regno, candidatename, status, remark, validity1, validity2) values (@p0, 'ASHA RAO', 'SELECTED', 'OK', @p1, '1900-01-01')", "16T0001", Today.AddDays(10))
-        LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
-                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentEnrollmentScreen.PerformClick()
-                             Dim s = MSSQL.My.MyProject.Forms.Enroll
-                             s.trno.Text = "16T0001"
-                             s.Button4.PerformClick()
-                             Assert.Equal("ASHA RAO", s.tname.Text)
-                             Assert.Equal("SELECTED", s.tstatus.Text)
-                             Assert.True(s.rbvalid1.Enabled)
-                             Assert.False(s.rbvalid2.Enabled)
-                         End Sub)
-    End Sub
-
-    <Fact>
     Public Sub ControlsViewListsTheBatchesOfTheCheckedCentreOnly()
         Sql("delete from studycentres where studycentrecode='16'")
         Sql("delete from adminbatches where eno like '16T%'")
@@ -480,6 +463,8 @@ Public Class FeesTests
                              Dim s = MSSQL.My.MyProject.Forms.Enroll
                              s.trno.Text = "16T0002"
                              s.Button4.PerformClick()
+                             Assert.Equal("DEV", s.tname.Text)
+                             Assert.False(s.rbvalid2.Enabled)
                              s.rbvalid1.Checked = True
                              Assert.Equal(1, s.clcentres.Items.Count)
                              s.clcentres.SetItemChecked(0, True)

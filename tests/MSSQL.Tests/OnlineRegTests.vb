@@ -209,6 +209,8 @@ Public Class OnlineRegTests
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationWizard.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.regedit
                              r.ein = "T7301"
+                             r.mydate = Today.AddDays(10)
+                             r.dob9 = New Date(2010, 5, 1)
                              r.txtRENO.Text = "RW7301"
                              r.sname.Text = "ASHA RAO"
                              r.txtPrincipal.Text = "Dr Sen"
@@ -240,13 +242,13 @@ Public Class OnlineRegTests
                                          f.s1.Text = "1" : f.s2.Text = "1"
                                          f.cname.Text = "dev sharma" : f.s.Text = "M"
                                          f.cmode.Text = "CASH" : f.famount.Text = "500"
-                                         f.lclass.Text = "10" : f.lmark.Text = "91"
+                                         f.lclass.Text = "11" : f.lmark.Text = "91"
                                          RegFormTests.CancelPrintDialogs()
                                          f.Button1.PerformClick()
                                      End Sub)
         Dim regno As String = "7302" & "04" & "732" & td.ToString("ddMMyy") & "0005"
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal("Dev Sharma", Sql("select candidatename from registration where regno=@p0", regno))
-        Assert.Equal("91", Sql("select u.mark10 from usauniv u join registration r on r.field2 = u.uno where r.regno=@p0", regno))
+        Assert.Equal("91", Sql("select u.mark11 from usauniv u join registration r on r.field2 = u.uno where r.regno=@p0", regno))
     End Sub
 End Class
