@@ -1,10 +1,10 @@
 #!/usr/bin/env bash
 # ./start.sh <Part> [args] : start the services and one program under Mono.
-# <Part> is the program's folder or its number (003, 004, 006, 008, 010, 011).
+# <Part> is the program's folder, its number (003, 004, 006, 008, 010, 011) or its name (Project1, ExamPapers...).
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
 part=${1:?usage: ./start.sh <Part> [args]}; shift
-dir=$(ls -d "$here"/${part}* 2>/dev/null | head -1)
+dir=$(ls -d "$here"/${part}* "$here"/[0-9][0-9][0-9]_${part} 2>/dev/null | head -1)
 [ -d "$dir" ] || { echo "no part $part" >&2; exit 2; }
 proj=$(ls "$dir"/src/*.vbproj | head -1)
 name=$(basename "$proj" .vbproj)
