@@ -56,7 +56,7 @@ Partial Public Class Insupdate
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         dgstatement.Columns.Clear()
         dgpayments.Columns.Clear()
         Dim r, r1
@@ -110,7 +110,7 @@ Partial Public Class Insupdate
 
     End Sub
 
-    Private Sub dgstatement_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgstatement_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgstatement.CellContentClick
 
         ' A negative RowIndex means a header click, which must not start a lookup.
         If e.ColumnIndex = 0 And (e.RowIndex >= 0 And e.RowIndex < dgstatement.Rows.Count) Then

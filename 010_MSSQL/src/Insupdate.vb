@@ -7,7 +7,7 @@ Partial Public Class Insupdate
     ''' <summary>
     ''' Click handlers run on the UI thread, so this aborts the form's own thread.
     ''' </summary>
-    Private Sub closebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub closebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closebtn.Click
         Thread.CurrentThread.Abort()
     End Sub
 End Class

@@ -9,7 +9,7 @@ Partial Public Class Insupdate
     ''' Links the payment clicked in column 0 of dgpayments to the statement row at statementrow,
     ''' which must already hold a valid dgstatement row index.
     ''' </summary>
-    Private Sub dgpayments_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgpayments_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgpayments.CellContentClick
         Dim adapter As New SqlDataAdapter
         Dim da As New DataSet
         Dim cmd3, cmd4, cmd5, cmd6, ans1, ans2, ans As Object
@@ -177,7 +177,7 @@ Partial Public Class Insupdate
     ''' <summary>
     ''' Reloads dgstatement with statement rows marked 'Count 0' that are not yet updated.
     ''' </summary>
-    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
 
         Dim theDialog As Form = New Form
         With theDialog
@@ -263,7 +263,7 @@ Partial Public Class Insupdate
         theDialog.Close()
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
     End Sub
 
 End Class

@@ -191,12 +191,20 @@ Partial Public Class Insupdate
         Form4.ShowDialog()
 
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         funinvoice()
         Fun3()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    ''' <summary>
+    ''' Runs after the invoice numbers are made: lists the statement rows still to be linked again,
+    ''' as LinkLabel1 does, so the screen shows the state the invoicing left.
+    ''' </summary>
+    Private Sub Fun3()
+        LinkLabel1_LinkClicked(LinkLabel1, Nothing)
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
 
         If Trim(TextBox1.Text) <> "" Then

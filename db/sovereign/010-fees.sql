@@ -368,3 +368,22 @@ CREATE OR REPLACE PROCEDURE st2015_getoldpay3(IN eno varchar(25))
   FROM feedues f WHERE f.eno = eno AND f.duedate > '2015-05-31' AND f.st > 0
   GROUP BY f.duedate ORDER BY f.duedate //
 DELIMITER ;
+
+-- Bank statement linking (Insupdate): the bank's statement lines (slno the key; remarks 'Count n'
+-- the number of matching payments; sovereignupdate 'Done' and paymentlink once linked), the
+-- payments they are linked to (creditlink/debitlink the statement slno; rplgroup set when
+-- replaced), and each account's invoice counter (companyname the invoice prefix).
+CREATE TABLE IF NOT EXISTS dbsstatement (slno int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `Instrument no` varchar(50), remarks varchar(100), `instrument date` datetime,
+  `credit amount` decimal(18,2), `debit amount` decimal(18,2), `pickup location name` varchar(100),
+  `drawee bank` varchar(100), `student name` varchar(100), `enrollment number` varchar(25),
+  `deposit date` datetime, `deposit slip no` varchar(50), `value date` datetime,
+  sovereignupdate varchar(20), paymentlink varchar(50));
+CREATE TABLE IF NOT EXISTS paymentsdummyv (instrumentid varchar(50) NOT NULL PRIMARY KEY,
+  instrumentno varchar(50), insdated datetime, insamount decimal(18,2), currentcode varchar(20),
+  parentcode varchar(20), drawnfrom varchar(100), enrollmentno varchar(25), depositedon datetime,
+  collectedon datetime, slipno varchar(50), mode varchar(20), accountname varchar(100),
+  accountcat varchar(100), status varchar(20), enteredby varchar(50), rplgroup varchar(50),
+  debitlink varchar(50), creditlink varchar(50), returnremark varchar(200), invoicenumber varchar(50),
+  invoicedate datetime, updatenow int);
+ALTER TABLE accounts ADD COLUMN IF NOT EXISTS companyname varchar(100), ADD COLUMN IF NOT EXISTS invoice int;
