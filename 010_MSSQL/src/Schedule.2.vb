@@ -10,7 +10,7 @@ Partial Public Class Schedule
     Friend WithEvents sessions As System.Windows.Forms.TextBox
 
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         tccode = QuickMod.AssignTableServer("select testcentrecode from testcentres where testcentrename='" & Replace(cmbtest.Text, "'", "''") & "'", "testcentres")
         ' An empty code or "NO" from the lookup counts as a failed lookup.
         If tccode = "" Or UCase(tccode) = "NO" Then
@@ -27,7 +27,7 @@ Partial Public Class Schedule
     End Sub
 
 
-    Private Sub cmbtest_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbtest_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbtest.LostFocus
         Dim r As Object
         tccode = QuickMod.AssignTableServer("select testcentrecode from testcentres where testcentrename='" & Replace(cmbtest.Text, "'", "''") & "'", "testcentres")
         If tccode = "" Or UCase(tccode) = "NO" Then
@@ -90,7 +90,7 @@ Partial Public Class Schedule
     End Sub
 
 
-    Private Sub cmbtest_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbtest_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbtest.SelectedIndexChanged
 
     End Sub
 End Class

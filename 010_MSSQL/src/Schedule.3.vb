@@ -9,7 +9,7 @@ Partial Public Class Schedule
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckedListBox1 As System.Windows.Forms.CheckedListBox
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If cmbtdate.Text <> "" And cmbtest.Text <> "" Then
             tccode = AssignTableServer("select testcentrecode from testcentres where testcentrename='" & cmbtest.Text & "'", "testcentres")
             If tccode = "" Or UCase(tccode) = "NO" Then
@@ -136,7 +136,7 @@ Partial Public Class Schedule
 
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         If Trim(cmbtdate.Text) = "" Or Trim(cmbtest.Text) = "" Or Trim(availroom.Text) = "" Or Trim(sessions.Text) = "" Then
             MsgBox("Please Fill the necessary data to Proceed.")
             Exit Sub
@@ -178,15 +178,15 @@ Partial Public Class Schedule
 
     End Sub
 
-    Private Sub dgcol_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgcol_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgcol.CellContentClick
 
     End Sub
 
-    Private Sub dgcol_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgcol_CellValidated(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgcol.CellValidated
 
     End Sub
 
-    Private Sub dgcol_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgcol_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgcol.CellValueChanged
         Dim j
         Dim su = 0
 
@@ -194,23 +194,24 @@ Partial Public Class Schedule
             su = su + dgcol.Item(j, 0).value
         Next
 
-        dgcol.Item(10, 0).Value = su
+        ' Set only on a change: Mono's grid raises CellValueChanged even for the same value.
+        If dgcol.Item(10, 0).Value <> su Then dgcol.Item(10, 0).Value = su
     End Sub
 
-    Private Sub dgfoot_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-
-    End Sub
-
-
-    Private Sub dg2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgfoot_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgfoot.CellContentClick
 
     End Sub
 
-    Private Sub board_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    Private Sub dg2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellContentClick
 
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub board_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles board.Leave
+
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         Dim f3
         If cmbtdate.Text <> "" And cmbtest.Text <> "" Then
             If CheckBox1.Checked = False Then

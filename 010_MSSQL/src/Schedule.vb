@@ -20,7 +20,7 @@ Partial Public Class Schedule
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         Button3.Enabled = False
 
@@ -215,15 +215,15 @@ Partial Public Class Schedule
 
     End Sub
 
-    Private Sub btnretrieve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnretrieve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnretrieve.Click
 
     End Sub
 
-    Private Sub cmbtdate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbtdate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbtdate.SelectedIndexChanged
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         If cmbtdate.Text <> "" And cmbtest.Text <> "" Then
 
@@ -246,7 +246,7 @@ Partial Public Class Schedule
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
         'Scheduling is resetted by clearing  all information of schedule from : registration table (roomno,seatno,omrno,omrno1 and omrno2 ) and cntlsheet table
 
