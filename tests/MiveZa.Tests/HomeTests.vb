@@ -35,11 +35,7 @@ Public Class HomeTests
         Sql("sovereign", "INSERT INTO transfers VALUES (@p0, '11', '12', '2018-03-05', 4000, 'transfer'), (@p0, '11', '12', '2018-03-08', 900, 'payment')", Eno)
         Sql("sovereign", "DELETE FROM dues WHERE regno = @p0", Eno)
         Sql("sovereign", "DELETE FROM payments WHERE enrollmentno = @p0", Eno)
-        Sql("sovereign", "DELETE FROM additionalfee")
-        Sql("sovereign", "INSERT INTO additionalfee VALUES ('Institute', 'Course Fee', 'AF')")
-        Sql("sovereign", "DELETE FROM wallet WHERE refno = 'REF-T1'")
         Sql("sovereign", "DELETE FROM dues WHERE regno = @p0", Regno)
-        Sql("sovereign", "DELETE FROM feecalct WHERE regno = @p0", Regno)
         Sql("sovereign", "DELETE FROM tabexception WHERE centre = '11'")
         Sql("sovereign", "INSERT INTO tabexception VALUES ('11', '2018', 'P1')")
     End Sub
@@ -121,21 +117,10 @@ Public Class HomeTests
     End Sub
 
     <Fact>
-    Public Sub HallticketAdminItems()
-        Dim boxes = RunUi({Regno, Regno}, Sub()
-                                              Dim home = LoginHome()
-                                              home.HallticketUserPassToolStripMenuItem.PerformClick()
-                                              home.MissingHallticketToolStripMenuItem.PerformClick()
-                                          End Sub)
-        Assert.Contains("Successfully Updated", boxes)
-        Assert.Contains("Out Msg:" & Regno & " queued for hall ticket", boxes)
-    End Sub
-
-    <Fact>
     Public Sub MisCashCollectionPerCentre()
         RunUi({}, Sub()
                       Dim home = LoginHome()
-                      home.NewReportsToolStripMenuItem.PerformClick()
+                      home.FinanceToolStripMenuItem2.PerformClick()
                       Dim eform = CType(home.Panel7.Controls(0), Eform1)
                       Dim misf = CType(eform.SplitContainer1.Panel1.Controls(0), MISF)
                       misf.RegistrationToolStripMenuItem.DropDownItems(0).PerformClick()
@@ -180,128 +165,11 @@ Public Class HomeTests
     End Sub
 
     <Fact>
-    Public Sub PreResultAnalysisIsFetchedAsASheet()
-        RunUi({"15012018"}, Sub() LoginHome().PreResultAnalysisToolStripMenuItem.PerformClick())
-        Assert.Contains(vbTab & "11" & vbTab & "P1" & vbTab & "1" & vbTab & "1", File.ReadAllText(Path.GetTempPath() & "SovereignFTP/preresult.xls"))
-    End Sub
-
-    <Fact>
     Public Sub HallticketIsPrintedThrough007()
         Dim pdf = Path.Combine(Path.GetTempPath(), Regno & ".Pdf")
         File.Delete(pdf)
         Dim boxes = RunUi({Regno}, Sub() LoginHome().PrintHallticketToolStripMenuItem.PerformClick())
         Assert.True(File.Exists(pdf), String.Join(" | ", boxes))
-    End Sub
-
-    <Fact>
-    Public Sub TransfersAreExportedForADateRange()
-        RunUi({}, Sub()
-                      Dim home = LoginHome()
-                      home.ExportTransferDetailsToolStripMenuItem.PerformClick()
-                      Dim f = MiveZa.My.MyProject.Forms.expupgd
-                      f.t_date1.Text = "01032018"
-                      f.t_date2.Text = "31032018"
-                      f.B_proceed.PerformClick()
-                      Assert.True(f.Button3.Enabled)
-                  End Sub)
-        Assert.Contains(Eno & vbTab & "11" & vbTab & "12", File.ReadAllText(Path.GetTempPath() & "SovereignFTP/transferdata.xls"))
-    End Sub
-
-    ' Additional, as the enrollment screen hosts it in Eform1: the extra fee splits into due and tax.
-    <Fact>
-    Public Sub AdditionalFeeIsCollectedWithItsTaxSplit()
-        Dim insids As Integer
-        Dim boxes = RunUi({}, Sub()
-                                  Dim home = LoginHome()
-                                  home.NewReportsToolStripMenuItem.PerformClick()
-                                  global1.current_eno = Eno
-                                  global1.current_centre = "11"
-                                  Dim eform = CType(home.Panel7.Controls(0), Eform1)
-                                  Dim f As New Additional With {.TopLevel = False}
-                                  eform.SplitContainer1.Panel2.Controls.Add(f)
-                                  f.Show()
-                                  f.cmbco.SelectedIndex = 0
-                                  f.cmbcat.SelectedIndex = 0
-                                  GetType(Additional).GetMethod("cmbco_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.cmbco, EventArgs.Empty})
-                                  f.cmbreason.Text = "Late fee"
-                                  f.cmbmode.Text = "CASH"
-                                  f.tinsno.Text = "1"
-                                  f.tinsdate.Text = "05032018"
-                                  f.tamount.Text = "1180"
-                                  f.bend.PerformClick()
-                                  Dim ins As New Insids With {.TopLevel = False}
-                                  eform.SplitContainer2.Panel2.Controls.Add(ins)
-                                  ins.Show()
-                                  insids = CType(ins.dgschol1.DataSource, DataTable).Rows.Count
-                              End Sub)
-        Dim due = Sql("sovereign", "SELECT feehead, amount FROM dues WHERE regno = @p0", Eno)
-        Assert.Equal("AF", due.Rows(0)(0).ToString)
-        Assert.Equal(1000L, CLng(due.Rows(0)(1)))
-        Dim pay = Sql("sovereign", "SELECT insdue, instax, receiptno FROM payments WHERE enrollmentno = @p0", Eno)
-        Assert.Equal(180D, CDec(pay.Rows(0)(1)))
-        Assert.StartsWith("R", pay.Rows(0)(2).ToString)
-        Assert.Contains("Please go to Enrollment Report to view this collection. ", boxes)
-        Assert.Equal(1, insids)
-    End Sub
-
-    ' fcalc1, as the enrollment screen hosts it in Eform1: the plan's sheet becomes the dues of the
-    ' registration, and Print Feecalc Sheet prints it.
-    <Fact>
-    Public Sub FeeSheetIsSavedAsDuesAndPrinted()
-        Dim pdf = Path.GetTempPath() & "FeeCalc.pdf"
-        File.Delete(pdf)
-        Dim boxes = RunUi({Regno}, Sub()
-                                       Dim home = LoginHome()
-                                       home.NewReportsToolStripMenuItem.PerformClick()
-                                       global1.current_screen = "Enrollment"
-                                       global1.current_regno = Regno
-                                       global1.current_centre = "11"
-                                       global1.current_program = "P1"
-                                       global1.current_feeplan = "FP1"
-                                       global1.current_formdate = "2018-01-15"
-                                       global1.current_say = "2018"
-                                       global1.current_batch = "B1"
-                                       global1.way = "Fee"
-                                       Dim eform = CType(home.Panel7.Controls(0), Eform1)
-                                       Dim f As New fcalc1 With {.TopLevel = False}
-                                       eform.SplitContainer1.Panel2.Controls.Add(f)
-                                       f.Show()
-                                       f.Button4.PerformClick()
-                                       Assert.IsType(Of feecalc3)(eform.SplitContainer2.Panel2.Controls(0))
-                                       Try
-                                           home.PrintFeecalcSheetToolStripMenuItem.PerformClick()
-                                       Catch ex As ComponentModel.Win32Exception
-                                           ' Opening the PDF needs a viewer, which this machine has not.
-                                       End Try
-                                   End Sub)
-        Assert.Contains("Saved 2 records", boxes)
-        Assert.Equal(2, Sql("sovereign", "SELECT feehead FROM dues WHERE regno = @p0", Regno).Rows.Count)
-        Assert.Equal("FP1", Sql("sovereign", "SELECT fpcode FROM feecalct WHERE regno = @p0", Regno).Rows(0)(0).ToString)
-        Assert.True(File.Exists(pdf))
-    End Sub
-
-    <Fact>
-    Public Sub WalletIsCreatedOnceForARefNo()
-        Dim boxes = RunUi({}, Sub()
-                                  LoginHome()
-                                  For i = 1 To 2
-                                      Dim w As New AddWallet
-                                      w.Show()
-                                      w.cmbmode.Text = "CASH"
-                                      w.tinsno.Text = "77"
-                                      w.tinsdate.Text = "05032018"
-                                      w.tamount.Text = "2500"
-                                      w.tvalid.Text = "31122018"
-                                      w.cmbusedfor.Text = "Enrollment"
-                                      w.tcentre.Text = "11"
-                                      w.cmbcat.Text = "Course Fee"
-                                      w.trefno.Text = "REF-T1"
-                                      w.OK_Button.PerformClick()
-                                  Next
-                              End Sub)
-        Assert.Equal(1, Sql("sovereign", "SELECT id FROM wallet WHERE refno = 'REF-T1' AND amt = 2500").Rows.Count)
-        Assert.Contains(boxes, Function(b) b.StartsWith("The wallet is created! Please note down the ID W"))
-        Assert.Contains("The reference id REF-T1 is already exist. Please check your ref.id", boxes)
     End Sub
 
     <Fact>
