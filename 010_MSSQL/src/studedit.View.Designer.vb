@@ -9,7 +9,7 @@ Partial Class studedit
         view.AutoScroll = True
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button5.Name = "Button5"
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "Last"
         view.Controls.Add(Me.Button5)
         Me.tmma = New System.Windows.Forms.TextBox()
         Me.tmma.Name = "tmma"
@@ -47,23 +47,23 @@ Partial Class studedit
         view.Controls.Add(Me.GroupBox2)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button1.Name = "Button1"
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "Find"
         view.Controls.Add(Me.Button1)
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label13.Name = "Label13"
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = "Enrollment No"
         view.Controls.Add(Me.Label13)
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button4.Name = "Button4"
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "Next"
         view.Controls.Add(Me.Button4)
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button3.Name = "Button3"
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "Prev"
         view.Controls.Add(Me.Button3)
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button2.Name = "Button2"
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = "First"
         view.Controls.Add(Me.Button2)
         Me.tpp = New System.Windows.Forms.TextBox()
         Me.tpp.Name = "tpp"
@@ -165,7 +165,7 @@ Partial Class studedit
         view.Controls.Add(Me.tps)
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button6.Name = "Button6"
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "Save"
         view.Controls.Add(Me.Button6)
         Me.lrec = New System.Windows.Forms.Label()
         Me.lrec.Name = "lrec"

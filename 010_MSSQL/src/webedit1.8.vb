@@ -245,10 +245,50 @@ Partial Public Class webedit1
     End Function
 
     ''' <summary>
-    ''' Applies a registration-number request (a 19-character rno) to the student record sid. What
-    ''' it copies is told by no file: it is left as the plainest routine that lets the queue run,
-    ''' and the request stays in the list for the field-by-field update (Button7).
+    ''' Applies a registration-number request (a 19-character rno, row i of dsMaster7 in the Load's
+    ''' loop) to the student record sid, as webedit's field-by-field update does: the old row is kept
+    ''' in studdetailchanged, every field the request fills is written to StudentID by position
+    ''' (mail-ids in lower case), and the request is stamped updated, which takes it off the queue.
     ''' </summary>
     Private Sub fiittostud(ByVal sid As Object)
+        Dim req As DataRow = dsMaster7.Tables(0).Rows(i)
+        ' Request column, StudentID column: names, mobiles, mail-ids, then the mailing, permanent
+        ' and local addresses (line 1, line 2, city, state, pin), as webedit's display1 and Update
+        ' pair them.
+        Dim pairs(,) As Integer = {{1, 1}, {26, 2}, {27, 35}, {6, 7}, {48, 46}, {49, 58}, {7, 8}, {50, 47}, {51, 59}, _
+                                   {8, 16}, {9, 17}, {10, 18}, {11, 19}, {13, 21}, {14, 22}, {15, 23}, {16, 24}, {17, 25}, {19, 27}, _
+                                   {20, 28}, {21, 29}, {22, 30}, {23, 31}, {25, 33}}
+        Try
+            Using cn As New OleDbConnection(CN2)
+                Dim da As New OleDbDataAdapter("select * from studentid where studid=?", cn)
+                da.SelectCommand.Parameters.AddWithValue("?", Convert.ToString(sid))
+                Dim ds As New DataSet
+                da.Fill(ds, "student")
+                If ds.Tables(0).Rows.Count = 0 Then Exit Sub
+                cn.Open()
+                Dim keep As New OleDbCommand("insert into studdetailchanged select * from studentid where studid=?", cn)
+                keep.Parameters.AddWithValue("?", Convert.ToString(sid))
+                keep.ExecuteNonQuery()
+                Dim cb As New OleDbCommandBuilder(da)
+                For k = 0 To pairs.GetUpperBound(0)
+                    Dim v As String = Trim(req(pairs(k, 0)).ToString)
+                    If v <> "" Then
+                        If pairs(k, 0) = 7 Or pairs(k, 0) >= 50 Then v = LCase(v)
+                        ds.Tables(0).Rows(0)(pairs(k, 1)) = v
+                    End If
+                Next
+                da.Update(ds, "student")
+            End Using
+            Using cn As New OleDbConnection(CN13)
+                cn.Open()
+                Dim st As New OleDbCommand("update fiitonlinetab set status=? where rno=? and rownum1=?", cn)
+                st.Parameters.AddWithValue("?", "UPDATED ON " & Now.ToString & " " & Form1.regby.Text)
+                st.Parameters.AddWithValue("?", req("rno").ToString)
+                st.Parameters.AddWithValue("?", req("rownum1"))
+                st.ExecuteNonQuery()
+            End Using
+        Catch
+            MsgBox("Error in saving the data.")
+        End Try
     End Sub
 End Class

@@ -258,7 +258,7 @@ Public Class webedit2
                 Dim enoValue As String = dsMaster16.Tables(0).Rows(x).Item(0).ToString
                 ' Archives the current association rows before they change. These statements run
                 ' without a transaction, so each one commits on its own.
-                Using insCmd As New OleDb.OleDbCommand("insert into batchassociationchanged(eno,batchcode,enddate,reason,cstudy) select eno,batchcode,enddate,reason,cstudy from batchassociation where eno=? and changed is null", CN)
+                Using insCmd As New OleDb.OleDbCommand("insert into batchassociationchanged(eno,batchcode,enddate,reason,cstudy) select eno,batchcode,enddate,reason,cstudy from batchassociation where eno=? and enddate is null", CN)
                     insCmd.Parameters.AddWithValue("eno", enoValue)
                     insCmd.ExecuteNonQuery()
                 End Using
@@ -274,17 +274,14 @@ Public Class webedit2
                 ' in batchassociation.
                 cbuilder = New OleDb.OleDbCommandBuilder(DA)
                 Dim newRow As DataRow = dsMasterU1.Tables(0).Rows(0)
-                ' Only batch, centre and programme (CheckBox3 to 5) are written. The other boxes
-                ' do not affect the save.
+                ' Only batch and centre (CheckBox3 and 4) are written, by name into 011's
+                ' BatchAssociation (eno, batchcode, enddate, reason, cstudy), which keeps no
+                ' programme: CheckBox5 and the other boxes do not affect the save.
                 If CheckBox3.Checked = True Then
-                    newRow(2) = Trim(ntbcode.Text)
+                    newRow("batchcode") = Trim(ntbcode.Text)
                 End If
                 If CheckBox4.Checked = True Then
-                    newRow(3) = Trim(ntstudy.Text)
-                End If
-                If CheckBox5.Checked = True Then
-                    ' Programme codes are stored in lower case.
-                    newRow(4) = LCase(Trim(ntprog.Text))
+                    newRow("cstudy") = Trim(ntstudy.Text)
                 End If
                 DA.Update(dsMasterU1, "student")
                 newRow.AcceptChanges()
