@@ -270,9 +270,8 @@ Public Class webedit2
                     chgCmd.ExecuteNonQuery()
                 End Using
 
-                ' The builder generates the UPDATE from the select above, which needs a key column
-                ' in batchassociation.
-                cbuilder = New OleDb.OleDbCommandBuilder(DA)
+                ' 011's BatchAssociation has no key column for a command builder: the open
+                ' association of the enrolment is updated by eno below.
                 Dim newRow As DataRow = dsMasterU1.Tables(0).Rows(0)
                 ' Only batch and centre (CheckBox3 and 4) are written, by name into 011's
                 ' BatchAssociation (eno, batchcode, enddate, reason, cstudy), which keeps no
@@ -283,7 +282,12 @@ Public Class webedit2
                 If CheckBox4.Checked = True Then
                     newRow("cstudy") = Trim(ntstudy.Text)
                 End If
-                DA.Update(dsMasterU1, "student")
+                Using upCmd As New OleDb.OleDbCommand("update batchassociation set batchcode=?, cstudy=? where eno=? and enddate is null", CN)
+                    upCmd.Parameters.AddWithValue("batchcode", newRow("batchcode"))
+                    upCmd.Parameters.AddWithValue("cstudy", newRow("cstudy"))
+                    upCmd.Parameters.AddWithValue("eno", enoValue)
+                    upCmd.ExecuteNonQuery()
+                End Using
                 newRow.AcceptChanges()
 
 
