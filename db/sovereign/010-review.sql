@@ -14,3 +14,8 @@ CREATE TABLE IF NOT EXISTS enquiry (
   othercontact varchar(100), importer varchar(100), overseas int, status varchar(50), refno varchar(20),
   regby varchar(100), PRIMARY KEY (enqno)
 );
+-- studentdata: an enrolment's student id and names, as Edit Student's Save updates them, webedit's
+-- record navigation finds an enrolment's student by them and webedit1's insnow writes them.
+CREATE TABLE IF NOT EXISTS studentdata (
+  studid varchar(20), enrollmentno varchar(20), candidatename varchar(100), fathername varchar(100)
+);

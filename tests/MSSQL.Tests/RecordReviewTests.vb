@@ -140,7 +140,7 @@ Public Class RecordReviewTests
                                          s.tmc.Text = "Kochi"
                                          s.Button6.PerformClick()
                                      End Sub)
-        Assert.Contains("Updated successfully.", boxes)
+        Assert.Equal({"Updated successfully."}, boxes.ToArray())
         Assert.Equal("Kochi|Asha Roy", CStr(Sql("select concat(mailingcity, '|', candidatename) from studentid where studid='77331'")))
     End Sub
 
