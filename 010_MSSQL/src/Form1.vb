@@ -43,11 +43,12 @@ Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Gives a registration a new student id: the next number in studentid, whose row takes the
-    ''' candidate's details from the registration, and the registration's sid points at it.
+    ''' Gives a registration a new student id: the next number after studentid's numeric ids, whose
+    ''' row takes the candidate's details from the registration, and the registration's sid points
+    ''' at it.
     ''' </summary>
     Public Sub assignsid(ByVal regno As String)
-        Dim last As Object = Execute("select max(studid) from studentid")
+        Dim last As Object = Execute("select max(cast(studid as decimal(20,0))) from studentid where studid not like '%[^0-9]%'")
         Dim sid As String = CStr(If(IsDBNull(last) OrElse last Is Nothing, 0, Val(last)) + 1)
         Execute("insert into studentid (studid, candidatename, dateofbirth, sex, candidatemobile, candidatemailid) " & _
                 "select @p0, candidatename, dateofbirth, sex, candidatemobile, candidatemailid from registration where regno=@p1", sid, regno)

@@ -58,7 +58,7 @@ Public Class RecordReviewTests
                              Dim pick = Sub(name As String)
                                             w.Button2.PerformClick()
                                             For k = 1 To 50
-                                                If w.ntsname.Text = name Then Exit For
+                                                If w.ntsname.Text = name And w.tsname.Text = "Ravi Nair" Then Exit For
                                                 w.Button4.PerformClick()
                                             Next
                                             Assert.Equal(name, w.ntsname.Text)
