@@ -258,7 +258,7 @@ Public Class webedit2
                 Dim enoValue As String = dsMaster16.Tables(0).Rows(x).Item(0).ToString
                 ' Archives the current association rows before they change. These statements run
                 ' without a transaction, so each one commits on its own.
-                Using insCmd As New OleDb.OleDbCommand("insert into batchassociationchanged(eno,batchcode,enddate,reason,cstudy) select eno,batchcode,enddate,reason,cstudy from batchassociation where eno=? and changed is null", CN)
+                Using insCmd As New OleDb.OleDbCommand("insert into batchassociationchanged(eno,batchcode,enddate,reason,cstudy) select eno,batchcode,enddate,reason,cstudy from batchassociation where eno=? and enddate is null", CN)
                     insCmd.Parameters.AddWithValue("eno", enoValue)
                     insCmd.ExecuteNonQuery()
                 End Using
@@ -270,23 +270,24 @@ Public Class webedit2
                     chgCmd.ExecuteNonQuery()
                 End Using
 
-                ' The builder generates the UPDATE from the select above, which needs a key column
-                ' in batchassociation.
-                cbuilder = New OleDb.OleDbCommandBuilder(DA)
+                ' 011's BatchAssociation has no key column for a command builder: the open
+                ' association of the enrolment is updated by eno below.
                 Dim newRow As DataRow = dsMasterU1.Tables(0).Rows(0)
-                ' Only batch, centre and programme (CheckBox3 to 5) are written. The other boxes
-                ' do not affect the save.
+                ' Only batch and centre (CheckBox3 and 4) are written, by name into 011's
+                ' BatchAssociation (eno, batchcode, enddate, reason, cstudy), which keeps no
+                ' programme: CheckBox5 and the other boxes do not affect the save.
                 If CheckBox3.Checked = True Then
-                    newRow(2) = Trim(ntbcode.Text)
+                    newRow("batchcode") = Trim(ntbcode.Text)
                 End If
                 If CheckBox4.Checked = True Then
-                    newRow(3) = Trim(ntstudy.Text)
+                    newRow("cstudy") = Trim(ntstudy.Text)
                 End If
-                If CheckBox5.Checked = True Then
-                    ' Programme codes are stored in lower case.
-                    newRow(4) = LCase(Trim(ntprog.Text))
-                End If
-                DA.Update(dsMasterU1, "student")
+                Using upCmd As New OleDb.OleDbCommand("update batchassociation set batchcode=?, cstudy=? where eno=? and enddate is null", CN)
+                    upCmd.Parameters.AddWithValue("batchcode", newRow("batchcode"))
+                    upCmd.Parameters.AddWithValue("cstudy", newRow("cstudy"))
+                    upCmd.Parameters.AddWithValue("eno", enoValue)
+                    upCmd.ExecuteNonQuery()
+                End Using
                 newRow.AcceptChanges()
 
 
