@@ -1,0 +1,129 @@
+' The Save of "Registration - Test Centre" and the boxes whose leaving the screen checks: written
+' from the screen's controls and its siblings of the same boxes (regform's save through the offline
+' entry's, Vital; regform's and eAppsN's placeholders and mode).
+Partial Public Class TCRegNew
+
+    ''' <summary>
+    ''' Save: joins the boxes (club), then numbers and saves the registration through the offline
+    ''' entry's save (Vital: the schedule's sequence, programme+"04"+test centre+ddMMyy+4 digits, the
+    ''' insert, the SID), shows the number in the r boxes and unlocks Print. A saved entry is not
+    ''' saved again (REFRESH reloads it by its number).
+    ''' </summary>
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        If Trim(regno) <> "" Then Exit Sub
+        If Trim(famount.Text) = "" Then
+            MsgBox("Please fill in the amount collected.")
+            Exit Sub
+        End If
+        button = 1
+        ecode = False
+        club()
+        If ecode = True Then
+            ecode = False
+            Exit Sub
+        End If
+        QuickMod.dob = dob
+        Dim v = Vital.register(Me)
+        If v.ecode = True Or Trim(v.regno) = "" Then
+            v.Dispose()
+            Exit Sub
+        End If
+        regno = v.regno
+        v.Dispose()
+        Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
+        For i = 0 To Math.Min(r.Length, regno.Length) - 1
+            r(i).Text = regno.Substring(i, 1)
+        Next
+        Button2.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Joins the digit boxes: programme, class, study and test centre, test date (ddMMyyyy), date of
+    ''' birth, the PINs, mobile and the instrument. A missing programme, test centre, test date or
+    ''' candidate name sets ecode.
+    ''' </summary>
+    Private Sub club()
+        pc = Joined(Me, "p", 4) : cl = Joined(Me, "c", 2) : sc = Joined(Me, "s", 2) : tc = Joined(Me, "t", 3)
+        rc = DEFAULTRCCODE
+        spin = Joined(Me, "sp", 6) : cpin = Joined(Me, "ap", 6) : ppin = Joined(Me, "pp", 6) : lpin = Joined(Me, "lp", 6)
+        cmob = Joined(Me, "mob", 10)
+        insno = Joined(Me, "n", 6)
+        Dim ci = System.Globalization.CultureInfo.InvariantCulture
+        insdt = Nothing : dob = Nothing
+        Date.TryParseExact(Joined(Me, "i", 8), "ddMMyyyy", ci, Globalization.DateTimeStyles.None, insdt)
+        Date.TryParseExact(Joined(Me, "b", 8), "ddMMyyyy", ci, Globalization.DateTimeStyles.None, dob)
+        Dim ok = Date.TryParseExact(d1.Text & d2.Text & m1.Text & m2.Text & y1.Text & y2.Text & y3.Text & y4.Text, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, tdate)
+        If pc.Length <> 4 Or tc.Length <> 3 Or Not ok Or Trim(cname.Text) = "" Then
+            MsgBox("Please fill in the Program code, Test centre, Test date and the Candidate name.")
+            ecode = True
+        End If
+    End Sub
+
+    ''' <summary>The programme's last digit left: its eligible class goes into c1, c2.</summary>
+    Private Sub p4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles p4.LostFocus
+        pc = Joined(Me, "p", 4)
+        Dim pclass As String = ProgramClass(pc)
+        If pclass.Length >= 2 Then
+            c1.Text = pclass.Substring(0, 1)
+            c2.Text = pclass.Substring(1, 1)
+        End If
+    End Sub
+
+    Private Sub sp6_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles sp6.LostFocus
+        spin = Joined(Me, "sp", 6)
+    End Sub
+
+    Private Sub cmode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmode.LostFocus
+        ModeLeft(cmode)
+    End Sub
+
+    Private Sub email_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles email.LostFocus
+        MailLeft(email)
+    End Sub
+
+    ''' <summary>
+    ''' Form number left: "Form #" is the placeholder and counts as empty; the focus stays until a
+    ''' form number is entered (regform's rule).
+    ''' </summary>
+    Private Sub tform_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tform.LostFocus
+        If Trim(tform.Text) <> "" And Trim(tform.Text) <> "Form #" Then
+            prno.Focus()
+        Else
+            tform.Text = "Form #"
+            tform.Focus()
+        End If
+    End Sub
+
+    ''' <summary>Enrollment number left: blank gets its placeholder back; a number locks the other two keys.</summary>
+    Private Sub peno_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles peno.LostFocus
+        If Trim(peno.Text) = "" Or Trim(peno.Text) = "Enrollment #" Then
+            peno.Text = "Enrollment #"
+            peno.ForeColor = Color.Gray
+            peno.Enabled = True
+            pmob.Enabled = True
+            prno.Enabled = True
+        Else
+            prno.Enabled = False
+            pmob.Enabled = False
+        End If
+        cname.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Previous registration left: blank gets its placeholder back; a value locks the other two keys
+    ''' (a 19-digit registration number is saved as the previous one).
+    ''' </summary>
+    Private Sub pmob_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles pmob.LostFocus
+        If Trim(pmob.Text) = "" Or pmob.Text = "regno/mobile/email" Then
+            pmob.Text = "regno/mobile/email"
+            pmob.ForeColor = Color.Gray
+            peno.Enabled = True
+            prno.Enabled = True
+            pmob.Enabled = True
+        Else
+            peno.Enabled = False
+            prno.Enabled = False
+        End If
+        cname.Focus()
+    End Sub
+End Class

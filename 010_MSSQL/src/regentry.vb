@@ -1,0 +1,108 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' What the registration entry screens of the same boxes (TCRegNew, RegEditN, eAppsN) do as the
+''' user leaves a box, and the online applications that eApps Entry and eApps take: an application
+''' is a row of eapps (its number tregno, centdown 1 once a centre has registered it) whose details
+''' are kept in cTableMirror, in registration's column order, under that number.
+''' </summary>
+Module regentry
+
+    ''' <summary>The digit boxes of one number (stem1 .. stemN) joined, e.g. Joined(f, "mob", 10).</summary>
+    Function Joined(ByVal f As Form, ByVal stem As String, ByVal count As Integer) As String
+        Dim s As String = ""
+        For i = 1 To count
+            Dim found() As Control = f.Controls.Find(stem & i, True)
+            If found.Length > 0 Then s &= Trim(found(0).Text)
+        Next
+        Return s
+    End Function
+
+    ''' <summary>Puts a number into its digit boxes, one character a box.</summary>
+    Sub Spread(ByVal f As Form, ByVal stem As String, ByVal count As Integer, ByVal value As String)
+        For i = 1 To count
+            Dim found() As Control = f.Controls.Find(stem & i, True)
+            If found.Length > 0 Then found(0).Text = If(i <= Len(value), Mid(value, i, 1), "")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Payment mode (cmode) left: any mode but CASH unlocks the instrument's number (n1-n6), date
+    ''' (i1-i8) and bank, whose list is loaded; CASH locks them; a blank mode is refused, as
+    ''' regform's mode does.
+    ''' </summary>
+    Sub ModeLeft(ByVal cmode As ComboBox)
+        Dim f As Form = cmode.FindForm()
+        If f Is Nothing Then Exit Sub
+        Dim mode As String = UCase(Trim(cmode.Text))
+        If mode = "" Then
+            MsgBox("Mode cannot be blank")
+            Exit Sub
+        End If
+        For Each n In New String() {"n1", "n2", "n3", "n4", "n5", "n6", "i1", "i2", "i3", "i4", "i5", "i6", "i7", "i8", "cbank"}
+            Dim found() As Control = f.Controls.Find(n, True)
+            If found.Length > 0 Then found(0).Enabled = (mode <> "CASH")
+        Next
+        If mode <> "CASH" Then
+            Dim bank() As Control = f.Controls.Find("cbank", True)
+            If bank.Length > 0 Then QuickMod.LoadTableServer("Select distinct bankname from banks", "banks", bank(0))
+            Dim n1() As Control = f.Controls.Find("n1", True)
+            If n1.Length > 0 Then n1(0).Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' E-mail left: a blank box gets its placeholder back; an address that is not one is warned
+    ''' of (editregnew's rule) and kept as typed.
+    ''' </summary>
+    Sub MailLeft(ByVal email As TextBox)
+        If Trim(email.Text) = "" Or Trim(email.Text) = "email ID" Then
+            email.Text = "email ID"
+            email.ForeColor = Color.Gray
+        ElseIf Not RegexUtilities.IsValidEmail(Trim(email.Text)) Then
+            MsgBox("Please enter a valid emailid")
+        End If
+    End Sub
+
+    ''' <summary>The eligible class of a programme: progclass's third column, as TCRegNew's Load reads it.</summary>
+    Function ProgramClass(ByVal pc As String) As String
+        Dim t As New DataTable
+        Using cn As New SqlConnection(SqlConnectionString("sovereign"))
+            Dim da As New SqlDataAdapter("select * from progclass where programcode=@pc", cn)
+            da.SelectCommand.Parameters.AddWithValue("@pc", Trim(pc))
+            da.Fill(t)
+        End Using
+        If t.Rows.Count = 0 OrElse t.Columns.Count < 3 OrElse IsDBNull(t.Rows(0)(2)) Then Return ""
+        Return Trim(t.Rows(0)(2).ToString)
+    End Function
+
+    ''' <summary>
+    ''' The first online application no centre has taken yet (centdown 0 or blank): its row of
+    ''' cTableMirror (registration's columns, regno its number); Nothing when none waits.
+    ''' </summary>
+    Function NextApplication() As DataRow
+        Dim t As New DataTable
+        Using cn As New SqlConnection(SqlConnectionString("sovereign"))
+            Dim da As New SqlDataAdapter("select m.* from eapps e, ctablemirror m where m.regno=e.tregno and (e.centdown is null or e.centdown=0) order by e.tregno", cn)
+            da.Fill(t)
+        End Using
+        If t.Rows.Count = 0 Then Return Nothing
+        Return t.Rows(0)
+    End Function
+
+    ''' <summary>The text of a column of an application's row; blank for a null.</summary>
+    Function AppField(ByVal app As DataRow, ByVal column As String) As String
+        If IsDBNull(app(column)) Then Return ""
+        Return Trim(app(column).ToString)
+    End Function
+
+    ''' <summary>Marks an online application taken by this centre (centdown 1).</summary>
+    Sub MarkTaken(ByVal tregno As String)
+        Using cn As New SqlConnection(SqlConnectionString("sovereign"))
+            Dim cmd As New SqlCommand("update eapps set centdown=1 where tregno=@t", cn)
+            cmd.Parameters.AddWithValue("@t", Trim(tregno))
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+End Module
