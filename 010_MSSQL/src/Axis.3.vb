@@ -254,7 +254,8 @@ Partial Public Class axis
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
-
+        arec = 0
+        showapp()
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
@@ -266,7 +267,10 @@ Partial Public Class axis
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
-
+        If arec >= 1 Then
+            arec = arec - 1
+            showapp()
+        End If
     End Sub
 
     Private Sub TextBox9_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox9.TextChanged

@@ -27,6 +27,11 @@ Public Class Form1
         screen.BringToFront()
     End Sub
 
+    ''' <summary>Enrollment Reports opens reports on its registrations list, report 5.</summary>
+    Private Sub mnuReportsEnrollmentReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReportsEnrollmentReports.Click
+        REPORTNO = 5
+    End Sub
+
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         LoginForm1.Close()
     End Sub

@@ -215,6 +215,19 @@ Partial Class axis
         Me.Button4.Text = "Button4"
         Me.Button4.Name = "Button4"
         view.Controls.Add(Me.Button4)
+        ' The two searches in their group boxes, which Button1, Button10 and Button20 show and hide:
+        ' the bank's sheet (GroupBox4) and the applications (GroupBox5), each with its fields, the
+        ' values found, the boxes of the row shown and its first, previous, next and last buttons.
+        Dim search4 As New System.Windows.Forms.FlowLayoutPanel()
+        search4.Dock = System.Windows.Forms.DockStyle.Fill
+        search4.Controls.AddRange(New System.Windows.Forms.Control() {Me.ListBox2, Me.TextBox1, Me.ListBox1, Me.tbid, Me.ttid, Me.ttdt, Me.tamt, Me.tfno, Me.tfna, Me.tslip, Me.Button16, Me.Button15, Me.Button14, Me.Button13})
+        Me.GroupBox4.Controls.Add(search4)
+        Me.GroupBox4.Size = New System.Drawing.Size(860, 240)
+        Dim search5 As New System.Windows.Forms.FlowLayoutPanel()
+        search5.Dock = System.Windows.Forms.DockStyle.Fill
+        search5.Controls.AddRange(New System.Windows.Forms.Control() {Me.ListBox3, Me.TextBox9, Me.ListBox4, Me.tcname, Me.tfather, Me.tdob, Me.tmob, Me.tmail, Me.treg, Me.tdtr, Me.Button2, Me.Button3, Me.Button11, Me.Button12})
+        Me.GroupBox5.Controls.Add(search5)
+        Me.GroupBox5.Size = New System.Drawing.Size(860, 240)
         Me.Controls.Add(view)
         Me.Name = "axis"
         Me.Text = "axis"

@@ -19,6 +19,8 @@ Partial Public Class transmenuc
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
+        ' Report 10: reports loads no list of its own; the transfer report is set below.
+        REPORTNO = 10
         reports.Show()
         reports.grptparameters.Visible = False
         reports.GroupBox1.Visible = False

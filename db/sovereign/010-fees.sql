@@ -103,14 +103,14 @@ ALTER TABLE adminbatches
   ADD COLUMN IF NOT EXISTS programcode varchar(10), ADD COLUMN IF NOT EXISTS years varchar(10);
 
 -- Axis Bank application forms (axis): the nine columns of the bank's sheet in its order, then who
--- imported it and when, and when the form was registered and couriered; aapps the applications.
+-- imported it and when, and when the form was registered and couriered (aapps, the applications, in
+-- 010-registration.sql).
 CREATE TABLE IF NOT EXISTS axisbank (
   brid varchar(20), trantype varchar(20), tranid varchar(30), trandate datetime,
   amount decimal(12,2), formnumber varchar(30), formname varchar(100), payinslipnumber varchar(30),
   scstflag varchar(5), enteredby varchar(60), enteredon datetime, registeredon datetime,
   courier varchar(60)
 );
-CREATE TABLE IF NOT EXISTS aapps (tregno varchar(25));
 
 -- Fee dues and collection (enrollment3). feedues holds an enrollment's dues; the screen copies them
 -- into feeduesN, defaultclub groups them into instalments in feeduesM (clubid, one per due date,

@@ -135,3 +135,6 @@ CREATE OR REPLACE VIEW programsQ AS
   SELECT programcode AS ProgramCode, programname AS ProgramName, eligibility AS Eligibility, shortname, NULL AS PCL FROM programs;
 CREATE OR REPLACE VIEW testcentresQ AS
   SELECT testcentrename, testcentrecode, controlcentre FROM testcentres;
+-- The Axis Bank applications (axis): registration's columns in its order, which axis reads by
+-- position (4 name, 5 father, 6 birth, 10 mobile, 11 mail, 74 tregno, 75 dateregd).
+CREATE TABLE IF NOT EXISTS aapps LIKE registration;
