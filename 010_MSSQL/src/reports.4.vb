@@ -87,4 +87,9 @@ Partial Public Class reports
         Dim edate As String = Lookup("select enrollmentdate from enrollments where enrollmentno=@p0", enrollment.ENO)
         If edate <> "" Then enroldate.Text = Convert.ToDateTime(edate).ToString("dd-MMM-yyyy")
     End Sub
+
+    ''' <summary>A receipt picked in accountcat shows its bill, as Button1 does.</summary>
+    Private Sub accountcat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles accountcat.SelectedIndexChanged
+        If accountcat.Text <> "" Then Button1_Click(sender, e)
+    End Sub
 End Class

@@ -120,9 +120,10 @@ Public Class AxisReportsTests
                          End Sub)
     End Sub
 
-    ' Button5 lists the enrollment's receipts and its enrollment date for the bill; Close closes.
+    ' Button5 lists the enrollment's receipts and its enrollment date, a receipt picked shows its bill;
+    ' Close closes.
     <Fact>
-    Public Sub EnrollmentReportsListTheReceiptsOfTheEnrollmentAndClose()
+    Public Sub EnrollmentReportsListTheReceiptsOfTheEnrollmentAndShowTheBillOfThePickedOne()
         Const Eno = "23E0000000001"
         Sql("delete from payments where enrollmentno=@p0", Eno)
         Sql("delete from enrollments where enrollmentno=@p0", Eno)
@@ -136,6 +137,9 @@ Public Class AxisReportsTests
                              s.Button5.PerformClick()
                              Assert.Equal({"R23/Books/2", "R23/Course Fee/1"}, s.accountcat.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
                              Assert.Equal("03-Feb-2024", s.enroldate.Text)
+                             s.accountcat.SelectedItem = "R23/Course Fee/1"
+                             Dim bill = s.CrystalReportViewer1.Controls.OfType(Of DataGridView)().Select(Function(g) CType(g.DataSource, DataTable))
+                             Assert.Contains(bill, Function(r) r.Columns.Contains("enrollmentno") AndAlso r.Rows.Count = 1 AndAlso Eno.Equals(r.Rows(0)("enrollmentno")))
                              s.Button21.PerformClick()
                              Assert.False(s.Visible)
                          End Sub)
