@@ -36,16 +36,25 @@ INSERT INTO agent.testcentres (tccode, testcentrefull) VALUES ('DEL', 'New Delhi
 INSERT INTO agent.controlcentres (cc, ccentrefull) VALUES ('C01', 'New Delhi Control Centre');
 -- end 007_hallticket and 009_otslib
 -- 010_MSSQL
--- user reg010/reg2010 (empcode 90001, every centre, all of the part's rights); the installation's centre
+-- user reg010/reg2010 (empcode 13983, every centre, all of the part's rights: SMS Credit Mgmt. (sms) is
+-- open to the employee codes 13983 and 14031 alone); the installation's centre
 -- is 11 (HKLM\Software\Sovereign\Centre, as start.sh writes it); the login asks a one-time code
 -- (by mail to admin010@example.org, through the SMTP stand-in, or read from master.sovereignotps):
 -- ./start.sh 010
 INSERT INTO sovereign.passpass (username, Password, centres, Active, actype, empcode, sname, admissions, candidatemobile, candidatemailid)
-  VALUES ('reg010', 'reg2010', '*', '1', 'L3', '90001', 'ADMIN', '1', '9000000001', 'admin010@example.org');
-INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUES ('90001', 'UCD', '*', '1'), ('90001', 'AORU', '*', '1'),
-  ('90001', 'RNO', '*', '1'), ('90001', 'XTA', '*', '1'), ('90001', 'XED', '*', '1'), ('90001', 'AID', '*', '1');
+  VALUES ('reg010', 'reg2010', '*', '1', 'L3', '13983', 'ADMIN', '1', '9000000001', 'admin010@example.org');
+INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUES ('13983', 'UCD', '*', '1'), ('13983', 'AORU', '*', '1'),
+  ('13983', 'RNO', '*', '1'), ('13983', 'XTA', '*', '1'), ('13983', 'XED', '*', '1'), ('13983', 'AID', '*', '1'),
+  ('13983', 'BAX', '*', '1');
 -- the rights of the control screens (Controlsview): centres in applicablecent, programmes in applicablemenu
-INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, activated) VALUES ('90001', 'AOR', '*', '*', '1');
+INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, activated) VALUES ('13983', 'AOR', '*', '*', '1');
+-- an enrollment to try the fee screens on (Additional Payment compares its columns 6, 10 and 11 by position)
+INSERT INTO sovereign.enrollments (enrollmentno, sid, cprogram, feeplancode, enrollmentdate, billdate, regno, candidatename, batch,
+  strength, transdate, cstudycentre, inductionvenue, exit1, enrolledby, commencedate)
+  VALUES ('JE16111800001', '1', 'JE16', 'FP1', '2018-04-02', '2018-04-02', '2018041011102180001', 'ASHA RANI', 'B1', '1',
+  '2018-04-02', '11', 'New Delhi Study Centre', 0, '13983-ADMIN', '2018-04-16');
+INSERT INTO sovereign.eexportqq (enrollmentno, feeplancode, programcode, cstudycentre, cprogram, admissionbatch, studybatch, candidatename)
+  VALUES ('JE16111800001', 'FP1', 'JE16', '11', 'JE16', 'B1', 'B1', 'ASHA RANI');
 INSERT INTO sovereign.regaddresses (regcentrename, regcentrecode, shortname) VALUES ('New Delhi Registration Centre', '11', 'DEL');
 INSERT INTO sovereign.stregnos (strno, regcode) VALUES ('07AAAAA0000A1Z5', '11');
 -- the centre's test centre and the lists the registration screens pick from; the school register's first row

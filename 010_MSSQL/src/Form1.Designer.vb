@@ -48,15 +48,11 @@ Partial Class Form1
         Me.mnuRegistrationCleanSchoolNames = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollment = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentEnrollmentScreen = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentFeeDuesAndCollection = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentFeeCollectionOld = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentAdditionalPayment = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentFeeApprovalRequest = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentFeeCollectionApproval = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentAdminCharges = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentTransfer = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentProgrammeTransferFees = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentScholarship = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentAddScholarship = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentOnlineAccountProfileStatus = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentOnlinePaymentStatus = New System.Windows.Forms.ToolStripMenuItem()
@@ -306,12 +302,6 @@ Partial Class Form1
         Me.mnuEnrollmentEnrollmentScreen.Text = "Enrollment Screen"
         Me.mnuEnrollmentEnrollmentScreen.Tag = "Enroll"
         '
-        'mnuEnrollmentFeeDuesAndCollection
-        '
-        Me.mnuEnrollmentFeeDuesAndCollection.Name = "mnuEnrollmentFeeDuesAndCollection"
-        Me.mnuEnrollmentFeeDuesAndCollection.Text = "Fee Dues and Collection"
-        Me.mnuEnrollmentFeeDuesAndCollection.Tag = "enrollment3"
-        '
         'mnuEnrollmentFeeCollectionOld
         '
         Me.mnuEnrollmentFeeCollectionOld.Name = "mnuEnrollmentFeeCollectionOld"
@@ -323,12 +313,6 @@ Partial Class Form1
         Me.mnuEnrollmentAdditionalPayment.Name = "mnuEnrollmentAdditionalPayment"
         Me.mnuEnrollmentAdditionalPayment.Text = "Additional Payment"
         Me.mnuEnrollmentAdditionalPayment.Tag = "additional"
-        '
-        'mnuEnrollmentFeeApprovalRequest
-        '
-        Me.mnuEnrollmentFeeApprovalRequest.Name = "mnuEnrollmentFeeApprovalRequest"
-        Me.mnuEnrollmentFeeApprovalRequest.Text = "Fee Approval Request"
-        Me.mnuEnrollmentFeeApprovalRequest.Tag = "feeapprove"
         '
         'mnuEnrollmentFeeCollectionApproval
         '
@@ -347,18 +331,6 @@ Partial Class Form1
         Me.mnuEnrollmentTransfer.Name = "mnuEnrollmentTransfer"
         Me.mnuEnrollmentTransfer.Text = "Transfer"
         Me.mnuEnrollmentTransfer.Tag = "transmenuc"
-        '
-        'mnuEnrollmentProgrammeTransferFees
-        '
-        Me.mnuEnrollmentProgrammeTransferFees.Name = "mnuEnrollmentProgrammeTransferFees"
-        Me.mnuEnrollmentProgrammeTransferFees.Text = "Programme Transfer Fees"
-        Me.mnuEnrollmentProgrammeTransferFees.Tag = "ptransfer2"
-        '
-        'mnuEnrollmentScholarship
-        '
-        Me.mnuEnrollmentScholarship.Name = "mnuEnrollmentScholarship"
-        Me.mnuEnrollmentScholarship.Text = "Scholarship"
-        Me.mnuEnrollmentScholarship.Tag = "schols"
         '
         'mnuEnrollmentAddScholarship
         '
@@ -452,7 +424,7 @@ Partial Class Form1
         '
         'mnuEnrollment
         '
-        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeDuesAndCollection, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeApprovalRequest, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentProgrammeTransferFees, Me.mnuEnrollmentScholarship, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentStCollectSingle, Me.mnuEnrollmentStInstruments, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
+        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentStCollectSingle, Me.mnuEnrollmentStInstruments, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
         Me.mnuEnrollment.Name = "mnuEnrollment"
         Me.mnuEnrollment.Text = "Enrollment"
         '
@@ -688,7 +660,7 @@ Partial Class Form1
         '
         Me.mnuConsignmentMgmtConsignments.Name = "mnuConsignmentMgmtConsignments"
         Me.mnuConsignmentMgmtConsignments.Text = "Consignments"
-        Me.mnuConsignmentMgmtConsignments.Tag = "consignment1"
+        Me.mnuConsignmentMgmtConsignments.Tag = "Consignment1"
         '
         'mnuConsignmentMgmt
         '
@@ -787,15 +759,11 @@ Partial Class Form1
     Friend WithEvents mnuRegistrationCleanSchoolNames As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollment As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentEnrollmentScreen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentFeeDuesAndCollection As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentFeeCollectionOld As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentAdditionalPayment As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentFeeApprovalRequest As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentFeeCollectionApproval As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentAdminCharges As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentTransfer As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentProgrammeTransferFees As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentScholarship As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentAddScholarship As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentOnlineAccountProfileStatus As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentOnlinePaymentStatus As System.Windows.Forms.ToolStripMenuItem

@@ -21,10 +21,15 @@ Public Class Form1
 
     Private Sub MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target() As String = CStr(CType(sender, ToolStripItem).Tag).Split(":"c)
-        If target.Length > 1 Then CrRepEntry = CInt(target(1))
+        If target.Length > 1 Then
+            CrRepEntry = CInt(target(1))
+            ' The report screen sets itself up for CrRepEntry in its Load: each report opens a new one.
+            My.Forms.GetType().GetProperty(target(0)).SetValue(My.Forms, Nothing, Nothing)
+        End If
         Dim screen As Form = CType(My.Forms.GetType().GetProperty(target(0)).GetValue(My.Forms, Nothing), Form)
         screen.Show()
-        screen.BringToFront()
+        ' A screen that refuses the user closes itself in its Load.
+        If Not screen.IsDisposed Then screen.BringToFront()
     End Sub
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -68,7 +68,7 @@ Partial Public Class schedules1
     Friend WithEvents omr1 As DataGridViewTextBoxColumn
     Friend WithEvents omr2 As DataGridViewTextBoxColumn
 
-    Private Sub schedules1_Load(sender As Object, e As EventArgs)
+    Private Sub schedules1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Only test dates later than the server's current time are listed, each once, earliest
         ' first.
         LoadTableServer("Select distinct testdate from registration  where testdate>getdate() order by testdate asc", "registration1", cmbtdate)

@@ -13,12 +13,15 @@ Public Class st15collection
     Friend SplitContainer2 As New System.Windows.Forms.SplitContainer With {.Name = "SplitContainer2", .Dock = System.Windows.Forms.DockStyle.Fill}
 
     Public Sub New()
-        Size = New Size(1000, 600)
+        Size = New Size(1300, 600)
         Text = "Service Tax 2015 - Collection"
         SplitContainer2.Panel2.Controls.Add(SplitContainer1)
         Controls.Add(SplitContainer2)
         Controls.Add(Button1)
         Controls.Add(steno)
+        ' str15_1 and str15_2 are laid out 584 wide: each has its own panel; str15_each's opens when shown.
+        SplitContainer2.SplitterDistance = 25
+        SplitContainer1.SplitterDistance = 590
     End Sub
 
     ' Shows the enrolment typed in steno in str15_1.

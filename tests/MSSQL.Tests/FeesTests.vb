@@ -124,15 +124,29 @@ Public Class FeesTests
         Sql("insert into feedues (eno, scholtype, feehead, amt, st, duedate, mode, feecategory, favour, refundable) values (@p0, 'Course', 'TF', 1000, 18, @p1, 'DD', 'Course Fee', 'SOLRENOR Limited', '')", eno, Today.ToString("yyyy-MM-dd"))
     End Sub
 
+    ' Fee Dues and Collection opens from SMS Credit Mgmt.'s Button7 (sms.vb) on the enrollment number it asks for.
+    Private Shared Function FeeDues(ByVal eno As String) As MSSQL.enrollment3
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Enter ENO").ToList()
+                                        f.Controls.OfType(Of TextBox).First().Text = eno
+                                        f.Controls.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.OK).PerformClick()
+                                    Next
+                                End Sub
+        answer.Start()
+        MSSQL.My.MyProject.Forms.Form1.mnuEScheduleSmsCreditMgmt.PerformClick()
+        MSSQL.My.MyProject.Forms.sms.Button7.PerformClick()
+        answer.Stop()
+        Return MSSQL.My.MyProject.Forms.enrollment3
+    End Function
+
     <Fact>
     Public Sub FeeDueIsCollectedIntoAPaymentRowWithItsReceipt()
         Const Eno = "16F0011160001"
         DueOf(Eno)
         Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
-                             Dim s = MSSQL.My.MyProject.Forms.enrollment3
-                             s.Label6.Text = Eno
-                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeDuesAndCollection.PerformClick()
+                             Dim s = FeeDues(Eno)
                              Assert.Equal(1, s.dgdetails.RowCount)
                              s.Button6.PerformClick()
                              s.dgdetails1.Item(5, 0).Value = "1180"
@@ -156,9 +170,7 @@ Public Class FeesTests
         Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, utr) values ('100115', '16R1160002', 1185, @p0, 'UTIBN16000123456'), ('100115', '16R1160002', 900, @p0, 'UTIBN16000654321')", Today)
         Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
-                             Dim s = MSSQL.My.MyProject.Forms.enrollment3
-                             s.Label6.Text = Eno
-                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeDuesAndCollection.PerformClick()
+                             Dim s = FeeDues(Eno)
                              s.Button6.PerformClick()
                              s.dgdetails1.Item(6, 0).Value = "NEFT"
                              s.dgdetails1.CurrentCell = s.dgdetails1.Item(6, 0)
@@ -190,9 +202,7 @@ Public Class FeesTests
                                                                  End Sub
                                          answer.Start()
                                          LoginTests.Login("reg010", "reg2010")
-                                         Dim s = MSSQL.My.MyProject.Forms.enrollment3
-                                         s.Label6.Text = Eno
-                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeDuesAndCollection.PerformClick()
+                                         Dim s = FeeDues(Eno)
                                          s.Button6.PerformClick()
                                          s.dgdetails1.Item(6, 0).Value = "Wallet"
                                          s.dgdetails1.CurrentCell = s.dgdetails1.Item(6, 0)
@@ -425,18 +435,15 @@ Public Class FeesTests
                          End Sub)
     End Sub
 
-    ' Fee approval: a request raised (feeapprove) is approved in Fee Collection Approval (feeapprove1).
+    ' Fee approval: a request raised (feeapprove's procedure; no file in the checkout opens feeapprove) is
+    ' approved in Fee Collection Approval (feeapprove1).
     <Fact>
     Public Sub FeeApprovalRequestIsRaisedAndApproved()
         Sql("delete from fee_approval")
+        Sql("exec feeapprovalreq @eno='16R0001', @centrecode='11', @programcode='JE16', @feeplancode='FP1', @raiserremark='pays in two parts', @raisedby='13983-ADMIN'")
         LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              Dim main = MSSQL.My.MyProject.Forms.Form1
-                             main.mnuEnrollmentFeeApprovalRequest.PerformClick()
-                             Dim r = MSSQL.My.MyProject.Forms.feeapprove
-                             r.Leno.Text = "16R0001" : r.Lprogram.Text = "JE16" : r.Lplan.Text = "FP1" : r.Luser.Text = main.regby.Text
-                             r.tremark.Text = "pays in two parts"
-                             r.Button1.PerformClick()
                              main.mnuEnrollmentFeeCollectionApproval.PerformClick()
                              Dim a = MSSQL.My.MyProject.Forms.feeapprove1
                              a.Button6.PerformClick()
@@ -445,7 +452,7 @@ Public Class FeesTests
                              a.tremark.Text = "approved"
                              a.Button1.PerformClick()
                          End Sub)
-        Assert.Equal("1|90001-ADMIN", CStr(Scalar("sovereign", "select concat(approvalstatus, '|', approvedby) from fee_approval where eno='16R0001'")))
+        Assert.Equal("1|13983-ADMIN", CStr(Scalar("sovereign", "select concat(approvalstatus, '|', approvedby) from fee_approval where eno='16R0001'")))
     End Sub
 
     ' Enrollment screen: a validity date lists the centres of the result's scholarships, a centre its

@@ -74,7 +74,7 @@ Public Class LoginTests
                   Login("reg010", "reg2010")
                   Dim main = MSSQL.My.MyProject.Forms.Form1
                   Assert.True(main.Visible)
-                  Assert.Equal("90001-ADMIN", main.regby.Text)
+                  Assert.Equal("13983-ADMIN", main.regby.Text)
                   Assert.Equal("11", main.RegCentreCode.Text)
                   Assert.Equal("New Delhi Registration Centre", main.RegCentre.Text)
                   Assert.Equal("rc like '%'", MSSQL.My.MyProject.Forms.LoginForm1.controlcentres)

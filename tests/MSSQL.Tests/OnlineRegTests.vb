@@ -18,7 +18,7 @@ Public Class OnlineRegTests
 
     <Fact>
     Public Sub ChangePasswordChecksTheCurrentOneAndStampsTheChange()
-        Sql("update passpass set lastpass=null where empcode='90001'")
+        Sql("update passpass set lastpass=null where empcode='13983'")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("reg010", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuGeneralChangePassword.PerformClick()
@@ -31,7 +31,7 @@ Public Class OnlineRegTests
                                          c.Button1.PerformClick()
                                      End Sub)
         Assert.Equal({"Sorry! Current Password entered is wrong!!", "Password changed successfully."}, boxes.ToArray())
-        Assert.StartsWith(Today.ToString("yyyy-MM-dd"), CStr(Sql("select lastpass from passpass where empcode='90001'")))
+        Assert.StartsWith(Today.ToString("yyyy-MM-dd"), CStr(Sql("select lastpass from passpass where empcode='13983'")))
     End Sub
 
     <Fact>

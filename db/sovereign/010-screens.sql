@@ -1,0 +1,46 @@
+-- 010_MSSQL: objects the built screens call that no other file ships (issue 25), in their plainest form.
+-- SMS credits of a centre (sendsched sums them and spends one a message; sms adds a transfer).
+CREATE TABLE IF NOT EXISTS smscredits (
+  sno int AUTO_INCREMENT PRIMARY KEY, centrecode varchar(10), credits int, creditby varchar(60), remark varchar(200),
+  createdon datetime DEFAULT CURRENT_TIMESTAMP
+);
+
+-- Test Result Export (Testexport, testexport1): the results of a test date with the status chosen (SEL, NS, NA).
+CREATE OR REPLACE PROCEDURE sp_getresultdata(IN p_testdate varchar(10), IN p_status varchar(10))
+  SELECT r.regno, t.candidatename, r.testdate, r.testcentre, t.status, t.remark, t.joined
+  FROM testresults t JOIN registration r ON r.regno = t.regno
+  WHERE CAST(r.testdate AS date) = p_testdate AND t.status = p_status ORDER BY r.regno;
+
+-- Selected Not Joined / Not Selected (snjexport, NotSelected: XED) and their Aid forms (sNJexportR,
+-- NotSelectedR: AID): the registration centres ("code shortname") of the user's right ('*' all, or a list).
+CREATE OR REPLACE PROCEDURE f_xedcontrol(IN p_userid varchar(50))
+  SELECT CONCAT(a.regcentrecode, ' ', a.shortname) AS centre FROM regaddresses a JOIN Security s
+    ON s.userid = p_userid AND s.Rights = 'XED' AND (s.applicablecent = '*' OR FIND_IN_SET(a.regcentrecode, s.applicablecent))
+  ORDER BY a.shortname;
+CREATE OR REPLACE PROCEDURE f_aidcontrol(IN p_userid varchar(50))
+  SELECT CONCAT(a.regcentrecode, ' ', a.shortname) AS centre FROM regaddresses a JOIN Security s
+    ON s.userid = p_userid AND s.Rights = 'AID' AND (s.applicablecent = '*' OR FIND_IN_SET(a.regcentrecode, s.applicablecent))
+  ORDER BY a.shortname;
+
+-- Faculty Performance Analysis (facperformance): the study centres ("code shortname") of the list given, all when none.
+CREATE OR REPLACE PROCEDURE ES_getcentres(IN p_centres varchar(4000))
+  SELECT CONCAT(studycentrecode, ' ', IFNULL(shortname, '')) AS centre FROM studycentres
+  WHERE IFNULL(p_centres, '') IN ('', '*') OR FIND_IN_SET(studycentrecode, p_centres) ORDER BY studycentrecode;
+
+-- Reports > Transfers (transrep): the transfer requests raised between two dates, of the centres listed (all when none).
+CREATE OR REPLACE PROCEDURE sp_transfers(IN p_date1 varchar(10), IN p_date2 varchar(10), IN p_centres varchar(1500))
+  SELECT enrollmentno, oldcentre, newcentre, oldprogram, newprogram, oldfeeplan, newfeeplan, oldbatch, newbatch, reason,
+         mode, requestedon, raisedby, status, approvedby, repliedon, reply, valid, finalised
+  FROM ptransfers
+  WHERE LEFT(requestedon, 10) BETWEEN p_date1 AND p_date2
+    AND (IFNULL(p_centres, '') = '' OR FIND_IN_SET(oldcentre, p_centres) OR FIND_IN_SET(newcentre, p_centres))
+  ORDER BY requestedon;
+
+-- Fee Details > Control Tables (controltables): the columns its test-date list, Show and Edit read.
+ALTER TABLE feedetails
+  ADD COLUMN IF NOT EXISTS testdate datetime, ADD COLUMN IF NOT EXISTS validity datetime,
+  ADD COLUMN IF NOT EXISTS feehead varchar(15), ADD COLUMN IF NOT EXISTS amount decimal(15,2),
+  ADD COLUMN IF NOT EXISTS strate decimal(15,2), ADD COLUMN IF NOT EXISTS insdate datetime,
+  ADD COLUMN IF NOT EXISTS mode varchar(15), ADD COLUMN IF NOT EXISTS company varchar(200),
+  ADD COLUMN IF NOT EXISTS chequefavour varchar(500), ADD COLUMN IF NOT EXISTS payableat varchar(100),
+  ADD COLUMN IF NOT EXISTS refundable varchar(15), ADD COLUMN IF NOT EXISTS sno int NOT NULL AUTO_INCREMENT UNIQUE KEY;
