@@ -27,9 +27,13 @@ Public Class Form1
             My.Forms.GetType().GetProperty(target(0)).SetValue(My.Forms, Nothing, Nothing)
         End If
         Dim screen As Form = CType(My.Forms.GetType().GetProperty(target(0)).GetValue(My.Forms, Nothing), Form)
-        screen.Show()
-        ' A screen that refuses the user closes itself in its Load.
-        If Not screen.IsDisposed Then screen.BringToFront()
+        Try
+            screen.Show()
+        Catch ex As ObjectDisposedException When screen.IsDisposed
+            ' A screen that refuses the user closes itself in its Load: Form1 stays.
+            Return
+        End Try
+        screen.BringToFront()
     End Sub
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

@@ -6,10 +6,10 @@ CREATE TABLE IF NOT EXISTS smscredits (
 );
 
 -- Test Result Export (Testexport, testexport1): the results of a test date with the status chosen (SEL, NS, NA).
-CREATE OR REPLACE PROCEDURE sp_getresultdata(IN p_testdate varchar(10), IN p_status varchar(10))
+CREATE OR REPLACE PROCEDURE sp_getresultdata(IN testdate varchar(10), IN status varchar(10))
   SELECT r.regno, t.candidatename, r.testdate, r.testcentre, t.status, t.remark, t.joined
   FROM testresults t JOIN registration r ON r.regno = t.regno
-  WHERE CAST(r.testdate AS date) = p_testdate AND t.status = p_status ORDER BY r.regno;
+  WHERE CAST(r.testdate AS date) = testdate AND t.status = status ORDER BY r.regno;
 
 -- Selected Not Joined / Not Selected (snjexport, NotSelected: XED) and their Aid forms (sNJexportR,
 -- NotSelectedR: AID): the registration centres ("code shortname") of the user's right ('*' all, or a list).
@@ -22,19 +22,14 @@ CREATE OR REPLACE PROCEDURE f_aidcontrol(IN p_userid varchar(50))
     ON s.userid = p_userid AND s.Rights = 'AID' AND (s.applicablecent = '*' OR FIND_IN_SET(a.regcentrecode, s.applicablecent))
   ORDER BY a.shortname;
 
--- Faculty Performance Analysis (facperformance): the study centres ("code shortname") of the list given, all when none.
-CREATE OR REPLACE PROCEDURE ES_getcentres(IN p_centres varchar(4000))
-  SELECT CONCAT(studycentrecode, ' ', IFNULL(shortname, '')) AS centre FROM studycentres
-  WHERE IFNULL(p_centres, '') IN ('', '*') OR FIND_IN_SET(studycentrecode, p_centres) ORDER BY studycentrecode;
-
 -- Reports > Transfers (transrep): the transfer requests raised between two dates, of the centres listed (all when none).
-CREATE OR REPLACE PROCEDURE sp_transfers(IN p_date1 varchar(10), IN p_date2 varchar(10), IN p_centres varchar(1500))
+CREATE OR REPLACE PROCEDURE sp_transfers(IN date1 varchar(10), IN date2 varchar(10), IN centres varchar(1500))
   SELECT enrollmentno, oldcentre, newcentre, oldprogram, newprogram, oldfeeplan, newfeeplan, oldbatch, newbatch, reason,
          mode, requestedon, raisedby, status, approvedby, repliedon, reply, valid, finalised
-  FROM ptransfers
-  WHERE LEFT(requestedon, 10) BETWEEN p_date1 AND p_date2
-    AND (IFNULL(p_centres, '') = '' OR FIND_IN_SET(oldcentre, p_centres) OR FIND_IN_SET(newcentre, p_centres))
-  ORDER BY requestedon;
+  FROM ptransfers p
+  WHERE LEFT(p.requestedon, 10) BETWEEN date1 AND date2
+    AND (IFNULL(centres, '') = '' OR FIND_IN_SET(p.oldcentre, centres) OR FIND_IN_SET(p.newcentre, centres))
+  ORDER BY p.requestedon;
 
 -- Fee Details > Control Tables (controltables): the columns its test-date list, Show and Edit read.
 ALTER TABLE feedetails
