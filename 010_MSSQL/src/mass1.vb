@@ -280,6 +280,10 @@ Partial Class mass1
     ''' <summary>Clear: empties the screen for the next school.</summary>
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
         ClearAll(Me)
+        ' Mono keeps a picked item of a list when its text is set to "".
+        For Each list In {cboard, cclass, csc}
+            list.SelectedIndex = -1
+        Next
         For Each list In {cschool, cprogram, ctc, ctd, tfee}
             list.Tag = Nothing
             list.Items.Clear()
