@@ -10,10 +10,10 @@ Partial Class mass1
     ' What Vital.register hands on, by name, to the offline entry's numbering and save: programme,
     ' test centre, study centre, class, school PIN and id, account and test date; button 1 numbers
     ' a printed ticket ("04").
-    Public pc, tc, sc, cl, spin, acname As String
-    Public schid As Integer
-    Public tdate As Date
-    Public button As Object = 1
+    Dim pc, tc, sc, cl, spin, acname As String
+    Dim schid As Integer
+    Dim tdate As Date
+    Dim button As Object = 1
     ' The schedule of the programme, test centre and test date picked.
     Dim schedule As DataRow
 
