@@ -18,6 +18,8 @@ Public Class printview
             End If
             Form1.PrintDialog1.Document = regform.PrintDocument1
             If Form1.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ' The preview (Mono's) leaves its own controller on the document: back to the printer.
+                regform.PrintDocument1.PrintController = New Printing.StandardPrintController
                 regform.PrintDocument1.Print()
                 If regform.button = 1 Then
                     Dim request As HttpWebRequest = Nothing
@@ -71,6 +73,7 @@ Public Class printview
             End If
             Form1.PrintDialog1.Document = offreg.PrintDocument1
             If Form1.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                offreg.PrintDocument1.PrintController = New Printing.StandardPrintController
                 offreg.PrintDocument1.Print()
             End If
         End If

@@ -1,0 +1,84 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports Xunit
+
+' Reg15's Save (then its Print Hallticket and Email Hallticket), the print of a hall ticket through
+' printview to the machine's printer (cups-pdf: each print a PDF) with the SMS after it, and
+' Quick's date lists, each from Form1's menu after the login.
+Public Class Reg15QuickTests
+
+    Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
+            Dim cmd As New SqlCommand(text, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' The work tree (tests/MSSQL.Tests/bin/Debug/net48 is five folders below it).
+    Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+
+    ' Where the PDF printer writes its prints: the Out folder of cups-pdf's own settings.
+    Private Shared Function PrintFolder() As String
+        For Each l As String In File.ReadAllLines("/etc/cups/cups-pdf.conf")
+            If l.StartsWith("Out ") Then Return l.Substring(4).Trim()
+        Next
+        Return Nothing
+    End Function
+
+    ' Answers the print dialog the way a user presses its Print (OK) button.
+    Private Shared Sub AcceptPrintDialogs()
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If d.Modal AndAlso d.GetType().Name <> "MessageBoxForm" Then
+                                           Dim ok = d.AcceptButton
+                                           If ok IsNot Nothing Then ok.PerformClick() Else d.DialogResult = DialogResult.OK
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub HallTicketPrintedFromThePreviewLandsAsAPdfAndTextsTheCandidate()
+        Dim td As Date = Today.AddDays(21)
+        Sql("sovereign", "delete from schedules where programcode='7015'")
+        Sql("sovereign", "delete from registration where regno like '7015%'")
+        Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7015', '715', @p0, 0, 400, 0)", td)
+        Dim folder = PrintFolder()
+        Assert.False(folder Is Nothing, "no cups-pdf Out folder")
+        Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Length, 0)
+        Dim smslog = Path.Combine(Root, ".services", "gateways", "sms.log")
+        Dim smsBefore = If(File.Exists(smslog), File.ReadAllText(smslog).Length, 0)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationApplicationForm.PerformClick()
+                                         Dim f = MSSQL.My.MyProject.Forms.regform
+                                         f.p1.Text = "7" : f.p2.Text = "0" : f.p3.Text = "1" : f.p4.Text = "5"
+                                         f.t1.Text = "7" : f.t2.Text = "1" : f.t3.Text = "5"
+                                         Dim d() As TextBox = {f.d1, f.d2, f.m1, f.m2, f.y1, f.y2, f.y3, f.y4}
+                                         For i = 0 To 7
+                                             d(i).Text = td.ToString("ddMMyyyy").Substring(i, 1)
+                                         Next
+                                         f.s1.Text = "1" : f.s2.Text = "1"
+                                         f.cname.Text = "tara sen"
+                                         f.famount.Text = "400"
+                                         f.Button1.PerformClick()
+                                         Dim regno = "7015" & "04" & "715" & td.ToString("ddMMyy") & "0001"
+                                         Sql("sovereign", "update registration set candidatemobile='9811115015' where regno=@p0", regno)
+                                         AcceptPrintDialogs()
+                                         MSSQL.My.MyProject.Forms.printview.Button4.PerformClick()
+                                     End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Dim waited = 0
+        While (Not Directory.Exists(folder) OrElse Directory.GetFiles(folder, "*.pdf").Length = before) AndAlso waited < 30000
+            Threading.Thread.Sleep(500) : waited += 500
+        End While
+        Assert.True(Directory.GetFiles(folder, "*.pdf").Length > before, "no new PDF in " & folder)
+        Assert.Contains("9811115015", File.ReadAllText(smslog).Substring(smsBefore))
+    End Sub
+End Class
