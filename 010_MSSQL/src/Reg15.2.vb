@@ -38,7 +38,7 @@ Partial Public Class Reg15
 
 
             ElseIf Not pin.ToString.Length = 6 Then
-                MsgBox("Invalid PIN code")
+                ret = "Invalid PIN code"
 
             End If
 

@@ -81,4 +81,86 @@ Public Class Reg15QuickTests
         Assert.True(Directory.GetFiles(folder, "*.pdf").Length > before, "no new PDF in " & folder)
         Assert.Contains("9811115015", File.ReadAllText(smslog).Substring(smsBefore))
     End Sub
+
+    ' A schedule of a programme at a test centre in 22 days on both sides: Agent's testschedules
+    ' (Reg15's check and fee) and sovereign's schedules (the numbering), whose last number is 4.
+    Private Shared Function Schedule(ByVal pc As String, ByVal tc As String, ByVal id As Integer) As Date
+        Dim td As Date = Today.AddDays(22)
+        Sql("sovereign", "delete from schedules where programcode=@p0", pc)
+        Sql("sovereign", "delete from registration where regno like @p0", pc & "%")
+        Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values (@p0, @p1, @p2, 4, 500, 0)", pc, tc, td)
+        Sql("agent", "delete from testschedules where scheduleid=@p0", id)
+        Sql("agent", "insert into testschedules (scheduleid, programcode, testcentrecode, testdate, testfee) values (@p0, @p1, @p2, @p3, 500)", id, pc, tc, td)
+        Return td
+    End Function
+
+    ' Registration Type (new candidate) opens Reg15, filled as the user types it, paid in cash.
+    Private Shared Function Fill(ByVal pc As String, ByVal tc As String, ByVal td As Date) As MSSQL.Reg15
+        MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
+        Dim r = MSSQL.My.MyProject.Forms.reg1
+        r.rbnew.Checked = True
+        r.Button1.PerformClick()
+        Dim f = MSSQL.My.MyProject.Forms.Reg15
+        f.sname1.Text = "neha" : f.sname3.Text = "gupta" : f.rbfemale.Checked = True
+        f.tdob.Text = "01022010"
+        f.sprogram.Text = pc : f.stestcentre.Text = tc : f.stestdate.Text = td.ToString("ddMMyyyy")
+        f.sstudycentre.Text = "11"
+        f.cmobile.Text = "9811116016" : f.rbpmob1.Checked = True
+        f.cmail.Text = "neha@example.org" : f.rbpmail1.Checked = True
+        f.rbcash.Checked = True
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub RegistrationFormSavesThenPrintsAndMailsTheHallTicket()
+        Dim td = Schedule("7016", "716", 97016)
+        Dim regno As String = "7016" & "04" & "716" & td.ToString("ddMMyy") & "0005"
+        Sql("agent", "delete from emailhalltickets where regno=@p0", regno)
+        Directory.CreateDirectory(Path.Combine(Root, ".services", "ftp", "Halltickets"))
+        Dim f As MSSQL.Reg15 = Nothing
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         f = Fill("7016", "716", td)
+                                         f.Button1.PerformClick()
+                                         ' The program's folder is its working folder, as start.sh runs it (the logo is read relative to it).
+                                         Environment.CurrentDirectory = Path.Combine(Root, "010_MSSQL", "src", "bin", "Debug", "net48")
+                                         Try
+                                             f.Button2.PerformClick()
+                                         Catch ex As System.ComponentModel.Win32Exception
+                                             ' No PDF viewer to hand the ticket to; it is written before that.
+                                         End Try
+                                         f.Button3.PerformClick()
+                                     End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.Equal(regno, f.tregno.Text)
+        Assert.Equal("Neha Gupta", Sql("sovereign", "select candidatename from registration where regno=@p0", regno))
+        Assert.Equal(5, CInt(Sql("sovereign", "select sequence from schedules where programcode='7016'")))
+        Assert.Equal(f.tsid.Text, Sql("sovereign", "select sid from registration where regno=@p0", regno).ToString)
+        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(New Uri(GetType(MSSQL.Reg15).Assembly.CodeBase).LocalPath), regno & ".pdf")))
+        Assert.True(File.Exists(Path.Combine(Root, ".services", "ftp", "Halltickets", regno & ".pdf")))
+        Assert.Equal("neha@example.org", Sql("agent", "select sendto from emailhalltickets where regno=@p0", regno))
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationFormSaveRefusesAnEntryItsChecksStop()
+        Dim td = Schedule("7018", "718", 97018)
+        Sql("sovereign", "delete from schedules where programcode='7019'")
+        Sql("agent", "delete from testschedules where programcode='7019'")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         Dim f = Fill("7019", "718", td)
+                                         f.Button1.PerformClick()
+                                         f.sprogram.Text = "7018"
+                                         f.rbdd.Checked = True
+                                         f.Button1.PerformClick()
+                                         f.rbcash.Checked = True
+                                         f.testfee.Text = "300"
+                                         f.Button1.PerformClick()
+                                     End Sub)
+        Assert.Equal({"Sorry! no valid test schedule found.",
+                      "Please enter the instrument number, its date (ddmmyyyy) and the bank.",
+                      "Please enter a valid reason"}, boxes.ToArray())
+        Assert.Equal(0, CInt(Sql("sovereign", "select count(*) from registration where regno like '701%' and preference1 in ('7018', '7019')")))
+        Assert.Equal(4, CInt(Sql("sovereign", "select sequence from schedules where programcode='7018'")))
+    End Sub
 End Class
