@@ -53,6 +53,10 @@ INSERT INTO sovereign.testcentres (testcentrecode, testcentrename, controlcentre
 INSERT INTO sovereign.states (statename) VALUES ('Delhi');
 INSERT INTO schoolregister.states (statename) VALUES ('Delhi');
 INSERT INTO schoolregister.clean_schools (id, schoolname, schoolcity, schoolstate, schoolpin, board) VALUES (1, 'Model School', 'New Delhi', 'Delhi', '110001', 'Cbse');
+-- the birth day, month and year lists of the registration screens (Quick, regedit)
+INSERT INTO sovereign.dobdates (dobdate) SELECT lpad(seq, 2, '0') FROM sovereign.seq_1_to_31;
+INSERT INTO sovereign.dobmonths (monthname) VALUES ('Jan'), ('Feb'), ('Mar'), ('Apr'), ('May'), ('Jun'), ('Jul'), ('Aug'), ('Sep'), ('Oct'), ('Nov'), ('Dec');
+INSERT INTO sovereign.dobyears (dobyear) SELECT seq FROM sovereign.seq_1990_to_2025;
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;

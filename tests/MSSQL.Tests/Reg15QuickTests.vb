@@ -163,4 +163,22 @@ Public Class Reg15QuickTests
         Assert.Equal(0, CInt(Sql("sovereign", "select count(*) from registration where regno like '701%' and preference1 in ('7018', '7019')")))
         Assert.Equal(4, CInt(Sql("sovereign", "select sequence from schedules where programcode='7018'")))
     End Sub
+
+    <Fact>
+    Public Sub RegistrationScreenListsTheBirthDateAndTakesThePickedDateOfBirth()
+        Dim lists As Integer() = Nothing
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
+                             Dim q = MSSQL.My.MyProject.Forms.Quick
+                             ' The user clicks into the day of birth (focus does not follow clicks under Xvfb).
+                             q.ActiveControl = q.cmbDt
+                             lists = {q.cmbDt.Items.Count, q.CmbMnth.Items.Count, q.CmbYr.Items.Count}
+                             q.cmbDt.SelectedItem = "05"
+                             q.CmbMnth.SelectedItem = "Mar"
+                             q.CmbYr.SelectedItem = "2010"
+                         End Sub)
+        Assert.Equal({31, 12, 36}, lists)
+        Assert.Equal(New Date(2010, 3, 5), MSSQL.QuickMod.dob)
+    End Sub
 End Class
