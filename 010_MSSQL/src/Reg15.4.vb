@@ -276,7 +276,11 @@ Partial Public Class Reg15
             process.StartInfo.FileName = fname
             process.StartInfo.CreateNoWindow = True
 
-            process.Start()
+            ' A machine with no viewer for PDFs (Mono: Win32Exception) keeps the saved ticket and goes on to the SMS.
+            Try
+                process.Start()
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
             a.Open()
             a.Add(objtable)
             a.Close()

@@ -117,6 +117,8 @@ Public Class Reg15QuickTests
         Dim regno As String = "7016" & "04" & "716" & td.ToString("ddMMyy") & "0005"
         Sql("agent", "delete from emailhalltickets where regno=@p0", regno)
         Directory.CreateDirectory(Path.Combine(Root, ".services", "ftp", "Halltickets"))
+        Dim smslog = Path.Combine(Root, ".services", "gateways", "sms.log")
+        Dim smsBefore = If(File.Exists(smslog), File.ReadAllText(smslog).Length, 0)
         Dim f As MSSQL.Reg15 = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("reg010", "reg2010")
@@ -124,11 +126,7 @@ Public Class Reg15QuickTests
                                          f.Button1.PerformClick()
                                          ' The program's folder is its working folder, as start.sh runs it (the logo is read relative to it).
                                          Environment.CurrentDirectory = Path.Combine(Root, "010_MSSQL", "src", "bin", "Debug", "net48")
-                                         Try
-                                             f.Button2.PerformClick()
-                                         Catch ex As System.ComponentModel.Win32Exception
-                                             ' No PDF viewer to hand the ticket to; it is written before that.
-                                         End Try
+                                         f.Button2.PerformClick()
                                          f.Button3.PerformClick()
                                      End Sub)
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
@@ -139,6 +137,7 @@ Public Class Reg15QuickTests
         Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(New Uri(GetType(MSSQL.Reg15).Assembly.CodeBase).LocalPath), regno & ".pdf")))
         Assert.True(File.Exists(Path.Combine(Root, ".services", "ftp", "Halltickets", regno & ".pdf")))
         Assert.Equal("neha@example.org", Sql("agent", "select sendto from emailhalltickets where regno=@p0", regno))
+        Assert.Contains("9811116016", File.ReadAllText(smslog).Substring(smsBefore))
     End Sub
 
     <Fact>
