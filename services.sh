@@ -10,6 +10,7 @@ mkdir -p "$data"
 
 start_mariadb() {
   local fresh=0
+  mariadb-admin --no-defaults -uroot --socket="$data/mysql.sock" ping >/dev/null 2>&1 && return 0
   if [ ! -d "$data/mysql/mysql" ]; then
     mkdir -p "$data/mysql"
     mariadb-install-db --no-defaults --user=root --datadir="$data/mysql" >"$data/mariadb-install.log" 2>&1 || return 1
@@ -101,6 +102,20 @@ start_sqlserver() {
   wait_port 1433
 }
 
+# Printer: the machine's CUPS (Debian's cups) with Debian's printer-driver-cups-pdf as the default
+# printer "PDF"; a print lands as a PDF file in $data/print. One cupsd serves the whole machine
+# (through /run/cups/cups.sock), so it is started only when none runs and is left running at stop;
+# its PDFs go to the folder of the checkout whose services were started last.
+start_printer() {
+  [ -x /usr/sbin/cupsd ] || return 0
+  lpstat -r 2>/dev/null | grep -q 'is running' || { /usr/sbin/cupsd || return 1; }
+  for _ in $(seq 1 20); do lpstat -r 2>/dev/null | grep -q 'is running' && break; sleep 0.5; done
+  mkdir -p "$data/print"
+  sed -i "s|^Out .*|Out $data/print|" /etc/cups/cups-pdf.conf
+  lpstat -d 2>/dev/null | grep -q ': PDF$' && return 0
+  { lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd && lpadmin -d PDF; } 2>>"$data/printer.log"
+}
+
 stop_pid() { [ -f "$1" ] && kill "$(cat "$1")" 2>/dev/null; rm -f "$1"; }
 
 case "${1:-}" in
@@ -110,6 +125,7 @@ case "${1:-}" in
     start_smtp
     start_ftp
     start_gateways
+    start_printer
     ;;
   stop)
     stop_pid "$data/sqlserver.pid"
