@@ -116,6 +116,12 @@ start_printer() {
   { lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd && lpadmin -d PDF; } 2>>"$data/printer.log"
 }
 
+# The document opener: stubs/xdg-open (see there), its shellopen.so built with Debian's gcc when missing.
+build_shellopen() {
+  local so="$here/stubs/xdg-open/bin/shellopen.so"
+  [ -f "$so" ] || { mkdir -p "$(dirname "$so")" && gcc -shared -fPIC -o "$so" "$here/stubs/xdg-open/shellopen.c" -ldl; }
+}
+
 stop_pid() { [ -f "$1" ] && kill "$(cat "$1")" 2>/dev/null; rm -f "$1"; }
 
 case "${1:-}" in
@@ -126,6 +132,7 @@ case "${1:-}" in
     start_ftp
     start_gateways
     start_printer
+    build_shellopen
     ;;
   stop)
     stop_pid "$data/sqlserver.pid"

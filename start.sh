@@ -16,5 +16,7 @@ exe=$(ls "$dir"/src/bin/Debug/net48/$asm.exe 2>/dev/null | head -1)
 reg=/etc/mono/registry/LocalMachine/software/sovereign
 [ -f "$reg/values.xml" ] || { mkdir -p "$reg" && printf '<values>\n<value name="Centre"\ntype="string">11</value>\n</values>\n' >"$reg/values.xml"; }
 export MONO_IOMAP=all
+# A document the program opens goes to the stand-in opener stubs/xdg-open (.services/opened.log).
+export PATH="$here/stubs/xdg-open:$PATH" LD_PRELOAD="$here/stubs/xdg-open/bin/shellopen.so"
 cd "$(dirname "$exe")"
 exec mono "$exe" "$@"
