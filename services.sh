@@ -122,6 +122,12 @@ build_shellopen() {
   [ -f "$so" ] || { mkdir -p "$(dirname "$so")" && gcc -shared -fPIC -o "$so" "$here/stubs/xdg-open/shellopen.c" -ldl; }
 }
 
+# Fonts: stubs/fonts/99-windows-fonts.conf (the Windows fonts the forms name, by Debian's) in fontconfig.
+install_fonts() {
+  cmp -s "$here/stubs/fonts/99-windows-fonts.conf" /etc/fonts/conf.d/99-windows-fonts.conf && return 0
+  cp "$here/stubs/fonts/99-windows-fonts.conf" /etc/fonts/conf.d/ && fc-cache >/dev/null 2>&1
+}
+
 stop_pid() { [ -f "$1" ] && kill "$(cat "$1")" 2>/dev/null; rm -f "$1"; }
 
 case "${1:-}" in
@@ -133,6 +139,7 @@ case "${1:-}" in
     start_gateways
     start_printer
     build_shellopen
+    install_fonts
     ;;
   stop)
     stop_pid "$data/sqlserver.pid"

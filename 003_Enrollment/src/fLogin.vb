@@ -224,7 +224,8 @@ Public Class fLogin
 
                 Tuname.Text = Environment.GetCommandLineArgs(1)
                 Tpass.Text = Environment.GetCommandLineArgs(2)
-                flogin()
+                ' Logs in once this form is on screen, as a typed login does.
+                BeginInvoke(New MethodInvoker(AddressOf flogin))
             Catch ex As Exception
                 MsgBox("Error in executing new enrollment module.")
                 End

@@ -9,7 +9,7 @@ Public Class Eform1
     Friend WithEvents Panel3 As New Panel With {.Dock = DockStyle.Top, .Height = 40}
     Friend WithEvents ltitle As New Label With {.Dock = DockStyle.Fill, .Font = New Font("Verdana", 12, FontStyle.Bold)}
     Friend WithEvents Panel8 As New Panel With {.Dock = DockStyle.Fill}
-    Friend WithEvents Panel7 As New Panel With {.Dock = DockStyle.Left, .Width = 600}
+    Friend WithEvents Panel7 As New Panel With {.Dock = DockStyle.Left, .Width = 800}
     Friend WithEvents SplitContainer1 As New SplitContainer With {.Dock = DockStyle.Fill}
     Friend WithEvents SplitContainer2 As New SplitContainer With {.Dock = DockStyle.Fill, .Orientation = Orientation.Horizontal}
 

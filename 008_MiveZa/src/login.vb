@@ -32,7 +32,8 @@ Public Class login
             Try
                 Tuname.Text = Environment.GetCommandLineArgs(1)
                 Tpass.Text = Environment.GetCommandLineArgs(2)
-                flogin()
+                ' Logs in once this form is on screen, as a typed login does.
+                BeginInvoke(New MethodInvoker(AddressOf flogin))
             Catch ex As Exception
                 MsgBox("Error in executing Sovereign Home.")
                 End
