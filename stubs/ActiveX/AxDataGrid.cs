@@ -41,14 +41,28 @@ namespace AxMSDataGridLib
                 Save();
             };
             grid.UserDeletedRow += (s, e) => Save();
-            grid.CellClick += (s, e) =>
+            // A Button column shows its button at the right of the current cell; ButtonClick is
+            // raised by a click on that button, not by a click elsewhere in the cell.
+            grid.CellPainting += (s, e) =>
             {
-                if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && e.ColumnIndex < Columns.Count && Columns[e.ColumnIndex].Button)
+                if (!IsButtonCell(e.RowIndex, e.ColumnIndex) || grid.CurrentCell != grid[e.ColumnIndex, e.RowIndex]) return;
+                e.Paint(e.CellBounds, DataGridViewPaintParts.All);
+                ControlPaint.DrawComboButton(e.Graphics, ButtonBounds(e.CellBounds), ButtonState.Normal);
+                e.Handled = true;
+            };
+            grid.CellMouseClick += (s, e) =>
+            {
+                if (IsButtonCell(e.RowIndex, e.ColumnIndex) && e.X >= grid.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false).Width - ButtonWidth)
                     ButtonClick?.Invoke(this, new DDataGridEvents_ButtonClickEvent((short)e.ColumnIndex));
             };
         }
 
         internal DataGridView Grid => grid;
+
+        const int ButtonWidth = 16;
+        bool IsButtonCell(int row, int column) => row >= 0 && column >= 0 && column < Columns.Count && Columns[column].Button;
+        static System.Drawing.Rectangle ButtonBounds(System.Drawing.Rectangle cell) =>
+            new System.Drawing.Rectangle(cell.Right - ButtonWidth - 1, cell.Top, ButtonWidth, cell.Height - 1);
 
         /// <summary>Kept for the designer; the stand-in has no ActiveX state.</summary>
         [Browsable(false)]
@@ -110,6 +124,8 @@ namespace MSDataGridLib
             c.HeaderText = caption;
             c.ReadOnly = locked || !allowUpdate;
             c.Visible = visible;
+            // The grid shows the rows in the order of its source; a header click sorts nothing.
+            c.SortMode = DataGridViewColumnSortMode.NotSortable;
             if (width >= 0) c.Width = Math.Max(2, (int)width);
         }
     }

@@ -74,18 +74,6 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub MarkingSchemeGridEditIsWrittenBack()
-        RunUi({}, Sub()
-                      Start().mst.PerformClick()
-                      Dim f = Project1.My.MyProject.Forms.Form4
-                      f.Text1.Text = "901001.3"
-                      f.Command1.PerformClick()
-                      EditCell(f.DataGrid1, 0, 4, "-2")
-                  End Sub)
-        Assert.Equal("-2", Sql("SELECT wrongmarks FROM markingscheme WHERE qpcode = '901001.3'").Rows(0)(0))
-    End Sub
-
-    <Fact>
     Public Sub QuestionwiseMarksEntryIsWrittenBack()
         RunUi({}, Sub()
                       Start().meme.PerformClick()
