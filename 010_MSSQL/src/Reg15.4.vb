@@ -276,11 +276,7 @@ Partial Public Class Reg15
             process.StartInfo.FileName = fname
             process.StartInfo.CreateNoWindow = True
 
-            ' A machine with no viewer for PDFs (Mono: Win32Exception) keeps the saved ticket and goes on to the SMS.
-            Try
-                process.Start()
-            Catch ex As System.ComponentModel.Win32Exception
-            End Try
+            process.Start()
             a.Open()
             a.Add(objtable)
             a.Close()

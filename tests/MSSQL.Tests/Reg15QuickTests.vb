@@ -116,7 +116,6 @@ Public Class Reg15QuickTests
         Dim td = Schedule("7016", "716", 97016)
         Dim regno As String = "7016" & "04" & "716" & td.ToString("ddMMyy") & "0005"
         Sql("agent", "delete from emailhalltickets where regno=@p0", regno)
-        Directory.CreateDirectory(Path.Combine(Root, ".services", "ftp", "Halltickets"))
         Dim smslog = Path.Combine(Root, ".services", "gateways", "sms.log")
         Dim smsBefore = If(File.Exists(smslog), File.ReadAllText(smslog).Length, 0)
         Dim f As MSSQL.Reg15 = Nothing
