@@ -334,7 +334,7 @@ Partial Public Class Quick
 
     End Sub
 
-    Private Sub CmbClass_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbClass.LostFocus
+    Private Sub CmbClass_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbClass.LostFocus, CmbClass.SelectedIndexChanged
         help1.Text = ""
         ' Only programs matching the chosen class that still have a test scheduled after the
         ' server's current time are listed. getdate() is the server clock, so a test later today
