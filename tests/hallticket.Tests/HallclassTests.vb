@@ -19,11 +19,14 @@ Public Class HallclassTests
         End Using
     End Sub
 
-    ' The package's writer leaves the finished file's stream open: the collector closes it.
+    ' The package's writer leaves the finished file's stream open, so the file is read beside it.
     Private Shared Function PdfText(file As String) As String
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
-        Dim reader As New PdfReader(file)
+        Dim bytes As Byte()
+        Using fs As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            bytes = New Byte(CInt(fs.Length) - 1) {}
+            fs.Read(bytes, 0, bytes.Length)
+        End Using
+        Dim reader As New PdfReader(bytes)
         Dim text As New StringBuilder()
         For page As Integer = 1 To reader.NumberOfPages
             text.Append(Encoding.GetEncoding(1252).GetString(reader.GetPageContent(page)))
@@ -41,11 +44,10 @@ Public Class HallclassTests
         Exec("insert into onlineaccounts (regno, username, password, profilestatus) values (@p0, 'ravik', 'pw7781', 'Complete')", Regno)
     End Sub
 
-    ' The ticket is complete on disk before the class hands it to the PDF viewer; Mono cannot
-    ' open a document through the shell here, so only that last step may fail.
+    ' The ticket is complete on disk before the class hands it to the PDF viewer (the document
+    ' opener stand-in of test.sh).
     Private Shared Function Print(job As Action, file As String) As String
-        Dim ex = Record.Exception(job)
-        Assert.True(ex Is Nothing OrElse TypeOf ex Is System.ComponentModel.Win32Exception, If(ex Is Nothing, "", ex.ToString()))
+        job()
         Return PdfText(file)
     End Function
 
