@@ -142,6 +142,8 @@ Partial Public Class sovereignDataSet6
         MyBase.New()
         Me.DataSetName = "sovereignDataSet6"
         Me.Tables.Add(New DataTable("testcentresQ"))
+        ' The picker's grid binds its columns when the form is built, before the Fill: as in a typed table, they are there from the start.
+        testcentresQ.Columns.AddRange({New DataColumn("TestCentreName"), New DataColumn("TestCentreCode"), New DataColumn("controlcentre")})
     End Sub
 
     Public ReadOnly Property testcentresQ() As DataTable
@@ -292,6 +294,7 @@ Partial Public Class programsDataSet
         MyBase.New()
         Me.DataSetName = "programsDataSet"
         Me.Tables.Add(New DataTable("programsQ"))
+        programsQ.Columns.AddRange({New DataColumn("ProgramCode"), New DataColumn("ProgramName"), New DataColumn("Eligibility"), New DataColumn("shortname"), New DataColumn("PCL")})
     End Sub
 
     Public ReadOnly Property programsQ() As DataTable

@@ -93,15 +93,19 @@ Partial Public Class regform
         printview.Show()
     End Sub
 
+    ''' <summary>The pickers hand their pick to this form (offline set by offreg's own help buttons is cleared).</summary>
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
+        offline = False
         programs.Show()
     End Sub
 
     Private Sub Button6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button6.Click
+        offline = False
         testcents.Show()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button7.Click
+        offline = False
         studycentres.Show()
     End Sub
 

@@ -1,0 +1,168 @@
+Imports System.Data.SqlClient
+
+' The handlers of offreg's buttons and boxes that nothing joined, and the club and check its PRINT
+' runs: written after regform's (the same form's controls), the save through the offline entry's
+' (Vital.register).
+Partial Public Class offreg
+
+    ''' <summary>Calendar: the picked day fills the test date boxes.</summary>
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
+        PickDate(Me, d1, d2, m1, m2, y1, y2, y3, y4)
+    End Sub
+
+    ''' <summary>The pickers hand their pick to offreg while offline is set.</summary>
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
+        offline = True
+        programs.Show()
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button6.Click
+        offline = True
+        testcents.Show()
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button7.Click
+        offline = True
+        studycentres.Show()
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button10.Click
+        regs.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The three "already known" boxes (enrollment, registration number, mobile) show a grey
+    ''' placeholder; typing in one locks the other two until it is left empty again.
+    ''' </summary>
+    Private Sub Placeholder_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles peno.GotFocus, prno.GotFocus, pmob.GotFocus
+        Dim box = CType(sender, TextBox)
+        If box.Text = Hint(box) Then
+            box.Text = ""
+            box.ForeColor = Color.Black
+        End If
+    End Sub
+
+    Private Sub Placeholder_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles peno.TextChanged, prno.TextChanged, pmob.TextChanged
+        Dim box = CType(sender, TextBox)
+        If box.Text <> Hint(box) Then box.ForeColor = Color.Black
+    End Sub
+
+    Private Sub Placeholder_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles peno.LostFocus, prno.LostFocus, pmob.LostFocus
+        Dim box = CType(sender, TextBox)
+        Dim others = New TextBox() {peno, prno, pmob}.Where(Function(b) b IsNot box)
+        If Trim(box.Text) = "" Or Trim(box.Text) = Hint(box) Then
+            box.Text = Hint(box)
+            box.ForeColor = Color.Gray
+            For Each b In others
+                b.Enabled = True
+            Next
+            Exit Sub
+        End If
+        If box Is prno And Not (IsNumeric(Trim(prno.Text)) And Trim(prno.Text).Length = 19) Then
+            MsgBox("Enter the 19 digit registration number.")
+            prno.Focus()
+            Exit Sub
+        End If
+        If box Is pmob And Not (IsNumeric(Trim(pmob.Text)) And Trim(pmob.Text).Length >= 10) Then
+            MsgBox("Enter the 10 digit mobile number (or its last 10 digits).")
+            pmob.Focus()
+            Exit Sub
+        End If
+        For Each b In others
+            b.Enabled = False
+        Next
+        cname.Focus()
+    End Sub
+
+    Private Function Hint(ByVal box As TextBox) As String
+        If box Is peno Then Return "Enrollment #"
+        If box Is prno Then Return "19 Digit Registration #"
+        Return "10 Digit / Last 10 Digits"
+    End Function
+
+    ''' <summary>The last box of the test date: the eight boxes must make a date (ddMMyyyy).</summary>
+    Private Sub y4_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles y4.LostFocus
+        If Not TestDateOk(d1, d2, m1, m2, y1, y2, y3, y4) Then
+            MsgBox("Please enter a valid Test date (DDMMYYYY).")
+            d1.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' PRINT: numbers and saves the registration (club, check), reads it back into the offline
+    ''' copy its hall ticket prints from, and prints it on the printer chosen in Form1's dialog.
+    ''' </summary>
+    Private Sub Button12_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button12.Click
+        If famount.Text = "" Then
+            MsgBox("Please fill in the amount collected.")
+            Exit Sub
+        End If
+        button = 12
+        If Trim(regno) = "" Then
+            ecode = False
+            club()
+            If ecode = False Then check()
+            If ecode = True Then
+                ecode = False
+                Exit Sub
+            End If
+        End If
+        Dim da As New SqlDataAdapter("select * from registration where regno=@regno", New SqlConnection(CN3))
+        da.SelectCommand.Parameters.AddWithValue("@regno", regno)
+        offdsMaster1.Clear()
+        offdsMaster1.Reset()
+        da.Fill(offdsMaster1, "Check")
+        If offdsMaster1.Tables(0).Rows.Count <> 1 Then
+            MsgBox("Registration details not saved. Please contact Ixretor Team")
+            Exit Sub
+        End If
+        Form1.PrintDialog1.Document = PrintDocument1
+        If Form1.PrintDialog1.ShowDialog = DialogResult.OK Then
+            PrintDocument1.Print()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Joins the digit boxes as regform's club does: programme, class, study and test centre, test
+    ''' date, date of birth, the PINs, mobile, the instrument's number and date. A missing programme,
+    ''' test centre, test date or candidate name sets ecode.
+    ''' </summary>
+    Private Sub club()
+        pc = p1.Text & p2.Text & p3.Text & p4.Text
+        cl = c1.Text & c2.Text
+        sc = s1.Text & s2.Text
+        tc = t1.Text & t2.Text & t3.Text
+        rc = DEFAULTRCCODE
+        spin = sp1.Text & sp2.Text & sp3.Text & sp4.Text & sp5.Text & sp6.Text
+        cpin = ap1.Text & ap2.Text & ap3.Text & ap4.Text & ap5.Text & ap6.Text
+        ppin = pp1.Text & pp2.Text & pp3.Text & pp4.Text & pp5.Text & pp6.Text
+        cmob = mob1.Text & mob2.Text & mob3.Text & mob4.Text & mob5.Text & mob6.Text & mob7.Text & mob8.Text & mob9.Text & mob10.Text
+        insno = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text
+        Dim ci = System.Globalization.CultureInfo.InvariantCulture
+        Dim idate = i1.Text & i2.Text & i3.Text & i4.Text & i5.Text & i6.Text & i7.Text & i8.Text
+        If idate.Length = 8 Then Date.TryParseExact(idate, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, insdt)
+        Dim bdate = b1.Text & b2.Text & b3.Text & b4.Text & b5.Text & b6.Text & b7.Text & b8.Text
+        If bdate.Length = 8 Then Date.TryParseExact(bdate, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, dob)
+        Dim ok = Date.TryParseExact(d1.Text & d2.Text & m1.Text & m2.Text & y1.Text & y2.Text & y3.Text & y4.Text, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, tdate)
+        If Trim(pc).Length <> 4 Or Trim(tc).Length <> 3 Or Not ok Or Trim(cname.Text) = "" Then
+            MsgBox("Please fill in the Program code, Test centre, Test date and the Candidate name.")
+            ecode = True
+        End If
+    End Sub
+
+    ''' <summary>Numbers and saves through the offline entry (Vital.register) and shows the number in the r boxes.</summary>
+    Private Sub check()
+        QuickMod.dob = dob
+        Dim v = Vital.register(Me)
+        If v.ecode = True Or Trim(v.regno) = "" Then
+            ecode = True
+        Else
+            regno = v.regno
+            Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
+            For i = 0 To Math.Min(r.Length, regno.Length) - 1
+                r(i).Text = regno.Substring(i, 1)
+            Next
+        End If
+        v.Dispose()
+    End Sub
+End Class
