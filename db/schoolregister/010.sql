@@ -7,3 +7,5 @@ CREATE TABLE IF NOT EXISTS clean_schools (
 CREATE TABLE IF NOT EXISTS schoolzones (poname varchar(100), district varchar(100), state varchar(50), pincode varchar(10));
 CREATE TABLE IF NOT EXISTS schzonenames (zonecode varchar(10), zonename varchar(100));
 CREATE TABLE IF NOT EXISTS states (statename varchar(50));
+-- Vital: the zone of a school PIN (schoolzones' zone, named in schzonenames), as schooladd reads it.
+ALTER TABLE schoolzones ADD COLUMN IF NOT EXISTS zonecode varchar(10);
