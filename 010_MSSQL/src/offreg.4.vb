@@ -123,6 +123,14 @@ Partial Public Class offreg
     End Sub
 
     ''' <summary>
+    ''' The page PRINT prints: the hall ticket of the registration, as regform's. (offreg.2.vb's own
+    ''' drawing, joined to nothing, reads the schedule's names, plan and type that no code here sets.)
+    ''' </summary>
+    Private Sub PrintDocument1_PrintTicket(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        printhallticket1("Normal", regno, sender, ev)
+    End Sub
+
+    ''' <summary>
     ''' Joins the digit boxes as regform's club does: programme, class, study and test centre, test
     ''' date, date of birth, the PINs, mobile, the instrument's number and date. A missing programme,
     ''' test centre, test date or candidate name sets ecode.
