@@ -84,7 +84,7 @@ Public Class MassRegistrationTests
         Assert.Equal({"Morning Star School", id.ToString, "100", "Mass Account", "New Delhi Registration Centre", "3 Records"}, shown)
         Dim first = "7301" & "04" & "731" & td.ToString("ddMMyy")
         Assert.Equal({first & "0011", first & "0012", first & "0013"}, grid.Rows.Cast(Of DataRow).Select(Function(r) r("regno").ToString).ToArray())
-        Assert.Equal(3, CInt(Sql("sovereign", "select count(*) from registration where regno like '7301%' and schoolid=@p0 and amount=600 and regby='90001-ADMIN' and regcentre='11' and studycentre='SC01' and class='M7' and sid is not null", id)))
+        Assert.Equal(3, CInt(Sql("sovereign", "select count(*) from registration where regno like '7301%' and schoolid=@p0 and amount=600 and regby='13983-ADMIN' and regcentre='11' and studycentre='SC01' and class='M7' and sid is not null", id)))
         Assert.Equal(13, CInt(Sql("sovereign", "select sequence from schedules where programcode='7301'")))
     End Sub
 
