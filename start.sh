@@ -16,5 +16,7 @@ exe=$(ls "$dir"/src/bin/Debug/net48/$asm.exe 2>/dev/null | head -1)
 reg=/etc/mono/registry/LocalMachine/software/sovereign
 [ -f "$reg/values.xml" ] || { mkdir -p "$reg" && printf '<values>\n<value name="Centre"\ntype="string">11</value>\n</values>\n' >"$reg/values.xml"; }
 export MONO_IOMAP=all
+# 011 reads and writes dates day first, as the institute's machines are set (en-IN); its tests run so too.
+[ "$name" = AcademicTimeTable ] && export LANG=en_IN.UTF-8
 cd "$(dirname "$exe")"
 exec mono "$exe" "$@"

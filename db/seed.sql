@@ -7,6 +7,8 @@ INSERT INTO sovereign.studycentres (studycentrecode) VALUES ('SC01'), ('SC02');
 INSERT INTO sovereign.Security (userid, Rights) VALUES ('ttadmin', 'TTM'), ('ttadmin', 'TCM'), ('ttadmin', 'TFB'), ('ttadmin', 'TEF'),
   ('ttadmin', 'TFM'), ('ttadmin', 'TSM'), ('ttadmin', 'TST'), ('ttadmin', 'TED');
 INSERT INTO timetable.Security (UserId, Rights) VALUES ('ttadmin', 'TSE');
+-- the user's own staff row: replies and mails are signed with its name and designation
+INSERT INTO sovereign.StaffDetails (EmpID, ECode, EName, CDesig) VALUES ('ttadmin', 'ttadmin', 'Timetable Administrator', 'Academic Coordinator');
 -- end 011_AcademicTimeTable
 -- 008_MiveZa and 003_Enrollment
 -- user 14031/home123 (all of Home's rights, every centre); the installation's centre is 11

@@ -173,8 +173,11 @@ namespace SqlServerStandIn
 
         void DateLiteral(ScalarExpression value, bool isDate)
         {
-            if (!isDate || !(value is StringLiteral lit)) return;
-            var n = NormalizeDate(lit.Value);
+            // A text parameter goes into a date column as SQL Server converts it, as a literal does.
+            var text = value is StringLiteral lit ? lit.Value
+                : value is VariableReference vr && pars.TryGetValue(vr.Name, out var pv) ? pv as string : null;
+            if (!isDate || text == null) return;
+            var n = NormalizeDate(text);
             if (n != null) Add(value, () => n);
         }
 
