@@ -82,6 +82,9 @@ Partial Public Class ttc1
             dsedit = New DataSet
             daedit.Fill(dsedit, tn)
             dg.DataSource = dsedit.Tables(tn)
+            dg.ReadOnly = False
+            dg.AllowUserToAddRows = True
+            dg.AllowUserToDeleteRows = True
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -24,7 +24,7 @@ CREATE TABLE IF NOT EXISTS studycentres (
 
 -- 011_AcademicTimeTable: the staff, student and follow-up tables of its screens in sovereign. The dates
 -- of StaffDetails are the texts the staff screens write (dd-MMM-yyyy).
-CREATE TABLE IF NOT EXISTS StaffDetails (EmpID varchar(50) NOT NULL, ECode varchar(50), EName varchar(100));
+CREATE TABLE IF NOT EXISTS StaffDetails (EmpID varchar(50) NOT NULL, ECode varchar(50) UNIQUE, EName varchar(100));
 ALTER TABLE StaffDetails
   ADD COLUMN IF NOT EXISTS ShortName varchar(50), ADD COLUMN IF NOT EXISTS Cat varchar(50), ADD COLUMN IF NOT EXISTS Email varchar(100),
   ADD COLUMN IF NOT EXISTS Gender varchar(1), ADD COLUMN IF NOT EXISTS CDept varchar(50), ADD COLUMN IF NOT EXISTS CCentre varchar(50),

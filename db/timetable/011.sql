@@ -40,9 +40,9 @@ CREATE TABLE IF NOT EXISTS StudentData (
   cstudycentre varchar(20), spass varchar(50) NULL, ppass varchar(50) NULL
 );
 CREATE TABLE IF NOT EXISTS StaffDetailsView (
-  EmpID varchar(50), ECode varchar(50), EName varchar(100), Cat varchar(50), CCentre varchar(50), CDept varchar(50)
+  EmpID varchar(50), ECode varchar(50) UNIQUE, EName varchar(100), Cat varchar(50), CCentre varchar(50), CDept varchar(50)
 );
-CREATE TABLE IF NOT EXISTS Staff (LoginID varchar(50), Pass varchar(50));
+CREATE TABLE IF NOT EXISTS Staff (LoginID varchar(50) PRIMARY KEY, Pass varchar(50));
 CREATE TABLE IF NOT EXISTS Venue (Venue varchar(50), CentCode varchar(20));
 CREATE TABLE IF NOT EXISTS PhaseTab (
   SNo int NOT NULL AUTO_INCREMENT PRIMARY KEY, Phase varchar(50), Batchcode varchar(50), CentCode varchar(20)

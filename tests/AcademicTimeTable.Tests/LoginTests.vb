@@ -8,7 +8,7 @@ Imports Xunit
 ' (db/seed.sql: ttadmin/tt2012, versions 3 and 7) and the SQL Server stand-in.
 Public Class LoginTests
 
-    ' Runs body on an STA thread (the forms' default instances belong to it), closing every
+    ' Runs body on an STA thread (the forms' default instances belong to it) in en-IN, closing every
     ' message box it shows and recording the texts; with answerYes, a Yes/No box is answered Yes.
     ' A job that ends the program (End) after a box is stopped at the box whose text is stopAt.
     Friend Shared Function RunUi(ByVal body As Action, Optional ByVal answerYes As Boolean = False, Optional ByVal stopAt As String = Nothing) As List(Of String)
@@ -51,6 +51,8 @@ Public Class LoginTests
                                 timer.Stop()
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        ' Day-first dates, as the institute's machines are set and start.sh runs the program.
+        t.CurrentCulture = New Globalization.CultureInfo("en-IN")
         t.Start()
         t.Join()
         If failure IsNot Nothing Then Throw New Exception("UI thread failed; messages: " & String.Join(" | ", boxes), failure)

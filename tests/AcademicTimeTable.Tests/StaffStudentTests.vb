@@ -230,14 +230,11 @@ Public Class StaffStudentTests
         Assert.Equal("Called back", Run(Mod1.CN3, "Select Remarks from webconference where nameofstudent='Babu' and confirm='Yes'"))
     End Sub
 
-    ' The feedback screens read and write dates day first, as the institute's machines are set
-    ' (en-IN).
     Private Shared Sub Feedback(ByVal toNationalAO As String)
         Run(Mod1.CN1, "Delete from SFeedBack where centcode='SC02'")
         Run(Mod1.CN1, "Delete from fbthread where eno='FBE1'")
         Run(Mod1.CN1, "Insert into SFeedBack(eno,sname,batchcode,centcode,subject,dates,email,fbmsg,ToNationalAO) values" &
             "('FBE1','Kavya','RB1','SC02','Classes','2030-03-04 10:15:00','kavya@students.test','More tests please','" & toNationalAO & "')")
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-IN")
     End Sub
 
     <Fact>
@@ -261,9 +258,11 @@ Public Class StaffStudentTests
                          End Sub)
         Assert.Equal("Extra tests from May", Run(Mod1.CN1, "Select actionMsg from SFeedBack where eno='FBE1'"))
         Assert.Equal("Tests start on 5 May.", Run(Mod1.CN1, "Select ThreadMessage from fbthread where eno='FBE1' and ThreadFrom='F'"))
+        Assert.Equal(Date.Today, CDate(Run(Mod1.CN1, "Select thread_date from fbthread where eno='FBE1' and ThreadFrom='F'")).Date)
         Dim sent = IO.File.ReadAllText(IO.Directory.GetFiles(box).Except(before).Single())
         Assert.Contains("To: kavya@students.test", sent)
         Assert.Contains("Tests start on 5 May.", sent)
+        Assert.Contains("Timetable Administrator&nbsp;&nbsp;  (Academic Coordinator)", sent)
     End Sub
 
     <Fact>
