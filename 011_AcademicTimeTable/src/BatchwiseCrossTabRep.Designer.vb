@@ -128,6 +128,7 @@ Partial Class BatchwiseCrossTabRep
         Me.DataGrid1.Name = "DataGrid1"
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.DataGrid1.RowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.DataGrid1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGrid1.Size = New System.Drawing.Size(200, 114)
         Me.DataGrid1.TabIndex = 81
         '

@@ -49,7 +49,8 @@ Public Class CalendarOfActivityInsert
 
     Private Sub DataGrid1_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellEnter
         ' Column 4 is read-only, so this stamps the selected centre code onto every row entered,
-        ' including new rows.
+        ' including new rows (Mono enters the new row again once it is added to the data).
+        If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then Exit Sub
         DataGrid1.CurrentRow.Cells(4).Value = cmbCC.Text
     End Sub
 

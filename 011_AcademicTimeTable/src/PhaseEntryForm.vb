@@ -137,7 +137,9 @@ Public Class PhaseEntryForm
     Private Sub DataGrid1_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellEnter
 
         ' Batch and centre columns are read-only in the grid, so this is the only place that fills
-        ' them, including on newly added rows.
+        ' them, including on newly added rows. Mono enters the new row before it adds the row to the
+        ' data (.NET adds it first) and enters it again once added.
+        If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then Exit Sub
         DataGrid1.CurrentRow.Cells(1).Value = cmbBC.Text
         DataGrid1.CurrentRow.Cells(2).Value = cmbCC.Text
 

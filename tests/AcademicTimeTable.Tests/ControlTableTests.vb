@@ -53,24 +53,24 @@ Public Class ControlTableTests
     ' the Catch of mastersql1_1 has cleared it, so the refusal's own box is what shows.)
     <Fact>
     Public Sub StaffEntryWithAnExistingEmployeeCodeIsRefusedAndKeepsOneRow()
-        Run(Mod1.CN2, "Delete from StaffDetails where ECode='EC905'")
-        Run(Mod1.CN1, "Delete from StaffDetailsView where ECode='EC905'")
-        Run(Mod1.CN1, "Delete from Staff where LoginID='EC905'")
-        Run(Mod1.CN2, "Insert into StaffDetails(EmpID,ECode,EName,CCentre) values('T905','EC905','Latha','SC01')")
-        Run(Mod1.CN1, "Insert into StaffDetailsView(EmpID,ECode,EName,CCentre) values('T905','EC905','Latha','SC01')")
-        Run(Mod1.CN1, "Insert into Staff(LoginID,Pass) values('EC905','EC905')")
+        Run(Mod1.CN2, "Delete from StaffDetails where ECode='EC0905'")
+        Run(Mod1.CN1, "Delete from StaffDetailsView where ECode='EC0905'")
+        Run(Mod1.CN1, "Delete from Staff where LoginID='EC0905'")
+        Run(Mod1.CN2, "Insert into StaffDetails(EmpID,ECode,EName,CCentre) values('T0905','EC0905','Latha','SC01')")
+        Run(Mod1.CN1, "Insert into StaffDetailsView(EmpID,ECode,EName,CCentre) values('T0905','EC0905','Latha','SC01')")
+        Run(Mod1.CN1, "Insert into Staff(LoginID,Pass) values('EC0905','EC0905')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.OpenMainfrm().EntryToolStripMenuItem2.PerformClick()
                                          Dim f = Academic_TimeTable.My.MyProject.Forms.StaffDetailsEntry
-                                         f.txtEID.Text = "T906"
-                                         f.txtEC.Text = "EC905"
+                                         f.txtEID.Text = "T0906"
+                                         f.txtEC.Text = "EC0905"
                                          f.txtEN.Text = "Kiran"
                                          f.txtCCentre.Text = "SC01"
                                          f.cmdSubmit.PerformClick()
                                      End Sub)
-        Assert.StartsWith("Ex1_1:Duplicate entry 'EC905'", boxes(0))
-        Assert.Equal(1L, CLng(Run(Mod1.CN2, "Select count(*) from StaffDetails where ECode='EC905'")))
-        Assert.Equal("T905", Run(Mod1.CN1, "Select EmpID from StaffDetailsView where ECode='EC905'"))
-        Assert.Equal(1L, CLng(Run(Mod1.CN1, "Select count(*) from StaffDetailsView where ECode='EC905'")))
+        Assert.StartsWith("Ex1_1:Duplicate entry 'EC0905'", boxes(0))
+        Assert.Equal(1L, CLng(Run(Mod1.CN2, "Select count(*) from StaffDetails where ECode='EC0905'")))
+        Assert.Equal("T0905", Run(Mod1.CN1, "Select EmpID from StaffDetailsView where ECode='EC0905'"))
+        Assert.Equal(1L, CLng(Run(Mod1.CN1, "Select count(*) from StaffDetailsView where ECode='EC0905'")))
     End Sub
 End Class
