@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The handlers ttc1's designer names and no file of the first commit holds: Load, "Help me to
-''' Add" (the phase plan code helper beside "Import to Add"), and Proceed/Close of the calendar's
+''' Add" (the phase plan code helper beside "Import to Add"), Calculate of the Batch Lot tab's
+''' Phase Plan Code table, and Proceed/Close of the calendar's
 ''' batch lot activity panel (GroupBox43, opened by Button29).
 ''' </summary>
 Partial Public Class ttc1
@@ -14,6 +15,21 @@ Partial Public Class ttc1
     Private Sub Button36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
         GroupBox46.Visible = True
         GroupBox47.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Calculate, shown for the Phase Plan Code table: each row being edited gets its phase plan lot
+    ''' and phase plan code from its topic lot and phase name, as "Help me to Add" builds them (the
+    ''' second character of the topic lot; phase name and topic lot). Save writes them.
+    ''' </summary>
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
+        If Not dsedit.Tables.Contains(edittablename) Then Exit Sub
+        For Each r As DataRow In dsedit.Tables(edittablename).Rows
+            If r.RowState <> DataRowState.Deleted AndAlso Len(r("topic lot").ToString) > 1 Then
+                r("phase plan lot") = Mid(r("topic lot").ToString, 2, 1)
+                r("phase plan code") = r("phase name").ToString & r("topic lot").ToString
+            End If
+        Next
     End Sub
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
