@@ -212,8 +212,16 @@ Public Class Form26
     ''' <summary>1: one student a page, 2: two a page.</summary>
     Public ssum As Integer
 
-    ''' <summary>Builds the graphical data of every test (Publish on Web > Graphical Data > Fully); the screen is not in the checkout.</summary>
+    ''' <summary>
+    ''' Builds the graphical data of every test (Publish on Web > Graphical Data > Fully; the screen is
+    ''' not in the checkout): webtest gets a row a student, batch and test with the marks graphed,
+    ''' summed over the test's subjects in performance, and the test's date.
+    ''' </summary>
     Public Sub fillgraphall()
+        Dim rs As New ADOR.Recordset
+        rs.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+        rs.Open("Delete from webtest", pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+        rs.Open("Insert into webtest(eno,batchcode,qpcode,testdate,score,outof,avg1,high) Select p.Studentid, b.batchcode, p.qpcode, max(t.testdate), sum(p.score), sum(p.outof), sum(p.avg1), sum(p.high) from performance p join batchassociation b on b.eno=p.Studentid left join testschedules t on p.qpcode like t.qpcode + '%' group by p.Studentid, b.batchcode, p.qpcode", pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
     End Sub
 
     Public Sub New()

@@ -1070,3 +1070,14 @@ CREATE OR REPLACE VIEW WEBPQ AS
          p.avg1, p.high, p.rpi, p.remarks, p.pm, p.nm, p.zm, t.centrecode AS centre
   FROM performance p LEFT JOIN studeval s ON s.enrollmentno = p.Studentid LEFT JOIN batchassociation b ON b.eno = p.Studentid
   LEFT JOIN testschedules t ON p.qpcode LIKE CONCAT(t.qpcode, '%');
+-- Graphical data (Publish on Web > Graphical Data > Fully): Form26.fillgraphall rebuilds webtest, one row a
+-- student and test (marks summed over the subjects of performance); gf copies webtest and webconcept2 by
+-- position (8 and 7 columns) into the web timetable database (db/timetable/004.sql, the same layout).
+CREATE TABLE IF NOT EXISTS webtest (
+  eno varchar(20) NOT NULL, batchcode varchar(20) NOT NULL, qpcode varchar(20) NOT NULL, testdate datetime NULL,
+  score double NULL, outof double NULL, avg1 double NULL, high double NULL, PRIMARY KEY (eno, batchcode, qpcode)
+);
+CREATE TABLE IF NOT EXISTS webconcept2 (
+  enrollmentno varchar(20) NOT NULL, qpcode2 varchar(20) NOT NULL, subject varchar(50) NOT NULL, qno int NOT NULL,
+  conceptcode varchar(50) NULL, marks double NULL, maxmarks double NULL, PRIMARY KEY (enrollmentno, qpcode2, subject, qno)
+);
