@@ -18,5 +18,7 @@ reg=/etc/mono/registry/LocalMachine/software/sovereign
 export MONO_IOMAP=all
 # A document the program opens goes to the stand-in opener stubs/xdg-open (.services/opened.log).
 export PATH="$here/stubs/xdg-open:$PATH" LD_PRELOAD="$here/stubs/xdg-open/bin/shellopen.so"
+# 011 reads and writes dates day first, as the institute's machines are set (en-IN); its tests run so too.
+[ "$name" = AcademicTimeTable ] && export LANG=en_IN.UTF-8
 cd "$(dirname "$exe")"
 exec mono "$exe" "$@"
