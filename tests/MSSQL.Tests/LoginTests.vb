@@ -14,6 +14,9 @@ Public Class LoginTests
     ' texts) and answers the one-time-code dialog. The installation's centre is set first.
     Friend Shared Function RunUi(ByVal body As Action) As List(Of String)
         Registry.LocalMachine.CreateSubKey("Software\Sovereign").SetValue("Centre", "11")
+        ' The screens leave the SMS gateway's responses open (a program's session sends a few); this
+        ' one test process runs every job, so it is not held to two connections a host.
+        Net.ServicePointManager.DefaultConnectionLimit = 100
         Dim boxes As New List(Of String)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()

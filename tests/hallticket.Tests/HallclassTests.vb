@@ -19,14 +19,15 @@ Public Class HallclassTests
         End Using
     End Sub
 
-    ' The package's writer leaves the finished file's stream open, so the file is read beside it.
+    ' The package's writer leaves the finished file's stream open, and Mono refuses this process a
+    ' second open of it: the file is read by another process.
     Private Shared Function PdfText(file As String) As String
-        Dim bytes As Byte()
-        Using fs As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            bytes = New Byte(CInt(fs.Length) - 1) {}
-            fs.Read(bytes, 0, bytes.Length)
+        Dim bytes As New MemoryStream()
+        Using cat = Process.Start(New ProcessStartInfo("cat", file) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            cat.StandardOutput.BaseStream.CopyTo(bytes)
+            cat.WaitForExit()
         End Using
-        Dim reader As New PdfReader(bytes)
+        Dim reader As New PdfReader(bytes.ToArray())
         Dim text As New StringBuilder()
         For page As Integer = 1 To reader.NumberOfPages
             text.Append(Encoding.GetEncoding(1252).GetString(reader.GetPageContent(page)))
