@@ -71,7 +71,7 @@ Partial Public Class regform
     End Sub
 
     ''' <summary>PRINT, SMS &amp; EMail: saves as Print does, then shows the ticket in printview, whose
-    ''' Print sends the SMS (button 1).</summary>
+    ''' Print prints this form's ticket (offline cleared) and sends the SMS (button 1).</summary>
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
         If famount.Text = "" Then
             MsgBox("Please fill in the amount collected.")
@@ -89,6 +89,7 @@ Partial Public Class regform
                 Exit Sub
             End If
         End If
+        offline = False
         printview.PrintPreviewControl1.Document = PrintDocument1
         printview.Show()
     End Sub

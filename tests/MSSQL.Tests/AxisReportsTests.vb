@@ -98,7 +98,7 @@ Public Class AxisReportsTests
         Sql("delete from testcentres where testcentrecode='T23'")
         Sql("delete from programs where programcode='P23'")
         Sql("delete from registration where regno like '23RR%'")
-        Sql("insert into regaddresses (regcentrename, regcentrecode) values ('REG CENTRE 23', 'R23')")
+        Sql("insert into regaddresses (regcentrename, regcentrecode, shortname) values ('REG CENTRE 23', 'R23', 'RC23')")
         Sql("insert into testcentres (testcentrecode, testcentrename, controlcentre) values ('T23', 'TEST CENTRE 23', 'R23')")
         Sql("insert into programs (programcode, programname) values ('P23', 'PROGRAMME 23')")
         Sql("insert into registration (regno, candidatename, regcentre, testcentre, preference1, regby) values ('23RR1', 'CANDIDATE ONE', 'R23', 'T23', 'P23', 'reg010-ADMIN'), ('23RR2', 'CANDIDATE TWO', 'R23', 'T23', 'X23', 'reg010-ADMIN'), ('23RR3', 'CANDIDATE THREE', 'Q23', 'T23', 'P23', 'reg010-ADMIN')")
