@@ -6,8 +6,9 @@ Partial Public Class TCRegNew
     ''' <summary>
     ''' Save: joins the boxes (club), then numbers and saves the registration through the offline
     ''' entry's save (Vital: the schedule's sequence, programme+"04"+test centre+ddMMyy+4 digits, the
-    ''' insert, the SID), shows the number in the r boxes and unlocks Print. A saved entry is not
-    ''' saved again (REFRESH reloads it by its number).
+    ''' insert, the SID), writes the entry's other fields into that row (SaveDetails), shows the
+    ''' number in the r boxes and unlocks Print. A saved entry is not saved again (REFRESH reloads
+    ''' it by its number).
     ''' </summary>
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         If Trim(regno) <> "" Then Exit Sub
@@ -30,6 +31,7 @@ Partial Public Class TCRegNew
         End If
         regno = v.regno
         v.Dispose()
+        SaveDetails(Me, regno)
         Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
         For i = 0 To Math.Min(r.Length, regno.Length) - 1
             r(i).Text = regno.Substring(i, 1)

@@ -74,7 +74,8 @@ Partial Public Class eAppsN
 
     ''' <summary>
     ''' Save: registers the application shown as TCRegNew's Save does (club, then Vital's numbering
-    ''' and save), shows the number in the r boxes, marks the application taken and unlocks Print.
+    ''' and save, then SaveDetails), shows the number in the r boxes, marks the application taken
+    ''' and unlocks Print.
     ''' </summary>
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         If Trim(regno) <> "" Then Exit Sub
@@ -101,6 +102,7 @@ Partial Public Class eAppsN
         End If
         regno = v.regno
         v.Dispose()
+        SaveDetails(Me, regno)
         MarkTaken(ein)
         Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
         For i = 0 To Math.Min(r.Length, regno.Length) - 1

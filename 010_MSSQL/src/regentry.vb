@@ -105,4 +105,46 @@ Module regentry
             cmd.ExecuteNonQuery()
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The entry's fields that the offline entry's save (Vital) leaves out, written into the row it
+    ''' has just saved (regno) in one update: the candidate's and school's phones, the permanent and
+    ''' local addresses (pp, lp the PINs' digit boxes), the parents' details, board, percentage and
+    ''' the teachers, in the columns and cases of RegEditN's saver (the teachers in saveeapps's
+    ''' columns, 116-120). A blank box or its placeholder leaves the column null.
+    ''' </summary>
+    Sub SaveDetails(ByVal f As Form, ByVal regno As String)
+        Dim cols(,) As String = {{"cphone", "candidatephone", ""}, {"sphone", "schoolphone", ""}, _
+            {"pa1", "permanentaddress1", "U"}, {"pa2", "permanentaddress2", "U"}, {"pcity", "permanentcity", "P"}, {"pstate", "permanentstate", "P"}, {"pp", "permanentpin", ""}, _
+            {"la1", "localaddress1", "U"}, {"la2", "localaddress2", "U"}, {"lcity", "localcity", "P"}, {"lstate", "localstate", "P"}, {"lp", "localpin", ""}, _
+            {"facd", "fatheracademic", "U"}, {"focc", "fatheroccupation", "U"}, {"fdesig", "fatherdesignation", "U"}, {"forg", "fatherorganization", "U"}, _
+            {"foffa1", "fatherofficeaddress1", "U"}, {"foffa2", "fatherofficeaddress2", "U"}, {"foffa3", "fatherofficeaddress3", "U"}, {"fphone", "fatherphone", ""}, _
+            {"foffphone", "fatheroffphone", ""}, {"foffextn", "fatheroffphoneextn", ""}, {"fmob", "fathermobile", ""}, {"femail", "fathermail", "L"}, _
+            {"mname", "mothername", "P"}, {"macd", "motheracademic", "U"}, {"mocc", "motheroccupation", "U"}, {"mdesig", "motherdesignation", "U"}, {"morg", "motherorganization", "U"}, _
+            {"moffa1", "motherofficeaddress1", "U"}, {"moffa2", "motherofficeaddress2", "U"}, {"moffa3", "motherofficeaddress3", "U"}, {"mphone", "motherphone", ""}, _
+            {"moffphone", "motheroffphone", ""}, {"moffextn", "motheroffphoneextn", ""}, {"mmob", "mothermobile", ""}, {"memail", "mothermail", "L"}, _
+            {"cboard", "board", ""}, {"per", "percentage", ""}, {"tphy", "physics", ""}, {"tche", "chemistry", ""}, {"tmat", "maths", ""}, {"tbio", "biology", ""}, {"tprince", "principal", ""}}
+        Dim placeholders() As String = {"LINE 1", "LINE 2", "CITY", "PHYSICS", "CHEMISTRY", "MATHS", "BIOLOGY"}
+        Dim sets As New List(Of String)
+        Dim cmd As New SqlCommand
+        For i = 0 To cols.GetUpperBound(0)
+            Dim found() As Control = f.Controls.Find(cols(i, 0), True)
+            Dim v As String = If(found.Length > 0, Trim(found(0).Text), Joined(f, cols(i, 0), 6))
+            If Array.IndexOf(placeholders, UCase(v)) >= 0 Then v = ""
+            If cols(i, 2) = "U" Then v = v.ToUpper Else If cols(i, 2) = "L" Then v = v.ToLower Else If cols(i, 2) = "P" Then v = StrConv(v, VbStrConv.ProperCase)
+            sets.Add(cols(i, 1) & "=@v" & i)
+            cmd.Parameters.AddWithValue("@v" & i, If(v = "", CObj(DBNull.Value), v))
+        Next
+        cmd.CommandText = "update registration set " & String.Join(", ", sets) & " where regno=@regno"
+        cmd.Parameters.AddWithValue("@regno", Trim(regno))
+        Try
+            Using cn As New SqlConnection(SqlConnectionString("sovereign"))
+                cmd.Connection = cn
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        Catch
+            MsgBox("Error in non vital.")
+        End Try
+    End Sub
 End Module

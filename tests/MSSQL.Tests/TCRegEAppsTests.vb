@@ -33,8 +33,9 @@ Public Class TCRegEAppsTests
         Sql("delete from eapps where tregno=@p0", tregno)
         Sql("delete from ctablemirror where regno=@p0", tregno)
         Sql("insert into eapps (tregno, centdown) values (@p0, 0)", tregno)
-        Sql("insert into ctablemirror (regno, candidatename, dateofbirth, candidatemobile, preference1, testcentre, studycentre, testdate, amount, mode, applicationno) " & _
-            "values (@p0, @p1, '2010-04-05', '9876501234', @p2, @p3, '11', @p4, 450, 'CASH', 'F77')", tregno, name, pc, tc, td)
+        Sql("insert into ctablemirror (regno, candidatename, dateofbirth, candidatemobile, preference1, testcentre, studycentre, testdate, amount, mode, applicationno, " & _
+            "fathername, permanentaddress1, localpin, board, physics) values (@p0, @p1, '2010-04-05', '9876501234', @p2, @p3, '11', @p4, 450, 'CASH', 'F77', " & _
+            "'Mohan Verma', '4 Park Street', '700016', 'ICSE', 'A Sen')", tregno, name, pc, tc, td)
     End Sub
 
     ' Fills Registration - Test Centre as the user types it (programme 7402, test centre 742).
@@ -61,6 +62,8 @@ Public Class TCRegEAppsTests
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("reg010", "reg2010")
                                          f = Fill(td)
+                                         f.fname.Text = "suresh kumar" : f.pa1.Text = "12 gandhi road" : f.pp1.Text = "6"
+                                         f.cboard.Text = "CBSE" : f.tmat.Text = "R Iyer" : f.memail.Text = "Mother@Mail.com"
                                          f.Button11.PerformClick()
                                          printable = f.Button2.Enabled
                                      End Sub)
@@ -71,6 +74,8 @@ Public Class TCRegEAppsTests
         Assert.True(printable)
         Assert.Equal("Ravi Kumar", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.NotNull(Sql("select sid from registration where regno=@p0", regno))
+        Assert.Equal("Suresh Kumar/12 GANDHI ROAD/6/CBSE/R Iyer/mother@mail.com", Sql("select concat(fathername, '/', permanentaddress1, '/', permanentpin, '/', board, '/', maths, '/', mothermail) from registration where regno=@p0", regno))
+        Assert.Equal(1, CInt(Sql("select count(*) from registration where regno=@p0 and localaddress1 is null and physics is null", regno)))
         Assert.Equal(4, CInt(Sql("select sequence from schedules where programcode='7402'")))
     End Sub
 
@@ -117,6 +122,7 @@ Public Class TCRegEAppsTests
         Assert.Equal(regno, f.regno)
         Assert.Equal("Nisha Verma", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.Equal("9876501234", Sql("select candidatemobile from registration where regno=@p0", regno))
+        Assert.Equal("Mohan Verma/4 PARK STREET/700016/ICSE/A Sen", Sql("select concat(fathername, '/', permanentaddress1, '/', localpin, '/', board, '/', physics) from registration where regno=@p0", regno))
         Assert.Equal(1, CInt(Sql("select centdown from eapps where tregno='0E7501'")))
     End Sub
 
