@@ -110,14 +110,15 @@ Module regentry
     ''' The entry's fields that the offline entry's save (Vital) leaves out, written into the row it
     ''' has just saved (regno) in one update: the candidate's and school's phones, the permanent and
     ''' local addresses (pp, lp the PINs' digit boxes), the parents' details, board, percentage and
-    ''' the teachers, in the columns and cases of RegEditN's saver (the teachers in saveeapps's
-    ''' columns, 116-120). A blank box or its placeholder leaves the column null.
+    ''' the teachers, in the columns and cases of RegEditN's saver (the parents' page's father's name
+    ''' and the teachers in saveeapps's columns, 48 and 116-120). A blank box or its placeholder
+    ''' leaves the column as the save left it.
     ''' </summary>
     Sub SaveDetails(ByVal f As Form, ByVal regno As String)
         Dim cols(,) As String = {{"cphone", "candidatephone", ""}, {"sphone", "schoolphone", ""}, _
             {"pa1", "permanentaddress1", "U"}, {"pa2", "permanentaddress2", "U"}, {"pcity", "permanentcity", "P"}, {"pstate", "permanentstate", "P"}, {"pp", "permanentpin", ""}, _
             {"la1", "localaddress1", "U"}, {"la2", "localaddress2", "U"}, {"lcity", "localcity", "P"}, {"lstate", "localstate", "P"}, {"lp", "localpin", ""}, _
-            {"facd", "fatheracademic", "U"}, {"focc", "fatheroccupation", "U"}, {"fdesig", "fatherdesignation", "U"}, {"forg", "fatherorganization", "U"}, _
+            {"gname", "fahername", "P"}, {"facd", "fatheracademic", "U"}, {"focc", "fatheroccupation", "U"}, {"fdesig", "fatherdesignation", "U"}, {"forg", "fatherorganization", "U"}, _
             {"foffa1", "fatherofficeaddress1", "U"}, {"foffa2", "fatherofficeaddress2", "U"}, {"foffa3", "fatherofficeaddress3", "U"}, {"fphone", "fatherphone", ""}, _
             {"foffphone", "fatheroffphone", ""}, {"foffextn", "fatheroffphoneextn", ""}, {"fmob", "fathermobile", ""}, {"femail", "fathermail", "L"}, _
             {"mname", "mothername", "P"}, {"macd", "motheracademic", "U"}, {"mocc", "motheroccupation", "U"}, {"mdesig", "motherdesignation", "U"}, {"morg", "motherorganization", "U"}, _
@@ -130,11 +131,12 @@ Module regentry
         For i = 0 To cols.GetUpperBound(0)
             Dim found() As Control = f.Controls.Find(cols(i, 0), True)
             Dim v As String = If(found.Length > 0, Trim(found(0).Text), Joined(f, cols(i, 0), 6))
-            If Array.IndexOf(placeholders, UCase(v)) >= 0 Then v = ""
+            If v = "" Or Array.IndexOf(placeholders, UCase(v)) >= 0 Then Continue For
             If cols(i, 2) = "U" Then v = v.ToUpper Else If cols(i, 2) = "L" Then v = v.ToLower Else If cols(i, 2) = "P" Then v = StrConv(v, VbStrConv.ProperCase)
             sets.Add(cols(i, 1) & "=@v" & i)
-            cmd.Parameters.AddWithValue("@v" & i, If(v = "", CObj(DBNull.Value), v))
+            cmd.Parameters.AddWithValue("@v" & i, v)
         Next
+        If sets.Count = 0 Then Exit Sub
         cmd.CommandText = "update registration set " & String.Join(", ", sets) & " where regno=@regno"
         cmd.Parameters.AddWithValue("@regno", Trim(regno))
         Try

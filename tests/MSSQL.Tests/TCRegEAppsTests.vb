@@ -62,7 +62,7 @@ Public Class TCRegEAppsTests
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("reg010", "reg2010")
                                          f = Fill(td)
-                                         f.fname.Text = "suresh kumar" : f.pa1.Text = "12 gandhi road" : f.pp1.Text = "6"
+                                         f.gname.Text = "suresh kumar" : f.pa1.Text = "12 gandhi road" : f.pp1.Text = "6"
                                          f.cboard.Text = "CBSE" : f.tmat.Text = "R Iyer" : f.memail.Text = "Mother@Mail.com"
                                          f.Button11.PerformClick()
                                          printable = f.Button2.Enabled
@@ -74,7 +74,7 @@ Public Class TCRegEAppsTests
         Assert.True(printable)
         Assert.Equal("Ravi Kumar", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.NotNull(Sql("select sid from registration where regno=@p0", regno))
-        Assert.Equal("Suresh Kumar/12 GANDHI ROAD/6/CBSE/R Iyer/mother@mail.com", Sql("select concat(fathername, '/', permanentaddress1, '/', permanentpin, '/', board, '/', maths, '/', mothermail) from registration where regno=@p0", regno))
+        Assert.Equal("Suresh Kumar/12 GANDHI ROAD/6/CBSE/R Iyer/mother@mail.com", Sql("select concat(fahername, '/', permanentaddress1, '/', permanentpin, '/', board, '/', maths, '/', mothermail) from registration where regno=@p0", regno))
         Assert.Equal(1, CInt(Sql("select count(*) from registration where regno=@p0 and localaddress1 is null and physics is null", regno)))
         Assert.Equal(4, CInt(Sql("select sequence from schedules where programcode='7402'")))
     End Sub
