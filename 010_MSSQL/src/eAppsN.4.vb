@@ -49,7 +49,7 @@ Partial Public Class eAppsN
             {mdesig, "motherdesignation"}, {morg, "motherorganization"}, {moffa1, "motherofficeaddress1"}, _
             {moffa2, "motherofficeaddress2"}, {moffa3, "motherofficeaddress3"}, {mphone, "motherphone"}, _
             {moffphone, "motheroffphone"}, {moffextn, "motheroffphoneextn"}, {mmob, "mothermobile"}, {memail, "mothermail"}, _
-            {tphy, "physics"}, {tche, "chemistry"}, {tmat, "maths"}, {tbio, "biology"}, {tprince, "principal"}, _
+            {tphy, "phyteacher"}, {tche, "chemteacher"}, {tmat, "mathteacher"}, {tbio, "bioteacher"}, {tprince, "principal"}, _
             {famount, "amount"}, {cmode, "mode"}, {cbank, "drawnfrom"}}
         For i = 0 To boxes.GetUpperBound(0)
             Dim v As String = AppField(app, boxes(i, 1))

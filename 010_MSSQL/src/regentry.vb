@@ -124,7 +124,7 @@ Module regentry
             {"mname", "mothername", "P"}, {"macd", "motheracademic", "U"}, {"mocc", "motheroccupation", "U"}, {"mdesig", "motherdesignation", "U"}, {"morg", "motherorganization", "U"}, _
             {"moffa1", "motherofficeaddress1", "U"}, {"moffa2", "motherofficeaddress2", "U"}, {"moffa3", "motherofficeaddress3", "U"}, {"mphone", "motherphone", ""}, _
             {"moffphone", "motheroffphone", ""}, {"moffextn", "motheroffphoneextn", ""}, {"mmob", "mothermobile", ""}, {"memail", "mothermail", "L"}, _
-            {"cboard", "board", ""}, {"per", "percentage", ""}, {"tphy", "physics", ""}, {"tche", "chemistry", ""}, {"tmat", "maths", ""}, {"tbio", "biology", ""}, {"tprince", "principal", ""}}
+            {"cboard", "board", ""}, {"per", "percentage", ""}, {"tphy", "phyteacher", ""}, {"tche", "chemteacher", ""}, {"tmat", "mathteacher", ""}, {"tbio", "bioteacher", ""}, {"tprince", "principal", ""}}
         Dim placeholders() As String = {"LINE 1", "LINE 2", "CITY", "PHYSICS", "CHEMISTRY", "MATHS", "BIOLOGY"}
         Dim sets As New List(Of String)
         Dim cmd As New SqlCommand

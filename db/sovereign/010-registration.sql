@@ -35,7 +35,7 @@ CREATE TABLE IF NOT EXISTS registration (
   regby varchar(100), board varchar(100), applicationno varchar(50), cdreturnfavour varchar(100),
   remark varchar(500), live int, percentage varchar(10), field1 varchar(1000), field2 varchar(100),
   field3 varchar(100), field4 varchar(100), field5 varchar(20), field6 varchar(100),
-  physics varchar(100), chemistry varchar(100), maths varchar(100), biology varchar(100),
+  phyteacher varchar(100), chemteacher varchar(100), mathteacher varchar(100), bioteacher varchar(100),
   principal varchar(100)
 );
 -- StudentID in the column order studedit, webedit and webedit1 read and write it by position

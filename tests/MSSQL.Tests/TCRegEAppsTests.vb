@@ -34,7 +34,7 @@ Public Class TCRegEAppsTests
         Sql("delete from ctablemirror where regno=@p0", tregno)
         Sql("insert into eapps (tregno, centdown) values (@p0, 0)", tregno)
         Sql("insert into ctablemirror (regno, candidatename, dateofbirth, candidatemobile, preference1, testcentre, studycentre, testdate, amount, mode, applicationno, " & _
-            "fathername, permanentaddress1, localpin, board, physics) values (@p0, @p1, '2010-04-05', '9876501234', @p2, @p3, '11', @p4, 450, 'CASH', 'F77', " & _
+            "fathername, permanentaddress1, localpin, board, phyteacher) values (@p0, @p1, '2010-04-05', '9876501234', @p2, @p3, '11', @p4, 450, 'CASH', 'F77', " & _
             "'Mohan Verma', '4 Park Street', '700016', 'ICSE', 'A Sen')", tregno, name, pc, tc, td)
     End Sub
 
@@ -74,8 +74,8 @@ Public Class TCRegEAppsTests
         Assert.True(printable)
         Assert.Equal("Ravi Kumar", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.NotNull(Sql("select sid from registration where regno=@p0", regno))
-        Assert.Equal("Suresh Kumar/12 GANDHI ROAD/6/CBSE/R Iyer/mother@mail.com", Sql("select concat(fahername, '/', permanentaddress1, '/', permanentpin, '/', board, '/', maths, '/', mothermail) from registration where regno=@p0", regno))
-        Assert.Equal(1, CInt(Sql("select count(*) from registration where regno=@p0 and localaddress1 is null and physics is null", regno)))
+        Assert.Equal("Suresh Kumar/12 GANDHI ROAD/6/CBSE/R Iyer/mother@mail.com", Sql("select concat(fahername, '/', permanentaddress1, '/', permanentpin, '/', board, '/', mathteacher, '/', mothermail) from registration where regno=@p0", regno))
+        Assert.Equal(1, CInt(Sql("select count(*) from registration where regno=@p0 and localaddress1 is null and phyteacher is null", regno)))
         Assert.Equal(4, CInt(Sql("select sequence from schedules where programcode='7402'")))
     End Sub
 
@@ -122,7 +122,7 @@ Public Class TCRegEAppsTests
         Assert.Equal(regno, f.regno)
         Assert.Equal("Nisha Verma", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.Equal("9876501234", Sql("select candidatemobile from registration where regno=@p0", regno))
-        Assert.Equal("Mohan Verma/4 PARK STREET/700016/ICSE/A Sen", Sql("select concat(fathername, '/', permanentaddress1, '/', localpin, '/', board, '/', physics) from registration where regno=@p0", regno))
+        Assert.Equal("Mohan Verma/4 PARK STREET/700016/ICSE/A Sen", Sql("select concat(fathername, '/', permanentaddress1, '/', localpin, '/', board, '/', phyteacher) from registration where regno=@p0", regno))
         Assert.Equal(1, CInt(Sql("select centdown from eapps where tregno='0E7501'")))
     End Sub
 
