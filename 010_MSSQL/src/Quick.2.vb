@@ -331,7 +331,7 @@ Again3:             If BSYREG = True Then GoTo Again3
     ''' E" twice. The stamped copy is saved as &lt;number&gt;D.jpg and the source image is not
     ''' modified.
     ''' </summary>
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim decision As Object
         ' A blank entry, including a cancelled input box, does nothing.
         decision = InputBox("Enter Registration Number to reprint the Hallticket", "Re Print").ToString

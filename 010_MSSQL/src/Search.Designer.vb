@@ -531,6 +531,7 @@ Partial Class Search
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Lavender
         Me.ClientSize = New System.Drawing.Size(1016, 357)
+        Me.AcceptButton = Me.Button1
         Me.Controls.Add(Me.Panel1)
         Me.MaximizeBox = False
         Me.Name = "Search"

@@ -197,6 +197,7 @@ Partial Public Class editregnew
             If Form1.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Printing comes before the SMS, so an SMS failure or lack of credit never undoes
                 ' the print. Cancelling the dialog skips the SMS entirely.
+                PrintHallticket1.PrintController = New Printing.StandardPrintController
                 PrintHallticket1.Print()
                 Dim request As System.Net.HttpWebRequest
                 Dim response As System.Net.HttpWebResponse

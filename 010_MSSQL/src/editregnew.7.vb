@@ -338,6 +338,7 @@ Partial Public Class editregnew
         ' Uses the print dialog owned by Form1, shared with other forms.
         Form1.PrintDialog1.Document = PrintHallticket1
         If Form1.PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            PrintHallticket1.PrintController = New Printing.StandardPrintController
             PrintHallticket1.Print()
         End If
     End Sub

@@ -310,6 +310,7 @@ Public Class printscr
         ' Printing happens only on OK. The printer chosen in the dialog is written into the
         ' document's PrinterSettings.
         If Form1.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Printscrdoc.PrintController = New Printing.StandardPrintController
             Printscrdoc.Print()
         End If
     End Sub

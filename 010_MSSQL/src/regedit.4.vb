@@ -18,6 +18,7 @@ Partial Public Class regedit
         Else
             Form1.PrintDialog1.Document = Me.PrintHallticket1
             If Form1.PrintDialog1.ShowDialog = DialogResult.OK Then
+                PrintHallticket1.PrintController = New Printing.StandardPrintController
                 PrintHallticket1.Print()
                 Dim reqGET As System.Net.HttpWebRequest
                 Dim sr As System.IO.StreamReader

@@ -347,6 +347,7 @@ Partial Public Class regedit
             ' Cancelling the dialog prints nothing.
             Form1.PrintDialog1.Document = PrintHallticket1
             If Form1.PrintDialog1.ShowDialog = DialogResult.OK Then
+                PrintHallticket1.PrintController = New Printing.StandardPrintController
                 PrintHallticket1.Print()
             End If
 

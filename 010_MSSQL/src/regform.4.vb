@@ -141,6 +141,7 @@ Partial Public Class regform
                 Else
                     Form1.PrintDialog1.Document = PrintDocument1
                     If Form1.PrintDialog1.ShowDialog = DialogResult.OK Then
+                        PrintDocument1.PrintController = New Printing.StandardPrintController
                         PrintDocument1.Print()
                     End If
                 End If
@@ -151,6 +152,7 @@ Partial Public Class regform
                 tempsql("Select * from registration where regno='" & Replace(Replace(regno, "\", "\\"), "'", "''") & "'", "Check")
                 Form1.PrintDialog1.Document = PrintDocument1
                 If Form1.PrintDialog1.ShowDialog = DialogResult.OK Then
+                    PrintDocument1.PrintController = New Printing.StandardPrintController
                     PrintDocument1.Print()
                 End If
 

@@ -39,3 +39,16 @@ ALTER TABLE feedetails
   ADD COLUMN IF NOT EXISTS mode varchar(15), ADD COLUMN IF NOT EXISTS company varchar(200),
   ADD COLUMN IF NOT EXISTS chequefavour varchar(500), ADD COLUMN IF NOT EXISTS payableat varchar(100),
   ADD COLUMN IF NOT EXISTS refundable varchar(15), ADD COLUMN IF NOT EXISTS sno int NOT NULL AUTO_INCREMENT UNIQUE KEY;
+
+-- Selected Not Joined (snjexport: snjq) and its Aid form (sNJexportR: snjq1): the test results with
+-- their registrations; Proceed lists the columns as the fields to export, the export filters on
+-- status (SEL, CS), regnos, regcentre and testdate.
+CREATE OR REPLACE VIEW snjq AS
+  SELECT t.regno AS regnos, t.candidatename, r.fathername, r.candidatemobile, r.candidatemailid,
+         r.regcentre, r.testcentre, r.testdate, r.preference1, t.status, t.joined
+  FROM testresults t JOIN registration r ON r.regno = t.regno;
+CREATE OR REPLACE VIEW snjq1 AS SELECT * FROM snjq;
+
+-- Reports > Cash Flow (CrReports 51): the financial years of its list ("2014-15": the report's FY
+-- is 20 and the last two characters).
+CREATE TABLE IF NOT EXISTS fycombo (financialyear varchar(10));
