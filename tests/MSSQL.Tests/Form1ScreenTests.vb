@@ -1,4 +1,6 @@
 Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
 Imports Xunit
 
 ' Form1's menu as a user meets it (issue 25): a screen that refuses the user leaves Form1 running,
@@ -90,35 +92,147 @@ Public Class Form1ScreenTests
     End Sub
 
     ' Selected Not Joined's Proceed lists the registration centres of the user's XED right
-    ' (f_xedcontrol), its Aid form those of the AID right (f_aidcontrol). The step after the list reads
-' snjq1, which db/ does not ship: that step's error is left to the screen.
+    ' (f_xedcontrol) and the columns of snjq as the fields to export; its Aid form those of the AID
+    ' right (f_aidcontrol) and of snjq1.
     <Fact>
-    Public Sub SelectedNotJoinedListsTheCentresOfTheUsersRights()
+    Public Sub SelectedNotJoinedListsTheCentresAndFieldsOfTheUsersRights()
         LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              Dim main = MSSQL.My.MyProject.Forms.Form1
                              main.mnuAdmissionTestResultSelectedNotJoined.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.snjexport
                              s.lregcentre.Items.Clear()
-                             Assert.ThrowsAny(Of Exception)(Sub() s.Button1.PerformClick())
+                             s.Button1.PerformClick()
                              Assert.Contains("11 DEL", Items(s.lregcentre.Items))
+                             Assert.Contains("regnos", Items(s.fieldlist.Items))
                              main.mnuAdmissionTestResultSelectedNotJoinedAid.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.sNJexportR
                              r.lregcentre.Items.Clear()
-                             Assert.ThrowsAny(Of Exception)(Sub() r.Button1.PerformClick())
+                             r.Button1.PerformClick()
                              Assert.Contains("11 DEL", Items(r.lregcentre.Items))
+                             Assert.Contains("status", Items(r.fieldlist.Items))
                          End Sub)
     End Sub
 
-    ' Faculty Performance Analysis lists the study centres (ES_getcentres).
+    ' Faculty Performance Analysis lists the study centres (ES_getcentres); a centre and a subject
+    ' chosen list the centre's faculty of that subject (ET_getfac), as the second list loses the focus.
     <Fact>
-    Public Sub FacultyPerformanceListsTheCentres()
+    Public Sub FacultyPerformanceListsTheFacultyOfTheCentreAndSubject()
+        Sql("delete from studycentres where studycentrecode='25'")
+        Sql("insert into studycentres (studycentrecode, shortname) values ('25', 'T25')")
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=TimeTable;User ID=sa;Password=sa")
+            cn.Open()
+            Call New SqlCommand("delete from batchfaculty where centrecode='25'; " &
+                                "insert into batchfaculty (centrecode, batchcode, staffid, staffname, subject) values " &
+                                "('25', 'B25', 'F2501', 'ANIL', 'Physics'), ('25', 'B25', 'F2502', 'RAM', 'Chemistry')", cn).ExecuteNonQuery()
+        End Using
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsFacultyPerformanceAnalysis.PerformClick()
+                             Dim f = MSSQL.My.MyProject.Forms.facperformance
+                             Assert.Contains("25 T25", Items(f.cmbc.Items))
+                             f.cmbc.SelectedItem = "25 T25"
+                             f.cmbd.SelectedItem = "Physics"
+                             ' The subject list loses the focus (focus does not follow clicks under Xvfb).
+                             GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.cmbd, {EventArgs.Empty})
+                             Assert.Equal({"F2501"}, Items(f.clfac.Items).ToArray())
+                         End Sub)
+    End Sub
+
+    ' Reports > Cash Flow opens its report screen with the financial years (fycombo) and the study
+    ' centres to choose from.
+    <Fact>
+    Public Sub CashFlowShowsItsFinancialYearsAndCentres()
+        Sql("delete from fycombo where financialyear='2025-26'")
+        Sql("insert into fycombo (financialyear) values ('2025-26')")
         Sql("delete from studycentres where studycentrecode='25'")
         Sql("insert into studycentres (studycentrecode, shortname) values ('25', 'T25')")
         LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
-                             MSSQL.My.MyProject.Forms.Form1.mnuReportsFacultyPerformanceAnalysis.PerformClick()
-                             Assert.Contains("25 T25", Items(MSSQL.My.MyProject.Forms.facperformance.cmbc.Items))
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsCashFlow.PerformClick()
+                             Dim c = MSSQL.My.MyProject.Forms.CrReports
+                             Assert.True(c.Visible)
+                             Assert.True(c.GroupBox2.Visible)
+                             Assert.Contains("2025-26", Items(c.cmbfy.Items))
+                             Assert.Contains("T25", Items(c.cstudy.Items))
                          End Sub)
     End Sub
+
+    ' Search Registration: the number typed and Enter search the user's centres; First shows the
+    ' registration found.
+    <Fact>
+    Public Sub SearchRegistrationRunsOnEnterAndShowsTheRegistration()
+        Sql("delete from registration where regno='25S0000001'")
+        Sql("insert into registration (regno, testcentre, candidatename) values ('25S0000001', '101', 'SEARCH KIRAN')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationSearchRegistration.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.Search
+                             s.tnum.Text = "25S0000001"
+                             ' The user is in the box and presses Enter (focus does not follow clicks under Xvfb).
+                             s.ActiveControl = s.tnum
+                             Dim enter = Message.Create(s.tnum.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+                             s.tnum.PreProcessMessage(enter)
+                             Assert.Equal("1 Record(s) Found", s.Label4.Text)
+                             s.Button3.PerformClick()
+                             Assert.Equal("25S0000001", s.t9.Text)
+                             Assert.Equal("SEARCH KIRAN", s.t0.Text)
+                         End Sub)
+    End Sub
+
+    ' Where the PDF printer writes its prints: the Out folder of cups-pdf's own settings.
+    Private Shared Function PrintFolder() As String
+        For Each l As String In File.ReadAllLines("/etc/cups/cups-pdf.conf")
+            If l.StartsWith("Out ") Then Return l.Substring(4).Trim()
+        Next
+        Return Nothing
+    End Function
+
+    ' Registration Screen's Print (Quick): the registration number asked, the print dialog's Print,
+    ' and the stored ticket stamped DUPLICATE reaches the printer (cups-pdf: a PDF).
+    <Fact>
+    Public Sub QuickPrintReprintsTheStoredTicketAsDuplicate()
+        Const Regno = "25Q0000001"
+        ' The ticket images lie where the program looks for them: App_Path() and the number.
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Using b As New Drawing.Bitmap(400, 1000)
+            b.Save(dir & Regno & ".jpg", Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        File.Delete(dir & Regno & "D.jpg")
+        Dim folder = PrintFolder()
+        Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Length, 0)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
+                                         ' The user types the number into the input box and presses OK, then Print in the print dialog.
+                                         Dim asked = False
+                                         Dim timer As New Timer With {.Interval = 200}
+                                         AddHandler timer.Tick, Sub()
+                                                                    For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                                        If d.Modal AndAlso d.GetType().Name <> "MessageBoxForm" Then
+                                                                            Dim box = AllControls(d).OfType(Of TextBox).FirstOrDefault()
+                                                                            If Not asked AndAlso box IsNot Nothing Then box.Text = Regno
+                                                                            asked = True
+                                                                            If d.AcceptButton IsNot Nothing Then d.AcceptButton.PerformClick() Else d.DialogResult = DialogResult.OK
+                                                                        End If
+                                                                    Next
+                                                                End Sub
+                                         timer.Start()
+                                         Dim q = MSSQL.My.MyProject.Forms.Quick
+                                         q.TabControl1.SelectedTab = q.TabPage5
+                                         q.Button4.PerformClick()
+                                         timer.Stop()
+                                     End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.True(File.Exists(dir & Regno & "D.jpg"))
+        Dim waited = 0
+        While (Not Directory.Exists(folder) OrElse Directory.GetFiles(folder, "*.pdf").Length = before) AndAlso waited < 30000
+            Threading.Thread.Sleep(500) : waited += 500
+        End While
+        Assert.True(Directory.GetFiles(folder, "*.pdf").Length > before, "no new PDF in " & folder)
+    End Sub
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
 End Class
