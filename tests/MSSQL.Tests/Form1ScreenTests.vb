@@ -232,6 +232,50 @@ Public Class Form1ScreenTests
         Assert.True(Directory.GetFiles(folder, "*.pdf").Length > before, "no new PDF in " & folder)
     End Sub
 
+    ' eApps: the hall ticket previewed (Zoom) and then printed (Print) reaches the printer (cups-pdf)
+    ' and not the preview again.
+    <Fact>
+    Public Sub EAppsTicketPrintedAfterItsPreviewLandsAsAPdf()
+        Sql("update eapps set centdown=1 where tregno like '0E%'")
+        Sql("delete from eapps where tregno='0E2501'")
+        Sql("delete from ctablemirror where regno='0E2501'")
+        Sql("delete from registration where regno='2501047622512250001'")
+        Sql("insert into eapps (tregno, centdown) values ('0E2501', 0)")
+        Sql("insert into ctablemirror (regno, candidatename, dateofbirth, candidatemobile, preference1, testcentre, studycentre, testdate, amount, mode, applicationno) " &
+            "values ('0E2501', 'Asha Rao', '2010-04-05', '9876502501', '7602', '762', '11', @p0, 450, 'CASH', 'F25')", Today.AddDays(10))
+        Dim folder = PrintFolder()
+        Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Length, 0)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("reg010", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
+                                         Dim f = MSSQL.My.MyProject.Forms.editregnew
+                                         f.mydate = Today.AddDays(10)
+                                         f.txtRENO.Text = "2501047622512250001"
+                                         f.TabControl1.SelectedTab = f.TabPage3
+                                         f.Button5.PerformClick()
+                                         ' The user looks at the preview.
+                                         Application.DoEvents()
+                                         Dim timer As New Timer With {.Interval = 200}
+                                         AddHandler timer.Tick, Sub()
+                                                                    For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                                        If d.Modal AndAlso d.GetType().Name <> "MessageBoxForm" Then
+                                                                            If d.AcceptButton IsNot Nothing Then d.AcceptButton.PerformClick() Else d.DialogResult = DialogResult.OK
+                                                                        End If
+                                                                    Next
+                                                                End Sub
+                                         timer.Start()
+                                         f.TabControl1.SelectedTab = f.TabPage5
+                                         f.Button3.PerformClick()
+                                         timer.Stop()
+                                     End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Dim waited = 0
+        While (Not Directory.Exists(folder) OrElse Directory.GetFiles(folder, "*.pdf").Length = before) AndAlso waited < 30000
+            Threading.Thread.Sleep(500) : waited += 500
+        End While
+        Assert.True(Directory.GetFiles(folder, "*.pdf").Length > before, "no new PDF in " & folder)
+    End Sub
+
     Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
