@@ -302,6 +302,8 @@ Partial Public Class Quick
     End Sub
 
     Private Sub Quick_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Mono enters each page it selects as the pages are taken down: none is selected first.
+        TabControl1.SelectedIndex = -1
         TabControl1.TabPages.Clear()
         Dispose()
     End Sub

@@ -52,3 +52,7 @@ CREATE OR REPLACE VIEW snjq1 AS SELECT * FROM snjq;
 -- Reports > Cash Flow (CrReports 51): the financial years of its list ("2014-15": the report's FY
 -- is 20 and the last two characters).
 CREATE TABLE IF NOT EXISTS fycombo (financialyear varchar(10));
+
+-- Registration Screen (Quick): the parents' occupations its Details of Parent page lists (also
+-- entered as the screen closes, when Mono selects each page it takes down).
+CREATE TABLE IF NOT EXISTS occupations (occupation varchar(100));

@@ -180,6 +180,43 @@ Public Class Form1ScreenTests
                          End Sub)
     End Sub
 
+    ' Registration Screen's Continue Entry closes the screen (its pages taken down, each entered
+    ' under Mono on the way) and Form1 opens the next screen.
+    <Fact>
+    Public Sub RegistrationScreenClosesAndForm1GoesOn()
+        Dim errors As New List(Of String)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         ' An error in a screen's event (Mono reports it and goes on).
+                                         AddHandler Application.ThreadException, Sub(o, e) errors.Add(e.Exception.Message)
+                                         LoginTests.Login("reg010", "reg2010")
+                                         Dim main = MSSQL.My.MyProject.Forms.Form1
+                                         main.mnuRegistrationRegistrationScreen.PerformClick()
+                                         Dim q = MSSQL.My.MyProject.Forms.Quick
+                                         q.TabControl1.SelectedTab = q.TabPage5
+                                         q.Button18.PerformClick()
+                                         Assert.True(q.IsDisposed)
+                                         main.mnuReportsCashFlow.PerformClick()
+                                         Assert.True(MSSQL.My.MyProject.Forms.CrReports.Visible)
+                                     End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.Empty(errors)
+    End Sub
+
+    ' Registration Screen's Details of Parent lists the occupations for the father and the mother.
+    <Fact>
+    Public Sub RegistrationScreenListsTheParentsOccupations()
+        Sql("delete from occupations where occupation='Architect 25'")
+        Sql("insert into occupations (occupation) values ('Architect 25')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
+                             Dim q = MSSQL.My.MyProject.Forms.Quick
+                             q.TabControl1.SelectedTab = q.TabPage7
+                             Assert.Contains("Architect 25", Items(q.cmbFoccu.Items))
+                             Assert.Contains("Architect 25", Items(q.cmbMoccu.Items))
+                         End Sub)
+    End Sub
+
     ' Where the PDF printer writes its prints: the Out folder of cups-pdf's own settings.
     Private Shared Function PrintFolder() As String
         For Each l As String In File.ReadAllLines("/etc/cups/cups-pdf.conf")
