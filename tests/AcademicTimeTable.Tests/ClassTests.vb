@@ -137,7 +137,9 @@ Public Class ClassTests
         Local("Insert into slott(studycentrecode,daycode,starttime,endtime,slotcode) values('SC01','Mon','09:00','10:00','TS9')")
         Local("Insert into facultybatchassociationt(centrecode,batchcode,subjectcode,employeecode,classestakenat) values('SC01','TTW1','S9','E9','SC01')")
         Local("Insert into batchcontrolst(studycentrecode,batchlot,activity,startdateplanned,enddateplanned,phaseplanlot) values('SC01','TTL9','Class','2026-05-01','2026-05-31','P1')")
-        Dim xls = IO.Path.Combine(IO.Path.GetTempPath(), "ttw1.xls")
+        ' A folder of its own: Mono's save dialog reads the folder it shows, and a FIFO in the
+        ' temporary folder (a .NET process's debug pipe) would hold it.
+        Dim xls = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ttw1")).FullName, "ttw1.xls")
         IO.File.Delete(xls)
         Dim boxes = LoginTests.RunUi(Sub()
                                          OpenMainfrm().CreationModuleToolStripMenuItem.PerformClick()
