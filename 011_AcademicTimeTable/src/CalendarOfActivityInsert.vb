@@ -49,12 +49,13 @@ Public Class CalendarOfActivityInsert
 
     Private Sub DataGrid1_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellEnter
         ' Column 4 is read-only, so this stamps the selected centre code onto every row entered,
-        ' including new rows (Mono enters the new row again once it is added to the data). Leaving
-        ' the new row first keeps Mono from adding it twice, as in PhaseEntryForm.
+        ' including new rows. Mono enters the grid's new row before adding it to the data; the row is
+        ' put into the table here instead, as in PhaseEntryForm.
         If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then
-            DataGrid1.BindingContext(DataGrid1.DataSource).EndCurrentEdit()
-            If DataGrid1.Rows.Count > CType(DataGrid1.DataSource, DataView).Count + 1 Then DataGrid1.Rows.RemoveAt(DataGrid1.Rows.Count - 2)
-            DataGrid1.CurrentCell = Nothing
+            DataGrid1.AllowUserToAddRows = False
+            dsMaster.Tables(0).Rows.Add()
+            DataGrid1.AllowUserToAddRows = True
+            DataGrid1.CurrentCell = DataGrid1.Rows(e.RowIndex).Cells(e.ColumnIndex)
             Exit Sub
         End If
         DataGrid1.CurrentRow.Cells(4).Value = cmbCC.Text
@@ -62,7 +63,9 @@ Public Class CalendarOfActivityInsert
 
     Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click
         ' A new row the user typed nothing into is not saved, as on .NET.
+        DataGrid1.AllowUserToAddRows = False
         For Each r As DataRow In dsMaster.Tables(0).Select("BatchCode Is Null And Activity Is Null And StartDate Is Null And EndDate Is Null And remarks Is Null", "", DataViewRowState.Added) : r.Delete() : Next
+        DataGrid1.AllowUserToAddRows = True
         If dsMaster.HasChanges Then
             Dim mydataconnection As New SqlConnection
             Dim mySqlDataAdapter As SqlDataAdapter

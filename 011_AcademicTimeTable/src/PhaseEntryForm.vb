@@ -138,13 +138,13 @@ Public Class PhaseEntryForm
 
         ' Batch and centre columns are read-only in the grid, so this is the only place that fills
         ' them, including on newly added rows. Mono enters the new row before it adds the row to the
-        ' data (.NET adds it first). Standing on it, Mono would add it twice (taking out the new row
-        ' cancels its first add), so the grid is left first. A row added before is committed here,
-        ' where the grid row Mono adds again for it (the DataView announces it again) is taken out.
+        ' data (.NET adds it first), and left to itself adds it twice and then shows a committed new
+        ' row twice. So on Mono the row is put into the table here, the grid's new row after it.
         If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then
-            DataGrid1.BindingContext(DataGrid1.DataSource).EndCurrentEdit()
-            If DataGrid1.Rows.Count > CType(DataGrid1.DataSource, DataView).Count + 1 Then DataGrid1.Rows.RemoveAt(DataGrid1.Rows.Count - 2)
-            DataGrid1.CurrentCell = Nothing
+            DataGrid1.AllowUserToAddRows = False
+            ds.Tables(0).Rows.Add()
+            DataGrid1.AllowUserToAddRows = True
+            DataGrid1.CurrentCell = DataGrid1.Rows(e.RowIndex).Cells(e.ColumnIndex)
             Exit Sub
         End If
         DataGrid1.CurrentRow.Cells(1).Value = cmbBC.Text
@@ -161,9 +161,11 @@ Public Class PhaseEntryForm
 
         If cen_int = 1 Then
 
-            ' A new row the user typed nothing into is not saved (.NET drops it; Mono keeps it when the
-            ' user leaves it for another row).
+            ' A new row the user typed nothing into is not saved, as on .NET (the grid's new row is
+            ' off meanwhile, or Mono would enter it again).
+            DataGrid1.AllowUserToAddRows = False
             For Each r As DataRow In ds.Tables(0).Select("Phase Is Null", "", DataViewRowState.Added) : r.Delete() : Next
+            DataGrid1.AllowUserToAddRows = True
             If ds.HasChanges Then
 
                 ' Str1 holds the select from whichever batch handler ran last, and the command
