@@ -52,6 +52,7 @@ Public Class CalendarOfActivityInsert
         ' including new rows. Mono enters the grid's new row before adding it to the data; the row is
         ' put into the table here instead, as in PhaseEntryForm.
         If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then
+            If Not DataGrid1.ContainsFocus Then Exit Sub
             DataGrid1.AllowUserToAddRows = False
             dsMaster.Tables(0).Rows.Add()
             DataGrid1.AllowUserToAddRows = True
@@ -63,9 +64,8 @@ Public Class CalendarOfActivityInsert
 
     Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click
         ' A new row the user typed nothing into is not saved, as on .NET.
-        DataGrid1.AllowUserToAddRows = False
-        For Each r As DataRow In dsMaster.Tables(0).Select("BatchCode Is Null And Activity Is Null And StartDate Is Null And EndDate Is Null And remarks Is Null", "", DataViewRowState.Added) : r.Delete() : Next
-        DataGrid1.AllowUserToAddRows = True
+        DataGrid1.CurrentCell = Nothing
+        For Each r As DataRow In dsMaster.Tables(0).Select("IsNull(BatchCode, '') = '' And IsNull(Activity, '') = '' And StartDate Is Null And EndDate Is Null And IsNull(remarks, '') = ''", "", DataViewRowState.Added) : r.Delete() : Next
         If dsMaster.HasChanges Then
             Dim mydataconnection As New SqlConnection
             Dim mySqlDataAdapter As SqlDataAdapter
