@@ -52,6 +52,33 @@ Public Class ClassTests
         Assert.Equal("Phase2", Run("Select Phase from PhaseTab where Batchcode='TPB1'"))
     End Sub
 
+    ' Two phases typed into the grid's new row, one after the other, as a user enters them: exactly
+    ' those two rows are added, with the batch and centre (Mono once added a blank row as well).
+    <Fact>
+    Public Sub PhaseEntrySavesTheRowsTypedIntoTheNewRow()
+        Run("Delete from PhaseTab where Batchcode='TPB2' or Phase is null")
+        Run("Delete from BatchDetails where BatchCode='TPB2'")
+        Run("Insert into BatchDetails(BatchCode,CentCode) values('TPB2','SC01')")
+        Run("Insert into PhaseTab(Phase,Batchcode,CentCode) values('Phase1','TPB2','SC01')")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         OpenMainfrm().PhaseEntryToolStripMenuItem1.PerformClick()
+                                         Dim f = Academic_TimeTable.My.MyProject.Forms.PhaseEntryForm
+                                         f.cmbCC.SelectedItem = "SC01"
+                                         Fire(f.cmbBC, "GotFocus")
+                                         f.cmbBC.SelectedItem = "TPB2"
+                                         Dim g = f.DataGrid1
+                                         g.Focus()
+                                         For Each phase In {"Phase2", "Phase3"}
+                                             g.CurrentCell = g.Rows(g.NewRowIndex).Cells(0)
+                                             g.BeginEdit(True) : g.EditingControl.Text = phase : g.EndEdit()
+                                         Next
+                                         f.cmdUpdate.PerformClick()
+                                     End Sub)
+        Assert.Contains("Successfully Updated.", boxes)
+        Assert.Equal(3, CInt(Run("Select count(*) from PhaseTab where Batchcode='TPB2' or Phase is null")))
+        Assert.Equal(2, CInt(Run("Select count(*) from PhaseTab where Batchcode='TPB2' and CentCode='SC01' and Phase in ('Phase2','Phase3')")))
+    End Sub
+
     <Fact>
     Public Sub ClassRearrangedMovesTheClassAndLogsIt()
         ClassOn("TRB1", "R1")
