@@ -30,28 +30,9 @@ Partial Public Class axis
     ''' last).
     ''' </summary>
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
-        crec = 0
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
-            tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
-        End If
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(2)) = False Then
-            ttid.Text = dsMaster13.Tables(0).Rows(crec).Item(2)
-        End If
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(3)) = False Then
-            ttdt.Text = dsMaster13.Tables(0).Rows(crec).Item(3)
-        End If
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(4)) = False Then
-            tamt.Text = dsMaster13.Tables(0).Rows(crec).Item(4)
-        End If
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(5)) = False Then
-            tfno.Text = dsMaster13.Tables(0).Rows(crec).Item(5)
-        End If
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(6)) = False Then
-            tfna.Text = dsMaster13.Tables(0).Rows(crec).Item(6)
-        End If
-        If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(7)) = False Then
-            tslip.Text = dsMaster13.Tables(0).Rows(crec).Item(7)
-        End If
+        ' Next (Button14) from before the first row shows the first.
+        crec = -1
+        Button14_Click(sender, e)
     End Sub
 
     ''' <summary>Next of the applications that matched ListBox4 (Button2 first, Button3 previous).</summary>

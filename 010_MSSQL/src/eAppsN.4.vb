@@ -111,22 +111,9 @@ Partial Public Class eAppsN
         Button2.Enabled = True
     End Sub
 
-    ''' <summary>As TCRegNew's club: the digit boxes joined; a missing programme, test centre, test date or name sets ecode.</summary>
+    ''' <summary>The digit boxes joined (regentry's ClubEntry); a refusal sets ecode.</summary>
     Private Sub club()
-        pc = Joined(Me, "p", 4) : cl = Joined(Me, "c", 2) : sc = Joined(Me, "s", 2) : tc = Joined(Me, "t", 3)
-        rc = DEFAULTRCCODE
-        spin = Joined(Me, "sp", 6) : cpin = Joined(Me, "ap", 6) : ppin = Joined(Me, "pp", 6) : lpin = Joined(Me, "lp", 6)
-        cmob = Joined(Me, "mob", 10)
-        insno = Joined(Me, "n", 6)
-        Dim ci = System.Globalization.CultureInfo.InvariantCulture
-        insdt = Nothing : dob = Nothing
-        Date.TryParseExact(Joined(Me, "i", 8), "ddMMyyyy", ci, Globalization.DateTimeStyles.None, insdt)
-        Date.TryParseExact(Joined(Me, "b", 8), "ddMMyyyy", ci, Globalization.DateTimeStyles.None, dob)
-        Dim ok = Date.TryParseExact(d1.Text & d2.Text & m1.Text & m2.Text & y1.Text & y2.Text & y3.Text & y4.Text, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, tdate)
-        If pc.Length <> 4 Or tc.Length <> 3 Or Not ok Or Trim(cname.Text) = "" Then
-            MsgBox("Please fill in the Program code, Test centre, Test date and the Candidate name.")
-            ecode = True
-        End If
+        If Not ClubEntry(Me) Then ecode = True
     End Sub
 
     ''' <summary>Print: the hall ticket of the registration, on the printer chosen in Form1's dialog.</summary>

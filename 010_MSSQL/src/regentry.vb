@@ -18,6 +18,40 @@ Module regentry
         Return s
     End Function
 
+    ''' <summary>
+    ''' The club of the entry screens that share regform's digit boxes (regform, offreg, TCRegNew,
+    ''' eAppsN): programme, class, study and test centre, the PINs, mobile and the instrument's number
+    ''' joined into the form's fields of those names (pc, cl, sc, tc, spin, cpin, ppin, lpin, cmob,
+    ''' insno; a field the form lacks is passed over), rc the installation's centre, and the
+    ''' instrument's date, date of birth and test date (ddMMyyyy) into insdt, dob and tdate. A missing
+    ''' programme, test centre, test date or candidate name shows its message and gives False.
+    ''' </summary>
+    Function ClubEntry(ByVal f As Form) As Boolean
+        Dim put = Sub(name As String, value As Object)
+                      Dim fi = f.GetType().GetField(name)
+                      If fi IsNot Nothing Then fi.SetValue(f, value)
+                  End Sub
+        For Each n In {({"pc", "p", "4"}), ({"cl", "c", "2"}), ({"sc", "s", "2"}), ({"tc", "t", "3"}), ({"spin", "sp", "6"}),
+                       ({"cpin", "ap", "6"}), ({"ppin", "pp", "6"}), ({"lpin", "lp", "6"}), ({"cmob", "mob", "10"}), ({"insno", "n", "6"})}
+            put(n(0), Joined(f, n(1), CInt(n(2))))
+        Next
+        put("rc", CStr(DEFAULTRCCODE))
+        Dim ci = Globalization.CultureInfo.InvariantCulture
+        Dim d As Date
+        For Each n In {({"insdt", "i"}), ({"dob", "b"})}
+            d = Nothing
+            Date.TryParseExact(Joined(f, n(1), 8), "ddMMyyyy", ci, Globalization.DateTimeStyles.None, d)
+            put(n(0), d)
+        Next
+        Dim ok = Date.TryParseExact(Joined(f, "d", 2) & Joined(f, "m", 2) & Joined(f, "y", 4), "ddMMyyyy", ci, Globalization.DateTimeStyles.None, d)
+        put("tdate", d)
+        If Joined(f, "p", 4).Length <> 4 Or Joined(f, "t", 3).Length <> 3 Or Not ok Or Trim(f.Controls.Find("cname", True)(0).Text) = "" Then
+            MsgBox("Please fill in the Program code, Test centre, Test date and the Candidate name.")
+            Return False
+        End If
+        Return True
+    End Function
+
     ''' <summary>Puts a number into its digit boxes, one character a box.</summary>
     Sub Spread(ByVal f As Form, ByVal stem As String, ByVal count As Integer, ByVal value As String)
         For i = 1 To count

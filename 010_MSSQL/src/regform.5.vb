@@ -18,33 +18,9 @@ Partial Public Class regform
         Next
     End Sub
 
-    ''' <summary>
-    ''' Joins the digit boxes: programme (p), class (c), study centre (s), test centre (t), test date
-    ''' (d, m, y: ddMMyyyy), date of birth (b), school, mailing and permanent PIN (sp, ap, pp), mobile
-    ''' (mob), the instrument's number (n) and date (i). A missing programme, test centre, test date
-    ''' or candidate name sets ecode.
-    ''' </summary>
+    ''' <summary>The digit boxes joined (regentry's ClubEntry); a refusal sets ecode.</summary>
     Private Sub club()
-        pc = p1.Text & p2.Text & p3.Text & p4.Text
-        cl = c1.Text & c2.Text
-        sc = s1.Text & s2.Text
-        tc = t1.Text & t2.Text & t3.Text
-        rc = DEFAULTRCCODE
-        spin = sp1.Text & sp2.Text & sp3.Text & sp4.Text & sp5.Text & sp6.Text
-        cpin = ap1.Text & ap2.Text & ap3.Text & ap4.Text & ap5.Text & ap6.Text
-        ppin = pp1.Text & pp2.Text & pp3.Text & pp4.Text & pp5.Text & pp6.Text
-        cmob = mob1.Text & mob2.Text & mob3.Text & mob4.Text & mob5.Text & mob6.Text & mob7.Text & mob8.Text & mob9.Text & mob10.Text
-        insno = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text
-        Dim ci = System.Globalization.CultureInfo.InvariantCulture
-        Dim idate = i1.Text & i2.Text & i3.Text & i4.Text & i5.Text & i6.Text & i7.Text & i8.Text
-        If idate.Length = 8 Then Date.TryParseExact(idate, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, insdt)
-        Dim bdate = b1.Text & b2.Text & b3.Text & b4.Text & b5.Text & b6.Text & b7.Text & b8.Text
-        If bdate.Length = 8 Then Date.TryParseExact(bdate, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, dob)
-        Dim ok = Date.TryParseExact(d1.Text & d2.Text & m1.Text & m2.Text & y1.Text & y2.Text & y3.Text & y4.Text, "ddMMyyyy", ci, Globalization.DateTimeStyles.None, tdate)
-        If Trim(pc).Length <> 4 Or Trim(tc).Length <> 3 Or Not ok Or Trim(cname.Text) = "" Then
-            MsgBox("Please fill in the Program code, Test centre, Test date and the Candidate name.")
-            ecode = True
-        End If
+        If Not ClubEntry(Me) Then ecode = True
     End Sub
 
     ''' <summary>
