@@ -9,14 +9,7 @@ Imports Xunit
 Public Class FeesTests
 
     Private Shared Sub Sql(ByVal text As String, ByVal ParamArray values() As Object)
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=sovereign;User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        TestDb.Sql("sovereign", text, values)
     End Sub
 
     <Fact>

@@ -95,3 +95,18 @@ Public Class LoginTests
         Assert.Contains("Invalid user/Password.", boxes)
     End Sub
 End Class
+
+' A statement against a database of the services (the SQL Server stand-in), its values as @p0, @p1 ...;
+' the first column of the first row comes back.
+Friend Module TestDb
+    Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
+            Dim cmd As New SqlCommand(text, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+End Module

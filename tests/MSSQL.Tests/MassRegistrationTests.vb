@@ -6,17 +6,6 @@ Imports Xunit
 ' school added to the register, and Insert, which numbers and saves the registrations asked for.
 Public Class MassRegistrationTests
 
-    Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' Sunrise School at PIN 730001; programme 7301 (class M7) at test centre 731 in 25 days, fee 500
     ' with a caution deposit of 100, whose last number is 10.
     Private Shared Function PutSchedule() As Date

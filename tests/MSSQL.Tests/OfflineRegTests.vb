@@ -6,17 +6,6 @@ Imports Xunit
 ' Form1's menu after the login.
 Public Class OfflineRegTests
 
-    Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' Picks the grid's row whose bound row holds the value in the column named, as the user clicks it.
     Private Shared Sub PickRow(ByVal grid As DataGridView, ByVal column As String, ByVal value As String)
         For Each r As DataGridViewRow In grid.Rows

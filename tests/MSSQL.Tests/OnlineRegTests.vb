@@ -6,14 +6,7 @@ Imports Xunit
 Public Class OnlineRegTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=sovereign;User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
+        Return TestDb.Sql("sovereign", text, values)
     End Function
 
     <Fact>

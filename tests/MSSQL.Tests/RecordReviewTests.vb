@@ -6,18 +6,7 @@ Imports Xunit
 Public Class RecordReviewTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Return SqlIn("sovereign", text, values)
-    End Function
-
-    Private Shared Function SqlIn(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
+        Return TestDb.Sql("sovereign", text, values)
     End Function
 
     <Fact>
@@ -26,8 +15,8 @@ Public Class RecordReviewTests
         Sql("insert into studentid (studid, candidatename, candidatemobile) values ('77301', 'Uma Das', '900')")
         Sql("delete from registration where regno='7701041103012677301'")
         Sql("insert into registration (regno, sid, live) values ('7701041103012677301', '77301', 1)")
-        SqlIn("coachingdb", "delete from fiitonlinetab where rno like '77%'")
-        SqlIn("coachingdb", "insert into fiitonlinetab (rno, candidatename, candidatemobile, mailingcity, rownum1, centrecode) values ('7701041103012677301', 'Uma Das', '9811100001', 'Pune', 1, '11')")
+        TestDb.Sql("coachingdb", "delete from fiitonlinetab where rno like '77%'")
+        TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, candidatemobile, mailingcity, rownum1, centrecode) values ('7701041103012677301', 'Uma Das', '9811100001', 'Pune', 1, '11')")
         LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequests.PerformClick()
@@ -153,15 +142,15 @@ Public Class RecordReviewTests
         Sql("insert into studentid (studid, candidatename, candidatemobile, mailingcity) values ('77341', 'Kiran Das', '900', 'Agra')")
         Sql("delete from registration where regno='7701041103012677341'")
         Sql("insert into registration (regno, sid, live) values ('7701041103012677341', '77341', 1)")
-        SqlIn("coachingdb", "delete from fiitonlinetab where rno like '77%'")
-        SqlIn("coachingdb", "insert into fiitonlinetab (rno, candidatename, candidatemobile, candidatemailid, mailingcity, rownum1, centrecode) values ('7701041103012677341', '', '9811177341', 'KIRAN@Example.com', 'Surat', 1, '11')")
+        TestDb.Sql("coachingdb", "delete from fiitonlinetab where rno like '77%'")
+        TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, candidatemobile, candidatemailid, mailingcity, rownum1, centrecode) values ('7701041103012677341', '', '9811177341', 'KIRAN@Example.com', 'Surat', 1, '11')")
         LoginTests.RunUi(Sub()
                              LoginTests.Login("reg010", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
                          End Sub)
         Assert.Equal("Kiran Das|9811177341|kiran@example.com|Surat", CStr(Sql("select concat(candidatename, '|', candidatemobile, '|', candidatemailid, '|', mailingcity) from studentid where studid='77341'")))
         Assert.Equal("900", CStr(Sql("select candidatemobile from studdetailchanged where studid='77341'")))
-        Assert.StartsWith("UPDATED ON", CStr(SqlIn("coachingdb", "select status from fiitonlinetab where rno='7701041103012677341'")))
+        Assert.StartsWith("UPDATED ON", CStr(TestDb.Sql("coachingdb", "select status from fiitonlinetab where rno='7701041103012677341'")))
     End Sub
 
     ' Batch Change Requests: Save writes the ticked batch and centre into 011's BatchAssociation,
@@ -170,11 +159,11 @@ Public Class RecordReviewTests
     Public Sub BatchChangeRequestSaveWritesTheNewBatch()
         Sql("delete from enrollments where enrollmentno='E773610000001'")
         Sql("insert into enrollments (enrollmentno, sid, cprogram, cstudycentre) values ('E773610000001', '77361', '7101', '11')")
-        SqlIn("TimeTable", "delete from newstuddata where status is null or eno='E773610000001'")
-        SqlIn("TimeTable", "delete from batchassociation where eno='E773610000001'")
-        SqlIn("TimeTable", "delete from batchassociationchanged where eno='E773610000001'")
-        SqlIn("TimeTable", "insert into newstuddata (eno, candidatename, batchcode, cstudy, programcode) values ('E773610000001', 'Lata Sen', 'B7', '11', '7101')")
-        SqlIn("TimeTable", "insert into batchassociation (eno, batchcode, cstudy) values ('E773610000001', 'B6', '12')")
+        TestDb.Sql("TimeTable", "delete from newstuddata where status is null or eno='E773610000001'")
+        TestDb.Sql("TimeTable", "delete from batchassociation where eno='E773610000001'")
+        TestDb.Sql("TimeTable", "delete from batchassociationchanged where eno='E773610000001'")
+        TestDb.Sql("TimeTable", "insert into newstuddata (eno, candidatename, batchcode, cstudy, programcode) values ('E773610000001', 'Lata Sen', 'B7', '11', '7101')")
+        TestDb.Sql("TimeTable", "insert into batchassociation (eno, batchcode, cstudy) values ('E773610000001', 'B6', '12')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("reg010", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBatchChangeRequests.PerformClick()
@@ -186,9 +175,9 @@ Public Class RecordReviewTests
                                          w.Button7.PerformClick()
                                      End Sub)
         Assert.Equal({"Updated Successfully."}, boxes.ToArray())
-        Assert.Equal("B7|11", CStr(SqlIn("TimeTable", "select concat(batchcode, '|', cstudy) from batchassociation where eno='E773610000001' and enddate is null")))
-        Assert.Equal("B6|12", CStr(SqlIn("TimeTable", "select concat(batchcode, '|', cstudy) from batchassociationchanged where eno='E773610000001' and changed is not null")))
-        Assert.StartsWith("UPDATED ON", CStr(SqlIn("TimeTable", "select status from newstuddata where eno='E773610000001'")))
+        Assert.Equal("B7|11", CStr(TestDb.Sql("TimeTable", "select concat(batchcode, '|', cstudy) from batchassociation where eno='E773610000001' and enddate is null")))
+        Assert.Equal("B6|12", CStr(TestDb.Sql("TimeTable", "select concat(batchcode, '|', cstudy) from batchassociationchanged where eno='E773610000001' and changed is not null")))
+        Assert.StartsWith("UPDATED ON", CStr(TestDb.Sql("TimeTable", "select status from newstuddata where eno='E773610000001'")))
     End Sub
 
 End Class

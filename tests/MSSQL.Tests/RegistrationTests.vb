@@ -5,17 +5,6 @@ Imports Xunit
 ' test puts in (the databases of services.sh through the SQL Server stand-in).
 Public Class RegistrationTests
 
-    Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     Private Shared Sub Digits(ByVal text As String, ByVal ParamArray boxes() As TextBox)
         For i = 0 To boxes.Length - 1
             boxes(i).Text = text.Substring(i, 1)

@@ -5,17 +5,6 @@ Imports Xunit
 ' its grid opens), from Form1's menu after the login, on schools and registrations the test puts in.
 Public Class SchoolTests
 
-    Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=" & db & ";User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand(text, cn)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' Two schools of one test date at centre T71: 7101 named by two registrations, 7102 by one.
     Private Shared Function PutSchools() As Date
         Dim td As Date = Today.AddDays(40)
