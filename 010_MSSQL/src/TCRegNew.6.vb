@@ -23,19 +23,9 @@ Partial Public Class TCRegNew
             ecode = False
             Exit Sub
         End If
-        QuickMod.dob = dob
-        Dim v = Vital.register(Me)
-        If v.ecode = True Or Trim(v.regno) = "" Then
-            v.Dispose()
-            Exit Sub
-        End If
-        regno = v.regno
-        v.Dispose()
+        regno = RegisterEntry(Me, dob)
+        If regno = "" Then Exit Sub
         SaveDetails(Me, regno)
-        Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
-        For i = 0 To Math.Min(r.Length, regno.Length) - 1
-            r(i).Text = regno.Substring(i, 1)
-        Next
         Button2.Enabled = True
     End Sub
 

@@ -137,17 +137,7 @@ Partial Public Class offreg
 
     ''' <summary>Numbers and saves through the offline entry (Vital.register) and shows the number in the r boxes.</summary>
     Private Sub check()
-        QuickMod.dob = dob
-        Dim v = Vital.register(Me)
-        If v.ecode = True Or Trim(v.regno) = "" Then
-            ecode = True
-        Else
-            regno = v.regno
-            Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
-            For i = 0 To Math.Min(r.Length, regno.Length) - 1
-                r(i).Text = regno.Substring(i, 1)
-            Next
-        End If
-        v.Dispose()
+        regno = RegisterEntry(Me, dob)
+        If regno = "" Then ecode = True
     End Sub
 End Class

@@ -52,6 +52,21 @@ Module regentry
         Return True
     End Function
 
+    ''' <summary>
+    ''' Numbers and saves an entry screen's registration through the offline entry's save
+    ''' (Vital.register: the schedule's sequence, programme+"04"+test centre+ddMMyy+4 digits, the
+    ''' insert, the SID), the entry's date of birth first put where that save reads it, and shows
+    ''' the number in the screen's r boxes. The number, or "" when the save is refused.
+    ''' </summary>
+    Function RegisterEntry(ByVal f As Form, ByVal dob As Date) As String
+        QuickMod.dob = dob
+        Dim v = Vital.register(f)
+        Dim regno As String = If(v.ecode = True, "", Trim(v.regno))
+        v.Dispose()
+        If regno <> "" Then Spread(f, "r", 19, regno)
+        Return regno
+    End Function
+
     ''' <summary>Puts a number into its digit boxes, one character a box.</summary>
     Sub Spread(ByVal f As Form, ByVal stem As String, ByVal count As Integer, ByVal value As String)
         For i = 1 To count

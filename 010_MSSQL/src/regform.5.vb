@@ -29,21 +29,14 @@ Partial Public Class regform
     ''' what the SMS of printview tells (regno1, type1, wc1). A refused save sets ecode.
     ''' </summary>
     Private Sub check()
-        QuickMod.dob = dob
-        Dim v = Vital.register(Me)
-        If v.ecode = True Or Trim(v.regno) = "" Then
+        regno = RegisterEntry(Me, dob)
+        If regno = "" Then
             ecode = True
         Else
-            regno = v.regno
-            Dim r() As Label = {r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, r12, r13, r14, r15, r16, r17, r18, r19}
-            For i = 0 To Math.Min(r.Length, regno.Length) - 1
-                r(i).Text = regno.Substring(i, 1)
-            Next
             regno1 = regno
             type1 = pc
             wc1 = webcode(regno)
         End If
-        v.Dispose()
     End Sub
 
     ''' <summary>PRINT, SMS &amp; EMail: saves as Print does, then shows the ticket in printview, whose
