@@ -68,6 +68,9 @@ INSERT INTO schoolregister.clean_schools (id, schoolname, schoolcity, schoolstat
 INSERT INTO sovereign.dobdates (dobdate) SELECT lpad(seq, 2, '0') FROM sovereign.seq_1_to_31;
 INSERT INTO sovereign.dobmonths (monthname) VALUES ('Jan'), ('Feb'), ('Mar'), ('Apr'), ('May'), ('Jun'), ('Jul'), ('Aug'), ('Sep'), ('Oct'), ('Nov'), ('Dec');
 INSERT INTO sovereign.dobyears (dobyear) SELECT seq FROM sovereign.seq_1990_to_2025;
+-- the fee heads Add Scholarship lists for help (those enrollment3 names); a schedule SMS Credit Mgmt.'s View ESchedule finds
+INSERT INTO sovereign.feeheads (feeheadcode, feeheadname) VALUES ('TF', 'Tuition Fee'), ('BS', 'Books and Study Materials');
+INSERT INTO sovereign.eschedule (centrecode, programcode, years, opentill) VALUES ('11', 'JE16', '2018', '2018-04-30');
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;

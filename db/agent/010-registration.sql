@@ -81,3 +81,33 @@ CREATE OR REPLACE PROCEDURE sp_getregname(IN regcode bigint)
 -- row back means no error.
 CREATE OR REPLACE PROCEDURE sp_hallticketmsg(IN regno varchar(20), IN stregno varchar(20), IN wac varchar(50), IN receivers varchar(500))
   INSERT INTO emailhalltickets (regno, strno, wac, sendto, type) VALUES (regno, stregno, wac, receivers, 'R');
+
+-- Edit Registration's Save (RegEditN's saver) writes its changes to the registration here as well
+-- as in sovereign: the registration's row by regno, with the columns the saver sets.
+CREATE TABLE IF NOT EXISTS registration (
+  regno varchar(20), studycentre varchar(10), candidatename varchar(100), fathername varchar(100),
+  dateofbirth datetime, sex varchar(10), candidatemobile varchar(20), candidatemailid varchar(100),
+  schoolphone varchar(20), schoolpin varchar(10), schoolname varchar(200), schooladdress varchar(200),
+  schoolcity varchar(50), schoolstate varchar(50), mailingaddress1 varchar(200),
+  mailingaddress2 varchar(200), mailingcity varchar(50), mailingstate varchar(50),
+  mailingcountry varchar(50), mailingpin varchar(10), permanentaddress1 varchar(200),
+  permanentaddress2 varchar(200), permanentcity varchar(50), permanentstate varchar(50),
+  permanentpin varchar(10), localaddress1 varchar(200), localaddress2 varchar(200), localcity varchar(50),
+  localstate varchar(50), localpin varchar(10), previous varchar(50), pregnos varchar(100),
+  enrolled varchar(10), enrollnos varchar(100), preference1 varchar(50), fahername varchar(100),
+  mothername varchar(100), fatheracademic varchar(100), fatheroccupation varchar(100),
+  fatherdesignation varchar(100), fatherorganization varchar(100), fatherofficeaddress1 varchar(200),
+  fatherofficeaddress2 varchar(200), fatherofficeaddress3 varchar(200), fatherphone varchar(20),
+  fatheroffphone varchar(20), fatheroffphoneextn varchar(20), fathermobile varchar(20),
+  fathermail varchar(100), motheracademic varchar(100), motheroccupation varchar(100),
+  motherdesignation varchar(100), motherorganization varchar(100), motherofficeaddress1 varchar(200),
+  motherofficeaddress2 varchar(200), motherofficeaddress3 varchar(200), motherphone varchar(20),
+  motheroffphone varchar(20), motheroffphoneextn varchar(20), mothermobile varchar(20),
+  mothermail varchar(100), schoolid int, class varchar(10), testfee decimal(12,2),
+  cautiondeposit decimal(12,2), amount decimal(12,2), mode varchar(20), instrumentnumber varchar(50),
+  instrumentdate datetime, billdate datetime, accountname varchar(100), drawnfrom varchar(100),
+  strate decimal(6,2), board varchar(100), applicationno varchar(50), remark varchar(500),
+  percentage varchar(10), field1 varchar(1000), field2 varchar(100), field5 varchar(20),
+  phyteacher varchar(100), chemteacher varchar(100), mathteacher varchar(100), bioteacher varchar(100),
+  principal varchar(100)
+);

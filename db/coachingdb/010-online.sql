@@ -6,7 +6,8 @@ CREATE TABLE IF NOT EXISTS regnoupdate (sid varchar(20), candidatename varchar(1
 -- (rownum1) of a registration or enrolment number (rno). webedit reads it by position: 1 name,
 -- 2 date of birth, 3 sex, 6 mobile, 7 mail, 8-13 mailing, 14-19 permanent, 20-25 local address,
 -- 26/27 father's/mother's name, then the parents' details in pairs (28/29 .. 50/51; 48/49 mobile,
--- 50/51 mail); status is null while the request waits.
+-- 50/51 mail); status is null while the request waits. webedit1 reads on: 53 the study centre,
+-- 57-61 the teachers and principal, 62 rownum1, 63 the batch and 64 the programme (55/56 unread).
 CREATE TABLE IF NOT EXISTS fiitonlinetab (
   rno varchar(20), candidatename varchar(100), dateofbirth varchar(20), sex varchar(1), nationality varchar(50),
   candidatephone varchar(20), candidatemobile varchar(20), candidatemailid varchar(100),
@@ -23,5 +24,7 @@ CREATE TABLE IF NOT EXISTS fiitonlinetab (
   fatheroffcity varchar(50), motheroffcity varchar(50), fatherphone varchar(20), motherphone varchar(20),
   fatheroffphone varchar(20), motheroffphone varchar(20), fatherfax varchar(20), motherfax varchar(20),
   fathermobile varchar(20), mothermobile varchar(20), fathermail varchar(100), mothermail varchar(100),
-  enrolno varchar(20), centrecode varchar(10), status varchar(200), rownum1 int
+  enrolno varchar(20), centrecode varchar(10), status varchar(200), col55 varchar(100), col56 varchar(100),
+  phyteacher varchar(100), chemteacher varchar(100), mathteacher varchar(100), bioteacher varchar(100),
+  principal varchar(100), rownum1 int, batchcode varchar(20), programcode varchar(10)
 );

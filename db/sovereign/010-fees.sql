@@ -127,7 +127,7 @@ CREATE TABLE IF NOT EXISTS feeduesn (eno varchar(25), scholtype varchar(500), fe
 CREATE TABLE IF NOT EXISTS feeduesm (eno varchar(25), feecategory varchar(100), favour varchar(200), duedate varchar(20),
   mode varchar(15), amt decimal(12,2), st decimal(6,2), refundable varchar(15), clubid int, splitid varchar(20),
   rstatus int DEFAULT 1);
-CREATE TABLE IF NOT EXISTS insidschedule (centrecode varchar(10), accategory varchar(100), insdate varchar(20), insidseq int);
+CREATE TABLE IF NOT EXISTS insidschedule (centrecode varchar(10), accategory varchar(100), insdate date, insidseq int);
 CREATE TABLE IF NOT EXISTS receiptschedule (centrecode varchar(10), accategory varchar(100), fyend varchar(10), receiptseq int);
 CREATE TABLE IF NOT EXISTS backdates (enrollmentno varchar(25), enrollmentdate datetime, remark varchar(200), finalised datetime);
 CREATE TABLE IF NOT EXISTS pending_enrs (regno varchar(25), enrolmentno varchar(25), status1 int, resolvedon varchar(20));
