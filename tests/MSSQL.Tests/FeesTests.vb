@@ -103,7 +103,7 @@ Public Class FeesTests
     ' lays the dues out as instruments, Button7 collects: the payment row lands with its tax split
     ' and receipt number.
     ' One due of 1000 at 18% tax, payable today, for an enrollment of registration 16R<eno's end>.
-    Private Shared Sub DueOf(ByVal eno As String)
+    Friend Shared Sub DueOf(ByVal eno As String)
         For Each t In {"feedues", "feeduesn", "feeduesm"}
             Sql("delete from " & t & " where eno=@p0", eno)
         Next
@@ -118,7 +118,7 @@ Public Class FeesTests
     End Sub
 
     ' Fee Dues and Collection opens from SMS Credit Mgmt.'s Button7 (sms.vb) on the enrollment number it asks for.
-    Private Shared Function FeeDues(ByVal eno As String) As MSSQL.enrollment3
+    Friend Shared Function FeeDues(ByVal eno As String) As MSSQL.enrollment3
         Dim answer As New Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
                                     For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Enter ENO").ToList()

@@ -11,8 +11,9 @@ Imports Xunit
 Public Class LoginTests
 
     ' Runs body on an STA thread as the user would: closes message boxes (recording their
-    ' texts) and answers the one-time-code dialog. The installation's centre is set first.
-    Friend Shared Function RunUi(ByVal body As Action) As List(Of String)
+    ' texts) and answers the one-time-code dialog, and with answerYes a Yes/No box Yes. The
+    ' installation's centre is set first.
+    Friend Shared Function RunUi(ByVal body As Action, Optional ByVal answerYes As Boolean = False) As List(Of String)
         Registry.LocalMachine.CreateSubKey("Software\Sovereign").SetValue("Centre", "11")
         ' The screens leave the SMS gateway's responses open (a program's session sends a few); this
         ' one test process runs every job, so it is not held to two connections a host.
@@ -26,7 +27,12 @@ Public Class LoginTests
                                                                If f.GetType().Name = "MessageBoxForm" Then
                                                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    boxes.Add(CStr(fi.GetValue(f)))
-                                                                   f.Close()
+                                                                   Dim kind = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                                   If answerYes AndAlso kind.GetValue(f).ToString().StartsWith("YesNo") Then
+                                                                       f.DialogResult = DialogResult.Yes
+                                                                   Else
+                                                                       f.Close()
+                                                                   End If
                                                                ElseIf TypeOf f Is MSSQL.otpscreen AndAlso f.Visible Then
                                                                    AnswerOtp(CType(f, MSSQL.otpscreen))
                                                                End If
