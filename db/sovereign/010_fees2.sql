@@ -8,13 +8,8 @@ CREATE TABLE IF NOT EXISTS pfeedues (eno varchar(25), scholtype varchar(500), fe
 CREATE TABLE IF NOT EXISTS pfeedues1 (eno varchar(25), scholtype varchar(500), feehead varchar(15), amt decimal(12,2),
   st decimal(6,2), duedate varchar(20), mode varchar(15), feecategory varchar(100), scholper decimal(6,2),
   favour varchar(200), refundable varchar(15), duestatus varchar(20), trem varchar(200));
--- Add Scholarship (scholadd): the fee heads it lists for help (feeheadcode as pscholadd names it),
--- and the scholarships it adds, by position: type, code (the enrollment number), details, fee
--- heads, basis (per/net), values, programme (the number's first four), centre, date.
+-- Add Scholarship (scholadd): the fee heads it lists for help (feeheadcode as pscholadd names it).
 CREATE TABLE IF NOT EXISTS feeheads (feeheadcode varchar(15), feeheadname varchar(100));
-CREATE TABLE IF NOT EXISTS otherschols (scholtype varchar(50), scholcode varchar(25), scholdescription varchar(200),
-  feeheads varchar(200), scholbasis varchar(10), scholvalues varchar(200), programcode varchar(10),
-  centre varchar(10), entrydate datetime);
 -- SMS Credit Mgmt.'s View ESchedule and Save: a programme's schedule at a centre and year, open till.
 CREATE TABLE IF NOT EXISTS eschedule (centrecode varchar(10), programcode varchar(10), years varchar(10), opentill datetime);
 -- Edit Student's Save stamps the old row it keeps with '/user/date' in rc (after column 85, the

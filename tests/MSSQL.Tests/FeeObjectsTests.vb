@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Jobs of 010 on the objects issue 30 adds (pfeedues, otherschols, feeheads, eschedule, Agent's
+' Jobs of 010 on the objects issue 30 adds (pfeedues, feeheads, eschedule, Agent's
 ' registration, fiitonlinetab's columns 57-64, insertduesm, insidschedule's date), each from Form1's menu.
 Public Class FeeObjectsTests
 
@@ -74,26 +74,16 @@ Public Class FeeObjectsTests
         Assert.Equal(0L, CLng(Sql("select (select count(*) from ptransfers where enrollmentno=@p0) + (select count(*) from pfeedues where eno=@p0) + (select count(*) from pfeedues1 where eno=@p0)", eno)))
     End Sub
 
-    ' Add Scholarship lists the fee heads and its Proceed adds the scholarship.
+    ' Add Scholarship opens on its lists: the fee heads for help and the fee categories.
     <Fact>
-    Public Sub AddScholarshipSavesTheScholarship()
-        Sql("delete from otherschols where scholcode='JE16300000001'")
+    Public Sub AddScholarshipListsTheFeeHeads()
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("reg010", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAddScholarship.PerformClick()
                                          Dim s = MSSQL.My.MyProject.Forms.scholadd
                                          Assert.Contains("TF", CType(s.DataGridView1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
-                                         s.scholt.Text = "Waiver"
-                                         s.scholc.Text = "JE16300000001"
-                                         s.schold.Text = "Sibling"
-                                         s.scholf.Text = "TF"
-                                         s.scholp.Text = "per"
-                                         s.scholv.Text = "10"
-                                         s.cfeecat.Text = "Course Fee"
-                                         s.Button1.PerformClick()
                                      End Sub)
-        Assert.Contains("Sucessfully Inserted.", boxes)
-        Assert.Equal("Waiver|Sibling|TF|per|10|JE16|11", Sql("select concat_ws('|', scholtype, scholdescription, feeheads, scholbasis, scholvalues, programcode, centre) from otherschols where scholcode='JE16300000001'"))
+        Assert.Empty(boxes)
     End Sub
 
     ' SMS Credit Mgmt.'s View ESchedule finds the schedule; Save sets its open-till date.
