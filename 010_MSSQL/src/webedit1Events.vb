@@ -1,0 +1,10 @@
+''' <summary>
+''' The handler webedit1's designer names and no file of the first commit holds: the click of the
+''' matches label (webedit's lsuggest_Click is empty).
+''' </summary>
+Partial Class webedit1
+
+    Private Sub lsuggest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lsuggest.Click
+
+    End Sub
+End Class
