@@ -49,23 +49,13 @@ Public Class CalendarOfActivityInsert
 
     Private Sub DataGrid1_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellEnter
         ' Column 4 is read-only, so this stamps the selected centre code onto every row entered,
-        ' including new rows. Mono enters the grid's new row before adding it to the data; the row is
-        ' put into the table here instead, as in PhaseEntryForm.
-        If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then
-            If Not DataGrid1.ContainsFocus Then Exit Sub
-            DataGrid1.AllowUserToAddRows = False
-            dsMaster.Tables(0).Rows.Add()
-            DataGrid1.AllowUserToAddRows = True
-            DataGrid1.CurrentCell = DataGrid1.Rows(e.RowIndex).Cells(e.ColumnIndex)
-            Exit Sub
-        End If
+        ' including new rows (put into the table by NewRowEntered, for Mono).
+        If NewRowEntered(DataGrid1, dsMaster.Tables(0), e) Then Exit Sub
         DataGrid1.CurrentRow.Cells(4).Value = cmbCC.Text
     End Sub
 
     Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click
-        ' A new row the user typed nothing into is not saved, as on .NET.
-        DataGrid1.CurrentCell = Nothing
-        For Each r As DataRow In dsMaster.Tables(0).Select("IsNull(BatchCode, '') = '' And IsNull(Activity, '') = '' And StartDate Is Null And EndDate Is Null And IsNull(remarks, '') = ''", "", DataViewRowState.Added) : r.Delete() : Next
+        DropUntouchedNewRows(DataGrid1, dsMaster.Tables(0), "BatchCode", "Activity", "StartDate", "EndDate", "remarks")
         If dsMaster.HasChanges Then
             Dim mydataconnection As New SqlConnection
             Dim mySqlDataAdapter As SqlDataAdapter

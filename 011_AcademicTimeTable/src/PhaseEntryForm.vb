@@ -137,18 +137,8 @@ Public Class PhaseEntryForm
     Private Sub DataGrid1_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellEnter
 
         ' Batch and centre columns are read-only in the grid, so this is the only place that fills
-        ' them, including on newly added rows. Mono enters the new row before it adds the row to the
-        ' data (.NET adds it first), and left to itself adds it twice and then shows a committed new
-        ' row twice. So on Mono the row is put into the table here when the user enters the new row
-        ' (the grid has the focus), the grid's new row after it.
-        If DataGrid1.CurrentRow.DataBoundItem Is Nothing Then
-            If Not DataGrid1.ContainsFocus Then Exit Sub
-            DataGrid1.AllowUserToAddRows = False
-            ds.Tables(0).Rows.Add()
-            DataGrid1.AllowUserToAddRows = True
-            DataGrid1.CurrentCell = DataGrid1.Rows(e.RowIndex).Cells(e.ColumnIndex)
-            Exit Sub
-        End If
+        ' them, including on newly added rows (put into the table by NewRowEntered, for Mono).
+        If NewRowEntered(DataGrid1, ds.Tables(0), e) Then Exit Sub
         DataGrid1.CurrentRow.Cells(1).Value = cmbBC.Text
         DataGrid1.CurrentRow.Cells(2).Value = cmbCC.Text
 
@@ -163,10 +153,7 @@ Public Class PhaseEntryForm
 
         If cen_int = 1 Then
 
-            ' A new row the user typed nothing into is not saved, as on .NET. With no current cell the
-            ' grid does not move onto the rows taken out.
-            DataGrid1.CurrentCell = Nothing
-            For Each r As DataRow In ds.Tables(0).Select("IsNull(Phase, '') = ''", "", DataViewRowState.Added) : r.Delete() : Next
+            DropUntouchedNewRows(DataGrid1, ds.Tables(0), "Phase")
             If ds.HasChanges Then
 
                 ' Str1 holds the select from whichever batch handler ran last, and the command

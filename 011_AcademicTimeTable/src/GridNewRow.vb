@@ -1,0 +1,35 @@
+''' <summary>
+''' The grid's new row under Mono, for the editable grids bound to a DataTable (Phase Entry, Calendar
+''' of Activities, Control Tables' Edit). Mono enters the new row before it adds the row to the data
+''' (.NET adds it first), and left to itself adds it twice and then shows a committed new row twice.
+''' </summary>
+Module GridNewRow
+
+    ''' <summary>
+    ''' Called from CellEnter: True when the grid's new row is entered. When the user enters it (the
+    ''' grid has the focus) the row is put into t here, the grid's new row after it.
+    ''' </summary>
+    Public Function NewRowEntered(ByVal dg As DataGridView, ByVal t As DataTable, ByVal e As DataGridViewCellEventArgs) As Boolean
+        If dg.CurrentRow.DataBoundItem IsNot Nothing Then Return False
+        If dg.ContainsFocus Then
+            dg.AllowUserToAddRows = False
+            t.Rows.Add()
+            dg.AllowUserToAddRows = True
+            dg.CurrentCell = dg.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Before the save: a new row the user typed nothing into (in the columns named, or in any column
+    ''' when none is named) is not saved, as on .NET. With no current cell the grid does not move onto
+    ''' the rows taken out.
+    ''' </summary>
+    Public Sub DropUntouchedNewRows(ByVal dg As DataGridView, ByVal t As DataTable, ByVal ParamArray cols() As String)
+        dg.CurrentCell = Nothing
+        If cols.Length = 0 Then cols = (From c As DataColumn In t.Columns Select c.ColumnName).ToArray()
+        For Each r As DataRow In t.Select("", "", DataViewRowState.Added)
+            If cols.All(Function(c) r(c).ToString() = "") Then r.Delete()
+        Next
+    End Sub
+End Module
