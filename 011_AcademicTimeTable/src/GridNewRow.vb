@@ -6,12 +6,13 @@
 Module GridNewRow
 
     ''' <summary>
-    ''' Called from CellEnter: True when the grid's new row is entered. When the user enters it (the
-    ''' grid has the focus) the row is put into t here, the grid's new row after it.
+    ''' Called from CellEnter: True when the row entered has no data (the grid's new row, or a row being
+    ''' taken out). When the user enters the new row (the grid has the focus) the row is put into t
+    ''' here, the grid's new row after it.
     ''' </summary>
     Public Function NewRowEntered(ByVal dg As DataGridView, ByVal t As DataTable, ByVal e As DataGridViewCellEventArgs) As Boolean
-        If dg.CurrentRow.DataBoundItem IsNot Nothing Then Return False
-        If dg.ContainsFocus Then
+        If dg.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Return False
+        If dg.ContainsFocus AndAlso dg.Rows(e.RowIndex).IsNewRow Then
             dg.AllowUserToAddRows = False
             t.Rows.Add()
             dg.AllowUserToAddRows = True
@@ -22,14 +23,16 @@ Module GridNewRow
 
     ''' <summary>
     ''' Before the save: a new row the user typed nothing into (in the columns named, or in any column
-    ''' when none is named) is not saved, as on .NET. With no current cell the grid does not move onto
-    ''' the rows taken out.
+    ''' when none is named) is not saved, as on .NET. The grid's new row is off meanwhile, so that the
+    ''' grid, moving off the rows taken out, does not enter it.
     ''' </summary>
     Public Sub DropUntouchedNewRows(ByVal dg As DataGridView, ByVal t As DataTable, ByVal ParamArray cols() As String)
         dg.CurrentCell = Nothing
+        dg.AllowUserToAddRows = False
         If cols.Length = 0 Then cols = (From c As DataColumn In t.Columns Select c.ColumnName).ToArray()
         For Each r As DataRow In t.Select("", "", DataViewRowState.Added)
             If cols.All(Function(c) r(c).ToString() = "") Then r.Delete()
         Next
+        dg.AllowUserToAddRows = True
     End Sub
 End Module

@@ -73,4 +73,28 @@ Public Class ControlTableTests
         Assert.Equal("T0905", Run(Mod1.CN1, "Select EmpID from StaffDetailsView where ECode='EC0905'"))
         Assert.Equal(1L, CLng(Run(Mod1.CN1, "Select count(*) from StaffDetailsView where ECode='EC0905'")))
     End Sub
+
+    ' Two venues typed into Edit's new row, then the new row entered twice and left empty, as a user
+    ' goes on with Enter or Tab: exactly the two venues are saved (Mono once saved blank rows too).
+    <Fact>
+    Public Sub EditSavesTheRowsTypedIntoTheNewRow()
+        Run(MainModule.CON1, "Delete from venuesv where venue in ('TTV1','TTV2') or venue is null or venue=''")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.OpenMainfrm().VenuesToolStripMenuItem.PerformClick()
+                                         Dim f = Academic_TimeTable.My.MyProject.Forms.controltable1
+                                         Dim g = f.DataGridView1
+                                         f.Button1.PerformClick()
+                                         g.Focus()
+                                         For Each v In {"TTV1", "TTV2", Nothing, Nothing}
+                                             g.CurrentCell = g.Rows(g.NewRowIndex).Cells(0)
+                                             If v Is Nothing Then Continue For
+                                             g.BeginEdit(True) : g.EditingControl.Text = "SC01" : g.EndEdit()
+                                             g.CurrentCell = g.CurrentRow.Cells(1)
+                                             g.BeginEdit(True) : g.EditingControl.Text = v : g.EndEdit()
+                                         Next
+                                         f.Button3.PerformClick()
+                                     End Sub)
+        Assert.Equal({"Successfully saved"}, boxes.ToArray())
+        Assert.Equal(2L, CLng(Run(MainModule.CON1, "Select count(*) from venuesv where [study centre code]='SC01' and venue in ('TTV1','TTV2') or venue is null or venue=''")))
+    End Sub
 End Class
