@@ -96,5 +96,6 @@ Public Class ControlTableTests
                                      End Sub)
         Assert.Equal({"Successfully saved"}, boxes.ToArray())
         Assert.Equal(2L, CLng(Run(MainModule.CON1, "Select count(*) from venuesv where [study centre code]='SC01' and venue in ('TTV1','TTV2') or venue is null or venue=''")))
+        Run(MainModule.CON1, "Delete from venuesv where venue in ('TTV1','TTV2')")
     End Sub
 End Class
