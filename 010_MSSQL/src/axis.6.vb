@@ -143,6 +143,9 @@ Partial Public Class axis
             MsgBox("Please press CE button")
             Exit Sub
         End If
+        ' The workbook goes where the user saves it, as the other exports ask (nothing set strFileName2).
+        If exportmailid.SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        strFileName2 = exportmailid.SaveFileDialog1.FileName
         exportexcel1(SQL)
         Exit Sub
 

@@ -1,3 +1,5 @@
+Imports System.IO
+Imports System.Reflection
 Imports Xunit
 
 ' The report views of issue 30 (db/sovereign/010-reports.sql) as their screens show them, each
@@ -151,5 +153,45 @@ Public Class ReportObjectsTests
                              Assert.Equal("7030" & "04" & "101" & td.ToString("ddMMyy") & "0001", rows.Rows(0)("regno"))
                              Assert.Equal("New Delhi Test Centre", rows.Rows(0)("testcentrename"))
                          End Sub)
+    End Sub
+
+    ' The date search lists the bank's rows with their applications (axisboth); the export writes
+    ' them to the workbook saved through the save dialog.
+    <Fact>
+    Public Sub AxisDateSearchListsAndExportsTheBankRowsWithTheirApplications()
+        Sql("delete from axisbank where formnumber='F30'")
+        Sql("delete from aapps where tregno='F30'")
+        Sql("insert into axisbank (brid, tranid, trandate, amount, formnumber, formname) values ('B30', 'T30', '2030-03-04', 500, 'F30', 'NEHA JAIN')")
+        Sql("insert into aapps (tregno, candidatename, dateregd, pregnos) values ('F30', 'NEHA JAIN', '2030-03-05', '1001')")
+        Dim xls = Path.Combine(Path.GetTempPath(), "axisboth30.xls")
+        File.Delete(xls)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("reg010", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankApplications.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.axis
+                             s.RadioButton1.Checked = True
+                             s.DateTimePicker1.Value = #3/4/2030#
+                             s.DateTimePicker2.Value = #3/5/2030#
+                             s.Button4.PerformClick()
+                             Dim rows = CType(s.dgboth.DataSource, DataTable)
+                             Assert.Equal(1, rows.Rows.Count)
+                             Assert.Equal("B30", rows.Rows(0)("brid"))
+                             ' The save dialog (Mono's) is answered with the file name.
+                             Dim dialog = MSSQL.My.MyProject.Forms.exportmailid.SaveFileDialog1
+                             Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+                             Dim answer As New Timer With {.Interval = 200}
+                             AddHandler answer.Tick, Sub()
+                                                         Dim f = CType(field("form"), Form)
+                                                         If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                                         answer.Stop()
+                                                         CType(field("fileNameComboBox"), ComboBox).Text = xls
+                                                         CType(field("openSaveButton"), Button).PerformClick()
+                                                     End Sub
+                             answer.Start()
+                             s.RadioButton2.Checked = True
+                             s.Button18.PerformClick()
+                         End Sub)
+        Dim sheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(xls).Worksheets(1)
+        Assert.Equal({"brid", "B30"}, {CStr(sheet.Cells(1, 1).Value), CStr(sheet.Cells(2, 1).Value)})
     End Sub
 End Class
