@@ -1,8 +1,9 @@
 // Stand-in part of the Crystal Reports stand-in: what a report shows in place of its (absent)
 // layout. The record selection formula is turned into a T-SQL WHERE clause with parameters; the
-// tables it names are read through SqlClient with the connection the code set (tables joined on
-// the columns they share); the rows, the formula field texts and the parameter values are the
-// report's content, which the viewer shows, Export writes and PrintToPrinter prints.
+// tables it names are read through SqlClient with the connection the code set (each table joined to
+// the first one before it that shares columns, on those columns); the rows, the formula field texts
+// and the parameter values are the report's content, which the viewer shows, Export writes and
+// PrintToPrinter prints.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -74,12 +75,15 @@ namespace CrystalDecisions.CrystalReports.Engine
                 var seen = new List<KeyValuePair<string, string>>();
                 foreach (var t in q.Tables)
                 {
-                    foreach (var col in Columns(con, t))
+                    // A table is linked to the first table before it that shares a column with it (a
+                    // report's lookup tables each link to its main table, not to one another).
+                    var cols = Columns(con, t);
+                    var link = seen.FirstOrDefault(s => cols.Contains(s.Value, StringComparer.OrdinalIgnoreCase)).Key;
+                    foreach (var col in cols)
                     {
-                        var before = seen.FirstOrDefault(s => string.Equals(s.Value, col, StringComparison.OrdinalIgnoreCase));
-                        if (before.Key != null && !string.Equals(before.Key, t, StringComparison.OrdinalIgnoreCase))
-                            where.Add(SelectionFormula.Name(before.Key) + "." + SelectionFormula.Name(col) + " = " + SelectionFormula.Name(t) + "." + SelectionFormula.Name(col));
-                        else if (before.Key == null) seen.Add(new KeyValuePair<string, string>(t, col));
+                        if (link != null && seen.Any(s => s.Key == link && string.Equals(s.Value, col, StringComparison.OrdinalIgnoreCase)))
+                            where.Add(SelectionFormula.Name(link) + "." + SelectionFormula.Name(col) + " = " + SelectionFormula.Name(t) + "." + SelectionFormula.Name(col));
+                        seen.Add(new KeyValuePair<string, string>(t, col));
                     }
                 }
                 if (q.Where != null) where.Add("(" + q.Where + ")");

@@ -30,12 +30,16 @@ Public Class ReportObjectsTests
         Sql("insert into enrollments (enrollmentno, cprogram, cstudycentre, candidatename, enrollmentdate) values ('P30C303000001', 'P30', 'C30', 'RIYA SEN', '2030-05-06')")
     End Sub
 
+    ' The year and the programme picked (its short name found as the list is left).
     <Fact>
-    Public Sub EnrollmentCountShowsTheEnrollmentsOfTheYearPicked()
+    Public Sub EnrollmentCountShowsTheEnrollmentsOfTheYearAndProgrammePicked()
         Centre()
         LoginTests.RunUi(Sub()
                              Dim s = Report(MSSQL.My.MyProject.Forms.Form1.mnuReportsEnrollmentCount)
                              s.cmbtdate.SelectedItem = "2030"
+                             s.cmbprog.Focus()
+                             s.cmbprog.SelectedItem = "P30 PG30"
+                             s.brefresh.Focus()
                              s.brefresh.PerformClick()
                              Dim rows = ViewerRows(s.CrystalReportViewer1)
                              Assert.Equal(1, rows.Rows.Count)
