@@ -82,3 +82,6 @@ INSERT INTO exam15.examusers (userid, password, uname, centres) VALUES ('14031',
 INSERT INTO exam15.centres (centrecode, centrename) VALUES ('08', 'Corporate'), ('11', 'Centre 11');
 INSERT INTO exam15.examrelease (releasecode) VALUES ('290717');
 -- end 005_Examinations
+-- 010 reports (db/sovereign/010-reports.sql): the study centre and programme of the enrollment above
+INSERT INTO sovereign.studycentres (studycentrecode, shortname, studycentrename) VALUES ('11', 'DEL', 'New Delhi Study Centre');
+INSERT INTO sovereign.programs (programcode, programname, shortname) VALUES ('JE16', 'JE16', 'JE16');
