@@ -119,6 +119,9 @@ Partial Public Class axis
             MsgBox("Please press AE button")
             Exit Sub
         End If
+        ' The workbook goes where the user saves it, as the other exports ask (nothing set strFileName1).
+        If exportmailid.SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        strFileName1 = exportmailid.SaveFileDialog1.FileName
         exportexcel(SQL)
         Exit Sub
     End Sub
