@@ -108,7 +108,7 @@ ALTER TABLE adminbatches
 CREATE TABLE IF NOT EXISTS axisbank (
   brid varchar(20), trantype varchar(20), tranid varchar(30), trandate datetime,
   amount decimal(12,2), formnumber varchar(30), formname varchar(100), payinslipnumber varchar(30),
-  scstflag varchar(5), enteredby varchar(60), enteredon datetime, registeredon datetime,
+  scstflag varchar(5), enteredby varchar(60), inserton datetime, registeredon datetime,
   courier varchar(60)
 );
 

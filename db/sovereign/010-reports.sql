@@ -51,6 +51,6 @@ CREATE OR REPLACE VIEW offlinehallview AS
 -- number (aapps.tregno), searched by date and exported.
 CREATE OR REPLACE VIEW axisboth AS
   SELECT b.brid, b.trantype, b.tranid, b.trandate AS transdate, b.amount, b.formnumber, b.formname, b.payinslipnumber,
-         b.scstflag, b.enteredby, b.enteredon AS inserton, b.registeredon, b.courier, a.tregno, a.regno, a.candidatename,
+         b.scstflag, b.enteredby, b.inserton, b.registeredon, b.courier, a.tregno, a.regno, a.candidatename,
          a.fathername, a.candidatemobile, a.dateregd, a.centdown, a.pregnos, a.enrollnos
   FROM axisbank b JOIN aapps a ON a.tregno = b.formnumber;

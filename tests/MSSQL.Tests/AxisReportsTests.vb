@@ -50,6 +50,20 @@ Public Class AxisReportsTests
                          End Sub)
     End Sub
 
+    ' The bank rows of an import day: INSERTON is listed as a date and picks that day's rows.
+    <Fact>
+    Public Sub AxisSearchByImportDayShowsThatDaysBankRow()
+        Sql("delete from axisbank where brid='B24'")
+        Sql("insert into axisbank (brid, tranid, formnumber, formname, inserton) values ('B24', 'T24', 'F24', 'AXIS TEST 24', '2031-02-03 10:00:00')")
+        LoginTests.RunUi(Sub()
+                             Dim s = OpenAxis()
+                             s.ListBox2.SelectedItem = "INSERTON"
+                             s.TextBox1.Text = "20310203"
+                             s.ListBox1.SelectedIndex = 0
+                             Assert.Equal("B24", s.tbid.Text)
+                         End Sub)
+    End Sub
+
     ' Three applications of one name: Button2 first, Button11 next, Button12 last, Button3 previous,
     ' each showing the application's name, mobile and temporary registration number.
     <Fact>
