@@ -57,8 +57,15 @@ Public Class LoginForm1
         newuser = UsernameTextBox.Text
         LOGGEDIN = user("username").ToString
         lev = user("actype").ToString
-        PASSCENTRES = user("centres").ToString
-        controlcentres = CentreFragment(PASSCENTRES)
+        controlcentres = CentreFragment(user("centres").ToString)
+        ' The staff lists' filter on passpass (reports, sendsched), as webedit's centre routines set
+        ' it: "centres like '%11%' or centres like '%12%'"; every centre leaves it empty.
+        PASSCENTRES = ""
+        If controlcentres <> "rc like '%'" Then
+            For Each c As String In user("centres").ToString.Split(New Char() {","c, ";"c, " "c}, StringSplitOptions.RemoveEmptyEntries)
+                PASSCENTRES = PASSCENTRES & If(PASSCENTRES = "", "", " or ") & "centres like '%" & c.Replace("'", "''") & "%'"
+            Next
+        End If
         Form1.regby.Text = user("empcode").ToString & "-" & user("sname").ToString
         Form1.RegCentreCode.Text = DEFAULTRCCODE
         Using cn As New SqlConnection(SqlConnectionString("sovereign"))

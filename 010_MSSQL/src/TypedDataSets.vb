@@ -204,6 +204,7 @@ Partial Public Class sovereignDataSet9
         MyBase.New()
         Me.DataSetName = "sovereignDataSet9"
         Me.Tables.Add(New DataTable("studycentresQ"))
+        studycentresQ.Columns.AddRange({New DataColumn("StudyCentreName"), New DataColumn("StudyCentreCode")})
     End Sub
 
     Public ReadOnly Property studycentresQ() As DataTable

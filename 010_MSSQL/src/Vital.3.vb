@@ -34,15 +34,25 @@ Partial Public Class Vital
 
     ''' <summary>Locks the entry while a registration is saved.</summary>
     Private Sub disable()
-        For Each c As Control In Controls
-            c.Enabled = False
-        Next
+        lockentry(Me, False)
     End Sub
 
     ''' <summary>Unlocks the entry again after a refused or failed save.</summary>
     Private Sub enable()
-        For Each c As Control In Controls
-            c.Enabled = True
+        lockentry(Me, True)
+    End Sub
+
+    ''' <summary>
+    ''' The entry's boxes, inside whatever panel holds them; the buttons that follow a save (PRINT
+    ''' again, SHOW, REFRESH, Close) stay usable.
+    ''' </summary>
+    Private Sub lockentry(ByVal within As Control, ByVal state As Boolean)
+        For Each c As Control In within.Controls
+            If c.HasChildren Then
+                lockentry(c, state)
+            ElseIf c IsNot Button1 AndAlso c IsNot Button2 AndAlso c IsNot Button3 AndAlso c IsNot Button21 Then
+                c.Enabled = state
+            End If
         Next
     End Sub
 

@@ -9,6 +9,7 @@ Partial Public Class editregnew
     ''' </summary>
     Private Sub editregnew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ein = ""
+        RegCentre.Text = Form1.RegCentre.Text
         Dim app As DataRow = NextApplication()
         If app Is Nothing Then Exit Sub
         ein = AppField(app, "regno")

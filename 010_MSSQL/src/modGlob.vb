@@ -314,7 +314,7 @@ Module modGlob
         y += 40
         If t.Rows.Count > 0 Then
             For Each c As DataColumn In t.Columns
-                ev.Graphics.DrawString(c.ColumnName & " : " & t.Rows(0)(c).ToString, f, Brushes.Black, x, y)
+                ev.Graphics.DrawString(c.ColumnName & " : " & If(TypeOf t.Rows(0)(c) Is Date, Format(t.Rows(0)(c), "dd/MM/yyyy"), t.Rows(0)(c).ToString), f, Brushes.Black, x, y)
                 y += 22
             Next
             ev.Graphics.DrawString("Web Access Code : " & webcode(regno), f, Brushes.Black, x, y)

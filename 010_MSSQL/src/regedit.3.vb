@@ -16,6 +16,10 @@ Partial Public Class regedit
             ' Dashes become slashes so the text matches style 103 (dd/mm/yyyy) in the convert used
             ' by every schedule query.
             td1 = Replace(TextBox1.Text, "-", "/")
+            ' The test date and the birth date (its three lists) that the save (saveeapps) writes.
+            Date.TryParseExact(td1, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, mydate)
+            td = mydate
+            Date.TryParse(cmbDt.Text & " " & CmbMnth.Text & " " & CmbYr.Text, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dob9)
             rc = DEFAULTRCCODE
             ' Quotes are doubled because these values are placed inside SQL string literals.
             qpc = Replace(pc, "'", "''")

@@ -17,6 +17,11 @@ Partial Public Class regedit
         If TabControl1.SelectedIndex > 0 Then TabControl1.SelectedIndex -= 1
     End Sub
 
+    ''' <summary>The hall ticket of the registration saved (txtRENO), as editregnew prints it.</summary>
+    Private Sub PrintHallticket1_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintHallticket1.PrintPage
+        modGlob.printhallticket1("Normal", Trim(txtRENO.Text), sender, ev)
+    End Sub
+
     ''' <summary>Reset All: clears every entry and starts again at the first tab.</summary>
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         ClearAll(Me)

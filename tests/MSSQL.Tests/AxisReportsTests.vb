@@ -10,7 +10,7 @@ Public Class AxisReportsTests
     End Sub
 
     Private Shared Function OpenAxis() As MSSQL.axis
-        LoginTests.Login("reg010", "reg2010")
+        LoginTests.Login("13983", "reg2010")
         MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankApplications.PerformClick()
         Return MSSQL.My.MyProject.Forms.axis
     End Function
@@ -94,9 +94,9 @@ Public Class AxisReportsTests
         Sql("insert into regaddresses (regcentrename, regcentrecode, shortname) values ('REG CENTRE 23', 'R23', 'RC23')")
         Sql("insert into testcentres (testcentrecode, testcentrename, controlcentre) values ('T23', 'TEST CENTRE 23', 'R23')")
         Sql("insert into programs (programcode, programname) values ('P23', 'PROGRAMME 23')")
-        Sql("insert into registration (regno, candidatename, regcentre, testcentre, preference1, regby) values ('23RR1', 'CANDIDATE ONE', 'R23', 'T23', 'P23', 'reg010-ADMIN'), ('23RR2', 'CANDIDATE TWO', 'R23', 'T23', 'X23', 'reg010-ADMIN'), ('23RR3', 'CANDIDATE THREE', 'Q23', 'T23', 'P23', 'reg010-ADMIN')")
+        Sql("insert into registration (regno, candidatename, regcentre, testcentre, preference1, regby) values ('23RR1', 'CANDIDATE ONE', 'R23', 'T23', 'P23', '13983-ADMIN'), ('23RR2', 'CANDIDATE TWO', 'R23', 'T23', 'X23', '13983-ADMIN'), ('23RR3', 'CANDIDATE THREE', 'Q23', 'T23', 'P23', '13983-ADMIN')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsEnrollmentReports.PerformClick()
                              Assert.Equal(5, MSSQL.modGlob.REPORTNO)
                              Dim s = MSSQL.My.MyProject.Forms.reports
@@ -123,7 +123,7 @@ Public Class AxisReportsTests
         Sql("insert into enrollments (enrollmentno, enrollmentdate) values (@p0, '2024-02-03')", Eno)
         Sql("insert into payments (enrollmentno, receiptno) values (@p0, 'R23/Course Fee/1'), (@p0, 'R23/Course Fee/1'), (@p0, 'R23/Books/2'), (@p0, '')", Eno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsEnrollmentReports.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.reports
                              MSSQL.My.MyProject.Forms.enrollment.ENO = Eno

@@ -19,7 +19,7 @@ Public Class FeesTests
         Sql("insert into studycentres (studycentrecode, shortname) values ('16', 'T16')")
         Sql("insert into adminbatches (eno, cstudy) values ('16T0001', '16'), ('16T0002', '17')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuTestSchedulesView.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Controlsview
                              s.lstudy.SetItemChecked(s.lstudy.Items.IndexOf("16 T16"), True)
@@ -39,7 +39,7 @@ Public Class FeesTests
         Sql("insert into eexportqq (enrollmentno, feeplancode, cstudycentre, cprogram, admissionbatch, candidatename) values (@p0, 'FP1', '16', 'JE16', 'B1', 'RAVI KUMAR')", "16E0001")
         Sql("insert into enrollments (enrollmentno, feeplancode, cstudycentre, cprogram) values (@p0, 'FP1', '16', 'JE16')", "16E0001")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentTransfer.PerformClick()
                                          Dim s = MSSQL.My.MyProject.Forms.transmenuc
                                          s.teno.Text = "16E0001"
@@ -64,11 +64,11 @@ Public Class FeesTests
         Sql("delete from programs where programcode='16RP'")
         Sql("insert into programs (programcode, programname) values ('16RP', 'REPORT PROGRAMME 16')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsEnrollmentReports.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.reports
                              Assert.Contains("REPORT PROGRAMME 16", s.cmbprog.Items.Cast(Of Object).Select(Function(i) i.ToString()))
-                             Assert.Contains("reg010-ADMIN", s.clregby.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                             Assert.Contains("13983-ADMIN", s.clregby.Items.Cast(Of Object).Select(Function(i) i.ToString()))
                          End Sub)
     End Sub
 
@@ -77,7 +77,7 @@ Public Class FeesTests
         Sql("delete from axisbank")
         Sql("insert into axisbank (formnumber, registeredon) values ('F1', @p0), ('F2', null)", Today)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankApplications.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.axis
                              Assert.Equal("2", s.abcount.Text)
@@ -138,7 +138,7 @@ Public Class FeesTests
         Const Eno = "16F0011160001"
         DueOf(Eno)
         Dim boxes = LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim s = FeeDues(Eno)
                              Assert.Equal(1, s.dgdetails.RowCount)
                              s.Button6.PerformClick()
@@ -162,7 +162,7 @@ Public Class FeesTests
         Scalar("agent", "delete from nefttransactions where regno='16R1160002'")
         Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, utr) values ('100115', '16R1160002', 1185, @p0, 'UTIBN16000123456'), ('100115', '16R1160002', 900, @p0, 'UTIBN16000654321')", Today)
         Dim boxes = LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim s = FeeDues(Eno)
                              s.Button6.PerformClick()
                              s.dgdetails1.Item(6, 0).Value = "NEFT"
@@ -194,7 +194,7 @@ Public Class FeesTests
                                                                      Next
                                                                  End Sub
                                          answer.Start()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          Dim s = FeeDues(Eno)
                                          s.Button6.PerformClick()
                                          s.dgdetails1.Item(6, 0).Value = "Wallet"
@@ -220,7 +220,7 @@ Public Class FeesTests
         Sql("insert into enrollments (enrollmentno) values (@p0)", Eno)
         Sql("insert into eexportqq (enrollmentno, programcode, cstudycentre, candidatename) values (@p0, 'JE16', '16', 'MEERA')", Eno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAdditionalPayment.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.additional
                              s.teno.Text = Eno
@@ -247,7 +247,7 @@ Public Class FeesTests
         Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount, lastdate) values (@p0, '16', 'KIRAN', 3, 450, @p1)", Eno, Today.AddDays(30))
         Sql("insert into st15companies values ('16', 'Course Fee', 'SOLRENOR Limited')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.st15collection
                              s.steno.Text = Eno
@@ -293,7 +293,7 @@ Public Class FeesTests
         Sql("insert into feedues (eno, feehead, amt, st, favour) values (@p0, 'TF', 1000, 14, 'SOLRENOR Foundation 16'), (@p0, 'BF', 500, 14, 'SOLRENOR Foundation 16')", Eno)
         Sql("insert into payments (enrollmentno, mode, instrumentno, insdated, drawnfrom, insamount, accountname, receiptno) values (@p0, 'CHQ', '161616', '2015-07-01', 'BANK 16', 1710, 'FF16', 'R16/1')", Eno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.st15collection
                              s.steno.Text = Eno
@@ -322,7 +322,7 @@ Public Class FeesTests
         Scalar("agent", "insert into neftaccounts values ('16001', 'COLLECTION 16'), ('16002', 'OTHER 16')")
         Scalar("agent", "insert into nefttransactions (acno, regno, amount, txndate, paymentstatus) values ('16001', 'R1', 500, @p0, 'S'), ('16001', 'R2', 600, @p0, 'U'), ('16002', 'R3', 700, @p0, 'S')", Today)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentNeftControl.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.NEFTcontrol
                              s.clac.SetItemChecked(s.clac.Items.IndexOf("16001 COLLECTION 16"), True)
@@ -347,7 +347,7 @@ Public Class FeesTests
         Sql("insert into dbsdepositslip values ('16/CF/X/0001', '4216')")
         Scalar("solrenor_com", "insert into axisbtxn (pickuplocation, txntype, txndate, realdate, instrumentamount, insadditionalinformation1, instno, dataflag, remarktype) values ('P16', 'Col', @p0, @p0, '1180.00', 'SLIP-4216', '777', 'NoMatch', 'Manual')", Today)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankTransactions.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Axisb
                              s.clstudy.SetItemChecked(s.clstudy.Items.IndexOf("16$P16"), True)
@@ -380,7 +380,7 @@ Public Class FeesTests
         Sql("insert into eexportqq (enrollmentno, candidatename, cstudycentre, programcode, studybatch) values (@p0, 'NISHA', '16', 'JE16', 'B16')", Eno)
         Sql("insert into feedues (eno, amt, st, duedate) values (@p0, 1000, 12.36, '2015-07-01'), (@p0, 500, 12.36, '2015-04-01')", Eno)
         Dim boxes = LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentServiceTaxRevision2015Circular.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.str15_demand
                              s.lstudy.SelectedItem = "16-T16"
@@ -407,7 +407,7 @@ Public Class FeesTests
         Sql("delete from studycentres where studycentrecode='16'")
         Sql("insert into studycentres (studycentrecode, shortname) values ('16', 'T16')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsCashMis.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.CashMIS
                              Dim i = s.clstudy.Items.IndexOf("16:T16")
@@ -435,7 +435,7 @@ Public Class FeesTests
         Sql("delete from fee_approval")
         Sql("exec feeapprovalreq @eno='16R0001', @centrecode='11', @programcode='JE16', @feeplancode='FP1', @raiserremark='pays in two parts', @raisedby='13983-ADMIN'")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim main = MSSQL.My.MyProject.Forms.Form1
                              main.mnuEnrollmentFeeCollectionApproval.PerformClick()
                              Dim a = MSSQL.My.MyProject.Forms.feeapprove1
@@ -458,7 +458,7 @@ Public Class FeesTests
         Sql("insert into testresults (regno, candidatename, validity1, validity2, validity3) values ('16T0002', 'DEV', @p0, '1900-01-01', '1900-01-01')", till)
         Sql("insert into resultscholarships values ('16T0002', '16', 'JE16', 'Tuition 50%', @p0), ('16T0002', '17', 'JE16', 'Hostel', @p1)", till, till.AddDays(1))
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentEnrollmentScreen.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Enroll
                              s.trno.Text = "16T0002"

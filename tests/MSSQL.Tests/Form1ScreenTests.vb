@@ -20,7 +20,7 @@ Public Class Form1ScreenTests
     <Fact>
     Public Sub RefusedScreenLeavesForm1Running()
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          Dim main = MSSQL.My.MyProject.Forms.Form1
                                          main.mnuEnrollmentBatchAssociation.PerformClick()
                                          Assert.True(MSSQL.My.MyProject.Forms.batchassociate3.lstudy.Items.Count > 0)
@@ -41,7 +41,7 @@ Public Class Form1ScreenTests
     <Fact>
     Public Sub EachReportItemShowsItsReport()
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim main = MSSQL.My.MyProject.Forms.Form1
                              main.mnuReportsSelectedNotJoined.PerformClick()
                              Assert.True(MSSQL.My.MyProject.Forms.CrReports.grptparameters.Visible)
@@ -57,7 +57,7 @@ Public Class Form1ScreenTests
         Sql("delete from smscredits where centrecode='11'")
         Sql("insert into smscredits (centrecode, credits, creditby, remark) values ('11', 10, 'T', 'given'), ('11', -3, 'T', 'sent')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuTestSchedulesInsertMessage.PerformClick()
                              Assert.Equal("7", MSSQL.My.MyProject.Forms.sendsched.tcr.Text)
                          End Sub)
@@ -72,7 +72,7 @@ Public Class Form1ScreenTests
         Sql("insert into registration (regno, testdate) values ('25R0001', @p0), ('25R0002', @p0)", day)
         Sql("insert into testresults (regno, candidatename, status) values ('25R0001', 'KIRAN', 'SEL'), ('25R0002', 'MOHAN', 'NS')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultTestResultExport.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Testexport
                              s.DateTimePicker1.Value = day : s.DateTimePicker2.Value = day : s.DateTimePicker3.Value = day
@@ -90,7 +90,7 @@ Public Class Form1ScreenTests
     <Fact>
     Public Sub SelectedNotJoinedListsTheCentresAndFieldsOfTheUsersRights()
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim main = MSSQL.My.MyProject.Forms.Form1
                              main.mnuAdmissionTestResultSelectedNotJoined.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.snjexport
@@ -120,7 +120,7 @@ Public Class Form1ScreenTests
                                 "('25', 'B25', 'F2501', 'ANIL', 'Physics'), ('25', 'B25', 'F2502', 'RAM', 'Chemistry')", cn).ExecuteNonQuery()
         End Using
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsFacultyPerformanceAnalysis.PerformClick()
                              Dim f = MSSQL.My.MyProject.Forms.facperformance
                              Assert.Contains("25 T25", Items(f.cmbc.Items))
@@ -141,7 +141,7 @@ Public Class Form1ScreenTests
         Sql("delete from studycentres where studycentrecode='25'")
         Sql("insert into studycentres (studycentrecode, shortname) values ('25', 'T25')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsCashFlow.PerformClick()
                              Dim c = MSSQL.My.MyProject.Forms.CrReports
                              Assert.True(c.Visible)
@@ -158,7 +158,7 @@ Public Class Form1ScreenTests
         Sql("delete from registration where regno='25S0000001'")
         Sql("insert into registration (regno, testcentre, candidatename) values ('25S0000001', '101', 'SEARCH KIRAN')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationSearchRegistration.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Search
                              s.tnum.Text = "25S0000001"
@@ -181,7 +181,7 @@ Public Class Form1ScreenTests
         Dim boxes = LoginTests.RunUi(Sub()
                                          ' An error in a screen's event (Mono reports it and goes on).
                                          AddHandler Application.ThreadException, Sub(o, e) errors.Add(e.Exception.Message)
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          Dim main = MSSQL.My.MyProject.Forms.Form1
                                          main.mnuRegistrationRegistrationScreen.PerformClick()
                                          Dim q = MSSQL.My.MyProject.Forms.Quick
@@ -201,7 +201,7 @@ Public Class Form1ScreenTests
         Sql("delete from occupations where occupation='Architect 25'")
         Sql("insert into occupations (occupation) values ('Architect 25')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
                              Dim q = MSSQL.My.MyProject.Forms.Quick
                              q.TabControl1.SelectedTab = q.TabPage7
@@ -232,7 +232,7 @@ Public Class Form1ScreenTests
         Dim folder = PrintFolder()
         Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Length, 0)
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
                                          ' The user types the number into the input box and presses OK, then Print in the print dialog.
                                          Dim asked = False
@@ -276,7 +276,7 @@ Public Class Form1ScreenTests
         Dim folder = PrintFolder()
         Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Length, 0)
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
                                          Dim f = MSSQL.My.MyProject.Forms.editregnew
                                          f.mydate = Today.AddDays(10)

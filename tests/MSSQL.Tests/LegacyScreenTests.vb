@@ -18,7 +18,7 @@ Public Class LegacyScreenTests
         Sql("insert into paymentsdummyv (instrumentid, instrumentno, insdated, insamount, status) values ('LSI1', 'LS900001', '2026-04-02', 5000, 'DEPOSITED'), ('LSI2', 'LS900001', '2026-04-02', 5000, 'DEPOSITED')")
         Sql("update paymentsdummyv set rplgroup='R1' where instrumentid='LSI2'")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBankStatementLinking.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Insupdate
                              GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s.LinkLabel2, {New LinkLabelLinkClickedEventArgs(s.LinkLabel2.Links(0))})
@@ -35,7 +35,7 @@ Public Class LegacyScreenTests
         Sql("delete from cntlsheet where testdate='2031-05-10'")
         Sql("insert into registration (regno, testcentre, testdate, class, live) values ('SC0401', '101', '2031-05-10', '04', 1), ('SC0402', '101', '2031-05-10', '04', 1), ('SC0501', '101', '2031-05-10', '05', 1)")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuTestSchedulesEdit.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Schedule
                              s.cmbtest.Text = "New Delhi Test Centre"

@@ -7,7 +7,7 @@ Imports Xunit
 ' The start of 010: LoginForm1 checks the user, otpscreen asks the day's one-time code (asked for
 ' by SMS here; the test reads it from master.sovereignotps as the user reads the SMS), then Form1
 ' opens with the user and centre, and its menu opens the screens. Needs the MariaDB of services.sh
-' (db/seed.sql: reg010/reg2010) and the SQL Server stand-in.
+' (db/seed.sql: 13983/reg2010) and the SQL Server stand-in.
 Public Class LoginTests
 
     ' Runs body on an STA thread as the user would: closes message boxes (recording their
@@ -56,7 +56,7 @@ Public Class LoginTests
             otp.Button1.PerformClick()
         End If
         Using cn As New SqlConnection("Data Source=127.0.0.1;Initial Catalog=master;User ID=sa;Password=sa")
-            Dim cmd As New SqlCommand("select otp from sovereignotps where username='reg010-ADMIN'", cn)
+            Dim cmd As New SqlCommand("select otp from sovereignotps where username='13983-ADMIN'", cn)
             cn.Open()
             otp.Totp.Text = CStr(cmd.ExecuteScalar())
         End Using
@@ -74,7 +74,7 @@ Public Class LoginTests
     <Fact>
     Public Sub LoginWithOneTimeCodeOpensForm1WhoseMenuOpensAScreen()
         RunUi(Sub()
-                  Login("reg010", "reg2010")
+                  Login("13983", "reg2010")
                   Dim main = MSSQL.My.MyProject.Forms.Form1
                   Assert.True(main.Visible)
                   Assert.Equal("13983-ADMIN", main.regby.Text)
@@ -89,7 +89,7 @@ Public Class LoginTests
     <Fact>
     Public Sub WrongPasswordKeepsForm1Closed()
         Dim boxes = RunUi(Sub()
-                              Login("reg010", "wrong")
+                              Login("13983", "wrong")
                               Assert.False(MSSQL.My.MyProject.Forms.Form1.Visible)
                           End Sub)
         Assert.Contains("Invalid user/Password.", boxes)

@@ -32,7 +32,7 @@ Public Class MassRegistrationTests
     End Sub
 
     Private Shared Function Open() As MSSQL.mass1
-        LoginTests.Login("reg010", "reg2010")
+        LoginTests.Login("13983", "reg2010")
         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationMassRegistration.PerformClick()
         Return MSSQL.My.MyProject.Forms.mass1
     End Function

@@ -26,7 +26,7 @@ Public Class OfflineRegTests
         Dim f As MSSQL.regform = Nothing
         Dim shown As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationApplicationForm.PerformClick()
                                          f = MSSQL.My.MyProject.Forms.regform
                                          f.Button5.PerformClick()
@@ -48,7 +48,7 @@ Public Class OfflineRegTests
         Dim o As MSSQL.offreg = Nothing
         Dim shown As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistration.PerformClick()
                                          o = MSSQL.My.MyProject.Forms.offreg
                                          o.Button6.PerformClick()
@@ -92,7 +92,7 @@ Public Class OfflineRegTests
         Dim o As MSSQL.offreg = Nothing
         Dim shown As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          o = OpenOffreg("7005", td, "ravi menon")
                                          RegFormTests.CancelPrintDialogs()
                                          o.Button12.PerformClick()
@@ -111,7 +111,7 @@ Public Class OfflineRegTests
         Sql("sovereign", "delete from schedules where programcode='7006'")
         Sql("sovereign", "delete from registration where regno like '7006%'")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          Dim o = OpenOffreg("7006", td, "")
                                          o.Button12.PerformClick()
                                          o.cname.Text = "lata iyer"
@@ -135,7 +135,7 @@ Public Class OfflineRegTests
         Dim unknown As String = Nothing
         Dim state As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
                                          Dim v = MSSQL.My.MyProject.Forms.Vital
                                          Digits("793999", v.sp1, v.sp2, v.sp3, v.sp4, v.sp5, v.sp6)

@@ -13,7 +13,7 @@ Public Class OnlineRegTests
     Public Sub ChangePasswordChecksTheCurrentOneAndStampsTheChange()
         Sql("update passpass set lastpass=null where empcode='13983'")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuGeneralChangePassword.PerformClick()
                                          Dim c = MSSQL.My.MyProject.Forms.changepass
                                          c.passT.Text = "wrong"
@@ -34,7 +34,7 @@ Public Class OnlineRegTests
         Sql("insert into studentid (studid, candidatename, mailingcity) values ('77101', 'Tara Sen', 'Agra')")
         Sql("insert into enrollments (enrollmentno, sid, cstudycentre, cprogram) values ('E7710001', '77101', '11', '7101')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationSearchEnrollment.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.searcheno
                              s.tnum.Text = "E7710001"
@@ -56,7 +56,7 @@ Public Class OnlineRegTests
         Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7101', '711', @p0, 5, 500, 0)", td)
         Dim reno As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
                                          Dim q = MSSQL.My.MyProject.Forms.Quick
                                          q.Button9.PerformClick()
@@ -87,7 +87,7 @@ Public Class OnlineRegTests
         Sql("insert into registration (regno, candidatename, testdate, testcentre) values ('RV7201', 'Ria Verma', @p0, '721')", td)
         Sql("insert into visitorlog (regno, viewedon) values ('RV7201', @p0), ('RV7201', @p0)", Now)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultResultViewingStatus.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.rvstatus
                              Dim d = r.cltestdate.Items.Cast(Of Object).First(Function(i) CDate(i.ToString) = td)
@@ -107,7 +107,7 @@ Public Class OnlineRegTests
             Call New SqlCommand("delete from regnoupdate where examname='Olympiad 77'; insert into regnoupdate (sid, candidatename, examname, regno) values ('77102', 'Om Rao', 'Olympiad 77', null)", cn).ExecuteNonQuery()
         End Using
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuReportsRegistrationNumberExport.PerformClick()
                                          Assert.Contains("Olympiad 77", MSSQL.My.MyProject.Forms.rno1.ListBox1.Items.Cast(Of String))
                                          MSSQL.My.MyProject.Forms.Form1.mnuReportsRegistrationNumberUpdate.PerformClick()
@@ -123,7 +123,7 @@ Public Class OnlineRegTests
             Call New SqlCommand("delete from fiitonlinetab; insert into fiitonlinetab (rno, candidatename, rownum1) values ('E771110000001', 'Tara Sen', 1), ('2017047110000000001', 'Om Rao', 2); insert into fiitonlinetab (rno, status, rownum1) values ('E771110000002', 'UPDATED', 3)", cn).ExecuteNonQuery()
         End Using
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequests.PerformClick()
                              Assert.Equal("Total Record(s) Found - 2", MSSQL.My.MyProject.Forms.webedit.ltot.Text)
                          End Sub)
@@ -138,7 +138,7 @@ Public Class OnlineRegTests
             Call New SqlCommand("delete from fiitonlinetab; insert into fiitonlinetab (rno, candidatename, rownum1) values ('E771110000011', 'Tara Sen', 1)", cn).ExecuteNonQuery()
         End Using
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequests.PerformClick()
                                          Dim w = MSSQL.My.MyProject.Forms.webedit
                                          w.lsid.Text = "77111"
@@ -164,7 +164,7 @@ Public Class OnlineRegTests
                                 "insert into batchassociation (eno, batchcode, cstudy) values ('E771110000009', 'B1', '11')", cn).ExecuteNonQuery()
         End Using
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBatchChangeRequests.PerformClick()
                              Dim w = MSSQL.My.MyProject.Forms.webedit2
                              Assert.Equal("Total Record(s) Found - 1", w.ltot.Text)
@@ -183,7 +183,7 @@ Public Class OnlineRegTests
             cmd.ExecuteNonQuery()
         End Using
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlinePaymentStatus.PerformClick()
                              Dim c = MSSQL.My.MyProject.Forms.checkOnline
                              c.treceipt.Text = "OR7701"
@@ -198,7 +198,7 @@ Public Class OnlineRegTests
         Sql("delete from eapps where tregno='T7301'")
         Sql("insert into eapps (tregno, centdown) values ('T7301', 0)")
         Dim boxes = LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationWizard.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.regedit
                              r.ein = "T7301"
@@ -223,7 +223,7 @@ Public Class OnlineRegTests
         Sql("delete from usauniv where regno like '7302%'")
         Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, cautiondep, testfee, plancode, typeoftest, enddate, enddate2) values ('7302', '732', @p0, 4, 100, 400, 'P1', 'OTHR', @p1, @p1)", td, Today.AddDays(5))
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationUsaUniversityRegistration.PerformClick()
                                          Dim f = MSSQL.My.MyProject.Forms.reguniv
                                          f.p1.Text = "7" : f.p2.Text = "3" : f.p3.Text = "0" : f.p4.Text = "2"

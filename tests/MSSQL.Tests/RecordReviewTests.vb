@@ -18,7 +18,7 @@ Public Class RecordReviewTests
         TestDb.Sql("coachingdb", "delete from fiitonlinetab where rno like '77%'")
         TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, candidatemobile, mailingcity, rownum1, centrecode) values ('7701041103012677301', 'Uma Das', '9811100001', 'Pune', 1, '11')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequests.PerformClick()
                              Dim w = MSSQL.My.MyProject.Forms.webedit
                              w.Button5.PerformClick()
@@ -41,7 +41,7 @@ Public Class RecordReviewTests
             "('7731100000000001', 'Ravi Nair', '2005-01-01', '', '11'), ('7731100000000002', 'Rina Nair', '2004-02-02', '9877731100', '11'), " &
             "('7731100000000003', 'Ravi N', '2004-03-03', '9877731100', '11')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationCheckOldRecord.PerformClick()
                              Dim w = MSSQL.My.MyProject.Forms.oldcheck
                              Dim pick = Sub(name As String)
@@ -82,7 +82,7 @@ Public Class RecordReviewTests
         Sql("insert into registration (regno, candidatename, candidatemailid) values ('7732100000000001', 'Hari Rao', 'hari77321@example.com')")
         Sql("delete from enquiry where emailid like '%77321@example.com'")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEnquiry.PerformClick()
                                          Dim q = MSSQL.My.MyProject.Forms.enquiry
                                          q.Tname.Text = "Gita Rao"
@@ -112,7 +112,7 @@ Public Class RecordReviewTests
         Sql("delete from enrollments where enrollmentno='E773310000001'")
         Sql("insert into enrollments (enrollmentno, sid) values ('E773310000001', '77331')")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentEditStudent.PerformClick()
                                          Dim s = MSSQL.My.MyProject.Forms.studedit
                                          s.teno.Text = "E773310000001"
@@ -145,7 +145,7 @@ Public Class RecordReviewTests
         TestDb.Sql("coachingdb", "delete from fiitonlinetab where rno like '77%'")
         TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, candidatemobile, candidatemailid, mailingcity, rownum1, centrecode) values ('7701041103012677341', '', '9811177341', 'KIRAN@Example.com', 'Surat', 1, '11')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
                          End Sub)
         Assert.Equal("Kiran Das|9811177341|kiran@example.com|Surat", CStr(Sql("select concat(candidatename, '|', candidatemobile, '|', candidatemailid, '|', mailingcity) from studentid where studid='77341'")))
@@ -165,7 +165,7 @@ Public Class RecordReviewTests
         TestDb.Sql("TimeTable", "insert into newstuddata (eno, candidatename, batchcode, cstudy, programcode) values ('E773610000001', 'Lata Sen', 'B7', '11', '7101')")
         TestDb.Sql("TimeTable", "insert into batchassociation (eno, batchcode, cstudy) values ('E773610000001', 'B6', '12')")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBatchChangeRequests.PerformClick()
                                          Dim w = MSSQL.My.MyProject.Forms.webedit2
                                          w.Button2.PerformClick()

@@ -44,7 +44,7 @@ Public Class Reg15QuickTests
         Dim smslog = Path.Combine(Root, ".services", "gateways", "sms.log")
         Dim smsBefore = If(File.Exists(smslog), File.ReadAllText(smslog).Length, 0)
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationApplicationForm.PerformClick()
                                          Dim f = MSSQL.My.MyProject.Forms.regform
                                          f.p1.Text = "7" : f.p2.Text = "0" : f.p3.Text = "1" : f.p4.Text = "5"
@@ -109,7 +109,7 @@ Public Class Reg15QuickTests
         Dim smsBefore = If(File.Exists(smslog), File.ReadAllText(smslog).Length, 0)
         Dim f As MSSQL.Reg15 = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          f = Fill("7016", "716", td)
                                          f.Button1.PerformClick()
                                          ' The program's folder is its working folder, as start.sh runs it (the logo is read relative to it).
@@ -134,7 +134,7 @@ Public Class Reg15QuickTests
         Sql("sovereign", "delete from schedules where programcode='7019'")
         Sql("agent", "delete from testschedules where programcode='7019'")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          Dim f = Fill("7019", "718", td)
                                          f.Button1.PerformClick()
                                          f.sprogram.Text = "7018"
@@ -155,7 +155,7 @@ Public Class Reg15QuickTests
     Public Sub RegistrationScreenListsTheBirthDateAndTakesThePickedDateOfBirth()
         Dim lists As Integer() = Nothing
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
                              Dim q = MSSQL.My.MyProject.Forms.Quick
                              ' The user clicks into the day of birth (focus does not follow clicks under Xvfb).

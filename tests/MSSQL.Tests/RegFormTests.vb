@@ -50,7 +50,7 @@ Public Class RegFormTests
         Dim td = Schedule()
         Dim f As MSSQL.regform = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          f = Fill(td)
                                          CancelPrintDialogs()
                                          f.Button12.PerformClick()
@@ -70,7 +70,7 @@ Public Class RegFormTests
         Sql("sovereign", "insert into registration (regno, candidatename, testcentre, regcentre, testfee, amount, mode, testdate, dateregd, timeregd, sid, live) values (@p0, 'Kiran Das', '101', '11', 500, 590, 'CASH', '2026-01-01', '2025-12-01', '10:30', '5', 1)", regno)
         Dim pdf As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
                                          Dim r = MSSQL.My.MyProject.Forms.reg1
                                          r.rbnew.Checked = True

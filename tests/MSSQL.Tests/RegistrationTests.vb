@@ -14,7 +14,7 @@ Public Class RegistrationTests
     <Fact>
     Public Sub RegistrationTypeNewCandidateOpensTheRegistrationForm()
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.reg1
                              r.rbnew.Checked = True
@@ -30,7 +30,7 @@ Public Class RegistrationTests
         Sql("sovereign", "delete from registration where candidatemobile='9811177001'")
         Sql("sovereign", "insert into registration (regno, candidatename, candidatemobile, sid) values ('1001111010101260079', 'Nina Roy', '9811177001', '77002')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.reg1
                              r.rbreg.Checked = True
@@ -49,7 +49,7 @@ Public Class RegistrationTests
         Sql("sovereign", "delete from registration where regno like '7001%'")
         Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7001', '701', @p0, 41, 500, 0)", td)
         Dim boxes = LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
                              Dim v = MSSQL.My.MyProject.Forms.Vital
                              Digits("7001", v.p1, v.p2, v.p3, v.p4)
@@ -75,7 +75,7 @@ Public Class RegistrationTests
         Sql("agent", "delete from emailhalltickets where regno=@p0", regno)
         Sql("sovereign", "insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Ravi Kumar', '101', 1)", regno)
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
                                          Dim r = MSSQL.My.MyProject.Forms.RegEditN
                                          r.prno.Text = regno
@@ -92,7 +92,7 @@ Public Class RegistrationTests
         Sql("sovereign", "delete from registration where regno=@p0", regno)
         Sql("sovereign", "insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Meera Das', '101', 1)", regno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationSearchRegistration.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.Search
                              s.tnum.Text = regno
@@ -105,7 +105,7 @@ Public Class RegistrationTests
     Public Sub AddSchoolWritesTheSchoolRegister()
         Sql("schoolregister", "delete from clean_schools where schoolname='Lake View School'")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAddSchool.PerformClick()
                                          Dim a = MSSQL.My.MyProject.Forms.schooladd
                                          a.sname.Text = "lake view school"
@@ -127,7 +127,7 @@ Public Class RegistrationTests
         Sql("sovereign", "insert into studentid (studid, candidatename, fathername, mailingcity) values ('77001', 'Kiran Shah', 'Anil Shah', 'Pune')")
         Sql("sovereign", "insert into registration (regno, sid, live) values (@p0, '77001', 1)", regno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAlterRegistration.PerformClick()
                              Dim a = MSSQL.My.MyProject.Forms.AlterReg
                              a.pmob.Text = regno

@@ -21,7 +21,7 @@ Public Class SchoolTests
 
     ' Opens Clean School Names, picks the date and centre T71 and shows its schools.
     Private Shared Function ShowSchools(ByVal td As Date) As MSSQL.cleanschool
-        LoginTests.Login("reg010", "reg2010")
+        LoginTests.Login("13983", "reg2010")
         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationCleanSchoolNames.PerformClick()
         Dim c = MSSQL.My.MyProject.Forms.cleanschool
         Dim item = c.cmbtdate.Items.Cast(Of Object).First(Function(d) CDate(d) = td)

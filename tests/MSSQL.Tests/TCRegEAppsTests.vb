@@ -53,7 +53,7 @@ Public Class TCRegEAppsTests
         Dim f As MSSQL.TCRegNew = Nothing
         Dim printable As Boolean
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          f = Fill(td)
                                          f.gname.Text = "suresh kumar" : f.pa1.Text = "12 gandhi road" : f.pp1.Text = "6"
                                          f.cboard.Text = "CBSE" : f.tmat.Text = "R Iyer" : f.memail.Text = "Mother@Mail.com"
@@ -77,7 +77,7 @@ Public Class TCRegEAppsTests
     Public Sub TestCentreSaveIsRefusedWithoutAmountTestCentreOrSchedule()
         Dim td = Schedule("7402", "742")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          Dim f = Fill(td)
                                          f.famount.Text = ""
                                          f.Button11.PerformClick()
@@ -102,7 +102,7 @@ Public Class TCRegEAppsTests
         Dim f As MSSQL.eAppsN = Nothing
         Dim shown As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEappsEntry.PerformClick()
                                          f = MSSQL.My.MyProject.Forms.eAppsN
                                          shown = f.cname.Text & "/" & f.p4.Text & f.t3.Text & "/" & f.mob10.Text & "/" & f.tform.Text
@@ -126,7 +126,7 @@ Public Class TCRegEAppsTests
         Dim f As MSSQL.editregnew = Nothing
         Dim taken As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
                                          f = MSSQL.My.MyProject.Forms.editregnew
                                          taken = f.ein & "/" & f.sname.Text & "/" & f.smobile.Text
