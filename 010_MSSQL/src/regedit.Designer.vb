@@ -1256,7 +1256,6 @@ Partial Class regedit
         Me.save.TabIndex = 6
         Me.save.Text = "Generate Reg. No"
         Me.save.UseVisualStyleBackColor = False
-        Me.save.Visible = False
         '
         'txtINSDT
         '
