@@ -25,7 +25,7 @@ Partial Public Class editregnew
             If Format(Today, "dd/MM/yyyy") <> Format(SERVERDATE1, "dd/MM/yyyy") Then
 
                 MsgBox("Please check your System Date.")
-            ElseIf CDate(Format(SERVERDATE1, "dd/MM/yyyy")) > CDate(Format(mydate, "dd/MM/yyyy")) Then
+            ElseIf SERVERDATE1.Date > mydate.Date Then
                 MsgBox("Sorry, cannot register for a test which is already over.")
             Else
 
@@ -154,9 +154,8 @@ Partial Public Class editregnew
         txtRENO.Text = ""
         REMARK = ""
         BSYREG = False
-        ' The prefix comes from the test date's culture-formatted string. With a dd/MM/yyyy short
-        ' date, 25/03/2024 gives "2503" plus "24", so "250324".
-        pre = Replace(etd, "/", "").Substring(0, 4) & (etd.ToString).Substring(8, 2)
+        ' The prefix is the test date as ddMMyy: 25/03/2024 gives "250324".
+        pre = Format(etd, "ddMMyy")
         save.Enabled = False
 
         ' The mode of collection is required only when the amount matches. A mismatch goes to the
@@ -178,9 +177,8 @@ Partial Public Class editregnew
                 mycom.CommandText = "Select sequence,restrict1 from schedules where ProgramCode=@pc and TestCentreCode=@tcc and convert(varchar(10),testdate,103) = @etd"
                 mycom.Parameters.AddWithValue("@pc", pc)
                 mycom.Parameters.AddWithValue("@tcc", tcc)
-                ' CStr leaves out a midnight time, so this matches style 103 only when the short
-                ' date pattern is dd/MM/yyyy.
-                mycom.Parameters.AddWithValue("@etd", CStr(etd))
+                ' The test date as style 103 gives it (dd/mm/yyyy).
+                mycom.Parameters.AddWithValue("@etd", etd.ToString("dd/MM/yyyy"))
                 readr = mycom.ExecuteReader
                 ' If several rows match, the last row's values are kept.
                 While readr.Read
@@ -205,8 +203,7 @@ Partial Public Class editregnew
                 End If
 
 
-                ' rc is compared with 4 as a number, so "04" passes. A "-" in the prefix means the
-                ' short date uses dashes, which would put dashes into the registration number.
+                ' rc is compared with 4 as a number, so "04" passes.
                 If Trim(rc) <> 4 Or InStr(pre, "-") > 0 Then
                     MsgBox("Error in Registration Process. Please close Sovereign and try again.")
                     regnoc = False
@@ -261,7 +258,7 @@ Partial Public Class editregnew
                         mycom.CommandText = "Select sequence from schedules where ProgramCode=@pc and TestCentreCode=@tcc and convert(varchar(10),testdate,103) = @etd"
                         mycom.Parameters.AddWithValue("@pc", pc)
                         mycom.Parameters.AddWithValue("@tcc", tcc)
-                        mycom.Parameters.AddWithValue("@etd", CStr(etd))
+                        mycom.Parameters.AddWithValue("@etd", etd.ToString("dd/MM/yyyy"))
                         readr = mycom.ExecuteReader
                         While readr.Read
                             sq = readr.GetValue(0)
