@@ -1,3 +1,4 @@
+' The study-centre help's layout, as its sibling testcents' (no file of the checkout holds it).
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class studycentres
     Inherits System.Windows.Forms.Form
