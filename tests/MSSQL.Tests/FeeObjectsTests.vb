@@ -19,7 +19,7 @@ Public Class FeeObjectsTests
         TestDb.Sql("coachingdb", "delete from fiitonlinetab where status is null")
         TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, centrecode, phyteacher, principal, rownum1, batchcode, programcode) values ('E301010000001', 'Neha Jain', '11', 'Mr Rao', 'Ms Iyer', 1, 'B30', 'JE16')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
                              Dim w = MSSQL.My.MyProject.Forms.webedit1
                              w.Button2.PerformClick()
@@ -36,7 +36,7 @@ Public Class FeeObjectsTests
         TestDb.Sql("agent", "delete from registration where regno=@p0", regno)
         TestDb.Sql("agent", "insert into registration (regno, candidatename) values (@p0, 'Ravi Kumar')", regno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.RegEditN
                              r.prno.Text = regno
@@ -63,7 +63,7 @@ Public Class FeeObjectsTests
             Sql("insert into " & t & " (eno, feehead, amt) values (@p0, 'TF', 1000)", eno)
         Next
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentTransfer.PerformClick()
                                          Dim s = MSSQL.My.MyProject.Forms.transmenuc
                                          s.teno.Text = eno
@@ -78,7 +78,7 @@ Public Class FeeObjectsTests
     <Fact>
     Public Sub AddScholarshipListsTheFeeHeads()
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAddScholarship.PerformClick()
                                          Dim s = MSSQL.My.MyProject.Forms.scholadd
                                          Assert.Contains("TF", CType(s.DataGridView1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
@@ -92,7 +92,7 @@ Public Class FeeObjectsTests
         Sql("delete from eschedule where centrecode='30'")
         Sql("insert into eschedule (centrecode, programcode, years, opentill) values ('30', 'JE30', '2026', '2026-05-01')")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEScheduleSmsCreditMgmt.PerformClick()
                                          Dim s = MSSQL.My.MyProject.Forms.sms
                                          s.TextBox2.Text = "30"
@@ -116,7 +116,7 @@ Public Class FeeObjectsTests
         Dim day = Today.AddDays(-1)
         Sql("delete from insidschedule where centrecode='11' and insdate=@p0", day)
         Dim boxes = LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim s = FeesTests.FeeDues(Eno)
                              s.Button6.PerformClick()
                              For i = 0 To 1
@@ -139,7 +139,7 @@ Public Class FeeObjectsTests
         Const Eno = "30X0011160001"
         FeesTests.DueOf(Eno)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              Dim s = FeesTests.FeeDues(Eno)
                              s.dgdetails.Item(0, 0).Value = True
                              Dim answer As New Timer With {.Interval = 100}

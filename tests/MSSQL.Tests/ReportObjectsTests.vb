@@ -15,7 +15,7 @@ Public Class ReportObjectsTests
     End Function
 
     Private Shared Function Report(ByVal item As ToolStripMenuItem) As MSSQL.CrReports
-        LoginTests.Login("reg010", "reg2010")
+        LoginTests.Login("13983", "reg2010")
         item.PerformClick()
         Return MSSQL.My.MyProject.Forms.CrReports
     End Function
@@ -140,7 +140,7 @@ Public Class ReportObjectsTests
         Sql("delete from registration where regno like '7030%'")
         Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7030', '101', @p0, 0, 500, 0)", td)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
                              Dim v = MSSQL.My.MyProject.Forms.Vital
                              Dim boxes = {v.p1, v.p2, v.p3, v.p4, v.t1, v.t2, v.t3, v.d1, v.d2, v.m1, v.m2, v.y1, v.y2, v.y3, v.y4, v.s1, v.s2}
@@ -170,7 +170,7 @@ Public Class ReportObjectsTests
         Dim xls = Path.Combine(Path.GetTempPath(), "axisboth30.xls")
         File.Delete(xls)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankApplications.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.axis
                              s.RadioButton1.Checked = True
