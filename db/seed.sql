@@ -42,13 +42,13 @@ INSERT INTO sovereign.students (regno, sid, name, emailstat, htstate) VALUES ('2
 -- 010_MSSQL
 -- user 13983/reg2010 (the user name is the employee code, as the code reads a user name: regby's first
 -- five characters are looked up as empcode and userid; every centre, all of the part's rights: SMS
--- Credit Mgmt. (sms) is open to the employee codes 13983 and 14031 alone; column 6 (spls) holds the
+-- Credit Mgmt. (sms) is open to the employee codes 13983 and 14031 alone; candidatemailid (column 6) holds the
 -- address Fee Collection Approval mails the raiser at); the installation's centre
 -- is 11 (HKLM\Software\Sovereign\Centre, as start.sh writes it); the login asks a one-time code
 -- (by mail to admin010@example.org, through the SMTP stand-in, or read from master.sovereignotps):
 -- ./start.sh 010
-INSERT INTO sovereign.passpass (username, Password, centres, Active, actype, empcode, sname, admissions, candidatemobile, candidatemailid, spls)
-  VALUES ('13983', 'reg2010', '*', '1', 'L3', '13983', 'ADMIN', '1', '9000000001', 'admin010@example.org', 'admin010@example.org');
+INSERT INTO sovereign.passpass (username, Password, centres, Active, actype, empcode, sname, admissions, candidatemobile, candidatemailid)
+  VALUES ('13983', 'reg2010', '*', '1', 'L3', '13983', 'ADMIN', '1', '9000000001', 'admin010@example.org');
 INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUES ('13983', 'UCD', '*', '1'), ('13983', 'AORU', '*', '1'),
   ('13983', 'RNO', '*', '1'), ('13983', 'XTA', '*', '1'), ('13983', 'XED', '*', '1'), ('13983', 'AID', '*', '1'),
   ('13983', 'BAX', '*', '1');

@@ -1,7 +1,14 @@
 -- 010_MSSQL: the tables of its login path (LoginForm1, otpscreen, Address, changepass, the rights checks).
+-- One layout in every part's file: Fee Collection's mails read the name at position 1 and the
+-- address at 6 (feeapprove.vb, feeapprove1.vb); the other callers read columns by name.
 CREATE TABLE IF NOT EXISTS passpass (
   username varchar(50) NOT NULL,
-  Password varchar(50) NULL
+  sname varchar(100) NULL,
+  Password varchar(50) NULL,
+  centres varchar(4000) NULL,
+  Active varchar(1) NULL,
+  actype varchar(10) NULL,
+  candidatemailid varchar(100) NULL
 );
 ALTER TABLE passpass ADD COLUMN IF NOT EXISTS centres varchar(4000) NULL;
 ALTER TABLE passpass ADD COLUMN IF NOT EXISTS Active varchar(1) NULL;

@@ -434,6 +434,8 @@ Public Class FeesTests
     Public Sub FeeApprovalRequestIsRaisedAndApproved()
         Sql("delete from fee_approval")
         Sql("exec feeapprovalreq @eno='16R0001', @centrecode='11', @programcode='JE16', @feeplancode='FP1', @raiserremark='pays in two parts', @raisedby='13983-ADMIN'")
+        Dim maildir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", ".services", "mail", "new"))
+        Dim before = IO.Directory.GetFiles(maildir)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
                              Dim main = MSSQL.My.MyProject.Forms.Form1
@@ -446,6 +448,10 @@ Public Class FeesTests
                              a.Button1.PerformClick()
                          End Sub)
         Assert.Equal("1|13983-ADMIN", CStr(Scalar("sovereign", "select concat(approvalstatus, '|', approvedby) from fee_approval where eno='16R0001'")))
+        ' The raiser (passpass by position: name 1, address 6) is told by mail.
+        Dim mail = IO.File.ReadAllText(IO.Directory.GetFiles(maildir).Except(before).Single())
+        Assert.Contains("To: admin010@example.org", mail)
+        Assert.Contains("Dear Mr./Ms. ADMIN<", mail)
     End Sub
 
     ' Enrollment screen: a validity date lists the centres of the result's scholarships, a centre its
