@@ -99,7 +99,21 @@ namespace SqlServerStandIn
             var sql = t.Translate(s);
             foreach (var f in t.Functions) Materialize(f);
             foreach (var a in t.AdHoc) OpenDataSource(a);
-            Exec(sql, !t.Discard);
+            try { Exec(sql, !t.Discard); }
+            catch (MySqlConnector.MySqlException me) when (me.Number == 1288 && s is DeleteStatement d
+                && d.DeleteSpecification.FromClause == null && d.DeleteSpecification.Target is NamedTableReference n)
+            {
+                // SQL Server deletes through a view whose filter reads its own table (MariaDB refuses): the
+                // rows of the view's table that the view and the WHERE select are deleted by the table's key.
+                var db = n.SchemaObject.DatabaseIdentifier?.Value ?? Db;
+                var def = Command("SELECT view_definition FROM information_schema.views WHERE table_schema='" + db + "' AND table_name='" + n.SchemaObject.BaseIdentifier.Value + "'").ExecuteScalar() as string;
+                var from = Regex.Match(def ?? "", @"\bfrom\s+(`[^`]+`\.`[^`]+`)", RegexOptions.IgnoreCase);
+                if (!from.Success) throw;
+                var key = Command("SELECT column_name FROM information_schema.key_column_usage WHERE constraint_name='PRIMARY' AND CONCAT('`', table_schema, '`.`', table_name, '`')='" + from.Groups[1].Value + "'").ExecuteScalar() as string;
+                if (key == null) throw;
+                Exec("DELETE FROM " + from.Groups[1].Value + " WHERE `" + key + "` IN (SELECT `" + key + "` FROM (SELECT `" + key + "` FROM "
+                     + Regex.Replace(sql, @"^\s*DELETE\s+FROM\s+", "", RegexOptions.IgnoreCase) + ") x)", !t.Discard);
+            }
         }
 
         void ExecStatement(ExecuteStatement e, Dictionary<string, object> pars)
