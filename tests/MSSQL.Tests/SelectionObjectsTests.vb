@@ -34,7 +34,7 @@ Public Class SelectionObjectsTests
         Sql("insert into testresults (regno, candidatename, theory, rpi) values ('30GR1', 'Goal One', 'PHY,CHE', '87')")
         Sql("insert into batchassociation (eno, batchcode, cstudy) values ('E3000000000G1', 'B30G', '30')")
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuReportsGoalSetting.PerformClick()
                              Dim g = MSSQL.My.MyProject.Forms.Goals
                              g.peno.Text = "E3000000000G1"
@@ -52,7 +52,7 @@ Public Class SelectionObjectsTests
         Sql("delete from batchassociation where eno like 'E3000000000D%'")
         Sql("insert into batchassociation (eno, batchcode, cstudy) values ('E3000000000D1', 'B1', '30'), ('E3000000000D1', 'B2', '30'), ('E3000000000D1', 'B3', '30'), ('E3000000000D2', 'B1', '30')")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("reg010", "reg2010")
+                                         LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBatchAssociation.PerformClick()
                                          Dim b = MSSQL.My.MyProject.Forms.batchassociate3
                                          b.lstudy.SetItemChecked(b.lstudy.Items.IndexOf("30 T30"), True)
@@ -77,7 +77,7 @@ Public Class SelectionObjectsTests
         Dim xls = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "export30")).FullName, "notselected30.xls")
         File.Delete(xls)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultNotSelected.PerformClick()
                              Dim n = MSSQL.My.MyProject.Forms.NotSelected
                              n.Button1.PerformClick()
@@ -103,7 +103,7 @@ Public Class SelectionObjectsTests
         Dim xls = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "export30")).FullName, "snj30.xls")
         File.Delete(xls)
         LoginTests.RunUi(Sub()
-                             LoginTests.Login("reg010", "reg2010")
+                             LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultSelectedNotJoined.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.snjexport
                              s.Button1.PerformClick()
