@@ -1,6 +1,7 @@
 -- 010_MSSQL (issue 30): Batch Association and Import Data copy an enrolment's contact details from
 -- sovereign's studentdetails into the exam server's studentdetailst (examinations' view of this
--- table, loaded after it).
+-- table, loaded after it); Import Data's closing of an association deletes them by eno, the
+-- enrolment number.
 ALTER TABLE studentdetailst
   ADD COLUMN IF NOT EXISTS candidatename varchar(100), ADD COLUMN IF NOT EXISTS fathername varchar(100),
   ADD COLUMN IF NOT EXISTS candidatephone varchar(20), ADD COLUMN IF NOT EXISTS candidatemobile varchar(20),
@@ -13,4 +14,5 @@ ALTER TABLE studentdetailst
   ADD COLUMN IF NOT EXISTS fathermail varchar(100), ADD COLUMN IF NOT EXISTS motherphone varchar(20),
   ADD COLUMN IF NOT EXISTS motheroffphone varchar(20), ADD COLUMN IF NOT EXISTS motheroffphoneextn varchar(10),
   ADD COLUMN IF NOT EXISTS mothermobile varchar(20), ADD COLUMN IF NOT EXISTS mothermail varchar(100),
-  ADD COLUMN IF NOT EXISTS studid varchar(20), ADD COLUMN IF NOT EXISTS regno varchar(20);
+  ADD COLUMN IF NOT EXISTS studid varchar(20), ADD COLUMN IF NOT EXISTS regno varchar(20),
+  ADD COLUMN IF NOT EXISTS eno varchar(30) AS (enrollmentno) VIRTUAL;
