@@ -40,7 +40,9 @@ namespace OfficeStandIn
             header = !Regex.IsMatch(ext, @"HDR\s*=\s*No", RegexOptions.IgnoreCase);
             Connection = new SqliteConnection("Data Source=" + (IsWorkbook ? ":memory:" : FilePath));
             Connection.Open();
-            if (IsWorkbook && File.Exists(FilePath))
+            // File.Exists takes the path as written; the open below maps it as Mono's MONO_IOMAP does (a
+            // backslash is then the alternative separator), so the check maps it the same way.
+            if (IsWorkbook && File.Exists(FilePath.Replace(Path.AltDirectorySeparatorChar, Path.DirectorySeparatorChar)))
                 foreach (var sheet in SheetFile.Read(FilePath)) Load(sheet);
         }
 
