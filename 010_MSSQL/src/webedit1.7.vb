@@ -250,17 +250,17 @@ Partial Public Class webedit1
             End If
         End If
         ' One fewer request remains. x is clamped so it still points inside the list, e.g. lt 5
-        ' and x 5 become lt 4 and x 4.
+        ' and x 5 become lt 4 and x 3; with none left no request is shown.
         lt = lt - (1)
-        If x <= lt Then
+        If x < lt Then
             x = x
         Else
-            x = lt
+            x = lt - 1
         End If
         rnum1 = rnum1 + 1
         ltot.Text = "Total Records Remaining - " & lt
 
-        Call mover()
+        If lt > 0 Then Call mover()
         Me.Cursor = Cursors.Default
 
     End Sub

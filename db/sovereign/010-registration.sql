@@ -39,12 +39,14 @@ CREATE TABLE IF NOT EXISTS registration (
   principal varchar(100)
 );
 -- StudentID in the column order studedit, webedit and webedit1 read and write it by position
--- ("select * from studentid": 1 name, 2 father, 3 birth, 4 sex, 7/8 mobile/mail, 16-21 mailing,
+-- ("select * from studentid": 0 who updated it (webedit1 appends "Internet-" and the user), 1 name,
+-- 2 father, 3 birth, 4 sex, 7/8 mobile/mail, 16-21 mailing,
 -- 22-27 permanent, 28-33 local address, 35 mother, 36-47 father's and 48-59 mother's details as
 -- webedit copies them from fiitonlinetab, 60 school id, 63 the SID, 64 regby, 65-80 percentages
--- and boards, 81-85); the other parts read it by name. studdetailchanged keeps a row's old values.
+-- and boards, 81-85, then srno, the auto-numbered key the command builders need); the other parts
+-- read it by name. studdetailchanged keeps a row's old values.
 CREATE TABLE IF NOT EXISTS StudentID (
-  srno int AUTO_INCREMENT, CandidateName varchar(100), FatherName varchar(100), dateofbirth datetime, sex varchar(10),
+  updatedby varchar(1000), CandidateName varchar(100), FatherName varchar(100), dateofbirth datetime, sex varchar(10),
   nationality varchar(50), CandidatePhone varchar(20), CandidateMobile varchar(20), CandidateMailID varchar(100),
   col9 varchar(100), col10 varchar(100), schoolname varchar(200), schooladdress varchar(200), schoolcity varchar(50),
   col14 varchar(100), col15 varchar(100),
@@ -63,7 +65,7 @@ CREATE TABLE IF NOT EXISTS StudentID (
   schoolid varchar(20), col61 varchar(100), col62 varchar(100), studID varchar(50), regby varchar(100),
   p5 decimal(6,2), p6 decimal(6,2), p7 decimal(6,2), p8 decimal(6,2), p9 decimal(6,2), p10 decimal(6,2), p11 decimal(6,2), p12 decimal(6,2),
   c5 varchar(100), c6 varchar(100), c7 varchar(100), c8 varchar(100), c9 varchar(100), c10 varchar(100), c11 varchar(100), c12 varchar(100),
-  pt varchar(100), ct varchar(100), mt varchar(100), bt varchar(100), pr varchar(100),
+  pt varchar(100), ct varchar(100), mt varchar(100), bt varchar(100), pr varchar(100), srno int AUTO_INCREMENT,
   PRIMARY KEY (srno)
 );
 CREATE TABLE IF NOT EXISTS studdetailchanged LIKE StudentID;
