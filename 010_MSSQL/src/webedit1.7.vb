@@ -293,15 +293,15 @@ Partial Public Class webedit1
             End If
         End If
         lt = lt - (1)
-        If x <= lt Then
+        If x < lt Then
             x = x
         Else
-            x = lt
+            x = lt - 1
         End If
         rnum1 = rnum1 + 1
         ltot.Text = "Total Records Remaining - " & lt
 
-        Call mover()
+        If lt > 0 Then Call mover()
         MsgBox("Made it as Invalid Request.")
         Me.Cursor = Cursors.Default
 

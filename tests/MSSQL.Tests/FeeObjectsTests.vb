@@ -9,7 +9,7 @@ Public Class FeeObjectsTests
     End Function
 
     ' Online Update Requests (Review): First shows the enrolment's request with its teachers, batch,
-    ' study centre and programme (columns 53, 57-64).
+    ' study centre and programme (columns 53, 57-64); Mark as invalid takes it off the queue.
     <Fact>
     Public Sub OnlineUpdateReviewFirstShowsTheRequest()
         Sql("delete from studentid where studid='30101'")
@@ -18,13 +18,17 @@ Public Class FeeObjectsTests
         Sql("insert into studentdata (studid, enrollmentno, candidatename) values ('30101', 'E301010000001', 'Neha Jain')")
         TestDb.Sql("coachingdb", "delete from fiitonlinetab where status is null")
         TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, centrecode, phyteacher, principal, rownum1, batchcode, programcode) values ('E301010000001', 'Neha Jain', '11', 'Mr Rao', 'Ms Iyer', 1, 'B30', 'JE16')")
-        LoginTests.RunUi(Sub()
-                             LoginTests.Login("13983", "reg2010")
-                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
-                             Dim w = MSSQL.My.MyProject.Forms.webedit1
-                             w.Button2.PerformClick()
-                             Assert.Equal("30101|Mr Rao|Ms Iyer|B30|11|JE16", String.Join("|", w.lsid.Text, w.ntpt.Text, w.ntpr.Text, w.ntbcode.Text, w.ntstudy.Text, w.ntprog.Text))
-                         End Sub)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
+                                         Dim w = MSSQL.My.MyProject.Forms.webedit1
+                                         w.Button2.PerformClick()
+                                         Assert.Equal("30101|Mr Rao|Ms Iyer|B30|11|JE16", String.Join("|", w.lsid.Text, w.ntpt.Text, w.ntpr.Text, w.ntbcode.Text, w.ntstudy.Text, w.ntprog.Text))
+                                         ' Marking the last request invalid leaves an empty queue.
+                                         w.Button1.PerformClick()
+                                         Assert.Equal("Total Records Remaining - 0", w.ltot.Text)
+                                     End Sub)
+        Assert.Contains("Made it as Invalid Request.", boxes)
     End Sub
 
     ' Edit Registration's Save writes the registration in sovereign and in Agent, and the program goes on.
