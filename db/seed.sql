@@ -75,6 +75,9 @@ INSERT INTO sovereign.dobyears (dobyear) SELECT seq FROM sovereign.seq_1990_to_2
 -- the fee heads Add Scholarship lists for help (those enrollment3 names); a schedule SMS Credit Mgmt.'s View ESchedule finds
 INSERT INTO sovereign.feeheads (feeheadcode, feeheadname) VALUES ('TF', 'Tuition Fee'), ('BS', 'Books and Study Materials');
 INSERT INTO sovereign.eschedule (centrecode, programcode, years, opentill) VALUES ('11', 'JE16', '2018', '2018-04-30');
+-- 010 reports (db/sovereign/010-reports.sql): the study centre and programme of the seeded enrollment
+INSERT INTO sovereign.studycentres (studycentrecode, shortname, studycentrename) VALUES ('11', 'DEL', 'New Delhi Study Centre');
+INSERT INTO sovereign.programs (programcode, programname, shortname) VALUES ('JE16', 'JE16', 'JE16');
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;
@@ -89,6 +92,3 @@ INSERT INTO exam15.examusers (userid, password, uname, centres) VALUES ('14031',
 INSERT INTO exam15.centres (centrecode, centrename) VALUES ('08', 'Corporate'), ('11', 'Centre 11');
 INSERT INTO exam15.examrelease (releasecode) VALUES ('290717');
 -- end 005_Examinations
--- 010 reports (db/sovereign/010-reports.sql): the study centre and programme of the enrollment above
-INSERT INTO sovereign.studycentres (studycentrecode, shortname, studycentrename) VALUES ('11', 'DEL', 'New Delhi Study Centre');
-INSERT INTO sovereign.programs (programcode, programname, shortname) VALUES ('JE16', 'JE16', 'JE16');
