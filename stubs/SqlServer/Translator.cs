@@ -181,6 +181,18 @@ namespace SqlServerStandIn
             if (n != null) Add(value, () => n);
         }
 
+        // A text goes into a bit column as SQL Server converts it: 'True'/'False' or a number.
+        void BitLiteral(ScalarExpression value, string type)
+        {
+            var text = value is StringLiteral lit ? lit.Value
+                : value is VariableReference vr && pars.TryGetValue(vr.Name, out var pv) ? pv as string : null;
+            if (type != "bit" || text == null) return;
+            var n = string.Equals(text.Trim(), "true", StringComparison.OrdinalIgnoreCase) ? "1"
+                : string.Equals(text.Trim(), "false", StringComparison.OrdinalIgnoreCase) ? "0"
+                : decimal.TryParse(text, NumberStyles.Float, CultureInfo.InvariantCulture, out var d) ? (d != 0 ? "1" : "0") : null;
+            if (n != null) Add(value, () => n);
+        }
+
         void DateLiteral(ScalarExpression a, ScalarExpression b)
         {
             DateLiteral(a, IsDate(b));
@@ -495,6 +507,7 @@ namespace SqlServerStandIn
             public override void Visit(AssignmentSetClause a)
             {
                 if (a.Column != null) t.DateLiteral(a.NewValue, t.IsDate(a.Column));
+                if (a.Column != null) t.BitLiteral(a.NewValue, t.ColumnType(a.Column));
             }
 
             public override void Visit(InsertSpecification i)
@@ -505,7 +518,10 @@ namespace SqlServerStandIn
                 var types = t.session.TableColumns(nt.SchemaObject.DatabaseIdentifier?.Value, nt.SchemaObject.BaseIdentifier.Value);
                 foreach (var row in v.RowValues)
                     for (int k = 0; k < row.ColumnValues.Count && k < cols.Count; k++)
+                    {
                         t.DateLiteral(row.ColumnValues[k], types.TryGetValue(cols[k], out var ty) && DateTypes.Contains(ty));
+                        t.BitLiteral(row.ColumnValues[k], ty);
+                    }
             }
         }
     }
