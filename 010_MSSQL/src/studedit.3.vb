@@ -35,7 +35,7 @@ Partial Public Class studedit
         Next
         lsid.Text = r(63).ToString
         If Not IsDBNull(r(3)) Then dob1.Value = CDate(r(3))
-        male.Checked = (r(4).ToString = "1")
+        male.Checked = (r(4).ToString = "True")
         Female.Checked = Not male.Checked
         lrec.Text = "Record " & (MREC + 1) & " of " & studids.Rows.Count
     End Sub

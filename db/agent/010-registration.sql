@@ -30,7 +30,7 @@ CREATE OR REPLACE PROCEDURE sp_getmobile1(IN mob varchar(15))
 -- read off the SID's latest registration.
 CREATE OR REPLACE PROCEDURE sp_getstudinfo1(IN studid varchar(20))
   SELECT s.candidatename, s.fathername, s.dateofbirth,
-         CASE WHEN s.sex IN ('1', 'M', 'True') THEN 1 ELSE 0 END AS sex,
+         CASE WHEN s.sex = 1 THEN 1 ELSE 0 END AS sex,
          (SELECT r.class FROM sovereign.registration r WHERE r.sid = s.studid ORDER BY r.dateregd DESC LIMIT 1) AS class,
          (SELECT year(r.dateregd) - (month(r.dateregd) < 4) FROM sovereign.registration r WHERE r.sid = s.studid ORDER BY r.dateregd DESC LIMIT 1) AS classyear
   FROM sovereign.StudentID s WHERE s.studid = studid;

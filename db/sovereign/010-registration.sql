@@ -5,7 +5,7 @@
 -- school's teachers and principal that Agent's sp_getstudinfo names).
 CREATE TABLE IF NOT EXISTS registration (
   rc varchar(10), testcentre varchar(10), studycentre varchar(10), testdate datetime,
-  candidatename varchar(100), fathername varchar(100), dateofbirth datetime, sex varchar(10),
+  candidatename varchar(100), fathername varchar(100), dateofbirth datetime, sex bit(1),
   nationality varchar(50), candidatephone varchar(20), candidatemobile varchar(20),
   candidatemailid varchar(100), schoolphone varchar(20), schoolpin varchar(10), schoolname varchar(200),
   schooladdress varchar(200), schoolcity varchar(50), schoolstate varchar(50), schoolcountry varchar(50),
@@ -46,7 +46,7 @@ CREATE TABLE IF NOT EXISTS registration (
 -- and boards, 81-85, then srno, the auto-numbered key the command builders need); the other parts
 -- read it by name. studdetailchanged keeps a row's old values.
 CREATE TABLE IF NOT EXISTS StudentID (
-  updatedby varchar(1000), CandidateName varchar(100), FatherName varchar(100), dateofbirth datetime, sex varchar(10),
+  updatedby varchar(1000), CandidateName varchar(100), FatherName varchar(100), dateofbirth datetime, sex bit(1),
   nationality varchar(50), CandidatePhone varchar(20), CandidateMobile varchar(20), CandidateMailID varchar(100),
   col9 varchar(100), col10 varchar(100), schoolname varchar(200), schooladdress varchar(200), schoolcity varchar(50),
   col14 varchar(100), col15 varchar(100),
@@ -71,7 +71,7 @@ CREATE TABLE IF NOT EXISTS StudentID (
 CREATE TABLE IF NOT EXISTS studdetailchanged LIKE StudentID;
 ALTER TABLE studdetailchanged MODIFY srno int, DROP INDEX IF EXISTS `PRIMARY`;
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS dateofbirth datetime;
-ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS sex varchar(10);
+ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS sex bit(1);
 -- schedules in the column order reguniv, regedit and editregnew read it by position and sms's
 -- import writes it (4 caution deposit, 5 fee till enddate, 17/19 fees till enddate1/enddate2, 15 the
 -- ENM/EXM restriction).
@@ -102,10 +102,10 @@ CREATE TABLE IF NOT EXISTS dobmonths (monthname varchar(10));
 CREATE TABLE IF NOT EXISTS dobyears (dobyear varchar(4));
 CREATE TABLE IF NOT EXISTS categories (category varchar(50));
 CREATE TABLE IF NOT EXISTS newspapers (paper varchar(100));
-CREATE TABLE IF NOT EXISTS schools (schoolname varchar(200), schoolpin int);
+CREATE TABLE IF NOT EXISTS schools (id int, schoolname varchar(200), schoolpin int);
 CREATE TABLE IF NOT EXISTS testplans (testplancode varchar(20), testplandetails varchar(500));
-CREATE TABLE IF NOT EXISTS testcentres (testcentrecode varchar(10), testcentrename varchar(100), controlcentre varchar(10));
-CREATE TABLE IF NOT EXISTS programs (programcode varchar(10), programname varchar(100), eligibility varchar(10), shortname varchar(20));
+CREATE TABLE IF NOT EXISTS testcentres (testcentrecode varchar(10), testcentrename varchar(100), shortname varchar(20), controlcentre varchar(10));
+CREATE TABLE IF NOT EXISTS programs (programcode varchar(10), programname varchar(100), eligibility varchar(10), shortname varchar(20), pcl varchar(20));
 CREATE TABLE IF NOT EXISTS enrollments (enrollmentno varchar(20), sid varchar(20));
 CREATE TABLE IF NOT EXISTS states (statename varchar(50));
 CREATE TABLE IF NOT EXISTS banks (bankname varchar(100));
@@ -134,7 +134,7 @@ CREATE OR REPLACE PROCEDURE fn_sid(IN p_sid varchar(20))
 -- The pickers of the application form (programs: code, name, the class it is for in column 2;
 -- testcents: the test centre's code in column 1), through the typed DataSets' programsQ and testcentresQ.
 CREATE OR REPLACE VIEW programsQ AS
-  SELECT programcode AS ProgramCode, programname AS ProgramName, eligibility AS Eligibility, shortname, NULL AS PCL FROM programs;
+  SELECT programcode AS ProgramCode, programname AS ProgramName, eligibility AS Eligibility, shortname, pcl AS PCL FROM programs;
 CREATE OR REPLACE VIEW testcentresQ AS
   SELECT testcentrename, testcentrecode, controlcentre FROM testcentres;
 -- The Axis Bank applications (axis): registration's columns in its order, which axis reads by
