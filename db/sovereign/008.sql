@@ -110,7 +110,7 @@ CREATE OR REPLACE PROCEDURE sp_getemailstat(IN regno varchar(20))
 CREATE OR REPLACE PROCEDURE sp_getenoreport(IN eno varchar(25))
   SELECT k.eno, COALESCE(s.regno, e.regno) AS regno, COALESCE(s.sid, e.sid) AS sid, e.feeplancode, s.study,
     e.enrolledby, COALESCE(s.centre, e.cstudycentre) AS centre, COALESCE(s.program, e.cprogram) AS program,
-    COALESCE(e.batch, s.batch) AS admissionbatch, e.inductionvenue,
+    COALESCE(e.admissionbatch, s.batch) AS admissionbatch, e.inductionvenue,
     DATE_FORMAT(e.commencedate, '%d-%b-%Y') AS commencement, s.batch, e.enrollmentdate,
     COALESCE(s.name, e.candidatename, d.candidatename) AS name, d.fathername,
     (SELECT r.mothername FROM registration r WHERE r.regno = COALESCE(s.regno, e.regno) LIMIT 1) AS mothername,

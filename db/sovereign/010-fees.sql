@@ -12,9 +12,14 @@ ALTER TABLE testresults
   ADD COLUMN IF NOT EXISTS validity3 datetime, ADD COLUMN IF NOT EXISTS joined varchar(25);
 
 -- The studying batches of the enrolled (Controlsview: cstudy the study centre, eno the enrollment
--- number whose first four characters are the programme).
-CREATE TABLE IF NOT EXISTS adminbatches (eno varchar(25) NOT NULL, cstudy varchar(10));
-ALTER TABLE adminbatches ADD COLUMN IF NOT EXISTS batch varchar(50);
+-- number whose first four characters are the programme), and the batches of a centre, programme and
+-- year; Transfer's finalising reads a batch's 4 commencement, 5 report venue, 6 induction date,
+-- 7 induction venue, 9 induction time and 10 report time by position.
+CREATE TABLE IF NOT EXISTS adminbatches (
+  eno varchar(25) NOT NULL, cstudy varchar(10), batchname varchar(50), centrecode varchar(10), commencedate datetime,
+  reportvenue varchar(100), inductiondate datetime, inductionvenue varchar(100), programcode varchar(10),
+  inductiontime varchar(20), reporttime varchar(20), years varchar(10), batch varchar(50)
+);
 ALTER TABLE studycentres ADD COLUMN IF NOT EXISTS shortname varchar(50);
 
 DELIMITER //
@@ -80,27 +85,27 @@ BEGIN
 END //
 DELIMITER ;
 
--- Enrollments: the columns transmenuc reads by position (3 fee plan, 11 centre) and writes by name.
-CREATE TABLE IF NOT EXISTS enrollments (enrollmentno varchar(20), sid varchar(20));
-ALTER TABLE enrollments
-  ADD COLUMN IF NOT EXISTS cprogram varchar(10), ADD COLUMN IF NOT EXISTS feeplancode varchar(20),
-  ADD COLUMN IF NOT EXISTS enrollmentdate datetime, ADD COLUMN IF NOT EXISTS billdate datetime,
-  ADD COLUMN IF NOT EXISTS regno varchar(25), ADD COLUMN IF NOT EXISTS candidatename varchar(100),
-  ADD COLUMN IF NOT EXISTS batch varchar(50), ADD COLUMN IF NOT EXISTS strength varchar(10),
-  ADD COLUMN IF NOT EXISTS transdate varchar(20), ADD COLUMN IF NOT EXISTS cstudycentre varchar(10),
-  ADD COLUMN IF NOT EXISTS inductionvenue varchar(100);
+-- Enrollments in the column order the screens read them by position (transmenuc 3 fee plan, 11
+-- centre; additional 6 who enrolled, 10 the centre of the enrollment, 11 its study centre; enrollment3
+-- 27 the enrollment date; col20-col26 no caller names); the rest by name.
+CREATE TABLE IF NOT EXISTS enrollments (
+  enrollmentno varchar(20), sid varchar(20), cprogram varchar(10), feeplancode varchar(20), billdate datetime,
+  regno varchar(25), enrolledby varchar(100), candidatename varchar(100), admissionbatch varchar(50),
+  strength varchar(10), enrollcentre varchar(10), cstudycentre varchar(10), transdate varchar(20), exit1 int,
+  commencedate datetime, reporttime varchar(20), reportvenue varchar(100), inductiondate datetime,
+  inductiontime varchar(20), inductionvenue varchar(100), col20 varchar(100), col21 varchar(100),
+  col22 varchar(100), col23 varchar(100), col24 varchar(100), col25 varchar(100), col26 varchar(100),
+  enrollmentdate datetime
+);
 
 -- Payments: one table shared with 008, defined in db/sovereign/008.sql in the column order that
 -- additional's insert by position needs.
 
--- Fee plans per centre and programme, and the batches of a centre, programme and year.
+-- Fee plans per centre and programme.
 CREATE TABLE IF NOT EXISTS feedetails (feeplancode varchar(20), programcode varchar(10));
 ALTER TABLE feedetails
   ADD COLUMN IF NOT EXISTS centres varchar(400), ADD COLUMN IF NOT EXISTS donotshow varchar(2),
   ADD COLUMN IF NOT EXISTS feecategory varchar(100);
-ALTER TABLE adminbatches
-  ADD COLUMN IF NOT EXISTS batchname varchar(50), ADD COLUMN IF NOT EXISTS centrecode varchar(10),
-  ADD COLUMN IF NOT EXISTS programcode varchar(10), ADD COLUMN IF NOT EXISTS years varchar(10);
 
 -- Axis Bank application forms (axis): the nine columns of the bank's sheet in its order, then who
 -- imported it and when, and when the form was registered and couriered (aapps, the applications, in
@@ -134,9 +139,6 @@ CREATE TABLE IF NOT EXISTS pending_enrs (regno varchar(25), enrolmentno varchar(
 -- Ledger accounts: accname the favour of a due, accnicname its ledger, centres '*' or a list, acccat.
 CREATE TABLE IF NOT EXISTS accounts (accname varchar(200), accnicname varchar(100), centres varchar(400), acccat varchar(100));
 ALTER TABLE feedetails ADD COLUMN IF NOT EXISTS tobecollected varchar(20);
-ALTER TABLE enrollments ADD COLUMN IF NOT EXISTS exit1 int;
--- Who enrolled, and when the course commences (the service tax acknowledgement prints them).
-ALTER TABLE enrollments ADD COLUMN IF NOT EXISTS enrolledby varchar(100), ADD COLUMN IF NOT EXISTS commencedate datetime;
 CREATE TABLE IF NOT EXISTS paymentfor (heads varchar(100));
 
 -- Fee approval requests (feeapprove raises, feeapprove1 decides): read by position, 0 sno ...

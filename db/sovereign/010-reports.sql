@@ -35,7 +35,7 @@ CREATE OR REPLACE VIEW cashflowrt AS
 -- centre's and programme's names; student is the enrollment number.
 CREATE OR REPLACE VIEW enrollmentregisterv5 AS
   SELECT s.studycentrename AS centrename, p.programname AS pgmname, e.enrollmentno AS student, e.candidatename,
-         e.enrollmentdate, e.batch, e.regno
+         e.enrollmentdate, e.admissionbatch AS batch, e.regno
   FROM enrollments e LEFT JOIN studycentres s ON s.studycentrecode = e.cstudycentre
   LEFT JOIN programs p ON p.programcode = e.cprogram;
 
