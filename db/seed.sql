@@ -54,17 +54,30 @@ INSERT INTO sovereign.Security (userid, Rights, applicablecent, activated) VALUE
   ('13983', 'BAX', '*', '1');
 -- the rights of the control screens (Controlsview): centres in applicablecent, programmes in applicablemenu
 INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, activated) VALUES ('13983', 'AOR', '*', '*', '1');
--- an enrollment to try the fee screens on (Additional Payment compares its columns 6, 10 and 11 by position)
-INSERT INTO sovereign.enrollments (enrollmentno, sid, cprogram, feeplancode, enrollmentdate, billdate, regno, candidatename, batch,
-  strength, transdate, cstudycentre, inductionvenue, exit1, enrolledby, commencedate)
+-- an enrollment to try the fee screens on (Additional Payment compares its columns 6, 10 and 11 by position:
+-- who enrolled, the centre of the enrollment and its study centre)
+INSERT INTO sovereign.enrollments (enrollmentno, sid, cprogram, feeplancode, enrollmentdate, billdate, regno, candidatename, admissionbatch,
+  strength, enrollcentre, transdate, cstudycentre, inductionvenue, exit1, enrolledby, commencedate)
   VALUES ('JE16111800001', '1', 'JE16', 'FP1', '2018-04-02', '2018-04-02', '2018041011102180001', 'ASHA RANI', 'B1', '1',
-  '2018-04-02', '11', 'New Delhi Study Centre', 0, '13983-ADMIN', '2018-04-16');
+  '11', '2018-04-02', '11', 'New Delhi Study Centre', 0, '13983-ADMIN', '2018-04-16');
 INSERT INTO sovereign.eexportqq (enrollmentno, feeplancode, programcode, cstudycentre, cprogram, admissionbatch, studybatch, candidatename)
   VALUES ('JE16111800001', 'FP1', 'JE16', '11', 'JE16', 'B1', 'B1', 'ASHA RANI');
+-- its fee plan (Transfer's plans, Additional Payment's account categories) and the centre's admission batches of
+-- the programme (Transfer lists those of the latest year; finalising a change reads the new batch's dates and venues)
+INSERT INTO sovereign.feedetails (feeplancode, programcode, centres, feecategory) VALUES ('FP1', 'JE16', '11', 'Course Fee');
+INSERT INTO sovereign.adminbatches (eno, batchname, centrecode, commencedate, reportvenue, inductiondate, inductionvenue, programcode,
+  inductiontime, reporttime, years)
+  VALUES ('', 'B1', '11', '2018-04-16', 'New Delhi Study Centre', '2018-04-14', 'New Delhi Study Centre', 'JE16', '10:00', '09:30', '2018'),
+  ('', 'B2', '11', '2018-05-14', 'New Delhi Study Centre', '2018-05-12', 'New Delhi Study Centre', 'JE16', '10:00', '09:30', '2018');
 INSERT INTO sovereign.regaddresses (regcentrename, regcentrecode, shortname) VALUES ('New Delhi Registration Centre', '11', 'DEL');
 INSERT INTO sovereign.stregnos (strno, regcode) VALUES ('07AAAAA0000A1Z5', '11');
 -- the centre's test centre and the lists the registration screens pick from; the school register's first row
-INSERT INTO sovereign.testcentres (testcentrecode, testcentrename, controlcentre) VALUES ('101', 'New Delhi Test Centre', '11');
+-- (also the registration screen's school list); the test centre's schedules a week ago and in a week (the
+-- result exports list the past test dates, Insert Message the coming ones)
+INSERT INTO sovereign.testcentres (testcentrecode, testcentrename, shortname, controlcentre) VALUES ('101', 'New Delhi Test Centre', 'DELHI', '11');
+INSERT INTO sovereign.schools (id, schoolname, schoolpin) VALUES (1, 'Model School', 110001);
+INSERT INTO sovereign.schedules (programcode, testcentrecode, testdate, registrationcentre, testfee, sequence)
+  VALUES ('JE16', '101', CURDATE() - INTERVAL 7 DAY, '11', 500, 0), ('JE16', '101', CURDATE() + INTERVAL 7 DAY, '11', 500, 0);
 INSERT INTO sovereign.states (statename) VALUES ('Delhi');
 INSERT INTO schoolregister.states (statename) VALUES ('Delhi');
 INSERT INTO schoolregister.clean_schools (id, schoolname, schoolcity, schoolstate, schoolpin, board) VALUES (1, 'Model School', 'New Delhi', 'Delhi', '110001', 'Cbse');
@@ -77,7 +90,7 @@ INSERT INTO sovereign.feeheads (feeheadcode, feeheadname) VALUES ('TF', 'Tuition
 INSERT INTO sovereign.eschedule (centrecode, programcode, years, opentill) VALUES ('11', 'JE16', '2018', '2018-04-30');
 -- 010 reports (db/sovereign/010-reports.sql): the study centre and programme of the seeded enrollment
 INSERT INTO sovereign.studycentres (studycentrecode, shortname, studycentrename) VALUES ('11', 'DEL', 'New Delhi Study Centre');
-INSERT INTO sovereign.programs (programcode, programname, shortname) VALUES ('JE16', 'JE16', 'JE16');
+INSERT INTO sovereign.programs (programcode, programname, shortname, pcl) VALUES ('JE16', 'JE16', 'JE16', 'JEE 2Y');
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;
