@@ -209,15 +209,15 @@ Public Class FeesTests
     End Sub
 
     ' Additional payment, Save and Print: the extra due and its payment row (the payments columns
-    ' by position, as 008 shares the table).
+    ' by position, as 008 shares the table), for an enrollment of another centre (16) that the user controls.
     <Fact>
     Public Sub AdditionalPaymentSavesItsDueAndPaymentRow()
-        Const Eno = "16A0111600001"
+        Const Eno = "16A0161600001"
         Sql("delete from feedues where eno=@p0", Eno)
         Sql("delete from payments where enrollmentno=@p0", Eno)
         Sql("delete from enrollments where enrollmentno=@p0", Eno)
         Sql("delete from eexportqq where enrollmentno=@p0", Eno)
-        Sql("insert into enrollments (enrollmentno) values (@p0)", Eno)
+        Sql("insert into enrollments (enrollmentno, enrollcentre, cstudycentre) values (@p0, '16', '16')", Eno)
         Sql("insert into eexportqq (enrollmentno, programcode, cstudycentre, candidatename) values (@p0, 'JE16', '16', 'MEERA')", Eno)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
@@ -287,7 +287,7 @@ Public Class FeesTests
         Scalar("solrenor_com", "insert into userpersonaldetails values ('dummy', @p0)", png.ToArray())
         Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount) values (@p0, '16', 'RAVI', 1, 0)", Eno)
         Sql("insert into enrollments (enrollmentno, sid, regno, cstudycentre, cprogram, enrollmentdate) values (@p0, 'S16K', '16R0011160001', '16', 'JE16', '2015-04-10')", Eno)
-        Sql("insert into StudentID (studID, CandidateName, FatherName, sex) values ('S16K', 'RAVI', 'MOHAN', 'M')")
+        Sql("insert into StudentID (studID, CandidateName, FatherName, sex) values ('S16K', 'RAVI', 'MOHAN', 1)")
         Sql("insert into companies values ('FF', 'SOLRENOR Foundation 16', 'Road 16', @p0)", png.ToArray())
         Sql("insert into accounts (accname, accnicname, centres) values ('SOLRENOR Foundation 16', 'FF16', '*')")
         Sql("insert into feedues (eno, feehead, amt, st, favour) values (@p0, 'TF', 1000, 14, 'SOLRENOR Foundation 16'), (@p0, 'BF', 500, 14, 'SOLRENOR Foundation 16')", Eno)

@@ -119,12 +119,14 @@ Public Class RegistrationTests
         Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
         Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
     End Sub
+    ' Alter Registration: Find by registration number shows its candidate, the sex (a bit) written as
+    ' the offline entry's save writes it ('False' for F).
     <Fact>
     Public Sub AlterRegistrationFindsTheCandidateOfARegistration()
         Const regno As String = "1001111010101260078"
         Sql("sovereign", "delete from studentid where studid='77001'")
         Sql("sovereign", "delete from registration where regno=@p0", regno)
-        Sql("sovereign", "insert into studentid (studid, candidatename, fathername, mailingcity) values ('77001', 'Kiran Shah', 'Anil Shah', 'Pune')")
+        Sql("sovereign", "insert into studentid (studid, candidatename, fathername, sex, mailingcity) values ('77001', 'Kiran Shah', 'Anil Shah', 'False', 'Pune')")
         Sql("sovereign", "insert into registration (regno, sid, live) values (@p0, '77001', 1)", regno)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
@@ -132,7 +134,7 @@ Public Class RegistrationTests
                              Dim a = MSSQL.My.MyProject.Forms.AlterReg
                              a.pmob.Text = regno
                              a.Button1.PerformClick()
-                             Assert.Equal("Kiran Shah", a.cname.Text)
+                             Assert.Equal("Kiran Shah|F", a.cname.Text & "|" & a.s.Text)
                              Assert.Equal("Pune", a.ccity.Text)
                          End Sub)
     End Sub

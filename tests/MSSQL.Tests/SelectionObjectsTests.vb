@@ -115,20 +115,52 @@ Public Class SelectionObjectsTests
         Assert.DoesNotContain("Joined", names)
     End Sub
 
-    ' Not Selected (R): Export Data (Updated last Night) writes the not selected of last night (nsqp1).
+    ' A test date's schedule of test centre 101 (short name DELHI) and programme 7001 (class P7001).
+    Private Shared Sub ScheduleOf(ByVal td As String)
+        Sql("delete from programs where programcode='7001'")
+        Sql("insert into programs (programcode, programname, pcl) values ('7001', 'PROGRAMME 7001', 'P7001')")
+        Sql("delete from schedules where testdate=@p0", td)
+        Sql("insert into schedules (programcode, testcentrecode, testdate) values ('7001', '101', @p0)", td)
+    End Sub
+
+    ' Picks the test date of the dates Proceed listed and the control centre, then Tab to the test
+    ' centres and to the programmes each lists, as the user does on Not Selected (R) and Selected Not
+    ' Joined (Aid) (the focus events raised as Tab raises them: no focus moves under Xvfb).
+    Private Shared Sub Pick(ByVal screen As Form, ByVal td As Date)
+        Dim list = Function(n As String) CType(screen.Controls.Find(n, True)(0), CheckedListBox)
+        Dim tab = Sub(from As String, [to] As String)
+                      GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list(from), {EventArgs.Empty})
+                      GetType(Control).GetMethod("OnGotFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list([to]), {EventArgs.Empty})
+                  End Sub
+        CType(screen.Controls.Find("DateTimePicker1", True)(0), DateTimePicker).Value = td.AddDays(-1)
+        CType(screen.Controls.Find("DateTimePicker2", True)(0), DateTimePicker).Value = td.AddDays(1)
+        CType(screen.Controls.Find("Button1", True)(0), Button).PerformClick()
+        list("ltestdate").SetItemChecked(list("ltestdate").Items.IndexOf(td.ToString("dd/MM/yyyy")), True)
+        list("lregcentre").SetItemChecked(list("lregcentre").Items.IndexOf("11 DEL"), True)
+        tab("lregcentre", "ltestcentre")
+        Assert.Equal({"101 DELHI"}, list("ltestcentre").Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        list("ltestcentre").SetItemChecked(0, True)
+        tab("ltestcentre", "lprogram")
+        Assert.Equal({"7001 P7001"}, list("lprogram").Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        list("lprogram").SetItemChecked(0, True)
+    End Sub
+
+    ' Not Selected (R): the test centres and programmes of the date picked, then Export Data (Updated
+    ' last Night) writes their not selected of last night (nsqp1).
     <Fact>
     Public Sub NotSelectedRExportWritesLastNightsNotSelected()
         Sql("delete from registration where regno like '30NR%'")
         Sql("delete from testresults where regno like '30NR%'")
         Sql("insert into registration (regno, regcentre, testcentre, testdate, preference1) values ('30NR1', '11', '101', '2031-06-03', '7001'), ('30NR2', '11', '101', '2031-06-03', '7001')")
         Sql("insert into testresults (regno, candidatename, status) values ('30NR1', 'Not Taken', 'NS'), ('30NR2', 'Taken', 'SEL')")
+        ScheduleOf("2031-06-03")
         Dim xls = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "export30")).FullName, "notselectedr30.xls")
         File.Delete(xls)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultNotSelectedR.PerformClick()
                              Dim n = MSSQL.My.MyProject.Forms.NotSelectedR
-                             n.Button1.PerformClick()
+                             Pick(n, #6/3/2031#)
                              n.fieldlist.SetItemChecked(n.fieldlist.Items.IndexOf("candidatename"), True)
                              SaveAs(xls, Sub() n.Button2.PerformClick())
                          End Sub)
@@ -137,7 +169,8 @@ Public Class SelectionObjectsTests
         Assert.DoesNotContain("Taken", names)
     End Sub
 
-    ' Selected Not Joined (Aid): its Export Data (Updated Last Night) writes the selected not enrolled (snjqp1).
+    ' Selected Not Joined (Aid): the test centres and programmes of the date picked, then its Export
+    ' Data (Updated Last Night) writes their selected not enrolled (snjqp1).
     <Fact>
     Public Sub SelectedNotJoinedAidExportWritesTheSelectedNotEnrolled()
         Sql("delete from registration where regno like '30SA%'")
@@ -146,13 +179,14 @@ Public Class SelectionObjectsTests
         Sql("insert into registration (regno, regcentre, testcentre, testdate, preference1) values ('30SA1', '11', '101', '2031-06-04', '7001'), ('30SA2', '11', '101', '2031-06-04', '7001')")
         Sql("insert into testresults (regno, candidatename, status) values ('30SA1', 'Aid Waiting', 'SEL'), ('30SA2', 'Aid Enrolled', 'SEL')")
         Sql("insert into enrollments (enrollmentno, regno) values ('E30000000SA2', '30SA2')")
+        ScheduleOf("2031-06-04")
         Dim xls = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "export30")).FullName, "snjaid30.xls")
         File.Delete(xls)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuAdmissionTestResultSelectedNotJoinedAid.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.sNJexportR
-                             s.Button1.PerformClick()
+                             Pick(s, #6/4/2031#)
                              s.fieldlist.SetItemChecked(s.fieldlist.Items.IndexOf("candidatename"), True)
                              SaveAs(xls, Sub() s.Button2.PerformClick())
                          End Sub)
