@@ -7,12 +7,13 @@ Partial Public Class editregnew
 
     ''' <summary>
     ''' regedit's save: its entries (controls of the same names) and fields are taken onto this
-    ''' instance, saved by the one saveeapps, and the outcome handed back to it.
+    ''' instance (its programme, test centre and centre code into QuickMod's pc, tcc, rc, which the
+    ''' save writes), saved by the one saveeapps, and the outcome handed back to it.
     ''' </summary>
     Public Sub saveeapps(ByVal twin As regedit)
         twinform = twin
         takeentries(Me, twin)
-        bno = twin.bno : dob9 = twin.dob9 : mydate = twin.mydate : ein = twin.ein
+        bno = twin.bno : dob9 = twin.dob9 : mydate = twin.mydate : ein = twin.ein : pc = twin.pc : tcc = twin.tcc : rc = twin.rc
         saveeapps()
         twin.eappssaved = eappssaved
     End Sub
