@@ -56,11 +56,13 @@ Module regentry
     ''' Numbers and saves an entry screen's registration through the offline entry's save
     ''' (Vital.register: the schedule's sequence, programme+"04"+test centre+ddMMyy+4 digits, the
     ''' insert, the SID), the entry's date of birth first put where that save reads it, and shows
-    ''' the number in the screen's r boxes. The number, or "" when the save is refused.
+    ''' the number in the screen's r boxes; the date of birth is cleared after that save. The number,
+    ''' or "" when the save is refused.
     ''' </summary>
     Function RegisterEntry(ByVal f As Form, ByVal dob As Date) As String
         QuickMod.dob = dob
         Dim v = Vital.register(f)
+        QuickMod.dob = Nothing
         Dim regno As String = If(v.ecode = True, "", Trim(v.regno))
         v.Dispose()
         If regno <> "" Then Spread(f, "r", 19, regno)

@@ -105,6 +105,36 @@ Public Class OfflineRegTests
         Assert.NotNull(Sql("sovereign", "select studid from studentid where studid=(select sid from registration where regno=@p0)", regno))
     End Sub
 
+    ' Offline Registration Entry has no birth-date boxes: made right after Offline Registration saved
+    ' a birth date, its registration has none.
+    <Fact>
+    Public Sub OfflineEntryAfterAnotherEntrysSaveHasNoBirthDate()
+        Dim td As Date = Today.AddDays(24)
+        Sql("sovereign", "delete from schedules where programcode in ('7008', '7009')")
+        Sql("sovereign", "delete from registration where regno like '7008%' or regno like '7009%'")
+        Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7008', '705', @p0, 0, 450, 0), ('7009', '709', @p0, 0, 450, 0)", td)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         Dim o = OpenOffreg("7008", td, "mira sen")
+                                         Digits("20022009", o.b1, o.b2, o.b3, o.b4, o.b5, o.b6, o.b7, o.b8)
+                                         RegFormTests.CancelPrintDialogs()
+                                         o.Button12.PerformClick()
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
+                                         Dim v = MSSQL.My.MyProject.Forms.Vital
+                                         Digits("7009", v.p1, v.p2, v.p3, v.p4)
+                                         Digits("709", v.t1, v.t2, v.t3)
+                                         Digits(td.ToString("ddMMyyyy"), v.d1, v.d2, v.m1, v.m2, v.y1, v.y2, v.y3, v.y4)
+                                         Digits("11", v.s1, v.s2)
+                                         v.szonename.Text = "Model School"
+                                         v.cname.Text = "tara sen"
+                                         v.famount.Text = "450"
+                                         v.Button1.PerformClick()
+                                     End Sub)
+        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.Equal(New Date(2009, 2, 20), CDate(Sql("sovereign", "select dateofbirth from registration where regno like '7008%'")))
+        Assert.Equal(1, CInt(Sql("sovereign", "select count(*) from registration where regno=@p0 and dateofbirth is null", "7009" & "04" & "709" & td.ToString("ddMMyy") & "0001")))
+    End Sub
+
     <Fact>
     Public Sub OfflineRegistrationIsRefusedWithoutItsScheduleOrTheCandidatesName()
         Dim td As Date = Today.AddDays(22)
