@@ -29,24 +29,23 @@ Partial Public Class axis
     Friend WithEvents Button21 As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Runs the query through temppub, writes every column of dsMaster.Tables(0) to a new Excel
-    ''' workbook, saves it to strFileName1 and shows Excel. The workbook is built from dsMaster
-    ''' directly, so temppub must run first.
+    ''' Runs the query through temppub, writes every column of dsMaster5.Tables(0), the rows it
+    ''' fills, to a new Excel workbook, saves it to strFileName1 and shows Excel.
     ''' </summary>
     Public Sub exportexcel(ByVal sqlst)
         temppub(sqlst, "registration")
         Dim Success As Boolean
         Dim dt3 As New DataTable
         Dim i, j As Integer
-        For i = 0 To dsMaster.Tables(0).Columns.Count - 1
-            dt3.Columns.Add(dsMaster.Tables(0).Columns(i).ColumnName)
+        For i = 0 To dsMaster5.Tables(0).Columns.Count - 1
+            dt3.Columns.Add(dsMaster5.Tables(0).Columns(i).ColumnName)
         Next
         Dim dr As DataRow
-        For i = 0 To dsMaster.Tables(0).Rows.Count - 1
+        For i = 0 To dsMaster5.Tables(0).Rows.Count - 1
             dr = Nothing
             dr = dt3.NewRow
-            For j = 0 To dsMaster.Tables(0).Columns.Count - 1
-                dr.Item(j) = dsMaster.Tables(0).Rows(i).ItemArray(j)
+            For j = 0 To dsMaster5.Tables(0).Columns.Count - 1
+                dr.Item(j) = dsMaster5.Tables(0).Rows(i).ItemArray(j)
             Next
             dt3.Rows.Add(dr)
         Next
@@ -60,7 +59,7 @@ Partial Public Class axis
         Dim dr1 As DataRow
         Dim colIndex As Integer = 0
         Dim rowIndex As Integer = 0
-        dt = dsMaster.Tables(0)
+        dt = dsMaster5.Tables(0)
         colIndex = 0
         rowIndex = 0
         For Each dc In dt.Columns
@@ -78,7 +77,7 @@ Partial Public Class axis
                 If UCase(dc.ColumnName.ToString) = "REGNO" Then
                     ' A leading apostrophe makes Excel keep REGNO as text, so leading zeros and
                     ' long digit strings are not turned into numbers. This also changes the value
-                    ' in the dsMaster row itself.
+                    ' in the dsMaster5 row itself.
                     dr1(dc.ColumnName) = "'" & dr1(dc.ColumnName)
                 End If
                 Try

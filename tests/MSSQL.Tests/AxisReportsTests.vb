@@ -1,4 +1,6 @@
 Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
 Imports Xunit
 
 ' Axis Bank Applications (axis) and Enrollment Reports (reports), each opened from Form1's menu
@@ -91,6 +93,32 @@ Public Class AxisReportsTests
                              s.Button3.PerformClick()
                              Assert.Equal("T232", s.treg.Text)
                          End Sub)
+    End Sub
+
+    ' AE (Button17) exports the Axis Bank registrations of the picked bill dates, the rows of its own
+    ' query, to the workbook named in the save dialog.
+    <Fact>
+    Public Sub AxisAEExportWritesTheRegistrationsOfThePickedDates()
+        Sql("delete from registration where regno like '35AE%'")
+        Sql("insert into registration (regno, tregno, candidatename, testdate, drawnfrom, billdate) values ('35AE031', 'T351', 'AXIS ONE', '2010-12-26', 'Axis Bank', '2030-06-10'), ('35AE032', 'T352', 'AXIS TWO', '2010-12-26', 'Axis Bank', '2030-06-12')")
+        Dim xls = Path.Combine(Path.GetTempPath(), "axisae35", "ae.xls")
+        Directory.CreateDirectory(Path.GetDirectoryName(xls))
+        File.Delete(xls)
+        LoginTests.RunUi(Sub()
+                             Dim s = OpenAxis()
+                             s.RadioButton4.Checked = True
+                             s.DateTimePicker1.Value = #6/10/2030#
+                             s.DateTimePicker2.Value = #6/11/2030#
+                             Dim dialog = MSSQL.My.MyProject.Forms.exportmailid.SaveFileDialog1
+                             dialog.FileName = xls
+                             Dim answer As New Timer With {.Interval = 300}
+                             AddHandler answer.Tick, Sub() CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                             answer.Start()
+                             s.Button17.PerformClick()
+                             answer.Stop()
+                         End Sub)
+        Dim sheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(xls).Worksheets(1)
+        Assert.Equal({"tregno", "T351", "AXIS ONE", ""}, {CStr(sheet.Cells(1, 1).Value), CStr(sheet.Cells(2, 1).Value), CStr(sheet.Cells(2, 3).Value), CStr(sheet.Cells(3, 1).Value) & ""})
     End Sub
 
     Private Shared Function ViewerRows(ByVal s As MSSQL.reports) As DataTable
