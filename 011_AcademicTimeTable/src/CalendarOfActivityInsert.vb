@@ -74,6 +74,9 @@ Public Class CalendarOfActivityInsert
         Else
             MsgBox("Sorry, No Changes has been made.")
         End If
+        ' Mono gives the focus back to no control after the message box, and a click on the grid (still
+        ' the form's active control) does not give it either: the grid takes it back for what is typed next.
+        DataGrid1.Focus()
     End Sub
 
     Private Sub DataGrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid1.CellContentClick

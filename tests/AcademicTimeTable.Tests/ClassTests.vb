@@ -127,9 +127,11 @@ Public Class ClassTests
         Assert.Equal("5 Mins Early.", Run("Select LateEndBy from ClassStartLate where ClassID=(Select ClassID from TimeTable where BatchCode='TLB1')"))
     End Sub
 
+    ' An edited row saved, then a row typed into the grid's new row after that save and saved too:
+    ' it is saved once and whole (Mono once lost it or split it, the grid left without the focus).
     <Fact>
     Public Sub CalendarOfActivitiesSavesTheCentresEditedGrid()
-        Run("Delete from calendaractivity where BatchCode='TCB1'")
+        Run("Delete from calendaractivity where BatchCode in ('TCB1','TCB2') or BatchCode is null")
         Run("Insert into calendaractivity(BatchCode,Activity,StartDate,EndDate,centcode,remarks) values('TCB1','Test','2031-05-05','2031-05-06','SC01','old')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          OpenMainfrm().AddEditDeleteToolStripMenuItem.PerformClick()
@@ -139,9 +141,18 @@ Public Class ClassTests
                                          Dim r = Mod1.dsMaster.Tables(0).Select("BatchCode='TCB1'")(0)
                                          r("remarks") = "new" : r.EndEdit()
                                          f.cmdUpdate.PerformClick()
+                                         Dim g = f.DataGrid1
+                                         g.CurrentCell = g.Rows(g.NewRowIndex).Cells(0)
+                                         For Each c In {0, 1, 2, 3, 5}
+                                             g.CurrentCell = g.CurrentRow.Cells(c)
+                                             g.BeginEdit(True) : g.EditingControl.Text = {"TCB2", "Talk", "07-05-2031", "08-05-2031", "", "new2"}(c) : g.EndEdit()
+                                         Next
+                                         f.cmdUpdate.PerformClick()
                                      End Sub)
-        Assert.Contains("Successfully Updated.", boxes)
+        Assert.Equal({"Successfully Updated.", "Successfully Updated."}, boxes.ToArray())
         Assert.Equal("new", Run("Select remarks from calendaractivity where BatchCode='TCB1'"))
+        Assert.Equal(1, CInt(Run("Select count(*) from calendaractivity where BatchCode='TCB2' or BatchCode is null")))
+        Assert.Equal(1, CInt(Run("Select count(*) from calendaractivity where BatchCode='TCB2' and Activity='Talk' and StartDate='2031-05-07' and EndDate='2031-05-08' and centcode='SC01' and remarks='new2'")))
     End Sub
     Private Shared Sub Local(ByVal sql As String)
         Using con As New SqlConnection(MainModule.CON1)
