@@ -74,6 +74,8 @@ Public Class LoginForm1
             cn.Open()
             Form1.RegCentre.Text = CStr(cmd.ExecuteScalar())
         End Using
+        ' The installation's centre by name, as Registration Count (Centre) lists it.
+        defaultrname = Form1.RegCentre.Text
         Form1.Show()
         Me.Hide()
     End Sub
