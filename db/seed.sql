@@ -78,6 +78,8 @@ INSERT INTO sovereign.eschedule (centrecode, programcode, years, opentill) VALUE
 -- 010 reports (db/sovereign/010-reports.sql): the study centre and programme of the seeded enrollment
 INSERT INTO sovereign.studycentres (studycentrecode, shortname, studycentrename) VALUES ('11', 'DEL', 'New Delhi Study Centre');
 INSERT INTO sovereign.programs (programcode, programname, shortname) VALUES ('JE16', 'JE16', 'JE16');
+-- Fee Details > Fee Plans (controltables): Edit and Upload are open to the EFD right, centres in applicablecent, programmes in applicablemenu
+INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, activated) VALUES ('13983', 'EFD', '*', '*', '1');
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;

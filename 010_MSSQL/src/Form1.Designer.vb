@@ -82,7 +82,9 @@ Partial Class Form1
         Me.mnuAdmissionTestResultNotSelected = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAdmissionTestResultNotSelectedR = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFeeDetails = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuFeeDetailsControlTables = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFeeDetailsFeeHeads = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFeeDetailsFeePlans = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFeeDetailsExamSchedules = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuReports = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuReportsFeeCollection = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuReportsSelectedNotJoined = New System.Windows.Forms.ToolStripMenuItem()
@@ -506,15 +508,27 @@ Partial Class Form1
         Me.mnuAdmissionTestResult.Name = "mnuAdmissionTestResult"
         Me.mnuAdmissionTestResult.Text = "Admission Test Result"
         '
-        'mnuFeeDetailsControlTables
+        'mnuFeeDetailsFeeHeads
         '
-        Me.mnuFeeDetailsControlTables.Name = "mnuFeeDetailsControlTables"
-        Me.mnuFeeDetailsControlTables.Text = "Control Tables"
-        Me.mnuFeeDetailsControlTables.Tag = "controltables"
+        Me.mnuFeeDetailsFeeHeads.Name = "mnuFeeDetailsFeeHeads"
+        Me.mnuFeeDetailsFeeHeads.Text = "Fee Heads"
+        Me.mnuFeeDetailsFeeHeads.Tag = "controltables:2"
+        '
+        'mnuFeeDetailsFeePlans
+        '
+        Me.mnuFeeDetailsFeePlans.Name = "mnuFeeDetailsFeePlans"
+        Me.mnuFeeDetailsFeePlans.Text = "Fee Plans"
+        Me.mnuFeeDetailsFeePlans.Tag = "controltables:3"
+        '
+        'mnuFeeDetailsExamSchedules
+        '
+        Me.mnuFeeDetailsExamSchedules.Name = "mnuFeeDetailsExamSchedules"
+        Me.mnuFeeDetailsExamSchedules.Text = "Exam Schedules"
+        Me.mnuFeeDetailsExamSchedules.Tag = "controltables:4"
         '
         'mnuFeeDetails
         '
-        Me.mnuFeeDetails.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFeeDetailsControlTables})
+        Me.mnuFeeDetails.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFeeDetailsFeeHeads, Me.mnuFeeDetailsFeePlans, Me.mnuFeeDetailsExamSchedules})
         Me.mnuFeeDetails.Name = "mnuFeeDetails"
         Me.mnuFeeDetails.Text = "Fee Details"
         '
@@ -793,7 +807,9 @@ Partial Class Form1
     Friend WithEvents mnuAdmissionTestResultNotSelected As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuAdmissionTestResultNotSelectedR As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFeeDetails As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuFeeDetailsControlTables As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeeDetailsFeeHeads As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeeDetailsFeePlans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeeDetailsExamSchedules As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReports As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReportsFeeCollection As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReportsSelectedNotJoined As System.Windows.Forms.ToolStripMenuItem

@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The main window of the admissions program, opened by LoginForm1: its menu opens the screens
-''' (each item's Tag names the screen; "CrReports:N" opens the report screen for report N), its
+''' (each item's Tag names the screen; "CrReports:N" opens the report screen for report N,
+''' "controltables:N" Control Tables on its table N: 2 fee heads, 3 fee plans, 4 exam schedules), its
 ''' status line shows the user (regby, "empcode-name") and the installation's registration
 ''' centre, its PrintDialog1 is shared by the hall-ticket prints, and it gives each registration
 ''' its student id (SID) in studentid.
@@ -22,8 +23,8 @@ Public Class Form1
     Private Sub MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim target() As String = CStr(CType(sender, ToolStripItem).Tag).Split(":"c)
         If target.Length > 1 Then
-            CrRepEntry = CInt(target(1))
-            ' The report screen sets itself up for CrRepEntry in its Load: each report opens a new one.
+            If target(0) = "controltables" Then TABLENO = CInt(target(1)) Else CrRepEntry = CInt(target(1))
+            ' The screen sets itself up for CrRepEntry (TABLENO) in its Load: each item opens a new one.
             My.Forms.GetType().GetProperty(target(0)).SetValue(My.Forms, Nothing, Nothing)
         End If
         Dim screen As Form = CType(My.Forms.GetType().GetProperty(target(0)).GetValue(My.Forms, Nothing), Form)
