@@ -24,12 +24,9 @@ Partial Public Class schedules1
         Next
 
 
+        ' The column keeps the font to paint with, so it is not disposed here.
         Dim fnt As New Font(dgstatus.DefaultCellStyle.Font.FontFamily, 8, FontStyle.Bold)
-        Try
-            dgstatus.Columns(0).DefaultCellStyle.Font = fnt
-        Finally
-            fnt.Dispose()
-        End Try
+        dgstatus.Columns(0).DefaultCellStyle.Font = fnt
 
         '=================Loading data=========================
         Dim ds As New DataTable
