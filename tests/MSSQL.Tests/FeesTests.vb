@@ -237,13 +237,24 @@ Public Class FeesTests
         Assert.Equal("654321|1180.00|180.00|JE16|16|-Late fee", CStr(Scalar("sovereign", "select concat(instrumentno, '|', insamount, '|', instax, '|', programcode, '|', currentcode, '|', payfor) from payments where enrollmentno=@p0", Eno)))
     End Sub
 
-    ' ST Collection: the enrollment's service tax difference (str15_1) collected in one (str15_2).
+    ' ST Collection: the enrollment's service tax difference (str15_1) collected in one (str15_2),
+    ' and its acknowledgement %TEMP%\<eno>_str.pdf (programme, collection, the centre's company).
     <Fact>
     Public Sub ServiceTaxDifferenceIsCollectedInOne()
         Const Eno = "16S0011160001"
+        Dim pdf = IO.Path.Combine(IO.Path.GetTempPath(), Eno & "_str.pdf")
+        IO.File.Delete(pdf)
         Sql("delete from st15demand where eno=@p0", Eno)
         Sql("delete from st15collections where eno=@p0", Eno)
         Sql("delete from st15companies where centrecode='16'")
+        Sql("delete from eexportqq where enrollmentno=@p0", Eno)
+        Sql("insert into eexportqq (enrollmentno, programcode, cstudycentre, candidatename) values (@p0, 'JE16', '16', 'KIRAN')", Eno)
+        Sql("delete from studycentres where studycentrecode='16'")
+        Sql("insert into studycentres (studycentrecode, shortname, companycode) values ('16', 'T16', 'SU')")
+        Sql("delete from companies where companycode='SU'")
+        Sql("insert into companies (companycode, companyname) values ('SU', 'SOLRENOR Services 16')")
+        Sql("delete from banks where bankname='BANK 16'")
+        Sql("insert into banks (bankname) values ('BANK 16')")
         Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount, lastdate) values (@p0, '16', 'KIRAN', 3, 450, @p1)", Eno, Today.AddDays(30))
         Sql("insert into st15companies values ('16', 'Course Fee', 'SOLRENOR Limited')")
         LoginTests.RunUi(Sub()
@@ -265,6 +276,12 @@ Public Class FeesTests
                              two.Button1.PerformClick()
                          End Sub)
         Assert.Equal("450|SOLRENOR Limited", CStr(Scalar("sovereign", "select concat(insamt, '|', fav) from st15collections where eno=@p0", Eno)))
+        ' Mono's Process.Start, handing the PDF to a viewer, keeps it locked in this process: a copy is read.
+        Process.Start("cp", pdf & " " & pdf & ".16").WaitForExit()
+        Dim page = System.Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(pdf & ".16").GetPageContent(1))
+        For Each shown In {"(KIRAN)", "(JE16)", "(777777)", "(For SOLRENOR Services 16)"}
+            Assert.Contains(shown, page)
+        Next
     End Sub
 
     ' ST Collection, instrument by instrument (str15_each): Proceed writes the acknowledgement, a page

@@ -248,7 +248,7 @@ Public Class SelectionObjectsTests
     End Sub
 
     ' Writes a workbook (sheet Sheet1) of the rows given, as the user prepares it for an import.
-    Private Shared Sub Workbook(ByVal file As String, ByVal ParamArray rows As String()())
+    Friend Shared Sub Workbook(ByVal file As String, ByVal ParamArray rows As String()())
         Dim wb = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add()
         Dim ws As Microsoft.Office.Interop.Excel.Worksheet = wb.Worksheets(1)
         For r = 0 To rows.Length - 1
@@ -260,7 +260,7 @@ Public Class SelectionObjectsTests
     End Sub
 
     ' Answers an open dialog (Mono's, made by the code itself) with the file given, as the user would.
-    Private Shared Sub OpenFile(ByVal file As String, ByVal action As Action)
+    Friend Shared Sub OpenFile(ByVal file As String, ByVal action As Action)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
