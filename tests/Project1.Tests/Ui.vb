@@ -37,6 +37,10 @@ Friend Module Ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         t.Join()
+        ' What the screens left (their fonts) is finalized now, while no screen draws: Mono's libgdiplus
+        ' frees a font on the finalizer thread unsafely beside a drawing thread (a double free mid-run).
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If failure IsNot Nothing Then Throw New Exception("UI thread failed: " & String.Join(" | ", boxes), failure)
         Return boxes
     End Function
