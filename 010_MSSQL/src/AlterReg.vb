@@ -103,10 +103,9 @@ Partial Public Class AlterReg
 
                     If Not IsDBNull(dt2.Rows(0)(5)) Then
                         ' Keeps only the last 10 characters, so a prefix is dropped:
-                        ' "+911234567890" becomes "1234567890". A stored value shorter than 10
-                        ' characters makes Substring throw.
-                        Dim mm As String = dt2.Rows(0)(5).ToString.Substring(dt2.Rows(0)(5).ToString.Length - 10)
-                        If Not Trim(mm) = "" Then
+                        ' "+911234567890" becomes "1234567890". A shorter value fills no box.
+                        Dim mm As String = Strings.Right(dt2.Rows(0)(5).ToString, 10)
+                        If Len(mm) = 10 Then
                             mob1.Text = mm.ToString.Substring(0, 1)
                             mob2.Text = mm.ToString.Substring(1, 1)
                             mob3.Text = mm.ToString.Substring(2, 1)
@@ -228,10 +227,10 @@ Partial Public Class AlterReg
             End If
 
             If Not IsDBNull(dt2.Rows(0)(5)) Then
-                ' Same rule as the other lookups: only the last 10 characters are used, and at
-                ' least 10 must be present.
-                Dim mm As String = dt2.Rows(0)(5).ToString.Substring(dt2.Rows(0)(5).ToString.Length - 10)
-                If Not Trim(mm) = "" Then
+                ' Same rule as the other lookups: only the last 10 characters are used, and a
+                ' shorter value fills no box.
+                Dim mm As String = Strings.Right(dt2.Rows(0)(5).ToString, 10)
+                If Len(mm) = 10 Then
                     mob1.Text = mm.ToString.Substring(0, 1)
                     mob2.Text = mm.ToString.Substring(1, 1)
                     mob3.Text = mm.ToString.Substring(2, 1)
@@ -365,9 +364,9 @@ Partial Public Class AlterReg
                     End If
 
                     If Not IsDBNull(dt2.Rows(0)(5)) Then
-                        ' At least 10 characters are required here as well, or Substring throws.
-                        Dim mm As String = dt2.Rows(0)(5).ToString.Substring(dt2.Rows(0)(5).ToString.Length - 10)
-                        If Not Trim(mm) = "" Then
+                        ' The last 10 characters here as well; a shorter value fills no box.
+                        Dim mm As String = Strings.Right(dt2.Rows(0)(5).ToString, 10)
+                        If Len(mm) = 10 Then
                             mob1.Text = mm.ToString.Substring(0, 1)
                             mob2.Text = mm.ToString.Substring(1, 1)
                             mob3.Text = mm.ToString.Substring(2, 1)

@@ -120,13 +120,13 @@ Public Class RegistrationTests
         Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
     End Sub
     ' Alter Registration: Find by registration number shows its candidate, the sex (a bit) written as
-    ' the offline entry's save writes it ('False' for F).
+    ' the offline entry's save writes it ('False' for F), and no mobile when the entry had none ('').
     <Fact>
     Public Sub AlterRegistrationFindsTheCandidateOfARegistration()
         Const regno As String = "1001111010101260078"
         Sql("sovereign", "delete from studentid where studid='77001'")
         Sql("sovereign", "delete from registration where regno=@p0", regno)
-        Sql("sovereign", "insert into studentid (studid, candidatename, fathername, sex, mailingcity) values ('77001', 'Kiran Shah', 'Anil Shah', 'False', 'Pune')")
+        Sql("sovereign", "insert into studentid (studid, candidatename, fathername, sex, candidatemobile, mailingcity) values ('77001', 'Kiran Shah', 'Anil Shah', 'False', '', 'Pune')")
         Sql("sovereign", "insert into registration (regno, sid, live) values (@p0, '77001', 1)", regno)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
@@ -136,6 +136,7 @@ Public Class RegistrationTests
                              a.Button1.PerformClick()
                              Assert.Equal("Kiran Shah|F", a.cname.Text & "|" & a.s.Text)
                              Assert.Equal("Pune", a.ccity.Text)
+                             Assert.Equal("", a.mob1.Text)
                          End Sub)
     End Sub
 End Class
