@@ -22,9 +22,13 @@ Public Class LoginTests
                                                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                                    boxes.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
                                                                    If boxes.Last() = stopAt Then
-                                                                       ' Left open: another thread stops this one in the box's loop.
+                                                                       ' Left open: another thread stops this one in the box's loop, once this tick
+                                                                       ' is over (an abort inside a tick leaves Mono's timer busy: no box is closed again).
                                                                        Dim ui = Thread.CurrentThread
-                                                                       Call New Thread(Sub() ui.Abort()).Start()
+                                                                       Call New Thread(Sub()
+                                                                                           Thread.Sleep(500)
+                                                                                           ui.Abort()
+                                                                                       End Sub).Start()
                                                                        Continue For
                                                                    End If
                                                                    Dim kind = f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
