@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 
 ' Axis Bank Applications (axis) and Enrollment Reports (reports), each opened from Form1's menu
@@ -109,13 +108,7 @@ Public Class AxisReportsTests
                              s.RadioButton4.Checked = True
                              s.DateTimePicker1.Value = #6/10/2030#
                              s.DateTimePicker2.Value = #6/11/2030#
-                             Dim dialog = MSSQL.My.MyProject.Forms.exportmailid.SaveFileDialog1
-                             dialog.FileName = xls
-                             Dim answer As New Timer With {.Interval = 300}
-                             AddHandler answer.Tick, Sub() CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
-                             answer.Start()
-                             s.Button17.PerformClick()
-                             answer.Stop()
+                             SelectionObjectsTests.SaveAs(xls, Sub() s.Button17.PerformClick())
                          End Sub)
         Dim sheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(xls).Worksheets(1)
         Assert.Equal({"tregno", "T351", "AXIS ONE", ""}, {CStr(sheet.Cells(1, 1).Value), CStr(sheet.Cells(2, 1).Value), CStr(sheet.Cells(2, 3).Value), CStr(sheet.Cells(3, 1).Value) & ""})

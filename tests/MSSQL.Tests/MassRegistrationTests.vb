@@ -27,7 +27,7 @@ Public Class MassRegistrationTests
     End Function
 
     ' What the user's leaving a box or entering one raises (no focus moves under Xvfb).
-    Private Shared Sub Raise(ByVal box As Control, ByVal handler As String)
+    Friend Shared Sub Raise(ByVal box As Control, ByVal handler As String)
         GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
     End Sub
 

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 
 ' The jobs of issue 38 that run on the stored procedures db/ now ships, each from Form1's menu after
@@ -10,11 +9,6 @@ Public Class ProcedureTests
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)
     End Function
-
-    ' The list loses the focus (focus does not follow clicks under Xvfb).
-    Private Shared Sub LeaveList(ByVal list As Control)
-        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
-    End Sub
 
     ' Ticks the first item that starts with the text.
     Private Shared Sub Tick(ByVal list As CheckedListBox, ByVal start As String)
@@ -43,11 +37,11 @@ Public Class ProcedureTests
                              n.DateTimePicker1.Value = td : n.DateTimePicker2.Value = td
                              n.Button2.PerformClick()
                              Tick(n.cltestdate, td.ToString("dd MMM yyyy").ToLowerInvariant() & "-")
-                             LeaveList(n.cltestdate)
+                             MassRegistrationTests.Raise(n.cltestdate, "OnLostFocus")
                              Tick(n.clcontrolcentres, "38")
-                             LeaveList(n.clcontrolcentres)
+                             MassRegistrationTests.Raise(n.clcontrolcentres, "OnLostFocus")
                              Tick(n.cltestcentre, "t38 test centre 38")
-                             LeaveList(n.cltestcentre)
+                             MassRegistrationTests.Raise(n.cltestcentre, "OnLostFocus")
                              Tick(n.clprogram, "je16")
                              n.DateTimePicker3.Value = Today : n.DateTimePicker4.Value = Today
                              n.Button3.PerformClick()
@@ -75,7 +69,7 @@ Public Class ProcedureTests
                              n.DateTimePicker1.Value = td : n.DateTimePicker2.Value = td
                              n.Button2.PerformClick()
                              Tick(n.cltestdate, td.ToString("dd MMM yyyy").ToLowerInvariant() & "-")
-                             LeaveList(n.cltestdate)
+                             MassRegistrationTests.Raise(n.cltestdate, "OnLostFocus")
                              Tick(n.clcontrolcentres, "New Delhi Registration Centre")
                              n.DateTimePicker3.Value = Today : n.DateTimePicker4.Value = Today
                              n.Button3.PerformClick()
@@ -102,7 +96,7 @@ Public Class ProcedureTests
                              Dim f = MSSQL.My.MyProject.Forms.facperformance
                              f.cmbc.SelectedItem = "39 T39"
                              f.cmbd.SelectedItem = "Physics"
-                             LeaveList(f.cmbd)
+                             MassRegistrationTests.Raise(f.cmbd, "OnLostFocus")
                              f.clfac.SetItemChecked(f.clfac.Items.IndexOf("F3901"), True)
                              f.stestdate.Text = Today.AddDays(-1).ToString("ddMMyyyy")
                              f.TextBox1.Text = Today.AddDays(1).ToString("ddMMyyyy")

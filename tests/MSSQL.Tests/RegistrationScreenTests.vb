@@ -11,11 +11,11 @@ Public Class RegistrationScreenTests
 
     ' A schedule of the programme at test centre 311 in twenty days (fee 500, deposit 100, open for
     ' registration), whose last number is 3.
-    Private Shared Function Schedule(ByVal pc As String, Optional ByVal tc As String = "311") As Date
+    Private Shared Function Schedule(ByVal pc As String) As Date
         Dim td As Date = Today.AddDays(20)
         Sql("delete from schedules where programcode=@p0", pc)
         Sql("delete from registration where regno like @p0", pc & "%")
-        Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep, enddate, enddate2) values (@p0, @p3, @p1, 3, 500, 100, @p2, @p2)", pc, td, Today.AddDays(5), tc)
+        Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep, enddate, enddate2) values (@p0, '311', @p1, 3, 500, 100, @p2, @p2)", pc, td, Today.AddDays(5))
         Return td
     End Function
 
@@ -42,6 +42,8 @@ Public Class RegistrationScreenTests
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal(td, CDate(Sql("select testdate from registration where regno=@p0", regno)))
         Assert.Equal(New Date(2010, 4, 5), CDate(Sql("select dateofbirth from registration where regno=@p0", regno)))
+        ' Its own programme, test centre and centre code, not those another screen left for the save.
+        Assert.Equal("3101/311/11", Sql("select concat(preference1, '/', testcentre, '/', rc) from registration where regno=@p0", regno))
     End Sub
 
     <Fact>
@@ -68,47 +70,6 @@ Public Class RegistrationScreenTests
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal("Meena Das", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.Equal(1, CInt(Sql("select centdown from eapps where tregno='0E3102'")))
-    End Sub
-
-    ' Right after an eApps save (programme 3104, test centre 311, code 04), the wizard's registration
-    ' is saved with its own programme, test centre and centre code.
-    <Fact>
-    Public Sub RegistrationWizardAfterAnEAppsSaveSavesItsOwnProgrammeAndCentres()
-        Dim etd = Schedule("3104")
-        Dim td = Schedule("3105", "312")
-        Sql("update eapps set centdown=1 where tregno like '0E%'")
-        Sql("delete from eapps where tregno='0E3104'")
-        Sql("delete from ctablemirror where regno='0E3104'")
-        Sql("insert into eapps (tregno, centdown) values ('0E3104', 0)")
-        Sql("insert into ctablemirror (regno, candidatename, dateofbirth, candidatemobile) values ('0E3104', 'Gita Pal', '2010-06-07', '9876503104')")
-        Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("13983", "reg2010")
-                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
-                                         Dim f = MSSQL.My.MyProject.Forms.editregnew
-                                         f.TabControl1.SelectedTab = f.TabPage1
-                                         f.CmbClass.Text = "10" : f.CmbBoard.Text = "CBSE" : f.Percentage.Text = "80"
-                                         f.CmbProgram.Text = "3104" : f.CmbTestCentre.Text = "311" : f.CmbStudyCentre.Text = "11"
-                                         f.TextBox1.Text = etd.ToString("dd/MM/yyyy")
-                                         f.Button8.PerformClick()
-                                         f.CmbMode.Text = "CASH"
-                                         f.Button11.PerformClick()
-                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationWizard.PerformClick()
-                                         Dim r = MSSQL.My.MyProject.Forms.regedit
-                                         r.sname.Text = "hari pal"
-                                         r.cmbDt.Text = "05" : r.CmbMnth.Text = "Apr" : r.CmbYr.Text = "2010"
-                                         r.TabControl1.SelectedTab = r.TabPage1
-                                         r.CmbClass.Text = "10" : r.CmbBoard.Text = "CBSE" : r.Percentage.Text = "80"
-                                         r.CmbProgram.Text = "3105" : r.CmbTestCentre.Text = "312" : r.CmbStudyCentre.Text = "11"
-                                         r.TextBox1.Text = td.ToString("dd/MM/yyyy")
-                                         r.Button8.PerformClick()
-                                         r.CmbMode.Text = "CASH"
-                                         r.save.PerformClick()
-                                         r.TabControl1.SelectedTab = r.TabPage5
-                                         r.Button2.PerformClick()
-                                     End Sub)
-        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
-        Assert.Equal("Gita Pal", Sql("select candidatename from registration where regno like '3104%'"))
-        Assert.Equal("3105/312/11", Sql("select concat(preference1, '/', testcentre, '/', rc) from registration where regno=@p0", "3105" & "11" & "312" & td.ToString("ddMMyy") & "0004"))
     End Sub
 
     <Fact>

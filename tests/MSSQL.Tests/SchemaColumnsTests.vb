@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Xunit
 
 ' The jobs of issue 37 (columns the code reads that the tables lacked, and enrollments' column
@@ -8,11 +7,6 @@ Public Class SchemaColumnsTests
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)
     End Function
-
-    ' Leaves a box as the user's Tab does (no focus moves under Xvfb).
-    Private Shared Sub Leave(ByVal box As Control)
-        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
-    End Sub
 
     ' Test Schedules > Insert Message: leaving the test date lists the short names of its test centres.
     <Fact>
@@ -27,7 +21,7 @@ Public Class SchemaColumnsTests
                              MSSQL.My.MyProject.Forms.Form1.mnuTestSchedulesInsertMessage.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.sendsched
                              s.cmbtdate.Text = td.ToString("yyyy-MM-dd")
-                             Leave(s.cmbtdate)
+                             MassRegistrationTests.Raise(s.cmbtdate, "OnLostFocus")
                              Assert.Equal({"TC37"}, s.cmbtest.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
                          End Sub)
     End Sub
@@ -42,9 +36,9 @@ Public Class SchemaColumnsTests
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
                              Dim q = MSSQL.My.MyProject.Forms.Quick
                              q.txtSchpin.Text = "110037"
-                             Leave(q.txtSchpin)
+                             MassRegistrationTests.Raise(q.txtSchpin, "OnLostFocus")
                              q.cmbSchool.Text = CStr(q.cmbSchool.Items(0))
-                             Leave(q.cmbSchool)
+                             MassRegistrationTests.Raise(q.cmbSchool, "OnLostFocus")
                              Assert.Equal("37", q.txtSchid.Text)
                              Assert.False(q.txtSchadd1.Enabled)
                          End Sub)

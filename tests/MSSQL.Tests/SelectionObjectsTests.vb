@@ -12,7 +12,7 @@ Public Class SelectionObjectsTests
 
     ' Answers the export's save dialog with the file given (in a folder of its own: Mono's dialog
     ' lists the folder it opens), as the user would.
-    Private Shared Sub SaveAs(ByVal target As String, ByVal export As Action)
+    Friend Shared Sub SaveAs(ByVal target As String, ByVal export As Action)
         Dim dialog = MSSQL.My.MyProject.Forms.exportmailid.SaveFileDialog1
         dialog.FileName = target
         Dim t As New Timer With {.Interval = 300}
