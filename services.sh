@@ -117,10 +117,10 @@ start_printer() {
   { lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd && lpadmin -d PDF; } 2>>"$data/printer.log"
 }
 
-# The document opener: stubs/xdg-open (see there), its shellopen.so built with Debian's gcc when missing.
+# The document opener: stubs/xdg-open (see there), its shellopen.so built with Debian's gcc when missing or older than shellopen.c.
 build_shellopen() {
   local so="$here/stubs/xdg-open/bin/shellopen.so"
-  [ -f "$so" ] || { mkdir -p "$(dirname "$so")" && gcc -shared -fPIC -o "$so" "$here/stubs/xdg-open/shellopen.c" -ldl; }
+  [ "$so" -nt "$here/stubs/xdg-open/shellopen.c" ] || { mkdir -p "$(dirname "$so")" && gcc -shared -fPIC -o "$so" "$here/stubs/xdg-open/shellopen.c" -ldl; }
 }
 
 # Fonts: stubs/fonts/99-windows-fonts.conf (the Windows fonts the forms name, by Debian's) in fontconfig.

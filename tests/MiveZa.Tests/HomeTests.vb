@@ -172,6 +172,26 @@ Public Class HomeTests
         Assert.True(File.Exists(pdf), String.Join(" | ", boxes))
     End Sub
 
+    ' Home's links hand their addresses to the desktop's opener (stubs/xdg-open, set up by test.sh).
+    <Fact>
+    Public Sub HomeLinksGoToTheOpener()
+        Dim root As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until File.Exists(Path.Combine(root.FullName, "services.sh"))
+            root = root.Parent
+        Loop
+        Dim log = Path.Combine(If(Environment.GetEnvironmentVariable("SERVICES_DATA"), Path.Combine(root.FullName, ".services")), "opened.log")
+        Dim opened = Function() If(File.Exists(log), File.ReadAllLines(log), {})
+        Dim before = opened().Length
+        RunUi({}, Sub()
+                      Dim home = LoginHome()
+                      For Each link In {home.LinkLabel1, home.LinkLabel2, home.LinkLabel3}
+                          GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                      Next
+                  End Sub)
+        Threading.SpinWait.SpinUntil(Function() opened().Length >= before + 3, 5000)
+        Assert.Equal({"http://127.0.0.1:8081/ReleaseNotes.txt", "http://127.0.0.1:8081/downloads/qs.rar", "http://127.0.0.1:8081/tutorials"}, opened().Skip(before).OrderBy(Function(l) l, StringComparer.Ordinal))
+    End Sub
+
     <Fact>
     Public Sub TestResultIsPrintedToPdf()
         Dim pdf = Path.GetTempPath() & "TestResult.pdf"
