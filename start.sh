@@ -16,6 +16,9 @@ exe=$(ls "$dir"/src/bin/Debug/net48/$asm.exe 2>/dev/null | head -1)
 reg=/etc/mono/registry/LocalMachine/software/sovereign
 [ -f "$reg/values.xml" ] || { mkdir -p "$reg" && printf '<values>\n<value name="Centre"\ntype="string">11</value>\n</values>\n' >"$reg/values.xml"; }
 export MONO_IOMAP=all
+# A program this one starts by a path ending in "\name.exe" (004's Exam Papers: exampapers.exe) has, under Mono,
+# the folder above as its own: it finds its assemblies here through MONO_PATH.
+export MONO_PATH="$(dirname "$exe")"
 # A document the program opens goes to the stand-in opener stubs/xdg-open (.services/opened.log).
 export PATH="$here/stubs/xdg-open:$PATH" LD_PRELOAD="$here/stubs/xdg-open/bin/shellopen.so"
 # 011 reads and writes dates day first, as the institute's machines are set (en-IN); its tests run so too.

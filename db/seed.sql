@@ -99,6 +99,8 @@ INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, 
 -- the launcher passes user and password, which the Exam Papers item hands on to 006:
 -- ./start.sh 004 epadmin ep2012
 INSERT INTO academics.security (userid, rights, applicablecent, applicablemenu, activated) VALUES ('epadmin', 'R,W,X', 'C01', '*', '1');
+-- the installation's centre (11), which Publish on Web > Performance Data writes as the centre of the web rows
+INSERT INTO academics.foot (centre) VALUES ('11');
 -- end 004_Project1
 -- 005_Examinations
 -- user 14031/exam2012 (every centre), centres 08 and 11, the release the launcher passes as its

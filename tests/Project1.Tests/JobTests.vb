@@ -180,13 +180,12 @@ Public Class JobTests
 
     <Fact>
     Public Sub PublishPerformanceCopiesToTheWebServer()
-        Sql("DELETE FROM foot")
-        Sql("INSERT INTO foot (centre) VALUES ('C01')")
         Sql("INSERT INTO performance (qpcode, Studentid, subject, score, outof) VALUES ('901001.4', 'E9001', 'Physics', 40, 100)")
         Dim boxes = RunUi({"901001.4"}, Sub() Start().uqp.PerformClick())
         Assert.Contains("Uploading Completed.", boxes)
         Dim w = Sql("SELECT name, score, centre FROM solrenor.dbo.performancetab61 WHERE Qpcode = '901001.4'")
-        Assert.Equal({"Asha Rao", "40", "C01"}, w.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+        ' The centre is the installation's, seeded in foot.
+        Assert.Equal({"Asha Rao", "40", "11"}, w.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
     End Sub
 
     ' Publish on Web > Graphical Data > Fully: each student's marks of a test, summed over its subjects,
