@@ -93,6 +93,8 @@ INSERT INTO sovereign.studycentres (studycentrecode, shortname, studycentrename)
 INSERT INTO sovereign.programs (programcode, programname, shortname, pcl) VALUES ('JE16', 'JE16', 'JE16', 'JEE 2Y');
 -- Fee Details > Fee Plans (controltables): Edit and Upload are open to the EFD right, centres in applicablecent, programmes in applicablemenu
 INSERT INTO sovereign.Security (userid, Rights, applicablecent, applicablemenu, activated) VALUES ('13983', 'EFD', '*', '*', '1');
+-- the placeholder photo (a blank 1x1 PNG) the ST acknowledgement prints for a student with none
+INSERT INTO solrenor_com.userpersonaldetails (username, photo) VALUES ('dummy', X'89504E470D0A1A0A0000000D4948445200000001000000010802000000907753DE0000000C49444154789C63F8FFFF3F0005FE02FE0DEF46B80000000049454E44AE426082');
 -- end 010_MSSQL
 -- 004_Project1
 -- the central security row of user epadmin (controlling centre C01): Form1_Load lets the user in;

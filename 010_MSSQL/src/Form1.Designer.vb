@@ -58,8 +58,6 @@ Partial Class Form1
         Me.mnuEnrollmentOnlinePaymentStatus = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentNeftControl = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentStCollection = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentStCollectSingle = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentStInstruments = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentServiceTaxRevision2015Circular = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentEditStudent = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentOnlineUpdateRequests = New System.Windows.Forms.ToolStripMenuItem()
@@ -364,18 +362,6 @@ Partial Class Form1
         Me.mnuEnrollmentStCollection.Text = "ST Collection"
         Me.mnuEnrollmentStCollection.Tag = "st15collection"
         '
-        'mnuEnrollmentStCollectSingle
-        '
-        Me.mnuEnrollmentStCollectSingle.Name = "mnuEnrollmentStCollectSingle"
-        Me.mnuEnrollmentStCollectSingle.Text = "ST Collect Single"
-        Me.mnuEnrollmentStCollectSingle.Tag = "str15_2"
-        '
-        'mnuEnrollmentStInstruments
-        '
-        Me.mnuEnrollmentStInstruments.Name = "mnuEnrollmentStInstruments"
-        Me.mnuEnrollmentStInstruments.Text = "ST Instruments"
-        Me.mnuEnrollmentStInstruments.Tag = "str15_each"
-        '
         'mnuEnrollmentServiceTaxRevision2015Circular
         '
         Me.mnuEnrollmentServiceTaxRevision2015Circular.Name = "mnuEnrollmentServiceTaxRevision2015Circular"
@@ -426,7 +412,7 @@ Partial Class Form1
         '
         'mnuEnrollment
         '
-        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentStCollectSingle, Me.mnuEnrollmentStInstruments, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
+        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
         Me.mnuEnrollment.Name = "mnuEnrollment"
         Me.mnuEnrollment.Text = "Enrollment"
         '
@@ -783,8 +769,6 @@ Partial Class Form1
     Friend WithEvents mnuEnrollmentOnlinePaymentStatus As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentNeftControl As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentStCollection As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentStCollectSingle As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentStInstruments As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentServiceTaxRevision2015Circular As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentEditStudent As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentOnlineUpdateRequests As System.Windows.Forms.ToolStripMenuItem

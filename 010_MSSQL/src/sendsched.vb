@@ -95,7 +95,7 @@ Public Class sendsched
                 End If
                 sample1.Text = msg
                 tmob.Text = Val(dsMaster2.Tables(0).Rows(ii)(5).ToString)
-                tname.Text = dsMaster2.Tables(0).Rows(ii)(4).ToString
+                tname.Text = dsMaster2.Tables(0).Rows(ii)(2).ToString
                 Label3.Text = ii + 1
                 str = My.Settings.alertsPrioritySmsUrl & "/api/web2sms.php?username=YOUR_SMS_USERNAME&password=YOUR_SMS_PASSWORD&to=" & Uri.EscapeDataString(tmob.Text) & "&sender=SYNEVAN&message=" & Uri.EscapeDataString(msg)
                 WebReq1 = DirectCast(WebRequest.Create(str), HttpWebRequest)
@@ -147,13 +147,13 @@ Public Class sendsched
 
     Private Sub sendmsg()
         msg = ""
-        msg = dsMaster.Tables(0).Rows(0)(9).ToString & " Seating Plan " & dsMaster2.Tables(0).Rows(recno)(89) & "-" & dsMaster2.Tables(0).Rows(recno)(4).ToString & "/Room No -" & dsMaster2.Tables(0).Rows(recno)(96).ToString & "/Seat No - " & dsMaster2.Tables(0).Rows(recno)(97).ToString & ". Make a note of this on the Hall Ticket"
+        msg = dsMaster.Tables(0).Rows(0)(0).ToString & " Seating Plan " & dsMaster2.Tables(0).Rows(recno)(1) & "-" & dsMaster2.Tables(0).Rows(recno)(2).ToString & "/Room No -" & dsMaster2.Tables(0).Rows(recno)(3).ToString & "/Seat No - " & dsMaster2.Tables(0).Rows(recno)(4).ToString & ". Make a note of this on the Hall Ticket"
         If msg.ToString.Length > 159 Then
             msg = msg.ToString.Substring(0, 159)
         End If
         sample1.Text = msg
-        tmob.Text = Val(dsMaster2.Tables(0).Rows(recno)(10).ToString)
-        tname.Text = dsMaster2.Tables(0).Rows(recno)(4).ToString
+        tmob.Text = Val(dsMaster2.Tables(0).Rows(recno)(5).ToString)
+        tname.Text = dsMaster2.Tables(0).Rows(recno)(2).ToString
     End Sub
 
     Private Sub tgo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tgo.TextChanged

@@ -167,9 +167,9 @@ Public Class str15_demand
                     ' The margins are in points: left 5, right 5, top 25, bottom 5. The footer and
                     ' logo are placed absolutely and are not bound by these margins.
                     Dim doc1 As New Document(PageSize.A4, 5.0F, 5.0F, 25.0F, 5.0F)
-                    Dim pdfwri As Object
+                    Dim pdfwri As Object, fs As FileStream = Nothing
                     Try
-                        Dim fs As New FileStream(fname, FileMode.Create, FileAccess.Write)
+                        fs = New FileStream(fname, FileMode.Create, FileAccess.Write)
                         pdfwri = PdfWriter.GetInstance(doc1, fs)
                     Catch ex As Exception
                         MsgBox(ex.ToString)
@@ -233,6 +233,7 @@ Public Class str15_demand
                         doc1.Close()
                     Catch ex As Exception
                     End Try
+                    fs.Close()
 
                     ' This opens the finished PDF with the shell's default handler for the file.
                     Dim proc As New Diagnostics.Process()
@@ -252,9 +253,9 @@ Public Class str15_demand
             str = Replace(str, "file:\", "")
             Dim fname As String = str + "Strd2015.pdf"
             Dim doc1 As New Document(PageSize.A4, 5.0F, 5.0F, 25.0F, 5.0F)
-            Dim pdfwri As Object
+            Dim pdfwri As Object, fs As FileStream = Nothing
             Try
-                Dim fs As New FileStream(fname, FileMode.Create, FileAccess.Write)
+                fs = New FileStream(fname, FileMode.Create, FileAccess.Write)
                 pdfwri = PdfWriter.GetInstance(doc1, fs)
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -310,6 +311,7 @@ Public Class str15_demand
                 doc1.Close()
             Catch ex As Exception
             End Try
+            fs.Close()
 
             Dim proc As New Diagnostics.Process()
             proc.StartInfo.FileName = fname

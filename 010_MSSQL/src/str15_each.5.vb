@@ -610,8 +610,9 @@ Partial Public Class str15_each
 
 
         ' Close is needed to finish the PDF. It is skipped when no section opened the document,
-        ' which leaves the file created above empty.
+        ' which leaves the file created above empty. The writer leaves the file's stream open.
         If doc.IsOpen Then doc.Close()
+        fs.Close()
         ' With a file path as FileName, .NET Framework's default shell execution opens the PDF in
         ' the program associated with .pdf.
         p1 = New Process()

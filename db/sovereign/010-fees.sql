@@ -73,7 +73,7 @@ CREATE TABLE IF NOT EXISTS ptransfers (
   sno int AUTO_INCREMENT PRIMARY KEY, enrollmentno varchar(25), oldcentre varchar(10),
   newcentre varchar(10), oldprogram varchar(10), newprogram varchar(10), oldfeeplan varchar(20),
   newfeeplan varchar(20), oldbatch varchar(50), newbatch varchar(50), reason varchar(200),
-  mode varchar(20), requestedon varchar(20), raisedby varchar(60), status varchar(2),
+  mode varchar(50), requestedon varchar(20), raisedby varchar(60), status varchar(2),
   approvedby varchar(60), repliedon varchar(20), reply varchar(200), valid varchar(2) DEFAULT '1',
   finalised int DEFAULT 0
 );
@@ -313,11 +313,14 @@ CREATE OR REPLACE PROCEDURE sp_getpcnamef(IN pc varchar(20))
 CREATE OR REPLACE PROCEDURE sp_getscname(IN sc varchar(20))
   SELECT r.regcentrename FROM regaddresses r WHERE r.regcentrecode = sc //
 -- Old instruments and the service tax collections of an enrollment (the acknowledgements' tables).
+-- In the order of their headings: 1 Slno, Mode, Inst. Dated, Due, Old. Tax, New Tax (14% for the
+-- 12.36% paid), Difference; 2 Slno, Mode, Inst. Dated, insamount, Drawn from, Instrument No., Receipt (sno).
 CREATE OR REPLACE PROCEDURE st2015_getoldpay1(IN eno varchar(25))
-  SELECT p.instrumentid, p.mode, p.instrumentno, DATE_FORMAT(p.insdated, '%d-%m-%Y'), p.drawnfrom, p.insamount, p.instax
+  SELECT ROW_NUMBER() OVER (ORDER BY p.insdated), p.mode, DATE_FORMAT(p.insdated, '%d-%m-%Y'), p.insdue, p.instax,
+    ROUND(p.instax * 14 / 12.36, 2), ROUND(p.instax * 14 / 12.36 - p.instax, 2)
   FROM payments p WHERE p.enrollmentno = eno ORDER BY p.insdated //
 CREATE OR REPLACE PROCEDURE st2015_getoldpay2(IN eno varchar(25))
-  SELECT c.sno, c.mode, c.insno, DATE_FORMAT(c.insdated, '%d-%m-%Y'), c.insbank, c.insamt, c.fav
+  SELECT ROW_NUMBER() OVER (ORDER BY c.sno), c.mode, DATE_FORMAT(c.insdated, '%d-%m-%Y'), c.insamt, c.insbank, c.insno, c.sno
   FROM st15collections c WHERE c.eno = eno ORDER BY c.sno //
 DELIMITER ;
 

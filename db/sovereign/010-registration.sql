@@ -107,6 +107,8 @@ CREATE TABLE IF NOT EXISTS testplans (testplancode varchar(20), testplandetails 
 CREATE TABLE IF NOT EXISTS testcentres (testcentrecode varchar(10), testcentrename varchar(100), shortname varchar(20), controlcentre varchar(10));
 CREATE TABLE IF NOT EXISTS programs (programcode varchar(10), programname varchar(100), eligibility varchar(10), shortname varchar(20), pcl varchar(20));
 CREATE TABLE IF NOT EXISTS enrollments (enrollmentno varchar(20), sid varchar(20));
+-- The older enrollment numbers eApps and the wizard look a previous enrollment up in when enrollments lacks it.
+CREATE TABLE IF NOT EXISTS enrollment (enrollmentno varchar(20), SID varchar(20));
 CREATE TABLE IF NOT EXISTS states (statename varchar(50));
 CREATE TABLE IF NOT EXISTS banks (bankname varchar(100));
 CREATE TABLE IF NOT EXISTS boards (board varchar(100));

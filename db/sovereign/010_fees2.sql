@@ -10,6 +10,10 @@ CREATE TABLE IF NOT EXISTS pfeedues1 (eno varchar(25), scholtype varchar(500), f
   favour varchar(200), refundable varchar(15), duestatus varchar(20), trem varchar(200));
 -- Add Scholarship (scholadd): the fee heads it lists for help (feeheadcode as pscholadd names it).
 CREATE TABLE IF NOT EXISTS feeheads (feeheadcode varchar(15), feeheadname varchar(100));
+-- Its scholarships, inserted by position and read so by schols: type, code, description, fee heads,
+-- per/net, values, programme (the code's first 4 characters), centre, date.
+CREATE TABLE IF NOT EXISTS otherschols (scholtype varchar(100), scholcode varchar(20), scholdesc varchar(200),
+  feeheads varchar(200), pernet varchar(10), scholvalues varchar(200), programcode varchar(10), centre varchar(10), addedon datetime);
 -- SMS Credit Mgmt.'s View ESchedule and Save: a programme's schedule at a centre and year, open till.
 CREATE TABLE IF NOT EXISTS eschedule (centrecode varchar(10), programcode varchar(10), years varchar(10), opentill datetime);
 -- Edit Student's Save stamps the old row it keeps with '/user/date' in rc (after column 85, the

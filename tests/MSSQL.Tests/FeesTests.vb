@@ -50,7 +50,9 @@ Public Class FeesTests
                                          s.cmbprog.Text = "JEE 2Y JE16"
                                          s.Cmbplan.Text = "FP1"
                                          s.cmbbatch.Text = "B1"
+                                         s.cmbmode.Text = "PDCs will be repalced by the student on approval"
                                          s.Button8.PerformClick()
+                                         Assert.Equal(s.cmbmode.Text, Scalar("sovereign", "select mode from ptransfers where enrollmentno=@p0", "16E0001"))
                                          Sql("update ptransfers set valid='3', approvedby='HEAD' where enrollmentno=@p0", "16E0001")
                                          s.Button4.PerformClick()
                                          Assert.Equal("HEAD", s.Label61.Text)
@@ -257,6 +259,8 @@ Public Class FeesTests
         Sql("insert into banks (bankname) values ('BANK 16')")
         Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount, lastdate) values (@p0, '16', 'KIRAN', 3, 450, @p1)", Eno, Today.AddDays(30))
         Sql("insert into st15companies values ('16', 'Course Fee', 'SOLRENOR Limited')")
+        Sql("delete from payments where enrollmentno=@p0", Eno)
+        Sql("insert into payments (enrollmentno, mode, insdated, insdue, instax) values (@p0, 'CHQ', '2015-04-01', 1000, 123.60)", Eno)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()
@@ -276,11 +280,16 @@ Public Class FeesTests
                              two.Button1.PerformClick()
                          End Sub)
         Assert.Equal("450|SOLRENOR Limited", CStr(Scalar("sovereign", "select concat(insamt, '|', fav) from st15collections where eno=@p0", Eno)))
-        ' Mono's Process.Start, handing the PDF to a viewer, keeps it locked in this process: a copy is read.
-        Process.Start("cp", pdf & " " & pdf & ".16").WaitForExit()
-        Dim page = System.Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(pdf & ".16").GetPageContent(1))
-        For Each shown In {"(KIRAN)", "(JE16)", "(777777)", "(For SOLRENOR Services 16)"}
+        Dim page = System.Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(pdf).GetPageContent(1))
+        For Each shown In {"(KIRAN)", "(JE16)", "(For SOLRENOR Services 16)"}
             Assert.Contains(shown, page)
+        Next
+        ' The old instrument and the collection, each cell under its heading, in the headings' order.
+        Dim last = -1
+        For Each shown In {"CHQ", "01-04-2015", "1000.00", "123.60", "140.00", "16.40", "CDC", Today.ToString("dd-MM-yyyy"), "450", "BANK 16", "777777"}
+            Dim at = page.IndexOf("(" & shown & ")", last + 1)
+            Assert.True(at > last, shown)
+            last = at
         Next
     End Sub
 
@@ -300,8 +309,6 @@ Public Class FeesTests
         Sql("delete from StudentID where studID='S16K'")
         Sql("delete from companies where companycode='FF'")
         Sql("delete from accounts where accnicname='FF16'")
-        Scalar("solrenor_com", "delete from userpersonaldetails where username='dummy'")
-        Scalar("solrenor_com", "insert into userpersonaldetails values ('dummy', @p0)", png.ToArray())
         Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount) values (@p0, '16', 'RAVI', 1, 0)", Eno)
         Sql("insert into enrollments (enrollmentno, sid, regno, cstudycentre, cprogram, enrollmentdate) values (@p0, 'S16K', '16R0011160001', '16', 'JE16', '2015-04-10')", Eno)
         Sql("insert into StudentID (studID, CandidateName, FatherName, sex) values ('S16K', 'RAVI', 'MOHAN', 1)")
@@ -309,22 +316,24 @@ Public Class FeesTests
         Sql("insert into accounts (accname, accnicname, centres) values ('SOLRENOR Foundation 16', 'FF16', '*')")
         Sql("insert into feedues (eno, feehead, amt, st, favour) values (@p0, 'TF', 1000, 14, 'SOLRENOR Foundation 16'), (@p0, 'BF', 500, 14, 'SOLRENOR Foundation 16')", Eno)
         Sql("insert into payments (enrollmentno, mode, instrumentno, insdated, drawnfrom, insamount, accountname, receiptno) values (@p0, 'CHQ', '161616', '2015-07-01', 'BANK 16', 1710, 'FF16', 'R16/1')", Eno)
-        LoginTests.RunUi(Sub()
+        Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()
                              Dim s = MSSQL.My.MyProject.Forms.st15collection
                              s.steno.Text = Eno
                              s.Button1.PerformClick()
                              CType(s.SplitContainer1.Panel1.Controls(0), MSSQL.str15_1).Button1.PerformClick()
-                             Try
-                                 CType(s.SplitContainer2.Panel1.Controls(0), MSSQL.str15_each).Button3.PerformClick()
-                             Catch ex As ComponentModel.Win32Exception
-                                 ' Opening the PDF needs a viewer, which this machine has not.
-                             End Try
+                             ' Proceed twice in the session: the second writes the file again.
+                             For i = 1 To 2
+                                 Try
+                                     CType(s.SplitContainer2.Panel1.Controls(0), MSSQL.str15_each).Button3.PerformClick()
+                                 Catch ex As ComponentModel.Win32Exception
+                                     ' Opening the PDF needs a viewer, which this machine has not.
+                                 End Try
+                             Next
                          End Sub)
-        ' Mono's Process.Start, handing the PDF to a viewer, keeps it locked in this process: a copy is read.
-        Process.Start("cp", pdf & " " & pdf & ".16").WaitForExit()
-        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf & ".16")
+        Assert.Empty(boxes)
+        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
         Assert.Equal(1, reader.NumberOfPages)
         Dim page = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
         For Each shown In {"(RAVI)", "(MOHAN)", "(Service Tax @ 14%)", "(210.00)", "(Grand Total)", "(1710.00)", "(BANK 16)", "(Ref : R16/1)", "(Road 16)"}
@@ -404,12 +413,12 @@ Public Class FeesTests
                              s.lstudy.SetItemChecked(s.lstudy.SelectedIndex, True)
                              Invoke(s, "lstudy_LostFocus")
                              s.lbatch.SetItemChecked(s.lbatch.Items.IndexOf("B16"), True)
+                             ' Twice in the session: the second writes the file again.
+                             s.Button2.PerformClick()
                              s.Button2.PerformClick()
                          End Sub)
         Assert.Empty(boxes)
-        ' Mono's Process.Start, handing the PDF to a viewer, keeps it locked in this process: a copy is read.
-        Process.Start("cp", pdf & " " & pdf & ".16").WaitForExit()
-        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf & ".16")
+        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
         Assert.Equal(1, reader.NumberOfPages)
         Dim page = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
         Assert.Contains("(NISHA)", page)

@@ -1,0 +1,78 @@
+Imports Xunit
+
+' The jobs of issue 41 (enrollment, otherschols, Form1's service-tax route, Insert Message's
+' browsing), each from Form1's menu after the login, on rows the test puts in.
+Public Class EnrollmentJobsTests
+
+    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Return TestDb.Sql("sovereign", text, values)
+    End Function
+
+    ' eApps: a previous enrollment number that neither enrollments nor enrollment holds is reported.
+    <Fact>
+    Public Sub EAppsReportsAnUnknownPreviousEnrollmentNumber()
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
+                                         Dim f = MSSQL.My.MyProject.Forms.editregnew
+                                         f.enotext.Text = "41X0000000041"
+                                         MassRegistrationTests.Raise(f.enotext, "OnLostFocus")
+                                         Assert.True(MSSQL.My.MyProject.Forms.Form1.Visible)
+                                     End Sub)
+        Assert.Contains("Previous enrollment number given, is not found in the database.", boxes)
+    End Sub
+
+    ' Add Scholarship saves the scholarship and refuses its code the second time.
+    <Fact>
+    Public Sub AddScholarshipSavesItOnceAndRefusesTheSameCode()
+        Sql("delete from otherschols where scholcode='JE41111800041'")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         For i = 1 To 2
+                                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAddScholarship.PerformClick()
+                                             Dim s = MSSQL.My.MyProject.Forms.scholadd
+                                             ' The code is the enrollment number box, which the screen's opener (not in the checkout) fills.
+                                             s.scholc.Text = "JE41111800041"
+                                             s.scholt.Text = "Scholarship" : s.schold.Text = "Merit 41"
+                                             s.scholf.Text = "TF" : s.scholp.Text = "per" : s.cfeecat.Text = "Course Fee" : s.scholv.Text = "10"
+                                             s.Button1.PerformClick()
+                                         Next
+                                     End Sub)
+        Assert.Equal({"Sucessfully Inserted.", "Scholarship Code already exists."}, boxes.ToArray())
+        Assert.Equal("Merit 41|TF|per|10|JE41|11", Sql("select concat(scholdesc, '|', feeheads, '|', pernet, '|', scholvalues, '|', programcode, '|', centre) from otherschols where scholcode='JE41111800041'"))
+    End Sub
+
+    ' Form1 reaches the service-tax screens through ST Collection alone.
+    <Fact>
+    Public Sub Form1OpensTheServiceTaxScreensThroughStCollectionAlone()
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             Dim items = MSSQL.My.MyProject.Forms.Form1.mnuEnrollment.DropDownItems.Cast(Of ToolStripItem)
+                             Assert.Equal({"ST Collection"}, items.Where(Function(i) {"st15collection", "str15_1", "str15_2", "str15_each"}.Contains(CStr(i.Tag))).Select(Function(i) i.Text).ToArray())
+                         End Sub)
+    End Sub
+
+    ' Insert Message: Proceed finds the seated candidates of the centre and date; >> shows the last
+    ' one's message, name and mobile.
+    <Fact>
+    Public Sub InsertMessageBrowsesTheSeatedCandidates()
+        Dim td = Today.AddDays(41)
+        Dim stem = "410104411" & td.ToString("ddMMyy")
+        Sql("delete from registration where regno like '410104411%'")
+        Sql("delete from schedules where testcentrecode='411'")
+        Sql("insert into schedules (programcode, testcentrecode, testdate, typeoftest) values ('4101', '411', @p0, 'Mock 41')", td)
+        Sql("insert into registration (regno, preference1, candidatename, roomno, seatno, candidatemobile, live) values " &
+            "(@p0, '4101', 'Asha', 'R1', '7', '9000000041', 1), (@p1, '4101', 'Ravi', 'R2', '8', '9000000042', 1)", stem & "0001", stem & "0002")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuTestSchedulesInsertMessage.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.sendsched
+                             s.cmbtdate.Text = td.ToString("yyyy-MM-dd")
+                             s.cmbtc.Text = "411"
+                             s.Button8.PerformClick()
+                             s.Button6.PerformClick()
+                             Assert.Equal("Mock 41 Seating Plan " & stem & "0002-Ravi/Room No -R2/Seat No - 8. Make a note of this on the Hall Ticket", s.sample1.Text)
+                             Assert.Equal("Ravi|9000000042", s.tname.Text & "|" & s.tmob.Text)
+                         End Sub)
+    End Sub
+End Class
