@@ -22,8 +22,9 @@ Public Class CalendarOfActivityInsert
                     DataGrid1.Columns(4).ReadOnly = True
                     DataGrid1.Columns(4).DefaultCellStyle.BackColor = Color.Khaki
                     DataGrid1.Columns(5).Width = 170
-                    ' sno stays in the table but is hidden, so a write-back still carries it.
-                    DataGrid1.Columns(6).Visible = False
+                    ' sno stays in the table, so a write-back still carries it, but leaves the grid: under
+                    ' Mono, Tab out of remarks went into it hidden, and the next row's typing was lost.
+                    DataGrid1.Columns.RemoveAt(6)
                     cmdUpdate.Enabled = True
                     lblCnt.Visible = True
                     lblCnt.Text = dsMaster.Tables(0).Rows.Count

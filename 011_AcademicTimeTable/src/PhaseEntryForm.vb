@@ -125,8 +125,9 @@ Public Class PhaseEntryForm
         DataGrid1.Columns(2).ReadOnly = True
         DataGrid1.Columns(1).DefaultCellStyle.BackColor = Color.DarkKhaki
         DataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.DarkKhaki
-        ' Column 3 is SNo, which is hidden from the user.
-        DataGrid1.Columns(3).Visible = False
+        ' Column 3 is SNo, kept from the user: it stays in the table but leaves the grid (under
+        ' Mono, Tab out of CentCode went into it hidden, and the next row's typing was lost).
+        DataGrid1.Columns.RemoveAt(3)
 
         DataGrid1.Enabled = True
         DataGrid1.Visible = True

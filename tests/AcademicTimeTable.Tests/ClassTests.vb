@@ -25,6 +25,11 @@ Public Class ClassTests
         GetType(Control).GetMethod("On" & evt, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ' The Tab key pressed in a grid's cell.
+    Private Shared Sub Tab(ByVal g As DataGridView)
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Tab)})
+    End Sub
+
     Private Shared Sub ClassOn(ByVal batch As String, ByVal venue As String)
         Run("Delete from TimeTable where BatchCode='" & batch & "'")
         Run("Delete from BatchDetails where BatchCode='" & batch & "'")
@@ -52,8 +57,9 @@ Public Class ClassTests
         Assert.Equal("Phase2", Run("Select Phase from PhaseTab where Batchcode='TPB1'"))
     End Sub
 
-    ' Two phases typed into the grid's new row, one after the other, as a user enters them: exactly
-    ' those two rows are added, with the batch and centre (Mono once added a blank row as well).
+    ' Two phases typed into the grid's new row, one after the other with Tab out of each row's last
+    ' cell, as a user enters them: exactly those two rows are added, with the batch and centre (Mono
+    ' once added a blank row as well, and its Tab went into the hidden SNo, losing the next row).
     <Fact>
     Public Sub PhaseEntrySavesTheRowsTypedIntoTheNewRow()
         Run("Delete from PhaseTab where Batchcode='TPB2' or Phase is null")
@@ -68,9 +74,10 @@ Public Class ClassTests
                                          f.cmbBC.SelectedItem = "TPB2"
                                          Dim g = f.DataGrid1
                                          g.Focus()
+                                         g.CurrentCell = g.Rows(g.NewRowIndex).Cells(0)
                                          For Each phase In {"Phase2", "Phase3"}
-                                             g.CurrentCell = g.Rows(g.NewRowIndex).Cells(0)
-                                             g.BeginEdit(True) : g.EditingControl.Text = phase : g.EndEdit()
+                                             g.BeginEdit(True) : g.EditingControl.Text = phase
+                                             Tab(g) : Tab(g) : Tab(g)
                                          Next
                                          f.cmdUpdate.PerformClick()
                                      End Sub)
@@ -127,11 +134,12 @@ Public Class ClassTests
         Assert.Equal("5 Mins Early.", Run("Select LateEndBy from ClassStartLate where ClassID=(Select ClassID from TimeTable where BatchCode='TLB1')"))
     End Sub
 
-    ' An edited row saved, then a row typed into the grid's new row after that save and saved too:
-    ' it is saved once and whole (Mono once lost it or split it, the grid left without the focus).
+    ' An edited row saved, then two rows typed into the grid's new row after that save, with Tab across
+    ' each row and out of its end, and saved too: each is saved once and whole (Mono once lost them or
+    ' split them, the grid left without the focus, and its Tab went into the hidden sno).
     <Fact>
     Public Sub CalendarOfActivitiesSavesTheCentresEditedGrid()
-        Run("Delete from calendaractivity where BatchCode in ('TCB1','TCB2') or BatchCode is null")
+        Run("Delete from calendaractivity where BatchCode in ('TCB1','TCB2','TCB3') or BatchCode is null")
         Run("Insert into calendaractivity(BatchCode,Activity,StartDate,EndDate,centcode,remarks) values('TCB1','Test','2031-05-05','2031-05-06','SC01','old')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          OpenMainfrm().AddEditDeleteToolStripMenuItem.PerformClick()
@@ -143,16 +151,17 @@ Public Class ClassTests
                                          f.cmdUpdate.PerformClick()
                                          Dim g = f.DataGrid1
                                          g.CurrentCell = g.Rows(g.NewRowIndex).Cells(0)
-                                         For Each c In {0, 1, 2, 3, 5}
-                                             g.CurrentCell = g.CurrentRow.Cells(c)
-                                             g.BeginEdit(True) : g.EditingControl.Text = {"TCB2", "Talk", "07-05-2031", "08-05-2031", "", "new2"}(c) : g.EndEdit()
+                                         For Each v In {"TCB2", "Talk", "07-05-2031", "08-05-2031", "", "new2", "TCB3", "Quiz", "09-05-2031", "10-05-2031", "", "new3"}
+                                             If v <> "" Then g.BeginEdit(True) : g.EditingControl.Text = v
+                                             Tab(g)
                                          Next
                                          f.cmdUpdate.PerformClick()
                                      End Sub)
         Assert.Equal({"Successfully Updated.", "Successfully Updated."}, boxes.ToArray())
         Assert.Equal("new", Run("Select remarks from calendaractivity where BatchCode='TCB1'"))
-        Assert.Equal(1, CInt(Run("Select count(*) from calendaractivity where BatchCode='TCB2' or BatchCode is null")))
+        Assert.Equal(2, CInt(Run("Select count(*) from calendaractivity where BatchCode in ('TCB2','TCB3') or BatchCode is null")))
         Assert.Equal(1, CInt(Run("Select count(*) from calendaractivity where BatchCode='TCB2' and Activity='Talk' and StartDate='2031-05-07' and EndDate='2031-05-08' and centcode='SC01' and remarks='new2'")))
+        Assert.Equal(1, CInt(Run("Select count(*) from calendaractivity where BatchCode='TCB3' and Activity='Quiz' and StartDate='2031-05-09' and EndDate='2031-05-10' and centcode='SC01' and remarks='new3'")))
     End Sub
     Private Shared Sub Local(ByVal sql As String)
         Using con As New SqlConnection(MainModule.CON1)
