@@ -42,8 +42,9 @@ Public Class LeaveApplication
                 txtENo.Text = ""
                 txtTF.Text = ""
                 txtTT.Text = ""
-                cmbApplyBy.Text = ""
-                cmbApproveBy.Text = ""
+                ' Nothing, not "", also drops the picked item (Mono kept it, so picking it again changed nothing).
+                cmbApplyBy.Text = Nothing
+                cmbApproveBy.Text = Nothing
                 txtGround.Text = ""
                 txtApproveName.Text = ""
             Else

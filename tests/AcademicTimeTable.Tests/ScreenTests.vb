@@ -108,18 +108,24 @@ Public Class ScreenTests
         Assert.Contains("Successfully Cleared your Student and Parent Passwords.", boxes)
         Assert.IsType(Of DBNull)(Run(Mod1.CN1, "Select spass from StudentData where EnrollmentNo='TEN1'"))
     End Sub
+    ' Two applications in a row, the same names picked from the lists for each: both keep them.
     <Fact>
     Public Sub LeaveApplicationIsSavedForTheCentre()
-        Run(Mod1.CN1, "Delete from LeaveApps where ENo='TEN2'")
+        Run(Mod1.CN1, "Delete from LeaveApps where ENo in ('TEN2','TEN3')")
         LoginTests.RunUi(Sub()
                              OpenMainfrm().LeaveApplicationEntryToolStripMenuItem1.PerformClick()
                              Dim f = Academic_TimeTable.My.MyProject.Forms.LeaveApplication
                              f.cmbCC.Text = "SC02"
-                             f.txtENo.Text = "TEN2"
                              f.DF.Value = New Date(2030, 3, 4)
-                             f.txtGround.Text = "Fever"
-                             f.cmdSubmit.PerformClick()
+                             For Each eno In {"TEN2", "TEN3"}
+                                 f.txtENo.Text = eno
+                                 f.cmbApplyBy.SelectedItem = "Father"
+                                 f.cmbApproveBy.SelectedItem = "Principal"
+                                 f.txtGround.Text = "Fever"
+                                 f.cmdSubmit.PerformClick()
+                             Next
                          End Sub)
         Assert.Equal("SC02", Run(Mod1.CN1, "Select CentCode from LeaveApps where ENo='TEN2' and DatF='2030-03-04' and OnGrOf='Fever'"))
+        Assert.Equal(2, CInt(Run(Mod1.CN1, "Select count(*) from LeaveApps where ENo in ('TEN2','TEN3') and ApplyBy='Father' and ApproveBy='Principal'")))
     End Sub
 End Class
