@@ -8,7 +8,7 @@ Public Class ScheduleOLWMeet
             ' The saved date comes from Calendar1.Value, not from txtSchedDat, which only shows
             ' the picked date. Text fields pass through SqlText so quotes stay inside the SQL
             ' literals.
-            st = "Insert Into WebConTT(SchedDat,TS,Class,DurHr,DatOfLog,Logby,MeetType,Details) values('" & Format(Calendar1.Value, "yyyy-MM-dd") & "','" & SqlText(txtTS.Text) & "','" & SqlText(txtClass.Text) & "','" & SqlText(txtDurHr.Text) & "','" & Format(Now, "yyyy-MM-dd hh:mm:ss") & "','" & SqlText(Logby) & "','" & SqlText(cmbMeetType.Text) & "','" & SqlText(txtDet.Text) & "')"
+            st = "Insert Into WebConTT(SchedDat,TS,Class,DurHr,DatOfLog,Logby,MeetType,Details) values('" & Format(Calendar1.Value, "yyyy-MM-dd") & "','" & SqlText(txtTS.Text) & "','" & SqlText(txtClass.Text) & "','" & SqlText(txtDurHr.Text) & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','" & SqlText(Logby) & "','" & SqlText(cmbMeetType.Text) & "','" & SqlText(txtDet.Text) & "')"
             mastersql(st, "WebConTT")
             MsgBox("Web Conference on the Date:" & txtSchedDat.Text & " is now ready to be registered.")
             ' Calendar1 is not reset, so the next booking keeps the same date unless the picker

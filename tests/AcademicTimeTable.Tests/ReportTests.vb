@@ -316,9 +316,12 @@ Public Class ReportTests
                          End Sub)
     End Sub
 
+    ' Published in the afternoon (the test's clock is put in a zone where it is 14 o'clock): logged at 14.
     <Fact>
     Public Sub WebMeetingIsPublishedAndEdited()
         Run(Mod1.CN1, "Delete from WebConTT where Class='XT'")
+        Dim tz = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & (Date.UtcNow.Hour - 14).ToString("+0;-0")) : TimeZoneInfo.ClearCachedData()
         LoginTests.RunUi(Sub()
                              Dim main = OpenMainfrm()
                              main.PublishScheduleToolStripMenuItem.PerformClick()
@@ -338,7 +341,9 @@ Public Class ReportTests
                              edited.EndEdit()
                              ed.cmdUpdate.PerformClick()
                          End Sub)
+        Environment.SetEnvironmentVariable("TZ", tz) : TimeZoneInfo.ClearCachedData()
         Assert.Equal("3", Run(Mod1.CN1, "Select DurHr from WebConTT where Class='XT' and SchedDat='2030-05-06'"))
+        Assert.Equal(14, CDate(Run(Mod1.CN1, "Select DatOfLog from WebConTT where Class='XT'")).Hour)
     End Sub
 
     <Fact>
