@@ -61,10 +61,11 @@ start_smtp() {
 
 # FTP (127.0.0.1:2121): Debian's python3-pyftpdlib, one writable folder $data/ftp. The parts log in
 # under different user names, so every user name and password the callers send is let in to that folder.
-# Halltickets/ is the folder 010's Email Hallticket uploads into.
+# Halltickets/ is the folder 010's Email Hallticket uploads into, PerformanceIntRep/ the one 011's
+# Performance Interview > Import Image files makes its folders in.
 start_ftp() {
   port_open 2121 && return 0
-  mkdir -p "$data/ftp/Halltickets"
+  mkdir -p "$data/ftp/Halltickets" "$data/ftp/PerformanceIntRep"
   /usr/bin/python3 - "$data/ftp" >"$data/ftp.log" 2>&1 <<'PY' &
 import sys
 from pyftpdlib.authorizers import DummyAuthorizer

@@ -9,6 +9,8 @@ INSERT INTO sovereign.Security (userid, Rights) VALUES ('ttadmin', 'TTM'), ('tta
 INSERT INTO timetable.Security (UserId, Rights) VALUES ('ttadmin', 'TSE');
 -- the user's own staff row: replies and mails are signed with its name and designation
 INSERT INTO sovereign.StaffDetails (EmpID, ECode, EName, CDesig) VALUES ('ttadmin', 'ttadmin', 'Timetable Administrator', 'Academic Coordinator');
+-- and in the timetable's staff (its centres): follow-ups are signed with its name
+INSERT INTO timetable.StaffDetailsView (EmpID, ECode, EName, CCentre) VALUES ('ttadmin', 'ttadmin', 'Timetable Administrator', 'SC01,SC02');
 -- end 011_AcademicTimeTable
 -- 008_MiveZa and 003_Enrollment
 -- user 14031/home123 (all of Home's rights, every centre); the installation's centre is 11

@@ -61,6 +61,7 @@ Public Class StaffStudentTests
         Run(Mod1.CN1, "Delete from StaffDetailsView where EmpID='T960'")
     End Sub
 
+    ' Signed with the name of the seeded login's own staff row (db/seed.sql).
     <Fact>
     Public Sub FollowUpOfAnAbsenteeIsSavedWithTheStaffName()
         Run(Mod1.CN1, "Delete from BatchDetails where BatchCode='FB1'")
@@ -68,14 +69,12 @@ Public Class StaffStudentTests
         Run(Mod1.CN1, "Delete from Attendance where BatchCode='FB1'")
         Run(Mod1.CN1, "Delete from StudentData where EnrollmentNo='FE1'")
         Run(Mod1.CN1, "Delete from AbsentReason where Reason='Sick leave'")
-        Run(Mod1.CN1, "Delete from StaffDetailsView where ECode='ttadmin'")
         Run(Mod1.CN2, "Delete from StudentID where studID='FS1'")
         Run(Mod1.CN1, "Insert into BatchDetails(BatchCode,CentCode) values('FB1','SC01')")
         Run(Mod1.CN1, "Insert into TimeTable(ClassID,BatchCode,TimeStart,TimeEnd,Dates,FacultyID,CentCode) values(9951,'FB1','09:00','10:00','2030-04-02','F1','SC01')")
         Run(Mod1.CN1, "Insert into Attendance(ClassID,EnrollNo,Attendance,BatchCode,Dates) values(9951,'FE1','A','FB1','2030-04-02'),(9951,'FE2','P','FB1','2030-04-02')")
         Run(Mod1.CN1, "Insert into StudentData(StudID,CandidateName,EnrollmentNo) values('FS1','Kiran','FE1')")
         Run(Mod1.CN1, "Insert into AbsentReason(Reason) values('Sick leave')")
-        Run(Mod1.CN1, "Insert into StaffDetailsView(EmpID,ECode,EName,CCentre) values('T950','ttadmin','Admin One','SC01')")
         Run(Mod1.CN2, "Insert into StudentID(studID,FatherName,FatherMobile) values('FS1','Ramesh','9000000001')")
         LoginTests.RunUi(Sub()
                              OpenMainfrm().EnrollmentWiseToolStripMenuItem2.PerformClick()
@@ -94,9 +93,8 @@ Public Class StaffStudentTests
                              f.cmbFollowup.SelectedItem = "Sick leave"
                              f.cmdUpdate.PerformClick()
                          End Sub)
-        Assert.Equal("Sick leave / Admin One", Run(Mod1.CN1, "Select FollowUp from Attendance where EnrollNo='FE1'"))
-        Assert.Equal("Admin One", Run(Mod1.CN1, "Select FollowedBy from Attendance where EnrollNo='FE1'"))
-        Run(Mod1.CN1, "Delete from StaffDetailsView where ECode='ttadmin'")
+        Assert.Equal("Sick leave / Timetable Administrator", Run(Mod1.CN1, "Select FollowUp from Attendance where EnrollNo='FE1'"))
+        Assert.Equal("Timetable Administrator", Run(Mod1.CN1, "Select FollowedBy from Attendance where EnrollNo='FE1'"))
     End Sub
     ' An FTP folder of the stand-in, made as the server's would stand (MKD fails once it exists).
     Private Shared Sub FtpFolder(ByVal url As String)
@@ -301,6 +299,7 @@ Public Class StaffStudentTests
         Assert.Equal("Nila", Run(Mod1.CN1, "Select SName from ECampaignStudentDetails where EMailID='mom@campaign.test' and MMob='93'"))
     End Sub
 
+    ' Into PerformanceIntRep/, the FTP folder services.sh makes.
     <Fact>
     Public Sub PerformanceInterviewImportSavesTheSheetAndUploadsTheFolder()
         Dim sheet As New OfficeStandIn.SheetData("sheet1")
@@ -310,7 +309,6 @@ Public Class StaffStudentTests
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "pir991")
         IO.Directory.CreateDirectory(folder)
         IO.File.WriteAllText(IO.Path.Combine(folder, "pe1.jpg"), "jpeg of PE1")
-        FtpFolder(Academic_TimeTable.My.Settings.StaffFtpServer & "/PerformanceIntRep")
         Dim cwd = Environment.CurrentDirectory
         Dim n As String = Nothing
         Try
