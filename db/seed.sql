@@ -87,7 +87,7 @@ INSERT INTO schoolregister.clean_schools (id, schoolname, schoolcity, schoolstat
 INSERT INTO sovereign.dobdates (dobdate) SELECT lpad(seq, 2, '0') FROM sovereign.seq_1_to_31;
 INSERT INTO sovereign.dobmonths (monthname) VALUES ('Jan'), ('Feb'), ('Mar'), ('Apr'), ('May'), ('Jun'), ('Jul'), ('Aug'), ('Sep'), ('Oct'), ('Nov'), ('Dec');
 INSERT INTO sovereign.dobyears (dobyear) SELECT seq FROM sovereign.seq_1990_to_2025;
--- the fee heads Add Scholarship lists for help (those enrollment3 names); a schedule SMS Credit Mgmt.'s View ESchedule finds
+-- the fee heads Fee Details > Fee Heads lists (those enrollment3 names); a schedule SMS Credit Mgmt.'s View ESchedule finds
 INSERT INTO sovereign.feeheads (feeheadcode, feeheadname) VALUES ('TF', 'Tuition Fee'), ('BS', 'Books and Study Materials');
 INSERT INTO sovereign.eschedule (centrecode, programcode, years, opentill) VALUES ('11', 'JE16', '2018', '2018-04-30');
 -- 010 reports (db/sovereign/010-reports.sql): the study centre and programme of the seeded enrollment

@@ -53,7 +53,6 @@ Partial Class Form1
         Me.mnuEnrollmentFeeCollectionApproval = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentAdminCharges = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentTransfer = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuEnrollmentAddScholarship = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentOnlineAccountProfileStatus = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentOnlinePaymentStatus = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnrollmentNeftControl = New System.Windows.Forms.ToolStripMenuItem()
@@ -332,12 +331,6 @@ Partial Class Form1
         Me.mnuEnrollmentTransfer.Text = "Transfer"
         Me.mnuEnrollmentTransfer.Tag = "transmenuc"
         '
-        'mnuEnrollmentAddScholarship
-        '
-        Me.mnuEnrollmentAddScholarship.Name = "mnuEnrollmentAddScholarship"
-        Me.mnuEnrollmentAddScholarship.Text = "Add Scholarship"
-        Me.mnuEnrollmentAddScholarship.Tag = "scholadd"
-        '
         'mnuEnrollmentOnlineAccountProfileStatus
         '
         Me.mnuEnrollmentOnlineAccountProfileStatus.Name = "mnuEnrollmentOnlineAccountProfileStatus"
@@ -412,7 +405,7 @@ Partial Class Form1
         '
         'mnuEnrollment
         '
-        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentAddScholarship, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
+        Me.mnuEnrollment.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEnrollmentEnrollmentScreen, Me.mnuEnrollmentFeeCollectionOld, Me.mnuEnrollmentAdditionalPayment, Me.mnuEnrollmentFeeCollectionApproval, Me.mnuEnrollmentAdminCharges, Me.mnuEnrollmentTransfer, Me.mnuEnrollmentOnlineAccountProfileStatus, Me.mnuEnrollmentOnlinePaymentStatus, Me.mnuEnrollmentNeftControl, Me.mnuEnrollmentStCollection, Me.mnuEnrollmentServiceTaxRevision2015Circular, Me.mnuEnrollmentEditStudent, Me.mnuEnrollmentOnlineUpdateRequests, Me.mnuEnrollmentOnlineUpdateRequestsReview, Me.mnuEnrollmentBatchChangeRequests, Me.mnuEnrollmentBankStatementLinking, Me.mnuEnrollmentBatchAssociation, Me.mnuEnrollmentImportData})
         Me.mnuEnrollment.Name = "mnuEnrollment"
         Me.mnuEnrollment.Text = "Enrollment"
         '
@@ -764,7 +757,6 @@ Partial Class Form1
     Friend WithEvents mnuEnrollmentFeeCollectionApproval As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentAdminCharges As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentTransfer As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuEnrollmentAddScholarship As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentOnlineAccountProfileStatus As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentOnlinePaymentStatus As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEnrollmentNeftControl As System.Windows.Forms.ToolStripMenuItem

@@ -157,7 +157,7 @@ Public Class sendsched
     End Sub
 
     Private Sub tgo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tgo.TextChanged
-        If Val(tgo.Text) >= 0 And Val(tgo.Text) < dsMaster2.Tables(0).Rows.Count - 2 Then
+        If Val(tgo.Text) >= 1 And Val(tgo.Text) <= dsMaster2.Tables(0).Rows.Count Then
             recno = Val(tgo.Text) - 1
             Label3.Text = recno + 1
             sendmsg()

@@ -8,7 +8,7 @@ CREATE TABLE IF NOT EXISTS pfeedues (eno varchar(25), scholtype varchar(500), fe
 CREATE TABLE IF NOT EXISTS pfeedues1 (eno varchar(25), scholtype varchar(500), feehead varchar(15), amt decimal(12,2),
   st decimal(6,2), duedate varchar(20), mode varchar(15), feecategory varchar(100), scholper decimal(6,2),
   favour varchar(200), refundable varchar(15), duestatus varchar(20), trem varchar(200));
--- Add Scholarship (scholadd): the fee heads it lists for help (feeheadcode as pscholadd names it).
+-- scholadd: the fee heads it lists for help (feeheadcode as pscholadd names it), as Fee Details > Fee Heads does.
 CREATE TABLE IF NOT EXISTS feeheads (feeheadcode varchar(15), feeheadname varchar(100));
 -- Its scholarships, inserted by position and read so by schols: type, code, description, fee heads,
 -- per/net, values, programme (the code's first 4 characters), centre, date.

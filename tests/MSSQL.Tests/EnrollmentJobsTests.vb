@@ -1,7 +1,7 @@
 Imports Xunit
 
-' The jobs of issue 41 (enrollment, otherschols, Form1's service-tax route, Insert Message's
-' browsing), each from Form1's menu after the login, on rows the test puts in.
+' The jobs of issue 41 (enrollment, Form1's service-tax route, Insert Message's browsing), each
+' from Form1's menu after the login, on rows the test puts in.
 Public Class EnrollmentJobsTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
@@ -22,26 +22,6 @@ Public Class EnrollmentJobsTests
         Assert.Contains("Previous enrollment number given, is not found in the database.", boxes)
     End Sub
 
-    ' Add Scholarship saves the scholarship and refuses its code the second time.
-    <Fact>
-    Public Sub AddScholarshipSavesItOnceAndRefusesTheSameCode()
-        Sql("delete from otherschols where scholcode='JE41111800041'")
-        Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("13983", "reg2010")
-                                         For i = 1 To 2
-                                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAddScholarship.PerformClick()
-                                             Dim s = MSSQL.My.MyProject.Forms.scholadd
-                                             ' The code is the enrollment number box, which the screen's opener (not in the checkout) fills.
-                                             s.scholc.Text = "JE41111800041"
-                                             s.scholt.Text = "Scholarship" : s.schold.Text = "Merit 41"
-                                             s.scholf.Text = "TF" : s.scholp.Text = "per" : s.cfeecat.Text = "Course Fee" : s.scholv.Text = "10"
-                                             s.Button1.PerformClick()
-                                         Next
-                                     End Sub)
-        Assert.Equal({"Sucessfully Inserted.", "Scholarship Code already exists."}, boxes.ToArray())
-        Assert.Equal("Merit 41|TF|per|10|JE41|11", Sql("select concat(scholdesc, '|', feeheads, '|', pernet, '|', scholvalues, '|', programcode, '|', centre) from otherschols where scholcode='JE41111800041'"))
-    End Sub
-
     ' Form1 reaches the service-tax screens through ST Collection alone.
     <Fact>
     Public Sub Form1OpensTheServiceTaxScreensThroughStCollectionAlone()
@@ -53,7 +33,7 @@ Public Class EnrollmentJobsTests
     End Sub
 
     ' Insert Message: Proceed finds the seated candidates of the centre and date; >> shows the last
-    ' one's message, name and mobile.
+    ' one's message, name and mobile; Go To shows record 1 to the last, 0 or empty leaves it.
     <Fact>
     Public Sub InsertMessageBrowsesTheSeatedCandidates()
         Dim td = Today.AddDays(41)
@@ -73,6 +53,10 @@ Public Class EnrollmentJobsTests
                              s.Button6.PerformClick()
                              Assert.Equal("Mock 41 Seating Plan " & stem & "0002-Ravi/Room No -R2/Seat No - 8. Make a note of this on the Hall Ticket", s.sample1.Text)
                              Assert.Equal("Ravi|9000000042", s.tname.Text & "|" & s.tmob.Text)
+                             s.tgo.Text = "1"
+                             Assert.Equal("Asha|9000000041", s.tname.Text & "|" & s.tmob.Text)
+                             s.tgo.Text = "2" : s.tgo.Text = "0" : s.tgo.Text = ""
+                             Assert.Equal("Ravi|9000000042|2", s.tname.Text & "|" & s.tmob.Text & "|" & s.Label3.Text)
                          End Sub)
     End Sub
 End Class

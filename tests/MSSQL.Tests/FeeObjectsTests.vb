@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Jobs of 010 on the objects issue 30 adds (pfeedues, feeheads, eschedule, Agent's
+' Jobs of 010 on the objects issue 30 adds (pfeedues, eschedule, Agent's
 ' registration, fiitonlinetab's columns 57-64, insertduesm, insidschedule's date), each from Form1's menu.
 Public Class FeeObjectsTests
 
@@ -76,18 +76,6 @@ Public Class FeeObjectsTests
                                      End Sub, answerYes:=True)
         Assert.Equal({"Do you really want to cancel the Transfer request.", "Successfully Cancelled."}, boxes.ToArray())
         Assert.Equal(0L, CLng(Sql("select (select count(*) from ptransfers where enrollmentno=@p0) + (select count(*) from pfeedues where eno=@p0) + (select count(*) from pfeedues1 where eno=@p0)", eno)))
-    End Sub
-
-    ' Add Scholarship opens on its lists: the fee heads for help and the fee categories.
-    <Fact>
-    Public Sub AddScholarshipListsTheFeeHeads()
-        Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("13983", "reg2010")
-                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentAddScholarship.PerformClick()
-                                         Dim s = MSSQL.My.MyProject.Forms.scholadd
-                                         Assert.Contains("TF", CType(s.DataGridView1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
-                                     End Sub)
-        Assert.Empty(boxes)
     End Sub
 
     ' SMS Credit Mgmt.'s View ESchedule finds the schedule; Save sets its open-till date.
