@@ -42,33 +42,13 @@ Public Module Ui
                                 Next
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
-        ' The finalizer thread waits in a FinalizerGate while the screens run, so what they leave (their
-        ' fonts) is finalized after the job, while no screen draws: Mono's libgdiplus frees a font on the
-        ' finalizer thread unsafely beside a drawing thread (a double free mid-run, after which the test
-        ' host hung in Mono's crash report).
-        FinalizerGate.Held.Reset()
-        FinalizerGate.Open.Reset()
-        Dim gate As New Thread(Sub() GC.KeepAlive(New FinalizerGate()))
-        gate.Start()
-        gate.Join()
-        Do : GC.Collect() : Loop Until FinalizerGate.Held.WaitOne(100)
+        FinalizerGate.Hold()
         t.Start()
         t.Join()
-        FinalizerGate.Open.Set()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
+        FinalizerGate.Release()
         If failure IsNot Nothing Then Throw New Exception("UI thread failed: " & String.Join(" | ", boxes), failure)
         Return boxes
     End Function
-
-    ' An object whose finalizer holds the finalizer thread until Open is set.
-    Private Class FinalizerGate
-        Friend Shared ReadOnly Held As New ManualResetEvent(False), Open As New ManualResetEvent(False)
-        Protected Overrides Sub Finalize()
-            Held.Set()
-            Open.WaitOne()
-        End Sub
-    End Class
 
     Private Function Controls(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Controls(x)))
