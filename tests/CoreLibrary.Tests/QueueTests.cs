@@ -55,6 +55,7 @@ namespace CoreLibrary.Tests
         {
             string name = Guid.NewGuid() + ".txt";
             ChunkFiles[] chunks = Queue(name, "first,", "second,", "third");
+            File.WriteAllText(Path.Combine(dir, name), "an earlier upload of the same name,");
             Assert.True(common.StartFileSaving(chunks[0].queue_id));
             Assert.Equal("first,second,third", File.ReadAllText(Path.Combine(dir, name)));
             Assert.False(File.Exists(chunks[0].file_path));

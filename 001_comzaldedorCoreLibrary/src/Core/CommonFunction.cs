@@ -526,9 +526,8 @@ namespace com.zaldedor.CoreLibrary.Core
                 string finalfilename = CommonConstant.UserDefinePath + chunkfiles[0].file_name;
                 // Chunks are written in the order the stored procedure returns their rows; this
                 // method does not sort them by chunkorder. If the target file already exists it is
-                // appended to, not overwritten, so running this twice for one queue gives a file
-                // with the content repeated.
-                using (FileStream outputstream = new FileStream(finalfilename, File.Exists(finalfilename) ? FileMode.Append : FileMode.Create, FileAccess.Write))
+                // overwritten, not appended to.
+                using (FileStream outputstream = new FileStream(finalfilename, FileMode.Create, FileAccess.Write))
                 {
                     foreach (ChunkFiles chunk in chunkfiles)
                     {
