@@ -45,14 +45,14 @@ namespace com.zaldedor.CoreLibrary.DAL
                         }
                         catch (Exception ex)
                         {
-                            // A failed statement leaves rterr at 0, so the same 0 is returned for
-                            // failure and for no rows affected.
                             sqlTran.Rollback();
+                            throw;
                         }
                     }
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
                 finally
                 {
@@ -79,17 +79,19 @@ namespace com.zaldedor.CoreLibrary.DAL
 
                         try
                         {
-                            rterr = SqlHelper.ExecuteNonQuery(CnStr, CommandType.Text, SqlQuery, SqlParams);
+                            rterr = SqlHelper.ExecuteNonQuery(sqlTran, CommandType.Text, SqlQuery, SqlParams);
                             sqlTran.Commit();
                         }
                         catch (Exception ex)
                         {
                             sqlTran.Rollback();
+                            throw;
                         }
                     }
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
                 finally
                 {
@@ -116,17 +118,19 @@ namespace com.zaldedor.CoreLibrary.DAL
 
                         try
                         {
-                            rterr = SqlHelper.ExecuteNonQuery(CnStr, CommandType.StoredProcedure, procedureName, SqlParams);
+                            rterr = SqlHelper.ExecuteNonQuery(sqlTran, CommandType.StoredProcedure, procedureName, SqlParams);
                             sqlTran.Commit();
                         }
                         catch (Exception ex)
                         {
                             sqlTran.Rollback();
+                            throw;
                         }
                     }
                 }
                 catch (Exception ex)
                 {
+                    throw;
                 }
                 finally
                 {

@@ -5,8 +5,8 @@ using System.Data.SqlClient;
 namespace com.zaldedor.CoreLibrary.DAL
 {
     /// <summary>
-    /// Runs text or stored-procedure commands on SqlClient for DBHandler: the four shapes its
-    /// callers use. Output parameters are written back into the SqlParameter objects passed in.
+    /// Runs text or stored-procedure commands on SqlClient for DBHandler, alone or on a transaction.
+    /// Output parameters are written back into the SqlParameter objects passed in.
     /// </summary>
     public static class SqlHelper
     {
@@ -26,23 +26,13 @@ namespace com.zaldedor.CoreLibrary.DAL
             }
         }
 
-        public static int ExecuteNonQuery(string connectionString, CommandType commandType, string commandText, params SqlParameter[] commandParameters)
+        public static int ExecuteNonQuery(SqlTransaction transaction, CommandType commandType, string commandText, params SqlParameter[] commandParameters)
         {
-            using (SqlConnection connection = new SqlConnection(connectionString))
-            using (SqlCommand command = CreateCommand(connection, null, commandType, commandText, commandParameters))
+            using (SqlCommand command = CreateCommand(transaction.Connection, transaction, commandType, commandText, commandParameters))
             {
-                connection.Open();
                 int rows = command.ExecuteNonQuery();
                 command.Parameters.Clear();
                 return rows;
-            }
-        }
-
-        public static int ExecuteNonQuery(SqlTransaction transaction, CommandType commandType, string commandText)
-        {
-            using (SqlCommand command = CreateCommand(transaction.Connection, transaction, commandType, commandText, null))
-            {
-                return command.ExecuteNonQuery();
             }
         }
 
