@@ -1,4 +1,4 @@
-' The plainest forms for screens that Form1's menus open and that no file of the first commit holds
+' The plainest forms for screens that Form1's menus open and whose own files the given sources lack
 ' (none stands under another name): a window with its caption and only the members that callers
 ' use, laid out top to bottom. They have no job to run.
 
