@@ -123,8 +123,9 @@ Partial Public Class offreg
     End Sub
 
     ''' <summary>
-    ''' The page PRINT prints: the hall ticket of the registration, as regform's. (offreg.2.vb's own
-    ''' drawing, joined to nothing, reads the schedule's names, plan and type that no code here sets.)
+    ''' The page PRINT prints: the hall ticket of the registration, as regform's.
+    ''' (offreg.PageDrawing.vb's own drawing, joined to nothing, reads the schedule's names, plan and
+    ''' type that no code here sets.)
     ''' </summary>
     Private Sub PrintDocument1_PrintTicket(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         printhallticket1("Normal", regno, sender, ev)
