@@ -1,4 +1,0 @@
-Partial Class Quick
-    Inherits System.Windows.Forms.Form
-
-End Class
