@@ -1,5 +1,5 @@
 ''' <summary>
-''' The handlers mass1's designer names and no file of the first commit holds: the click of the
+''' The handlers mass1's designer names and no other file of mass1 holds: the click of the
 ''' "OR" label and the change of the read-only total.
 ''' </summary>
 Partial Class mass1

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The handler offreg's designer names and no file of the first commit holds: the paint of its
+''' The handler offreg's designer names and no other file of offreg holds: the paint of its
 ''' transparent panel Panel7 (the panels' Paint handlers of the part are empty).
 ''' </summary>
 Partial Public Class offreg
