@@ -317,7 +317,7 @@ Partial Public Class Quick
 
     End Sub
 
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' An empty selection does nothing and leaves the name, date, e-mail and id fields
         ' untouched.
         If cmbsid.Text <> "" Then
@@ -349,16 +349,16 @@ Partial Public Class Quick
         End If
     End Sub
 
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Studentidbox.Visible = False
     End Sub
 
-    Private Sub TextBox3_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smobile.GotFocus
+    Private Sub smobile_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smobile.GotFocus
         help2.Text = "Current Step:" & Chr(13) + Chr(10) & "Please Enter 10 Digit Mobile Number, This Mobile Number will be used by SOLRENOR for Communicating the seating arrangements, Result Declaration etc."
         help2.Text = help2.Text & Chr(13) + Chr(10) & Chr(13) + Chr(10) & "Next Step:" & Chr(13) + Chr(10) & "If the Popup comes select the matching data otherwise Please move on to Enter the mailid of the candidate."
     End Sub
 
-    Private Sub TextBox3_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smobile.LostFocus
+    Private Sub smobile_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smobile.LostFocus
         help2.Text = ""
         ' The like pattern matches the entry anywhere in the stored mobile number, so a blank box
         ' matches every row. This query asks for five columns, sex included, while the e-mail and
@@ -371,7 +371,7 @@ Partial Public Class Quick
         End If
     End Sub
 
-    Private Sub TextBox2_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smailid.LostFocus
+    Private Sub smailid_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smailid.LostFocus
         help2.Text = ""
         ' Partial e-mail text matches any address that contains it.
         LoadTableServermulti("Select candidatename,dateofbirth,candidatemailid,studid from StudentID where candidatemailid like '%" & Replace(smailid.Text, "'", "''") & "%'", "Studentid", cmbsid, 5)
@@ -380,7 +380,7 @@ Partial Public Class Quick
         End If
     End Sub
 
-    Private Sub TextBox4_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sname.LostFocus
+    Private Sub sname_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sname.LostFocus
         help2.Text = ""
         Dim choice As Object
         choice = sname.Text

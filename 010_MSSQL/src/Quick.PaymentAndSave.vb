@@ -444,7 +444,7 @@ Again3:             If BSYREG = True Then GoTo Again3
     Private Sub Button1_Click_3(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles smailid.TextChanged
+    Private Sub smailid_TextChanged(sender As Object, e As EventArgs) Handles smailid.TextChanged
     End Sub
 
 End Class

@@ -2,7 +2,7 @@
 ''' The handlers Quick's designer names and no other file of Quick holds: entering its group
 ''' boxes and the matching-data box, the "EMail ID" label's click, and typing in the name, mobile and
 ''' amount boxes (the look-ups run when a box is left, the amount is checked on Save). Nothing to do,
-''' as in editregnew's and regedit's handlers. smailid's TextChanged is TextBox2_TextChanged.
+''' as in editregnew's and regedit's handlers. smailid's TextChanged is in Quick.PaymentAndSave.vb.
 ''' </summary>
 Partial Public Class Quick
 
