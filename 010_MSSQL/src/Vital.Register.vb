@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class Vital
 
     ' The programme and class digit boxes (programs.vb fills them) and the candidate and payment
-    ' fields the save (Vital.2.vb) reads: declared here, as the screen's designer holds only part
+    ' fields the save (Vital.Save.vb) reads: declared here, as the screen's designer holds only part
     ' of its controls.
     Friend WithEvents p1 As System.Windows.Forms.TextBox
     Friend WithEvents p2 As System.Windows.Forms.TextBox
