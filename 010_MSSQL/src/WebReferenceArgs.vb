@@ -1,4 +1,4 @@
-' The event arguments of the SID web service's asynchronous calls, whose handlers webedit1.7.vb
+' The event arguments of the SID web service's asynchronous calls, whose handlers webedit1.UpdateFields.vb
 ' declares (the service's generated proxy is not in the checkout).
 Namespace WebReference
     Public Class assignsidCompletedEventArgs

@@ -1,4 +1,4 @@
-' The enrollment screens' globals, moved here from webedit1.7.vb (where the first commit kept them)
+' The enrollment screens' globals, moved here from webedit1.UpdateFields.vb (where the first commit kept them)
 ' so that the screens that share them build on their own.
 
 Public Module backl
