@@ -1,4 +1,0 @@
-Partial Public Class regform
-    Inherits System.Windows.Forms.Form
-
-End Class

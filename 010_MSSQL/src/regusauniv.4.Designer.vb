@@ -1,4 +1,0 @@
-Partial Class regusauniv
-    Inherits System.Windows.Forms.Form
-
-End Class
