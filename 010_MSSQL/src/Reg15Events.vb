@@ -1,5 +1,5 @@
 ''' <summary>
-''' The handlers Reg15's designer names and no file of the first commit holds: the bank picked
+''' The handlers Reg15's designer names that its code lacked: the bank picked
 ''' (empty in reg16) and typing in the fee (checked when the box is left, testfee_LostFocus).
 ''' </summary>
 Partial Public Class Reg15

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The handler TCRegNew's designer names and no file of the first commit holds: typing in the form
+''' The handler TCRegNew's designer names that its code lacked: typing in the form
 ''' number (checked when the box is left, tform_LostFocus; reg16's is empty).
 ''' </summary>
 Partial Public Class TCRegNew

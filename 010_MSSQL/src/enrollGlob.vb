@@ -1,5 +1,5 @@
-' The enrollment screens' globals, moved here from webedit1.UpdateFields.vb (where the first commit kept them)
-' so that the screens that share them build on their own.
+' The enrollment screens' globals, moved here from webedit1.UpdateFields.vb so that the screens
+' that share them build on their own.
 
 Public Module backl
     Public backD As Date

@@ -1,6 +1,6 @@
 Imports System.Drawing.Printing
 
-' The members of regform that its Print (regform.Print.vb) calls and no file of the first commit holds:
+' The members of regform that its Print (regform.Print.vb) calls and its code lacked:
 ' club, check, enable, disable; and the handlers of its buttons and boxes that nothing joined.
 Partial Public Class regform
 

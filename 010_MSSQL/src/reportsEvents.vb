@@ -1,5 +1,5 @@
 ''' <summary>
-''' The handlers reports' designer names and no file of the first commit holds: Label7's click, the
+''' The handlers reports' designer names that its code lacked: Label7's click, the
 ''' paint of Panel2 and entering the parameters box (empty, as in NotSelected's and snjexport's).
 ''' </summary>
 Partial Public Class reports

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The handler webedit1's designer names and no file of the first commit holds: the click of the
+''' The handler webedit1's designer names that its code lacked: the click of the
 ''' matches label (webedit's lsuggest_Click is empty).
 ''' </summary>
 Partial Class webedit1
