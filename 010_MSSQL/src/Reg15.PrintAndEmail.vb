@@ -175,8 +175,7 @@ Partial Public Class Reg15
         Dim bm = oBarcode128.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White)
         Dim ms As New MemoryStream
         bm.Encode(ms, SkiaSharp.SKEncodedImageFormat.Png, 100)
-        Dim img As Image = Image.GetInstance(ms.ToArray())
-        Return img
+        Return Image.GetInstance(ms.ToArray())
     End Function
     'function to get center full name
     Private Function getccfull(ByVal cc As String) As String
