@@ -1,4 +1,0 @@
-Partial Class StaffDetailsEdit
-    Inherits System.Windows.Forms.Form
-
-End Class
