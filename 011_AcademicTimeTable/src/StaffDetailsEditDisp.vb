@@ -1,5 +1,5 @@
 ' Disable and Disp of StaffDetailsEdit: the same fields as StaffDetailsEditInd, locked and filled
-' the same way (copied from StaffDetailsEditInd.vb and StaffDetailsEditInd.2.vb).
+' the same way (copied from StaffDetailsEditInd.vb and StaffDetailsEditInd.Display.vb).
 Partial Public Class StaffDetailsEdit
     ''' <summary>
     ''' Locks each detail field by setting Enabled to False rather than ReadOnly, so the controls
