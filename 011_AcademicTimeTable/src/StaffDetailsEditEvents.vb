@@ -1,5 +1,5 @@
-' The navigation, edit, delete and date-picker handlers of StaffDetailsEdit (the form names them,
-' no code of the first commit holds them). Records come from cmdView into dsMaster1_1, inc is the
+' The navigation, edit, delete and date-picker handlers that StaffDetailsEdit's form names.
+' Records come from cmdView into dsMaster1_1, inc is the
 ' row shown.
 Partial Public Class StaffDetailsEdit
 

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
-' The view, edit, delete and date-picker handlers of StaffDetailsEditInd (the form names them, no
-' code of the first commit holds them): View looks the employee code up in StaffDetails.
+' The view, edit, delete and date-picker handlers that StaffDetailsEditInd's form names: View
+' looks the employee code up in StaffDetails.
 Partial Public Class StaffDetailsEditInd
 
     Private Sub cmdView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdView.Click

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The time-table creation wizard that Mainfrm's "Creation Module", the "Time Table > Create" items
-''' of controltable1 and checktable1 and ttc1's "Create Time table" open (no file of the first commit
-''' holds it). What it hands on is what ttblack reads: the week in Glob.ttfrom/ttto and the chosen
+''' of controltable1 and checktable1 and ttc1's "Create Time table" open.
+''' What it hands on is what ttblack reads: the week in Glob.ttfrom/ttto and the chosen
 ''' batches of the current centre (Main.sccode) in sbatch; Proceed then opens ttblack on that week.
 ''' </summary>
 Public Class Ttwizard1

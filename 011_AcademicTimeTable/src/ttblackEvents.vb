@@ -1,5 +1,5 @@
 ''' <summary>
-''' ttblack's Load, which no file of the first commit holds: it lays out the week that Ttwizard1
+''' ttblack's Load: it lays out the week that Ttwizard1
 ''' hands on. Each day (Glob.ttfrom and the six days after it) gets its label ("Monday 05-May-31",
 ''' the date in the last nine characters, as Save reads it), the centre's slots of that weekday
 ''' (slotv rows whose day code is the day's short name, e.g. "Mon") as rows through slotset, a

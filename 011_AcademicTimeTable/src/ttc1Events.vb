@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The handlers ttc1's designer names and no file of the first commit holds: Load, "Help me to
+''' More handlers that ttc1's designer names: Load, "Help me to
 ''' Add" (the phase plan code helper beside "Import to Add"), Calculate of the Batch Lot tab's
 ''' Phase Plan Code table, and Proceed/Close of the calendar's
 ''' batch lot activity panel (GroupBox43, opened by Button29).
