@@ -1,4 +1,4 @@
--- 010_MSSQL registration screens (issue 15): the hall-ticket mail queue RegEditN fills
+-- 010_MSSQL registration screens: the hall-ticket mail queue RegEditN fills
 -- (emailhalltickets of 007) and the student look-ups of reg1.
 ALTER TABLE emailhalltickets ADD COLUMN IF NOT EXISTS strno varchar(50);
 ALTER TABLE emailhalltickets ADD COLUMN IF NOT EXISTS wac varchar(100);

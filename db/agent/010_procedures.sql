@@ -1,5 +1,5 @@
 -- 010_MSSQL: procedures the screens call on the Agent connection (newreg.OpenConnection, sms) that no
--- other file ships (issue 38), in their plainest form; sovereign's tables read by name.
+-- other file ships, in their plainest form; sovereign's tables read by name.
 -- Registration Count (Nregcount) and Registration Count (Centre) (Nregcount1): the lists cascade from
 -- test dates (schedules) to control centres, test centres and programmes; each list given is "a,b,"
 -- (empty: all), @mode the registration dates "from,to". An item starts with its code, a test date

@@ -1,4 +1,4 @@
--- 010_MSSQL online side (issue 15), database coachingdb (m1's CN13/CN14).
+-- 010_MSSQL online side, database coachingdb (m1's CN13/CN14).
 -- rno1/regupr: the registration numbers students hold for outside examinations, per exam name.
 CREATE TABLE IF NOT EXISTS regnoupdate (sid varchar(20), candidatename varchar(100), examname varchar(100), regno varchar(50));
 

@@ -1,4 +1,4 @@
--- 010_MSSQL (issue 30): Batch Association and Import Data copy an enrolment's contact details from
+-- 010_MSSQL: Batch Association and Import Data copy an enrolment's contact details from
 -- sovereign's studentdetails into the exam server's studentdetailst (examinations' view of this
 -- table, loaded after it); Import Data's closing of an association deletes them by eno, the
 -- enrolment number.

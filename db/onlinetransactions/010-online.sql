@@ -1,4 +1,4 @@
--- 010_MSSQL checkOnline (Online Payment Status), issue 15: the web site's online payments, searched
+-- 010_MSSQL checkOnline (Online Payment Status): the web site's online payments, searched
 -- by date range and, where given, the payment reference, the candidate's name or the receipt number.
 CREATE TABLE IF NOT EXISTS onlinepayments (
   fref varchar(100), cname varchar(100), receiptno varchar(50), regno varchar(20), amount decimal(12,2),

@@ -1,4 +1,4 @@
--- 010_MSSQL online side (issue 15): Result Viewing Status (rvstatus) and webedit2's student view,
+-- 010_MSSQL online side: Result Viewing Status (rvstatus) and webedit2's student view,
 -- derived from their callers.
 -- The result pages' visitor log: one row each time a candidate opened the test result.
 CREATE TABLE IF NOT EXISTS visitorlog (regno varchar(20), viewedon datetime, ipaddress varchar(50));

@@ -1,4 +1,4 @@
--- 010_MSSQL registration screens (issue 15): the tables and procedures reg1, Reg15, RegEditN,
+-- 010_MSSQL registration screens: the tables and procedures reg1, Reg15, RegEditN,
 -- Vital, regedit/editregnew, Search, studedit, AlterReg and schooladd read and write, derived from
 -- their callers (column names from the statements and the registrationQ list). registration in the
 -- column order saveeapps writes it by position (0-115 as the registrationQ list, then 116-120 the

@@ -1,4 +1,4 @@
--- 010_MSSQL: the report views the report screens read (issue 30), in their plainest form. The
+-- 010_MSSQL: the report views the report screens read, in their plainest form. The
 -- Crystal stand-in joins the tables a selection formula names on the columns they share, so each
 -- view gives its centre and programme as studycentrecode/regcentrecode and programcode.
 

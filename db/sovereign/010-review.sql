@@ -1,4 +1,4 @@
--- 010_MSSQL Enquiry (issue 23): eexportq, the enrolments the enquiry desk searches by the mail ids
+-- 010_MSSQL Enquiry: eexportq, the enrolments the enquiry desk searches by the mail ids
 -- and mobiles of the student and parents (read by name, shown in fstring's order), and enquiry,
 -- the centre's enquiries: the enquirer's details, the outcome (status, refno: the enrolment or
 -- registration found) and who saved it.

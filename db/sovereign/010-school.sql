@@ -1,4 +1,4 @@
--- 010_MSSQL cleanschool/editschool (issue 15): the school-name cleanup of one test date, derived
+-- 010_MSSQL cleanschool/editschool: the school-name cleanup of one test date, derived
 -- from the callers. A registration names its school by schoolid, an id of the school register
 -- (schoolregister.clean_schools, which schooladd fills).
 

@@ -1,4 +1,4 @@
--- 010_MSSQL: objects the built screens call that no other file ships (issue 25), in their plainest form.
+-- 010_MSSQL: objects the built screens call that no other file ships, in their plainest form.
 -- SMS credits of a centre (sendsched sums them and spends one a message; sms adds a transfer).
 CREATE TABLE IF NOT EXISTS smscredits (
   sno int AUTO_INCREMENT PRIMARY KEY, centrecode varchar(10), credits int, creditby varchar(60), remark varchar(200),

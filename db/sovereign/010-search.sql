@@ -1,4 +1,4 @@
--- 010_MSSQL registration side (issue 15): what searcheno and TCRegNew read, derived from their callers.
+-- 010_MSSQL registration side: what searcheno and TCRegNew read, derived from their callers.
 -- enosearch: an enrollment with its student's contact details (searcheno searches and lists these columns).
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS mothername varchar(100);
 ALTER TABLE StudentID ADD COLUMN IF NOT EXISTS fatheroffphone varchar(20);

@@ -1,4 +1,4 @@
--- 010_MSSQL (issue 30): the objects that Goal Setting, Batch Association, Import Data, Online Update
+-- 010_MSSQL: the objects that Goal Setting, Batch Association, Import Data, Online Update
 -- Requests (Review), Not Selected (R), Selected Not Joined (Aid) and Test Schedules > Edit read in
 -- sovereign. Loaded after 010-registration.sql, 010-review.sql and 010-screens.sql, whose tables the
 -- views read.

@@ -1,4 +1,4 @@
--- 010_MSSQL (issue 30): what the transfer, scholarship, student and fee screens name that db/ lacked.
+-- 010_MSSQL: what the transfer, scholarship, student and fee screens name that db/ lacked.
 -- Transfer (transmenuc): the dues of a transfer request in feedues' column order (ptransfer2 writes
 -- pfeedues by position); pfeedues1 the dues Finalise copies into feedues (trem set: one already
 -- met). Cancel Request deletes the enrollment's rows of both.

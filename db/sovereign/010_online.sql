@@ -1,4 +1,4 @@
--- 010_MSSQL online side (issue 15): a view over tables of 010-registration.sql, so loaded after it.
+-- 010_MSSQL online side: a view over tables of 010-registration.sql, so loaded after it.
 -- webedit2's current details of an enrolment (studbatch by position: 2 name, 4 programme,
 -- 5 mail, 6 mobile, 7 land line).
 CREATE OR REPLACE VIEW studbatch AS

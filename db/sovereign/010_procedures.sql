@@ -1,5 +1,5 @@
--- 010_MSSQL: procedures the screens call on the sovereign connection that no other file ships
--- (issue 38), in their plainest form.
+-- 010_MSSQL: procedures the screens call on the sovereign connection that no other file
+-- ships, in their plainest form.
 -- Result Viewing Status (rvstatus.gettestdates): the test dates of the range, as dates.
 CREATE OR REPLACE PROCEDURE sp_gettestdates(IN td1 varchar(10), IN td2 varchar(10))
   SELECT DISTINCT DATE(testdate) AS testdate FROM schedules WHERE DATE(testdate) BETWEEN td1 AND td2 ORDER BY 1;

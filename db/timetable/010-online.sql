@@ -1,4 +1,4 @@
--- 010_MSSQL online side (issue 15), database TimeTable (m1's CN8): webedit2's queue of batch-change
+-- 010_MSSQL online side, database TimeTable (m1's CN8): webedit2's queue of batch-change
 -- requests the web site fills, read by position (0 enrolment number, 1 name, 2 batch, 3 study
 -- centre, 4 programme, 5 mail, 6 mobile, 7 land line); status is null while the request waits.
 CREATE TABLE IF NOT EXISTS newstuddata (

@@ -1,4 +1,4 @@
--- 010_MSSQL: procedures the screens call on the TimeTable connection that no other file ships (issue 38).
+-- 010_MSSQL: procedures the screens call on the TimeTable connection that no other file ships.
 -- Faculty Performance Analysis (facperformance Proceed): each batch of the centre where the faculty
 -- teaches the subject (batchfaculty), with the classes the faculty held in it between the dates
 -- (TimeTable, cancelled ones left out: Yes, Y, 1) and their students' attendance (P, A).
