@@ -1,6 +1,6 @@
 Imports Xunit
 
-' The jobs of issue 41 (enrollment, Form1's service-tax route, Insert Message's browsing), each
+' The jobs of enrollment, Form1's service-tax route and Insert Message's browsing, each
 ' from Form1's menu after the login, on rows the test puts in.
 Public Class EnrollmentJobsTests
 

@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Jobs of 010 on the objects issue 30 adds (pfeedues, eschedule, Agent's
+' Jobs of 010 on these objects of db/ (pfeedues, eschedule, Agent's
 ' registration, fiitonlinetab's columns 57-64, insertduesm, insidschedule's date), each from Form1's menu.
 Public Class FeeObjectsTests
 

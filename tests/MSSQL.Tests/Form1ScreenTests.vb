@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' Form1's menu as a user meets it (issue 25): a screen that refuses the user leaves Form1 running,
+' Form1's menu as a user meets it: a screen that refuses the user leaves Form1 running,
 ' each report item shows its own report, and the database objects the screens read.
 Public Class Form1ScreenTests
 

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports Xunit
 
-' More registration screens of 010 (issue 15), each opened from Form1's menu after the login, on
+' More registration screens of 010, each opened from Form1's menu after the login, on
 ' rows the test puts in (the databases of services.sh through the SQL Server stand-in).
 Public Class OnlineRegTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-' The jobs of issue 38 that run on the stored procedures db/ now ships, each from Form1's menu after
+' The jobs that run on the stored procedures db/ ships, each from Form1's menu after
 ' the login, on rows the test puts in: the registration counts, Faculty Performance's Proceed, Control
 ' Tables' tables, the seating plan, Registration's school look-ups and SMS Credit Mgmt.'s cancel.
 Public Class ProcedureTests

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports Xunit
 
-' The record reviews of 010 (issue 23): Check Old Record, Enquiry, Edit Student and the online
+' The record reviews of 010: Check Old Record, Enquiry, Edit Student and the online
 ' update requests, each opened from Form1's menu after the login, on rows the test puts in.
 Public Class RecordReviewTests
 

@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Issue 31: Registration Wizard (regedit) and eApps (editregnew) through their own Next and save
+' Registration Wizard (regedit) and eApps (editregnew) through their own Next and save
 ' buttons, Offline Registration Entry's buttons after PRINT, Enrollment Reports of an L1 user with a
 ' centre list, and the study-centre help; each from Form1's menu after the login.
 Public Class RegistrationScreenTests

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' The report views of issue 30 (db/sovereign/010-reports.sql) as their screens show them, each
+' The report views of db/sovereign/010-reports.sql as their screens show them, each
 ' opened from Form1's menu after the login, on rows the test puts in.
 Public Class ReportObjectsTests
 

@@ -1,7 +1,7 @@
 Imports Xunit
 
-' The jobs of issue 37 (columns the code reads that the tables lacked, and enrollments' column
-' order), each from Form1's menu after the login, on rows the test puts in.
+' The jobs on the columns the code reads that the tables lacked, and on enrollments' column
+' order, each from Form1's menu after the login, on rows the test puts in.
 Public Class SchemaColumnsTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

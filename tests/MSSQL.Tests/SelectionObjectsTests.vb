@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Xunit
 
-' The jobs of issue 30, each from Form1's menu: Goal Setting's bench report, Batch Association's
+' The selection jobs, each from Form1's menu: Goal Setting's bench report, Batch Association's
 ' duplicates, Not Selected's live export and Selected Not Joined's export of last night.
 Public Class SelectionObjectsTests
 
