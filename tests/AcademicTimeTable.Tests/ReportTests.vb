@@ -155,7 +155,7 @@ Public Class ReportTests
                              f.Calendar1.Value = New Date(2030, 1, 1)
                              f.Calendar2.Value = New Date(2030, 1, 31)
                              f.cmdProceed.PerformClick()
-                             Assert.Equal({"Maths", "Physics"}, Column(CType(CType(f.DataGrid1.DataSource, DataView).Table, DataTable), "CDept"))
+                             Assert.Equal({"Maths", "Physics"}, Column(CType(f.DataGrid1.DataSource, DataView).Table, "CDept"))
                              f.txtDept.Text = "Maths"
                              GetType(BatchwiseCrossTabRep).GetField("Temp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, New String() {"Maths"})
                              GetType(BatchwiseCrossTabRep).GetField("n1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 1)
