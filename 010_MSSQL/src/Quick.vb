@@ -347,7 +347,7 @@ Partial Public Class Quick
 
     End Sub
 
-    Private Sub ComboBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbMode.LostFocus
+    Private Sub CmbMode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbMode.LostFocus
         ' The mode comparison ignores case. Any mode other than cash or "D.D" leaves the draft
         ' fields as they were.
         If UCase(CmbMode.Text) = "CASH" Then
@@ -366,7 +366,7 @@ Partial Public Class Quick
 
 
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbMode.SelectedIndexChanged
+    Private Sub CmbMode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbMode.SelectedIndexChanged
 
     End Sub
 
