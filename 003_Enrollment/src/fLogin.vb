@@ -200,7 +200,10 @@ Public Class fLogin
         Dim regKey As Microsoft.Win32.RegistryKey
         Dim strVal As Object
         regKey = Registry.LocalMachine.OpenSubKey("Software\Sovereign")
-        If regKey IsNot Nothing Then strVal = regKey.GetValue("Centre")
+        If regKey IsNot Nothing Then
+            strVal = regKey.GetValue("Centre")
+            regKey.Close()
+        End If
         If (Err().Number <> 0) Then
             strVal = ""
             Err().Number = 0
