@@ -70,7 +70,7 @@ Partial Friend Class Form1
                     ' The leading wildcard matches any subject ending in the item, such as
                     ' "Paper1Maths" for "Maths". Doubling single quotes keeps a quote inside the
                     ' SQL string literal.
-                    rsper.Open("Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode='1000.0' and subject like '%" & Replace(ins, "'", "''") & "'", con4, 2, 3)
+                    rsper.Open("Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode='" & defaultsccode & "1000.0' and subject like '%" & Replace(ins, "'", "''") & "'", con4, 2, 3)
                     If (rsper.EOF = True) Then
 
                         rsper.AddNew()
@@ -229,12 +229,12 @@ Partial Friend Class Form1
         xlsheet.Range("A2").CopyFromRecordset(rs)
 
 
-        ' Errors from SaveAs or Quit do not reach err_read. If the save failed, opening the file
-        ' below raises the error instead.
+        ' Errors from Quit do not reach err_read.
+        xlbklst.SaveAs(My.Application.Info.DirectoryPath & "\download" & string1)
         On Error Resume Next
 
-        xlbklst.SaveAs(My.Application.Info.DirectoryPath & "\download" & string1)
         xlapp.Quit()
+        xlapp = Nothing
         Dim xwp As New Microsoft.Office.Interop.Excel.Application
         On Error GoTo err_read
         xwp.Workbooks.Open(My.Application.Info.DirectoryPath & "\download" & string1)
@@ -247,6 +247,11 @@ Partial Friend Class Form1
 err_read:
         If (Err.Number <> 0) Then
             MsgBox("Error in opening " & Err.Source & Err.Description)
+        End If
+        If xlapp IsNot Nothing Then
+            xlapp.DisplayAlerts = False
+            xlapp.Quit()
+            xlapp = Nothing
         End If
     End Sub
 
