@@ -75,12 +75,14 @@ Partial Friend Class Form1
                             If Err.Number <> 0 Then
                                 MsgBox(Err.Description & Rsf.Fields(0).Value)
                                 Err.Clear()
+                                Rsf.CancelUpdate()
                             Else
                                 ' Deleting only after a successful Update keeps a failed row in
                                 ' response for the later passes. MoveNext then steps past the
                                 ' deleted row.
                                 Rsa.Delete()
                             End If
+                            On Error GoTo 0
                         Else
                             ' This overwrites column 9, and the row stays in response. If a later
                             ' pass moves it, this text is copied into final ahead of that pass's
@@ -114,9 +116,11 @@ Partial Friend Class Form1
                                     If Err.Number <> 0 Then
                                         MsgBox(Err.Description & Rsf.Fields(0).Value)
                                         Err.Clear()
+                                        Rsf.CancelUpdate()
                                     Else
                                         Rsa.Delete()
                                     End If
+                                    On Error GoTo 0
                                 Else
                                     ' Ends the whole run, so the remaining rows and passes 2 and 3
                                     ' are skipped.
@@ -164,9 +168,11 @@ Partial Friend Class Form1
                                 If Err.Number <> 0 Then
                                     MsgBox(Err.Description & Rsf.Fields(0).Value)
                                     Err.Clear()
+                                    Rsf.CancelUpdate()
                                 Else
                                     Rsa.Delete()
                                 End If
+                                On Error GoTo 0
                             Else
                                 If Rsp.State = 1 Then Rsp.Close()
                                 Rsp.Open("Select * from correctanswers where qpcode='" & QuoteSql(Rsa.Fields(1).Value) & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
@@ -186,9 +192,11 @@ Partial Friend Class Form1
                                         If Err.Number <> 0 Then
                                             MsgBox(Err.Description & Rsf.Fields(0).Value)
                                             Err.Clear()
+                                            Rsf.CancelUpdate()
                                         Else
                                             Rsa.Delete()
                                         End If
+                                        On Error GoTo 0
                                     End If
                                 End If
                             End If
@@ -198,7 +206,7 @@ Partial Friend Class Form1
                             If Rsp.State = 1 Then Rsp.Close()
                             Rsp.Open("Select * from correctanswers where qpcode='" & QuoteSql(Rsa.Fields(1).Value) & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                             If Rsp.RecordCount > 0 Then
-                                If Microsoft.VisualBasic.Left(Rsa.Fields(0).Value, 2) = Microsoft.VisualBasic.Left(Rs.Fields(3).Value, 2) Then
+                                If Microsoft.VisualBasic.Left(Rsa.Fields(0).Value, 2) = Microsoft.VisualBasic.Left(Rsa.Fields(1).Value, 2) Then
                                     Rsf.AddNew()
                                     For i = 0 To Rsa.Fields.Count - 2
                                         If i = 2 Then
@@ -213,9 +221,11 @@ Partial Friend Class Form1
                                     If Err.Number <> 0 Then
                                         MsgBox(Err.Description & Rsf.Fields(0).Value)
                                         Err.Clear()
+                                        Rsf.CancelUpdate()
                                     Else
                                         Rsa.Delete()
                                     End If
+                                    On Error GoTo 0
                                 End If
                             End If
                         End If
@@ -268,9 +278,11 @@ Partial Friend Class Form1
                             If Err.Number <> 0 Then
                                 MsgBox(Err.Description & Rsf.Fields(0).Value)
                                 Err.Clear()
+                                Rsf.CancelUpdate()
                             Else
                                 Rsa.Delete()
                             End If
+                            On Error GoTo 0
                         End If
                     End If
                 End If
