@@ -54,11 +54,20 @@ Partial Friend Class Form1
         ' Every export overwrites the same file in the download folder under the program's
         ' directory.
         Dim fileName$ = "\performance.xls"
-        ' Save errors are ignored so that Quit still runs. If the save failed, the Open below
-        ' raises the error that is shown.
+        ' Save errors are held back so that Quit still runs. If the save failed, the error is
+        ' shown after Quit and the old file is not opened.
         On Error Resume Next
         xlworkbook.SaveAs(My.Application.Info.DirectoryPath & "\download" & fileName$)
+        Dim saveErr As String = ""
+        If Err.Number Then saveErr = Err.Source & Err.Description
         xlapp.Quit()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(xlsheet)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(xlworkbook)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(xlapp)
+        If saveErr <> "" Then
+            MsgBox("Error in saving " & saveErr)
+            Exit Sub
+        End If
 
         Dim oExcel As Excel.Application
         ' A second, visible Excel instance opens the saved copy for the user.
@@ -413,6 +422,9 @@ err:
                 End If
                 rsv.MoveNext()
             End While
+            If rss.State = 1 Then rss.Close()
+            If rsx.State = 1 Then rsx.Close()
+            If rsv.State = 1 Then rsv.Close()
             ProgressBar1.Visible = False
             MsgBox("Completed.")
         End If
