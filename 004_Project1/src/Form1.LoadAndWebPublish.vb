@@ -19,9 +19,11 @@ Partial Class Form1
             Err.Clear()
             Exit Sub
         End If
+        On Error GoTo 0
 
         Dim i1 As Object = InputBox("Enter the QP Code", "Exam Details", "")
         If IsDBNull(i1) Or i1 = "" Then
+            rssource.Close()
             Exit Sub
         End If
         i1 = UCase(Trim(i1))
@@ -31,6 +33,8 @@ Partial Class Form1
         ex1.Open("Select * from WEBPQ where Qpcode like '" & UCase(Trim(i1)) & "%'  order by Qpcode", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If ex1.EOF Then
             MsgBox("No data available to copy.")
+            ex1.Close()
+            rssource.Close()
             Exit Sub
         End If
         Dim ex As New ADOR.Recordset
@@ -123,6 +127,9 @@ Partial Class Form1
             MsgBox("Uploading Completed.")
         End If
         ProgressBar1.Visible = False
+        If ex.State <> 0 Then ex.Close()
+        ex1.Close()
+        rssource.Close()
     End Sub
     Sub vv_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
     End Sub
@@ -135,7 +142,7 @@ Partial Class Form1
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
             Dim cp As System.Windows.Forms.CreateParams = MyBase.CreateParams
-            cp.ClassStyle = CS_NOCLOSE
+            cp.ClassStyle = cp.ClassStyle Or CS_NOCLOSE
             Return cp
         End Get
     End Property
@@ -212,6 +219,9 @@ Partial Class Form1
             cnnt.Close()
         Catch exp As Exception
             MsgBox(exp.Message)
+            Return ""
+        Finally
+            cnnt.Close()
         End Try
         str1 = dst.Tables.Item(0).Rows.Item(0).Item(0).ToString
         Return str1
@@ -240,6 +250,7 @@ Partial Class Form1
             End If
             rs15.MoveNext()
         End While
+        rs15.Close()
         Form6.Show()
     End Sub
 
@@ -248,6 +259,7 @@ Partial Class Form1
         rs15.Open("Select distinct levels from concepts", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rs15.EOF Then
             MsgBox("Concept Table is empty.")
+            rs15.Close()
             Exit Sub
         End If
         Form16.text1.Items.Clear()
@@ -255,6 +267,7 @@ Partial Class Form1
             Form16.text1.Items.Add(rs15.Fields(0).Value)
             rs15.MoveNext()
         End While
+        rs15.Close()
         Form16.Show()
     End Sub
 
