@@ -32,7 +32,7 @@ Partial Class Form1
                     Ccentre.DropDownStyle = ComboBoxStyle.DropDown
                 Else
                     ' The third column holds a comma-separated list of centre codes.
-                    Dim dstr As String = offdsMaster2.Tables(0).Rows(0).Item(2).ToString + ","
+                    Dim dstr As String = offdsMaster2.Tables(0).Rows(0).Item(2).ToString
                     Dim words As String
                     Dim delimstr As Char() = New Char(0) {}
                     Dim x As String
@@ -95,6 +95,7 @@ Partial Class Form1
             End If
             rs.MoveNext()
         Loop
+        rs.Close()
         markentry.Show()
     End Sub
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
