@@ -44,6 +44,8 @@ Partial Class Form1
             System.Windows.Forms.Application.DoEvents()
         Catch ex As Exception
             MsgBox("Error in copying Marking scheme." & ex.ToString)
+        Finally
+            sqlconnection1.Close()
         End Try
     End Sub
 End Class
