@@ -82,6 +82,8 @@ Partial Friend Class Form1
             ' ex.ToString includes the exception type and stack trace along with the message.
             MsgBox("Error in copying correctanswers." & ex.ToString())
 
+        Finally
+            sqlcon.Dispose()
         End Try
     End Sub
 End Class
