@@ -49,6 +49,8 @@ Partial Class Form1
         Catch exc As Exception
             ' On failure the label keeps "Converting Performance."
             MsgBox("Error in copying Performance." & exc.ToString)
+        Finally
+            SqlCnt.Dispose()
         End Try
     End Sub
 
