@@ -44,6 +44,7 @@ Partial Class Form1
         ' bottom right.
         Dim myBrush As New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.FromArgb(139, 139, 0), Color.FromArgb(205, 205, 0), LinearGradientMode.ForwardDiagonal)
         g.FillRectangle(myBrush, rect)
+        myBrush.Dispose()
     End Sub
     Public Function Get_Column_Size(ByVal i_OrigSize As Integer) As String
         ' On any exception the function returns Nothing.
