@@ -81,9 +81,8 @@ Partial Friend Class Form1
                         .Controls(ii).Height = .Controls(ii).Height * sin_SFY
                     End If
                     ' Only top-level controls get a new font, because Resize_Encapsulations never
-                    ' touches fonts. This constructor carries over only name and size, so the
-                    ' style reverts to regular.
-                    .Controls(ii).Font = New System.Drawing.Font(.Controls(ii).Font.Name, .Controls(ii).Font.Size * sin_SF)
+                    ' touches fonts. This constructor carries over name, size and style.
+                    .Controls(ii).Font = New System.Drawing.Font(.Controls(ii).Font.Name, .Controls(ii).Font.Size * sin_SF, .Controls(ii).Font.Style)
                 Next
             End With
         Catch ex As Exception
@@ -149,6 +148,8 @@ Partial Friend Class Form1
             End If
             ts.MoveNext()
         Loop
+        If rs.State = 1 Then rs.Close()
+        ts.Close()
         MsgBox("Completed Analysis 2.")
     End Sub
     Public Sub abc_Click()
@@ -160,6 +161,7 @@ Partial Friend Class Form1
             If IsDBNull(rsts.Fields(0).Value) = False Then Form42.level.Items.Add(rsts.Fields(0).Value)
             rsts.MoveNext()
         Loop
+        rsts.Close()
         rst = New ADOR.Recordset
         rst.Open("Select distinct batchcode from batchassociation", con4, 2, 3)
         ' The form is still shown when the table is empty, with an empty bc list.
@@ -169,6 +171,7 @@ Partial Friend Class Form1
             If IsDBNull(rst.Fields(0).Value) = False Then Form42.bc.Items.Add(rst.Fields(0).Value)
             rst.MoveNext()
         Loop
+        rst.Close()
         Form42.Show()
     End Sub
 
@@ -251,6 +254,7 @@ Partial Friend Class Form1
         ' Apostrophes are doubled so they stay inside the SQL string literal.
         rst.Open("Select distinct subject from performance where qpcode like '" & Replace(qp, "'", "''") & "%'", con4, 2, 3)
         Do While rst.EOF = False
+            If i > UBound(s) Then ReDim Preserve s(i)
             s(i) = rst.Fields(0).Value
             i = i + 1
             rst.MoveNext()
@@ -267,6 +271,7 @@ Partial Friend Class Form1
             high = -999
             Dim low As Object = 999
             sum = 0
+            avg = 0
             Do While rst.EOF = False
                 If Not IsDBNull(rst.Fields(3).Value) Then
                     If rst.Fields(3).Value > high Then high = rst.Fields(3).Value
