@@ -56,9 +56,12 @@ Partial Friend Class Form1
                     End If
                     rs.MoveNext()
                 Loop
+                If rsold.State = ADOR.ObjectStateEnum.adStateOpen Then rsold.Close()
+                If rsnew.State = ADOR.ObjectStateEnum.adStateOpen Then rsnew.Close()
                 ProgressBar1.Visible = False
                 MsgBox("Completed.")
             End If
+            rs.Close()
         End If
 
     End Sub
@@ -101,6 +104,7 @@ Partial Friend Class Form1
             rs.MoveNext()
         Loop
 
+        rs.Close()
         Form6.Show()
     End Sub
 
