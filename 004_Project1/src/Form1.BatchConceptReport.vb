@@ -28,6 +28,7 @@ Partial Friend Class Form1
 			End If 
 			rsbase.MoveNext()
 		Loop 
+		rsbase.Close()
 		
 		Form27.Show()
 	End Sub
