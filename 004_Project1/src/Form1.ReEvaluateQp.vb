@@ -46,19 +46,19 @@ Partial Friend Class Form1
             Else
                 ' Only neighbouring pairs are compared, so subject 1 equal to subject 3 passes
                 ' this check.
-                If rc.Fields(0).Value = rc.Fields(1).Value Then
+                If Not IsDBNull(rc.Fields(0).Value) AndAlso Not IsDBNull(rc.Fields(1).Value) AndAlso rc.Fields(0).Value = rc.Fields(1).Value Then
                     MsgBox("Subject 1 and Subject 2 are same. Can not finalise")
                     Exit Sub
-                ElseIf rc.Fields(1).Value = rc.Fields(2).Value Then
+                ElseIf Not IsDBNull(rc.Fields(1).Value) AndAlso Not IsDBNull(rc.Fields(2).Value) AndAlso rc.Fields(1).Value = rc.Fields(2).Value Then
                     MsgBox("Subject 2 and Subject 3 are same. Can not finalise")
                     Exit Sub
-                ElseIf rc.Fields(2).Value = rc.Fields(3).Value Then
+                ElseIf Not IsDBNull(rc.Fields(2).Value) AndAlso Not IsDBNull(rc.Fields(3).Value) AndAlso rc.Fields(2).Value = rc.Fields(3).Value Then
                     MsgBox("Subject 3 and Subject 4 are same. Can not finalise")
                     Exit Sub
-                ElseIf rc.Fields(3).Value = rc.Fields(4).Value Then
+                ElseIf Not IsDBNull(rc.Fields(3).Value) AndAlso Not IsDBNull(rc.Fields(4).Value) AndAlso rc.Fields(3).Value = rc.Fields(4).Value Then
                     MsgBox("Subject 4 and Subject 5 are same. Can not finalise")
                     Exit Sub
-                ElseIf rc.Fields(4).Value = rc.Fields(5).Value Then
+                ElseIf Not IsDBNull(rc.Fields(4).Value) AndAlso Not IsDBNull(rc.Fields(5).Value) AndAlso rc.Fields(4).Value = rc.Fields(5).Value Then
                     MsgBox("Subject 5 and Subject 6 are same. Can not finalise")
                     Exit Sub
                 End If
@@ -143,6 +143,7 @@ Partial Friend Class Form1
                     Else
                         rsmarks.Fields(1).Value = rsx.Fields(4).Value
                     End If
+                    rsx.Close()
                     ' Each pass finds the scheme row where FromQn <= i <= ToQn. Field 3 of that
                     ' row is the mark for a right answer and field 4 the mark for a wrong one.
                     ' Every question with a non-null key needs a covering row.
@@ -196,7 +197,7 @@ Partial Friend Class Form1
                                         If Not IsDBNull(rs1.Fields(4).Value) Then i1 = InStr(1, Trim(rs1.Fields(4).Value), " ")
                                         If Not IsDBNull(rs1.Fields(4).Value) Then j1 = InStr(1, Trim(rs1.Fields(4).Value), ",")
                                         If Not IsDBNull(rs1.Fields(4).Value) Then k1 = InStr(1, Trim(rs1.Fields(4).Value), ";")
-                                        If g = 0 And j1 = 0 And k1 = 0 Then
+                                        If i1 = 0 And j1 = 0 And k1 = 0 Then
                                             ' The comparison ignores case and the spaces at each
                                             ' end only.
                                             If UCase(Trim(rs2.Fields(11 + i).Value)) = UCase(Trim(rsm.Fields(i).Value)) Then
@@ -320,12 +321,13 @@ Partial Friend Class Form1
                                             Else
                                                 qrProg = 0
                                                 s = 0
-                                                ' A trailing comma is appended so that every part,
+                                                ' Trailing commas are appended so that every part,
                                                 ' including the last, ends in a comma for InStr to
-                                                ' find. The answer and key each need at least four
-                                                ' parts, and fields 3 and 4 each need at least five
-                                                ' entries. Fewer gives Mid a negative length.
-                                                Status = rs2.Fields(11 + i).Value & ","
+                                                ' find. A short answer reads its missing parts as
+                                                ' empty. The key needs at least four parts, and
+                                                ' fields 3 and 4 each need at least five entries.
+                                                ' Fewer gives Mid a negative length.
+                                                Status = rs2.Fields(11 + i).Value & ",,,,"
                                                 correct = rsm.Fields(i).Value & ","
                                                 i3 = rs1.Fields(3).Value & ","
                                                 i4 = rs1.Fields(4).Value & ","
@@ -392,7 +394,7 @@ Partial Friend Class Form1
                                         If Not IsDBNull(rs1.Fields(4).Value) Then j1 = InStr(1, Trim(rs1.Fields(4).Value), ",")
                                         If Not IsDBNull(rs1.Fields(4).Value) Then k1 = InStr(1, Trim(rs1.Fields(4).Value), ";")
 
-                                        If g = 0 And j1 = 0 And k1 = 0 Then
+                                        If i1 = 0 And j1 = 0 And k1 = 0 Then
                                             ' The key "value;percent" accepts answers within
                                             ' percent of value on either side. "50;10" accepts 45
                                             ' to 55. The percent is read from up to 10 characters
