@@ -25,6 +25,7 @@ Partial Friend Class Form1
             End If
             rs.MoveNext()
         Loop
+        rs.Close()
         Form37.Show()
 
 
@@ -74,7 +75,7 @@ Partial Friend Class Form1
         rs.CursorLocation = ADOR.CursorLocationEnum.adUseClient
         rs.Open("Select distinct eno,batchcode,qpcode from webtest", pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         ' With no webtest rows the Sub exits here, so webconcept2 is not copied either.
-        If rs.EOF = True Then MsgBox("No data available to copy.") : Exit Sub
+        If rs.EOF = True Then MsgBox("No data available to copy.") : rs.Close() : Exit Sub
         'here adlcient or adserver for cursorlocation is not imp bcoz of no join is involved in select statement.
         'else it may be used.
         rs2 = New ADOR.Recordset
@@ -97,16 +98,17 @@ Partial Friend Class Form1
                     ' in the same order in both databases.
                     rs3.Fields(i).Value = rs2.Fields(i).Value
                 Next
-                ' Once set, Resume Next stays in force for the rest of this Sub, so later failed
-                ' opens or reads are passed over too, not only failed updates.
+                ' Resume Next covers only this update and is turned off again right after it.
                 On Error Resume Next
                 rs3.Update()
                 If Err.Number <> 0 Then
                     Err.Clear()
+                    rs3.CancelUpdate()
                     ' A failed update is counted in k and skipped, so one bad row does not stop
                     ' the copy.
                     k = k + 1
                 End If
+                On Error GoTo 0
             Else
                 rs3.AddNew()
                 For i = 0 To 7
@@ -116,8 +118,10 @@ Partial Friend Class Form1
                 rs3.Update()
                 If Err.Number <> 0 Then
                     Err.Clear()
+                    rs3.CancelUpdate()
                     k = k + 1
                 End If
+                On Error GoTo 0
             End If
             rs.MoveNext()
         Loop
@@ -138,8 +142,10 @@ Partial Friend Class Form1
                 rs3.Update()
                 If Err.Number <> 0 Then
                     Err.Clear()
+                    rs3.CancelUpdate()
                     k = k + 1
                 End If
+                On Error GoTo 0
             Else
                 rs3.AddNew()
                 For i = 0 To 6
@@ -149,12 +155,21 @@ Partial Friend Class Form1
                 rs3.Update()
                 If Err.Number <> 0 Then
                     Err.Clear()
+                    rs3.CancelUpdate()
                     k = k + 1
                 End If
+                On Error GoTo 0
             End If
             rs.MoveNext()
         Loop
-        MsgBox("Completed.")
+        If rs.State = 1 Then rs.Close()
+        If rs2.State = 1 Then rs2.Close()
+        If rs3.State = 1 Then rs3.Close()
+        If k > 0 Then
+            MsgBox("Completed. " & k & " row(s) could not be copied.")
+        Else
+            MsgBox("Completed.")
+        End If
     End Sub
 
     Public Sub gphb_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles gphb.Click
