@@ -21,6 +21,12 @@ Friend Class Form15
         Return Replace(value, "'", "''")
     End Function
 
+    Private Shared Sub CloseRecordsets(ByVal ParamArray sets() As ADOR.Recordset)
+        For Each rs As ADOR.Recordset In sets
+            If rs IsNot Nothing AndAlso rs.State = 1 Then rs.Close()
+        Next
+    End Sub
+
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 
         ' Both boxes must hold non-blank text before any table is opened.
@@ -39,6 +45,7 @@ Friend Class Form15
         rseresp.Open("select * from response where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
         If rseresp.EOF = True Then
             MsgBox("Response table is empty.")
+            CloseRecordsets(rseresp)
             Exit Sub
         End If
         totrec = rseresp.RecordCount
@@ -48,6 +55,7 @@ Friend Class Form15
         rsesel.Open("select * from studeval", con4, 2, 3)
         If rsesel.EOF = True Then
             MsgBox("student details are not found. Please check cTable.")
+            CloseRecordsets(rseresp, rsesel)
             Exit Sub
         End If
 
@@ -56,6 +64,7 @@ Friend Class Form15
         rseins.Open("Select * from CorrectAnswers where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
         If rseins.EOF = True Then
             MsgBox("Correct Answers are not found. Please check.")
+            CloseRecordsets(rseresp, rsesel, rseinsert, rseins)
             Exit Sub
         End If
         Dim rsems As New ADOR.Recordset
@@ -63,6 +72,7 @@ Friend Class Form15
         rsems.Open("Select * from MarkingScheme where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
         If rsems.EOF = True Then
             MsgBox("Marking Schemes are not found. Please check.")
+            CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems)
             Exit Sub
         End If
         Dim rses As New ADOR.Recordset
@@ -70,6 +80,7 @@ Friend Class Form15
         rses.Open("Select * from testschedules where qpcode like '" + SqlText(Microsoft.VisualBasic.Left(Trim(Text2.Text), 6)) + "%'", con4, 2, 3)
         If rses.EOF = True Then
             MsgBox("Test Schedules are not found. Please check.")
+            CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems, rses)
             Exit Sub
         End If
         Dim rseba As New ADOR.Recordset
@@ -91,6 +102,7 @@ Friend Class Form15
             rseba.Open("Select * from batchassociation where batchcode like '" + SqlText(UCase(Trim(Text1.Text))) + "%'", con4, 2, 3)
             If rseba.RecordCount = 0 Then
                 MsgBox(" Batch Details not available.")
+                CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems, rses, rseba)
                 Exit Sub
             End If
         End If
@@ -110,18 +122,19 @@ Friend Class Form15
                 j = j + 1
 
             End If
-            rseins.Filter = "Qpcode like '" + Trim(Text2.Text) + "%'"
+            rseins.Filter = "Qpcode like '" + SqlText(Trim(Text2.Text)) + "%'"
             If rseins.RecordCount > 0 Then
                 j = j + 2
 
             End If
-            rsems.Filter = "Qpcode like '" + Trim(Text2.Text) + "%'"
+            rsems.Filter = "Qpcode like '" + SqlText(Trim(Text2.Text)) + "%'"
             If rsems.RecordCount > 0 Then
                 j = j + 3
 
             End If
 
 
+            If j < 6 Then CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems, rses, rseba)
             Select Case j
                 Case 0
                     MsgBox("Sorry No Schedule, Marking Schem or Correct Answers is available")
@@ -308,6 +321,7 @@ Friend Class Form15
         ' 100 gives 20.
         TransCnt = (After_Final_Cnt - Form1.before_final_cnt)
         MsgBox(tot & stn)
+        CloseRecordsets(rseresp, rsesel, rseins, rscalculate, rseinsert, rsefinalcount, rsest, rsems, rses, rseba)
         Label4.Visible = False
 
     End Sub
