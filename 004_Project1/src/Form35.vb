@@ -14,6 +14,14 @@ Friend Class Form35
 		Return Replace(value & "", "'", "''")
 	End Function
 	
+	Private Sub CloseRecordsets(ByVal ParamArray sets() As ADOR.Recordset)
+		For Each rs As ADOR.Recordset In sets
+			If Not rs Is Nothing Then
+				If rs.State = ADOR.ObjectStateEnum.adStateOpen Then rs.Close()
+			End If
+		Next
+	End Sub
+	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 		Dim rscand As ADOR.Recordset
 		Dim rsqp As ADOR.Recordset
@@ -32,6 +40,7 @@ Friend Class Form35
 			' previous report data in place.
 			If rscand.EOF Then
 				MsgBox("No reocrds in marks table to process.")
+				CloseRecordsets(rscand)
 				Exit Sub
 			End If
 			rsrep2 = New ADOR.Recordset
@@ -63,6 +72,7 @@ Friend Class Form35
 				If rsuserlog.EOF Then
 					MsgBox("No reocrds in final table to process." & studid & " " & qpcode)
 					i = 9
+					CloseRecordsets(rscand, rsrep2, rsuserlog, rsmark, rsca, rsqp)
 					Exit Sub
 				End If
 				rsmark = New ADOR.Recordset
@@ -70,6 +80,7 @@ Friend Class Form35
 				rsmark.Open("Select * from marks  where studentid = '" & SqlText(studid) & "' and qpcode like '" & SqlText(qpcode) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 				If rsmark.EOF Then
 					MsgBox("No reocrds in marks table to process.")
+					CloseRecordsets(rscand, rsrep2, rsuserlog, rsmark, rsca, rsqp)
 					Exit Sub
 				End If
 				rsca = New ADOR.Recordset
@@ -77,6 +88,7 @@ Friend Class Form35
 				rsca.Open("Select * from correctanswers  where qpcode like '" & SqlText(qpcode) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 				If rsca.EOF Then
 					MsgBox("No reocrds in Correct Answers table to process.")
+					CloseRecordsets(rscand, rsrep2, rsuserlog, rsmark, rsca, rsqp)
 					Exit Sub
 				End If
 				rsqp = New ADOR.Recordset
@@ -85,6 +97,7 @@ Friend Class Form35
 				rsqp.Open("Select * from Markingscheme where qpcode like '" & SqlText(qpcode) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 				If rsqp.EOF Then
 					MsgBox("No reocrds in Marking Scheme table to process.")
+					CloseRecordsets(rscand, rsrep2, rsuserlog, rsmark, rsca, rsqp)
 					Exit Sub
 				End If
 				If rsmark.State = ADOR.ObjectStateEnum.adStateOpen Then rsmark.Close()
@@ -128,7 +141,7 @@ Friend Class Form35
 							End If
 						End If
 						
-						' From here to the end of this procedure, runtime errors no longer stop
+						' Until the handler is reset below, runtime errors no longer stop
 						' execution.
 						On Error Resume Next
 						' If this update fails, the pending row is discarded so the next AddNew
@@ -138,9 +151,11 @@ Friend Class Form35
 							Err.Clear()
 							rsrep2.CancelUpdate()
 						End If
+						On Error GoTo 0
 					Next i
 					
 				End If
+				CloseRecordsets(rsuserlog, rsmark, rsca, rsqp)
 				rscand.MoveNext()
 			Loop 
 			
@@ -148,6 +163,7 @@ Friend Class Form35
 			ProgressBar1.Visible = False
 			
 			rsrep2.Close()
+			rscand.Close()
 		Else
 			MsgBox("Please Enter QP Code and Batch ID ")
 			Exit Sub
