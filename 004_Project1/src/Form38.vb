@@ -40,7 +40,7 @@ Friend Class Form38
                 If rsrresin.EOF = False Then
                     'for getting qn range to write in columndisplay
                     If rsmark.State = 1 Then rsmark.Close()
-                    rsmark.Open("Select * from Markingscheme where qpcode like   '" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "%' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks<>'0'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+                    rsmark.Open("Select * from Markingscheme where qpcode like   '" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "%' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks<>'0' order by fromQn", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                     If rsmark.EOF = False Then
                         ' Bind before touching Columns, since the grid's columns come from the
                         ' bound recordset.
@@ -118,7 +118,7 @@ Friend Class Form38
                 rsrresin.Open("Select * from marks where qpcode like '" & Replace(Microsoft.VisualBasic.Left(UCase(Trim(Text4.Text)), 6), "'", "''") & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             End If
             Dim qp6digit As Object
-            If rsrresin.EOF = False Then
+            If rsrresin.State = 1 AndAlso rsrresin.EOF = False Then
                 ' The full code stored in the first matching row, not the typed text, is used for
                 ' the exact marking-scheme match below.
                 qp6digit = rsrresin.Fields.Item(3).Value
@@ -130,12 +130,14 @@ Friend Class Form38
                 rsmark.Open("Select * from Markingscheme where qpcode =  '" & Replace(qp6digit & "", "'", "''") & "' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks>0", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                 If rsmark.EOF = True Then
                     MsgBox("No Marking Scheme details available for the given QpCode.")
+                    rsmark.Close()
                     Exit Sub
                 End If
                 If rsmark.BOF = False Then rsmark.MoveFirst()
                 minsq = rsmark.Fields.Item(1).Value
                 If rsmark.EOF = False Then rsmark.MoveLast()
                 maxsq = rsmark.Fields.Item(2).Value
+                rsmark.Close()
                 For roe = 4 To 228
                     DataGrid1.Columns.Item(roe).Visible = False
                 Next
@@ -154,6 +156,7 @@ Friend Class Form38
     End Sub
 
     Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
+        If Not rsiba Is Nothing AndAlso rsiba.State = 1 Then rsiba.Close()
         rsiba = New ADOR.Recordset
         Dim rsues As New ADOR.Recordset
         rsiba.CursorLocation = ADOR.CursorLocationEnum.adUseClient
@@ -174,6 +177,7 @@ Friend Class Form38
                 rsues.Open("Select * from testschedulesv where qpcode = " & Val(Microsoft.VisualBasic.Left(UCase(Trim(Text4.Text)), 6)), con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                 If rsues.EOF = True Then
                     MsgBox("No Schedule details available for the given QpCode. First Schedule and then try.")
+                    rsues.Close()
                     Exit Sub
                 Else
                     ' Clears every slot so subjects from a previously entered code don't carry
@@ -201,13 +205,14 @@ Friend Class Form38
                                 k = k + 1
                             End If
                         Else
-                            If Len(Trim(rsues.Fields.Item(roe).Value)) > 0 Or IsDBNull(rsues.Fields.Item(roe).Value) = False Then
+                            If IsDBNull(rsues.Fields.Item(roe).Value) = False AndAlso Len(Trim(rsues.Fields.Item(roe).Value)) > 0 Then
                                 subs(k) = Trim(rsues.Fields.Item(roe).Value)
                                 k = k + 1
                             End If
                         End If
 1991:
                     Next
+                    rsues.Close()
                     'for filling the subjects into subjs
                     i = k - 1
                     If i >= 0 Then
