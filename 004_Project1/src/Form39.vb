@@ -20,9 +20,8 @@ Friend Class Form39
 			MsgBox("Performance details available for the given QpCode.")
 		Else
 			If rsiba.State = 1 Then rsiba.Close()
-			' LIKE with a trailing % matches every batch whose code starts with the chosen text,
-			' not just that exact batch.
-			rsiba.Open("Select * from ibaQ where batchcode like '" & SqlText(Combo1.Text) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+			' Only students of the exact chosen batch are matched.
+			rsiba.Open("Select * from ibaQ where batchcode = '" & SqlText(Combo1.Text) & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 			Do While Not rsiba.EOF
 				rsms.AddNew()
 				' The QP code is stored trimmed and upper-cased, the same form the SubTotQ filters
@@ -51,12 +50,17 @@ Friend Class Form39
 		Dim k As Object
 		' New client-side recordsets are made on every click, so RecordCount in Command1_Click
 		' returns a real count. Command1_Click relies on rsms having been created here first.
+		If Not rsiba Is Nothing AndAlso rsiba.State = 1 Then rsiba.Close()
+		If Not rss Is Nothing AndAlso rss.State = 1 Then rss.Close()
 		rsiba = New ADOR.Recordset
 		rsiba.CursorLocation = ADOR.CursorLocationEnum.adUseClient
 		rss = New ADOR.Recordset
 		rss.CursorLocation = ADOR.CursorLocationEnum.adUseClient
-		rsms = New ADOR.Recordset
-		rsms.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+		' rsms may be the grid's source: it is made once, and Command1 closes and reopens it.
+		If rsms Is Nothing Then
+			rsms = New ADOR.Recordset
+			rsms.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+		End If
 		If (Trim(Text4.Text) <> "") And (Combo1.Text <> "") Then
 			rsiba.Open("Select * from ibaQ where batchcode like '" & SqlText(Combo1.Text) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 			If rsiba.EOF Then
@@ -83,14 +87,14 @@ Friend Class Form39
                                 End If
                             Next j
                             If Not IsDBNull(rss.Fields(i).Value) Then
-                                If Len(Trim(rss.Fields(i).Value)) > 0 Or Not IsDBNull(rss.Fields(i).Value) Then
+                                If Len(Trim(rss.Fields(i).Value)) > 0 And Not IsDBNull(rss.Fields(i).Value) Then
                                     subs(sk) = Trim(rss.Fields(i).Value)
                                     sk = sk + 1
                                 End If
                             End If
                         Else
                             If Not IsDBNull(rss.Fields(i).Value) Then
-                                If Len(Trim(rss.Fields(i).Value)) > 0 Or Not IsDBNull(rss.Fields(i).Value) Then
+                                If Len(Trim(rss.Fields(i).Value)) > 0 And Not IsDBNull(rss.Fields(i).Value) Then
                                     subs(sk) = Trim(rss.Fields(i).Value)
                                     sk = sk + 1
                                 End If
