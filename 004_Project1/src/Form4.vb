@@ -45,6 +45,8 @@ Friend Class Form4
 				Exit Sub
 			Else
 				
+				templcode = ""
+				rstmpl = Nothing
 				If Not IsDbNull(rst.Fields(10).Value) Then
 					templcode = rst.Fields(10).Value
 				End If
@@ -123,6 +125,7 @@ Friend Class Form4
 			' The scheme may hold at most 225 questions.
 			cnt = cnt + (Val(too.Text) - Val(from.Text)) + 1
 			If cnt > 225 Then
+				cnt = cnt - ((Val(too.Text) - Val(from.Text)) + 1)
 				MsgBox("You are Exceeding the Total.")
 			Else
 				
@@ -150,7 +153,7 @@ Friend Class Form4
 					' Reaching the template row's last question moves on to the next template row.
 					' A row with the same field-2 value stays in the current section and keeps its
 					' name. A different value takes the next section name from the schedule.
-					If Val(Trim(too.Text)) = rstmpl.Fields(7).Value Then
+					If rstmpl IsNot Nothing AndAlso Val(Trim(too.Text)) = rstmpl.Fields(7).Value Then
 						Dim tid As Object
 						tid = rstmpl.Fields(2).Value
 						If Not rstmpl.EOF Then rstmpl.MoveNext()
@@ -279,6 +282,10 @@ Friend Class Form4
 		Dim sql As String
 		If Check1.CheckState = System.Windows.Forms.CheckState.Checked Then
 			If Text4.Text = "" Then Exit Sub
+			If rsca Is Nothing Then
+				rsca = New ADOR.Recordset
+				rsca.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+			End If
 			If rsca.State = 1 Then rsca.Close()
 			sql = "Select qpcode,fromqn,toqn,correctmarks,wrongmarks,group1 from markingscheme where ucase(trim(qpcode)) like '%" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "%' or ucase(trim(group1)) like '%" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "%'"
 			rsca.Open(sql, con1, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic) ', adCmdTable
@@ -290,6 +297,10 @@ Friend Class Form4
 			Label24.Text = " Total Number of Records found " & rsca.RecordCount
 		Else
 			If Text4.Text <> "" And Text1.Text <> "" Then
+				If rsca Is Nothing Then
+					rsca = New ADOR.Recordset
+					rsca.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+				End If
 				If rsca.State = 1 Then rsca.Close()
 				sql = "Select qpcode,fromqn,toqn,correctmarks,wrongmarks,group1 from markingscheme where ucase(trim(qpcode)) like '%" & Replace(UCase(Trim(Text1.Text)), "'", "''") & "%' and ucase(trim(group1)) like '%" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "%'"
 				rsca.Open(sql, con1, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic) ', adCmdTable
@@ -317,18 +328,14 @@ Friend Class Form4
 		
 		Dim sql As Object
 		Dim z As Object
-		sql = "Select qpcode,fromqn,toqn,correctmarks,wrongmarks,group1 from MarkingScheme"
-		rsca = New ADOR.Recordset
-		rsca.CursorLocation = ADOR.CursorLocationEnum.adUseClient
-		
 		If switch Then
 			
 			' The column caption is used as the sort column. That works because the grid takes its
 			' captions from the bound recordset's field names.
-			rsca.Open(sql & " order by " & DataGrid1.Columns(eventArgs.colIndex).Caption, con1, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+			rsca.Sort = DataGrid1.Columns(eventArgs.colIndex).Caption
 		Else
 			
-			rsca.Open(sql & " order by " & DataGrid1.Columns(eventArgs.colIndex).Caption & " desc", con1, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+			rsca.Sort = DataGrid1.Columns(eventArgs.colIndex).Caption & " desc"
 		End If
 		
 		DataGrid1.DataSource = rsca
@@ -359,7 +366,7 @@ Friend Class Form4
 	
 	Private Sub too_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles too.Leave
 		' The end number may not pass the end of the current template row.
-		If Not rstmpl.EOF Then
+		If rstmpl IsNot Nothing AndAlso Not rstmpl.EOF Then
 			If Val(Trim(too.Text)) > rstmpl.Fields(7).Value Then
 				MsgBox("You are Exceeding the limit of the section.")
 				too.Text = ""
