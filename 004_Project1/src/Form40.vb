@@ -57,6 +57,7 @@ Private Sub Form40_Load(ByVal eventSender As System.Object, ByVal eventArgs As S
 
         r.MoveNext()
     Loop
+    r.Close()
     Dim r2 As New ADOR.Recordset
     r2.Open("Select distinct batchcode from batchassociation", con1, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
     Do Until r2.EOF
@@ -66,6 +67,7 @@ Private Sub Form40_Load(ByVal eventSender As System.Object, ByVal eventArgs As S
 
         r2.MoveNext()
     Loop
+    r2.Close()
 End Sub
 
 Private Sub Form40_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
