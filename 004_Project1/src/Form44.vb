@@ -41,6 +41,7 @@ Friend Class Form44
 		' stays blank.
 		If myRst1.EOF Then
 			MsgBox("This Table is Empty.")
+			myRst1.Close()
 			Exit Sub
 		End If
 		
