@@ -83,6 +83,8 @@ Partial Friend Class Form1
             MsgBox("Error in copying Final." + ex.ToString)
             Exit Sub
 
+        Finally
+            cn1.Close()
         End Try
     End Sub
 
@@ -134,6 +136,8 @@ Partial Friend Class Form1
             MsgBox("Error in copying Papercodes." + ex.ToString)
             Exit Sub
 
+        Finally
+            cn1.Close()
         End Try
     End Sub
 
@@ -182,6 +186,8 @@ Partial Friend Class Form1
             MsgBox("Error in copying Test schedule." + ex.ToString)
             Exit Sub
 
+        Finally
+            cn1.Close()
         End Try
     End Sub
 
@@ -239,6 +245,8 @@ Partial Friend Class Form1
             MsgBox("Error in copying Marks." + ex.ToString)
             Exit Sub
 
+        Finally
+            cn1.Close()
         End Try
         ' Reached only on success, because the Catch block exits the Sub before this line.
         Label1.Text = "Completed converting Marks table."
