@@ -205,18 +205,18 @@ Public Module pmodule
     ''' </summary>
     Public Sub addclientmaster(ByVal sqlst As String, ByVal tn As String, ByVal sqlst1 As String, ByVal tn1 As String)
         Dim err As Integer = 0
+        Dim conserver As OleDb.OleDbConnection = Nothing
         Try
 
             Dim connectionString As String = con1
-            Dim olecon As New OleDb.OleDbConnection(connectionString)
+            Dim olecon As New SqlClient.SqlConnection(connectionString)
             Dim datas As New DataSet
-            Dim olda As OleDb.OleDbDataAdapter
-            Dim cb1 As OleDb.OleDbCommandBuilder
-            olda = New OleDb.OleDbDataAdapter(sqlst, connectionString)
-            cb1 = New OleDb.OleDbCommandBuilder(olda)
+            Dim olda As SqlClient.SqlDataAdapter
+            Dim cb1 As SqlClient.SqlCommandBuilder
+            olda = New SqlClient.SqlDataAdapter(sqlst, connectionString)
+            cb1 = New SqlClient.SqlCommandBuilder(olda)
             olda.Fill(datas, tn)
 
-            Dim conserver As OleDb.OleDbConnection
             Dim datas1 As DataSet
             Dim olda1 As OleDb.OleDbDataAdapter
             Dim cb2 As OleDb.OleDbCommandBuilder
@@ -263,6 +263,7 @@ Public Module pmodule
 
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    If dr.RowState = DataRowState.Added Then dr.RejectChanges()
                     ' One failed row only changes the final message. The loop continues.
                     err = 1
                 End Try
@@ -282,6 +283,8 @@ Public Module pmodule
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If conserver IsNot Nothing Then conserver.Dispose()
         End Try
     End Sub
 
