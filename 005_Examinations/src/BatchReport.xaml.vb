@@ -28,7 +28,11 @@ Public Class BatchReport
 
         da.SelectCommand.CommandType = CommandType.Text
 
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            conn1.Dispose()
+        End Try
 
         clcentres.Items.Clear()
 
@@ -65,7 +69,11 @@ Public Class BatchReport
 
         da.SelectCommand.CommandType = CommandType.Text
 
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            conn2.Dispose()
+        End Try
 
         clbatch.Items.Clear()
 
