@@ -102,7 +102,7 @@ Partial Public Class BatchReportC
             CrystalReportViewer1.ReportSource = report12
             CrystalReportViewer1.Refresh()
             CrystalReportViewer1.Show()
-        ElseIf Not UCase(Trim(textbox2.Text)) = "" And textbox1.Text = "" Then
+        ElseIf Not UCase(Trim(textbox2.Text)) = "" And Trim(textbox1.Text) = "" Then
             parameter = New SqlClient.SqlParameter("@qpc", Trim(textbox2.Text))
             parameter.Direction = ParameterDirection.Input
             parameter.DbType = DbType.String
