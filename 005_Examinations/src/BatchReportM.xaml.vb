@@ -28,7 +28,11 @@ Partial Public Class BatchReportM
             da.SelectCommand.Parameters.AddWithValue("@centres", If(applicablecentres, ""))
         End If
         da.SelectCommand.CommandType = CommandType.Text
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            con.Close()
+        End Try
 
         clcentres.Items.Clear()
         For Each dr In dt.Rows
@@ -69,7 +73,11 @@ Partial Public Class BatchReportM
         da = New SqlDataAdapter("SELECT * FROM fn_bcodes (@centres)", con)
         da.SelectCommand.Parameters.AddWithValue("@centres", cnt)
         da.SelectCommand.CommandType = CommandType.Text
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            con.Close()
+        End Try
         clbatch.Items.Clear()
         For Each dr In dt.Rows
             clbatch.Items.Add(dr.Item(0).ToString)
