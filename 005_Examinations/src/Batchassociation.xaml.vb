@@ -27,6 +27,7 @@ Public Class Batchassociation
         da.SelectCommand.CommandType = CommandType.Text
 
         da.Fill(dt)
+        CN1.Close()
 
 
         clcentres.Items.Clear()
@@ -100,7 +101,11 @@ Public Class Batchassociation
         da.SelectCommand.Parameters.AddWithValue("@batches", batches)
         da.SelectCommand.Parameters.AddWithValue("@centre", centre)
 
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            CN1.Close()
+        End Try
         datagrid1.ItemsSource = dt.DefaultView
 
         label3.Text = "Displaying " & dt.Rows.Count & " records."
@@ -129,6 +134,7 @@ Public Class Batchassociation
         da.SelectCommand.CommandType = CommandType.Text
         da.SelectCommand.Parameters.AddWithValue("@centre", centre)
         da.Fill(dt)
+        CN1.Close()
 
         ' The batch list is rebuilt each time focus leaves the centre list.
         clbatch.Items.Clear()
