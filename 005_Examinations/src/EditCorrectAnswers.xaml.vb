@@ -24,6 +24,7 @@ Public Class Editcorrectanswers
     Dim dae As SqlDataAdapter
     Dim cbse As New SqlCommandBuilder
     Dim editnow As Object
+    Dim shownqpc As String
 #End Region
 
 
@@ -36,6 +37,7 @@ Public Class Editcorrectanswers
             Exit Sub
         End If
         editnow = False
+        shownqpc = Textbox1.Text
         Dim dt As New DataTable
         Dim cmd As SqlCommand
 
@@ -84,7 +86,7 @@ Public Class Editcorrectanswers
         DatagridView1.CanUserDeleteRows = False
         ' A first cell containing "creator" turns off navigation and both re-evaluate buttons
         ' until the next Show.
-        If InStr(dt1.Rows(0).Item(0).ToString, "creator") > 0 Then
+        If dt1.Rows.Count > 0 AndAlso InStr(dt1.Rows(0).Item(0).ToString, "creator") > 0 Then
             Button1.IsEnabled = False
             Button3.IsEnabled = False
             Button4.IsEnabled = False
@@ -107,7 +109,7 @@ Public Class Editcorrectanswers
             Dim cmd11 As SqlCommand
             Dim sparam(2) As SqlParameter
             cmd11 = New SqlCommand
-            sparam(0) = New SqlParameter("@qpc", Textbox1.Text)
+            sparam(0) = New SqlParameter("@qpc", shownqpc)
             sparam(0).Direction = ParameterDirection.Input
             sparam(0).DbType = DbType.String
             cmd11.Parameters.Add(sparam(0))
@@ -139,7 +141,7 @@ Public Class Editcorrectanswers
             Dim cmd11 As SqlCommand
             Dim sparam(2) As SqlParameter
             cmd11 = New SqlCommand
-            sparam(0) = New SqlParameter("@qpc", Textbox1.Text)
+            sparam(0) = New SqlParameter("@qpc", shownqpc)
             sparam(0).Direction = ParameterDirection.Input
             sparam(0).DbType = DbType.String
             cmd11.Parameters.Add(sparam(0))
@@ -178,7 +180,7 @@ Public Class Editcorrectanswers
         Dim cmd1 As SqlCommand
         Dim sparam(2) As SqlParameter
         cmd1 = New SqlCommand
-        sparam(0) = New SqlParameter("@qpcode", Textbox1.Text)
+        sparam(0) = New SqlParameter("@qpcode", shownqpc)
         sparam(0).Direction = ParameterDirection.Input
         sparam(0).DbType = DbType.String
         cmd1.Parameters.Add(sparam(0))
@@ -212,6 +214,10 @@ Public Class Editcorrectanswers
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button4.Click
+        If Trim(Textbox1.Text).Length < 6 Then
+            MsgBox("The qpcode should be entered in XXyyyy.N format")
+            Exit Sub
+        End If
         Dim dt As New DataTable
         Dim cmd As SqlCommand
 
@@ -252,6 +258,10 @@ Public Class Editcorrectanswers
     ''' Same steps as Re-evaluate, but this calls the procedures ending in P.
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button5.Click
+        If Trim(Textbox1.Text).Length < 6 Then
+            MsgBox("The qpcode should be entered in XXyyyy.N format")
+            Exit Sub
+        End If
         Dim dt As New DataTable
         Dim cmd As SqlCommand
 
