@@ -11,6 +11,7 @@ Class Editconcept
     Dim dae As SqlDataAdapter
     Dim cbse As New SqlCommandBuilder
     Dim editnow As Boolean
+    Dim shownqp As String
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button2.Click
         ' Only the trimmed length is checked, not the format. For example, "12ab34.5" has eight
         ' characters and passes.
@@ -20,6 +21,7 @@ Class Editconcept
             ' Cleared on every load, so Re-evaluate does nothing until a row is edited after this
             ' Show.
             editnow = False
+            shownqp = Textbox1.Text
             Dim dt As New DataTable
             Dim cmd As New SqlCommand
             Dim param1 As New SqlParameter("@qpc", Textbox1.Text)
@@ -64,6 +66,7 @@ Class Editconcept
         ' Steps back only from a later section. With rowcnt 3, icount moves within 0..2.
         If icount > 0 And icount <= rowcnt - 1 Then
             icount = icount - 1
+            shownqp = Textbox1.Text
             Groupbox1.Header = dtg.Rows(icount).Item("group1").ToString
             Dim dt As New DataTable
             Dim cmd As New SqlCommand
@@ -93,6 +96,7 @@ Class Editconcept
         ' Advances only while another section row exists, so icount never passes rowcnt - 1.
         If (icount >= 0 And icount < rowcnt - 1) Then
             icount = icount + 1
+            shownqp = Textbox1.Text
             Groupbox1.Header = dtg.Rows(icount).Item("group1").ToString
             Dim dt As New DataTable
             Dim cmd As New SqlCommand
@@ -119,6 +123,9 @@ Class Editconcept
 
     End Sub
     Private Sub DatagridView1_RowEditEnding(ByVal sender As Object, ByVal e As Microsoft.Windows.Controls.DataGridRowEditEndingEventArgs) Handles DatagridView1.RowEditEnding
+        If e.EditAction = Microsoft.Windows.Controls.DataGridEditAction.Cancel Then
+            Exit Sub
+        End If
         ' Set before the save runs, so Re-evaluate is enabled even if this update reports an
         ' error.
         editnow = True
@@ -127,7 +134,7 @@ Class Editconcept
         Dim dt As New DataTable
         Dim cmd As New SqlCommand
         Dim param1(2) As SqlParameter
-        param1(0) = New SqlParameter("@qpcode", Textbox1.Text)
+        param1(0) = New SqlParameter("@qpcode", shownqp)
         param1(0).Direction = ParameterDirection.Input
         param1(0).DbType = DbType.String
         cmd.Parameters.Add(param1(0))
