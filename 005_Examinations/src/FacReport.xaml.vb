@@ -115,7 +115,7 @@ Class FacReport
         label3.Text = "."
         ' A SelectedValue of Nothing compares equal to "" in VB, so this also skips the report
         ' when no faculty member is picked.
-        If cfid.SelectedValue <> "" Then
+        If cfid.SelectedValue <> "" And IsNothing(clbatch.SelectedItem) = False Then
             Dim dt As New DataTable
             Dim cmd As New System.Data.SqlClient.SqlCommand
             ' Five parameters, indexes 0 to 4; centre, dates and batch are read from the earlier
