@@ -63,6 +63,7 @@ Partial Public Class Facultymail
         End If
         dacentres.SelectCommand.CommandType = System.Data.CommandType.Text
         dacentres.Fill(dtcentres)
+        cnl.Close()
         clcentres.Items.Clear()
         For Each rr As DataRow In dtcentres.Rows
             clcentres.Items.Add(rr.Item(0).ToString)
@@ -96,6 +97,7 @@ Partial Public Class Facultymail
         dabcodes.SelectCommand.Parameters.AddWithValue("@codes", A1)
         dabcodes.SelectCommand.CommandType = System.Data.CommandType.Text
         dabcodes.Fill(dtbcodes)
+        cnb.Close()
         clbatch.Items.Clear()
         For Each rr As DataRow In dtbcodes.Rows
             clbatch.Items.Add(rr.Item(0).ToString)
@@ -150,11 +152,12 @@ Partial Public Class Facultymail
 
         dadetail.SelectCommand.CommandType = System.Data.CommandType.Text
         dadetail.Fill(dtdetail)
+        cnd.Close()
         If dtdetail.Rows.Count = 0 Then
             MsgBox("Details not found.")
             Return
         End If
-        Label1.Content = dtdetail.Rows(0).Item(0).ToString & " records found."
+        Label1.Content = dtdetail.Rows.Count.ToString & " records found."
         dadetail.Dispose()
         dtdetail = New DataTable()
         dadetail = New SqlDataAdapter()
@@ -183,8 +186,11 @@ Partial Public Class Facultymail
                     MsgBox("Error in connection. Please check the network connection or try again.")
                     Return
                 End Try
-                commd12.ExecuteNonQuery()
-                cncap.Close()
+                Try
+                    commd12.ExecuteNonQuery()
+                Finally
+                    cncap.Close()
+                End Try
             Catch ex As Exception
                 MsgBox("Error in inserting Qpcode and batch details. please try again.")
                 Return
@@ -280,6 +286,8 @@ Partial Public Class Facultymail
                 End If
             End If
         Next
+        cn3q.Close()
+        CNIURLL.Close()
         MsgBox("Completed Sending mail to faculties.")
         Return
     End Sub
@@ -422,6 +430,8 @@ Partial Public Class Facultymail
                 sendchmail(qp, ypm)
             End If
         Next
+        cn3q.Close()
+        cnh.Close()
         sendchmail(qp, cc)
         Return
 
@@ -513,6 +523,8 @@ Partial Public Class Facultymail
             CN3u.Close()
             'INsert link
         Next
+        cn3q.Close()
+        cnn.Close()
         sendnhmail(qp)
         Return
 
