@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Imports System.Threading
+Imports System.Collections.Generic
 
 
 
@@ -30,7 +31,7 @@ Public Class Finalise
         Dim sql As String = ""
 
         ' Papers whose code starts with "08" may be finalised only by centre "08".
-        If Trim(tqpcode.Text).Substring(0, 2) = "08" Then
+        If Trim(tqpcode.Text).StartsWith("08", StringComparison.Ordinal) Then
             If defaultsccode = "08" Then
             Else
                 MsgBox("You can not Finalise this, Please request National Academics Team to finalise.")
@@ -72,6 +73,7 @@ Public Class Finalise
             If Trim(tqpcode.Text).Length >= 6 Then
                 Trim(tqpcode.Text).Substring(0, 6)
             Else
+                cn6.Close()
                 MsgBox("Error in Qpcode Length.")
                 Exit Sub
             End If
@@ -81,6 +83,7 @@ Public Class Finalise
             da.SelectCommand.CommandType = CommandType.Text
             da.SelectCommand.Parameters.AddWithValue("@qpcode", Trim(tqpcode.Text).Substring(0, 6))
             da.Fill(dtc)
+            cn6.Close()
             Dim subj1 As String = ""
 
             ' Only the first column of the last row is kept.
@@ -144,6 +147,7 @@ Public Class Finalise
                 daf5.SelectCommand.CommandType = CommandType.Text
                 daf5.SelectCommand.Parameters.AddWithValue("@qpcode", qpcode1)
                 daf5.Fill(dtf5)
+                cnf5.Close()
 
                 ' One stored procedure call per slno, run in order on the UI thread, each on its
                 ' own connection. The first failure shows the error and ends the whole Finalise;
@@ -168,6 +172,7 @@ Public Class Finalise
                             .ExecuteNonQuery()
                         End With
                     Catch ex As Exception
+                        cn111.Close()
                         MsgBox(ex.ToString)
                         Me.Cursor = Windows.Input.Cursors.Arrow
                         Exit Sub
@@ -191,9 +196,11 @@ Public Class Finalise
             ' Cleared before the workers start, so the wait loop below runs until one of them
             ' reports.
             status1 = ""
+            tqpcode.Text = Trim(tqpcode.Text)
             If tqpcode.Text.Length < 6 Then
                 MsgBox("Enter valid qpcode.")
             Else
+                Dim workers As New List(Of Thread)
                 If status1 = "" Then
 
                     ' OleDb parameters are positional "?". The value gets "%" appended so all
@@ -227,22 +234,27 @@ Public Class Finalise
 
                         Dim t1 As New Thread(New ParameterizedThreadStart(AddressOf finaliseQP1))
                         t1.Start(tqpcode.Text.Substring(0, 6))
+                        workers.Add(t1)
 
 
                         Dim t2 As New Thread(New ParameterizedThreadStart(AddressOf finalise3))
                         t2.Start(tqpcode.Text.Substring(0, 6))
+                        workers.Add(t2)
 
 
                         Dim t3 As New Thread(New ParameterizedThreadStart(AddressOf finalise4))
                         t3.Start(tqpcode.Text.Substring(0, 6))
+                        workers.Add(t3)
 
                         ' This local Thread named t4 hides the form field t4 inside this block;
                         ' the field is the one updatetrack writes and the loop below reads.
                         Dim t4 As New Thread(New ParameterizedThreadStart(AddressOf finalise5))
                         t4.Start(tqpcode.Text.Substring(0, 6))
+                        workers.Add(t4)
 
                         Dim t5 As New Thread(New ParameterizedThreadStart(AddressOf finalise2))
                         t5.Start(tqpcode.Text.Substring(0, 6))
+                        workers.Add(t5)
                     ElseIf defaultsccode <= "18" Then
                         Dim t1 As New Thread(New ParameterizedThreadStart(AddressOf finaliseQP1))
                         t1.Start(tqpcode.Text.Substring(0, 6))
@@ -271,9 +283,9 @@ Public Class Finalise
                 Dim ajkd As Integer = 0
 
                 ' Waits on the UI thread, pumping messages once a second, until a worker writes
-                ' "E" or "F" to status1. When centre "08" starts five workers, the first one to
-                ' write ends the wait.
-                Do While status1.ToString = ""
+                ' "E" or "F" to status1. When centre "08" starts five workers, the wait lasts
+                ' until all of them have finished.
+                Do While status1.ToString = "" OrElse workers.Exists(Function(w) w.IsAlive)
 
                     If tim = 1 Then
 
@@ -363,7 +375,7 @@ Public Class Finalise
                     TextBlock5.Text = "There are some errors happened while finalising. Please check."
                 End If
 
-                ' status1 holds whatever the last worker to finish wrote.
+                ' status1 is "E" if any worker failed, else "F".
                 If status1 = "E" Then
                     MsgBox("Error in Finalising. Please try again.")
                 ElseIf status1 = "F" Then
@@ -375,8 +387,8 @@ Public Class Finalise
     End Sub
 
     ''' <summary>
-    ''' Runs finaliseQP1 for defaultsuser's paper. Unlike finalise2 to finalise5, it writes status1
-    ''' only on failure.
+    ''' Runs finaliseQP1 for defaultsuser's paper. Like finalise2 to finalise5, it writes status1
+    ''' on success and on failure.
     ''' </summary>
     Private Sub finaliseQP1(ByVal qpcode As Object)
 
@@ -397,6 +409,7 @@ Public Class Finalise
                 cn24.Open()
                 .CommandTimeout = 50000
                 .ExecuteNonQuery()
+                Interlocked.CompareExchange(status1, "F", "")
             Catch ex As Exception
                 status1 = "E"
             End Try
@@ -407,8 +420,8 @@ Public Class Finalise
     End Sub
 
     ''' <summary>
-    ''' Runs finaliseQP2 on a worker thread. It writes "F" to status1 on success and "E" on failure,
-    ''' and the UI wait loop reads that.
+    ''' Runs finaliseQP2 on a worker thread. It writes "F" to status1 on success unless a failure is
+    ''' already recorded, and "E" on failure, and the UI wait loop reads that.
     ''' </summary>
     Private Sub finalise2(ByVal qpcode As Object)
 
@@ -429,7 +442,7 @@ Public Class Finalise
                 cn24.Open()
                 .CommandTimeout = 50000
                 .ExecuteNonQuery()
-                status1 = "F"
+                Interlocked.CompareExchange(status1, "F", "")
             Catch ex As Exception
                 status1 = "E"
             End Try
@@ -458,7 +471,7 @@ Public Class Finalise
                 cn24.Open()
                 .CommandTimeout = 50000
                 .ExecuteNonQuery()
-                status1 = "F"
+                Interlocked.CompareExchange(status1, "F", "")
             Catch ex As Exception
                 status1 = "E"
             End Try
@@ -488,7 +501,7 @@ Public Class Finalise
                 cn24.Open()
                 .CommandTimeout = 50000
                 .ExecuteNonQuery()
-                status1 = "F"
+                Interlocked.CompareExchange(status1, "F", "")
             Catch ex As Exception
                 status1 = "E"
             End Try
@@ -518,7 +531,7 @@ Public Class Finalise
                 cn24.Open()
                 .CommandTimeout = 50000
                 .ExecuteNonQuery()
-                status1 = "F"
+                Interlocked.CompareExchange(status1, "F", "")
             Catch ex As Exception
                 status1 = "E"
             End Try
