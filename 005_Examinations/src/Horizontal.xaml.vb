@@ -121,17 +121,17 @@ Public Class Horizontal
             appendbatch = appendbatch.TrimEnd(",")
             appendbatch = appendbatch + "]"
         End If
-        ' Only the outer spaces are removed, so a space after a comma stays part of the next code.
-        ' The trimmed text is also written back to the box.
+        ' The outer spaces are removed and the trimmed text is written back to the box. Each
+        ' code is also trimmed when the filter is built.
         textbox2.Text = LTrim(RTrim(textbox2.Text.ToString()))
         Dim fields() As String
         fields = textbox2.Text.ToString.Split(",")
 
-        If fields.Length > 0 Then
+        If textbox2.Text <> "" Then
             ' Each comma becomes a quote, comma, quote pair. Example: Q1,Q2 gives in ["Q1","Q2"]
             ' after the same trailing trims as the batch list.
             appendqpcode = "{ptable.qplink} in [" & Chr(34)
-            appendqpcode = appendqpcode + Replace(textbox2.Text, ",", Chr(34) & "," & Chr(34))
+            appendqpcode = appendqpcode + String.Join(Chr(34) & "," & Chr(34), Array.ConvertAll(Of String, String)(fields, Function(f) f.Trim()))
 
             appendqpcode = appendqpcode + Chr(34) & "," & Chr(34)
 
@@ -218,7 +218,7 @@ Public Class Horizontal
         Dim fields() As String
         fields = textbox2.Text.ToString.Split(",")
 
-        If fields.Length > 0 Then
+        If textbox2.Text <> "" Then
             appendqpcode = "{ptable.qplink} in [" & Chr(34)
             appendqpcode = appendqpcode + Replace(textbox2.Text, ",", Chr(34) & "," & Chr(34))
             appendqpcode = appendqpcode + Chr(34) & "," & Chr(34)
@@ -245,9 +245,9 @@ Public Class Horizontal
             reportPath = System.IO.Path.GetTempPath()
             ' Strips a "file:\" prefix, if present, so the export gets a plain disk path.
             reportPath = Replace(reportPath, "file:\", "")
-            ' Both export buttons use this same file name in the temp folder, so each export
-            ' targets the file the previous one wrote.
-            destinationPath = reportPath + "Horizontal.xls"
+            ' Each export from this button writes a new file name in the temp folder, so an
+            ' earlier workbook that is still open does not block it.
+            destinationPath = reportPath + "Horizontal_" + Guid.NewGuid().ToString("N") + ".xls"
             DiskOpts.DiskFileName = destinationPath
             myReportExportOptions = myreport.ExportOptions
             With myReportExportOptions
@@ -264,6 +264,8 @@ Public Class Horizontal
             exApp.StartInfo.CreateNoWindow = True
             exApp.Start()
         End If
+        myreport.Close()
+        myreport.Dispose()
 
     End Sub
 
@@ -314,9 +316,8 @@ Public Class Horizontal
         Dim fields() As String
         fields = textbox2.Text.ToString.Split(",")
 
-        ' Unlike the other buttons, a QP filter is added only when the box contains a comma. A
-        ' single code without a comma adds no QP condition.
-        If fields.Length > 1 Then
+        ' A QP filter is added only when the box is not empty.
+        If textbox2.Text <> "" Then
             appendqpcode = "{ptable.qplink} in [" & Chr(34)
             appendqpcode = appendqpcode + Replace(textbox2.Text, ",", Chr(34) & "," & Chr(34))
             appendqpcode = appendqpcode + Chr(34) & "," & Chr(34)
@@ -328,8 +329,8 @@ Public Class Horizontal
         Dim myreport As New Hreportfull()
         myreport.Refresh()
         myreport.DataSourceConnections.Item(0).SetConnection(ip, db, usr, sec)
-        ' In this handler, this message appears when no batch is selected and the QP box has no
-        ' comma.
+        ' In this handler, this message appears when no batch is selected and the QP box is
+        ' empty.
         If appendbatch = "" And appendqpcode = "" Then
             MsgBox("Please specify qpcode")
         Else
@@ -359,6 +360,8 @@ Public Class Horizontal
             exApp.StartInfo.CreateNoWindow = True
             exApp.Start()
         End If
+        myreport.Close()
+        myreport.Dispose()
     End Sub
 
 End Class
