@@ -75,7 +75,7 @@ Public Class ImageDetails
                         While (InStr(tempImgName, "\") > 0)
                             ' Each pass removes the text up to a backslash, leaving the bare file
                             ' name. C:\photos\A123.jpg becomes photos\A123.jpg, then A123.jpg.
-                            tempImgName = Replace(tempImgName, tempImgName.Substring(0, InStr(tempImgName, "\")), "")
+                            tempImgName = tempImgName.Substring(InStr(tempImgName, "\"))
                         End While
 
                         ' Drops a dot plus three-letter extension: A123.jpg becomes A123. A name
@@ -147,6 +147,7 @@ Public Class ImageDetails
                         renderedImg.StreamSource = ms
                         renderedImg.EndInit()
                     End While
+                    If imgHolder Is Nothing Then Return Nothing
                     Return renderedImg
 
                 End Using
@@ -337,6 +338,7 @@ Public Class ImageDetails
         ' Wraps the batch text as a quoted prefix term: B12 becomes "B12*".
         sqadp.SelectCommand.Parameters.AddWithValue("@batches", """" & batches & "*""")
         sqadp.Fill(dpt)
+        cnn.Close()
         ' currentcnt is -1 when nothing matched and 0 when it points at the first row. Only the
         ' first row's details are loaded.
         currentcnt = -1
@@ -353,7 +355,7 @@ Public Class ImageDetails
     End Sub
 
     Private Sub bw1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw1.DoWork
-        busybar.IsBusy = True
+        Me.Dispatcher.Invoke(New Action(Sub() busybar.IsBusy = True))
 
     End Sub
 
