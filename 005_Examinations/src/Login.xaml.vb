@@ -133,7 +133,7 @@ Public Class Login
                                 fname = Replace(fname, fname.Substring(0, InStr(fname, "\")), "", 1, 1)
                             Loop
 
-                            fname = fname.Substring(0, fname.Length - 4)
+                            fname = Path.GetFileNameWithoutExtension(fname)
                             objCmd.Parameters.AddWithValue("@enrollmentno", fname)
 
                             ' Execute the command.
