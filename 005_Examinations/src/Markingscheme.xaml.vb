@@ -57,10 +57,14 @@ Public Class Editmarkingscheme
     End Sub
 
     Private Sub Reevaluate_Click(sender As Object, e As RoutedEventArgs) Handles Reevaluate.Click
+        If Trim(Textbox1.Text).Length < 6 Then
+            MsgBox("The qpcode should be entered in XXyyyy.N format")
+            Return
+        End If
         Dim cnt As Short
         Dim values As IEnumerable = datagridView1.ItemsSource
 
-        For cnt = 0 To CShort(datagridView1.Items.Count - 2)
+        For cnt = 0 To CShort(datagridView1.Items.Count - 1)
             Dim s As DataRowView = CType(datagridView1.Items(cnt), DataRowView)
             Dim dt As New DataTable
             Dim cmd As New SqlCommand
@@ -116,7 +120,7 @@ Public Class Editmarkingscheme
 
                     Exit For
                 Else
-                    Me.label3.Text = "Saved " + CStr(datagridView1.Items.Count - 1) + " records. Re-evaluation started."
+                    Me.label3.Text = "Saved " + CStr(datagridView1.Items.Count) + " records. Re-evaluation started."
                 End If
             Else
                 MsgBox("Error in updating.")
@@ -201,10 +205,14 @@ Public Class Editmarkingscheme
     ''' re-evaluation procedures, which also publish.
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As RoutedEventArgs) Handles Button3.Click
+        If Trim(Textbox1.Text).Length < 6 Then
+            MsgBox("The qpcode should be entered in XXyyyy.N format")
+            Return
+        End If
         Dim cnt As Short
         Dim values As IEnumerable = datagridView1.ItemsSource
 
-        For cnt = 0 To CShort(datagridView1.Items.Count - 2)
+        For cnt = 0 To CShort(datagridView1.Items.Count - 1)
             Dim s As DataRowView = CType(datagridView1.Items(cnt), DataRowView)
             Dim dt As New DataTable
             Dim cmd As New SqlCommand
@@ -255,7 +263,7 @@ Public Class Editmarkingscheme
 
                     Exit For
                 Else
-                    Me.label3.Text = "Saved " + CStr(datagridView1.Items.Count - 1) + " records. Re-evaluation started."
+                    Me.label3.Text = "Saved " + CStr(datagridView1.Items.Count) + " records. Re-evaluation started."
                 End If
             Else
                 MsgBox("Error in updating.")
