@@ -26,9 +26,13 @@ Partial Public Class Schedulesview
         DA.SelectCommand.CommandType = CommandType.Text
         ' Wraps the text as a quoted prefix term, so typing exam searches "exam*" and matches
         ' words starting with exam.
-        DA.SelectCommand.Parameters.AddWithValue("@search", """" & Trim(Me.Textbox1.Text) & "*""")
+        DA.SelectCommand.Parameters.AddWithValue("@search", """" & Replace(Trim(Me.Textbox1.Text), """", "") & "*""")
         DA.SelectCommand.Parameters.AddWithValue("@centrecode", If(defaultsccode, ""))
-        DA.Fill(DT)
+        Try
+            DA.Fill(DT)
+        Finally
+            CN4.Dispose()
+        End Try
         datagridView1.ItemsSource = DT.DefaultView
         label3.Text = "Displaying " & DT.Rows.Count & " records."
 
