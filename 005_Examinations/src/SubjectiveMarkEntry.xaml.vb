@@ -82,6 +82,7 @@ Partial Public Class Subjectivemarkentry
             qadapter0.SelectCommand.Parameters.AddWithValue("@centrecode", If(centres, ""))
             qadapter0.SelectCommand.Parameters.AddWithValue("@batchcode", If(batches, ""))
             qadapter0.Fill(dt0)
+            con.Close()
             icount = 0
             For Each dr As DataRow In dt0.Rows
                 icount = dr(0).ToString
@@ -144,6 +145,7 @@ Partial Public Class Subjectivemarkentry
             qadapter.SelectCommand.Parameters.AddWithValue("@centrecode", If(centres, ""))
             qadapter.SelectCommand.Parameters.AddWithValue("@batchcode", If(batches, ""))
             qadapter.Fill(dt1)
+            con1.Close()
             If dt1.Rows.Count > 0 Then
                 ' Clearing ItemsSource first makes the grid rebuild its columns for the new view.
                 datagrid1.ItemsSource = Nothing
@@ -164,6 +166,9 @@ Partial Public Class Subjectivemarkentry
     End Sub
 
     Private Sub datagrid1_CellEditEnding(sender As Object, e As Microsoft.Windows.Controls.DataGridCellEditEndingEventArgs) Handles datagrid1.CellEditEnding
+        If e.EditAction = Microsoft.Windows.Controls.DataGridEditAction.Cancel Then
+            Exit Sub
+        End If
         Dim con As New SqlConnection(CN3)
         Dim command As New SqlCommand
         command.CommandType = CommandType.StoredProcedure
@@ -217,8 +222,14 @@ Partial Public Class Subjectivemarkentry
             Exit Sub
         End Try
         '---- Execute the command
-        command.ExecuteNonQuery()
-        con.Close()
+        Try
+            command.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox("Error in saving the mark. Please try again.")
+            Exit Sub
+        Finally
+            con.Close()
+        End Try
         ' This flag is set only after a save completes, and Loaded resets it to 0.
         subjective_entry = 1
     End Sub
