@@ -9,7 +9,8 @@ Partial Public Class Template
         DataGrid1.Visibility = Windows.Visibility.Visible
 
         ' A template must be selected first. With none selected, SelectedItem is Nothing and
-        ' ToString throws.
+        ' nothing is looked up.
+        If c1.SelectedItem Is Nothing Then Exit Sub
         prmMeta(0) = New SqlParameter("@templatecode", c1.SelectedItem.ToString)
         prmMeta(0).Direction = ParameterDirection.Input
         prmMeta(0).DbType = DbType.String
