@@ -57,6 +57,7 @@ Partial Public Class Testschedule
                         MsgBox("Error in connection. Please check the network connection or try again.")
                         Exit Sub
                     End Try
+                    Try
                     Dim dt = New DataTable
                     Dim da As New SqlDataAdapter
                     da = New SqlDataAdapter("SELECT subjectname FROM fn_subjects ()", con)
@@ -77,7 +78,12 @@ Partial Public Class Testschedule
                         cs5.Items.Add(dr(0).ToString())
                         cs6.Items.Add(dr(0).ToString())
                     Next
-                    con.Close()
+                    Catch ex As Exception
+                        MsgBox("Error in connection. Please check the network connection or try again.")
+                        Exit Sub
+                    Finally
+                        con.Close()
+                    End Try
                     page2visted = 1
                 Else
 
@@ -116,14 +122,16 @@ Partial Public Class Testschedule
                     daapplicablecentre.Fill(dtapplicablecentre)
                     clcentres.Items.Clear()
                     clcentres.Items.Add(defaultsccode)
+                    For Each drc As DataRow In dtapplicablecentre.Rows
+                        clcentres.Items.Add(drc(0).ToString())
+                    Next
                     conapplicablecentre.Close()
 
                     lscode.Text = "Centre Code : " + defaultsccode
                     luser.Text = "Creator : " + defaultuser
                     page4visted = 1
                 Else
-                    Schedule_create1.Items.Clear()
-                    Schedule_create1.CurrentPage.Name = "IntroPage"
+
                 End If
         End Select
 
@@ -131,8 +139,8 @@ Partial Public Class Testschedule
 
     Private Sub Schedule_create1_Finish(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Schedule_create1.Finish
         If pagefinal_visited = 0 Then
-            ' Class, max marks, test type, paper type, phase and template are required. The user
-            ' is sent back to the first one that is empty.
+            ' Class, max marks, test type, paper type, phase, template and test date are required.
+            ' The user is sent back to the first one that is empty.
             If Trim(cclass.Text) = "" Then
                 MsgBox("Please fill the class.")
                 cclass.Focus()
@@ -166,6 +174,11 @@ Partial Public Class Testschedule
             If Trim(ctemplate.Text) = "" Then
                 MsgBox("Please fill in the template details.")
                 ctemplate.Focus()
+                Exit Sub
+            End If
+            If Not IsDate(testdate.Text) Then
+                MsgBox("Please fill in a valid test date.")
+                testdate.Focus()
                 Exit Sub
             End If
             ' Optional fields left empty are stored as "*".
@@ -245,6 +258,7 @@ Partial Public Class Testschedule
 
         Catch ex As Exception
             MsgBox(ex.ToString())
+            cnx.Close()
             Exit Sub
         End Try
         cnx.Close()
@@ -357,8 +371,7 @@ Partial Public Class Testschedule
         cmdqp.CommandText = "spexam_createscheduleid"
         spa = New SqlParameter("@testdate", SqlDbType.VarChar)
         cmdqp.Parameters.Add(spa)
-        ' This parsing is outside any Try, so an empty or unreadable date throws out of Finish
-        ' after the code and paper rows already exist.
+        ' Finish has already checked that the date can be read before this runs.
         spa.Value = Convert.ToDateTime(testdate.Text).ToString("yyyy-MM-dd")
 
         spa = New SqlParameter("@teststart", SqlDbType.VarChar)
