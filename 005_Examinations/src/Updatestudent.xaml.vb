@@ -30,6 +30,7 @@ Public Class Updatestudent
         End If
         adapter1.SelectCommand.CommandType = CommandType.Text
         adapter1.Fill(table1)
+        cn.Close()
         clcentres.Items.Clear()
 
 
@@ -65,6 +66,7 @@ Public Class Updatestudent
         adapter1.SelectCommand.Parameters.AddWithValue("@scstudy", scstudy)
         adapter1.SelectCommand.CommandType = CommandType.Text
         adapter1.Fill(table1)
+        cnbatch.Close()
 
         clbatch.Items.Clear()
         For Each ro As DataRow In table1.Rows
@@ -134,12 +136,15 @@ Public Class Updatestudent
 
         cmd1.Connection = CN2
         CN2.Open()
-        ' The wait cursor covers only the procedure call on the UI thread. The window does not
-        ' respond until it returns.
-        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        cmd1.ExecuteNonQuery()
-        CN2.Close()
-        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        Try
+            ' The wait cursor covers only the procedure call on the UI thread. The window does not
+            ' respond until it returns.
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            cmd1.ExecuteNonQuery()
+        Finally
+            CN2.Close()
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        End Try
         MsgBox("Studentdata updated...", , "Finalise Qpcode.")
 
         ' Joins the checked batches with " OR " and strips the trailing separator. For example,
@@ -153,6 +158,7 @@ Public Class Updatestudent
         batchcode = batchcode.ToString.TrimEnd("O")
         batchcode = batchcode.ToString.TrimEnd(" ")
         batchcode = batchcode & ""
+        batchcode = batchcode.Replace(" OR ", "*"" OR """)
         ' A typed enrolment number replaces the batch text as the search term.
         If Trim(textbox1.Text) <> "" Then
             batchcode = Trim(textbox1.Text)
@@ -172,12 +178,14 @@ Public Class Updatestudent
         ' The term is wrapped in double quotes with a trailing asterisk, making a full-text prefix
         ' term. For example, 12345 becomes "12345*".
         da.SelectCommand.Parameters.AddWithValue("@searchterm", """" & batchcode & "*""")
-        da.Fill(table1)
+        Try
+            da.Fill(table1)
 
-        datagridView1.ItemsSource = table1.DefaultView
-        label3.Text = "Displaying " & table1.Rows.Count & " records."
-
-        cnview.Close()
+            datagridView1.ItemsSource = table1.DefaultView
+            label3.Text = "Displaying " & table1.Rows.Count & " records."
+        Finally
+            cnview.Close()
+        End Try
     End Sub
 
     Private Sub datagridView1_SelectionChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs) Handles datagridView1.SelectionChanged
