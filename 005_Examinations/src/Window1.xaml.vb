@@ -156,10 +156,9 @@ Partial Public Class Window1
                             While InStr(key, "\") > 0
                                 key = Replace(key, key.Substring(0, InStr(key, "\")), "", 1, 1)
                             End While
-                            ' Drops exactly four characters, which fits a dot plus a three-letter
-                            ' extension: "12345.jpg" gives the key "12345". A name shorter than
-                            ' four characters throws here, and the catch below reports it.
-                            key = key.Substring(0, key.Length - 4)
+                            ' Drops the extension from the last dot onward, whatever its length:
+                            ' "12345.jpg" and "12345.jpeg" both give the key "12345".
+                            key = System.IO.Path.GetFileNameWithoutExtension(key)
                             .Parameters.AddWithValue("@enrollmentno", key)
                             .ExecuteNonQuery()
                         End With
@@ -255,6 +254,7 @@ Partial Public Class Window1
 
         Grid.SetColumn(t, 1)
         Grid.SetRow(t, 2)
+        g.Children.Remove(t)
         g.Children.Add(t)
         t.HorizontalAlignment = HorizontalAlignment.Stretch
         t.VerticalAlignment = VerticalAlignment.Top
@@ -326,6 +326,7 @@ Partial Public Class Window1
 
 
         cn3a = New SqlConnection(CN3)
+        Try
         cn3a.Open()
 
         dt = New DataTable("zz")
@@ -336,6 +337,9 @@ Partial Public Class Window1
         sad.SelectCommand.CommandType = CommandType.Text
 
         sad.Fill(dt)
+        Finally
+            cn3a.Dispose()
+        End Try
 
         dg.ItemsSource = dt.DefaultView
         dg.ScrollIntoView(dt.DefaultView)
@@ -642,7 +646,7 @@ Partial Public Class Window1
     ''' <returns>True if image added successfully else false</returns>
     ''' <remarks></remarks>
     Function InsertImage(ByRef imgName As String, ByRef storedProc As String) As Boolean
-        ' Same steps and same file-name key as InsertImage1. It shows a message on any failure and
+        ' Same steps as InsertImage1. It shows a message on any failure and
         ' then returns False.
         Dim connString As String
         Dim img() As Byte
