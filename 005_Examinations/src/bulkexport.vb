@@ -14,8 +14,9 @@ Partial Public Class bulkexport
     Dim batchcode As String
     ''' <summary>
     ''' Shared by every method and read by the four copy threads. Holds s1 (the header probe) and
-    ''' s1x (the count, then the full sheet). Clear only empties rows, so column sets persist across
-    ''' runs in this window and later fills append any unmatched column at the end.
+    ''' s1x (the count, then the full sheet). Clear only empties rows; s1 is dropped before each
+    ''' probe, but the s1x column set persists across runs in this window and later fills append
+    ''' any unmatched column at the end.
     ''' </summary>
     Dim dsclientx As New DataSet
     Dim pitem1 As String
@@ -51,6 +52,7 @@ Partial Public Class bulkexport
     ''' loop for progress.
     ''' </summary>
     Dim inserted_cnt = 0
+    Dim cntLock As New Object
     Dim m1 = 0
     Dim evalstatus As Integer
     Dim blot = ""
@@ -152,6 +154,7 @@ Partial Public Class bulkexport
                 strFilename = .FileName
             Else
                 ERROR_CODE = 1
+                Return ERROR_CODE
             End If
         End With
         ofd = Nothing
@@ -175,6 +178,7 @@ Partial Public Class bulkexport
             sqlClientt = New OleDbCommand("Select top 1  * from [Sheet1$]", conClientt)
             daClientt.SelectCommand = sqlClientt
             dsclientx.Clear()
+            If dsclientx.Tables.Contains("s1") Then dsclientx.Tables.Remove("s1")
             daClientt.Fill(dsclientx, "s1")
             ERROR_CODE = 0
         Catch ex As Exception
@@ -433,16 +437,22 @@ Partial Public Class bulkexport
                 ' Sends only the newly added row, because rows already inserted are Unchanged
                 ' after a successful Update.
                 da.Update(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
                 ' Deleting a row still in the Added state removes it from the table, so the next
                 ' Update does not retry a failed row; it is counted in invalid_eno instead.
                 dr.Delete()
             End Try
         Next i
         ' Signals this thread's completion to the wait loop in Movedata_Click.
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -463,7 +473,7 @@ Partial Public Class bulkexport
 
         Dim dr1 As DataRow
         ' Odd rows from 1 through m1.
-        For i = 1 To Int(m1) Step 2
+        For i = 1 To Math.Min(CInt(Int(m1)), dsclientx.Tables("s1x").Rows.Count - 1) Step 2
             dr1 = dsclientx.Tables("s1x").Rows(i)
             Dim dr = ds3.Tables("filldata").NewRow
             Dim last = dsclientx.Tables("s1x").Columns.Count
@@ -486,13 +496,19 @@ Partial Public Class bulkexport
             ds3.Tables("filldata").Rows.Add(dr)
             Try
                 da.Update(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
                 dr.Delete()
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
     End Sub
 
     Private Sub movrec3S()
@@ -531,13 +547,19 @@ Partial Public Class bulkexport
             ds3.Tables("filldata").Rows.Add(dr)
             Try
                 da.Update(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
                 dr.Delete()
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
     End Sub
 
     Private Sub movrec4S()
@@ -577,13 +599,19 @@ Partial Public Class bulkexport
             ds3.Tables("filldata").Rows.Add(dr)
             Try
                 da.Update(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
                 dr.Delete()
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
 
     End Sub
 
@@ -607,6 +635,7 @@ Partial Public Class bulkexport
             cn.Open()
 
             cmd.ExecuteNonQuery()
+            cn.Close()
 
             err_in = 3
 
@@ -742,12 +771,12 @@ Partial Public Class bulkexport
         Dim strConn As String = cConnectionString
         Dim conn As New OleDbConnection(strConn)
         Dim ds3 As New DataSet
-        ' Counts exam_master rows for the qpcode literal here. The figure shown is that count, not
-        ' inserted_cnt for this run; failures are then shown from invalid_eno.
+        ' Counts exam_master rows for the qpcode literal here. The figure shown is inserted_cnt
+        ' for this run; failures are then shown from invalid_eno.
         Dim da As New OleDbDataAdapter(" select count(*) from exam_master where qpcode='990046'", strConn)
 
         da.Fill(ds3, "fdata")
-        Upstat5.Text = ds3.Tables("fdata").Rows(0).Item(0).ToString & " records copied."
+        Upstat5.Text = inserted_cnt.ToString & " records copied."
 
         Upstat6.Text = "Error ...." & invalid_eno
         MsgBox("Completed copying the records.")
@@ -786,7 +815,7 @@ Partial Public Class bulkexport
 
     Private Sub movrec1S1()
         Dim sqlx As String
-        For i = 1 To Int(m1) Step 2
+        For i = 1 To Math.Min(CInt(Int(m1)), dsclientx.Tables("s1x").Rows.Count - 1) Step 2
             sqlx = "StudentID,Qpcode"
             Dim strConn As String = cConnectionString
             Dim conn As New OleDbConnection(strConn)
@@ -1127,10 +1156,12 @@ Partial Public Class bulkexport
                     daCombomid5 = getedatap5("EE_responsecheckP", cmd5)
                     If daCombomid5.Rows.Count > 0 Then
                         ' Success here is the text publishqp in the result. This handler has no P1
-                        ' or P2 branch, so an exception that getedatap5 maps to those codes
+                        ' branch, so an exception that getedatap5 maps to P1
                         ' reaches the final Else.
                         If InStr(daCombomid5.Rows(0)(0).ToString, "publishqp") > 0 Then
                             MsgBox("Evaluation Success and Reports preparation will take some time. Please try the reports after 15-30 Minutes.")
+                        ElseIf InStr(daCombomid5.Rows(0)(0).ToString, "P2") > 0 Then
+                            MsgBox("Primary key violation. Evaluation terminated.")
                         ElseIf InStr(daCombomid5.Rows(0)(0).ToString, "E1") > 0 Then
                             MsgBox("Duplicate records found.")
                             showerror()
