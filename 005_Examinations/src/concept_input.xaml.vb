@@ -40,6 +40,7 @@ Partial Public Class concept_input
             ' runs only once per QP code.
             If dtq.Rows.Count > 0 Then
                 MsgBox("Concept code for this test already existing.")
+                scn.Close()
                 Exit Sub
             Else
                 Dim con2 As New SqlConnection(CN3)
@@ -52,7 +53,7 @@ Partial Public Class concept_input
                 con2cmd.Connection = con2
                 Try : con2.Open()
                 Catch ex As Exception
-                    MsgBox("Error in connection. Please check the network connection or try again.") : Exit Sub
+                    scn.Close() : MsgBox("Error in connection. Please check the network connection or try again.") : Exit Sub
                 End Try
                 Dim retina As Integer = con2cmd.ExecuteNonQuery()
                 con2.Close()
@@ -82,6 +83,7 @@ Partial Public Class concept_input
             MsgBox("Please enter marking scheme first.")
 
         End If
+        scn.Close()
     End Sub
 
     Private Sub concept_input1_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles concept_input1.Loaded
@@ -115,6 +117,7 @@ Partial Public Class concept_input
             dae.Fill(dte)
             datagrid1.ItemsSource = dte.DefaultView
             datagrid1.Columns(0).Visibility = Visibility.Hidden
+            scn.Close()
         Else
             MsgBox("Already in first section.")
         End If
@@ -142,6 +145,7 @@ Partial Public Class concept_input
             dae.Fill(dte)
             datagrid1.ItemsSource = dte.DefaultView
             datagrid1.Columns(0).Visibility = Visibility.Hidden
+            scn.Close()
         Else
             MsgBox("Already in final section.")
 
@@ -165,8 +169,8 @@ Partial Public Class concept_input
         ' Column 1 is Qno and column 2 is cons, in the order of the fn_conceptview select.
         item = CType(datagrid1.SelectedItem, DataRowView)
         ' The code must start with the same letter as the section header, ignoring case. An empty
-        ' header or an empty code makes Substring throw here.
-        If UCase(Trim(Groupbox1.Header.ToString).Substring(0, 1)) = UCase(Trim(item.Item(2).ToString).Substring(0, 1)) Then
+        ' header makes Substring throw here; an empty code counts as a mismatch.
+        If Trim(item.Item(2).ToString) <> "" AndAlso UCase(Trim(Groupbox1.Header.ToString).Substring(0, 1)) = UCase(Trim(item.Item(2).ToString).Substring(0, 1)) Then
             Dim scn As New SqlConnection(CN3)
             Try : scn.Open()
             Catch ex As Exception
@@ -180,6 +184,7 @@ Partial Public Class concept_input
             dae.SelectCommand.CommandType = CommandType.Text
             dae.SelectCommand.Parameters.AddWithValue("@code", item.Item(2).ToString)
             dae.Fill(dte)
+            scn.Close()
             ' A first cell of 1 means fn_concepts found the code. Any other value stops the save.
             If dte.Rows(0).Item(0) = 1 Then
             Else
