@@ -102,6 +102,7 @@ Partial Public Class c
         datttest.SelectCommand.Parameters.AddWithValue("@qpcode", tqpcode.Text)
 
         datttest.Fill(dttest)
+        conntest.Close()
         ' Any existing row for this centre and QP code stops the copy, so a second schedule is
         ' never created here.
         If dttest.Rows.Count = 0 Then
