@@ -46,6 +46,7 @@ Public Class correctanswers
         applyadp.Fill(dtg)
         ' Sets the upper bound for Next. With 3 sections, icount can be 0, 1 or 2.
         rowcnt = dtg.Rows.Count
+        icount = 0
 
         If dtg.Rows.Count > 0 Then
             Dim mdtg As New DataTable
@@ -57,6 +58,7 @@ Public Class correctanswers
             If mdtg.Rows.Count > 0 Then
                 MsgBox("Correct answers already existing.")
                 ' When keys already exist, the grid is left as it was.
+                conn.Close()
                 Exit Sub
             End If
             Dim coninsert As New SqlClient.SqlConnection(CN3)
@@ -72,6 +74,7 @@ Public Class correctanswers
                 coninsert.Open()
             Catch ex As Exception
                 MsgBox("Error in connection. Please check the network connection or try again.")
+                conn.Close()
                 Exit Sub
             End Try
 
@@ -102,6 +105,7 @@ Public Class correctanswers
         Else
             MsgBox("Please enter marking scheme first.")
         End If
+        conn.Close()
 
     End Sub
 
@@ -133,6 +137,7 @@ Public Class correctanswers
 
             datagrid1.ItemsSource = dte.DefaultView
             datagrid1.Columns(0).Visibility = Visibility.Hidden
+            conn.Close()
         Else
             MsgBox("Already in first section.")
         End If
@@ -164,6 +169,7 @@ Public Class correctanswers
 
             datagrid1.ItemsSource = dte.DefaultView
             datagrid1.Columns(0).Visibility = Visibility.Hidden
+            conn.Close()
 
         Else
             MsgBox("Already in final section.")
@@ -181,6 +187,7 @@ Public Class correctanswers
     ''' loaded with.
     ''' </summary>
     Private Sub datagrid1_RowEditEnding(ByVal sender As System.Object, ByVal e As Microsoft.Windows.Controls.DataGridRowEditEndingEventArgs) Handles datagrid1.RowEditEnding
+        If e.EditAction = Microsoft.Windows.Controls.DataGridEditAction.Cancel Then Exit Sub
         Dim conn As New SqlClient.SqlConnection(CN3)
         Dim comm As New SqlClient.SqlCommand
         comm.CommandType = CommandType.StoredProcedure
@@ -191,7 +198,7 @@ Public Class correctanswers
 
         ' Columns are read by position: 1 is Qno and 2 is cans, as the section query orders them.
         ' Reordering that SELECT changes what is saved.
-        Dim view As System.Data.DataRowView = datagrid1.SelectedItem
+        Dim view As System.Data.DataRowView = e.Row.Item
         Dim p_qno As New SqlClient.SqlParameter("@qno", SqlDbType.Int)
         comm.Parameters.Add(p_qno)
         p_qno.Value = view(1).ToString
@@ -214,9 +221,13 @@ Public Class correctanswers
         End Try
 
         Dim co As Integer
-        co = comm.ExecuteNonQuery
-
-        conn.Close()
+        Try
+            co = comm.ExecuteNonQuery
+        Catch ex As Exception
+            MsgBox("Error in saving the answer. Please try again.")
+        Finally
+            conn.Close()
+        End Try
 
 
     End Sub
