@@ -37,7 +37,11 @@ Partial Public Class EvalStatus
         End If
 
         da.SelectCommand.CommandType = System.Data.CommandType.Text
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            cn.Dispose()
+        End Try
         clcentres.Items.Clear()
         For Each itm As DataRow In dt.Rows
             clcentres.Items.Add(itm.Item(0).ToString())
@@ -76,7 +80,11 @@ Partial Public Class EvalStatus
         da = New SqlDataAdapter("SELECT * FROM fn_bcodes (@ccode)", connection3)
         da.SelectCommand.Parameters.AddWithValue("@ccode", ccode)
         da.SelectCommand.CommandType = System.Data.CommandType.Text
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            connection3.Dispose()
+        End Try
         ' Clearing also drops any batch selection made before.
         clbatch.Items.Clear()
         For Each itm As DataRow In dt.Rows
@@ -143,6 +151,7 @@ Partial Public Class EvalStatus
             Dim _sbuilder As New OleDbCommandBuilder
             Dim query As OleDbCommand = New OleDbCommand
             conn1.ConnectionString = CN5
+            Try
             conn1.Open()
 
             query = New OleDbCommand("select * from estatusv3 where qpcode=? order by [uploaded count]", conn1)
@@ -151,13 +160,14 @@ Partial Public Class EvalStatus
             myds.Clear()
             Dim _dtable As New DataTable
             _sda.Fill(_dtable)
-            Try
 
 
                 datagridView1.ItemsSource = _dtable.DefaultView
                 status1.Text = "Participating centres : " & _dtable.Rows.Count & "."
             Catch ex As Exception
                 MsgBox("Error in finding status.")
+            Finally
+                conn1.Dispose()
             End Try
 
 
@@ -188,7 +198,11 @@ Partial Public Class EvalStatus
                 _sda.SelectCommand = query
                 myds.Clear()
                 Dim _dtable As New DataTable
-                _sda.Fill(_dtable)
+                Try
+                    _sda.Fill(_dtable)
+                Finally
+                    conn1.Dispose()
+                End Try
                 Try
 
 
@@ -227,7 +241,11 @@ Partial Public Class EvalStatus
                     _sda2.SelectCommand = query2
                     myds2.Clear()
                     Dim _dtable2 As New DataTable
-                    _sda2.Fill(_dtable2)
+                    Try
+                        _sda2.Fill(_dtable2)
+                    Finally
+                        conn2.Dispose()
+                    End Try
                     Try
 
                         datagridView1.ItemsSource = _dtable2.DefaultView
@@ -268,7 +286,11 @@ Partial Public Class EvalStatus
                         _sda22.SelectCommand = query22
                         myds22.Clear()
                         Dim _dtable22 As New DataTable
-                        _sda22.Fill(_dtable22)
+                        Try
+                            _sda22.Fill(_dtable22)
+                        Finally
+                            conn22.Dispose()
+                        End Try
                         Try
 
                             datagridView1.ItemsSource = _dtable22.DefaultView
