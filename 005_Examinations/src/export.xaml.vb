@@ -127,6 +127,7 @@ Partial Public Class export2
                     ' The value passed is the running count of inserted rows, not a percentage.
                     bw.ReportProgress(counter)
                 Catch ex As Exception
+                    dsClientt.Tables("filldata").Rows.Remove(drnew)
                     MsgBox("Error in inserting data.")
                 End Try
             End If
@@ -153,6 +154,7 @@ Partial Public Class export2
         dapchk.SelectCommand.Parameters.AddWithValue("@qpcode", "" & qpcode)
         dapchk.SelectCommand.Parameters.AddWithValue("@centre", "" & centre)
         dapchk.Fill(dtchk)
+        myConnection.Close()
         ' Only the first result row decides. With no rows the function returns 0.
         For Each dr As DataRow In dtchk.Rows
             If dr.Item(0) = 0 Then
@@ -257,6 +259,7 @@ Partial Public Class export2
         ds.Clear()
         dt = New DataTable
         dbd.Fill(dt)
+        conn.Close()
 
         ' The loop stops one short of Items.Count, so the last grid item is never checked.
         For i = 0 To Me.datagridView1.Items.Count - 2
@@ -298,6 +301,8 @@ Partial Public Class export2
                 sqlClientt.Parameters.AddWithValue("?", r.Item(10).ToString)
                 sqlClientt.Parameters.AddWithValue("?", r.Item(0).ToString)
                 sqlClientt.Parameters.AddWithValue("?", r.Item(1).ToString)
+            Else
+                Continue For
             End If
             daClientt.UpdateCommand = sqlClientt
             daClientt.UpdateCommand.ExecuteNonQuery()
@@ -332,7 +337,7 @@ Partial Public Class export2
                 For batchitem As Integer = 0 To splitbatch.Length - 1
                     ' With several server batches, one match inside the joined list is enough, and
                     ' this test is case-sensitive.
-                    If InStr(ba, splitbatch(batchitem)) > 0 Then
+                    If Array.IndexOf(ba.Split(","), splitbatch(batchitem)) >= 0 Then
                         cvalid = cvalid + 1
                     End If
                 Next
@@ -342,9 +347,8 @@ Partial Public Class export2
                     row(10) = "Batchcode mismatch."
                 End If
             Else
-                ' This is a case-insensitive containment test within the joined batch list, not
-                ' equality with one item.
-                If InStr(UCase(ba), UCase(cc)) > 0 Then
+                ' This is a case-insensitive equality test against each item of the batch list.
+                If Array.IndexOf(UCase(ba).Split(","), UCase(cc)) >= 0 Then
 
                 Else
                     enos = enos + 1
@@ -383,6 +387,7 @@ Partial Public Class export2
         dap.SelectCommand.Parameters.AddWithValue("@eno", "" & eno)
         dap.SelectCommand.Parameters.AddWithValue("@centre", "" & centre)
         dap.Fill(dt)
+        myConnection.Close()
         batchvalid = ""
         For Each dr As DataRow In dt.Rows
             batchvalid = batchvalid & Trim(dr.Item(0).ToString) & ","
@@ -408,6 +413,7 @@ Partial Public Class export2
             Return 1
         End Try
 
+        myConnection.Close()
         Dim myConnection1 As New SqlConnection(strc)
 
         Dim sqlCmd As New SqlCommand
