@@ -75,6 +75,7 @@ Partial Public Class export1
 
         daclient.SelectCommand.CommandType = CommandType.Text
         daclient.Fill(dtclient)
+        con.Close()
         clcentres.Items.Clear()
         For Each r As DataRow In dtclient.Rows
             clcentres.Items.Add(r(0).ToString)
@@ -510,6 +511,7 @@ Partial Public Class export1
         da.SelectCommand.Parameters.AddWithValue("@centre", Convert.ToString(centre))
         da.SelectCommand.Parameters.AddWithValue("@qpcode", qp6)
         da.Fill(dt)
+        con.Close()
         Dim chk As String = ""
         ' Only the second column of the last row decides the result. An empty schedule result
         ' leaves chk empty.
@@ -532,6 +534,7 @@ Partial Public Class export1
         da.SelectCommand.Parameters.AddWithValue("@centre", Convert.ToString(centre))
         da.SelectCommand.Parameters.AddWithValue("@qpcode", qp6)
         da.Fill(dt)
+        con.Close()
         Dim bcode As String = ""
         For Each r As DataRow In dt.Rows
             bcode = r(0)
@@ -551,6 +554,7 @@ Partial Public Class export1
         da.SelectCommand.Parameters.AddWithValue("@centre", Convert.ToString(centre))
         da.SelectCommand.Parameters.AddWithValue("@bcode", bcode)
         da.Fill(dt)
+        con.Close()
         Dim bcode1 As String = ""
         clbatch.Items.Clear()
         For Each r As DataRow In dt.Rows
@@ -583,6 +587,7 @@ Partial Public Class export1
             MsgBox("Error in connection. Please try again.")
             Return 1
         End Try
+        con.Close()
         Dim concomp As New SqlClient.SqlConnection(CN3)
         Dim cmdcomp As New SqlClient.SqlCommand
         cmdcomp.CommandType = CommandType.StoredProcedure
@@ -619,6 +624,7 @@ Partial Public Class export1
                 olead.SelectCommand.Parameters.AddWithValue("?", defaultuser)
                 connpend.Open()
                 olead.Fill(dsdel, "filldata")
+                connpend.Close()
                 Upstat.Text = "Deleted the old records."
                 Return 2
             Else
@@ -807,6 +813,7 @@ Partial Public Class export1
         dsclientx1.Clear()
         Dim dtt2 As New DataTable
         daClientt1.Fill(dtt2)
+        conClientt1.Close()
         Dim re As Integer
         ' Count - 2 leaves out the grid's trailing new-row placeholder. Each row is reached by
         ' moving the selection, so the selected row changes while this runs.
@@ -847,6 +854,7 @@ Partial Public Class export1
         da.SelectCommand.Parameters.AddWithValue("@qpcode", Convert.ToString(qpcode))
         da.SelectCommand.Parameters.AddWithValue("@centre", Convert.ToString(centre))
         da.Fill(dt)
+        con.Close()
         For Each r As DataRow In dt.Rows
             If r.Item(0) = 0 Then
                 Return 0
@@ -1036,6 +1044,7 @@ er:
                 Upstat.Text = "Copying records " & coun.ToString + " of " + (datagridView1.Items.Count - 1).ToString
             Catch ex As Exception
                 MsgBox("Error in inserting data.")
+                ds.Tables("filldata").Rows.Remove(drr)
             End Try
 
         Next
@@ -1070,7 +1079,7 @@ er:
                 sqlClientt = New OleDbCommand("Update [Sheet1$]  set studentid=?,qpcode=? where [passrecord]=0 and qpcode in (" & qpcodes_invalid & ") and studentid=?", conClientt)
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(0)))
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(1)))
-                sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(0)))
+                sqlClientt.Parameters.AddWithValue("?", If(pitem1, ""))
             ElseIf enos_invalid = "" And qpcodes_invalid = "" Then
 
             End If
@@ -1103,6 +1112,11 @@ er:
                 sqlClientt = New OleDbCommand("Update [Sheet1$]  set passrecord=?,remarks=? where studentid =?  and qpcode=?", conClientt)
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(11)))
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(10)))
+                sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(0)))
+                sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(1)))
+            ElseIf drv(11) = 0 Then
+                sqlClientt = New OleDbCommand("Update [Sheet1$]  set passrecord=? where studentid =?  and qpcode=?", conClientt)
+                sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(11)))
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(0)))
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(1)))
             End If
@@ -1249,7 +1263,7 @@ er:
 
             sqlClients = New OleDbCommand("select * from response where (final_flag is null or evaluate_flag is null) and response_creator=?", conClients)
             sqlClients.Parameters.AddWithValue("?", If(defaultuser, ""))
-            daClients.SelectCommand = sqlClientt
+            daClients.SelectCommand = sqlClients
             dsClients.Clear()
             Dim dt2 As New DataTable
             daClients.Fill(dt2)
@@ -1288,7 +1302,7 @@ er:
                 Dim arr() As String = bae.Split(",")
                 Dim i12 As Integer = 0
                 For i2 As Integer = 0 To arr.Length - 1
-                    If InStr(batchcode_list, arr(i2)) > 0 Then
+                    If Array.IndexOf(batchcode_list.Split(","), arr(i2)) >= 0 Then
                         i12 = i12 + 1
                     End If
                 Next
@@ -1298,7 +1312,7 @@ er:
                     drv(10) = "Batchcode mismatch."
                 End If
             Else
-                If InStr(UCase(batchcode_list), UCase(bae)) > 0 Then
+                If bae <> "" And Array.IndexOf(UCase(batchcode_list).Split(","), UCase(bae)) >= 0 Then
                 Else
 
 
@@ -1331,6 +1345,7 @@ er:
         da.SelectCommand.Parameters.AddWithValue("@eno", Convert.ToString(eno))
         da.SelectCommand.Parameters.AddWithValue("@centre", Convert.ToString(centre))
         da.Fill(dt)
+        con.Close()
         Dim bcode As String = ""
         For Each r As DataRow In dt.Rows
             bcode = bcode & r.Item(0).ToString & ","
@@ -1353,6 +1368,7 @@ er:
             MsgBox("Error in connection. Please try again.")
             Return 1
         End Try
+        con.Close()
         Dim concomp As New SqlClient.SqlConnection(CN3)
         Dim cmdcomp As New SqlClient.SqlCommand
         cmdcomp.CommandType = CommandType.StoredProcedure
@@ -1977,6 +1993,7 @@ lp:
                 MsgBox("Mails will be send to the students/parents at 9PM.")
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                conn.Close()
                 Exit Sub
             End Try
 
