@@ -23,6 +23,7 @@ Partial Public Class export2
                 conn20.Open()
             Catch ex As Exception
                 MsgBox("Error in connection.")
+                busybar.IsBusy = False
                 Exit Sub
             End Try
 
@@ -41,6 +42,7 @@ Partial Public Class export2
             da20.SelectCommand.Parameters.AddWithValue("@blot", Convert.ToString(blot))
             da20.SelectCommand.CommandType = CommandType.Text
             da20.Fill(dt20)
+            conn20.Close()
             Dim drow20 As DataRow
             Dim batchcodes As String = ""
             clbatch.Items.Clear()
@@ -53,6 +55,7 @@ Partial Public Class export2
             If batchcodes = "" Then
                 MsgBox("Error in finding Batchcode, Please check your Schedule.")
                 clbatch.Items.Clear()
+                busybar.IsBusy = False
                 Exit Sub
             End If
             Labels.Content = "100%"
@@ -257,7 +260,12 @@ Partial Public Class export2
             If objConnection2.State = ConnectionState.Open Then
                 objConnection2.Close()
             End If
-            objConnection2.Open()
+            Try
+                objConnection2.Open()
+            Catch ex As Exception
+                MsgBox("Error in opening Excel file.")
+                Exit Sub
+            End Try
 
             Cmd = New OleDbCommand("Select  * from [Sheet1$] where [passrecord]=0 or [passrecord]=2", objConnection2)
             DataSetAdp2.SelectCommand = Cmd
@@ -269,6 +277,8 @@ Partial Public Class export2
             Catch ex As Exception
                 MsgBox("Error in opening Excel file.")
                 Exit Sub
+            Finally
+                objConnection2.Close()
             End Try
             Dim ic2 As Integer
             ' The loop stops at Count - 2, so the last grid item is never checked. Each row is
@@ -351,7 +361,7 @@ Partial Public Class export2
                     For i = 0 To arr.Length - 1
                         ' This is a plain substring test against the joined list, and it is
                         ' case-sensitive.
-                        If InStr(batchfilter, arr(i)) > 0 Then
+                        If InStr("," & batchfilter & ",", "," & arr(i) & ",") > 0 Then
                             count = count + 1
                         End If
                     Next
@@ -363,7 +373,7 @@ Partial Public Class export2
                 Else
                     ' Unlike the multi-code branch, this comparison ignores case and surrounding
                     ' spaces.
-                    If InStr(UCase(batchfilter), UCase(Trim(batchcodex))) > 0 Then
+                    If InStr("," & UCase(batchfilter) & ",", "," & UCase(Trim(batchcodex)) & ",") > 0 Then
                     Else
                         enos = enos + 1
                         rowv(11) = 1
@@ -457,6 +467,7 @@ Partial Public Class export2
         da20.SelectCommand.Parameters.AddWithValue("@qpcode", qp6)
         da20.SelectCommand.CommandType = CommandType.Text
         da20.Fill(dt20)
+        conn20.Close()
         Dim drow20 As DataRow
         Dim schedule_id As String = ""
         For Each drow20 In dt20.Rows
@@ -478,6 +489,7 @@ Partial Public Class export2
         da20.SelectCommand.Parameters.AddWithValue("@qpcode", qp6)
         da20.SelectCommand.CommandType = CommandType.Text
         da20.Fill(dt20)
+        conn20.Close()
         ' blot is reset before the query, so if no rows come back it stays empty and the method
         ' stops. Step 0 then sends that empty value to fn_blot_bcode.
         blot = ""
