@@ -160,6 +160,11 @@ Partial Public Class export2
 
 
         Catch ex As Exception
+            ERROR_CODE = 1
+            MsgBox("Error in counting rows.")
+            If conClientt.State = ConnectionState.Open Then
+                conClientt.Close()
+            End If
         End Try
 
 
@@ -193,7 +198,7 @@ Partial Public Class export2
                 sqlClientt = New System.Data.OleDb.OleDbCommand("Update [Sheet1$]  set studentid=?,qpcode=? where [passrecord]=0 and qpcode in (" & qpcodes_invalid & ") and studentid=?", conClientt)
                 sqlClientt.Parameters.AddWithValue("?", drv(0) & "")
                 sqlClientt.Parameters.AddWithValue("?", drv(1) & "")
-                sqlClientt.Parameters.AddWithValue("?", drv(0) & "")
+                sqlClientt.Parameters.AddWithValue("?", pitem1 & "")
 
             ElseIf enos_invalid = "" And qpcodes_invalid = "" Then
 
@@ -238,6 +243,11 @@ Partial Public Class export2
                 sqlClientt = New System.Data.OleDb.OleDbCommand("Update [Sheet1$]  set passrecord=?,remarks=? where studentid =?  and qpcode=?", conClientt)
                 sqlClientt.Parameters.AddWithValue("?", drv(11) & "")
                 sqlClientt.Parameters.AddWithValue("?", drv(10) & "")
+                sqlClientt.Parameters.AddWithValue("?", drv(0) & "")
+                sqlClientt.Parameters.AddWithValue("?", drv(1) & "")
+            ElseIf drv(11) = 0 Then
+                sqlClientt = New System.Data.OleDb.OleDbCommand("Update [Sheet1$]  set passrecord=? where studentid =?  and qpcode=?", conClientt)
+                sqlClientt.Parameters.AddWithValue("?", drv(11) & "")
                 sqlClientt.Parameters.AddWithValue("?", drv(0) & "")
                 sqlClientt.Parameters.AddWithValue("?", drv(1) & "")
             End If
@@ -381,7 +391,7 @@ Partial Public Class export2
 
                     GoTo 202
                 Else
-
+                    MsgBox(ex.Message)
                 End If
 
             End Try
