@@ -44,6 +44,7 @@ Partial Public Class export2
                 Catch ex As Exception
                     ' Any exception, not just a network fault, is reported with this message.
                     MsgBox("Error in connection. Please check the network connection or try again.")
+                    sqlconn.Close()
                     Exit Function
                 End Try
                 sqlconn.Close()
@@ -76,6 +77,7 @@ Partial Public Class export2
 
                 Catch ex As Exception
                     MsgBox("Error in connection. Please check the network connection or try again.")
+                    sqlconn.Close()
                     Exit Function
                 End Try
                 sqlconn.Close()
@@ -121,6 +123,7 @@ Partial Public Class export2
 
             Catch ex As Exception
                 MsgBox("Error in connection. Please check the network connection or try again.")
+                sqlconn.Close()
                 Exit Sub
             End Try
             sqlconn.Close()
@@ -132,7 +135,7 @@ Partial Public Class export2
 
             ' A paper code starting with "08" can be finalised only when the user's own centre
             ' code is also "08". Any other code skips this check.
-            If Trim(tqpcode.Text).Substring(0, 2) = "08" Then
+            If Trim(tqpcode.Text).StartsWith("08", StringComparison.Ordinal) Then
                 If defaultsccode = "08" Then
                 Else
                     MsgBox("You can not Finalise this, Please request National Academics Team to finalise.")
@@ -166,6 +169,7 @@ Partial Public Class export2
                 Dim s As String = Trim(tqpcode.Text).Substring(0, 6)
             Else
                 MsgBox("Error in Qpcode Length.")
+                sqlconn1.Close()
                 Exit Sub
             End If
 
@@ -176,6 +180,7 @@ Partial Public Class export2
             sqladaptersub.SelectCommand.CommandType = CommandType.Text
             sqladaptersub.SelectCommand.Parameters.Add("@qpcode", SqlDbType.NVarChar).Value = Trim(tqpcode.Text).Substring(0, 6)
             sqladaptersub.Fill(tablees)
+            sqlconn1.Close()
 
             Dim asubject1 As String = ""
             For Each dr As DataRow In tablees.Rows
@@ -238,6 +243,7 @@ Partial Public Class export2
                 sqladaptersub11.SelectCommand.CommandType = CommandType.Text
                 sqladaptersub11.SelectCommand.Parameters.Add("@qpcode", SqlDbType.NVarChar).Value = qpcode_sub
                 sqladaptersub11.Fill(tablees11)
+                sqlconn111.Close()
                 ' There is one subject_evaluation call per marks row, each on its own connection.
                 ' If a row fails, the loop stops and finalise3 is skipped, but rows already
                 ' evaluated stay evaluated.
@@ -267,6 +273,7 @@ Partial Public Class export2
                         sqlcommand1.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox(ex.ToString)
+                        sqlconn2.Close()
                         Cursor = Cursors.Arrow
                         Exit Sub
                     End Try
@@ -307,6 +314,7 @@ Partial Public Class export2
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                sqlconn.Close()
                 Exit Sub
             End Try
             sqlconn.Close()
@@ -348,6 +356,7 @@ Partial Public Class export2
 
             Catch ex As Exception
                 MsgBox("Error in connection. Please check the network connection or try again.")
+                sqlconn.Close()
                 Exit Sub
             End Try
             sqlconn.Close()
@@ -385,6 +394,7 @@ Partial Public Class export2
 
             Catch ex As Exception
                 MsgBox("Error in connection. Please check the network connection or try again.")
+                sqlconn.Close()
                 Exit Sub
             End Try
             sqlconn.Close()
@@ -461,6 +471,7 @@ Partial Public Class export2
                 MsgBox("Mails will be send to the students/parents at 9PM.")
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                sqlconn.Close()
                 Exit Sub
             End Try
             sqlconn.Close()
