@@ -41,6 +41,7 @@ Partial Public Class export2
         End If
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(tableX)
+        CNx.Close()
         clcentres.Items.Clear()
         For Each rowa As DataRow In tableX.Rows
             ' Only the first column of each returned row is shown, in the order given by the
