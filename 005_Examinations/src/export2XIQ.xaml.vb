@@ -409,6 +409,7 @@ Partial Public Class export2
         Dim conn As SqlConnection = New SqlConnection(CN3)
         Try
             conn.Open()
+            conn.Close()
 
         Catch ex As Exception
             MsgBox("Error in connection. Please try again.")
@@ -454,6 +455,7 @@ Partial Public Class export2
 
                 ' The DELETE runs through Fill. It returns no rows, so RegDS stays empty.
                 daClientt.Fill(RegDS, "filldata")
+                conClientt.Close()
 
                 previous_pending = 2
                 Exit Function
@@ -487,6 +489,7 @@ Partial Public Class export2
         daavstds.SelectCommand.CommandType = CommandType.Text
         daavstds.SelectCommand.Parameters.AddWithValue("@qpcode", Convert.ToString(qpcode))
         daavstds.Fill(dbavstds)
+        cn.Close()
 
         For Each dbRow As DataRow In dbavstds.Rows
             If dbRow.Item(0) = 0 Then
@@ -514,6 +517,7 @@ Partial Public Class export2
         daavstds.SelectCommand.CommandType = CommandType.Text
         daavstds.SelectCommand.Parameters.AddWithValue("@qpcode", Convert.ToString(qpcode))
         daavstds.Fill(dbavstds)
+        cn.Close()
 
         For Each dbRow As DataRow In dbavstds.Rows
             If dbRow.Item(0) = 0 Then
@@ -545,6 +549,7 @@ Partial Public Class export2
         daavstds.SelectCommand.CommandType = CommandType.Text
         daavstds.SelectCommand.Parameters.AddWithValue("@qpcode", Convert.ToString(qpcode))
         daavstds.Fill(dbavstds)
+        cn.Close()
 
         For Each dbRow As DataRow In dbavstds.Rows
             If dbRow.Item(0) = 0 Then
