@@ -116,6 +116,7 @@ Public Class Exportresponse
 
         dat.SelectCommand.CommandType = CommandType.Text
         dat.Fill(dtt)
+        sqlConnectiont.Close()
         clcentres.Items.Clear()
         For Each dr1 As DataRow In dtt.Rows
             clcentres.Items.Add(dr1(0).ToString)
@@ -149,6 +150,7 @@ Public Class Exportresponse
         dab.SelectCommand.Parameters.AddWithValue("@codes", cstring)
         dab.SelectCommand.CommandType = CommandType.Text
         dab.Fill(dtb)
+        sqlScb.Close()
         clbatch.Items.Clear()
         For Each dr1 As DataRow In dtb.Rows
             clbatch.Items.Add(dr1(0).ToString)
@@ -288,6 +290,7 @@ Public Class Exportresponse
                         ' The adapter runs the DELETE through Fill; ds only serves as the fill
                         ' target.
                         da.Fill(ds, "filldata")
+                        cn.Close()
                         label3.Text = "Deleted the old records and continue importing..."
                     Else
                         ' Declining keeps the old rows and enables Validate so they can be
@@ -403,6 +406,7 @@ Public Class Exportresponse
                         label3.Text = "Copying records " + inserted_cnt.ToString + " of " + (icount + 1).ToString
                     Catch ex As Exception
 
+                        dsr.Tables("filldata").Rows.Remove(s)
                         MsgBox("Error in inserting data.")
                     End Try
 101:            Next
@@ -489,6 +493,7 @@ Public Class Exportresponse
             cmdc2.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(ex.ToString)
+            sqlConnectiont.Close()
             Exit Sub
         End Try
         sqlConnection2c2.Close()
@@ -509,6 +514,8 @@ Public Class Exportresponse
         cbsP = New SqlCommandBuilder(daP)
         daP.Fill(dtP) 'fill datatable  
 
+        sqlConnectiont.Close()
+        sqlConnectionP.Close()
         datagridView1.ItemsSource = dtP.DefaultView
         fcount = dtP.Rows.Count
 
@@ -520,7 +527,7 @@ Public Class Exportresponse
         End If
         label3.Text = (icount - fcount).ToString + " out of " + icount.ToString + " records passed validation."
         ' Evaluation runs only when the pass-logic result is empty, i.e. every record passed.
-        If datagridView1.Items.Count = 0 Then
+        If dtP.Rows.Count = 0 Then
             label3.Text = "Evaluating the Passed records. Please wait ...."
             Me.Cursor = System.Windows.Input.Cursors.Wait
             ' The same command and connection are reused. The connection was closed after
@@ -582,6 +589,7 @@ Public Class Exportresponse
             End If
         Next
 100:
+        sqlConnectiont.Close()
     End Function
 
     Private Sub refresh1()
@@ -609,6 +617,7 @@ Public Class Exportresponse
         Dim dtx As New DataTable
         daClientv.Fill(dtx)
         daClientv.Fill(dsclientx, "s1")
+        conClientv.Close()
         ' Items.Clear is not allowed while ItemsSource is set, so the source is detached first.
         datagridView1.ItemsSource = Nothing
         datagridView1.Items.Clear()
@@ -670,6 +679,7 @@ Public Class Exportresponse
         dsclientx.Clear()
         Dim dtx As New DataTable
         daClientv.Fill(dtx)
+        conClientv.Close()
         Dim xv As Integer
 
         Dim drv As DataRowView
@@ -722,6 +732,7 @@ Public Class Exportresponse
         dsclientx.Clear()
         Dim dtx As New DataTable
         daClientv.Fill(dtx)
+        conClientv.Close()
         Dim xv As Integer
         Dim drv As DataRowView
         For i As Integer = 0 To datagridView1.Items.Count - 2
