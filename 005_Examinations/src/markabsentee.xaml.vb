@@ -34,6 +34,7 @@ Public Class markabsentee
 
         dataAdaptar.SelectCommand.CommandType = CommandType.Text
         dataAdaptar.Fill(dataSourc)
+        conServer.Close()
 
         clcentres.Items.Clear()
         For Each dtrow As DataRow In dataSourc.Rows
@@ -91,6 +92,7 @@ Public Class markabsentee
 
         If schplan = "" Then
             MsgBox("Error in finding Schedule, Please check your Schedule for this qpcode.")
+            conServer.Close()
             Exit Sub
         End If
 
@@ -114,6 +116,7 @@ Public Class markabsentee
 
         If blot = "" Then
             MsgBox("Unable to determine the batchlot, Please check your schedule.")
+            conServer.Close()
             clbatch.Items.Clear()
             Exit Sub
         End If
@@ -139,6 +142,7 @@ Public Class markabsentee
         dataAdaptar.SelectCommand.Parameters.AddWithValue("@blot", blot)
         dataAdaptar.SelectCommand.CommandType = CommandType.Text
         dataAdaptar.Fill(dataSourc)
+        conServer.Close()
 
         Dim temp2 As String
         temp2 = ""
@@ -158,11 +162,10 @@ Public Class markabsentee
 
     ''' <summary>
     ''' qp9 keeps the full trimmed entry for marking. The box and qp6 are cut to the first six
-    ''' characters used by every lookup. Substring(0, 6) throws if fewer than six characters were
-    ''' entered.
+    ''' characters used by every lookup. Only an eight-character entry reaches Substring(0, 6).
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As RoutedEventArgs) Handles Button1.Click
-        If Trim(tqpcode.Text).Length <> 8 Then
+        If Trim(tqpcode.Text).Length = 8 Then
             qp6 = Trim(tqpcode.Text).ToString.Substring(0, 6)
             qp9 = Trim(tqpcode.Text).ToString
             tqpcode.Text = qp6
@@ -399,6 +402,7 @@ Public Class markabsentee
 
         Try
             ad.Fill(dt)
+            datagridView1.ItemsSource = Nothing
             datagridView1.Items.Clear()
             datagridView1.ItemsSource = dt.DefaultView
 
@@ -443,6 +447,7 @@ Public Class markabsentee
             MsgBox("Absentee marking completed.")
         Catch ex As Exception
             MsgBox("Error in connection. Please check the network connection or try again.")
+            conServer.Close()
             Exit Sub
         End Try
         conServer.Close()
