@@ -28,6 +28,7 @@ Partial Public Class markingscheme1
                 MsgBox("Error in connection.")
                 Exit Sub
             End Try
+            Try
             Dim dt As New DataTable
             Dim da As New SqlDataAdapter
             da = New SqlDataAdapter("SELECT * FROM fn_markingscheme1(@qpcode)", connection)
@@ -79,6 +80,9 @@ Partial Public Class markingscheme1
                 End If
 
             End If
+            Finally
+                connection.Close()
+            End Try
 
         End If
     End Sub
@@ -198,9 +202,12 @@ Partial Public Class markingscheme1
 
 
         cmd.Connection = con
-        con.Open()
-        ret = cmd.ExecuteScalar()
-        con.Close()
+        Try
+            con.Open()
+            ret = cmd.ExecuteScalar()
+        Finally
+            con.Close()
+        End Try
         ' Move pcount past the saved range: From 21 and To 25 add 5, so pcount goes from 11 to 16.
         pcount = pcount + (Val(tto.Text) - Val(tfrom.Text) + 1)
         ' The next range starts right after the saved To. The same template row continues while
