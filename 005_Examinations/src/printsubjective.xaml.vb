@@ -73,7 +73,12 @@ Class Printsubjective
         paramssubjectcode.Value = QPcode
 
         cmdb73.Connection = cndb1
-        cndb1.Open()
+        Try
+            cndb1.Open()
+        Catch ex As Exception
+            MsgBox("Error in connection. Please check the network connection or try again.")
+            Exit Sub
+        End Try
         Dim dtrer2 As SqlClient.SqlDataReader = Nothing
         dtrer2 = cmdb73.ExecuteReader
         clbatch.Items.Clear()
@@ -104,9 +109,10 @@ Class Printsubjective
 
             da.SelectCommand.CommandType = CommandType.Text
             da.Fill(dt)
+            cndb.Close()
             cs1.Items.Clear()
 
-            Dim subarr(5) As String
+            Dim subarr(dt.Rows.Count - 1) As String
             Dim count As Integer = 0
             For Each dr As DataRow In dt.Rows
                 cs1.Items.Add(dr(0).ToString)
@@ -146,9 +152,9 @@ Class Printsubjective
         ' The subject filter is added only when the subject box has text; otherwise the report
         ' covers every subject of the paper.
         If cs1.Text <> "" Then
-            Me.report2.RecordSelectionFormula = "  {marks.qpcode} ='" & Textbox1.Text & "' and  {subjectv.subject}='" & cs1.SelectedValue & "'"
+            Me.report2.RecordSelectionFormula = "  {marks.qpcode} ='" & Replace(Textbox1.Text, "'", "''") & "' and  {subjectv.subject}='" & Replace(CStr(cs1.SelectedValue), "'", "''") & "'"
         Else
-            Me.report2.RecordSelectionFormula = "  {marks.qpcode} ='" & Textbox1.Text & "'"
+            Me.report2.RecordSelectionFormula = "  {marks.qpcode} ='" & Replace(Textbox1.Text, "'", "''") & "'"
         End If
         Me.CrystalReportViewer1.ReportSource = report2
         Me.CrystalReportViewer1.Refresh()
