@@ -4,8 +4,9 @@ Imports DBClass.DBModule
 Public Class rpientry
     Private Sub rpigrid_RowEditEnding(sender As Object, e As Microsoft.Windows.Controls.DataGridRowEditEndingEventArgs)
         Dim dr As DataRowView = rpigrid.SelectedItem
-        ' rpimax must hold a row, which only Show fills.
-        Dim drmax As DataRowView = rpimax.Items(0)
+        ' rpimax holds rows only after Show has filled it.
+        Dim drmax As DataRowView = Nothing
+        If rpimax.Items.Count > 0 Then drmax = rpimax.Items(0)
 
 
         ' Both cells must hold numeric text, otherwise nothing is sent.
@@ -38,9 +39,9 @@ Public Class rpientry
             Dim minn As New SqlParameter("@min", SqlDbType.VarChar)
             cmd.Parameters.Add(minn)
             minn.Value = dr.Item(3).ToString
-            ' For "1-10" rows, max is taken from column 2 of the first rpimax row. This needs Show
-            ' to have loaded at least one max row.
-            If dr.Item(5) = "1-10" Then
+            ' For "1-10" rows, max is taken from column 2 of the first rpimax row, when Show
+            ' has loaded at least one max row.
+            If drmax IsNot Nothing AndAlso dr.Item(5) = "1-10" Then
                 dr.Item(4) = drmax(2)
             End If
             Dim maxx As New SqlParameter("@max", SqlDbType.VarChar)
@@ -164,6 +165,7 @@ Public Class rpientry
         da2.SelectCommand.Parameters.AddWithValue("@subject", Trim(cs1.Text))
 
         da2.Fill(dt2)
+        con1.Close()
         rpimax.ItemsSource = dt2.DefaultView
 
     End Sub
@@ -188,6 +190,7 @@ Public Class rpientry
             Dim i As Integer = cmd.ExecuteNonQuery
         Catch ex As Exception
 
+            con.Close()
             MsgBox("Error in connection. Please check the network connection or try again.")
             Exit Sub
         End Try
