@@ -38,7 +38,13 @@ Public Class Testschedules
             SDA1.SelectCommand.Parameters.AddWithValue("@applicablecentres", If(applicablecentres, ""))
         End If
         SDA1.SelectCommand.CommandType = CommandType.Text
-        SDA1.Fill(dt)
+        Try
+            SDA1.Fill(dt)
+        Catch ex As Exception
+            ce1.Close()
+            MsgBox(ex.ToString)
+            Exit Sub
+        End Try
 
         ' WPF throws InvalidOperationException when ItemsSource is set while Items still holds
         ' entries, so the list is emptied first.
@@ -64,6 +70,7 @@ Public Class Testschedules
         SDA3 = New SqlDataAdapter("SELECT subjectname FROM fn_subjects ()", ce3)
         SDA3.SelectCommand.CommandType = CommandType.Text
         SDA3.Fill(dt3)
+        ce3.Close()
 
         ' Clearing first keeps the subject lists from doubling if the window loads again.
         Me.cs1.Items.Clear()
@@ -102,6 +109,7 @@ Public Class Testschedules
         SDA7 = New SqlDataAdapter("SELECT DISTINCT templatecode FROM fn_template ('%')", ce5)
         SDA7.SelectCommand.CommandType = CommandType.Text
         SDA7.Fill(dt5)
+        ce5.Close()
 
         Me.ctemplate.Items.Clear()
         For Each drRow2 In dt5.Rows
@@ -116,6 +124,7 @@ Public Class Testschedules
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button1.Click
         If Trim(cclass.Text) = "" Then MsgBox("Please fill the class.") : Exit Sub
+        If Not IsDate(testdate.Text) Then MsgBox("Please fill in a valid test date.") : Exit Sub
 
         If Trim(lmax.Text) = "" Then MsgBox("Please fill in the max. marks.") : Exit Sub
         If Trim(tshared.Text) = "" Then tshared.Text = defaultsccode
@@ -174,6 +183,7 @@ Public Class Testschedules
             End While
             dr.Close()
         Catch ex As Exception
+            cnn.Close()
             MsgBox(ex.ToString)
             Exit Sub
 
@@ -290,6 +300,7 @@ Public Class Testschedules
             End While
             dr.Close()
         Catch ex As Exception
+            cnn.Close()
             MsgBox(ex.ToString)
             Exit Sub
 
@@ -362,6 +373,7 @@ Public Class Testschedules
             End While
             dr.Close()
         Catch ex As Exception
+            cnn.Close()
             MsgBox(ex.ToString)
             Exit Sub
 
@@ -369,9 +381,10 @@ Public Class Testschedules
         cnn.Close()
 
         Dim ccode As String
-        ' Each item's string form must start with the two-character centre code. Substring throws
-        ' on anything shorter.
-        For Each ccode In clcentres.SelectedItems()
+        ' Each selected row's applicablecentre value must start with the two-character centre code.
+        ' Substring throws on anything shorter.
+        For Each centre As DataRowView In clcentres.SelectedItems()
+            ccode = centre("applicablecentre").ToString
             ' Clearing inside the loop keeps @examid from being added twice when the next centre
             ' is copied.
             comm3.Parameters.Clear()
@@ -394,6 +407,7 @@ Public Class Testschedules
                     comm3.ExecuteNonQuery()
                     cnn.Close()
                 Catch ex As Exception
+                    cnn.Close()
                     MsgBox(ex.ToString)
                     Exit Sub
 
