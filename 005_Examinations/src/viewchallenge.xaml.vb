@@ -109,7 +109,12 @@ Class viewchallenge
             ' Crystal selection formula. The paper is matched on its full list text and the centre
             ' on its two-character code.
             obj1.RecordSelectionFormula = "{challengeanswersv.qplink} = '" & lqp.SelectedItem.ToString.Replace("'", "''") & "' and  {challengeanswersv.cstudy} = '" & clcentres.SelectedItem.ToString.Substring(0, 2).Replace("'", "''") & "'"
+            Dim oldrpt As Object = CrystalReportViewer1.ReportSource
             CrystalReportViewer1.ReportSource = obj1
+            If TypeOf oldrpt Is CrystalDecisions.CrystalReports.Engine.ReportDocument Then
+                DirectCast(oldrpt, CrystalDecisions.CrystalReports.Engine.ReportDocument).Close()
+                DirectCast(oldrpt, CrystalDecisions.CrystalReports.Engine.ReportDocument).Dispose()
+            End If
 
             CrystalReportViewer1.Refresh()
             CrystalReportViewer1.Show()
@@ -132,6 +137,7 @@ Class viewchallenge
         Dim pm(0) As SqlParameter
         Dim str As String
 
+        If IsNothing(lqp.SelectedItem) Then Exit Sub
         str = lqp.SelectedItem.ToString
         pm(0) = New SqlParameter("@qpcode", str)
         pm(0).Direction = ParameterDirection.Input
@@ -159,6 +165,7 @@ Class viewchallenge
         Dim pm(1) As SqlParameter
         Dim str As String
 
+        If IsNothing(cmbsub.SelectedItem) Then Exit Sub
         str = lqp.SelectedItem.ToString
         pm(0) = New SqlParameter("@qpcode", str)
         pm(0).Direction = ParameterDirection.Input
@@ -189,7 +196,7 @@ Class viewchallenge
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button2.Click
         ' Needs either Accept or Deny checked, and a non-empty subject and question number.
-        If (rbaccept.IsChecked = True Or rbdeny.IsChecked = True) And (Not cmbsub.SelectedItem.ToString = "" And Not cmbqno.SelectedItem.ToString = "") Then
+        If (rbaccept.IsChecked = True Or rbdeny.IsChecked = True) AndAlso Not IsNothing(cmbsub.SelectedItem) AndAlso Not IsNothing(cmbqno.SelectedItem) AndAlso (Not cmbsub.SelectedItem.ToString = "" And Not cmbqno.SelectedItem.ToString = "") Then
             Dim dt As New DataTable
             Dim cm As New SqlCommand
             Dim pm(4) As SqlParameter
