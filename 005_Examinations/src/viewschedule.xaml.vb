@@ -96,11 +96,14 @@ Module fmodule
         cmd.CommandTimeout = 200
 
         sda = New SqlClient.SqlDataAdapter(cmd)
-        sda.Fill(dt)
+        Try
+            sda.Fill(dt)
+        Finally
+            scn.Close()
+        End Try
 
         ' The caller's command is disposed here, so it cannot be reused after the call.
         cmd.Dispose()
-        scn.Close()
         Return dt
     End Function
     Public Function getedata(ByVal sp_name As Object) As DataTable
@@ -170,9 +173,12 @@ Module fmodule
         cmd.CommandTimeout = 200
 
         tda = New SqlClient.SqlDataAdapter(cmd)
-        tda.Fill(dt)
+        Try
+            tda.Fill(dt)
+        Finally
+            tcn.Close()
+        End Try
         cmd.Dispose()
-        tcn.Close()
         Return dt
     End Function
 
@@ -205,9 +211,10 @@ Module fmodule
         Try
             scn.Open()
         Catch ex As Exception
-            ' Fill still runs after this. It opens the connection itself when it is closed.
+            ' The table with the error row is returned without running Fill.
             sdt.Columns.Add("Error", GetType(String))
             sdt.Rows.Add("Error in connection. Please check the network connection or try again.")
+            Return sdt
         End Try
         Dim sda As New SqlClient.SqlDataAdapter
         ' VB "=" treats Nothing as "", so an unset value does not match "*" and takes the filtered
@@ -220,6 +227,7 @@ Module fmodule
         End If
         sda.SelectCommand.CommandType = CommandType.Text
         sda.Fill(sdt)
+        scn.Close()
         Return sdt
     End Function
 
