@@ -40,13 +40,17 @@ Public Class AnswerSheets
             Dim strCmd As String = "Select distinct " & fld & " from CopyCollections where " & fld & " IS NOT NULL AND " & fld & "<>''   order by " & fld & " Asc"
             Dim cmd As New SqlCommand(strCmd, con)
             con.Open()
-            rs = cmd.ExecuteReader()
-            If rs.HasRows Then
-                Do While rs.Read()
-                    lst2.Items.Add(rs(0))
-                Loop
-            End If
-            con.Close()
+            Try
+                rs = cmd.ExecuteReader()
+                If rs.HasRows Then
+                    Do While rs.Read()
+                        lst2.Items.Add(rs(0))
+                    Loop
+                End If
+                rs.Close()
+            Finally
+                con.Close()
+            End Try
         End If
     End Sub
     Private Sub Check()
@@ -114,8 +118,8 @@ Public Class AnswerSheets
             cmdShow.Enabled = False
             DataGrid3.DataSource = Nothing
             ds2.Clear()
-            ' ConnectionString cannot be changed while the connection is open, and connStr may be
-            ' left open by an earlier Show.
+            ' ConnectionString cannot be changed while the connection is open, so connStr is
+            ' closed first if it is still open.
             If connStr.State = ConnectionState.Open Then
                 connStr.Close()
             End If
@@ -123,10 +127,14 @@ Public Class AnswerSheets
             stt = "Select FID,Programcode,PaperType,TestNo,BatchCode,AllotedOn,DueDate,ActualDateOfSumission,NoofCopies,Remarks,TestID,AllotID from CopyCollections where  (" & selVal & ")"
             Dim cmd As New SqlCommand(stt, connStr)
             connStr.Open()
-            da2 = New SqlDataAdapter(cmd)
-            Dim cb As New SqlCommandBuilder(da2)
-            ds2 = New DataSet
-            da2.Fill(ds2, "CopyCollections")
+            Try
+                da2 = New SqlDataAdapter(cmd)
+                Dim cb As New SqlCommandBuilder(da2)
+                ds2 = New DataSet
+                da2.Fill(ds2, "CopyCollections")
+            Finally
+                connStr.Close()
+            End Try
             DataGrid3.DataSource = ds2.Tables("CopyCollections").DefaultView
             DataGrid3.Visible = True
             ' New grid rows are inserted by cmdUpdate_Click_1 through the generated insert
@@ -166,10 +174,10 @@ Public Class AnswerSheets
     Private Sub cmdSubmit_Click(sender As System.Object, e As System.EventArgs) Handles cmdSubmit.Click
         If Not txtLoad.Text = "" Then
             ' The load is this FID's rows where AllotedOn is set but DueDate is still NULL.
-            stt = "Select * from CopyCollections where  (FID='" & txtLoad.Text.Replace("'", "''") & "' AND DueDate IS NULL  AND AllotedOn IS NOT NULL)"
+            Dim loadQry As String = "Select * from CopyCollections where  (FID='" & txtLoad.Text.Replace("'", "''") & "' AND DueDate IS NULL  AND AllotedOn IS NOT NULL)"
             ds1 = New DataSet
             ' GB2 is shown only after cmdShow_Click, which sets connStr's connection string.
-            da1 = New SqlDataAdapter(stt, connStr)
+            da1 = New SqlDataAdapter(loadQry, connStr)
             da1.Fill(ds1, "CopyCollections")
             DataGrid2.DataSource = ds1.Tables(0).DefaultView
             DataGrid2.AllowUserToAddRows = False
