@@ -96,6 +96,8 @@ Public Class ExampaperInsert
         d = CreateGraphics()
         depthline.Width = 1
         d.DrawLine(depthline, 0, 390, 1030, 390)
+        d.Dispose()
+        depthline.Dispose()
     End Sub
 
     Private Sub cmdSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSubmit.Click
@@ -233,6 +235,8 @@ Public Class ExampaperInsert
                     d = CreateGraphics()
                     depthline.Width = 1
                     d.DrawLine(depthline, 0, 390, 1030, 390)
+                    d.Dispose()
+                    depthline.Dispose()
                 Else
                     ProgressBar1.Visible = False
                     MsgBox("Sorry, No record is found for the CentreCode:" & cmbCC.Text)
@@ -293,10 +297,10 @@ Public Class ExampaperInsert
             conTemp2.Close()
             For i As Integer = 0 To lst1.Items.Count - 1
                 Dim sval As String = lst1.Items(i).ToString
-                ' The lot is everything before the first hyphen and the test number is everything
+                ' The lot is everything before the last hyphen and the test number is everything
                 ' after it, so "B12-4" gives lot "B12" and test "4".
-                Dim sval1 As String = sval.Substring(0, sval.IndexOf("-"))
-                Dim sval2 As String = sval.Substring(sval.IndexOf("-") + 1)
+                Dim sval1 As String = sval.Substring(0, sval.LastIndexOf("-"))
+                Dim sval2 As String = sval.Substring(sval.LastIndexOf("-") + 1)
                 Dim str4 As String = "Insert Into PaperTemp2(CentCode,BatLot,TestNo) values (@CentCode,@BatLot,@TestNo)"
                 myConnection4.ConnectionString = connString1
                 myConnection4.Open()
@@ -388,6 +392,8 @@ Public Class ExampaperInsert
         d = CreateGraphics()
         depthline.Width = 1
         d.DrawLine(depthline, 0, 390, 1030, 390)
+        d.Dispose()
+        depthline.Dispose()
         cmdInsert.Enabled = False
         lblFO.Visible = True
         cmbFN.Visible = True
@@ -471,13 +477,12 @@ Public Class ExampaperInsert
             If selVal = "NULL" Or selVal = "NOT NULL" Then
                 queryStr = "Select Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV,ID from Papers where centcode=@CentCode AND " & QuoteName(cmbFN.Text) & " IS " & selVal & ""
             Else
-                ' A value containing an apostrophe after its first character is cut at the
-                ' apostrophe and matched as a prefix, so "ab'cd" matches rows starting with "ab".
+                ' A value containing an apostrophe after its first character is matched whole,
+                ' since it is sent as a parameter.
                 ' An apostrophe at position 0 falls through to the branches below.
                 Dim index As Integer = selVal.IndexOf("'")
                 If index > 0 Then
-                    selVal = selVal.Substring(0, index)
-                    queryStr = "Select Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV,ID from Papers where centcode=@CentCode AND " & QuoteName(cmbFN.Text) & " LIKE @Value + '%'"
+                    queryStr = "Select Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV,ID from Papers where centcode=@CentCode AND " & QuoteName(cmbFN.Text) & "=@Value"
                     paramVal = selVal
                 ElseIf cmbFN.Text = "DatofAllot" Or cmbFN.Text = "DueDOS" Or cmbFN.Text = "ActDOS" Or cmbFN.Text = "DatOfAllotV" Or cmbFN.Text = "DueDOSV" Or cmbFN.Text = "ActDOSV" Then
                     ' Date fields are parsed from the list text using the current culture and
