@@ -204,9 +204,9 @@ Public Class FilterOn
     Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click
         If ds2.HasChanges Then
 
-            ' This relies on stt and connStr still holding the Papers query and connection from
-            ' cmdShow. The other buttons also assign stt.
-            Dim da21 As New SqlDataAdapter(stt, connStr)
+            ' This reuses the Papers select command built in cmdShow. The other buttons also
+            ' assign stt, so stt is not used here.
+            Dim da21 As New SqlDataAdapter(da2.SelectCommand)
             ' ds2's table is named Papers, so the adapter's default "Table" must be mapped to it.
             ' Otherwise Update finds no table to write.
             da21.TableMappings.Add("Table", "Papers")
@@ -304,7 +304,9 @@ Public Class FilterOn
             ' but ActDOS is empty. txtLoad is upper-cased on entry.
             stt = "Select * from Papers where  (Author='" + txtLoad.Text.Replace("'", "''") + "' AND DueDOS IS NULL ) or (Validator='" + txtLoad.Text.Replace("'", "''") + "' AND DueDOS IS NOT NULL AND ActDOS IS NULL)"
             ds1 = New DataSet
-            da1 = New SqlDataAdapter(stt, connStr)
+            ' The load is read from conn1 as Show reads, whatever connection Syllabus left in
+            ' connStr.
+            da1 = New SqlDataAdapter(stt, conn1)
             da1.Fill(ds1, "Papers")
             DataGrid2.DataSource = ds1.Tables(0).DefaultView
             DataGrid2.AllowUserToAddRows = False
@@ -324,6 +326,7 @@ Public Class FilterOn
             ' opens.
             stt = "Select * from Syllabus  where allotmentid='" + txtID.Text.Replace("'", "''") + "'"
             ds1 = New DataSet
+            If connStr.State = ConnectionState.Open Then connStr.Close()
             connStr = New SqlConnection
             connStr.ConnectionString = conn
             da1 = New SqlDataAdapter(stt, connStr)
