@@ -28,7 +28,7 @@ Public Class InsertMidPhaseTest
     Dim i, j, k As Integer
     Private Sub InsertMidPhaseTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' An empty centre list leaves the combo empty. "*" loads every centre from the database.
-        ' Anything else is read as a comma-separated list of codes, added untrimmed.
+        ' Anything else is read as a comma-separated list of codes, added trimmed.
         If Not Mainfrm.txtCC.Text = "" Then
             If Not Mainfrm.txtCC.Text = "*" Then
                 Dim ss, arr() As String
@@ -36,7 +36,7 @@ Public Class InsertMidPhaseTest
                 arr = ss.Split(",")
                 Dim i As Integer
                 For i = 0 To UBound(arr)
-                    cmbCC.Items.Add(arr(i))
+                    cmbCC.Items.Add(arr(i).Trim)
                 Next
             Else
                 Dim con As New SqlConnection
@@ -99,7 +99,7 @@ Public Class InsertMidPhaseTest
                     PB1.Visible = False
                     ChkLst.Visible = True
                     cmdInsert.Visible = True
-                    ' Stays disabled until ChkLst_Click sees a selection.
+                    ' Stays disabled until an item is ticked.
                     cmdInsert.Enabled = False
                 Else
                     lblBL.Visible = False
@@ -197,7 +197,7 @@ Public Class InsertMidPhaseTest
         con1.Close()
     End Sub
 
-    Private Sub cmbCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCC.Click
+    Private Sub cmbCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCC.Click, cmbCC.TextChanged
         ' cmdInsert reads the centre from cmbCC.Text. Clearing the list keeps lots shown for one
         ' centre from being inserted under another centre's code.
         ChkLst.Items.Clear()
@@ -207,12 +207,19 @@ Public Class InsertMidPhaseTest
     End Sub
 
     Private Sub ChkLst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkLst.Click
-        ' Enabling follows the selection, not the ticks. cmdInsert_Click acts only on
+        ' Enabling follows the ticks. cmdInsert_Click acts only on
         ' CheckedItems.
-        If ChkLst.SelectedItems.Count > 0 Then
+        If ChkLst.CheckedItems.Count > 0 Then
             cmdInsert.Enabled = True
         Else
             cmdInsert.Enabled = False
         End If
+    End Sub
+
+    Private Sub ChkLst_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles ChkLst.ItemCheck
+        Dim n As Integer = ChkLst.CheckedItems.Count
+        If e.CurrentValue = System.Windows.Forms.CheckState.Unchecked AndAlso e.NewValue <> System.Windows.Forms.CheckState.Unchecked Then n += 1
+        If e.CurrentValue <> System.Windows.Forms.CheckState.Unchecked AndAlso e.NewValue = System.Windows.Forms.CheckState.Unchecked Then n -= 1
+        cmdInsert.Enabled = n > 0
     End Sub
 End Class
