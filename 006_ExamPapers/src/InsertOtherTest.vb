@@ -95,6 +95,7 @@ Public Class InsertOtherTest
                 ' Fill runs the INSERT through the adapter's select command. No rows come back, so
                 ' ds stays empty. Because the connection was opened first, Fill leaves it open.
                 da.Fill(ds, "Papers")
+                con.Close()
                 MsgBox("Success")
 
             Else
