@@ -92,8 +92,9 @@ Public Class InsertPhaseTest
                     lblCnt.Visible = True
                     lblBL.Visible = True
                     lblCnt.Text = ds.Tables(0).Rows.Count
-                    ' Items are appended here. The list is cleared only when the centre combo is
-                    ' clicked.
+                    ' The list is cleared here and when the centre combo is clicked, then items are
+                    ' added.
+                    ChkLst.Items.Clear()
                     For k = 0 To ds.Tables(0).Rows.Count - 1
                         ChkLst.Items.Add(ds.Tables(0).Rows(k).Item(0))
                     Next
@@ -137,6 +138,8 @@ Public Class InsertPhaseTest
         con.ConnectionString = conn
         con1 = New SqlConnection
         con1.ConnectionString = conn1
+        BatLot = ""
+        Dim done As New System.Collections.Generic.List(Of Object)
         ' con reads the phase plan, while con1 reads batch lots and writes Papers. Both stay open
         ' for the whole loop.
         con.Open()
@@ -195,8 +198,9 @@ Public Class InsertPhaseTest
 
                     Next
 
-                    ' BatLot is a form field, so it keeps lots added by earlier clicks on this
-                    ' form. It only gains lots that had at least one phase row.
+                    ' BatLot is a form field, reset at the start of each click. It only gains lots
+                    ' that had at least one phase row.
+                    done.Add(ChkLst.CheckedItems.Item(i))
                     If Not BatLot = "" Then
                         BatLot = BatLot & "," & BLot
                     Else
@@ -213,6 +217,9 @@ Public Class InsertPhaseTest
             PB1.Visible = False
             If Not BatLot = "" Then
                 MsgBox("Phase for the batchlots: " & BatLot & " have successfully been inserted into papers.")
+                For Each o As Object In done
+                    ChkLst.Items.Remove(o)
+                Next
             Else
                 MsgBox("Sorry, No Phase is found in PhasePlan for your BatchLots.")
             End If
