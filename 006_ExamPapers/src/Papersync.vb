@@ -27,6 +27,8 @@ Public Class PaperSync
                 PB1.Minimum = 0
                 PB1.Maximum = 100
                 PB1.Value = 1
+                Dim tran As SqlTransaction = Nothing
+                Try
                 ' The centre's existing rows in the conn database are removed first, so the loop
                 ' below rebuilds them from the read rows. Rows of other centres are not touched.
                 SQL2 = "Delete From Papers where CentCode=@cc"
@@ -36,8 +38,9 @@ Public Class PaperSync
                 cmd2 = New SqlCommand(SQL2, sqlCon)
                 cmd2.Parameters.AddWithValue("@cc", cmbCC.Text)
                 sqlCon.Open()
+                tran = sqlCon.BeginTransaction()
+                cmd2.Transaction = tran
                 cmd2.ExecuteNonQuery()
-                sqlCon.Close()
                 PB1.PerformStep()
                 Str = "Select Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV,CentCode,DOInsert,ID,ScheduleDatOfExam,DescripAuthor,DescripValidator,PhasePlanLot from Papers where centcode=@cc"
                 sqlCon1.ConnectionString = conn1
@@ -56,11 +59,11 @@ Public Class PaperSync
                 If dr.HasRows = True Then
                     PB1.Minimum = 0
                     ' Step stays at its default of 10, so each row moves the bar by 10 out of
-                    ' rows+10000. For example, 200 rows end at 2001 of 10200.
-                    PB1.Maximum = ds.Tables(0).Rows.Count + 10000
+                    ' rows*10+1. For example, 200 rows end at 2001 of 2001.
+                    PB1.Maximum = ds.Tables(0).Rows.Count * PB1.Step + 1
                     PB1.Value = 1
                     ' Each NULL text column becomes an empty string. Each NULL date becomes
-                    ' Convert.DBNull.ToString. Present dates are sent as yyyy-MM-dd text, which
+                    ' Nothing and is sent as NULL. Present dates are sent as yyyy-MM-dd text, which
                     ' drops any time part.
                     Do While dr.Read()
                         'To handle NULL values
@@ -103,20 +106,20 @@ Public Class PaperSync
                         If Not IsDBNull(dr(7)) Then
                             DatOfAllot = Format(dr(7), "yyyy-MM-dd")
                         Else
-                            DatOfAllot = Convert.DBNull.ToString
+                            DatOfAllot = Nothing
                         End If
 
 
                         If Not IsDBNull(dr(8)) Then
                             DueDos = Format(dr(8), "yyyy-MM-dd")
                         Else
-                            DueDos = Convert.DBNull.ToString
+                            DueDos = Nothing
                         End If
 
                         If Not IsDBNull(dr(9)) Then
                             ActDos = Format(dr(9), "yyyy-MM-dd")
                         Else
-                            ActDos = Convert.DBNull.ToString
+                            ActDos = Nothing
                         End If
 
                         If Not IsDBNull(dr(10).ToString) Then
@@ -128,20 +131,20 @@ Public Class PaperSync
                         If Not IsDBNull(dr(11)) Then
                             DatOfAllotV = Format(dr(11), "yyyy-MM-dd")
                         Else
-                            DatOfAllotV = Convert.DBNull.ToString
+                            DatOfAllotV = Nothing
                         End If
 
                         If Not IsDBNull(dr(12)) Then
                             DueDOSV = Format(dr(12), "yyyy-MM-dd")
                         Else
-                            DueDOSV = Convert.DBNull.ToString
+                            DueDOSV = Nothing
                         End If
 
 
                         If Not IsDBNull(dr(13)) Then
                             ActDOSV = Format(dr(13), "yyyy-MM-dd")
                         Else
-                            ActDOSV = Convert.DBNull.ToString
+                            ActDOSV = Nothing
                         End If
 
                         If Not IsDBNull(dr(14)) Then
@@ -153,7 +156,7 @@ Public Class PaperSync
                         If Not IsDBNull(dr(15)) Then
                             Near = Format(dr(15), "yyyy-MM-dd")
                         Else
-                            Near = Convert.DBNull.ToString
+                            Near = Nothing
                         End If
 
                         If Not IsDBNull(dr(16)) Then
@@ -165,7 +168,7 @@ Public Class PaperSync
                         If Not IsDBNull(dr(17)) Then
                             ScheduleDatOfExam = Format(dr(17), "yyyy-MM-dd")
                         Else
-                            ScheduleDatOfExam = Convert.DBNull.ToString
+                            ScheduleDatOfExam = Nothing
                         End If
                         If Not IsDBNull(dr(18)) Then
                             Descriptauthor = dr(18).ToString
@@ -192,21 +195,18 @@ Public Class PaperSync
                         ' The insert has no column list, so these 23 values must match the column
                         ' order of the target Papers table.
                         SQL = "Insert Into Papers Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15,@p16,@p17,@p18,@p19,@p20,@p21,@p22)"
-                        ' Each row opens and closes its own connection.
-                        sqlCon = New SqlConnection
-                        sqlCon.ConnectionString = conn
-                        cmd1 = New SqlCommand(SQL, sqlCon)
+                        ' Each row runs on the delete's connection and transaction.
+                        cmd1 = New SqlCommand(SQL, sqlCon, tran)
                         For pIndex As Integer = 0 To vals.Length - 1
-                            cmd1.Parameters.AddWithValue("@p" & pIndex, vals(pIndex))
+                            cmd1.Parameters.AddWithValue("@p" & pIndex, If(vals(pIndex) Is Nothing, CObj(DBNull.Value), vals(pIndex)))
                         Next
-                        sqlCon.Open()
                         cmd1.ExecuteNonQuery()
-                        sqlCon.Close()
                         PB1.PerformStep()
                     Loop
-                    ' A NULL ActDOS is sent as an empty string. These rows can then hold
-                    ' 1900-01-01, and this update turns them back into NULL for the centre when an
-                    ' author is set.
+                    tran.Commit()
+                    sqlCon.Close()
+                    ' Rows can hold 1900-01-01 in ActDOS, and this update turns them back into
+                    ' NULL for the centre when an author is set.
                     SQL = "update papers set ActDOS=null where centcode=@cc and author is not null and ActDOS='1900-01-01 00:00:00'"
                     sqlCon = New SqlConnection
                     sqlCon.ConnectionString = conn
@@ -229,10 +229,20 @@ Public Class PaperSync
                     PB1.Visible = False
                     MsgBox("Synchronization is completed for the CentreCode:" & cmbCC.Text & ".", MsgBoxStyle.OkOnly)
                 Else
+                    tran.Commit()
+                    sqlCon.Close()
                     PB1.Visible = False
                     MsgBox("Sorry, No record is found to be synchronized to web for the CentreCode:" & cmbCC.Text & ".", MsgBoxStyle.OkOnly)
                     sqlCon1.Close()
                 End If
+                Finally
+                    If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then
+                        tran.Rollback()
+                        sqlCon.Close()
+                    End If
+                    If dr IsNot Nothing Then dr.Close()
+                    sqlCon1.Close()
+                End Try
 
 
             Else
