@@ -20,8 +20,12 @@ Public Class RecAuthor
             da = New SqlDataAdapter(st, con)
             ' txtAID forces upper case, so the ID is always sent in capitals.
             da.SelectCommand.Parameters.AddWithValue("@ID", txtAID.Text)
-            con.Open()
-            da.Fill(ds, "Papers")
+            Try
+                con.Open()
+                da.Fill(ds, "Papers")
+            Finally
+                con.Close()
+            End Try
             ' Only row 0 is read. Any further rows matching the ID are ignored.
             If ds.Tables(0).Rows.Count > 0 Then
                 ' The details are for viewing only. Disabling the group keeps them from being
@@ -162,8 +166,9 @@ Public Class RecAuthor
             txtDisc.Text = ""
             txtDisc.Visible = True
         Else
-            ' Hiding the box keeps its text. Only choosing No clears it.
+            ' Hiding the box clears its text, so a note is only sent while No is chosen.
             lblDisc.Visible = False
+            txtDisc.Text = ""
             txtDisc.Visible = False
         End If
     End Sub
@@ -196,9 +201,18 @@ Public Class RecAuthor
                 da.SelectCommand.Parameters.AddWithValue("@DescripAuthor", txtDisc.Text)
             End If
             da.SelectCommand.Parameters.AddWithValue("@ID", txtAID.Text)
-            con.Open()
-            da.Fill(ds, "Papers")
-            MsgBox("Updated.")
+            Dim n As Integer
+            Try
+                con.Open()
+                n = da.SelectCommand.ExecuteNonQuery()
+            Finally
+                con.Close()
+            End Try
+            If n > 0 Then
+                MsgBox("Updated.")
+            Else
+                MsgBox("Sorry,No data is found for your Allotment ID:" & txtAID.Text)
+            End If
         Else
             MsgBox("Please enter your allotment ID.")
         End If
