@@ -30,7 +30,11 @@ Public Class RecValidator
             da = New SqlDataAdapter(st, con)
             da.SelectCommand.Parameters.AddWithValue("@ID", txtAID.Text)
             con.Open()
-            da.Fill(ds, "Papers")
+            Try
+                da.Fill(ds, "Papers")
+            Finally
+                con.Close()
+            End Try
             ' A fresh DataSet is used for each click, so Tables(0) is this query's result. Only
             ' the first row is shown if several match.
             If ds.Tables(0).Rows.Count > 0 Then
@@ -158,6 +162,7 @@ Public Class RecValidator
             txtDisc.Visible = True
         Else
             lblDisc.Visible = False
+            txtDisc.Text = ""
             txtDisc.Visible = False
         End If
     End Sub
@@ -190,7 +195,11 @@ Public Class RecValidator
             con.Open()
             ' Fill runs the UPDATE through the select command. It returns no rows, so the message
             ' below shows whether or not any row matched the ID.
-            da.Fill(ds, "Papers")
+            Try
+                da.Fill(ds, "Papers")
+            Finally
+                con.Close()
+            End Try
             MsgBox("Updated.")
         Else
             MsgBox("Please enter your allotment ID.")
