@@ -158,6 +158,8 @@ Public Class Syllabus
             While dr.Read
                 cmbChC.Items.Add(dr(0))
             End While
+            dr.Close()
+            ConStr.Close()
 
         Else
             GB3.Visible = False
@@ -228,6 +230,8 @@ Public Class Syllabus
             While dr.Read
                 cmbCon.Items.Add(dr(0))
             End While
+            dr.Close()
+            ConStr.Close()
         Else
             cmdSubmit.Enabled = False
             chkCon.Enabled = False
@@ -240,17 +244,18 @@ Public Class Syllabus
         Dim st2 As String = ""
         If cmbCon.SelectedItems.Count > 0 Then
             ' The old syllabus is deleted before the new rows are read. The delete and each insert
-            ' run on separate connections with no transaction. A failure later leaves only the
-            ' rows inserted so far, and no matching concepts leaves the syllabus empty.
+            ' run in one transaction on one connection. A failure later restores the old rows,
+            ' and no matching concepts leaves the syllabus empty.
             st1 = "Delete Syllabus where AllotmentID=@ID"
             ConStr1 = New SqlConnection
             ConStr1.ConnectionString = conn
             Dim cmd2 As SqlCommand
-            Dim cmd1 As New SqlCommand(st1, ConStr1)
-            cmd1.Parameters.AddWithValue("@ID", txtID.Text)
             ConStr1.Open()
+            Dim tr As SqlTransaction = ConStr1.BeginTransaction()
+            Try
+            Dim cmd1 As New SqlCommand(st1, ConStr1, tr)
+            cmd1.Parameters.AddWithValue("@ID", txtID.Text)
             cmd1.ExecuteNonQuery()
-            ConStr1.Close()
             Dim i As Integer
             Dim cmd As SqlCommand
             For i = 0 To cmbCon.SelectedItems.Count - 1
@@ -272,9 +277,7 @@ Public Class Syllabus
                 st1 = "Insert Into Syllabus(AllotmentID,Class,LEVEL,SUBJECT,CHAPTER,TOPICS,ConceptCodes) Values (@ID,@Class,@Level,@Subject,@Chapter,@Topics,@ConceptCodes)"
                 ' Inserts need their own connection: they target the TimeTable database, and
                 ' ConStr is busy with the open reader until the loop ends.
-                ConStr1 = New SqlConnection
-                ConStr1.ConnectionString = conn
-                cmd = New SqlCommand(st1, ConStr1)
+                cmd = New SqlCommand(st1, ConStr1, tr)
                 cmd.Parameters.AddWithValue("@ID", txtID.Text)
                 cmd.Parameters.AddWithValue("@Class", dr(0).ToString)
                 cmd.Parameters.AddWithValue("@Level", dr(1).ToString)
@@ -282,13 +285,17 @@ Public Class Syllabus
                 cmd.Parameters.AddWithValue("@Chapter", dr(3).ToString)
                 cmd.Parameters.AddWithValue("@Topics", dr(4).ToString)
                 cmd.Parameters.AddWithValue("@ConceptCodes", dr(5).ToString)
-                ConStr1.Open()
                 cmd.ExecuteNonQuery()
-                ConStr1.Close()
             End While
+            tr.Commit()
             ConStr.Close()
             ConStr1.Close()
             dr.Close()
+            Catch
+                tr.Rollback()
+                ConStr1.Close()
+                Throw
+            End Try
             MsgBox("You have Successfully Created the Syllabus for the allotment ID:" & txtID.Text)
             ' Hide keeps this instance. Load runs only when the form is first shown, so showing it
             ' again leaves these lists empty.
