@@ -12,6 +12,7 @@ Partial Public Class hallclass
         Dim msg As String = ""
         con = New SqlConnection(CNS)
         con.Open()
+        con.Close()
         dt = New DataTable
         ds = New DataSet
         sql = "select * from f_hallticket (@regno)"
@@ -22,7 +23,7 @@ Partial Public Class hallclass
         da.Fill(dt)
         If dt.Rows.Count = 0 Then
             msg = "Details not available."
-            Exit Sub
+            Throw New InvalidOperationException(msg)
         Else
             Dim doc As New Document(PageSize.A4, 10, 10, 5, 5)
             supertable = New PdfPTable(1)
@@ -456,7 +457,7 @@ Partial Public Class hallclass
                 valss1(4) = ""
                 valss1(5) = ""
                 msg = "Online A/C details Error"
-                Exit Sub
+                Throw New InvalidOperationException(msg)
             End If
             valss1(6) = dt.Rows(0)("mailid").ToString
             valss1(7) = dt.Rows(0)("pname").ToString
