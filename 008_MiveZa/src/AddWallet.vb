@@ -76,14 +76,15 @@ Public Class AddWallet
                 Exit Sub
             End Try
         End If
-        If Not IsNumeric(tamount.Text) Then
+        Dim amount As Decimal
+        If Not Decimal.TryParse(Trim(tamount.Text), NumberStyles.Currency, CultureInfo.CurrentCulture, amount) OrElse amount <> Decimal.Truncate(amount) Then
             MsgBox("Invalid Amount")
             Exit Sub
         End If
 
 
         ' Zero and negative amounts are rejected, not only text that is not a number.
-        If Val(tamount.Text.ToString) <= 0 Then
+        If amount <= 0 Then
             MsgBox("Invalid Amount")
             Exit Sub
         End If
@@ -141,7 +142,7 @@ Public Class AddWallet
 
         sqlParams(6) = New SqlParameter("@amt", SqlDbType.Int)
         sqlParams(6).Direction = ParameterDirection.Input
-        sqlParams(6).Value = Val(tamount.Text)
+        sqlParams(6).Value = CInt(amount)
 
         sqlParams(7) = New SqlParameter("@vtill", SqlDbType.VarChar, 10)
         sqlParams(7).Direction = ParameterDirection.Input
@@ -168,7 +169,12 @@ Public Class AddWallet
             ' A blank special fee is sent as NULL rather than 0.
             sqlParams(11).Value = DBNull.Value
         Else
-            sqlParams(11).Value = Val(tsplfee.Text)
+            Dim splfee As Decimal
+            If Not Decimal.TryParse(Trim(tsplfee.Text), NumberStyles.Currency, CultureInfo.CurrentCulture, splfee) OrElse splfee <> Decimal.Truncate(splfee) Then
+                MsgBox("Invalid Special Fee")
+                Exit Sub
+            End If
+            sqlParams(11).Value = CInt(splfee)
         End If
 
         '--------------------------------
