@@ -1,4 +1,5 @@
 Imports hallticket
+Imports System.Text.RegularExpressions
 Partial Public Class Home
     Inherits System.Windows.Forms.Form
 
@@ -88,9 +89,9 @@ Partial Public Class Home
                 current_regno = dtr.Rows(0).Item(1).ToString
                 current_eno = dtr.Rows(0).Item(0).ToString
                 current_centre = dtr.Rows(0).Item(6).ToString
-                ' CENTRES = "*" grants every centre. Otherwise the record's centre must appear
-                ' somewhere in CENTRES, as a substring test like the rights check.
-                If Not (CENTRES = "*") And InStr(CENTRES, current_centre) = 0 Then
+                ' CENTRES = "*" grants every centre. Otherwise the record's centre must be non-empty
+                ' and appear in CENTRES as a whole code, bounded by non-alphanumeric characters.
+                If Not (CENTRES = "*") AndAlso (current_centre = "" OrElse Not Regex.IsMatch(CENTRES & "", "(^|[^A-Za-z0-9])" & Regex.Escape(current_centre) & "($|[^A-Za-z0-9])")) Then
                     MsgBox("Sorry You can't edit this enrollment number.")
                     Exit Sub
 
