@@ -181,9 +181,14 @@ Partial Public Class Home
 
                 Dim dttable As New DataTable
                 dttable = enrcheck("sp_getecount", sqlpara)
+                ' A failed call comes back as a row whose first cell holds "Error ...".
+                If dttable.Rows.Count > 0 AndAlso InStr(dttable.Rows(0).Item(0).ToString, "Error") > 0 Then
+                    MsgBox(dttable.Rows(0).Item(0).ToString)
+                    Exit Sub
+                End If
             Catch exdata As Exception
                 MsgBox(exdata.ToString)
-
+                Exit Sub
             End Try
         Catch ex As Exception
             MsgBox("Fill Table Error")
@@ -263,9 +268,14 @@ Partial Public Class Home
 
                 Dim dttable As New DataTable
                 dttable = enrcheck("sp_getbatchstrength", sqlpara)
+                ' A failed call comes back as a row whose first cell holds "Error ...".
+                If dttable.Rows.Count > 0 AndAlso InStr(dttable.Rows(0).Item(0).ToString, "Error") > 0 Then
+                    MsgBox(dttable.Rows(0).Item(0).ToString)
+                    Exit Sub
+                End If
             Catch exdata As Exception
                 MsgBox(exdata.ToString)
-
+                Exit Sub
             End Try
         Catch ex As Exception
             MsgBox("Fill Table Error")
@@ -370,6 +380,12 @@ Partial Public Class Home
 
     Private Sub LogoUploadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoUploadToolStripMenuItem.Click
         Dim fileName As String
+        Using ofd As New OpenFileDialog()
+            If ofd.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
+            fileName = ofd.FileName
+        End Using
         Try
 
             Using img As Image = Image.FromFile(fileName)
