@@ -162,7 +162,11 @@ Partial Public Class Home
             ' example, "271215" there parses to 27 Dec 2015, and the two-digit year is read by the
             ' invariant calendar's century rule.
             Dim dateString = regnum.ToString().Substring(9, 6)
-            Dim dtDOJ1 As Date = DateTime.ParseExact(dateString, "ddMMyy", CultureInfo.InvariantCulture)
+            Dim dtDOJ1 As Date
+            If Not DateTime.TryParseExact(dateString, "ddMMyy", CultureInfo.InvariantCulture, DateTimeStyles.None, dtDOJ1) Then
+                MsgBox("Invalid test date in Registration Number")
+                Exit Sub
+            End If
             Dim st, mydate As String
             Dim idate As Date = Convert.ToDateTime(dtDOJ1)
             mydate = idate.ToString("yyyy-MM-dd")
@@ -200,6 +204,8 @@ Partial Public Class Home
                 End With
 
                 rpt.Export()
+                rpt.Close()
+                rpt.Dispose()
                 Dim myProcess As New System.Diagnostics.Process()
                 myProcess.StartInfo.FileName = stpath
                 myProcess.StartInfo.CreateNoWindow = True
@@ -244,6 +250,8 @@ Partial Public Class Home
             End With
 
             rpt.Export()
+            rpt.Close()
+            rpt.Dispose()
             Dim myProcess As New System.Diagnostics.Process()
             myProcess.StartInfo.FileName = stpath
             myProcess.StartInfo.CreateNoWindow = True
