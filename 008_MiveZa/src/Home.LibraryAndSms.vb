@@ -36,6 +36,7 @@ Partial Public Class Home
                 Catch ex As Exception
                     dtt.Columns.Add("desc", Type.GetType("System.String"))
                     dtt.Rows.Add("Error " & ex.ToString())
+                    MsgBox("Error " & ex.Message)
                 End Try
                 CloseConnection(cmd.Connection)
             End If
@@ -227,7 +228,6 @@ Partial Public Class Home
 
         Else
             MsgBox("Sorry! You don't have enough rights")
-            Me.Close()
         End If
 
     End Sub
@@ -377,6 +377,7 @@ Partial Public Class Home
                 Catch ex As Exception
                     dtt.Columns.Add("desc", Type.GetType("System.String"))
                     dtt.Rows.Add("Error " & ex.ToString())
+                    MsgBox("Error " & ex.Message)
                 End Try
                 CloseConnection(cmd.Connection)
             End If
