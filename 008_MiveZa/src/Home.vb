@@ -285,12 +285,12 @@ Partial Public Class Home
         Status.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Status.Dock = DockStyle.Fill
 
-        ' Any exception from showing the two approval forms is ignored.
+        ' Any exception from showing the two approval forms is reported in a message.
         Try
             Approval.Show()
             Status.Show()
         Catch ex As Exception
-
+            MsgBox("Unable to load approval screen - " & ex.Message)
         End Try
 
 
