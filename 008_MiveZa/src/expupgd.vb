@@ -52,8 +52,9 @@ Public Class expupgd
             Button3.Enabled = True
         Catch ex As Exception
             MsgBox("File create Error")
+            Exit Sub
         End Try
-        ' Reached even after a file create error, so Open is enabled whenever the fill step
+        ' Reached only when the file was created, so Open is enabled once both steps
         ' succeeded.
         Button3.Enabled = True
     End Sub
@@ -162,8 +163,9 @@ Public Class expupgd
             Button4.Enabled = True
         Catch ex As Exception
             MsgBox("File create Error")
+            Exit Sub
         End Try
-        ' Enabled even after a file create error.
+        ' Reached only when the file was created.
         Button4.Enabled = True
     End Sub
 
@@ -223,8 +225,9 @@ Public Class expupgd
             Button5.Enabled = True
         Catch ex As Exception
             MsgBox("File create Error")
+            Exit Sub
         End Try
-        ' Enabled even after a file create error.
+        ' Reached only when the file was created.
         Button5.Enabled = True
     End Sub
 
