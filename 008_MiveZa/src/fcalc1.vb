@@ -4,6 +4,7 @@ Imports System.Data.SqlClient
 ''' loaddgschol (0 Favour to 10 scholper) must not change.
 ''' </summary>
 Public Class fcalc1
+    Private clearok As Boolean = True
 
     ''' <summary>
     ''' Only the Fee column (5) is summed, and tax is left out. Discount rows are negative, so the
@@ -234,8 +235,10 @@ Public Class fcalc1
     End Sub
 
     Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
-        For Each c As Control In Eform1.SplitContainer2.Panel2.Controls
+        For i As Integer = Eform1.SplitContainer2.Panel2.Controls.Count - 1 To 0 Step -1
+            Dim c As Control = Eform1.SplitContainer2.Panel2.Controls(i)
             Eform1.SplitContainer2.Panel2.Controls.Remove(c)
+            If c IsNot Me Then c.Dispose()
         Next
         ' These hand the same grid and label objects to feecalc2 rather than copies.
         dg = dgschol
@@ -296,7 +299,9 @@ Public Class fcalc1
                         ' InStr is 1-based and Substring is 0-based, so the -1 keeps the "@"
                         ' itself. For example, "abc@12" gives "@12". loaddgschol uses that leading
                         ' "@" to choose sp_feecalctab1.
-                        TAB_option = dtcheck1.Rows(0).Item(0).ToString.Substring(InStr(dtcheck1.Rows(0).Item(0).ToString, "@") - 1)
+                        If InStr(dtcheck1.Rows(0).Item(0).ToString, "@") > 0 Then
+                            TAB_option = dtcheck1.Rows(0).Item(0).ToString.Substring(InStr(dtcheck1.Rows(0).Item(0).ToString, "@") - 1)
+                        End If
                         MsgBox(dtcheck1.Rows(0).Item(0).ToString)
                 End Select
             Else
@@ -349,10 +354,11 @@ Public Class fcalc1
             End If
         End If
         ' sp_collection2 must run before the per-row inserts below. An error inside clearprevious
-        ' is only shown, and saving still goes on.
+        ' is shown and stops the save.
         clearprevious()
-        ' This blocks edits and repeat clicks while rows are saved. Nothing in this form enables
-        ' it again.
+        If Not clearok Then Exit Sub
+        ' This blocks edits and repeat clicks while rows are saved. It is enabled again only when
+        ' a row fails to save.
         Me.Enabled = False
         Dim outpararrayindex As Integer = 0
         Dim saverecs As Integer = 0
@@ -415,6 +421,7 @@ Public Class fcalc1
                 If InStr(dtins.Rows(0).Item(0).ToString, "Error") > 0 Then
                     MsgBox(dtins.Rows(0).Item(0).ToString)
                     ' Rows sent before an error row are not undone here.
+                    Me.Enabled = True
                     Exit Sub
                 End If
                 ' Only calls that returned a row are counted, so the total can be lower than the
@@ -436,6 +443,7 @@ Public Class fcalc1
     End Sub
     Private Sub clearprevious()
         Dim dtins As New DataTable
+        clearok = True
         Dim params(0) As SqlParameter
         params(0) = New SqlParameter("@eno", SqlDbType.VarChar, 25)
         params(0).Direction = ParameterDirection.Input
@@ -444,6 +452,7 @@ Public Class fcalc1
         If dtins.Rows.Count > 0 Then
             If InStr(dtins.Rows(0).Item(0).ToString, "Error") > 0 Then
                 MsgBox(dtins.Rows(0).Item(0).ToString)
+                clearok = False
                 Exit Sub
             End If
         Else
