@@ -48,7 +48,7 @@ Public Class feecalc
         Me.Panel8.Height = 337
         Me.Panel10.Height = 1
 
-        Me.Panel10.Controls.Clear()
+        clearreport()
 
         If Trim(t_study.Text) = "" Then
             MsgBox("Study centre can't be empty.")
@@ -250,6 +250,10 @@ Public Class feecalc
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        If Cmbplan.SelectedItem Is Nothing Then
+            MsgBox("Feeplan can't be empty.")
+            Return
+        End If
 
         ' The trailing comma makes each comma count equal its item count.
         schol_head = TextBox2.Text + ","
@@ -347,6 +351,10 @@ Public Class feecalc
 
         ' The stored yyyy-MM-dd text becomes "yyyy,MM,dd", which is the argument list the report
         ' formula's date() function takes.
+        If CStr(td) = "" Then
+            MsgBox("Test Date can't be empty.")
+            Return
+        End If
         Dim dat As String = DateTime.Parse(CStr(td)).ToString("yyyy,MM,dd")
 
         Try
@@ -356,7 +364,7 @@ Public Class feecalc
             ' The input panels collapse so the viewer, docked to fill Panel10, takes the space.
             Me.Panel9.Height = 1
             Me.Panel8.Height = 1
-            Me.Panel10.Controls.Clear()
+            clearreport()
             Me.Panel10.Dock = DockStyle.Fill
             Me.Panel10.Controls.Add(cpr)
             cpr.Dock = DockStyle.Fill
@@ -379,6 +387,21 @@ Public Class feecalc
         Catch ex As Exception
             MsgBox("Report Error / Not Installed. Please Install correct verion of Crystral Report from http://downloads.example/CRpt/Creport_32.rar")
         End Try
+    End Sub
+
+    Private Sub clearreport()
+        Dim old(Me.Panel10.Controls.Count - 1) As Control
+        Me.Panel10.Controls.CopyTo(old, 0)
+        Me.Panel10.Controls.Clear()
+        For Each c As Control In old
+            Dim v As CrystalDecisions.Windows.Forms.CrystalReportViewer = TryCast(c, CrystalDecisions.Windows.Forms.CrystalReportViewer)
+            If v IsNot Nothing Then
+                Dim src As IDisposable = TryCast(v.ReportSource, IDisposable)
+                v.ReportSource = Nothing
+                If src IsNot Nothing Then src.Dispose()
+            End If
+            c.Dispose()
+        Next
     End Sub
 
 
