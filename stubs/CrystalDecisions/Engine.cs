@@ -34,6 +34,9 @@ namespace CrystalDecisions.CrystalReports.Engine
         /// is shown, exported or printed.</summary>
         public void Refresh() { }
 
+        /// <summary>Nothing is held open between reads, so closing the report releases nothing.</summary>
+        public void Close() { }
+
         public void Export()
         {
             var content = ReportData.Read(this);
