@@ -115,6 +115,13 @@ namespace ADOR
             set { Leave(); filter = value is string ? value : ""; ApplyFilter(); }
         }
 
+        /// <summary>ADO's Sort (client cursor): field names with ASC / DESC, as DataView's Sort reads them; moves to the first record.</summary>
+        public string Sort
+        {
+            get => view?.Sort ?? "";
+            set { Leave(); view.Sort = value; position = 0; deletedCurrent = false; }
+        }
+
         void Leave()
         {
             if (edited || pending != null) Update();
