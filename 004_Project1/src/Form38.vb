@@ -30,6 +30,7 @@ Friend Class Form38
             ' marks are considered.
             If rsmark.EOF = True Then
                 MsgBox("No Marking Scheme details available for the given QpCode.")
+                rsmark.Close()
                 Exit Sub
             Else
                 'used to get questionnumber from maxscheme
@@ -69,6 +70,7 @@ Friend Class Form38
                         Label2.Text = " TOTAL NUMBER OF RECORDS FOUND " & (rsrresin.RecordCount)
                     Else
                         MsgBox("Error in processing Marking Scheme.")
+                        rsmark.Close()
                         Exit Sub
                     End If
                 Else
@@ -85,7 +87,7 @@ Friend Class Form38
                     Loop
                     'LEVEL 3
                     If rsmark.State = 1 Then rsmark.Close()
-                    rsmark.Open("Select * from Markingscheme where qpcode =  '" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks>0", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+                    rsmark.Open("Select * from Markingscheme where qpcode =  '" & Replace(UCase(Trim(Text4.Text)), "'", "''") & "' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks>0 order by fromQn", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                     If rsmark.EOF = False Then
                         DataGrid1.DataSource() = rsrresin
                         DataGrid1.AllowAddNew = True : DataGrid1.AllowArrows = True : DataGrid1.AllowDelete = True : DataGrid1.AllowUpdate = True
@@ -105,10 +107,12 @@ Friend Class Form38
                         Label2.Text = " TOTAL NUMBER OF RECORDS FOUND " & (rsrresin.RecordCount)
                     Else
                         MsgBox("Error in processing Marking Scheme.")
+                        rsmark.Close()
                         Exit Sub
                     End If
                 End If
             End If
+            rsmark.Close()
             ' Resetting the flag sends the next click down the marks-table path.
             Form1.BD = False
         Else
@@ -127,7 +131,7 @@ Friend Class Form38
                 For roe = 0 To 3
                     DataGrid1.Columns.Item(roe).Locked = True
                 Next
-                rsmark.Open("Select * from Markingscheme where qpcode =  '" & Replace(qp6digit & "", "'", "''") & "' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks>0", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+                rsmark.Open("Select * from Markingscheme where qpcode =  '" & Replace(qp6digit & "", "'", "''") & "' and group1 like '" & Replace(subjs.Text, "'", "''") & "%' and correctmarks>0 order by fromQn", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                 If rsmark.EOF = True Then
                     MsgBox("No Marking Scheme details available for the given QpCode.")
                     rsmark.Close()
@@ -167,7 +171,7 @@ Friend Class Form38
         Dim k As Object
         'to make all locations empty
         If Trim(Text4.Text) <> "" And Combo1.Text <> "" Then
-            rsiba.Open("Select * from ibaQ where batchcode like '" & Replace(Combo1.Text, "'", "''") & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+            rsiba.Open("Select * from ibaQ where batchcode = '" & Replace(Combo1.Text, "'", "''") & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             If rsiba.EOF = True Then
                 MsgBox("No details available for the given batchcode.")
                 Exit Sub
@@ -200,7 +204,7 @@ Friend Class Form38
                                     End If
                                 End If
                             Next
-                            If IsDBNull(rsues.Fields.Item(roe).Value) = False Then
+                            If IsDBNull(rsues.Fields.Item(roe).Value) = False AndAlso Len(Trim(rsues.Fields.Item(roe).Value)) > 0 Then
                                 subs(k) = Trim(rsues.Fields.Item(roe).Value)
                                 k = k + 1
                             End If
