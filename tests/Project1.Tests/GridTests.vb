@@ -50,4 +50,60 @@ Partial Public Class JobTests
         Assert.Equal({"901076.1|1|0", GridQp & "|1|-1", GridQp & "|11|-2", GridQp & "|21|-3"},
                      rows.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)).ToArray())
     End Sub
+
+    ' A click on the button at the right of a cell, which raises the grid's ButtonClick.
+    Private Shared Sub ClickButton(ByVal grid As Control, ByVal row As Integer, ByVal column As Integer)
+        Dim g = grid.Controls.OfType(Of DataGridView).First()
+        Dim r = g.GetCellDisplayRectangle(column, row, False)
+        Dim a As New MouseEventArgs(MouseButtons.Left, 1, r.Right - 4, r.Y + r.Height \ 2, 0)
+        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(g, {a})
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ' A column's button sorts the rows of the code looked up, not the whole table.
+    <Fact>
+    Public Sub ColumnButtonSortsTheLookedUpScheme()
+        Sql("DELETE FROM markingscheme WHERE qpcode LIKE '90108%'")
+        For Each r In {({"901081.1", "1"}), ({"901081.1", "11"}), ({"901081.1", "21"}), ({"901082.1", "5"})}
+            Sql("INSERT INTO markingscheme (qpcode, fromqn, toqn, correctmarks, wrongmarks, group1) VALUES (@p0, @p1, @p1, '4', '-1', 'Physics')", r)
+        Next
+        Dim up As String() = Nothing, down As String() = Nothing
+        RunUi({}, Sub()
+                      Start().mst.PerformClick()
+                      Dim f = Project1.My.MyProject.Forms.Form4
+                      f.Text1.Text = "901081.1"
+                      f.Command1.PerformClick()
+                      ClickButton(f.DataGrid1, 0, 1)
+                      up = GridColumn(f.DataGrid1, 1)
+                      ClickButton(f.DataGrid1, 0, 1)
+                      down = GridColumn(f.DataGrid1, 1)
+                  End Sub)
+        Assert.Equal({"1", "11", "21"}, up)
+        Assert.Equal({"21", "11", "1"}, down)
+    End Sub
+
+    ' Totals Entry adds rows for the chosen batch only (B905, not B9051), and the grid's edits are
+    ' still saved after the subjects are loaded again.
+    <Fact>
+    Public Sub TotalsEntryAddsOnlyTheChosenBatch()
+        Sql("DELETE FROM batchassociation WHERE eno IN ('E9051', 'E9052')")
+        Sql("INSERT INTO batchassociation (eno, batchcode, valid) VALUES ('E9051', 'B905', 1), ('E9052', 'B9051', 1)")
+        RunUi({}, Sub()
+                      Start().te.PerformClick()
+                      Dim f = Project1.My.MyProject.Forms.Form39
+                      f.Combo1.Text = "B905"
+                      f.Text4.Text = "901001.5"
+                      f.Command4.PerformClick()
+                      f.subjs.Text = "Physics"
+                      f.Command1.PerformClick()
+                      f.Command4.PerformClick()
+                      EditCell(f.DataGrid1, 0, 3, "33")
+                  End Sub)
+        Dim p = Sql("SELECT Studentid, score FROM performance WHERE qpcode = '901001.5'")
+        Sql("DELETE FROM performance WHERE qpcode = '901001.5'")
+        Sql("DELETE FROM batchassociation WHERE eno IN ('E9051', 'E9052')")
+        Assert.Equal({"E9051|33"}, p.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1)).ToArray())
+    End Sub
 End Class
