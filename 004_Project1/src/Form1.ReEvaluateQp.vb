@@ -233,7 +233,7 @@ Partial Friend Class Form1
                                     If Not IsDBNull(rs1.Fields(3).Value) Then i1 = InStr(1, Trim(rs1.Fields(3).Value), " ")
                                     If Not IsDBNull(rs1.Fields(3).Value) Then j1 = InStr(1, Trim(rs1.Fields(3).Value), ",")
                                     If Not IsDBNull(rs1.Fields(3).Value) Then k1 = InStr(1, Trim(rs1.Fields(3).Value), ";")
-                                    If g = 0 And j1 = 0 And k1 = 0 Then
+                                    If i1 = 0 And j1 = 0 And k1 = 0 Then
                                         If rs1.State = 1 Then rs1.Close()
                                         qrs = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & Replace(Trim(rs2.Fields(1).Value), "'", "''") & "'"
                                         rs1.Open(qrs, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
