@@ -445,7 +445,7 @@ Partial Friend Class Form1
                                                 Else
                                                     totmarks = 0
                                                     wrongcnt = 0
-                                                    stuans = qpc.Fields(11 + i).Value & ","
+                                                    stuans = qpc.Fields(11 + i).Value & ",,,,"
                                                     corans = rstcorrectans.Fields(i).Value & ","
                                                     rightmarks = rstqpc.Fields(3).Value & ","
                                                     wrongmarks = rstqpc.Fields(4).Value & ","
@@ -460,8 +460,9 @@ Partial Friend Class Form1
                                                         ' parts. Part n uses entry n+1 of the right-marks
                                                         ' and wrong-marks lists, because the first entry of
                                                         ' each list is kept for the whole-answer cases. The
-                                                        ' loop always reads exactly four parts, so every
-                                                        ' answer string and every mark list must hold at
+                                                        ' loop always reads exactly four parts: a short
+                                                        ' student answer reads its missing parts as empty,
+                                                        ' but the key and every mark list must hold at
                                                         ' least four parts; with fewer, a position comes
                                                         ' back 0 and Mid gets a negative length. Example:
                                                         ' correct "A,B,C,D", student "A,B,X,Y", right marks
