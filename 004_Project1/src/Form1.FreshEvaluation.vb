@@ -487,8 +487,9 @@ Partial Friend Class Form1
 															cc = 0
 															cacnt = 0
 															' A comma is appended to each list so the last part
-															' also ends in a comma that InStr can find.
-															ans = rsdum.Fields(k + 11).Value & ","
+															' also ends in a comma that InStr can find. A short
+															' response reads its missing parts as empty.
+															ans = rsdum.Fields(k + 11).Value & ",,,,"
 															cans = rscans.Fields(k).Value & ","
 															cca = rsmast.Fields(3).Value & ","
 															ccans = rsmast.Fields(4).Value & ","
