@@ -203,4 +203,63 @@ Public Class JobTests
         Dim w = Sql("SELECT batchcode, score, outof, avg1, high FROM timetable.dbo.webtest WHERE eno = 'E9031' AND qpcode = '903001.1'")
         Assert.Equal({"B903", "70", "100", "55", "93"}, w.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
     End Sub
+
+    ' Paper <code> with one comma question: key A,B,C,D, a part scores +1 right and -1 wrong; E9001 answers
+    ' "A,B,C" on set .1. The schedule names the subjects given (SQL values, NULL for an unused slot).
+    Private Shared Sub CommaPaper(ByVal code As String, ByVal subjects As String)
+        For Each t In {"final", "marks", "correctanswers", "markingscheme", "testschedules", "papercodes"}
+            Sql("DELETE FROM " & t & " WHERE qpcode LIKE @p0", code & "%")
+        Next
+        Sql("INSERT INTO papercodes (centrecode, qpcode, subject1, subject2, subject3, subject4, subject5, subject6) VALUES ('', @p0, " & subjects & ")", code)
+        Sql("INSERT INTO testschedules (centrecode, qpcode, testdate) VALUES ('', @p0, NOW())", code)
+        Sql("INSERT INTO markingscheme (qpcode, fromqn, toqn, correctmarks, wrongmarks, group1) VALUES (@p0, 1, 225, '4,1,1,1,1', '-1,-1,-1,-1,-1', 'Physics')", code & ".1")
+        Sql("INSERT INTO correctanswers (Qpcode, Cans1) VALUES (@p0, 'A,B,C,D')", code & ".1")
+        Sql("INSERT INTO final (StudentID, Qpcode, Name, omrno, ans1) VALUES ('E9001', @p0, 'ASHA', '77', 'A,B,C')", code & ".1")
+    End Sub
+
+    ' A response of three parts scores its missing fourth as wrong: 1 + 1 + 1 - 1.
+    <Fact>
+    Public Sub FreshEvaluationMarksACommaAnswerOfThreeParts()
+        CommaPaper("905001", "'Physics', 'Chemistry', 'Maths', 'Biology', 'English', 'Aptitude'")
+        Dim boxes = RunUi({"905001.1"}, Sub() Start().FE.PerformClick())
+        Assert.Contains("Fresh Evaluation Completed. ", boxes)
+        Assert.Equal(2.0, CDbl(Sql("SELECT mark1 FROM marks WHERE StudentID = 'E9001' AND QPCode = '905001.1'").Rows(0)(0)))
+    End Sub
+
+    ' The paper's schedule leaves subjects 5 and 6 unused.
+    <Fact>
+    Public Sub ReEvaluationOfAFourSubjectPaperMarksACommaAnswerOfThreeParts()
+        CommaPaper("904001", "'Physics', 'Chemistry', 'Maths', 'Biology', NULL, NULL")
+        Sql("INSERT INTO marks (StudentID, Name, OMRSheetno, QPCode, mark1) VALUES ('E9001', 'Asha Rao', '77', '904001.1', 0)")
+        Dim boxes = RunUi({"904001"}, Sub() Start().feq.PerformClick())
+        Assert.Contains(" Re Evaluation Completed. ", boxes)
+        Assert.Equal(2.0, CDbl(Sql("SELECT mark1 FROM marks WHERE StudentID = 'E9001' AND QPCode = '904001.1'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub RecalculateAveragesTakesNineSubjects()
+        Sql("DELETE FROM performance WHERE qpcode LIKE '9022%'")
+        For Each subj In {"S1", "S2", "S3", "S4", "S5", "S6", "S7", "S8", "S9"}
+            Sql("INSERT INTO performance (qpcode, Studentid, subject, score) VALUES ('9022.1', 'E9001', @p0, 10)", subj)
+        Next
+        Assert.Contains("completed", RunUi({"9022"}, Sub() Start().cam.PerformClick()))
+        Assert.Equal(9, CInt(Sql("SELECT COUNT(*) FROM performance WHERE qpcode = '9022.1' AND avg1 = 10 AND high = 10").Rows(0)(0)))
+    End Sub
+
+    ' Run again for the centre C01, the import finds the rows of the first run and adds none.
+    <Fact>
+    Public Sub ImportAdmissionTestResultAgainAddsNoSecondPapers()
+        Sql("DELETE FROM performance WHERE qpcode = 'C011000.0' AND Studentid = 'E9001'")
+        Sql("DELETE FROM sovereign.dbo.testresults WHERE regno = 'AT9001'")
+        Sql("INSERT INTO sovereign.dbo.testresults (regno, theory, paper, practical, joined, rpi, studycentres) VALUES ('AT9001', 'Physics,Maths', '100,50', '70,30', 'B901', '1.2', 'C01')")
+        Dim centre = pmodule.defaultsccode
+        pmodule.defaultsccode = "C01"
+        Try
+            RunUi({}, Sub() Start().iat.PerformClick())
+            Assert.Contains("Completed.", RunUi({}, Sub() Start().iat.PerformClick()))
+        Finally
+            pmodule.defaultsccode = centre
+        End Try
+        Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM performance WHERE qpcode = 'C011000.0' AND Studentid = 'E9001'").Rows(0)(0)))
+    End Sub
 End Class
