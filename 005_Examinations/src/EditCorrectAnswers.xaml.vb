@@ -172,6 +172,9 @@ Public Class Editcorrectanswers
 #Region "Update"
 
     Private Sub DatagridView1_RowEditEnding(ByVal sender As Object, ByVal e As Microsoft.Windows.Controls.DataGridRowEditEndingEventArgs) Handles DatagridView1.RowEditEnding
+        If e.EditAction = Microsoft.Windows.Controls.DataGridEditAction.Cancel Then
+            Exit Sub
+        End If
         editnow = True
         ' The selected row is taken as the edited row. Column 0 is sent as the question number and
         ' column 1 as the answer, both as text.
