@@ -220,7 +220,7 @@ Public Class Horizontal
 
         If textbox2.Text <> "" Then
             appendqpcode = "{ptable.qplink} in [" & Chr(34)
-            appendqpcode = appendqpcode + Replace(textbox2.Text, ",", Chr(34) & "," & Chr(34))
+            appendqpcode = appendqpcode + String.Join(Chr(34) & "," & Chr(34), Array.ConvertAll(Of String, String)(fields, Function(f) f.Trim()))
             appendqpcode = appendqpcode + Chr(34) & "," & Chr(34)
             appendqpcode = appendqpcode.TrimEnd(Chr(34))
             appendqpcode = appendqpcode.TrimEnd(",")
@@ -319,7 +319,7 @@ Public Class Horizontal
         ' A QP filter is added only when the box is not empty.
         If textbox2.Text <> "" Then
             appendqpcode = "{ptable.qplink} in [" & Chr(34)
-            appendqpcode = appendqpcode + Replace(textbox2.Text, ",", Chr(34) & "," & Chr(34))
+            appendqpcode = appendqpcode + String.Join(Chr(34) & "," & Chr(34), Array.ConvertAll(Of String, String)(fields, Function(f) f.Trim()))
             appendqpcode = appendqpcode + Chr(34) & "," & Chr(34)
             appendqpcode = appendqpcode.TrimEnd(Chr(34))
             appendqpcode = appendqpcode.TrimEnd(",")
@@ -345,7 +345,7 @@ Public Class Horizontal
             exce = New CrystalDecisions.Shared.ExcelFormatOptions()
             reportPath = System.IO.Path.GetTempPath()
             reportPath = Replace(reportPath, "file:\", "")
-            destinationPath = reportPath + "Horizontal.xls"
+            destinationPath = reportPath + "Horizontal_" + Guid.NewGuid().ToString("N") + ".xls"
             DiskOpts.DiskFileName = destinationPath
             myReportExportOptions = myreport.ExportOptions
             With myReportExportOptions
