@@ -78,9 +78,8 @@ Public Class ImageDetails
                             tempImgName = tempImgName.Substring(InStr(tempImgName, "\"))
                         End While
 
-                        ' Drops a dot plus three-letter extension: A123.jpg becomes A123. A name
-                        ' under four characters throws here and is reported by the handler.
-                        tempImgName = tempImgName.Substring(0, tempImgName.Length - 4)
+                        ' Drops the extension, whatever its length: A123.jpg and A123.jpeg become A123.
+                        tempImgName = Path.GetFileNameWithoutExtension(tempImgName)
 
                         cmd.Parameters.AddWithValue("@enrollmentno", tempImgName)
 
