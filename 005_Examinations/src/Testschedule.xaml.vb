@@ -358,6 +358,7 @@ Partial Public Class Testschedule
 
         Catch ex As Exception
             MsgBox(ex.ToString())
+            cnx.Close()
             Exit Sub
         End Try
         cnx.Close()
@@ -431,6 +432,7 @@ Partial Public Class Testschedule
 
         Catch ex As Exception
             MsgBox(ex.ToString())
+            cnx.Close()
             Exit Sub
         End Try
         cnx.Close()
@@ -460,6 +462,7 @@ Partial Public Class Testschedule
 
                 Catch ex As Exception
                     MsgBox(ex.ToString())
+                    cnx.Close()
                     ' The first failure stops the loop, so the remaining centres are not copied
                     ' and the QP code is never shown.
                     Exit Sub
