@@ -60,7 +60,7 @@ Public Class Batchassociation
             If (clbatch.SelectedItems.Count = 0) Then
                 ' The quoted term ending in * is a full-text prefix search, e.g. AB gives "AB*".
                 ' It is used only when no batch is selected.
-                batches = """" & Trim(textbox1.Text) & "*"""
+                batches = """" & Replace(Trim(textbox1.Text), """", "") & "*"""
             End If
         End If
         ' Selected batches take precedence over the typed prefix and replace it.
