@@ -161,7 +161,7 @@ Public Class Updatestudent
         batchcode = batchcode.Replace(" OR ", "*"" OR """)
         ' A typed enrolment number replaces the batch text as the search term.
         If Trim(textbox1.Text) <> "" Then
-            batchcode = Trim(textbox1.Text)
+            batchcode = Replace(Trim(textbox1.Text), """", "")
         End If
 
         Dim cnview As New SqlConnection(CN3)
