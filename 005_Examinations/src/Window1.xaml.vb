@@ -646,7 +646,7 @@ Partial Public Class Window1
     ''' <returns>True if image added successfully else false</returns>
     ''' <remarks></remarks>
     Function InsertImage(ByRef imgName As String, ByRef storedProc As String) As Boolean
-        ' Same steps as InsertImage1. It shows a message on any failure and
+        ' Same steps and same file-name key as InsertImage1. It shows a message on any failure and
         ' then returns False.
         Dim connString As String
         Dim img() As Byte
@@ -685,7 +685,7 @@ Partial Public Class Window1
                             While InStr(key, "\") > 0
                                 key = Replace(key, key.Substring(0, InStr(key, "\")), "", 1, 1)
                             End While
-                            key = key.Substring(0, key.Length - 4)
+                            key = System.IO.Path.GetFileNameWithoutExtension(key)
                             .Parameters.AddWithValue("@enrollmentno", key)
                             .ExecuteNonQuery()
                         End With
@@ -792,7 +792,7 @@ Partial Public Class Window1
                             While InStr(key, "\") > 0
                                 key = Replace(key, key.Substring(0, InStr(key, "\")), "", 1, 1)
                             End While
-                            key = key.Substring(0, key.Length - 4)
+                            key = System.IO.Path.GetFileNameWithoutExtension(key)
                             .Parameters.AddWithValue("@filename", key)
                             .ExecuteNonQuery()
                         End With
