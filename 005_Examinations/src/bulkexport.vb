@@ -805,12 +805,18 @@ Partial Public Class bulkexport
                 ' adds no table, since no rows come back. Any rejected insert raises here and is
                 ' counted in invalid_eno.
                 da.Fill(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
     End Sub
 
     Private Sub movrec1S1()
@@ -829,12 +835,18 @@ Partial Public Class bulkexport
 
             Try
                 da.Fill(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
     End Sub
 
     Private Sub movrec3S1()
@@ -854,12 +866,18 @@ Partial Public Class bulkexport
 
             Try
                 da.Fill(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
 
     End Sub
 
@@ -880,12 +898,18 @@ Partial Public Class bulkexport
 
             Try
                 da.Fill(ds3, "filldata")
-                inserted_cnt = inserted_cnt + 1
+                SyncLock cntLock
+                    inserted_cnt = inserted_cnt + 1
+                End SyncLock
             Catch ex As Exception
-                invalid_eno = invalid_eno + 1
+                SyncLock cntLock
+                    invalid_eno = invalid_eno + 1
+                End SyncLock
             End Try
         Next i
-        err_in = err_in + 1
+        SyncLock cntLock
+            err_in = err_in + 1
+        End SyncLock
     End Sub
     ''' <summary>
     ''' Evaluates a modified response workbook. It bulk-copies Sheet1 into dbo.responset, then runs
