@@ -185,7 +185,6 @@ Partial Public Class EvalStatus
                 Dim query As OleDbCommand = New OleDbCommand
 
                 conn1.ConnectionString = CN5
-                conn1.Open()
 
                 ' The column is renamed because estatusv3 calls it [centres Participating].
                 ' Placeholders run qpcode first, then one per selected centre, so the parameters
@@ -199,7 +198,10 @@ Partial Public Class EvalStatus
                 myds.Clear()
                 Dim _dtable As New DataTable
                 Try
+                    conn1.Open()
                     _sda.Fill(_dtable)
+                Catch ex As Exception
+                    MsgBox("Error in finding status.") : Exit Sub
                 Finally
                     conn1.Dispose()
                 End Try
@@ -223,7 +225,6 @@ Partial Public Class EvalStatus
                     Dim query2 As OleDbCommand = New OleDbCommand
 
                     conn2.ConnectionString = CN5
-                    conn2.Open()
                     Dim correction As String
 
 
@@ -242,7 +243,10 @@ Partial Public Class EvalStatus
                     myds2.Clear()
                     Dim _dtable2 As New DataTable
                     Try
+                        conn2.Open()
                         _sda2.Fill(_dtable2)
+                    Catch ex As Exception
+                        MsgBox("Error in finding status.") : Exit Sub
                     Finally
                         conn2.Dispose()
                     End Try
@@ -268,7 +272,6 @@ Partial Public Class EvalStatus
                         Dim query33 As String = ""
 
                         conn22.ConnectionString = CN5
-                        conn22.Open()
                         If batchcodecon1 = "" Then
                             ' Placeholder order is studentid, qpcode, the centres, then the
                             ' batches, which matches the parameters added below.
@@ -287,7 +290,10 @@ Partial Public Class EvalStatus
                         myds22.Clear()
                         Dim _dtable22 As New DataTable
                         Try
+                            conn22.Open()
                             _sda22.Fill(_dtable22)
+                        Catch ex As Exception
+                            MsgBox("Error in finding status.") : Exit Sub
                         Finally
                             conn22.Dispose()
                         End Try
