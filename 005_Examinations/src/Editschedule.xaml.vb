@@ -401,6 +401,7 @@ Partial Public Class Editschedule
     ''' Val conversions.
     ''' </summary>
     Private Sub datagridView1_RowEditEnding(sender As Object, e As Microsoft.Windows.Controls.DataGridRowEditEndingEventArgs)
+        If e.EditAction = Microsoft.Windows.Controls.DataGridEditAction.Cancel Then Exit Sub
         Dim CON10 = New SqlConnection(CN3)
         Dim paperdetails As New SqlCommand
         Dim rowview As DataRowView
@@ -412,7 +413,7 @@ Partial Public Class Editschedule
         'Paper_Id
         Dim paperid1 As New SqlParameter("@paper_id", SqlDbType.VarChar)
         paperdetails.Parameters.Add(paperid1)
-        rowview = datagridView1.SelectedItem
+        rowview = e.Row.Item
         paperid1.Value = Replace(rowview(0).ToString, "System.Windows.Controls.TextBox:", "")
 
         'Class
@@ -546,6 +547,7 @@ Partial Public Class Editschedule
     ''' Row-level save of the schedule row, wired by the RowEditEnding attribute in the XAML.
     ''' </summary>
     Private Sub datagridView2_RowEditEnding(sender As Object, e As Microsoft.Windows.Controls.DataGridRowEditEndingEventArgs)
+        If e.EditAction = Microsoft.Windows.Controls.DataGridEditAction.Cancel Then Exit Sub
         Dim CON11 = New SqlConnection(CN3)
         Dim schedule As New SqlCommand
         Dim rowview As DataRowView
@@ -555,7 +557,7 @@ Partial Public Class Editschedule
 
         Dim scheduleid As New SqlParameter("@schedule_id", SqlDbType.VarChar)
         schedule.Parameters.Add(scheduleid)
-        rowview = Me.datagridView2.SelectedItem
+        rowview = e.Row.Item
         scheduleid.Value = Replace(rowview(0).ToString, "System.Windows.Controls.TextBox:", "")
 
         Dim testdate1 As New SqlParameter("@testdate", SqlDbType.VarChar)
