@@ -49,7 +49,7 @@ Public Class ExampaperInsert
                 Dim ss As String = Mainfrm.txtCC.Text
                 Dim tx() As String = ss.Split(","c)
                 For i As Integer = 0 To UBound(tx)
-                    cmbCC.Items.Add(tx(i))
+                    cmbCC.Items.Add(tx(i).Trim)
                 Next
             Else
                 Dim con As New SqlConnection
