@@ -144,7 +144,7 @@ Public Class InsertOtherTest
 
     Private Sub InsertOtherTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' An empty centre code leaves the list empty. "*" loads every centre from the database.
-        ' Anything else is split on commas with no trimming, so "A1, B2" gives "A1" and " B2".
+        ' Anything else is split on commas and trimmed, so "A1, B2" gives "A1" and "B2".
         If Mainfrm.txtCC.Text <> "" Then
             If Mainfrm.txtCC.Text <> "*" Then
                 Dim words As String()
@@ -152,7 +152,7 @@ Public Class InsertOtherTest
                 Dim lookUpCC As String = Mainfrm.txtCC.Text
                 words = lookUpCC.Split(New Char() {","c})
                 For i = 0 To UBound(words)
-                    cmbCC.Items.Add(words(i))
+                    cmbCC.Items.Add(words(i).Trim)
                 Next i
             Else
                 Dim conn2 As SqlConnection = New SqlConnection
