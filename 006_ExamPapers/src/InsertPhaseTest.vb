@@ -42,7 +42,7 @@ Public Class InsertPhaseTest
                 Dim ss As String = Mainfrm.txtCC.Text
                 Dim a() As String = ss.Split(",")
                 For i As Integer = 0 To UBound(a)
-                    cmbCC.Items.Add(a(i))
+                    cmbCC.Items.Add(a(i).Trim)
                 Next
             Else
                 Dim cn As New SqlConnection
