@@ -253,8 +253,8 @@ Public Class PaperSync
 
     Private Sub PaperSync_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' An empty txtCC leaves the list empty. "*" loads every distinct study centre code from
-        ' conn1, trimmed. Any other value is split on commas and each piece is added as given, so
-        ' "A,B" gives two items.
+        ' conn1, trimmed. Any other value is split on commas and each piece is added trimmed, so
+        ' "A, B" gives "A" and "B".
         If Mainfrm.txtCC.Text <> "" Then
             If Mainfrm.txtCC.Text <> "*" Then
                 Dim ary As String
@@ -268,7 +268,7 @@ Public Class PaperSync
 
                 Dim s As String() = Sdate.Split(c)
                 For I = 0 To UBound(s)
-                    Me.cmbCC.Items.Add(s(I))
+                    Me.cmbCC.Items.Add(s(I).Trim)
                 Next
             Else
                 Dim cmd As SqlCommand
