@@ -101,7 +101,7 @@ Public Class InsertPhaseTest
                     PB1.Visible = False
                     ChkLst.Visible = True
                     cmdInsert.Visible = True
-                    ' Insert stays disabled until an item is clicked in the list.
+                    ' Insert stays disabled until an item is ticked.
                     cmdInsert.Enabled = False
                 Else
                     lblBL.Visible = False
@@ -125,8 +125,8 @@ Public Class InsertPhaseTest
         cmdInsert.Enabled = True
     End Sub
     Private Sub ChkLst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkLst.Click
-        ' Enabling follows the selection, but the insert works only on checked items.
-        If ChkLst.SelectedItems.Count > 0 Then
+        ' Enabling follows the ticks, as the insert works only on checked items.
+        If ChkLst.CheckedItems.Count > 0 Then
             cmdInsert.Enabled = True
         Else
             cmdInsert.Enabled = False
@@ -220,6 +220,7 @@ Public Class InsertPhaseTest
                 For Each o As Object In done
                     ChkLst.Items.Remove(o)
                 Next
+                cmdInsert.Enabled = ChkLst.CheckedItems.Count > 0
             Else
                 MsgBox("Sorry, No Phase is found in PhasePlan for your BatchLots.")
             End If
@@ -228,12 +229,17 @@ Public Class InsertPhaseTest
         con1.Close()
     End Sub
 
-    Private Sub cmbCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCC.Click
+    Private Sub cmbCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCC.Click, cmbCC.TextChanged
         ChkLst.Items.Clear()
         cmdInsert.Enabled = False
         lblTot.Visible = False
         lblCnt.Visible = False
     End Sub
 
-    
+    Private Sub ChkLst_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles ChkLst.ItemCheck
+        Dim n As Integer = ChkLst.CheckedItems.Count
+        If e.CurrentValue = System.Windows.Forms.CheckState.Unchecked AndAlso e.NewValue <> System.Windows.Forms.CheckState.Unchecked Then n += 1
+        If e.CurrentValue <> System.Windows.Forms.CheckState.Unchecked AndAlso e.NewValue = System.Windows.Forms.CheckState.Unchecked Then n -= 1
+        cmdInsert.Enabled = n > 0
+    End Sub
 End Class
