@@ -630,7 +630,7 @@ Public Class ExampaperInsert
         lblAllot.Visible = False
     End Sub
 
-    Private Sub cmbCC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCC.SelectedIndexChanged
+    Private Sub cmbCC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCC.SelectedIndexChanged, cmbCC.TextChanged
         cmdSubmit.Enabled = True
         ds.Clear()
         ds1.Clear()
