@@ -128,6 +128,7 @@ Public Class InsertMidPhaseTest
         If ChkLst.CheckedItems.Count > 0 Then
             PB1.Visible = True
             BatLot = ""
+            Dim done As New System.Collections.Generic.List(Of Object)
             System.Windows.Forms.MessageBox.Show("You have " & ChkLst.CheckedItems.Count & " batchlots to be inserted.", "Close Me", System.Windows.Forms.MessageBoxButtons.OK)
             For i = 0 To ChkLst.CheckedItems.Count - 1
                 PB1.Visible = True
@@ -177,6 +178,7 @@ Public Class InsertMidPhaseTest
                     Next
                     ' Only lots that had at least one mid-phase plan row are named in the final
                     ' message.
+                    done.Add(ChkLst.CheckedItems(i))
                     If BatLot <> "" Then
                         BatLot = BatLot & "," & BLot
                     Else
@@ -189,6 +191,11 @@ Public Class InsertMidPhaseTest
             PB1.Visible = False
             If BatLot <> "" Then
                 MsgBox("Midphase for the batchlots: " & BatLot & " have successfully been inserted into papers.")
+                ' Inserted lots leave the list, so a second click cannot insert them again.
+                For Each o As Object In done
+                    ChkLst.Items.Remove(o)
+                Next
+                cmdInsert.Enabled = ChkLst.CheckedItems.Count > 0
             Else
                 MsgBox("Sorry, No Midphase is found in PhasePlan for your BatchLot(s).")
             End If
