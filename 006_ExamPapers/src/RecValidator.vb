@@ -192,15 +192,18 @@ Public Class RecValidator
             da = New SqlDataAdapter(st, con)
             da.SelectCommand.Parameters.AddWithValue("@Disc", txtDisc.Text)
             da.SelectCommand.Parameters.AddWithValue("@ID", txtAID.Text)
-            con.Open()
-            ' Fill runs the UPDATE through the select command. It returns no rows, so the message
-            ' below shows whether or not any row matched the ID.
+            Dim n As Integer
             Try
-                da.Fill(ds, "Papers")
+                con.Open()
+                n = da.SelectCommand.ExecuteNonQuery()
             Finally
                 con.Close()
             End Try
-            MsgBox("Updated.")
+            If n > 0 Then
+                MsgBox("Updated.")
+            Else
+                MsgBox("Sorry,No data is found for your Allotment ID:" & txtAID.Text)
+            End If
         Else
             MsgBox("Please enter your allotment ID.")
         End If
