@@ -153,12 +153,15 @@ Public Class FilterOn
             stt = "Select Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV,ID,ScheduleDatOfExam,DescripAuthor,DescripValidator from Papers where  (" + selVal + ")"
             cmd2 = New SqlCommand(stt, connStr)
             connStr.Open()
+            Try
+                da2 = New SqlDataAdapter(cmd2)
+                Dim m As New SqlCommandBuilder(da2)
+                ds2 = New DataSet
 
-            da2 = New SqlDataAdapter(cmd2)
-            Dim m As New SqlCommandBuilder(da2)
-            ds2 = New DataSet
-
-            da2.Fill(ds2, "Papers")
+                da2.Fill(ds2, "Papers")
+            Finally
+                connStr.Close()
+            End Try
             DataGrid3.DataSource = ds2.Tables("Papers").DefaultView
             DataGrid3.Visible = True
             DataGrid3.Columns(0).Width = 25
