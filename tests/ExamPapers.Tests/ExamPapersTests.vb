@@ -280,4 +280,114 @@ Public Class ExamPapersTests
         End Using
         Assert.Equal("two copies torn", Query(TimeTable, "select Remarks from CopyCollections where FID = 'F300'").Rows(0)(0))
     End Sub
+    <Fact>
+    Public Sub PaperSyncLeavesAMissingDateEmpty()
+        Execute(Sovereign, "delete from Papers where Lot = 'LOT-SY-2'; insert into Papers (Lot, Class, PaperType, TESTNo, Subject, CentCode) values ('LOT-SY-2', '12', 'Phase', 2, 'CHEMISTRY', 'SC04')")
+        Using dialogs As New Dialogs
+            Login("epadmin", "ep2012", dialogs).PaperSyncToolStripMenuItem.PerformClick()
+            Forms.PaperSync.cmbCC.Text = "SC04"
+            Forms.PaperSync.cmdSubmit.PerformClick()
+        End Using
+        Assert.True(IsDBNull(Query(TimeTable, "select DatofAllot from Papers where Lot = 'LOT-SY-2'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub ExampaperInsertAddsTheNextTestOfALotWithAHyphen()
+        Execute(Sovereign, "delete from Papers where Lot = 'LOT-EI-2'; insert into Papers (Lot, TESTNo, CentCode) values ('LOT-EI-2', 1, 'SC05')")
+        Using dialogs As New Dialogs
+            Login("epadmin", "ep2012", dialogs).ExampaperInsertToolStripMenuItem.PerformClick()
+            Dim screen = Forms.ExampaperInsert
+            screen.cmbCC.Text = "SC05"
+            screen.cmdSubmit.PerformClick()
+            screen.DataGrid1.CurrentCell = screen.DataGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "LOT-EI-2").Cells(0)
+            UserClick(screen.DataGrid1)
+            screen.cmdNext.PerformClick()
+            screen.cmdInsert.PerformClick()
+            screen.Close()
+        End Using
+        Assert.Equal(1, Query(Sovereign, "select ID from Papers where Lot = 'LOT-EI-2' and TESTNo = 2").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub InsertPhaseTestInsertsALotOnceWhenInsertIsClickedAgain()
+        Execute(Sovereign, "delete from Papers where Lot = 'LOT-PH-2'; delete from batchlotdetailt where batchlot = 'LOT-PH-2'; insert into batchlotdetailt values ('LOT-PH-2', 'SC01', 'PPL-4')")
+        Execute(PhasePlan, "delete from PhasePlan where PhasePlanLot = 'PPL-4'; insert into PhasePlan (PhasePlanLot, Phase, Class, Subject, midphasetopic) values ('PPL-4', 'Phase1', '11', 'PHYSICS', '0')")
+        Using dialogs As New Dialogs
+            Login("epadmin", "ep2012", dialogs).InsertPhaseTestToolStripMenuItem.PerformClick()
+            Dim screen = Forms.InsertPhaseTest
+            screen.cmbCC.Text = "SC01"
+            screen.cmdSubmit.PerformClick()
+            screen.ChkLst.SetItemChecked(screen.ChkLst.Items.IndexOf("LOT-PH-2"), True)
+            screen.cmdInsert.PerformClick()
+            screen.cmdInsert.PerformClick()
+            screen.Close()
+        End Using
+        Assert.Equal(1, Query(Sovereign, "select ID from Papers where Lot = 'LOT-PH-2'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub InsertMidPhaseTestInsertsNoLotUnderACentreTypedAfterTheList()
+        Execute(Sovereign, "delete from Papers where Lot = 'LOT-MP-2'; delete from batchlotdetailt where batchlot = 'LOT-MP-2'; insert into batchlotdetailt values ('LOT-MP-2', 'SC01', 'PPL-5')")
+        Execute(PhasePlan, "delete from PhasePlan where PhasePlanLot = 'PPL-5'; insert into PhasePlan (PhasePlanLot, Phase, Class, Subject, midphasetopic) values ('PPL-5', 'Mid Phase1', '12', 'BIOLOGY', '1')")
+        Using dialogs As New Dialogs
+            Login("epadmin", "ep2012", dialogs).InsertMidPhaseTestToolStripMenuItem.PerformClick()
+            Dim screen = Forms.InsertMidPhaseTest
+            screen.cmbCC.Text = "SC01"
+            screen.cmdSubmit.PerformClick()
+            Dim i = screen.ChkLst.Items.IndexOf("LOT-MP-2")
+            screen.ChkLst.SetItemChecked(i, True)
+            screen.ChkLst.SetSelected(i, True)
+            UserClick(screen.ChkLst)
+            screen.cmbCC.Text = "SC06"
+            screen.cmdInsert.PerformClick()
+            screen.Close()
+        End Using
+        Assert.Equal(0, Query(Sovereign, "select ID from Papers where Lot = 'LOT-MP-2' and CentCode = 'SC06'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub FilterOnShowsAFacultysLoadAfterTheSyllabusIsOpened()
+        Dim id = AddPaper("LOTFO2")
+        Using dialogs As New Dialogs
+            Dim screen = FilterLot("LOTFO2", dialogs)
+            screen.cmbPPL.Text = "PPL-3"
+            screen.cmdSyllabus.PerformClick()
+            Forms.Syllabus.Close()
+            screen.txtLoad.Text = "F100"
+            screen.cmdSubmit.PerformClick()
+            Assert.Contains(id, CType(screen.DataGrid2.DataSource, DataView).Cast(Of DataRowView)().Select(Function(r) CInt(r("ID"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RecAuthorSendsNoNoteOnceYesIsChosenAgain()
+        Dim id = AddPaper("LOTRA2")
+        Using dialogs As New Dialogs
+            Login("epadmin", "ep2012", dialogs).RecAuthorToolStripMenuItem.PerformClick()
+            Dim screen = Forms.RecAuthor
+            screen.txtAID.Text = CStr(id)
+            screen.cmdShow.PerformClick()
+            screen.OptN.Checked = True
+            screen.txtDisc.Text = "late"
+            screen.OptY.Checked = True
+            screen.cmdUpdate.PerformClick()
+            screen.Close()
+        End Using
+        Assert.True(IsDBNull(Query(Sovereign, "select DescripAuthor from Papers where ID = " & id).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub RecValidatorTellsWhenNoPaperHasTheID()
+        Dim id = AddPaper("LOTRV2")
+        Using dialogs As New Dialogs
+            Login("epadmin", "ep2012", dialogs).RecValidatorToolStripMenuItem.PerformClick()
+            Dim screen = Forms.RecValidator
+            screen.txtAID.Text = CStr(id)
+            screen.cmdShow.PerformClick()
+            screen.txtAID.Text = "987654"
+            screen.cmdUpdate.PerformClick()
+            Assert.Equal({"Sorry,No data is found for your Allotment ID:987654"}, dialogs.Texts)
+            screen.Close()
+        End Using
+    End Sub
 End Class
