@@ -92,8 +92,8 @@ Public Class InsertPhaseTest
                     lblCnt.Visible = True
                     lblBL.Visible = True
                     lblCnt.Text = ds.Tables(0).Rows.Count
-                    ' The list is cleared here and when the centre combo is clicked, then items are
-                    ' added.
+                    ' The list is cleared here and when the centre combo is clicked or its text
+                    ' changes, then items are added.
                     ChkLst.Items.Clear()
                     For k = 0 To ds.Tables(0).Rows.Count - 1
                         ChkLst.Items.Add(ds.Tables(0).Rows(k).Item(0))
