@@ -34,6 +34,7 @@ Partial Public Class hallclass
         Dim con As SqlConnection
         con = New SqlConnection(CNS)
         con.Open()
+        con.Close()
 
         Dim dt As New DataTable
         Dim ds As New DataSet

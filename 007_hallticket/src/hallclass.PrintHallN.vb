@@ -14,6 +14,7 @@ Partial Public Class hallclass
 
         Dim cn = New SqlConnection(CNS)
         cn.Open()
+        cn.Close()
         Dim dt = New DataTable()
         Dim dset = New DataSet()
         ' Only the first returned row is used in the rest of the method. Regno is passed as a
