@@ -205,4 +205,21 @@ Public Class HomeTests
                        End Sub)
         Assert.True(File.Exists(pdf))
     End Sub
+
+    <Fact>
+    Public Sub TestResultOfANumberWithAMistypedDateIsRefused()
+        Dim boxes = RunUi({"3000041101513180001"}, Sub() LoginHome().TestResultToolStripMenuItem.PerformClick())
+        Assert.Contains("Invalid test date in Registration Number", boxes)
+    End Sub
+
+    ' A user holding centre 111 only may not edit an enrollment of centre 11.
+    <Fact>
+    Public Sub EditRefusesAnEnrollmentOfACentreTheUserDoesNotHold()
+        Dim boxes = RunUi({Eno}, Sub()
+                                     Dim home = LoginHome()
+                                     global1.CENTRES = "111"
+                                     home.EditToolStripMenuItem.PerformClick()
+                                 End Sub)
+        Assert.Contains("Sorry You can't edit this enrollment number.", boxes)
+    End Sub
 End Class

@@ -74,4 +74,13 @@ Public Class HallclassTests
         Assert.DoesNotContain("CGST @ 9%", text)
         Assert.Contains("1180", text)
     End Sub
+
+    ' After a ticket, one of an unknown registration is refused, not printed with the last one.
+    <Fact>
+    Public Sub PrinthalleaOfAnUnknownRegistrationIsRefused()
+        Register("IGST", "FL")
+        Dim hall As New hallticket.hallclass()
+        hall.printhallea(Regno)
+        Assert.Throws(Of InvalidOperationException)(Sub() hall.printhallea("2017041234567899999"))
+    End Sub
 End Class
