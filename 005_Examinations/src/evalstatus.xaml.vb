@@ -37,7 +37,11 @@ Partial Public Class EvalStatus
         End If
 
         da.SelectCommand.CommandType = System.Data.CommandType.Text
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            cn.Dispose()
+        End Try
         clcentres.Items.Clear()
         For Each itm As DataRow In dt.Rows
             clcentres.Items.Add(itm.Item(0).ToString())
@@ -76,7 +80,11 @@ Partial Public Class EvalStatus
         da = New SqlDataAdapter("SELECT * FROM fn_bcodes (@ccode)", connection3)
         da.SelectCommand.Parameters.AddWithValue("@ccode", ccode)
         da.SelectCommand.CommandType = System.Data.CommandType.Text
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            connection3.Dispose()
+        End Try
         ' Clearing also drops any batch selection made before.
         clbatch.Items.Clear()
         For Each itm As DataRow In dt.Rows
@@ -143,6 +151,7 @@ Partial Public Class EvalStatus
             Dim _sbuilder As New OleDbCommandBuilder
             Dim query As OleDbCommand = New OleDbCommand
             conn1.ConnectionString = CN5
+            Try
             conn1.Open()
 
             query = New OleDbCommand("select * from estatusv3 where qpcode=? order by [uploaded count]", conn1)
@@ -151,13 +160,14 @@ Partial Public Class EvalStatus
             myds.Clear()
             Dim _dtable As New DataTable
             _sda.Fill(_dtable)
-            Try
 
 
                 datagridView1.ItemsSource = _dtable.DefaultView
                 status1.Text = "Participating centres : " & _dtable.Rows.Count & "."
             Catch ex As Exception
                 MsgBox("Error in finding status.")
+            Finally
+                conn1.Dispose()
             End Try
 
 
@@ -175,7 +185,6 @@ Partial Public Class EvalStatus
                 Dim query As OleDbCommand = New OleDbCommand
 
                 conn1.ConnectionString = CN5
-                conn1.Open()
 
                 ' The column is renamed because estatusv3 calls it [centres Participating].
                 ' Placeholders run qpcode first, then one per selected centre, so the parameters
@@ -188,7 +197,14 @@ Partial Public Class EvalStatus
                 _sda.SelectCommand = query
                 myds.Clear()
                 Dim _dtable As New DataTable
-                _sda.Fill(_dtable)
+                Try
+                    conn1.Open()
+                    _sda.Fill(_dtable)
+                Catch ex As Exception
+                    MsgBox("Error in finding status.") : Exit Sub
+                Finally
+                    conn1.Dispose()
+                End Try
                 Try
 
 
@@ -209,7 +225,6 @@ Partial Public Class EvalStatus
                     Dim query2 As OleDbCommand = New OleDbCommand
 
                     conn2.ConnectionString = CN5
-                    conn2.Open()
                     Dim correction As String
 
 
@@ -227,7 +242,14 @@ Partial Public Class EvalStatus
                     _sda2.SelectCommand = query2
                     myds2.Clear()
                     Dim _dtable2 As New DataTable
-                    _sda2.Fill(_dtable2)
+                    Try
+                        conn2.Open()
+                        _sda2.Fill(_dtable2)
+                    Catch ex As Exception
+                        MsgBox("Error in finding status.") : Exit Sub
+                    Finally
+                        conn2.Dispose()
+                    End Try
                     Try
 
                         datagridView1.ItemsSource = _dtable2.DefaultView
@@ -250,7 +272,6 @@ Partial Public Class EvalStatus
                         Dim query33 As String = ""
 
                         conn22.ConnectionString = CN5
-                        conn22.Open()
                         If batchcodecon1 = "" Then
                             ' Placeholder order is studentid, qpcode, the centres, then the
                             ' batches, which matches the parameters added below.
@@ -268,7 +289,14 @@ Partial Public Class EvalStatus
                         _sda22.SelectCommand = query22
                         myds22.Clear()
                         Dim _dtable22 As New DataTable
-                        _sda22.Fill(_dtable22)
+                        Try
+                            conn22.Open()
+                            _sda22.Fill(_dtable22)
+                        Catch ex As Exception
+                            MsgBox("Error in finding status.") : Exit Sub
+                        Finally
+                            conn22.Dispose()
+                        End Try
                         Try
 
                             datagridView1.ItemsSource = _dtable22.DefaultView

@@ -42,7 +42,7 @@ Public Class InsertPhaseTest
                 Dim ss As String = Mainfrm.txtCC.Text
                 Dim a() As String = ss.Split(",")
                 For i As Integer = 0 To UBound(a)
-                    cmbCC.Items.Add(a(i))
+                    cmbCC.Items.Add(a(i).Trim)
                 Next
             Else
                 Dim cn As New SqlConnection
@@ -92,15 +92,16 @@ Public Class InsertPhaseTest
                     lblCnt.Visible = True
                     lblBL.Visible = True
                     lblCnt.Text = ds.Tables(0).Rows.Count
-                    ' Items are appended here. The list is cleared only when the centre combo is
-                    ' clicked.
+                    ' The list is cleared here and when the centre combo is clicked or its text
+                    ' changes, then items are added.
+                    ChkLst.Items.Clear()
                     For k = 0 To ds.Tables(0).Rows.Count - 1
                         ChkLst.Items.Add(ds.Tables(0).Rows(k).Item(0))
                     Next
                     PB1.Visible = False
                     ChkLst.Visible = True
                     cmdInsert.Visible = True
-                    ' Insert stays disabled until an item is clicked in the list.
+                    ' Insert stays disabled until an item is ticked.
                     cmdInsert.Enabled = False
                 Else
                     lblBL.Visible = False
@@ -124,8 +125,8 @@ Public Class InsertPhaseTest
         cmdInsert.Enabled = True
     End Sub
     Private Sub ChkLst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkLst.Click
-        ' Enabling follows the selection, but the insert works only on checked items.
-        If ChkLst.SelectedItems.Count > 0 Then
+        ' Enabling follows the ticks, as the insert works only on checked items.
+        If ChkLst.CheckedItems.Count > 0 Then
             cmdInsert.Enabled = True
         Else
             cmdInsert.Enabled = False
@@ -137,6 +138,8 @@ Public Class InsertPhaseTest
         con.ConnectionString = conn
         con1 = New SqlConnection
         con1.ConnectionString = conn1
+        BatLot = ""
+        Dim done As New System.Collections.Generic.List(Of Object)
         ' con reads the phase plan, while con1 reads batch lots and writes Papers. Both stay open
         ' for the whole loop.
         con.Open()
@@ -195,8 +198,9 @@ Public Class InsertPhaseTest
 
                     Next
 
-                    ' BatLot is a form field, so it keeps lots added by earlier clicks on this
-                    ' form. It only gains lots that had at least one phase row.
+                    ' BatLot is a form field, reset at the start of each click. It only gains lots
+                    ' that had at least one phase row.
+                    done.Add(ChkLst.CheckedItems.Item(i))
                     If Not BatLot = "" Then
                         BatLot = BatLot & "," & BLot
                     Else
@@ -213,6 +217,10 @@ Public Class InsertPhaseTest
             PB1.Visible = False
             If Not BatLot = "" Then
                 MsgBox("Phase for the batchlots: " & BatLot & " have successfully been inserted into papers.")
+                For Each o As Object In done
+                    ChkLst.Items.Remove(o)
+                Next
+                cmdInsert.Enabled = ChkLst.CheckedItems.Count > 0
             Else
                 MsgBox("Sorry, No Phase is found in PhasePlan for your BatchLots.")
             End If
@@ -221,12 +229,17 @@ Public Class InsertPhaseTest
         con1.Close()
     End Sub
 
-    Private Sub cmbCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCC.Click
+    Private Sub cmbCC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCC.Click, cmbCC.TextChanged
         ChkLst.Items.Clear()
         cmdInsert.Enabled = False
         lblTot.Visible = False
         lblCnt.Visible = False
     End Sub
 
-    
+    Private Sub ChkLst_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles ChkLst.ItemCheck
+        Dim n As Integer = ChkLst.CheckedItems.Count
+        If e.CurrentValue = System.Windows.Forms.CheckState.Unchecked AndAlso e.NewValue <> System.Windows.Forms.CheckState.Unchecked Then n += 1
+        If e.CurrentValue <> System.Windows.Forms.CheckState.Unchecked AndAlso e.NewValue = System.Windows.Forms.CheckState.Unchecked Then n -= 1
+        cmdInsert.Enabled = n > 0
+    End Sub
 End Class
