@@ -53,6 +53,9 @@ Public Class MISF1
             End If
             ' The previous grid is removed for every report, including the export reports that add
             ' nothing back.
+            Do While Me.Panel7.Controls.Count > 0
+                Me.Panel7.Controls(0).Dispose()
+            Loop
             Me.Panel7.Controls.Clear()
             ' These are stored before the query runs, so they hold the new range even if the query
             ' fails.
@@ -69,25 +72,25 @@ Public Class MISF1
                 Dim t As New DataTable
                 If MISF.MISFOption = "OTAT-Cash" Then
                     t = enrcheckF("spf_regCashcollection", params)
-                    If InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
+                    If t.Rows.Count > 0 AndAlso InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
                         MsgBox(Microsoft.VisualBasic.Left(t.Rows(0).Item(0).ToString(), InStr(t.Rows(0).Item(0).ToString(), " at ")))
                         Exit Sub
                     End If
                 ElseIf MISF.MISFOption = "OTAT-Wallet" Then
                     t = enrcheckF("spf_regInscollection", params)
-                    If InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
+                    If t.Rows.Count > 0 AndAlso InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
                         MsgBox(Microsoft.VisualBasic.Left(t.Rows(0).Item(0).ToString(), InStr(t.Rows(0).Item(0).ToString(), " at ")))
                         Exit Sub
                     End If
                 ElseIf MISF.MISFOption = "OTAT-Card" Then
                     t = enrcheckF("spf_regCardcollection", params)
-                    If InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
+                    If t.Rows.Count > 0 AndAlso InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
                         MsgBox(Microsoft.VisualBasic.Left(t.Rows(0).Item(0).ToString(), InStr(t.Rows(0).Item(0).ToString(), " at ")))
                         Exit Sub
                     End If
                 ElseIf MISF.MISFOption = "OTAT-NEFT" Then
                     t = enrcheckF("spf_regNEFTcollection", params)
-                    If InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
+                    If t.Rows.Count > 0 AndAlso InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
                         MsgBox(Microsoft.VisualBasic.Left(t.Rows(0).Item(0).ToString(), InStr(t.Rows(0).Item(0).ToString(), " at ")))
                         Exit Sub
                     End If
@@ -196,6 +199,8 @@ Public Class MISF1
                 Dim ss As String = sum.ToString("##\,###\,##\,##\,###").TrimStart(",")
                 Label1.Text = MISF.MISFOption & " [" & d1 & " to " & d2 & "] is " & currencySymbol & ss & " __ " & dg.RowCount & " row(s)"
             Catch excpt As Exception
+                Me.Cursor = Cursors.Default
+                Button3.Enabled = True
                 MsgBox(excpt.ToString)
             End Try
         End If
