@@ -6,7 +6,8 @@ Public Class Address
         '-----------------------------------reg data-----------------------------------------
         Dim reg As RegistryKey
         reg = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-        reg.CreateSubKey("Sovereign")
+        reg.CreateSubKey("Sovereign").Close()
+        reg.Close()
         ' The key is reopened writable under the same path; registry names ignore case, so
         ' Software matches SOFTWARE.
         reg = Registry.LocalMachine.OpenSubKey("Software\Sovereign", True)
@@ -22,10 +23,14 @@ Public Class Address
 
 
     Private Sub cmbrc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbrc.LostFocus
-        If cmbrc.Text <> "" Then
+        ' A name typed in full is found in the list as a picked one is.
+        Dim i As Integer = cmbrc.FindStringExact(cmbrc.Text)
+        If cmbrc.Text <> "" And i < 0 Then
+            MsgBox("Invalid Centre")
+        ElseIf cmbrc.Text <> "" Then
             ' cmbrcc is filled row for row alongside cmbrc in Address_Load, so the same index
             ' gives the hidden centre code for the chosen name.
-            cmbrcc.Text = cmbrcc.Items.Item(cmbrc.SelectedIndex)
+            cmbrcc.Text = cmbrcc.Items.Item(i)
             ' Apostrophes are doubled so a code containing one stays inside the SQL string
             ' literal.
             mastersql("Select * from stregnos where regcode = '" & Replace(Trim(cmbrcc.Text), "'", "''") & "'", "scentre")
