@@ -9,6 +9,7 @@ Partial Public Class axis
     Dim strFileName As String
     Dim item As String
     Dim rcnt1 As Object
+    Dim itemFields As New System.Collections.Generic.List(Of String)
     Dim strfilenamep As String
     Dim tcount As Object
 
@@ -123,12 +124,14 @@ Partial Public Class axis
                                 var1 = 99
 
                             Next
+                            conClient1.Close()
                             ListBox1.Visible = True
                             MsgBox("Import completed.")
 
 
                         Else
                             MsgBox("Plese delete the blank rows at the end of the data.")
+                            conClient1.Close()
                             Exit Sub
                         End If
                     Else
@@ -156,6 +159,9 @@ Partial Public Class axis
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
 
         If ListBox1.Text <> "" Then
+            If ListBox1.SelectedIndex >= 0 AndAlso ListBox1.SelectedIndex < itemFields.Count Then
+                item = itemFields(ListBox1.SelectedIndex)
+            End If
 
             If InStr(item, "INSERTON") > 0 Then
                 temppub13("select * from axisbank where convert(varchar(10),[INSERTON],23) = '" & Convert.ToDateTime(ListBox1.Text).ToString("yyyy-MM-dd") & "'", "show1")
@@ -235,9 +241,13 @@ Partial Public Class axis
 
                 ListBox1.Visible = True
                 ListBox1.Items.Clear()
+                itemFields.Clear()
 
                 For Each item In ListBox2.SelectedItems
                     LoadTableServerax1(item, "sheet1", ListBox1)
+                    Do While itemFields.Count < ListBox1.Items.Count
+                        itemFields.Add(item)
+                    Loop
                 Next
 
             Else
