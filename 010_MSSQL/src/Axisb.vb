@@ -37,7 +37,7 @@ Public Class Axisb
                 di = gread("Select scode+'$'+piccode from pickupview order by studycentrecode asc", My.Settings.institute_comConnectionString)
 
                 For lp = 0 To di.Rows.Count - 1
-                    clstudy.Items.Add(di.Rows(lp).Item(0))
+                    If InStr(di.Rows(lp).Item(0).ToString, "$") > 0 Then clstudy.Items.Add(di.Rows(lp).Item(0))
                 Next
             ElseIf dsMaster1.Tables(0).Rows(0).Item(2) <> "" Then
                 Dim radd1, studycode, stvalue, tr, spick, spick1
@@ -61,7 +61,7 @@ Public Class Axisb
                         studycode = Mid(radd1, 1, InStr(radd1, ",") - 1)
                         di = gread("Select scode+'$'+piccode from pickupview  where studycentrecode like '" & Replace(studycode, "'", "''") & "'", My.Settings.institute_comConnectionString)
                         For tr = 0 To di.Rows.Count - 1
-                            clstudy.Items.Add(di.Rows(tr).Item(0))
+                            If InStr(di.Rows(tr).Item(0).ToString, "$") > 0 Then clstudy.Items.Add(di.Rows(tr).Item(0))
                         Next
                         ' Removes only the first occurrence, which is the piece just read from the
                         ' front, so repeated codes are each queried once per listing.
@@ -128,6 +128,8 @@ Public Class Axisb
             dbquery = New SqlDataAdapter("SELECT  'Error in connection. Please check the network connection or try again.'", dbconnection)
             dbquery.SelectCommand.CommandType = CommandType.Text
             dbquery.Fill(dtread)
+        Finally
+            dbconnection.Close()
         End Try
         Return dtread
     End Function
@@ -151,6 +153,10 @@ Public Class Axisb
             dbquery = New SqlDataAdapter("SELECT  'Error in connection. Please check the network connection or try again.'", dbconnection)
             dbquery.SelectCommand.CommandType = CommandType.Text
             dbquery.Fill(dtread)
+            MsgBox(dtread.Rows(0).Item(0).ToString)
+            dtread.Clear()
+        Finally
+            dbconnection.Close()
         End Try
         Return dtread
     End Function
@@ -234,8 +240,8 @@ Public Class Axisb
             st = Convert.ToDateTime(crdate1.Value).ToString("yyyy-MM-dd")
             ed = Convert.ToDateTime(crdate2.Value).ToString("yyyy-MM-dd")
             dataset = fread(st, ed, pickups)
-            ' Type checks are lost on reload, but dataflags keeps its old value until the type
-            ' list loses focus again.
+            ' Type checks are lost on reload, so dataflags is cleared with them.
+            dataflags = ""
             cltype.Items.Clear()
             For lp = 0 To dataset.Rows.Count - 1
                 cltype.Items.Add(dataset.Rows(lp).Item(0))
@@ -275,6 +281,7 @@ Public Class Axisb
             st = Convert.ToDateTime(crdate1.Value).ToString("yyyy-MM-dd")
             ed = Convert.ToDateTime(crdate2.Value).ToString("yyyy-MM-dd")
             dataset = fread(st, ed, pickups)
+            dataflags = ""
             cltype.Items.Clear()
             For lp = 0 To dataset.Rows.Count - 1
                 cltype.Items.Add(dataset.Rows(lp).Item(0))
@@ -305,6 +312,7 @@ Public Class Axisb
             st = Convert.ToDateTime(crdate1.Value).ToString("yyyy-MM-dd")
             ed = Convert.ToDateTime(crdate2.Value).ToString("yyyy-MM-dd")
             dataset = fread(st, ed, pickups)
+            dataflags = ""
             cltype.Items.Clear()
             For lp = 0 To dataset.Rows.Count - 1
                 cltype.Items.Add(dataset.Rows(lp).Item(0))
@@ -368,7 +376,7 @@ Public Class Axisb
         DataGridView1.Columns.Clear()
         DataGridView1.DataSource = Nothing
         DataGridView1.Refresh()
-        If filters <> "" Then
+        If filters <> "" And Trim(teno.Text) <> "Enter Filter Value" Then
             fvalue = Trim(teno.Text)
         Else
             fvalue = ""
@@ -413,7 +421,7 @@ Public Class Axisb
 
             k = 0
 
-            If filters <> "" Then
+            If filters <> "" And Trim(teno.Text) <> "Enter Filter Value" Then
                 fvalue = Trim(teno.Text)
             Else
                 fvalue = ""
@@ -465,13 +473,13 @@ Public Class Axisb
                 For Each Column In dataset.Columns
                     i += 1
                     If UCase(Column.ColumnName.ToString) = "REGNO" Then
-                        ' This changes the local table only. The extra apostrophe stays visible in
-                        ' REGNO cells after Excel consumes the text prefix.
+                        ' This changes the local table only. REGNO then already carries the text
+                        ' prefix, so no second one is added below.
                         dataset.Rows(rw).Item(Column.ColumnName) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
                     End If
                     ' The leading apostrophe makes Excel store the value as text, keeping leading
                     ' zeros and long digit strings.
-                    xlApp.Cells(j + 1, i) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
+                    xlApp.Cells(j + 1, i) = IIf(UCase(Column.ColumnName.ToString) = "REGNO", "", "'") & dataset.Rows(rw).Item(Column.ColumnName)
                 Next
             Next
             Try
@@ -480,7 +488,10 @@ Public Class Axisb
             If k = 1 Then
                 j = 0
                 i = 0
-                ' This expects the new workbook to have a second sheet.
+                ' A second sheet is added when the new workbook has only one.
+                If xlBook.Sheets.Count < 2 Then
+                    xlBook.Worksheets.Add(After:=xlBook.Sheets(1))
+                End If
                 xlSheet = xlApp.Sheets(2)
                 xlSheet.Activate()
                 For Each Column In dataset.Columns
@@ -497,7 +508,7 @@ Public Class Axisb
                         If UCase(Column.ColumnName.ToString) = "REGNO" Then
                             dataset.Rows(rw).Item(Column.ColumnName) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
                         End If
-                        xlApp.Cells(j + 1, i) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
+                        xlApp.Cells(j + 1, i) = IIf(UCase(Column.ColumnName.ToString) = "REGNO", "", "'") & dataset.Rows(rw).Item(Column.ColumnName)
                     Next
                 Next
                 Try
