@@ -14,9 +14,8 @@ Public Class CashMIS
 
 
     ''' <summary>
-    ''' Runs query s on a new connection built from connection string c. Any exception is caught and
-    ''' a one-row table holding the error text is returned instead, so callers receive that text as
-    ''' an ordinary data row.
+    ''' Runs query s on a new connection built from connection string c. Any exception is caught, the
+    ''' error text is shown in a message, and an empty table is returned instead.
     ''' </summary>
     Private Function gread(ByVal s, ByVal c) As DataTable
         Dim sdpt As SqlDataAdapter
@@ -29,9 +28,9 @@ Public Class CashMIS
             sdpt.SelectCommand.CommandType = CommandType.Text
             sdpt.Fill(dtable)
         Catch ex As Exception
-            sdpt = New SqlDataAdapter("SELECT  'Error in connection. Please check the network connection or try again.'", ctx)
-            sdpt.SelectCommand.CommandType = CommandType.Text
-            sdpt.Fill(dtable)
+            MsgBox("Error in connection. Please check the network connection or try again.")
+        Finally
+            ctx.Dispose()
         End Try
         Return dtable
     End Function
@@ -336,9 +335,6 @@ Public Class CashMIS
                 colIndex = 0
                 For Each dc In dq1.Columns
                     colIndex = colIndex + 1
-                    If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                        dq1.Rows(countRows).Item(dc.ColumnName) = "'" & dq1.Rows(countRows).Item(dc.ColumnName)
-                    End If
                     ' Row 1 holds the headers, so data starts at row 2. The leading apostrophe
                     ' makes Excel store each value as text, which keeps leading zeros.
                     excel.Cells(j + 1, colIndex) = "'" & dq1.Rows(countRows).Item(dc.ColumnName)
@@ -350,6 +346,7 @@ Public Class CashMIS
             If cutc = 1 Then
                 j = 0
                 colIndex = 0
+                If wBook.Sheets.Count < 2 Then wBook.Sheets.Add(After:=wSheet)
                 wSheet = excel.Sheets(2)
                 ' excel.Cells writes to the active sheet, so sheet 2 must be activated before any
                 ' writing.
@@ -367,9 +364,6 @@ Public Class CashMIS
                     colIndex = 0
                     For Each dc In dq1.Columns
                         colIndex = colIndex + 1
-                        If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                            dq1.Rows(countRows).Item(dc.ColumnName) = "'" & dq1.Rows(countRows).Item(dc.ColumnName)
-                        End If
                         excel.Cells(j + 1, colIndex) = "'" & dq1.Rows(countRows).Item(dc.ColumnName)
                     Next
                 Next
@@ -397,6 +391,9 @@ Public Class CashMIS
                     wBook.SaveAs(filename)
                     excel.Workbooks.Open(filename)
                     excel.Visible = True
+                Else
+                    wBook.Close(False)
+                    excel.Quit()
                 End If
 
             End With
