@@ -180,6 +180,9 @@ Public Class Controlsview
                 Else
                     sqlq = "Select * from " & Ltables.SelectedItem
                 End If
+            Case Else
+                MsgBox("Please select Accounts, Adminbatches or Banks.")
+                Exit Sub
         End Select
 
         viewTableMaster(sqlq, "vct", DataGridView1)
