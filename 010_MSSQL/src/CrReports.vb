@@ -452,8 +452,8 @@ Public Class CrReports
     Private Sub Cmbreg_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmbreg.LostFocus
         ' Cmbreg and cmbreg1 are filled row for row in the same order, so the same index gives the
         ' short name used in formulas. Typed text that is not in the list leaves SelectedIndex at
-        ' -1, and Items(-1) then throws.
-        If Cmbreg.Text <> "" Then cmbreg1.Text = cmbreg1.Items(Cmbreg.SelectedIndex)
+        ' -1, and the short name is then cleared.
+        If Cmbreg.Text <> "" Then cmbreg1.Text = If(Cmbreg.SelectedIndex >= 0, cmbreg1.Items(Cmbreg.SelectedIndex), "")
     End Sub
 
     Private Sub Cmbreg_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmbreg.SelectedIndexChanged
@@ -462,7 +462,7 @@ Public Class CrReports
     Private Sub cmbprog_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbprog.LostFocus
         ' Same pairing as the centre combos: cmbprog1 holds the short name at the index selected
         ' in cmbprog.
-        If cmbprog.Text <> "" Then cmbprog1.Text = cmbprog1.Items(cmbprog.SelectedIndex)
+        If cmbprog.Text <> "" Then cmbprog1.Text = If(cmbprog.SelectedIndex >= 0, cmbprog1.Items(cmbprog.SelectedIndex), "")
     End Sub
 
     Private Sub cmbprog_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbprog.SelectedIndexChanged
