@@ -36,7 +36,7 @@ Partial Public Class Enroll
         newreg.CloseConnection(sqlComm.Connection)
         ' Columns are read by position: 0 to 4 fill the text boxes and 5 to 7 are the three
         ' validity dates. The procedure must return them in this order.
-        If dt.Rows.Count > 0 Then
+        If dt.Rows.Count > 0 And dt.Columns.Count > 7 Then
             tname.Text = dt.Rows(0).Item(0).ToString
             tstatus.Text = dt.Rows(0).Item(1).ToString
             thostel.Text = dt.Rows(0).Item(2).ToString
@@ -90,8 +90,10 @@ Partial Public Class Enroll
         If dt.Rows.Count > 0 Then
             dgstatus.DataSource = dt
             ' This needs at least three columns in the grid result.
-            dgstatus.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            dgstatus.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            If dgstatus.Columns.Count > 2 Then
+                dgstatus.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                dgstatus.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            End If
         End If
     End Sub
     ''' <summary>
@@ -214,7 +216,7 @@ Partial Public Class Enroll
             clcentres.Items.Clear()
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
-                    clcentres.Items.Add(dt.Rows(i).Item(0).ToString)
+                    clcentres.Items.Add(dt.Rows(i).Item(1).ToString)
                 Next
             End If
         End If
