@@ -128,18 +128,24 @@ Public Class Goals
             cmd.Parameters.Add(param)
             param.Value = peno.Text
             cmd.Connection = cn
-            cn.Open()
-            val = cmd.ExecuteScalar()
-            cn.Close()
-            cmd.Parameters.Clear()
-            cmd.CommandText = "atb_benchfill1c"
-            param1 = New SqlParameter("@eno", SqlDbType.VarChar)
-            cmd.Parameters.Add(param1)
-            param1.Value = peno.Text
-            cmd.Connection = cn
-            cn.Open()
-            val = cmd.ExecuteScalar()
-            cn.Close()
+            Try
+                cn.Open()
+                val = cmd.ExecuteScalar()
+                cn.Close()
+                cmd.Parameters.Clear()
+                cmd.CommandText = "atb_benchfill1c"
+                param1 = New SqlParameter("@eno", SqlDbType.VarChar)
+                cmd.Parameters.Add(param1)
+                param1.Value = peno.Text
+                cmd.Connection = cn
+                cn.Open()
+                val = cmd.ExecuteScalar()
+            Catch
+                newForm.Close()
+                Throw
+            Finally
+                cn.Dispose()
+            End Try
             ' Refreshing first makes the viewer read the rows the procedures just wrote.
             report.Refresh()
             report.DataSourceConnections.Item(0).SetConnection(Ip, Db, Usr, Pas)
@@ -170,18 +176,24 @@ Public Class Goals
                     cmd.Parameters.Add(param)
                     param.Value = dsMaster.Tables(0).Rows(i)(0)
                     cmd.Connection = cn
-                    cn.Open()
-                    val = cmd.ExecuteScalar()
-                    cn.Close()
-                    cmd.Parameters.Clear()
-                    cmd.CommandText = "atb_benchfill1c"
-                    param2 = New SqlParameter("@eno", SqlDbType.VarChar)
-                    cmd.Parameters.Add(param2)
-                    param2.Value = dsMaster.Tables(0).Rows(i)(0)
-                    cmd.Connection = cn
-                    cn.Open()
-                    val = cmd.ExecuteScalar()
-                    cn.Close()
+                    Try
+                        cn.Open()
+                        val = cmd.ExecuteScalar()
+                        cn.Close()
+                        cmd.Parameters.Clear()
+                        cmd.CommandText = "atb_benchfill1c"
+                        param2 = New SqlParameter("@eno", SqlDbType.VarChar)
+                        cmd.Parameters.Add(param2)
+                        param2.Value = dsMaster.Tables(0).Rows(i)(0)
+                        cmd.Connection = cn
+                        cn.Open()
+                        val = cmd.ExecuteScalar()
+                    Catch
+                        newForm.Close()
+                        Throw
+                    Finally
+                        cn.Close()
+                    End Try
                 Next
                 report.Refresh()
                 report.DataSourceConnections.Item(0).SetConnection(Ip, Db, Usr, Pas)
@@ -237,6 +249,8 @@ Public Class Goals
                     CLBATCH.Items.Add(dsMaster50.Tables(0).Rows(sc)(0))
                 Next
             Else
+                CLBATCH.Items.Clear()
+                CLBATCH.Enabled = False
                 MsgBox("Sorry, No batch details available")
             End If
         Else
