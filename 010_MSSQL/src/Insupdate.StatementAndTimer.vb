@@ -127,6 +127,7 @@ Partial Public Class Insupdate
             frm.ControlBox = False
             frm.Opacity = 0.5
             frm.Show()
+            Try
 
             Dim r, r1
             statementrow = e.RowIndex
@@ -138,8 +139,8 @@ Partial Public Class Insupdate
             ' literal. Only payments with a null rplgroup are listed, so already linked payments
             ' never appear.
             tempsql("Select 'Link this' as 'Click here',[Instrumentno],[insdated],[insamount],[currentcode],[drawnfrom],[enrollmentno],[depositedon],[slipno],[mode],[instrumentid] from paymentsdummyv where instrumentno = '" & Convert.ToString(dgstatement.Item(0, e.RowIndex).Value).Replace("'", "''") & "' and rplgroup is null", "xy9")
-            ' When no payments match, dgpayments and Label7 keep whatever the previous click left
-            ' in them.
+            ' When no payments match, dgpayments and Label7 are cleared so that nothing from the
+            ' previous click stays listed.
             If dsMaster2.Tables(0).Rows.Count > 0 Then
                 dgpayments.Columns.Clear()
 
@@ -179,8 +180,13 @@ Partial Public Class Insupdate
 
                 Next
                 Label7.Text = "Displaying " & dgpayments.Rows.Count - 1 & " records."
+            Else
+                dgpayments.Columns.Clear()
+                Label7.Text = ""
             End If
-            frm.Close()
+            Finally
+                frm.Close()
+            End Try
         End If
 
     End Sub
