@@ -51,6 +51,8 @@ Partial Public Class Insupdate
                 If dsMaster2.Tables(0).Rows.Count = 1 Then
                 Else
                     MsgBox("The instrument is replaced.")
+                    theDialog.Close()
+                    con.Close()
                     Exit Sub
                 End If
 
@@ -88,6 +90,7 @@ Partial Public Class Insupdate
                 ElseIf (Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(1))) And (Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(2))) Then
                     MsgBox("The instrument is already linked with some other instrument. can not change it.", MsgBoxStyle.Critical, "D-Link for both Flags!!!")
                     theDialog.Close()
+                    con.Close()
                     Exit Sub
                 ElseIf (Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(1))) Or (Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(2))) Then
                     ans = MsgBox("The instrument is already linked with some other instrument. Do you want to change it?", MsgBoxStyle.YesNo, "D-Link Confirmation!!!")
@@ -95,6 +98,7 @@ Partial Public Class Insupdate
                     If ans = MsgBoxResult.Yes Then
 
                         'DLinking
+                        Dim oldslno As Object = If(IsDBNull(dsMaster2.Tables(0).Rows(0).Item(1)), dsMaster2.Tables(0).Rows(0).Item(2), dsMaster2.Tables(0).Rows(0).Item(1))
 
                         Me.dgstatement.Rows(statementrow).DefaultCellStyle.BackColor = Color.Aqua
                         Me.dgpayments.Rows(paymentrow).DefaultCellStyle.BackColor = Color.Aqua
@@ -102,18 +106,18 @@ Partial Public Class Insupdate
                         If Me.dgstatement(3, statementrow).Value > 0 Then
                             ''Reverse of the credit
                             Dim cmdlink1 As New SqlCommand("Select paymentlink from dbsstatement where slno=@slno", con)
-                            ' The earlier statement row is found by the slno in lookup column 1,
-                            ' and its paymentlink names the instrument to unlink.
-                            cmdlink1.Parameters.AddWithValue("@slno", dsMaster2.Tables(0).Rows(0).Item(1))
+                            ' The earlier statement row is found by the slno in whichever link column
+                            ' is set, and its paymentlink names the instrument to unlink.
+                            cmdlink1.Parameters.AddWithValue("@slno", oldslno)
                             ans1 = cmdlink1.ExecuteScalar()
-                            cmd3 = New SqlCommand("update paymentsdummyv set updatenow=1, status='DLINKED',creditlink=null where instrumentid=@instrumentid", con)
+                            cmd3 = New SqlCommand("update paymentsdummyv set updatenow=1, status='DLINKED',debitlink=null,creditlink=null where instrumentid=@instrumentid", con)
                             ' ExecuteScalar returns Nothing when no statement row matches, so If
                             ' supplies a non-null parameter value.
                             cmd3.Parameters.AddWithValue("@instrumentid", If(ans1, ""))
                             ' The earlier statement row gets remarks 'Count x'. The listing query
                             ' selects only 'Count 0', so that row does not return to the list.
                             cmd4 = New SqlCommand("update dbsstatement set remarks='Count x',sovereignupdate=null,paymentlink=null where slno=@slno", con)
-                            cmd4.Parameters.AddWithValue("@slno", dsMaster2.Tables(0).Rows(0).Item(1))
+                            cmd4.Parameters.AddWithValue("@slno", oldslno)
 
                             cmd5 = New SqlCommand("update paymentsdummyv set updatenow=1, status='DEPOSITEDST',creditlink=@link where instrumentid=@instrumentid", con)
                             cmd5.Parameters.AddWithValue("@link", Me.dgstatement(11, statementrow).Value)
@@ -123,14 +127,14 @@ Partial Public Class Insupdate
                             cmd6.Parameters.AddWithValue("@slno", dgstatement(11, statementrow).Value)
                         Else
                             Dim cmdlink2 As New SqlCommand("Select paymentlink from dbsstatement where slno=@slno", con)
-                            ' This mirrors the credit branch, but uses the slno in lookup column 2
-                            ' and clears debitlink.
-                            cmdlink2.Parameters.AddWithValue("@slno", dsMaster2.Tables(0).Rows(0).Item(2))
+                            ' This mirrors the credit branch, but links the new row through
+                            ' debitlink.
+                            cmdlink2.Parameters.AddWithValue("@slno", oldslno)
                             ans2 = cmdlink2.ExecuteScalar()
-                            cmd3 = New SqlCommand("update paymentsdummyv set updatenow=1,status='DLINKED',debitlink=null where instrumentid=@instrumentid", con)
+                            cmd3 = New SqlCommand("update paymentsdummyv set updatenow=1,status='DLINKED',debitlink=null,creditlink=null where instrumentid=@instrumentid", con)
                             cmd3.Parameters.AddWithValue("@instrumentid", If(ans2, ""))
                             cmd4 = New SqlCommand("update dbsstatement set remarks='Count x',sovereignupdate=null,paymentlink=null where slno=@slno", con)
-                            cmd4.Parameters.AddWithValue("@slno", dsMaster2.Tables(0).Rows(0).Item(2))
+                            cmd4.Parameters.AddWithValue("@slno", oldslno)
 
                             cmd5 = New SqlCommand("update paymentsdummyv set updatenow=1, status='DEPOSITEDST',debitlink=@link where instrumentid=@instrumentid", con)
                             cmd5.Parameters.AddWithValue("@link", Me.dgstatement(11, statementrow).Value)
@@ -172,6 +176,7 @@ Partial Public Class Insupdate
             End If
             theDialog.Close()
         End If
+        con.Close()
     End Sub
 
     ''' <summary>
