@@ -129,7 +129,7 @@ Public Class NEFTcontrol
             param(2).Value = 6
         End If
 
-        param(3) = New SqlClient.SqlParameter("@acs", SqlDbType.VarChar, 200)
+        param(3) = New SqlClient.SqlParameter("@acs", SqlDbType.VarChar, -1)
         param(3).Direction = ParameterDirection.Input
 
         Dim astr As Object = ""
@@ -203,6 +203,10 @@ Public Class NEFTcontrol
             fs.Close()
         Catch ex As Exception
             b = False
+            MsgBox(ex.Message)
+            xlWorkBook.Close(False)
+            xlexcel.Quit()
+            Exit Sub
         End Try
         ' Any existing file is deleted first so SaveAs does not stop at an overwrite prompt.
         If IO.File.Exists(filename) = True Then
