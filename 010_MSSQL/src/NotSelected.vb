@@ -315,10 +315,10 @@ Public Class NotSelected
         Dim dates As Object = ""
         For Each h In ltestdate.CheckedItems
             If Trim(dates) = "" Then
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = t.ToString("yyyy-MM-dd")
             Else
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = dates & "," & t.ToString("yyyy-MM-dd")
             End If
         Next
@@ -477,6 +477,7 @@ Public Class NotSelected
             rnumber = 0
             intCol = 0
 
+            If xlworkbook.Sheets.Count < 2 Then xlworkbook.Sheets.Add(After:=xlworksheet)
             xlworksheet = xlapp.Sheets(2)
             xlworksheet.Activate()
 
@@ -521,6 +522,9 @@ Public Class NotSelected
 
             xlapp.Workbooks.Open(strFileName)
             xlapp.Visible = True
+        Else
+            xlworkbook.Close(False)
+            xlapp.Quit()
         End If
         ' Apostrophes are dropped from sqlst and doubled in the user id so both fit inside quoted
         ' literals. The time is kept to the minute.
@@ -612,6 +616,7 @@ Public Class NotSelected
         da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", con)
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(dtp)
+        con.Close()
         Dim mljcrows As DataRow
         ltestdate.Items.Clear()
         For Each mljcrows In dtp.Rows
@@ -720,10 +725,9 @@ Public Class NotSelected
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i = 0 To ltestdate.CheckedItems.Count - 1
-                    ' Items come as dd/mm/yyyy (style 103) from Button1_Click_1. The "/" in the
-                    ' format stands for the current culture's date separator, so parsing relies on
-                    ' that separator being "/".
-                    Dim t As Date = Date.ParseExact(ltestdate.CheckedItems.Item(i), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                    ' Items come as dd/mm/yyyy (style 103) from Button1_Click_1. They are parsed
+                    ' with the invariant culture, whose date separator is "/".
+                    Dim t As Date = Date.ParseExact(ltestdate.CheckedItems.Item(i), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     tds = tds & t.ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
@@ -908,10 +912,10 @@ Public Class NotSelected
         Dim dates As Object = ""
         For Each h In ltestdate.CheckedItems
             If Trim(dates) = "" Then
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = t.ToString("yyyy-MM-dd")
             Else
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = dates & "," & t.ToString("yyyy-MM-dd")
             End If
         Next
@@ -1066,8 +1070,9 @@ Public Class NotSelected
             rnumber = 0
             intCol = 0
 
-            ' Relies on the new workbook having a second sheet. The header row is written again
-            ' there so each sheet stands alone.
+            ' A second sheet is added when the new workbook has only one. The header row is
+            ' written again there so each sheet stands alone.
+            If xlworkbook.Sheets.Count < 2 Then xlworkbook.Sheets.Add(After:=xlworksheet)
             xlworksheet = xlapp.Sheets(2)
             xlworksheet.Activate()
 
@@ -1112,6 +1117,9 @@ Public Class NotSelected
 
             xlapp.Workbooks.Open(strFileName)
             xlapp.Visible = True
+        Else
+            xlworkbook.Close(False)
+            xlapp.Quit()
         End If
 
     End Sub
