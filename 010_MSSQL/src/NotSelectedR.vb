@@ -55,9 +55,6 @@ Public Class NotSelectedR
             colindex1 = 0
             For Each column1 As DataColumn In dt1.Columns
                 colindex1 = colindex1 + 1
-                If UCase(column1.ColumnName.ToString) = "REGNO" Then
-                    row1(column1.ColumnName) = "'" & row1(column1.ColumnName)
-                End If
                 xlApp1.Cells(rowindex1 + 1, colindex1) = "'" & row1(column1.ColumnName)
             Next
         Next
@@ -293,13 +290,14 @@ Public Class NotSelectedR
         daPucode = New SqlClient.SqlDataAdapter
         ' Style 103 returns dates as dd/MM/yyyy, and that is the format the other handlers parse
         ' with ParseExact. The bounds are sent as yyyy-MM-dd.
-        daPucode = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", cnn)
+        daPucode = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", cnn)
         daPucode.SelectCommand.CommandType = CommandType.Text
         daPucode.Fill(dspass1)
         ltestdate.Items.Clear()
         For Each r As DataRow In dspass1.Rows
             ltestdate.Items.Add(r(0).ToString)
         Next
+        If cnn.State = ConnectionState.Open Then cnn.Close()
 
         ' Only the column names of this result are used, to fill fieldlist.
         mastersql("Select * from nsq1 where regcentre='999'", "registration")
@@ -381,9 +379,9 @@ Public Class NotSelectedR
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i1 = 0 To ltestdate.CheckedItems.Count - 1
-                    ' With CurrentCulture, "/" in the format means the culture's date separator.
-                    ' The parse only matches the style 103 items while that separator is "/".
-                    tds = tds & Date.ParseExact(ltestdate.CheckedItems(i1), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "','"
+                    ' With InvariantCulture, "/" in the format is a literal slash, matching the
+                    ' style 103 items on any machine.
+                    tds = tds & Date.ParseExact(ltestdate.CheckedItems(i1), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "','"
 
                 Next
                 ' Trims ', then the comma, then ' again. Each date ends in a digit, so this
@@ -583,9 +581,9 @@ Public Class NotSelectedR
         For Each c As String In ltestdate.CheckedItems
             st1 = c
             If Trim(tdate) = "" Then
-                tdate = Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                tdate = Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
             Else
-                tdate = tdate & "," & Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                tdate = tdate & "," & Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
             End If
         Next
         If Trim(tdate) = "" Then
@@ -715,9 +713,6 @@ Public Class NotSelectedR
             colindex = 0
             For Each col5 In dt.Columns
                 colindex = colindex + 1
-                If UCase(col5.ColumnName.ToString) = "REGNO" Then
-                    dt.Rows(i)(col5.ColumnName) = "'" & dt.Rows(i)(col5.ColumnName)
-                End If
                 xlApp.Cells(rowindex + 1, colindex) = "'" & dt.Rows(i)(col5.ColumnName)
             Next
         Next
@@ -742,9 +737,6 @@ Public Class NotSelectedR
                 colindex = 0
                 For Each col5 In dt.Columns
                     colindex = colindex + 1
-                    If UCase(col5.ColumnName.ToString) = "REGNO" Then
-                        dt.Rows(i)(col5.ColumnName) = "'" & dt.Rows(i)(col5.ColumnName)
-                    End If
                     xlApp.Cells(rowindex + 1, colindex) = "'" & dt.Rows(i)(col5.ColumnName)
                 Next
             Next
@@ -880,9 +872,9 @@ Public Class NotSelectedR
         For Each c As String In ltestdate.CheckedItems
             st1 = c
             If Trim(tdate) = "" Then
-                tdate = Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                tdate = Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
             Else
-                tdate = tdate & "," & Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                tdate = tdate & "," & Date.ParseExact(st1, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
             End If
         Next
         If Trim(tdate) = "" Then
@@ -1001,9 +993,6 @@ Public Class NotSelectedR
             colindex = 0
             For Each col5 In dt.Columns
                 colindex = colindex + 1
-                If UCase(col5.ColumnName.ToString) = "REGNO" Then
-                    dt.Rows(i)(col5.ColumnName) = "'" & dt.Rows(i)(col5.ColumnName)
-                End If
                 xlApp.Cells(rowindex + 1, colindex) = "'" & dt.Rows(i)(col5.ColumnName)
             Next
         Next
@@ -1026,9 +1015,6 @@ Public Class NotSelectedR
                 colindex = 0
                 For Each col5 In dt.Columns
                     colindex = colindex + 1
-                    If UCase(col5.ColumnName.ToString) = "REGNO" Then
-                        dt.Rows(i)(col5.ColumnName) = "'" & dt.Rows(i)(col5.ColumnName)
-                    End If
                     xlApp.Cells(rowindex + 1, colindex) = "'" & dt.Rows(i)(col5.ColumnName)
                 Next
             Next
