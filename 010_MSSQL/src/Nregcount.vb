@@ -269,7 +269,7 @@ Public Class Nregcount
             Dim dt As New DataTable
             dt = gettestdate()
             ' A real data row whose first value contains "Error" is also treated as a failure.
-            If InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
+            If dt.Rows.Count > 0 AndAlso InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
                 MsgBox("Error in getting testdates.")
                 Return
             End If
@@ -330,7 +330,7 @@ Public Class Nregcount
             Next
             Dim dt As New DataTable
             dt = getcontrolcentre(tds)
-            If InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
+            If dt.Rows.Count > 0 AndAlso InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
                 MsgBox("Error in getting controlcentres.")
                 Return
             End If
@@ -416,7 +416,7 @@ Public Class Nregcount
             Next
             Dim dt As New DataTable
             dt = gettestcentres(tds, ccs)
-            If InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
+            If dt.Rows.Count > 0 AndAlso InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
                 MsgBox("Error in getting testcentres.")
                 Return
             End If
@@ -468,7 +468,7 @@ Public Class Nregcount
 
             Dim dt As New DataTable
             dt = getprograms(tds, tcs)
-            If InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
+            If dt.Rows.Count > 0 AndAlso InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
                 MsgBox("Error in getting programs.")
                 Return
             End If
@@ -620,8 +620,8 @@ Public Class Nregcount
         Dim dt As New DataTable
         dt = getcountdetails(tds, ccs, tcs, pcs, modes)
 
-        ' An empty result table throws here, because Rows(0) does not exist.
-        If InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
+        ' An empty result table is shown as an empty grid.
+        If dt.Rows.Count > 0 AndAlso InStr(dt.Rows(0)(0).ToString, "Error") > 0 Then
             MsgBox("Error in getting details.")
             Return
         Else
@@ -689,9 +689,17 @@ Public Class Nregcount
             ' whenever this probe succeeded.
             Dim file As IO.FileStream = IO.File.OpenWrite(filename)
             file.Close()
+            success = True
         Catch ex As Exception
             success = False
         End Try
+
+        If Not success Then
+            MsgBox("Unable to write to the selected file.")
+            wb.Close(False)
+            excel.Quit()
+            Return
+        End If
 
         ' Any existing file is removed first, so SaveAs always writes to a path that does not
         ' exist.
