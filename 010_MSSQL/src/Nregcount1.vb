@@ -175,7 +175,7 @@ Public Class Nregcount1
         If DateTimePicker1.Value <= DateTimePicker2.Value Then
             Dim dtdetails As New DataTable
             dtdetails = gettestdate()
-            ' With no rows returned, the list keeps its earlier items.
+            ' With no rows returned, the list is emptied.
             If dtdetails.Rows.Count > 0 Then
                 ' Any first cell containing "Error" counts as a failure, including real data that
                 ' happens to contain the word.
@@ -190,6 +190,8 @@ Public Class Nregcount1
                     ' by a hyphen.
                     cltestdate.Items.Add(dtdetails.Rows(i)(0).ToString.ToLowerInvariant)
                 Next
+           Else
+                cltestdate.Items.Clear()
            End If
            
             
@@ -412,6 +414,7 @@ Public Class Nregcount1
         Dim wBook As Microsoft.Office.Interop.Excel.Workbook
         Dim wSheet As Microsoft.Office.Interop.Excel.Worksheet
 
+        Try
         wBook = objExcel.Workbooks.Add
 
         wSheet = wBook.ActiveSheet()
@@ -447,12 +450,18 @@ Public Class Nregcount1
         Dim fstrm As IO.FileStream
         ExceOk = False
         Try
-            ' Any error while opening is ignored, and SaveAs below still tries to write.
+            ' If the file cannot be opened for writing, the export stops with a message.
             fstrm = System.IO.File.OpenWrite(filename)
             fstrm.Close()
+            ExceOk = True
         Catch createFileEx As Exception
             ExceOk = False
         End Try
+        If Not ExceOk Then
+            MsgBox("Cannot write to " & filename & ". Close it if it is open and try again.")
+            QuitExcel(objExcel)
+            Exit Sub
+        End If
         ' Removing an existing file first means SaveAs writes to a free path instead of meeting an
         ' existing one.
         If (System.IO.File.Exists(filename)) Then
@@ -462,7 +471,16 @@ Public Class Nregcount1
         wBook.SaveAs(filename)
         objExcel.Workbooks.Open(filename)
         objExcel.Visible = True
+        Catch ex As Exception
+            QuitExcel(objExcel)
+            Throw
+        End Try
 
+    End Sub
+
+    Private Sub QuitExcel(ByVal app As Microsoft.Office.Interop.Excel.Application)
+        app.DisplayAlerts = False
+        app.Quit()
     End Sub
  
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
