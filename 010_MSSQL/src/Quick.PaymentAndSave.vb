@@ -42,7 +42,7 @@ Partial Public Class Quick
         If Format(Today, "dd/MM/yyyy") <> Format(SERVERDATE1, "dd/MM/yyyy") Then
             MsgBox("Please check your system date.")
         Else
-            If Format(SERVERDATE1, "dd/MM/yyyy") > Format(r, "dd/MM/yyyy") Then
+            If CDate(SERVERDATE1).Date > ss.Date Then
                 MsgBox("Sorry,You can not register for a test which is already over.")
             Else
                 ' A result of "NO" is treated as no server schedule or no server connection.
@@ -50,7 +50,7 @@ Partial Public Class Quick
                 If UCase(cd) = "NO" Then
                     MsgBox("Schedule may not be available in Server or the Connection could not be establised to the central server")
                     Dim decision = InputBox("Do you want to continue with Local Registration", "Continue Local Registration", "NO")
-                    If UCase(decision) <> "NO" Then
+                    If UCase(Trim(decision)) <> "YES" And UCase(Trim(decision)) <> "Y" Then
                         Exit Sub
                     End If
                     ' On this path cd still holds "NO", and Val("NO") is 0, so a local
@@ -133,6 +133,7 @@ Partial Public Class Quick
 Again1:     If BSYREG = True Then GoTo Again1
             If BSYREG = False Then
                 BSYREG = True
+                Try
                 tempsql("Select restrict1 from schedules where ProgramCode='" & pc & "' and TestCentreCode='" & tcc & "'and convert(varchar(10),testdate,103) = '" & td1 & "'", "ss")
                 ' A restrict1 of "ENM" (any case) makes the enrollment number mandatory for this
                 ' schedule. A null restrict1 imposes nothing.
@@ -197,11 +198,19 @@ Again1:     If BSYREG = True Then GoTo Again1
                     mytrans.Rollback("updatesequence")
                     save.Enabled = True
                     Exit Sub
+                Finally
+                    cn5.Dispose()
                 End Try
                 BSYREG = False
                 ' Button10 and Button11 become available only after a number has been committed.
                 Button10.Enabled = True
                 Button11.Enabled = True
+                Catch
+                    save.Enabled = True
+                    Throw
+                Finally
+                    BSYREG = False
+                End Try
             End If
         ElseIf Not (Val(txtAmt.Text) = Val(txtFee.Text) + Val(txtCD.Text)) Then
             Dim decision = MsgBox("Total Amount Collected is not Matching. Do you want to continue?", MsgBoxStyle.YesNo, "Fee Collected Not Matching")
@@ -217,6 +226,7 @@ Again1:     If BSYREG = True Then GoTo Again1
 Again3:             If BSYREG = True Then GoTo Again3
                     If BSYREG = False Then
                         BSYREG = True
+                        Try
                         Dim cn5 As New SqlConnection
                         cn5.ConnectionString = CN3
                         cn5.Open()
@@ -252,16 +262,25 @@ Again3:             If BSYREG = True Then GoTo Again3
                             mytrans.Rollback("updatesequence")
                             save.Enabled = True
                             Exit Sub
+                        Finally
+                            cn5.Dispose()
                         End Try
                         BSYREG = False
                         Button10.Enabled = True
                         Button11.Enabled = True
+                        Catch
+                            save.Enabled = True
+                            Throw
+                        Finally
+                            BSYREG = False
+                        End Try
                     End If
                 Else
                     MsgBox("Please enter a valid reason")
                     save.Enabled = True
                 End If
             Else
+                save.Enabled = True
                 Exit Sub
             End If
         Else
@@ -362,6 +381,7 @@ Again3:             If BSYREG = True Then GoTo Again3
                 ' Drawing goes onto a new Bitmap because Graphics.FromImage throws for
                 ' indexed-pixel images, which a loaded file may be.
                 Dim B As Bitmap = New Bitmap(m, s)
+                m.Dispose()
                 Dim G As Graphics = Graphics.FromImage(B)
 
                 Dim alphabet As Font = New Font("Verdana", 24, FontStyle.Bold, GraphicsUnit.Pixel)
@@ -416,6 +436,7 @@ Again3:             If BSYREG = True Then GoTo Again3
                 s.Height = m.Height
                 s.Width = m.Width
                 Dim B As Bitmap = New Bitmap(m, s)
+                m.Dispose()
                 Dim G As Graphics = Graphics.FromImage(B)
 
                 Dim alphabet As Font = New Font("Verdana", 24, FontStyle.Bold, GraphicsUnit.Pixel)
