@@ -50,11 +50,15 @@ Partial Public Class Quick
         ' different PIN gives no id.
         txtSchid.Text = AssignTableClient("Select id from schools where schoolname='" & Replace(cmbSchool.Text, "'", "''") & "' and schoolpin=" & Val(Trim(txtSchpin.Text)), "Schools")
         ' The address fields are disabled only when a non-zero id comes back. An empty or zero
-        ' result leaves them as they were.
+        ' result enables them again.
         If Val(txtSchid.Text) <> 0 Then
             txtSchadd1.Enabled = False
             txtSchcity.Enabled = False
             cmbSchstate.Enabled = False
+        Else
+            txtSchadd1.Enabled = True
+            txtSchcity.Enabled = True
+            cmbSchstate.Enabled = True
         End If
 
     End Sub
@@ -338,8 +342,9 @@ Partial Public Class Quick
             choice = Replace(choice, choice.substring(0, InStr(choice, ",") - 1) & ",", "")
             smailid.Text = choice.substring(0, InStr(choice, ",") - 1)
             choice = Replace(choice, smailid.Text & ",", "")
-            ' Whatever is left once every comma is removed is taken as the student id. In the
-            ' example that is "S12".
+            ' Whatever comes before the next comma, with any remaining commas removed, is taken as
+            ' the student id. In the example that is "S12".
+            If InStr(choice, ",") > 1 Then choice = choice.substring(0, InStr(choice, ",") - 1)
             choice = Replace(choice, ",", "")
             ' The label gets a value only when that id exists in StudentID, and sid is set from
             ' the label either way.
@@ -360,8 +365,9 @@ Partial Public Class Quick
 
     Private Sub smobile_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smobile.LostFocus
         help2.Text = ""
-        ' The like pattern matches the entry anywhere in the stored mobile number, so a blank box
-        ' matches every row. This query asks for five columns, sex included, while the e-mail and
+        If Trim(smobile.Text) = "" Then Exit Sub
+        ' The like pattern matches the entry anywhere in the stored mobile number. A blank box
+        ' runs no search. This query asks for five columns, sex included, while the e-mail and
         ' name lookups ask for four.
         LoadTableServermulti("Select candidatename,dateofbirth,candidatemailid,studid,studentid.sex from StudentID where candidatemobile like '%" & Replace(smobile.Text, "'", "''") & "%'", "Studentid", cmbsid, 5)
         ' The match box is only ever shown here. When nothing matches, it keeps whatever
@@ -373,6 +379,7 @@ Partial Public Class Quick
 
     Private Sub smailid_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles smailid.LostFocus
         help2.Text = ""
+        If Trim(smailid.Text) = "" Then Exit Sub
         ' Partial e-mail text matches any address that contains it.
         LoadTableServermulti("Select candidatename,dateofbirth,candidatemailid,studid from StudentID where candidatemailid like '%" & Replace(smailid.Text, "'", "''") & "%'", "Studentid", cmbsid, 5)
         If cmbsid.Items.Count > 0 Then
@@ -383,14 +390,15 @@ Partial Public Class Quick
     Private Sub sname_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sname.LostFocus
         help2.Text = ""
         Dim choice As Object
-        choice = sname.Text
-        ' Only words followed by a space are searched. "Anil Kumar Rao" searches "Anil", then
-        ' "Kumar", and stops with "Rao" left. A name with no space runs no search at all.
+        choice = Trim(sname.Text)
+        If choice <> "" Then choice = choice & " "
+        ' A space is added after the name so every word, the last one included, is followed by a
+        ' space and searched. "Anil Kumar Rao" searches "Anil", "Kumar" and "Rao".
         While (InStr(choice, " ") > 0)
-            ' Style 103 renders the stored date as dd/mm/yyyy. The row matches only when
-            ' dob.ToShortDateString gives that same text, which depends on the machine's culture.
+            ' Style 103 renders the stored date as dd/mm/yyyy, and dob is written in that same
+            ' form whatever the machine's culture.
             ' Rows with a null date of birth match on the name word alone.
-            LoadTableServermulti("Select candidatename,dateofbirth,candidatemailid,studid from StudentID where (convert(varchar,dateofbirth,103) = '" & dob.ToShortDateString & "' or dateofbirth is null ) and candidatename like '%" & Replace(choice.substring(0, InStr(choice, " ") - 1), "'", "''") & "%'", "Studentid", cmbsid, 4)
+            LoadTableServermulti("Select candidatename,dateofbirth,candidatemailid,studid from StudentID where (convert(varchar,dateofbirth,103) = '" & dob.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' or dateofbirth is null ) and candidatename like '%" & Replace(choice.substring(0, InStr(choice, " ") - 1), "'", "''") & "%'", "Studentid", cmbsid, 4)
             If cmbsid.Items.Count > 0 Then
                 Studentidbox.Visible = True
             End If
