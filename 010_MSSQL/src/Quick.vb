@@ -19,6 +19,10 @@ Partial Public Class Quick
         Dim line As String = Nothing
         Dim brush As New SolidBrush(Color.Black)
         Dim font As New Font("Tahoma", 10)
+        Dim barFont As New Font("IDAutomationHC39M", 8)
+        Dim bigFont As New Font("Tahoma", 12)
+        Dim smallFont As New Font("Tahoma", 8)
+        Dim boldFont As New Font("Tahoma", 8, FontStyle.Bold)
         Dim mystring As String = ""
         Dim mobnx As Integer
         leftMargin = ev.MarginBounds.Left
@@ -103,7 +107,7 @@ Partial Public Class Quick
         ' The "!" characters wrap the number for the barcode font. If that font is not installed,
         ' the framework substitutes a default font and the text prints as plain characters.
         countryring = "!" & txtRENO.Text & "!"
-        ev.Graphics.DrawString(countryring, New Font("IDAutomationHC39M", 8), brush, scol3, scol1)
+        ev.Graphics.DrawString(countryring, barFont, brush, scol3, scol1)
 
         ' The extra 64 points leave room for the barcode height before the counterfoil block that
         ' repeats the fee details.
@@ -134,17 +138,17 @@ Partial Public Class Quick
 
         scol1 = scol1 + 32
 
-        ev.Graphics.DrawString(countryring, New Font("IDAutomationHC39M", 8), brush, scol2, scol1)
+        ev.Graphics.DrawString(countryring, barFont, brush, scol2, scol1)
 
         scol1 = scol1 + 48
         ev.Graphics.DrawString("Registration No.", font, brush, scol2, scol1)
-        ev.Graphics.DrawString(mystring, New Font("Tahoma", 12), brush, scol3, scol1)
+        ev.Graphics.DrawString(mystring, bigFont, brush, scol3, scol1)
 
         scol1 = scol1 + 16
-        ev.Graphics.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", New Font("Tahoma", 8), brush, scol2, scol1)
+        ev.Graphics.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", smallFont, brush, scol2, scol1)
 
         scol1 = scol1 + 16
-        ev.Graphics.DrawString("( Web Access Code is  " & webcode(txtRENO.Text) & " )", New Font("Tahoma", 8), brush, scol2, scol1)
+        ev.Graphics.DrawString("( Web Access Code is  " & webcode(txtRENO.Text) & " )", smallFont, brush, scol2, scol1)
 
         scol1 = scol1 + 16
         ev.Graphics.DrawString("Program", font, brush, scol2, scol1)
@@ -176,7 +180,7 @@ Partial Public Class Quick
 
         scol1 = scol1 + 16
         ev.Graphics.DrawString("Test Centre", font, brush, scol2, scol1)
-        ev.Graphics.DrawString(CmbTestCentre.Text, New Font("Tahoma", 8, FontStyle.Bold), brush, scol3, scol1)
+        ev.Graphics.DrawString(CmbTestCentre.Text, boldFont, brush, scol3, scol1)
         scol1 = scol1 + 16
         ev.Graphics.DrawString("Test Date", font, brush, scol2, scol1)
         ev.Graphics.DrawString(Format(td, "dddd dd-MMMM-yyyy"), font, brush, scol3, scol1)
@@ -210,7 +214,7 @@ Partial Public Class Quick
 
         scol1 = scol1 + 16
         ev.Graphics.DrawString("Registration Centre", font, brush, scol2, scol1)
-        ev.Graphics.DrawString(rc & "-" & RegCentre.Text, New Font("Tahoma", 8, FontStyle.Bold), brush, scol3, scol1)
+        ev.Graphics.DrawString(rc & "-" & RegCentre.Text, boldFont, brush, scol3, scol1)
         scol1 = scol1 + 16
         ev.Graphics.DrawString("Controlling SOLRENOR Centre", font, brush, scol2, scol1)
         mobnx = 0
@@ -232,13 +236,13 @@ Partial Public Class Quick
             mobnx = 1
         End If
         If mobnx = 1 Then
-            ev.Graphics.DrawString(cc, New Font("Tahoma", 8, FontStyle.Bold), brush, scol3, scol1)
+            ev.Graphics.DrawString(cc, boldFont, brush, scol3, scol1)
         Else
             ' Mid is 1-based and Substring is 0-based, so the first part keeps the trailing space
             ' and the second part starts just after it.
-            ev.Graphics.DrawString(cc.Substring(0, mobnx), New Font("Tahoma", 8, FontStyle.Bold), brush, scol3, scol1)
+            ev.Graphics.DrawString(cc.Substring(0, mobnx), boldFont, brush, scol3, scol1)
             scol1 = scol1 + 16
-            ev.Graphics.DrawString(cc.Substring(mobnx), New Font("Tahoma", 8, FontStyle.Bold), brush, scol3, scol1)
+            ev.Graphics.DrawString(cc.Substring(mobnx), boldFont, brush, scol3, scol1)
         End If
         ' The test date is formatted dd/MM/yyyy to match SQL Server style 103 on the other side.
         ' CmbTestDate.Text must parse under the current culture or Convert.ToDateTime throws.
@@ -280,6 +284,11 @@ Partial Public Class Quick
         ev.HasMorePages = False
 
         brush.Dispose()
+        font.Dispose()
+        barFont.Dispose()
+        bigFont.Dispose()
+        smallFont.Dispose()
+        boldFont.Dispose()
     End Sub
 
 
@@ -291,6 +300,7 @@ Partial Public Class Quick
         ' must name an existing image file.
         Dim img As Image = Image.FromFile(filetoprint)
         e.Graphics.DrawImage(img, 0.1F, 0.1F, img.Width * 0.5F, img.Height * 0.5F)
+        img.Dispose()
         e.HasMorePages = False
     End Sub
 
