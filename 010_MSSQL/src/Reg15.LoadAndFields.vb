@@ -135,7 +135,7 @@ Partial Public Class Reg15
                 ' Val reads only the leading digits, so the "-YY" suffix of ryear is ignored. The
                 ' stored class moves up by the number of years since it was recorded. For example,
                 ' class 10 recorded two years before ryear shows as 12.
-                If Val(ryear) = Val(st.Rows(0).Item(5)) Then
+                If IsDBNull(st.Rows(0).Item(5)) OrElse Val(ryear) = Val(st.Rows(0).Item(5).ToString) Then
                     sclass.Text = Val(st.Rows(0).Item(4).ToString)
                 Else
                     sclass.Text = (Val(st.Rows(0).Item(4).ToString) + (Val(ryear) - Val(st.Rows(0).Item(5).ToString)))
