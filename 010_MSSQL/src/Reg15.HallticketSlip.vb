@@ -71,7 +71,11 @@ Partial Public Class Reg15
         ' The timeout is 500 seconds, well above the default, so a slow lookup is not cut off.
         sda.SelectCommand.CommandTimeout = 500
         sda.SelectCommand.Parameters.AddWithValue("@regno", regno)
-        sda.Fill(sdt1)
+        Try
+            sda.Fill(sdt1)
+        Finally
+            b2.Dispose()
+        End Try
         ' When the lookup returns no rows, nothing is built, saved, opened or texted.
         If (sdt1.Rows.Count > 0) Then
             sparams(0) = New SqlParameter("@regcode", SqlDbType.BigInt)
@@ -175,7 +179,7 @@ Partial Public Class Reg15
                 objcell.Border = 0
                 objcell.HorizontalAlignment = 0
                 objcell.Colspan = 0
-                objtable1.AddCell(objcell)
+                objtable2.AddCell(objcell)
                 objphrase1 = New Phrase()
                 If (i = 0) Then
                     objphrase1 = New Phrase(val(i), FontFactory.GetFont("Arial", 9, Font.BOLD, Color.BLACK))
@@ -185,7 +189,7 @@ Partial Public Class Reg15
                 objcell1.HorizontalAlignment = 0
                 objcell1.Border = 0
                 objcell1.Colspan = 0
-                objtable1.AddCell(objcell1)
+                objtable2.AddCell(objcell1)
 
             Next
             objcell2 = New PdfPCell(objtable2)
@@ -221,7 +225,7 @@ Partial Public Class Reg15
                 objcell.Border = 0
                 objcell.HorizontalAlignment = 0
                 objcell.Colspan = 0
-                objtable1.AddCell(objcell)
+                objtable2.AddCell(objcell)
                 objphrase1 = New Phrase()
                 If (i = 0) Then
                     objphrase1 = New Phrase(lvalue(i), FontFactory.GetFont("Arial", 9, Font.BOLD, Color.BLACK))
@@ -231,7 +235,7 @@ Partial Public Class Reg15
                 objcell1.HorizontalAlignment = 0
                 objcell1.Border = 0
                 objcell1.Colspan = 0
-                objtable1.AddCell(objcell1)
+                objtable2.AddCell(objcell1)
 
             Next
             obj = sdt1.Rows(0).Item("message").ToString
@@ -277,6 +281,7 @@ Partial Public Class Reg15
             process.StartInfo.CreateNoWindow = True
 
             process.Start()
+            process.Dispose()
             a.Open()
             a.Add(objtable)
             a.Close()
@@ -310,9 +315,13 @@ Partial Public Class Reg15
 
         Dim byteFile() As Byte = System.IO.File.ReadAllBytes(fname)
         Dim fileStream As System.IO.Stream = request1.GetRequestStream()
-        fileStream.Write(byteFile, 0, byteFile.Length)
-        fileStream.Close()
-        fileStream.Dispose()
+        Try
+            fileStream.Write(byteFile, 0, byteFile.Length)
+        Finally
+            fileStream.Close()
+            fileStream.Dispose()
+        End Try
+        request1.GetResponse().Close()
     End Sub
 
 End Class
