@@ -108,12 +108,14 @@ Partial Public Class RegEditN
                     da = New SqlClient.SqlDataAdapter(cmd)
                     cmd.Connection = newreg.OpenConnection
                     Try
-                        ' On failure the method returns before the success message, so staff get
-                        ' no confirmation.
+                        ' On failure the connection is closed and staff are told the request was
+                        ' not saved.
                         da.Fill(dsresult)
                     Catch ex As Exception
                         dsresult.Columns.Add("desc", System.Type.GetType("System.String"))
                         dsresult.Rows.Add("Error " + ex.ToString())
+                        newreg.CloseConnection(cmd.Connection)
+                        MsgBox("Mail request not saved. Please contact Ixretor Team")
                         Return
                     End Try
 
@@ -121,7 +123,7 @@ Partial Public Class RegEditN
 
                     MsgBox("Data saved. The hallticket will be sent within 24 hrs.")
                 Catch ex As Exception
-
+                    MsgBox("Mail request not saved. Please contact Ixretor Team")
                 End Try
 
             Else
@@ -172,12 +174,14 @@ Partial Public Class RegEditN
                 da = New SqlClient.SqlDataAdapter(cmd)
                 cmd.Connection = newreg.OpenConnection
                 Try
-                    ' On failure the method returns before the success message, so staff get no
-                    ' confirmation.
+                    ' On failure the connection is closed and staff are told the request was not
+                    ' saved.
                     da.Fill(dsresult)
                 Catch ex As Exception
                     dsresult.Columns.Add("desc", System.Type.GetType("System.String"))
                     dsresult.Rows.Add("Error " + ex.ToString())
+                    newreg.CloseConnection(cmd.Connection)
+                    MsgBox("Mail request not saved. Please contact Ixretor Team")
                     Return
                 End Try
 
