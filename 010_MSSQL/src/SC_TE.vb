@@ -43,9 +43,12 @@ Public Module nmod
         da = New SqlDataAdapter(cmd)
         ' The connection is already open, so Fill leaves it open and the Close below is what
         ' releases it.
-        da.Fill(ds)
-        cmd.Dispose()
-        cn.Close()
+        Try
+            da.Fill(ds)
+            cmd.Dispose()
+        Finally
+            cn.Close()
+        End Try
         Return ds
     End Function
 
@@ -65,9 +68,12 @@ Public Module nmod
         cmd.Connection = cn
 
         da = New SqlDataAdapter(cmd)
-        da.Fill(ds)
-        cmd.Dispose()
-        cn.Close()
+        Try
+            da.Fill(ds)
+            cmd.Dispose()
+        Finally
+            cn.Close()
+        End Try
         Return ds
     End Function
     ''' <summary>
@@ -86,9 +92,12 @@ Public Module nmod
         cmd.Connection = cn
 
         da = New SqlDataAdapter(cmd)
-        da.Fill(ds)
-        cmd.Dispose()
-        cn.Close()
+        Try
+            da.Fill(ds)
+            cmd.Dispose()
+        Finally
+            cn.Close()
+        End Try
         Return ds
     End Function
 
@@ -107,9 +116,12 @@ Public Module nmod
         cmd.Connection = cn
 
         da = New SqlDataAdapter(cmd)
-        da.Fill(ds)
-        cmd.Dispose()
-        cn.Close()
+        Try
+            da.Fill(ds)
+            cmd.Dispose()
+        Finally
+            cn.Close()
+        End Try
         Return ds
     End Function
     ''' <summary>
@@ -129,9 +141,12 @@ Public Module nmod
         cmd.Connection = cn
 
         da = New SqlDataAdapter(cmd)
-        da.Fill(ds)
-        cmd.Dispose()
-        cn.Close()
+        Try
+            da.Fill(ds)
+            cmd.Dispose()
+        Finally
+            cn.Close()
+        End Try
         Return ds
     End Function
 
@@ -153,9 +168,12 @@ Public Module nmod
         ' helper keeps the SqlCommand default.
         cmd.CommandTimeout = 100
         da = New SqlDataAdapter(cmd)
-        da.Fill(ds)
-        cmd.Dispose()
-        cn.Close()
+        Try
+            da.Fill(ds)
+            cmd.Dispose()
+        Finally
+            cn.Close()
+        End Try
         Return ds
     End Function
 
