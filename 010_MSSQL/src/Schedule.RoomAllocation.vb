@@ -11,7 +11,7 @@ Partial Public Class Schedule
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If cmbtdate.Text <> "" And cmbtest.Text <> "" Then
-            tccode = AssignTableServer("select testcentrecode from testcentres where testcentrename='" & cmbtest.Text & "'", "testcentres")
+            tccode = AssignTableServer("select testcentrecode from testcentres where testcentrename='" & Replace(cmbtest.Text, "'", "''") & "'", "testcentres")
             If tccode = "" Or UCase(tccode) = "NO" Then
                 MsgBox("Error in getting Test Centre code")
                 Exit Sub
@@ -39,6 +39,7 @@ Partial Public Class Schedule
 
             dts.Clear()
             cdad.Fill(dts, "sheet1")
+            csha.Close()
             Dim dtscp As New DataSet
             Dim stddoucount = 0
             Dim rmno
@@ -47,43 +48,45 @@ Partial Public Class Schedule
                 If Not IsDBNull(dts.Tables(0).Rows(stddoucount)(0)) Then
                     rmno = ""
                     If Not IsDBNull(dts.Tables(0).Rows(stddoucount)(1)) Then
-                        rmno = rmno & " roomno ='" & dts.Tables(0).Rows(stddoucount)(1).ToString & "'"
+                        rmno = rmno & " roomno ='" & Replace(dts.Tables(0).Rows(stddoucount)(1).ToString, "'", "''") & "'"
                     End If
                     If Not IsDBNull(dts.Tables(0).Rows(stddoucount)(2)) Then
 
                         If rmno = "" Then
-                            rmno = rmno & "  seatno ='" & dts.Tables(0).Rows(stddoucount)(2).ToString & "'"
+                            rmno = rmno & "  seatno ='" & Replace(dts.Tables(0).Rows(stddoucount)(2).ToString, "'", "''") & "'"
                         Else
-                            rmno = rmno & " , seatno ='" & dts.Tables(0).Rows(stddoucount)(2).ToString & "'"
+                            rmno = rmno & " , seatno ='" & Replace(dts.Tables(0).Rows(stddoucount)(2).ToString, "'", "''") & "'"
                         End If
                     End If
                     If Not IsDBNull(dts.Tables(0).Rows(stddoucount)(3)) Then
                         nsession = 1
                         If rmno = "" Then
-                            rmno = rmno & "  omrno ='" & dts.Tables(0).Rows(stddoucount)(3).ToString & "'"
+                            rmno = rmno & "  omrno ='" & Replace(dts.Tables(0).Rows(stddoucount)(3).ToString, "'", "''") & "'"
                         Else
-                            rmno = rmno & " , omrno ='" & dts.Tables(0).Rows(stddoucount)(3).ToString & "'"
+                            rmno = rmno & " , omrno ='" & Replace(dts.Tables(0).Rows(stddoucount)(3).ToString, "'", "''") & "'"
                         End If
                     End If
                     If Not IsDBNull(dts.Tables(0).Rows(stddoucount)(4)) Then
                         nsession = 2
                         If rmno = "" Then
-                            rmno = rmno & "  omrno1 ='" & dts.Tables(0).Rows(stddoucount)(4).ToString & "'"
+                            rmno = rmno & "  omrno1 ='" & Replace(dts.Tables(0).Rows(stddoucount)(4).ToString, "'", "''") & "'"
                         Else
-                            rmno = rmno & " , omrno1 ='" & dts.Tables(0).Rows(stddoucount)(4).ToString & "'"
+                            rmno = rmno & " , omrno1 ='" & Replace(dts.Tables(0).Rows(stddoucount)(4).ToString, "'", "''") & "'"
                         End If
                     End If
                     If Not IsDBNull(dts.Tables(0).Rows(stddoucount)(5)) Then
                         nsession = 3
                         If rmno = "" Then
-                            rmno = rmno & "  omrno2 ='" & dts.Tables(0).Rows(stddoucount)(5).ToString & "'"
+                            rmno = rmno & "  omrno2 ='" & Replace(dts.Tables(0).Rows(stddoucount)(5).ToString, "'", "''") & "'"
                         Else
-                            rmno = rmno & " , omrno2 ='" & dts.Tables(0).Rows(stddoucount)(5).ToString & "'"
+                            rmno = rmno & " , omrno2 ='" & Replace(dts.Tables(0).Rows(stddoucount)(5).ToString, "'", "''") & "'"
                         End If
                     End If
 
-                    rmno = "update registration set " & rmno & " where regno='" & dts.Tables(0).Rows(stddoucount)(0).ToString & "'"
-                    mastersql(rmno, "registration")
+                    If rmno <> "" Then
+                        rmno = "update registration set " & rmno & " where regno='" & Replace(dts.Tables(0).Rows(stddoucount)(0).ToString, "'", "''") & "'"
+                        mastersql(rmno, "registration")
+                    End If
                 End If
             Next
 
@@ -113,7 +116,7 @@ Partial Public Class Schedule
                     rno = 0
                     If dsMaster.Tables(0).Rows(j)(0).ToString <> "" Then
                         For rno = 4 To 14
-                            mastersql1("select count(regno) as counter from registrationQ where testcentre='" & tccode & "' and testdate='" & td & "' and  roomno='" & dsMaster.Tables(0).Rows(j)(0).ToString & "' and substring(regno,1,len('" & rno & "'))='" & rno & "'", "registration")
+                            mastersql1("select count(regno) as counter from registrationQ where testcentre='" & tccode & "' and testdate='" & td & "' and  roomno='" & Replace(dsMaster.Tables(0).Rows(j)(0).ToString, "'", "''") & "' and substring(regno,1,len('" & rno & "'))='" & rno & "'", "registration")
                             If dsMaster1.Tables(0).Rows.Count > 0 Then
                                 board.Item(rno - 1, j).value = dsMaster1.Tables(0).Rows(0)(0).ToString
                                 board.Item(1, j).Value = dsMaster.Tables(0).Rows(j)(0).ToString
@@ -142,7 +145,7 @@ Partial Public Class Schedule
             Exit Sub
         End If
 
-        tccode = AssignTableServer("select testcentrecode from testcentres where testcentrename='" & cmbtest.Text & "'", "testcentres")
+        tccode = AssignTableServer("select testcentrecode from testcentres where testcentrename='" & Replace(cmbtest.Text, "'", "''") & "'", "testcentres")
         If tccode = "" Or UCase(tccode) = "NO" Then
             MsgBox("Error in getting Test Centre code")
             Exit Sub
@@ -215,7 +218,7 @@ Partial Public Class Schedule
         Dim f3
         If cmbtdate.Text <> "" And cmbtest.Text <> "" Then
             If CheckBox1.Checked = False Then
-                tempsql("Select distinct Programcode from testdatehelp3 where testdate='" & Convert.ToDateTime(cmbtdate.Text).ToString("yyyy-MM-dd") & "' and testcentrename='" & cmbtest.Text & "'", "ab1")
+                tempsql("Select distinct Programcode from testdatehelp3 where testdate='" & Convert.ToDateTime(cmbtdate.Text).ToString("yyyy-MM-dd") & "' and testcentrename='" & Replace(cmbtest.Text, "'", "''") & "'", "ab1")
                 CheckedListBox1.Items.Clear()
                 For f3 = 0 To dsMaster2.Tables(0).Rows.Count - 1
                     CheckedListBox1.Items.Add(dsMaster2.Tables(0).Rows(f3).Item(0))
