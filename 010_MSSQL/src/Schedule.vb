@@ -268,7 +268,7 @@ Partial Public Class Schedule
 
 
             ' td must be in yyyy-MM-dd form to match testdate in the SQL.
-            td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
+            td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
             td = Replace(td, "/", "-")
 
             Dim dialog = MsgBox("This will unschedule the Previous Scheduling. Do you want to continue?", MsgBoxStyle.YesNo, "RESET SCHEDULE")
@@ -280,7 +280,7 @@ Partial Public Class Schedule
                 ' by centre name.
                 Dim sqlst = "update registration set roomno=null, seatno=null,omrno=null,omrno1=null,omrno2=null where testcentre='" & tccode & "' and testdate='" & td & "'"
                 mastersql(sqlst, "Registration")
-                td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
+                td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
                 td = Replace(td, "/", "-")
 
                 fill()
