@@ -53,6 +53,7 @@ Public Class Search
             End If
             lop = lop - 1
         End While
+        If st = "" Then st = " Where ( 1=0"
         st = st & " )"
         Dim qry
         qry = ""
