@@ -40,14 +40,18 @@ Partial Public Class Vital
 
         End Try
 
-        Dim dreader As SqlDataReader = sqlcommand.ExecuteReader
-        While dreader.Read()
+        Dim dreader As SqlDataReader = Nothing
+        Try
+            dreader = sqlcommand.ExecuteReader
+            While dreader.Read()
 
-            bno = dreader.GetValue(0)
+                bno = dreader.GetValue(0)
 
-        End While
-        dreader.Close()
-        consql.Close()
+            End While
+        Finally
+            If dreader IsNot Nothing Then dreader.Close()
+            consql.Close()
+        End Try
 
         If Month(Now) < 4 Then
 
@@ -422,6 +426,8 @@ Partial Public Class Vital
                     tempsql(ins, "dsk")
                 Catch
                     MsgBox("Error in " & ins)
+                    saved = False
+                    Exit Sub
 
                 End Try
 
