@@ -50,8 +50,11 @@ Partial Public Class Vital
         tc = t1.Text & t2.Text & t3.Text
         Dim temp = d1.Text & d2.Text & m1.Text & m2.Text & y1.Text & y2.Text & y3.Text & y4.Text
         ' All eight date boxes must together form exactly "ddMMyyyy". For example, 0,5,0,3,2,0,2,4
-        ' gives "05032024", which is 5 March 2024. This parse sits outside the Try below.
-        tdate = Date.ParseExact(temp, "ddMMyyyy", System.Globalization.CultureInfo.CurrentCulture)
+        ' gives "05032024", which is 5 March 2024.
+        If Not Date.TryParseExact(temp, "ddMMyyyy", System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None, tdate) Then
+            MsgBox("Please input a valid Test Date")
+            Exit Sub
+        End If
 
         'here comes the Fraud check
         Try
