@@ -29,11 +29,11 @@ Partial Public Class webedit
                         If v = "~" Then
                             v = "rc = '" & Replace(t.ToString.Substring(0, InStr(t, ",") - 1), "'", "''") & "'"
                             PASSCENTRES = "centres like '%" & Replace(t.ToString.Substring(0, InStr(t, ",") - 1), "'", "''") & "%'"
-                            t = Replace(t, t.ToString.Substring(0, InStr(t, ",")), "")
+                            t = t.ToString.Substring(InStr(t, ","))
                         Else
                             v = v & " or rc = '" & Replace(t.ToString.Substring(0, InStr(t, ",") - 1), "'", "''") & "'"
                             PASSCENTRES = PASSCENTRES & " or centres like '%" & Replace(t.ToString.Substring(0, InStr(t, ",") - 1), "'", "''") & "%'"
-                            t = Replace(t, t.ToString.Substring(0, InStr(t, ",")), "")
+                            t = t.ToString.Substring(InStr(t, ","))
                         End If
 
                     Loop
