@@ -208,10 +208,11 @@ Public Class additional
         Dim oCB As OleDbCommandBuilder
         Dim oDB As OleDb.OleDbConnection
         oDB = New OleDb.OleDbConnection
+        Dim dMaster As OleDb.OleDbDataAdapter = Nothing
+        Try
         oDB.ConnectionString = CN2
         oDB.Open()
         Dim fset As New DataSet
-        Dim dMaster As OleDb.OleDbDataAdapter
         ' Loads the student's existing payments so the adapter and command builder get the table
         ' schema for the insert.
         dMaster = New OleDb.OleDbDataAdapter("select * from payments where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "'", oDB)
@@ -247,6 +248,10 @@ Public Class additional
         datarow(29) = Now()
         fset.Tables("hpayments").Rows.Add(datarow)
         dMaster.Update(fset, "hpayments")
+        Finally
+            If dMaster IsNot Nothing Then dMaster.Dispose()
+            oDB.Dispose()
+        End Try
     End Sub
     Private Sub insertdue()
         Try
