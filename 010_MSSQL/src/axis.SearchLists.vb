@@ -4,9 +4,9 @@ Imports System.IO.File
 Partial Public Class axis
 
     Public Function LoadTableServerax(ByVal sqlst As Object, ByVal tn As Object, ByVal dg As Object) As String
+        Dim con As New OleDbConnection
         Try
             Dim ds As New DataSet
-            Dim con As New OleDbConnection
             Dim da As New OleDbDataAdapter
             Dim cb As New OleDbCommandBuilder
             Dim cmd As New OleDbCommand
@@ -33,6 +33,8 @@ Partial Public Class axis
             ' Errors are shown to the user and reported as "No" rather than thrown.
             MsgBox(ex.Message)
             Return "No"
+        Finally
+            con.Dispose()
         End Try
     End Function
 
