@@ -32,7 +32,7 @@ Partial Public Class axis
             If InStr(item, "DATEREGD") > 0 Then
                 ' This branch is taken whenever item contains DATEREGD. The selected text must
                 ' parse as a date, or Convert.ToDateTime throws.
-                tempPub11("select * from aapps where convert(varchar,[DATEREGD],112) = '" & Convert.ToDateTime(ListBox4.Text).ToString("yyyy-MM-dd") & "'", "show2")
+                tempPub11("select * from aapps where convert(varchar,[DATEREGD],112) = '" & Convert.ToDateTime(ListBox4.Text).ToString("yyyyMMdd") & "'", "show2")
             Else
                 ' item is placed inside brackets as a column name. Any single quote in the
                 ' selected value is doubled so the value still forms one SQL string literal.
@@ -53,7 +53,14 @@ Partial Public Class axis
 
                 ' Columns are read by position (4, 5, 6, 10, 11, 74, 75), so these reads depend on
                 ' the column order of aapps; adding or reordering columns there shifts what each
-                ' box shows. A null column leaves that box's previous text in place.
+                ' box shows. A null column leaves that box empty.
+                tfather.Text = ""
+                tdtr.Text = ""
+                tdob.Text = ""
+                tmail.Text = ""
+                tcname.Text = ""
+                tmob.Text = ""
+                treg.Text = ""
                 If Not IsDBNull(dsMaster11.Tables(0).Rows(0).Item(4)) Then
                     ' Trimmed and set to proper case, so "  SAMPLE NAME " shows as "Sample Name".
                     tcname.Text = StrConv(Trim(dsMaster11.Tables(0).Rows(0).Item(4).ToString), VbStrConv.ProperCase)
