@@ -49,6 +49,13 @@ Partial Public Class axis
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If crec < (rcnt1 - 1) Then
             crec = crec + 1
+            tbid.Text = ""
+            ttid.Text = ""
+            ttdt.Text = ""
+            tamt.Text = ""
+            tfno.Text = ""
+            tfna.Text = ""
+            tslip.Text = ""
             If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
                 tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
             End If
@@ -73,10 +80,11 @@ Partial Public Class axis
         End If
     End Sub
     ''' <summary>
-    ''' Unlike previous and next, this has no guard. If rcnt1 is 0, crec becomes -1 and the row
-    ''' lookup throws.
+    ''' Like previous and next, this has a guard: if rcnt1 is 0, it does nothing and crec is left
+    ''' as it was.
     ''' </summary>
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        If rcnt1 < 1 Then Exit Sub
         crec = rcnt1 - 1
         If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
             tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
