@@ -161,6 +161,7 @@ Public Class batchassociate3
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         GroupBox1.Enabled = True
         ' When several centres are checked, the last one checked wins.
+        tstudy.Text = ""
         For Each itemChecked As String In lstudy.CheckedItems
             tstudy.Text = (Trim(itemChecked.ToString).Substring(0, 2))
         Next
