@@ -27,9 +27,13 @@ Public Class cashMIS1
         Dim cdt = tdate.Text
         Dim c = cc.Text
         Dim r = Trim(trem.Text)
-        ' Val reads leading digits and returns 0 for non-numeric text, so "12abc" saves as 12 and
-        ' "abc" as 0.
-        Dim a = Val(tamount.Text)
+        ' The amount must parse as a number; group separators are accepted and any other
+        ' text is rejected before saving.
+        Dim a As Decimal
+        If Not Decimal.TryParse(tamount.Text, a) Then
+            MsgBox("Please enter a valid amount.")
+            Exit Sub
+        End If
         Dim e1 = eby.Text
         Dim cc1 = Ccode.Text
         Dim cn1 As New SqlClient.SqlConnection(My.Settings.solrenor_comConnectionString)
@@ -46,8 +50,14 @@ Public Class cashMIS1
         cm.Connection = cn1
         ' The transaction number comes from readtransid on its own connection, closed before the
         ' insert opens a second one.
-        tid = cm.ExecuteScalar
-        cn1.Close()
+        Try
+            tid = cm.ExecuteScalar
+        Catch ex As Exception
+            MsgBox("Error in connection. Please try again.")
+            Exit Sub
+        Finally
+            cn1.Close()
+        End Try
         Dim cn As New SqlClient.SqlConnection(My.Settings.solrenor_comConnectionString)
         dt = New DataTable
         da = New SqlClient.SqlDataAdapter
@@ -58,7 +68,7 @@ Public Class cashMIS1
             da = New SqlClient.SqlDataAdapter("Insert into AxisBCash(tran_id,tran_type,tran_date,crtran_amt,Fremarks,cocode,mappedcentrecode,insertdt,insertby,isfinalised) values('" & tid & "','A',@tdate,@amt,@rem,@cocode,@centre,getdate(),@eby,0)", cn)
             da.SelectCommand.CommandType = CommandType.Text
             da.SelectCommand.Parameters.AddWithValue("@tdate", Trim(cdt))
-            da.SelectCommand.Parameters.AddWithValue("@amt", Val(a))
+            da.SelectCommand.Parameters.AddWithValue("@amt", a)
             da.SelectCommand.Parameters.AddWithValue("@rem", Trim(r))
             da.SelectCommand.Parameters.AddWithValue("@cocode", Trim(cc1))
             da.SelectCommand.Parameters.AddWithValue("@centre", Trim(c))
@@ -68,7 +78,12 @@ Public Class cashMIS1
             MsgBox("Updated")
             Me.Close()
         Catch ex As Exception
-            MsgBox("Error in connection. Please check the network connection or try again.")
+            MsgBox("Error while saving: " & ex.Message)
+        Finally
+            If da.SelectCommand IsNot Nothing Then da.SelectCommand.Dispose()
+            da.Dispose()
+            cn.Close()
+            cn.Dispose()
         End Try
     End Sub
 End Class
