@@ -82,6 +82,7 @@ Public Class checkOnline
             ' "desc" row with the error text.
             dataTable.Columns.Add("desc", Type.GetType("System.String"))
             dataTable.Rows.Add("Error " & ex.ToString)
+            MessageBox.Show("Could not load online payment details: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         CloseConnection4(cm.Connection)
         Return dataTable
