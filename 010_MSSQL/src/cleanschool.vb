@@ -93,7 +93,7 @@ Public Class cleanschool
         ' The procedure's result columns come first, so the two checkbox columns land at index 7
         ' (merge) and 8 (merge to). The merge and details code depend on those indexes, on column
         ' 0 being the school id and on column 6 being a count.
-        For j As Integer = 0 To 6
+        For j As Integer = 0 To Math.Min(6, dgschool.Columns.Count - 1)
             dgschool.Columns.Item(j).ReadOnly = True
         Next
     End Sub
@@ -156,9 +156,16 @@ Public Class cleanschool
         Try
             i = System.IO.File.OpenWrite(filename)
             i.Close()
+            myResult = True
         Catch ex As Exception
             myResult = False
         End Try
+        If Not myResult Then
+            MsgBox("The file " & filename & " cannot be written. Close it in any other program and try again.")
+            objWorkbook.Close(False)
+            M_XLApp.Quit()
+            Exit Sub
+        End If
 
         ' Removing an existing file first means SaveAs never meets one at that path.
         If System.IO.File.Exists(filename) = True Then System.IO.File.Delete(filename)
@@ -250,6 +257,7 @@ Public Class cleanschool
                 Catch ex As Exception
                     ds.Columns.Add("desc", Type.GetType("System.String"))
                     ds.Rows.Add("Error " + ex.ToString)
+                    MsgBox("Merge of school " & oldsid & " failed: " & ex.Message)
                 End Try
                 CloseConnection(cmdinsert.Connection)
             End If
