@@ -23,9 +23,9 @@ Public Class controltables
             ' the wildcard swap.
             prog = prog.ToString.TrimEnd(",")
             prog = prog & ","
-            ' This is a substring test on the raw list, or the whole field equal to "*". Column 2
+            ' This tests for the code as a whole entry of the raw list, or the whole field equal to "*". Column 2
             ' of the security row holds centres and column 3 holds programmes, by position.
-            If InStr(dsMaster1.Tables(0).Rows(0).Item(2).ToString, Trim(ccode.Text)) > 0 Or dsMaster1.Tables(0).Rows(0).Item(2).ToString = "*" Then
+            If (Trim(ccode.Text) <> "" And InStr("," & dsMaster1.Tables(0).Rows(0).Item(2).ToString & ",", "," & Trim(ccode.Text) & ",") > 0) Or dsMaster1.Tables(0).Rows(0).Item(2).ToString = "*" Then
                 chk = True
             Else
                 If InStr(prog, "*") > 0 Or InStr(prog, ",") > 0 Then
@@ -63,7 +63,7 @@ Public Class controltables
                 prog1 = dsMaster1.Tables(0).Rows(0).Item(3).ToString
                 prog1 = prog1.ToString.TrimEnd(",")
                 prog1 = prog1 & ","
-                If InStr(dsMaster1.Tables(0).Rows(0).Item(3).ToString, Trim(pcode.Text)) > 0 Or dsMaster1.Tables(0).Rows(0).Item(3).ToString = "*" Then
+                If (Trim(pcode.Text) <> "" And InStr("," & dsMaster1.Tables(0).Rows(0).Item(3).ToString & ",", "," & Trim(pcode.Text) & ",") > 0) Or dsMaster1.Tables(0).Rows(0).Item(3).ToString = "*" Then
                     chk1 = True
                 Else
                     If InStr(prog1, "*") > 0 Or InStr(prog1, ",") > 0 Then
@@ -75,7 +75,7 @@ Public Class controltables
                             ' into prog1 before the loop, and the loop works only from prog1.
                             mastersql1("select programcode from programs where programcode like '" & Replace(pc, "'", "''") & "'", "programs")
                             For i1 = 0 To dsMaster1.Tables(0).Rows.Count - 1 Step 1
-                                If InStr(dsMaster1.Tables(0).Rows(i1).Item(0).ToString, Trim(pcode.Text)) > 0 Then
+                                If dsMaster1.Tables(0).Rows(i1).Item(0).ToString = Trim(pcode.Text) Then
                                     chk1 = True
                                 Else
                                 End If
@@ -167,9 +167,9 @@ Public Class controltables
             s = "select * from testresultsnew  where " & srchstr
 
             viewTableMaster(s, "ct", dgboard)
-            ' The testresultsnew result is kept only for a count of exactly 1. Any other count,
-            ' zero included, reruns the same condition on testresults.
-            If dgboard.RowCount = 1 Then
+            ' The testresultsnew result is kept when it holds any record. With none, the same
+            ' condition reruns on testresults.
+            If dgboard.RowCount > 1 OrElse (dgboard.RowCount = 1 AndAlso Not dgboard.Rows(0).IsNewRow) Then
                 Label4.Text = "Displaying  " & dgboard.RowCount & " records from Testresults - New table."
             Else
                 s = "select * from testresults  where " & srchstr
@@ -374,8 +374,8 @@ Public Class controltables
                         "Data Source=" & sourcefile & ";" & _
                         "Extended Properties=""Excel 12.0 Xml;HDR=YES"";"
                 End If
-                conn.Open()
                 Try
+                    conn.Open()
 
 
                     ' The sheet must be named Sheet1. Any failure here, including a file open
@@ -399,7 +399,11 @@ Public Class controltables
 
                 ' Sheet column j must be named str(j), ignoring case and spaces. insertrec reads
                 ' columns 0 to 16, so the sheet needs all seventeen in this order.
-                For j = 0 To ds1.Tables("s1").Columns.Count - 1 Step 1
+                If ds1.Tables("s1").Columns.Count < str.Length Then
+                    MsgBox("The sheet should have " & str.Length.ToString & " columns.")
+                    Exit Sub
+                End If
+                For j = 0 To str.Length - 1 Step 1
                     If Trim(UCase(str(j))) = Trim(UCase(ds1.Tables("s1").Columns.Item(j).ToString)) Then
                     Else
                         MsgBox("The column name " & ds1.Tables("s1").Columns.Item(j).ToString & " should be " & str(j))
@@ -409,11 +413,20 @@ Public Class controltables
                 ' The order is clear, then insert every row, then copy only if no row failed. If
                 ' any insert fails, copytable is skipped and the rows already inserted stay
                 ' uncopied.
-                cleartable()
+                Try
+                    cleartable()
+                Catch ex As Exception
+                    MsgBox("Error in clearing the table: " & ex.Message)
+                    Exit Sub
+                End Try
                 Dim err = 0
                 For i = 0 To ds1.Tables("s1").Rows.Count - 1 Step 1
                     Dim msgstring As Object = ""
-                    msgstring = insertrec(ds1, i)
+                    Try
+                        msgstring = insertrec(ds1, i)
+                    Catch ex As Exception
+                        msgstring = "Error " & ex.Message
+                    End Try
 
                     ' Any result text containing "Error" counts as a failed row. This includes
                     ' text the procedure itself returns, not only caught exceptions.
@@ -424,8 +437,12 @@ Public Class controltables
 
                 Next
                 If err = 0 Then
-                    copytable()
-                    MsgBox("Sucessfully Loaded")
+                    Try
+                        copytable()
+                        MsgBox("Sucessfully Loaded")
+                    Catch ex As Exception
+                        MsgBox("Error in copying the records: " & ex.Message)
+                    End Try
                 Else
 
                 End If
@@ -570,6 +587,8 @@ Public Class controltables
         Catch excep As Exception
             dt.Columns.Add("desc", Type.GetType("System.String"))
             dt.Rows.Add("Error " & excep.ToString())
+            newreg.CloseConnection(sqlcom.Connection)
+            Throw
         End Try
 
         newreg.CloseConnection(sqlcom.Connection)
@@ -594,6 +613,8 @@ Public Class controltables
         Catch excep As Exception
             dt.Columns.Add("desc", Type.GetType("System.String"))
             dt.Rows.Add("Error " & excep.ToString())
+            newreg.CloseConnection(sqlcom.Connection)
+            Throw
         End Try
 
         newreg.CloseConnection(sqlcom.Connection)
