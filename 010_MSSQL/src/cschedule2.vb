@@ -31,7 +31,9 @@ Public Class cschedule2
             NewTime.milliseconds = .Millisecond
         End With
 
-        Call SetLocalTime(NewTime)
+        If Not SetLocalTime(NewTime) Then
+            MsgBox("Unable to set the device time. Please check that the application has permission to change the system time.")
+        End If
 
     End Function
 
