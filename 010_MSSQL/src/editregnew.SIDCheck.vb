@@ -67,13 +67,13 @@ Partial Public Class editregnew
             Next
             DisconnectMasterDatabase()
             connectMasterDatabase()
-            ' The pattern matches only where the given name is followed by a space in the stored
-            ' name; rows with no birth date match any date.
-            sqlMaster = New SqlCommand("select * from studentid where candidatename like '%' + @name + ' %' and (convert(varchar,dateofbirth,103) = @dob or dateofbirth is null )", conMaster)
+            ' The pattern matches where the given name is followed by a space in the stored
+            ' name or ends it; rows with no birth date match any date.
+            sqlMaster = New SqlCommand("select * from studentid where (candidatename like '%' + @name + ' %' or candidatename like '%' + @name) and (convert(varchar,dateofbirth,103) = @dob or dateofbirth is null )", conMaster)
             sqlMaster.Parameters.AddWithValue("@name", Convert.ToString(name))
-            ' Style 103 gives dd/mm/yyyy, for example 05/03/2001, so a match needs the current
-            ' culture's short date in that same form.
-            sqlMaster.Parameters.AddWithValue("@dob", Convert.ToString(dob.ToShortDateString))
+            ' Style 103 gives dd/mm/yyyy, for example 05/03/2001, so the date is formatted in
+            ' that same form.
+            sqlMaster.Parameters.AddWithValue("@dob", CDate(dob).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             daMaster = New SqlDataAdapter
             daMaster.SelectCommand = sqlMaster
             dsMaster.Clear()
