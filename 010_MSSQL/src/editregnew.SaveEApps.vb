@@ -31,11 +31,12 @@ Partial Public Class editregnew
     End Sub
 
     Public Sub saveeapps()
-        ' This starts True, and every failure path below sets it False, so callers can read it
-        ' after the call returns.
+        ' This starts True, and every failure path before the row is stored sets it False, so
+        ' callers can read it after the call returns.
         eappssaved = True
 
         Dim oth As String
+        Dim inserted As Boolean = False
         Try
             connectClientDatabase()
             sqlClient = New OleDbCommand("Select * from registration where regno = ?", conClient)
@@ -264,9 +265,10 @@ Partial Public Class editregnew
             ' Update sends the single added row as an INSERT. Any exception raised here or above
             ' ends in the catch block.
             daClient.Update(dsClient, "registration")
+            inserted = True
             DisconnectClientDatabase()
             ' This runs only after the INSERT succeeded. If it throws, the registration row is
-            ' already stored, yet the catch still sets eappssaved False. Single quotes in ein are
+            ' already stored, so the catch leaves eappssaved True. Single quotes in ein are
             ' doubled so the value stays one SQL string literal.
             temppub12("update eapps set centdown=1 where tregno = '" & Replace(UCase(Trim(ein)), "'", "''") & "'", "cTable")
 
@@ -279,7 +281,7 @@ Partial Public Class editregnew
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            eappssaved = False
+            If Not inserted Then eappssaved = False
         End Try
     End Sub
 End Class
