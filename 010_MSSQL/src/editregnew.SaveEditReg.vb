@@ -37,11 +37,11 @@ Partial Public Class editregnew
             dsrClient = dsClient.Tables("cTableMQ").Rows(0)
             totalrows = dsClient.Tables("cTableMQ").Rows.Count
 
-            ' Both branches write DEFAULTRCCODE. A non-blank CRC is cleared after use.
+            ' A blank CRC writes DEFAULTRCCODE. A non-blank CRC is written and cleared after use.
             If Trim(CRC) = "" Then
                 dsrClient(0) = DEFAULTRCCODE
             Else
-                dsrClient(0) = DEFAULTRCCODE
+                dsrClient(0) = Trim(CRC)
                 CRC = ""
             End If
 
