@@ -41,6 +41,11 @@ Partial Public Class editregnew
         Dim C3 As Integer = 900
         Dim C4 As Integer = 1220
         Dim oFont1 As New Font("Tahoma", 24)
+        Dim oFontBar As New Font("IDAutomationHC39M", 16)
+        Dim oFont28 As New Font("Tahoma", 28)
+        Dim oFont16 As New Font("Tahoma", 16)
+        Dim oFont18B As New Font("Tahoma", 18, FontStyle.Bold)
+        Try
         oGraphic.DrawString("Name of the Student", oFont1, oBrush2, C1, colNum)
         oGraphic.DrawString(sname.Text, oFont1, oBrush2, C2, colNum)
         oGraphic.DrawString("Reference Number ", oFont1, oBrush2, C3, colNum)
@@ -101,7 +106,7 @@ Partial Public Class editregnew
         ' The "!" delimiters go to the barcode font together with the number. If that font is not
         ' installed, GDI+ falls back to a default font and the value prints as plain text.
         Dim barcode As Object = "!" + txtRENO.Text + "!"
-        oGraphic.DrawString(barcode, New Font("IDAutomationHC39M", 16), oBrush2, C2, colNum)
+        oGraphic.DrawString(barcode, oFontBar, oBrush2, C2, colNum)
         ' The 160-pixel step leaves room for the barcode, which is taller than a text row.
         colNum = colNum + 160
         ' From here the reference, fee and tax figures are repeated in a single two-column block
@@ -125,14 +130,14 @@ Partial Public Class editregnew
         oGraphic.DrawString("Service Tax Reg.No.", oFont1, oBrush2, C1, colNum)
         oGraphic.DrawString(strno.ToString(), oFont1, oBrush2, C2, colNum)
         colNum = colNum + 2 * 32
-        oGraphic.DrawString(barcode, New Font("IDAutomationHC39M", 16), oBrush2, C1, colNum)
+        oGraphic.DrawString(barcode, oFontBar, oBrush2, C1, colNum)
         colNum = colNum + 3 * 32
         oGraphic.DrawString("Registration No.", oFont1, oBrush2, C1, colNum)
-        oGraphic.DrawString(regn, New Font("Tahoma", 28), oBrush2, C2, colNum)
+        oGraphic.DrawString(regn, oFont28, oBrush2, C2, colNum)
         colNum = colNum + 32
-        oGraphic.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", New Font("Tahoma", 16), oBrush2, C1, colNum)
+        oGraphic.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", oFont16, oBrush2, C1, colNum)
         colNum = colNum + 32
-        oGraphic.DrawString("( Web Access Code is  " & webcode(txtRENO.Text) & " )", New Font("Tahoma", 24), oBrush2, C1, colNum)
+        oGraphic.DrawString("( Web Access Code is  " & webcode(txtRENO.Text) & " )", oFont1, oBrush2, C1, colNum)
         colNum = colNum + 32
         oGraphic.DrawString("Program", oFont1, oBrush2, C1, colNum)
         oGraphic.DrawString(CmbProgram.Text, oFont1, oBrush2, C2, colNum)
@@ -155,7 +160,7 @@ Partial Public Class editregnew
 
         colNum = colNum + 32
         oGraphic.DrawString("Test Centre", oFont1, oBrush2, C1, colNum)
-        oGraphic.DrawString(CmbTestCentre.Text, New Font("Tahoma", 18, FontStyle.Bold), oBrush2, C2, colNum)
+        oGraphic.DrawString(CmbTestCentre.Text, oFont18B, oBrush2, C2, colNum)
         colNum = colNum + 32
         oGraphic.DrawString("Test Date", oFont1, oBrush2, C1, colNum)
         oGraphic.DrawString(Format(td, "dddd dd-MMMM-yyyy"), oFont1, oBrush2, C2, colNum)
@@ -181,7 +186,7 @@ Partial Public Class editregnew
         cc = AssignTableServer("Select regcentrename from Regaddresses where regcentrecode = '" + Replace(cc, "'", "''") + "'", "RegAddresses")
         colNum = colNum + 32
         oGraphic.DrawString("Registration Centre", oFont1, oBrush2, C1, colNum)
-        oGraphic.DrawString(rc + "-" + RegCentre.Text, New Font("Tahoma", 18, FontStyle.Bold), oBrush2, C2, colNum)
+        oGraphic.DrawString(rc + "-" + RegCentre.Text, oFont18B, oBrush2, C2, colNum)
         colNum = colNum + 32
         oGraphic.DrawString("Controlling SOLRENOR Centre", oFont1, oBrush2, C1, colNum)
         ' Wraps the controlling centre name. If it is longer than 70 characters, ll scans back
@@ -203,11 +208,11 @@ Partial Public Class editregnew
             ll = 1
         End If
         If ll = 1 Then
-            oGraphic.DrawString(cc, New Font("Tahoma", 18, FontStyle.Bold), oBrush2, C2, colNum)
+            oGraphic.DrawString(cc, oFont18B, oBrush2, C2, colNum)
         Else
-            oGraphic.DrawString(cc.Substring(0, ll), New Font("Tahoma", 18, FontStyle.Bold), oBrush2, C2, colNum)
+            oGraphic.DrawString(cc.Substring(0, ll), oFont18B, oBrush2, C2, colNum)
             colNum = colNum + 32
-            oGraphic.DrawString(cc.Substring(ll), New Font("Tahoma", 18, FontStyle.Bold), oBrush2, C2, colNum)
+            oGraphic.DrawString(cc.Substring(ll), oFont18B, oBrush2, C2, colNum)
         End If
         ' Matches remarks on test centre, program and test date. The date is compared as a
         ' dd/MM/yyyy string, which is SQL Server convert style 103, so TextBox1 must parse as a
@@ -246,6 +251,19 @@ Partial Public Class editregnew
         oBrush2.Dispose()
 
         oImage.Save(App_Path() + txtRENO.Text + ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        Finally
+            oFont18B.Dispose()
+            oFont16.Dispose()
+            oFont28.Dispose()
+            oFontBar.Dispose()
+            oFont1.Dispose()
+            oFont.Dispose()
+            oBrush2.Dispose()
+            oBrush1.Dispose()
+            oBrush.Dispose()
+            oGraphic.Dispose()
+            oImage.Dispose()
+        End Try
     End Sub
     Private Sub CmbProgram_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbProgram.SelectedIndexChanged
 
