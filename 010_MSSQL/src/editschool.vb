@@ -42,8 +42,8 @@ Public Class editschool
 
             da = New SqlDataAdapter(cmd) : cmd.Connection = OpenConnection()
 
-            ' The connection and form are closed whether Fill succeeded or failed.
-            Try : da.Fill(dt) : Catch ex As Exception : dt.Columns.Add("desc", Type.GetType("System.String")) : dt.Rows.Add("Error " & ex.ToString) : End Try : newreg.CloseConnection(cmd.Connection) : Me.Close()
+            ' The connection is closed whether Fill succeeded or failed; the form closes only on success.
+            Try : da.Fill(dt) : Catch ex As Exception : dt.Columns.Add("desc", Type.GetType("System.String")) : dt.Rows.Add("Error " & ex.ToString) : newreg.CloseConnection(cmd.Connection) : MsgBox("Error " & ex.Message) : Exit Sub : End Try : newreg.CloseConnection(cmd.Connection) : Me.Close()
 
         End If
     End Sub
