@@ -345,7 +345,7 @@ Partial Class enquiry
         '
         Me.tepin.BackColor = System.Drawing.SystemColors.Window
         Me.tepin.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tepin.ForeColor = System.Drawing.SystemColors.Window
+        Me.tepin.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tepin.Location = New System.Drawing.Point(243, 108)
         Me.tepin.Name = "tepin"
         Me.tepin.ReadOnly = True
@@ -400,7 +400,7 @@ Partial Class enquiry
         '
         Me.tedt.BackColor = System.Drawing.SystemColors.Window
         Me.tedt.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tedt.ForeColor = System.Drawing.SystemColors.Window
+        Me.tedt.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tedt.Location = New System.Drawing.Point(318, 19)
         Me.tedt.Name = "tedt"
         Me.tedt.ReadOnly = True
@@ -411,7 +411,7 @@ Partial Class enquiry
         '
         Me.tecity.BackColor = System.Drawing.SystemColors.Window
         Me.tecity.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tecity.ForeColor = System.Drawing.SystemColors.Window
+        Me.tecity.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tecity.Location = New System.Drawing.Point(95, 107)
         Me.tecity.Name = "tecity"
         Me.tecity.ReadOnly = True
@@ -422,7 +422,7 @@ Partial Class enquiry
         '
         Me.teno.BackColor = System.Drawing.SystemColors.Window
         Me.teno.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.teno.ForeColor = System.Drawing.SystemColors.Window
+        Me.teno.ForeColor = System.Drawing.SystemColors.WindowText
         Me.teno.Location = New System.Drawing.Point(95, 19)
         Me.teno.Name = "teno"
         Me.teno.ReadOnly = True
@@ -433,7 +433,7 @@ Partial Class enquiry
         '
         Me.tea2.BackColor = System.Drawing.SystemColors.Window
         Me.tea2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tea2.ForeColor = System.Drawing.SystemColors.Window
+        Me.tea2.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tea2.Location = New System.Drawing.Point(318, 85)
         Me.tea2.Name = "tea2"
         Me.tea2.ReadOnly = True
@@ -466,7 +466,7 @@ Partial Class enquiry
         '
         Me.tename.BackColor = System.Drawing.SystemColors.Window
         Me.tename.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tename.ForeColor = System.Drawing.SystemColors.Window
+        Me.tename.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tename.Location = New System.Drawing.Point(95, 41)
         Me.tename.Name = "tename"
         Me.tename.ReadOnly = True
@@ -477,7 +477,7 @@ Partial Class enquiry
         '
         Me.tea1.BackColor = System.Drawing.SystemColors.Window
         Me.tea1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tea1.ForeColor = System.Drawing.SystemColors.Window
+        Me.tea1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tea1.Location = New System.Drawing.Point(95, 85)
         Me.tea1.Name = "tea1"
         Me.tea1.ReadOnly = True
@@ -499,7 +499,7 @@ Partial Class enquiry
         '
         Me.temailid.BackColor = System.Drawing.SystemColors.Window
         Me.temailid.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.temailid.ForeColor = System.Drawing.SystemColors.Window
+        Me.temailid.ForeColor = System.Drawing.SystemColors.WindowText
         Me.temailid.Location = New System.Drawing.Point(318, 63)
         Me.temailid.Name = "temailid"
         Me.temailid.ReadOnly = True
@@ -510,7 +510,7 @@ Partial Class enquiry
         '
         Me.tefather.BackColor = System.Drawing.SystemColors.Window
         Me.tefather.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tefather.ForeColor = System.Drawing.SystemColors.Window
+        Me.tefather.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tefather.Location = New System.Drawing.Point(318, 41)
         Me.tefather.Name = "tefather"
         Me.tefather.ReadOnly = True
@@ -532,7 +532,7 @@ Partial Class enquiry
         '
         Me.temobile.BackColor = System.Drawing.SystemColors.Window
         Me.temobile.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.temobile.ForeColor = System.Drawing.SystemColors.Window
+        Me.temobile.ForeColor = System.Drawing.SystemColors.WindowText
         Me.temobile.Location = New System.Drawing.Point(95, 63)
         Me.temobile.Name = "temobile"
         Me.temobile.ReadOnly = True
@@ -675,7 +675,7 @@ Partial Class enquiry
         '
         Me.trpin.BackColor = System.Drawing.SystemColors.Window
         Me.trpin.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trpin.ForeColor = System.Drawing.SystemColors.Window
+        Me.trpin.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trpin.Location = New System.Drawing.Point(239, 107)
         Me.trpin.Name = "trpin"
         Me.trpin.ReadOnly = True
@@ -697,7 +697,7 @@ Partial Class enquiry
         '
         Me.trcity.BackColor = System.Drawing.SystemColors.Window
         Me.trcity.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trcity.ForeColor = System.Drawing.SystemColors.Window
+        Me.trcity.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trcity.Location = New System.Drawing.Point(91, 106)
         Me.trcity.Name = "trcity"
         Me.trcity.ReadOnly = True
@@ -719,7 +719,7 @@ Partial Class enquiry
         '
         Me.tra2.BackColor = System.Drawing.SystemColors.Window
         Me.tra2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tra2.ForeColor = System.Drawing.SystemColors.Window
+        Me.tra2.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tra2.Location = New System.Drawing.Point(314, 85)
         Me.tra2.Name = "tra2"
         Me.tra2.ReadOnly = True
@@ -741,7 +741,7 @@ Partial Class enquiry
         '
         Me.tra1.BackColor = System.Drawing.SystemColors.Window
         Me.tra1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tra1.ForeColor = System.Drawing.SystemColors.Window
+        Me.tra1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.tra1.Location = New System.Drawing.Point(91, 84)
         Me.tra1.Name = "tra1"
         Me.tra1.ReadOnly = True
@@ -763,7 +763,7 @@ Partial Class enquiry
         '
         Me.trmail.BackColor = System.Drawing.SystemColors.Window
         Me.trmail.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trmail.ForeColor = System.Drawing.SystemColors.Window
+        Me.trmail.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trmail.Location = New System.Drawing.Point(314, 63)
         Me.trmail.Name = "trmail"
         Me.trmail.ReadOnly = True
@@ -785,7 +785,7 @@ Partial Class enquiry
         '
         Me.trmobile.BackColor = System.Drawing.SystemColors.Window
         Me.trmobile.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trmobile.ForeColor = System.Drawing.SystemColors.Window
+        Me.trmobile.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trmobile.Location = New System.Drawing.Point(91, 62)
         Me.trmobile.Name = "trmobile"
         Me.trmobile.ReadOnly = True
@@ -807,7 +807,7 @@ Partial Class enquiry
         '
         Me.trfather.BackColor = System.Drawing.SystemColors.Window
         Me.trfather.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trfather.ForeColor = System.Drawing.SystemColors.Window
+        Me.trfather.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trfather.Location = New System.Drawing.Point(314, 41)
         Me.trfather.Name = "trfather"
         Me.trfather.ReadOnly = True
@@ -829,7 +829,7 @@ Partial Class enquiry
         '
         Me.trname.BackColor = System.Drawing.SystemColors.Window
         Me.trname.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trname.ForeColor = System.Drawing.SystemColors.Window
+        Me.trname.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trname.Location = New System.Drawing.Point(91, 40)
         Me.trname.Name = "trname"
         Me.trname.ReadOnly = True
@@ -851,7 +851,7 @@ Partial Class enquiry
         '
         Me.trdt.BackColor = System.Drawing.SystemColors.Window
         Me.trdt.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trdt.ForeColor = System.Drawing.SystemColors.Window
+        Me.trdt.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trdt.Location = New System.Drawing.Point(314, 19)
         Me.trdt.Name = "trdt"
         Me.trdt.ReadOnly = True
@@ -885,7 +885,7 @@ Partial Class enquiry
         '
         Me.trno.BackColor = System.Drawing.SystemColors.Window
         Me.trno.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.trno.ForeColor = System.Drawing.SystemColors.Window
+        Me.trno.ForeColor = System.Drawing.SystemColors.WindowText
         Me.trno.Location = New System.Drawing.Point(91, 18)
         Me.trno.Name = "trno"
         Me.trno.ReadOnly = True
