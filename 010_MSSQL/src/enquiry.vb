@@ -98,8 +98,8 @@ Partial Class enquiry
                 End If
             End If
         Else
-            ' Unlike the e-mail path, there is no early exit here. Both tables are queried into
-            ' dsMaster2 in turn, and showgp6 below still runs.
+            ' As in the e-mail path, the first table with a match wins and exits early. Otherwise
+            ' both tables are queried into dsMaster2 in turn, and showgp6 below runs.
             If Trim(Tmobile.Text) <> "" Then
                 tempsql("select " & fstring & " from eexportq where candidatemobile='" & sqltext(Tmobile.Text) & "' or fathermobile='" & sqltext(Tmobile.Text) & "' or mothermobile='" & sqltext(Tmobile.Text) & "'", "ck2")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
@@ -108,6 +108,7 @@ Partial Class enquiry
                     terec.Text = 1
                     erecno = 0
                     edisp()
+                    Exit Sub
                 End If
                 ' This query replaces the contents of dsMaster2 filled by the enrolment query
                 ' above.
@@ -118,7 +119,7 @@ Partial Class enquiry
                     trrec.Text = 1
                     rrecno = 0
                     rdisp()
-
+                    Exit Sub
                 End If
             End If
 
