@@ -35,6 +35,7 @@ Partial Public Class enrollment2
         da.SelectCommand.CommandType = CommandType.Text
         da.SelectCommand.Parameters.AddWithValue("@feeplancode", Me.Label2.Text)
         da.Fill(dt)
+        CN3.Close()
 
 
 
@@ -81,11 +82,12 @@ Partial Public Class enrollment2
                 da1.SelectCommand.Parameters.AddWithValue("@enrollmentno", Me.Label1.Text)
                 da1.SelectCommand.Parameters.AddWithValue("@feeplancode", Me.Label2.Text)
                 da1.Fill(dt1)
+                CN4.Close()
 
 
                 ' With no decision, ab must be 5 or less, a tighter limit than the YES rule.
                 If dt1.Rows.Count = 0 Then
-                    If (Val(ac.Text) - Val(atb.Text) <= 50 Or Val(atb.Text) - Val(ac.Text) <= 50) And Val(ab.Text) <= 5 Then
+                    If (Val(ac.Text) - Val(atb.Text) <= 50 And Val(atb.Text) - Val(ac.Text) <= 50) And Val(ab.Text) <= 5 Then
                         strs2 = 0
                     Else
                         strs2 = 1
@@ -106,7 +108,7 @@ Partial Public Class enrollment2
                         Case 1
                             strs2 = 0
                         Case 2
-                            If (Val(ac.Text) - Val(atb.Text) <= 50 Or Val(atb.Text) - Val(ac.Text) <= 50) And Val(ab.Text) <= 5 Then
+                            If (Val(ac.Text) - Val(atb.Text) <= 50 And Val(atb.Text) - Val(ac.Text) <= 50) And Val(ab.Text) <= 5 Then
                                 strs2 = 0
                             Else
                                 strs2 = 2
@@ -114,7 +116,7 @@ Partial Public Class enrollment2
                         Case 0
                             strs2 = 2
                         Case 99
-                            If (Val(ac.Text) - Val(atb.Text) <= 50 Or Val(atb.Text) - Val(ac.Text) <= 50) And Val(ab.Text) <= 5 Then
+                            If (Val(ac.Text) - Val(atb.Text) <= 50 And Val(atb.Text) - Val(ac.Text) <= 50) And Val(ab.Text) <= 5 Then
                                 strs2 = 0
                             Else
                                 strs2 = 1
