@@ -16,8 +16,8 @@ Partial Public Class enrollment2
                    ByVal ToAddress As String, ByVal Subject As String, ByVal Message As String, _
                    ByVal attach As String)
 
-        Dim objSMTPClient As SmtpClient
-        Dim objectMailMessage As MailMessage
+        Dim objSMTPClient As SmtpClient = Nothing
+        Dim objectMailMessage As MailMessage = Nothing
         Dim objNetworkCredentials As NetworkCredential
 
         Try
@@ -28,6 +28,7 @@ Partial Public Class enrollment2
             objectMailMessage.IsBodyHtml = True
             objectMailMessage.Subject = Subject
             objectMailMessage.Body = Message
+            If attach <> "" Then objectMailMessage.Attachments.Add(New Attachment(attach))
             objSMTPClient.Host = SMTPServer
             objNetworkCredentials = New NetworkCredential(SenderEmailId, Password)
             objSMTPClient.Credentials = objNetworkCredentials
@@ -36,6 +37,9 @@ Partial Public Class enrollment2
             Throw
         Catch generalEx As Exception
             Throw
+        Finally
+            If objectMailMessage IsNot Nothing Then objectMailMessage.Dispose()
+            If objSMTPClient IsNot Nothing Then objSMTPClient.Dispose()
         End Try
 
     End Sub
@@ -140,7 +144,7 @@ Partial Public Class enrollment2
         Button1.Enabled = True
         LoadTableServer("Select distinct feecategory from feedetails where feeplancode='" & SqlText(Label2.Text) & "'", "feedet", acccat)
         acccat.Enabled = True
-        acccat.Text = acccat.Items.Item(0)
+        If acccat.Items.Count > 0 Then acccat.Text = acccat.Items.Item(0)
 
         LoadTableServer("Select distinct bankname from banks", "banks", drawn)
 
