@@ -128,6 +128,7 @@ Partial Public Class enrollment3
         da.SelectCommand.CommandType = CommandType.Text
         da.SelectCommand.Parameters.AddWithValue("@code", Label7.Text)
         da.Fill(dt)
+        x.Close()
         Dim status As Object = ""
         ' Only the last row's first column is kept, and no rows leaves the status empty, which
         ' gives 9.
@@ -150,12 +151,14 @@ Partial Public Class enrollment3
                 Dim dt1 As New DataTable
                 Dim da1 As New SqlDataAdapter
                 ' The most recent approval by approvedon decides, and no approval row counts as 8.
-                da1 = New SqlDataAdapter("SELECT top 1 approvalstatus FROM fee_approval where eno in (select regno from enrollments where enrollmentno=@eno ) and feeplancode='feeplancode' order by approvedon desc", y)
+                da1 = New SqlDataAdapter("SELECT top 1 approvalstatus FROM fee_approval where eno in (select regno from enrollments where enrollmentno=@eno ) and feeplancode=@fpc order by approvedon desc", y)
                 da1.SelectCommand.CommandType = CommandType.Text
                 ' A Nothing eno is sent as an empty string so the parameter always carries a
                 ' value.
                 da1.SelectCommand.Parameters.AddWithValue("@eno", If(eno, ""))
+                da1.SelectCommand.Parameters.AddWithValue("@fpc", If(fpc, ""))
                 da1.Fill(dt1)
+                y.Close()
                 If dt1.Rows.Count = 0 Then
                     ret = 8
                 Else
