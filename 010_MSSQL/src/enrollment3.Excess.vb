@@ -121,6 +121,7 @@ Partial Public Class enrollment3
         Catch ex As Exception
             MsgBox("Error in connection. Please try again.") : Exit Function
         End Try
+        conn1.Close()
         Dim conn As New SqlClient.SqlConnection(CN3)
         Dim cmd As New SqlCommand
         cmd.CommandType = CommandType.StoredProcedure
@@ -151,9 +152,11 @@ Partial Public Class enrollment3
         'PRIMARY KEY
         p3 = New SqlParameter("@amt", SqlDbType.Int)
         cmd.Parameters.Add(p3)
-        ' Val turns a cancelled or non-numeric entry into 0, and "12abc" into 12. That value is
-        ' sent as the amount.
-        p3.Value = Val(InputBox("Enter the Amount.", "Please enter the Amount", 0))
+        ' A cancelled or empty entry records nothing. Val turns a non-numeric entry into 0, and
+        ' "12abc" into 12. That value is sent as the amount.
+        Dim amtText As String = InputBox("Enter the Amount.", "Please enter the Amount", 0)
+        If amtText = "" Then Exit Function
+        p3.Value = Val(amtText)
 
         'NULLABLE
         p3 = New SqlParameter("@st ", SqlDbType.Decimal)
