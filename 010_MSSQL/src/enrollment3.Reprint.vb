@@ -16,15 +16,15 @@ Partial Public Class enrollment3
 
             If enrollment.ENO <> "" Then
 
-                tempsql("Select * from enrollments where enrollmentno='" & enrollment.ENO & "'", "sr")
+                tempsql("Select * from enrollments where enrollmentno='" & Replace(enrollment.ENO, "'", "''") & "'", "sr")
 
-                If IsDBNull(dsMaster2.Tables(0).Rows(0).Item(27)) = False Then
+                If dsMaster2.Tables(0).Rows.Count > 0 AndAlso IsDBNull(dsMaster2.Tables(0).Rows(0).Item(27)) = False Then
                     reprintbill.enroldate.Text = dsMaster2.Tables(0).Rows(0).Item(27).ToString
                     Dim enrdate As DateTime = Convert.ToDateTime(dsMaster2.Tables(0).Rows(0).Item(27))
                     If enrdate.ToString("yyyy-MM-dd") >= "2012-01-29" Then
-                        tempsql("Select distinct receiptno from payments where enrollmentno='" & enrollment.ENO & "' and receiptno is not null and receiptno <> '' ", "sr")
+                        tempsql("Select distinct receiptno from payments where enrollmentno='" & Replace(enrollment.ENO, "'", "''") & "' and receiptno is not null and receiptno <> '' ", "sr")
                     Else
-                        tempsql("Select distinct receiptno from payments where enrollmentno='" & enrollment.ENO & "' and receiptno is not null", "sr")
+                        tempsql("Select distinct receiptno from payments where enrollmentno='" & Replace(enrollment.ENO, "'", "''") & "' and receiptno is not null", "sr")
                     End If
 
                     If dsMaster2.Tables(0).Rows.Count > 0 Then
@@ -131,7 +131,7 @@ Partial Public Class enrollment3
     Private Sub dgdetails1_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgdetails1.CellBeginEdit
         Dim r As Object = dgdetails1.CurrentCell.RowIndex
         If r > 0 Then
-            If dgdetails1.Item(6, r).Value <> "NEFT" Then
+            If dgdetails1.Item(6, r).Value <> "NEFT" AndAlso String.IsNullOrEmpty(Convert.ToString(dgdetails1.Item(9, r).Value)) Then
                 dgdetails1.Item(9, r).Value = dgdetails1.Item(9, r - 1).Value
             End If
         End If
