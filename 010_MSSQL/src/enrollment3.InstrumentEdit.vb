@@ -58,6 +58,7 @@ Partial Public Class enrollment3
                                         ' 3. Otherwise amount is column 2, date column 3 and
                                         ' reference column 1.
                                         adate = NEFT_findmahindra(Trim(nb))
+                                        s = ""
                                         If adate.Rows.Count > 0 Then
                                             For j As Short = 0 To (adate.Rows.Count - 1)
                                                 If adate.Rows(j)(0).ToString = "Error" Or adate.Rows(j)(0).ToString = "" Then
@@ -113,6 +114,7 @@ Partial Public Class enrollment3
                                                 End If
                                             Next
                                         End If
+                                        Exit For
                                     Else
                                         MsgBox("Invalid Account Number.")
                                         Exit Sub
@@ -182,8 +184,8 @@ Partial Public Class enrollment3
                     If dgdetails1.Item(6, row).Value = "Wallet" Then
                         Dim wc = InputBox("Please enter the wallet id", "Wallet code")
                         ' The prompt is acted on only for a non-blank code that differs from the
-                        ' last accepted walletcode.
-                        If (Trim(wc) <> "") And walletcode <> Trim(wc) Then
+                        ' last accepted walletcode, or while a wallet balance remains.
+                        If (Trim(wc) <> "") And (walletcode <> Trim(wc) Or walletamount <> 0) Then
 
                             ' The balance is fetched only while walletamount is 0.
                             If walletamount = 0 Then
