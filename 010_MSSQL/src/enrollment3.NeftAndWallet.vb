@@ -27,7 +27,10 @@ Partial Public Class enrollment3
         ' This runs even when the fill failed, because the Catch swallows the exception.
         CloseConnection(cmd.Connection)
         ' The first cell of the first row is returned. On a failed query this is the "Error ..."
-        ' text, and an empty result set raises an exception here.
+        ' text, and an empty result set gives Nothing.
+        If dt.Rows.Count = 0 Then
+            Return Nothing
+        End If
         Return dt.Rows(0)(0).ToString
     End Function
     Private Function NEFT_findmahindra(ByVal accno As String) As DataTable
