@@ -34,6 +34,7 @@ Partial Public Class enrollment3
         Dim row As Object = 0
         Dim ck As Object = 0
         Dim iAnswer As Object
+        Dim pendingsql As New System.Collections.Generic.List(Of String)
         For iRow As Object = 0 To dgdetails.RowCount - 1
             If dgdetails.Item(0, iRow).Value = True Then
                 ck += 1
@@ -228,15 +229,13 @@ Partial Public Class enrollment3
                     dgdetails.Item(10, iRow).Value = 0
                     dgdetails.Rows(iRow).DefaultCellStyle.BackColor = Color.Pink
 
-                    ' These statements run inside the loop for each further row. A check failing
-                    ' on a later row therefore returns after earlier rows' feeduesn entries were
-                    ' already moved to mergegpid and their feeduesM rows deleted. Repeating the
-                    ' reference row's statements matches nothing after the first pass, because its
-                    ' clubid has already changed.
-                    tempsql("update feeduesn set clubid=" & mergegpid & " where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, iRow).Value) & "'", "xx")
-                    tempsql("update feeduesn set clubid=" & mergegpid & " where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, rowval).Value) & "'", "xx")
-                    tempsql("delete from feeduesM where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, iRow).Value) & "'", "xx")
-                    tempsql("delete from feeduesM where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, rowval).Value) & "'", "xx")
+                    ' These statements are collected for each further row and run only after every
+                    ' selected row has passed its checks. Repeating the reference row's statements
+                    ' matches nothing after the first pass, because its clubid has already changed.
+                    pendingsql.Add("update feeduesn set clubid=" & mergegpid & " where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, iRow).Value) & "'")
+                    pendingsql.Add("update feeduesn set clubid=" & mergegpid & " where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, rowval).Value) & "'")
+                    pendingsql.Add("delete from feeduesM where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, iRow).Value) & "'")
+                    pendingsql.Add("delete from feeduesM where eno='" & sqltext(eno) & "' and clubid='" & sqltext(dgdetails.Item(8, rowval).Value) & "'")
 
                 End If
             End If
@@ -244,6 +243,9 @@ Partial Public Class enrollment3
         ' At least two checked rows are needed. With fewer, row is still 0, so the first grid row
         ' is reset.
         If ck > 1 Then
+            For Each pending As String In pendingsql
+                tempsql(pending, "xx")
+            Next
 
             ' The merged due is appended as a new grid row. Category, favour, service tax and
             ' refundable are copied from the reference row.
