@@ -150,15 +150,15 @@ Partial Public Class enrollment3
                 j = mergegpid
                 For i = 0 To dgdetails.RowCount - 1
                     If dgdetails.Item(0, i).Value = 1 Or dgdetails.Item(0, i).Value = True Then
-                        tempsql("update feeduesn set clubid=" & mergegpid & " where eno='" & eno & "' and clubid=" & dgdetails.Item(8, i).Value, "xx")
-                        tempsql("delete from feeduesM where eno='" & eno & "' and clubid=" & dgdetails.Item(8, i).Value, "xx")
+                        tempsql("update feeduesn set clubid=" & mergegpid & " where eno='" & sqlText(eno) & "' and clubid=" & dgdetails.Item(8, i).Value, "xx")
+                        tempsql("delete from feeduesM where eno='" & sqlText(eno) & "' and clubid=" & dgdetails.Item(8, i).Value, "xx")
 
                     End If
                 Next
             Else
                 For i = 0 To dgdetails.RowCount - 1
                     If dgdetails.Item(0, i).Value = 1 Or dgdetails.Item(0, i).Value = True Then
-                        tempsql("delete from feeduesM where eno='" & eno & "' and clubid=" & dgdetails.Item(8, i).Value, "xx")
+                        tempsql("delete from feeduesM where eno='" & sqlText(eno) & "' and clubid=" & dgdetails.Item(8, i).Value, "xx")
                         j = dgdetails.Item(8, i).Value
                     End If
                 Next
@@ -201,14 +201,14 @@ Partial Public Class enrollment3
                 dgdetails.Item(10, rowcnt).Value = 1
                 dgdetails.Item(11, rowcnt).Value = Math.Round(CDec(splitm.sa(i)), 0)
 
-                tempsql("delete from feeduesM where eno='" & eno & "' and clubid=" & j, "xx")
+                tempsql("delete from feeduesM where eno='" & sqlText(eno) & "' and clubid=" & j, "xx")
                 If Convert.ToDateTime(splitm.da(i, 0)) = Today Then
 
 
-                    tempsql("Insert into  feeduesM (eno,amt,st,duedate,mode,feecategory,favour,clubid,splitid) values('" & eno & "','" & dgdetails.Item(5, rowcnt).Value & "','" & dgdetails.Item(6, rowcnt).Value & "','" & "On Admission" & "','" & dgdetails.Item(4, rowcnt).Value & "','" & dgdetails.Item(1, rowcnt).Value & "','" & dgdetails.Item(2, rowcnt).Value & "','" & dgdetails.Item(8, rowcnt).Value & "','" & dgdetails.Item(9, rowcnt).Value & "')", "fd")
+                    tempsql("Insert into  feeduesM (eno,amt,st,duedate,mode,feecategory,favour,clubid,splitid) values('" & sqlText(eno) & "','" & sqlText(dgdetails.Item(5, rowcnt).Value) & "','" & sqlText(dgdetails.Item(6, rowcnt).Value) & "','" & "On Admission" & "','" & sqlText(dgdetails.Item(4, rowcnt).Value) & "','" & sqlText(dgdetails.Item(1, rowcnt).Value) & "','" & sqlText(dgdetails.Item(2, rowcnt).Value) & "','" & sqlText(dgdetails.Item(8, rowcnt).Value) & "','" & sqlText(dgdetails.Item(9, rowcnt).Value) & "')", "fd")
 
                 Else
-                    tempsql("Insert into  feeduesM (eno,amt,st,duedate,mode,feecategory,favour,clubid,splitid) values('" & eno & "','" & dgdetails.Item(5, rowcnt).Value & "','" & dgdetails.Item(6, rowcnt).Value & "','" & dgdetails.Item(3, rowcnt).Value & "','" & dgdetails.Item(4, rowcnt).Value & "','" & dgdetails.Item(1, rowcnt).Value & "','" & dgdetails.Item(2, rowcnt).Value & "','" & dgdetails.Item(8, rowcnt).Value & "','" & dgdetails.Item(9, rowcnt).Value & "')", "fd")
+                    tempsql("Insert into  feeduesM (eno,amt,st,duedate,mode,feecategory,favour,clubid,splitid) values('" & sqlText(eno) & "','" & sqlText(dgdetails.Item(5, rowcnt).Value) & "','" & sqlText(dgdetails.Item(6, rowcnt).Value) & "','" & sqlText(dgdetails.Item(3, rowcnt).Value) & "','" & sqlText(dgdetails.Item(4, rowcnt).Value) & "','" & sqlText(dgdetails.Item(1, rowcnt).Value) & "','" & sqlText(dgdetails.Item(2, rowcnt).Value) & "','" & sqlText(dgdetails.Item(8, rowcnt).Value) & "','" & sqlText(dgdetails.Item(9, rowcnt).Value) & "')", "fd")
 
                 End If
 
