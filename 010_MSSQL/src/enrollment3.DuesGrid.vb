@@ -80,9 +80,11 @@ Partial Public Class enrollment3
                 ' way through leaves only the rows written before it.
                 cn1.Open()
                 Dim a
-                a = cmd1.ExecuteScalar
-
-                cn1.Close()
+                Try
+                    a = cmd1.ExecuteScalar
+                Finally
+                    cn1.Close()
+                End Try
 
             Next
             ' After a save, a second click reports no change until the next reload.
@@ -210,13 +212,13 @@ Partial Public Class enrollment3
 
             ' This total is rounded after every row, but refreshdg rounds only once at the end.
             ' Two rows of 100.4 give 200 here and 201 there.
-            sum1 = Math.Round(sum1 + Val(dsMaster2.Tables(0).Rows(y).Item(4).ToString) + Val(dsMaster2.Tables(0).Rows(y).Item(4).ToString * (dsMaster2.Tables(0).Rows(y).Item(5).ToString / 100)), 0)
+            sum1 = Math.Round(sum1 + Val(dsMaster2.Tables(0).Rows(y).Item(4).ToString) + Val(dsMaster2.Tables(0).Rows(y).Item(4).ToString * (Val(dsMaster2.Tables(0).Rows(y).Item(5).ToString) / 100)), 0)
 
             dgdetails.Item(8, y).Value = dsMaster2.Tables(0).Rows(y).Item(7).ToString
             dgdetails.Item(9, y).Value = dsMaster2.Tables(0).Rows(y).Item(8).ToString
             dgdetails.Item(10, y).Value = dsMaster2.Tables(0).Rows(y).Item(9).ToString
             ' Column 11 holds the row's amount plus tax, rounded to a whole number.
-            dgdetails.Item(11, y).Value = Math.Round(Val(dsMaster2.Tables(0).Rows(y).Item(4).ToString) + Val(dsMaster2.Tables(0).Rows(y).Item(4) * (dsMaster2.Tables(0).Rows(y).Item(5) / 100)), 0)
+            dgdetails.Item(11, y).Value = Math.Round(Val(dsMaster2.Tables(0).Rows(y).Item(4).ToString) + Val(dsMaster2.Tables(0).Rows(y).Item(4) * (Val(dsMaster2.Tables(0).Rows(y).Item(5).ToString) / 100)), 0)
         Next
         End If
         dgdetails.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
