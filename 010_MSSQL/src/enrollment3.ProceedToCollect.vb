@@ -60,7 +60,7 @@ Partial Public Class enrollment3
                 Dim p9 As New SqlClient.SqlParameter("@splitid", SqlDbType.VarChar)
                 com.Parameters.Add(p9)
                 ' Splitid is sent as NULL when the cell holds empty text.
-                If Not IsDBNull(dgdetails.Item(9, i)) Then
+                If dgdetails.Item(9, i).Value IsNot Nothing AndAlso Not IsDBNull(dgdetails.Item(9, i).Value) Then
 
 
                     If dgdetails.Item(9, i).Value.ToString <> "" Then
@@ -76,8 +76,11 @@ Partial Public Class enrollment3
                 
 
                 con.Open()
-                Dim exit1 As Object = com.ExecuteScalar
-                con.Close()
+                Try
+                    Dim exit1 As Object = com.ExecuteScalar
+                Finally
+                    con.Close()
+                End Try
 
 
                
@@ -132,6 +135,7 @@ Partial Public Class enrollment3
         dgdetails1.Columns.Clear()
         dgdetails1.Rows.Clear()
         ecount = -9
+        exitsum = 0
         Dim c1 As New DataGridViewTextBoxColumn
         c1.Name = "c1"
         c1.HeaderText = "S.No"
