@@ -48,7 +48,7 @@ Partial Public Class enrollment3
                         End If
 
 
-                        If dgdetails1(6, r).Value.ToString <> "" Then
+                        If Convert.ToString(dgdetails1(6, r).Value) <> "" Then
 
                             If dgdetails1(6, r).Value.ToString = dgdetails1(2, r).Value.ToString Then
                             Else
@@ -58,7 +58,7 @@ Partial Public Class enrollment3
                                 If dgdetails1(2, r).Value.ToString = "DD" And dgdetails1(6, r).Value.ToString = "CDC" Then
                                     Dim ddcount As Object = 0
                                     For rr As Object = 0 To dgdetails1.RowCount - 1
-                                        If dgdetails1(6, rr).Value.ToString = "DD" Or dgdetails1(6, rr).Value.ToString = "NEFT" Then
+                                        If Convert.ToString(dgdetails1(6, rr).Value) = "DD" Or Convert.ToString(dgdetails1(6, rr).Value) = "NEFT" Then
                                             ddcount = ddcount + 1
                                         End If
                                     Next
@@ -94,7 +94,7 @@ Partial Public Class enrollment3
                             ecount = ecount + 1
                         End If
 
-                        If dgdetails1(7, r).Value.ToString <> "" Then
+                        If Convert.ToString(dgdetails1(7, r).Value) <> "" Then
                             If Not IsDate(dgdetails1(7, r).Value) Then
                                 dgdetails1.Rows(r).HeaderCell.Style.BackColor = Color.DarkRed
                                 ecount = ecount + 1
