@@ -285,7 +285,7 @@ Partial Public Class enrollment3
             tempsql("update enrollments set billdate='1980-01-01' where enrollmentno='" & Replace(eno, "'", "''") & "'", "ens")
         Else
             If eback = True Then
-                Dim yr3 As Integer = Year(Today)
+                Dim yr3 As Integer = If(Month(Today) <= 3, Year(Today) - 1, Year(Today))
                 Dim df1, df2 As Object
                 df1 = yr3.ToString
                 df1 = df1 & "-04-01"
@@ -316,8 +316,8 @@ Partial Public Class enrollment3
                 ' run.
                 Try
 
-                    tempsql("update pending_enrs  set enrolmentno='" & Replace(eno, "'", "''") & "' where regno=(select regno from enrollments where enrollmentno='" & Replace(eno, "'", "''") & "')  and isnull(enrolmentno,'')=''", "exv")
                     tempsql("update pending_enrs set enrolmentno='" & Replace(eno, "'", "''") & "',status1=1,resolvedon='" & Convert.ToDateTime(Now).ToString("yyyy-MM-dd HH:mm") & "' where regno=(select regno from enrollments where enrollmentno='" & Replace(eno, "'", "''") & "')  and isnull(enrolmentno,'')=''", "exv")
+                    tempsql("update pending_enrs  set enrolmentno='" & Replace(eno, "'", "''") & "' where regno=(select regno from enrollments where enrollmentno='" & Replace(eno, "'", "''") & "')  and isnull(enrolmentno,'')=''", "exv")
                 Catch ex As Exception
 
                 End Try
