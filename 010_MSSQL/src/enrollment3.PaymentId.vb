@@ -9,6 +9,7 @@ Partial Public Class enrollment3
         Try
             ' This open only tests reachability; the update runs on condwn.
             con.Open()
+            con.Close()
         Catch ex As Exception
             MsgBox("Error in connection. Please try again.")
             Exit Sub
