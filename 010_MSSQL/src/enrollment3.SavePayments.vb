@@ -16,7 +16,7 @@ Partial Public Class enrollment3
         ' id for this enrolment. For example, a max of "E1:4" gives g = 5. With no earlier id,
         ' numbering starts at 0.
         If cdues = 1 And xit = 3 Then
-            tempsql("select case when max(paymentsid) is null then '0' else max(paymentsid) end from payments where enrollmentno='" & Replace(eno, "'", "''") & "' and isnull(paymentsid,'')<>''", "xy")
+            tempsql("select isnull((select top 1 paymentsid from payments where enrollmentno='" & Replace(eno, "'", "''") & "' and isnull(paymentsid,'')<>'' order by len(paymentsid) desc, paymentsid desc),'0')", "xy")
             If dsMaster2.Tables(0).Rows(0).Item(0).ToString <> "0" Then
                 Dim d As String = dsMaster2.Tables(0).Rows(0).Item(0).ToString
                 j = d.Split(":")
@@ -30,8 +30,10 @@ Partial Public Class enrollment3
         cn1 = New SqlClient.SqlConnection(m1.CN3)
         Try
             cn1.Open()
+            cn1.Close()
         Catch ex As Exception
             MsgBox("Error in connection. Please try again.")
+            savehpay = 31
             Exit Function
         End Try
         Dim cn2 As SqlClient.SqlConnection
