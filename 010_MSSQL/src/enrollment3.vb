@@ -128,8 +128,12 @@ l1:
 
         Dim rccode As Object
         oCon.Open()
-        rccode = oCMD.ExecuteScalar
-        oCon.Close()
+        Try
+            rccode = oCMD.ExecuteScalar
+        Finally
+            oCon.Close()
+            oCMD.Dispose()
+        End Try
         ' An empty default code falls back to "99".
         If DEFAULTRCCODE = "" Then
             cc.Text = "99"
@@ -258,7 +262,7 @@ l1:
         ' The highest club id so far; rows with a null clubid count as 0. A clubid that is not
         ' numeric makes the conversion fail.
         tempsql("select max(convert(int,isnull(clubid,'0'))) from feeduesM where eno='" & enoSql & "'", "xy")
-        If dsMaster2.Tables(0).Rows.Count > 0 Then
+        If dsMaster2.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
             mergegpid = dsMaster2.Tables(0).Rows(0).Item(0)
         Else
             mergegpid = Me.dgdetails.RowCount
