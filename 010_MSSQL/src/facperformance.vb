@@ -109,14 +109,14 @@ Public Class facperformance
             ' Text still showing the ddMMyyyy placeholder, or digits such as 01022024, fails
             ' IsDate and must be parsed with that exact pattern here.
             Try
-                Dim tDt As DateTime = DateTime.ParseExact(Trim(stestdate.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
+                Dim tDt As DateTime = If(IsDate(stestdate.Text), Convert.ToDateTime(stestdate.Text), DateTime.ParseExact(Trim(stestdate.Text), "ddMMyyyy", CultureInfo.InvariantCulture))
                 Dim dtis As DateTime = Convert.ToDateTime(tDt)
                 Dim tmp As Object = dtis.ToString("yyyy-MM-dd")
                 ' The box is rewritten as yyyy-MM-dd at once, so if the end date then fails, the
-                ' start box keeps the new form and takes the IsDate branch on the next click.
+                ' start box keeps the new form and is read as a recognised date on the next click.
                 stestdate.Text = tmp
 
-                Dim tDt1 As DateTime = DateTime.ParseExact(Trim(TextBox1.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
+                Dim tDt1 As DateTime = If(IsDate(TextBox1.Text), Convert.ToDateTime(TextBox1.Text), DateTime.ParseExact(Trim(TextBox1.Text), "ddMMyyyy", CultureInfo.InvariantCulture))
                 Dim dtis1 As DateTime = Convert.ToDateTime(tDt1)
                 Dim tmp1 As Object = dtis1.ToString("yyyy-MM-dd")
                 TextBox1.Text = tmp1
@@ -155,6 +155,10 @@ Public Class facperformance
 
                 ' Only the first ticked faculty is sent, so at least one must be ticked before
                 ' Proceed.
+                If clfac.CheckedItems.Count = 0 Then
+                    MsgBox("Select a faculty")
+                    Return
+                End If
                 inparam = clfac.CheckedItems(0).ToString()
                 param(1) = New SqlClient.SqlParameter("@fid", inparam)
                 param(1).Direction = ParameterDirection.Input
