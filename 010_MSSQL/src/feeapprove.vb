@@ -38,10 +38,9 @@ Public Class feeapprove
                 cmd3.ExecuteNonQuery()
                 cnn3.Close()
 
-                ' The first five characters of Luser are used as empcode. A shorter value throws
-                ' here after the request is already saved, so the outer handler shows the error
-                ' and the form stays open.
-                tempsql("Select * from passpass where empcode='" & Luser.Text.ToString.Substring(0, 5).Replace("'", "''") & "'", "tt")
+                ' The first five characters of Luser are used as empcode. A shorter value is
+                ' used whole.
+                tempsql("Select * from passpass where empcode='" & Luser.Text.ToString.Substring(0, Math.Min(5, Luser.Text.Length)).Replace("'", "''") & "'", "tt")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
                     Dim bod As Object = ""
                     ' Mail errors are swallowed, so the request still counts as submitted and the
