@@ -36,6 +36,7 @@ Public Class feeapprove1
         sqda = New SqlDataAdapter(sqstr, CN3S)
         sqda.selectcommand.commandtype = CommandType.Text
         sqda.Fill(dt)
+        CN3S.Close()
 
         If dt.Rows.Count > 0 Then
 
@@ -109,9 +110,9 @@ Public Class feeapprove1
 
             End If
 
-            ' ccount is zero-based and the total is not, so the first of three rows shows "record
-            ' 0 / 3" and the last shows "record 2 / 3".
-            Lstatus.Text = "You are in  record " & ccount & " / " & dt.rows.count
+            ' ccount is zero-based and the total is not, so one is added to show the first of three
+            ' rows as "record 1 / 3" and the last as "record 3 / 3".
+            Lstatus.Text = "You are in  record " & ccount + 1 & " / " & dt.rows.count
 
         End If
 
@@ -150,7 +151,7 @@ Public Class feeapprove1
 
             End If
 
-            Lstatus.Text = "You are in  record " & ccount & " / " & dt.rows.count
+            Lstatus.Text = "You are in  record " & ccount + 1 & " / " & dt.rows.count
         End If
     End Sub
 
@@ -186,7 +187,7 @@ Public Class feeapprove1
 
             End If
 
-            Lstatus.Text = "You are in  record " & ccount & " / " & dt.rows.count
+            Lstatus.Text = "You are in  record " & ccount + 1 & " / " & dt.rows.count
         End If
     End Sub
 
@@ -224,7 +225,7 @@ Public Class feeapprove1
 
             End If
 
-            Lstatus.Text = "You are in  record " & ccount & " / " & dt.rows.count
+            Lstatus.Text = "You are in  record " & ccount + 1 & " / " & dt.rows.count
         End If
     End Sub
 
@@ -294,9 +295,8 @@ Public Class feeapprove1
                 cmdsql.ExecuteNonQuery()
                 CN3S.Close()
                 ' The first five characters of the raiser label are used as the employee code. A
-                ' shorter value throws here after the update has already run, and the outer Catch
-                ' shows that error instead of "Status Updated."
-                tempsql("Select * from passpass where empcode='" & Replace(Luser.Text.ToString.Substring(0, 5), "'", "''") & "'", "tt")
+                ' shorter value is used whole.
+                tempsql("Select * from passpass where empcode='" & Replace(Luser.Text.ToString.Substring(0, Math.Min(5, Luser.Text.Length)), "'", "''") & "'", "tt")
                 ' The lookup result is read from dsMaster2, with column 1 used as the addressee's
                 ' name and column 6 as the recipient address.
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
