@@ -125,7 +125,7 @@ Partial Public Class Insupdate
                             mycommd1.ExecuteNonQuery()
                             mystr1 = myabbr & "/" & fstr & "/" & mynum
 
-                            mycommd1n = New SqlCommand("update paymentsdummyv set invoicenumber=@invoicenumber where instrumentid=@instrumentid", CN2New1)
+                            mycommd1n = New SqlCommand("update paymentsdummyv set invoicenumber=@invoicenumber where instrumentid=@instrumentid", Cnn, trans)
                             mycommd1n.Parameters.AddWithValue("@invoicenumber", Convert.ToString(mystr1))
                             mycommd1n.Parameters.AddWithValue("@instrumentid", myinst)
                             da.Dispose()
@@ -140,6 +140,7 @@ Partial Public Class Insupdate
                             MsgBox("Error in updating the Invoice number.")
                             trans.Rollback("invoice1")
                             mycommd1.Connection.Close()
+                            CN2New1.Close()
                             Form3.Close()
                             Exit Sub
 
@@ -166,6 +167,7 @@ Partial Public Class Insupdate
 
         Next
 
+        CN2New1.Close()
         Form3.Close()
 
         Dim Form4 As New Form
