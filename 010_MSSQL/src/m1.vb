@@ -77,10 +77,13 @@ Module m1
         cmd.CommandText = sp_name
         cmd.Connection = cnn
 
-        da = New SqlClient.SqlDataAdapter(cmd)
-        da.Fill(dt)
-        cmd.Dispose()
-        cnn.Close()
+        Try
+            da = New SqlClient.SqlDataAdapter(cmd)
+            da.Fill(dt)
+        Finally
+            cmd.Dispose()
+            cnn.Close()
+        End Try
 
         Return dt
 
@@ -314,7 +317,7 @@ Module m1
         End Try
     End Sub
     ''' <summary>
-    ''' The catch is empty, so a failure shows no message, and the data set is left empty or still
+    ''' The catch shows the error and does not rethrow, so the data set is left empty or still
     ''' holding the previous result.
     ''' </summary>
     Sub tempsql50(ByVal sqlst, ByVal tn)
@@ -326,6 +329,7 @@ Module m1
             daMaster50.Fill(dsMaster50, tn)
             DisconnectMasterDatabase50()
         Catch ex As Exception
+            MsgBox(ex.Message + "LF50.0")
         End Try
     End Sub
     Sub tempsql51(ByVal sqlst, ByVal tn)
@@ -337,6 +341,7 @@ Module m1
             daMaster51.Fill(dsMaster51, tn)
             DisconnectMasterDatabase51()
         Catch ex As Exception
+            MsgBox(ex.Message + "LF51.0")
         End Try
     End Sub
 
@@ -347,7 +352,7 @@ Module m1
             dsMaster2.Clear()
             dsMaster2.Reset()
             daMaster2.Fill(dsMaster2, tn)
-            DisconnectMaster1Database()
+            conMaster2.Close()
         Catch ex As Exception
         End Try
     End Sub
@@ -359,6 +364,7 @@ Module m1
             dsMaster2.Reset()
             daMaster2.Fill(dsMaster2, tn)
         Catch ex As Exception
+            MsgBox(ex.Message + "LF2.2")
         End Try
     End Sub
 
