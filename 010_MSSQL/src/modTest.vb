@@ -21,6 +21,7 @@ Module modTest
         Cn.Open()
         Da.SelectCommand = Cmd
         Da.Fill(Ds, tn)
+        Cn.Close()
       
         dg.forecolor = Color.Chocolate
         dg.gridcolor = Color.Green
@@ -55,6 +56,7 @@ Module modTest
         ' from earlier loads.
         Dsonline.Clear()
         Daonline.Fill(Dsonline, tn)
+        Cn.Close()
 
         dg.forecolor = Color.Green
         dg.gridcolor = Color.Chocolate
