@@ -104,10 +104,11 @@ Module newreg
 
 
         cmd.Connection = OpenConnection()
-
-        da.Fill(dt)
-
-        CloseConnection(cmd.Connection)
+        Try
+            da.Fill(dt)
+        Finally
+            CloseConnection(cmd.Connection)
+        End Try
         Return dt
     End Function
     Public Function webAccesscode(ByVal regnot As String) As String
