@@ -30,6 +30,10 @@ Partial Public Class offreg
         vc = ev.MarginBounds.Top
         spos = Nothing
         fFont = New Font("Tahoma", 10)
+        Dim bcFont As New Font("IDAutomationHC39M", 8)
+        Dim lgFont As New Font("Tahoma", 12)
+        Dim smFont As New Font("Tahoma", 8)
+        Dim sbFont As New Font("Tahoma", 8, FontStyle.Bold)
         myBrush = New System.Drawing.SolidBrush(Color.Black)
         currentAmountRow = ev.MarginBounds.Height / fFont.GetHeight(ev.Graphics)
 
@@ -126,7 +130,7 @@ Partial Public Class offreg
         ' same registration number.
         ch = "!" & regno & "!"
 
-        ev.Graphics.DrawString(ch, New Font("IDAutomationHC39M", 8), myBrush, x3, x1)
+        ev.Graphics.DrawString(ch, bcFont, myBrush, x3, x1)
         ev.Graphics.DrawString(offdsMaster1.Tables(0).Rows(0).Item(103).ToString, fFont, myBrush, x5, x1)
         ' The extra 80 leaves room for the barcode height before the second block.
         x1 = x1 + 80
@@ -161,17 +165,17 @@ Partial Public Class offreg
         ev.Graphics.DrawString(strno.ToString, fFont, myBrush, x3, x1)
 
         x1 = x1 + 32
-        ev.Graphics.DrawString(ch, New Font("IDAutomationHC39M", 8), myBrush, x2, x1)
+        ev.Graphics.DrawString(ch, bcFont, myBrush, x2, x1)
 
         x1 = x1 + 48
 
         ev.Graphics.DrawString("Registration No.", fFont, myBrush, x2, x1)
-        ev.Graphics.DrawString(w0, New Font("Tahoma", 12), myBrush, x3, x1)
+        ev.Graphics.DrawString(w0, lgFont, myBrush, x3, x1)
 
         x1 = x1 + 16
-        ev.Graphics.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", New Font("Tahoma", 8), myBrush, x2, x1)
+        ev.Graphics.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", smFont, myBrush, x2, x1)
         x1 = x1 + 16
-        ev.Graphics.DrawString("( Web Access Code is  " & webcode(regno) & " )", New Font("Tahoma", 8), myBrush, x2, x1)
+        ev.Graphics.DrawString("( Web Access Code is  " & webcode(regno) & " )", smFont, myBrush, x2, x1)
         x1 = x1 + 16
         ev.Graphics.DrawString("Program", fFont, myBrush, x2, x1)
         ev.Graphics.DrawString(pnamef, fFont, myBrush, x3, x1)
@@ -201,7 +205,7 @@ Partial Public Class offreg
             ev.Graphics.DrawString(type, fFont, myBrush, x3, x1)
             x1 = x1 + 16
             ev.Graphics.DrawString("Test Centre", fFont, myBrush, x2, x1)
-            ev.Graphics.DrawString(tcnamef, New Font("Tahoma", 8, FontStyle.Bold), myBrush, x3, x1)
+            ev.Graphics.DrawString(tcnamef, sbFont, myBrush, x3, x1)
             x1 = x1 + 16
             ev.Graphics.DrawString("Test Date", fFont, myBrush, x2, x1)
             ev.Graphics.DrawString(Format(offdsMaster1.Tables(0).Rows(0).Item(3), "dddd dd-MMMM-yyyy"), fFont, myBrush, x3, x1)
@@ -230,7 +234,7 @@ Partial Public Class offreg
         ev.Graphics.DrawString(dt.ToString("dd-MMM-yyyy"), fFont, myBrush, x3, x1)
         x1 = x1 + 16
         ev.Graphics.DrawString("Registration Centre", fFont, myBrush, x2, x1)
-        ev.Graphics.DrawString(offdsMaster1.Tables(0).Rows(0).Item(79).ToString & "-" & rcnamef, New Font("Tahoma", 8, FontStyle.Bold), myBrush, x3, x1)
+        ev.Graphics.DrawString(offdsMaster1.Tables(0).Rows(0).Item(79).ToString & "-" & rcnamef, sbFont, myBrush, x3, x1)
 
         x1 = x1 + 16
         ev.Graphics.DrawString("Controlling SOLRENOR Centre", fFont, myBrush, x2, x1)
@@ -252,11 +256,11 @@ Partial Public Class offreg
             ni = 1
         End If
         If ni = 1 Then
-            ev.Graphics.DrawString(cc, New Font("Tahoma", 8, FontStyle.Bold), myBrush, x3, x1)
+            ev.Graphics.DrawString(cc, sbFont, myBrush, x3, x1)
         Else
-            ev.Graphics.DrawString(cc.Substring(0, ni), New Font("Tahoma", 8, FontStyle.Bold), myBrush, x3, x1)
+            ev.Graphics.DrawString(cc.Substring(0, ni), sbFont, myBrush, x3, x1)
             x1 = x1 + 16
-            ev.Graphics.DrawString(cc.Substring(ni), New Font("Tahoma", 8, FontStyle.Bold), myBrush, x3, x1)
+            ev.Graphics.DrawString(cc.Substring(ni), sbFont, myBrush, x3, x1)
         End If
 
         ' cc now holds the schedule remark, not the centre name. Quotes are doubled so the values
@@ -293,7 +297,7 @@ Partial Public Class offreg
             Stds = "To download Free Sample Papers Log on to www.edu.example/regupdate.htm with your Registration Number and Web Access Code as printed here. Please ensure that you enter your correct details on the website.          "
 
             x1 = x1 + 32
-            ev.Graphics.DrawString("Sample Papers :", New Font("Tahoma", 8, FontStyle.Bold), myBrush, x2, x1)
+            ev.Graphics.DrawString("Sample Papers :", sbFont, myBrush, x2, x1)
             x1 = x1 + 16
             ev.Graphics.DrawString(Stds.ToString.Substring(0, 100), fFont, myBrush, x2, x1)
             x1 = x1 + 16
@@ -310,6 +314,11 @@ Partial Public Class offreg
         ' does not carry over.
         ev.HasMorePages = False
         myBrush.Dispose()
+        fFont.Dispose()
+        bcFont.Dispose()
+        lgFont.Dispose()
+        smFont.Dispose()
+        sbFont.Dispose()
 
     End Sub
 
