@@ -90,9 +90,9 @@ Public Class otpscreen
         cn = New SqlConnection
         cn.ConnectionString = CN15
         If LoginForm1.UsernameTextBox.Text <> "SOLRENOR" Then
-            cmd = New SqlCommand("select otp from sovereignotps where datepart(d,validtill)=datepart(d,getdate()) and replace(username,' ','') in (select username+'-'+sname from [192.168.182.11,21443].[sovereign].[dbo].[passpass] where username=@username)", cn)
+            cmd = New SqlCommand("select otp from sovereignotps where datediff(d,validtill,getdate())=0 and replace(username,' ','') in (select username+'-'+sname from [192.168.182.11,21443].[sovereign].[dbo].[passpass] where username=@username)", cn)
         Else
-            cmd = New SqlCommand("select otp from sovereignotps where datepart(d,validtill)=datepart(d,getdate()) and replace(username,' ','') in (select username+'-'+sname from [PassPass] where username=@username)", cn)
+            cmd = New SqlCommand("select otp from sovereignotps where datediff(d,validtill,getdate())=0 and replace(username,' ','') in (select username+'-'+sname from [PassPass] where username=@username)", cn)
         End If
         cmd.Parameters.AddWithValue("@username", LoginForm1.UsernameTextBox.Text)
         cn.Open()
@@ -107,6 +107,9 @@ Public Class otpscreen
         Catch ex As Exception
             flag = 2
         End Try
+        dr.Close()
+        cn.Close()
+        If flag = 2 Then Return flag
         Dim message As String
         message = "Dear " & uname & "<br> The sovereign OTP is " & otpread.ToString & ", it is valid for today - " & Convert.ToDateTime(Microsoft.VisualBasic.DateAndTime.Today).ToString("dd-MM-yyyy") & " <br> Thank you for using Sovereign. <br> Team SOLRENOR"
         Try
@@ -157,9 +160,9 @@ Public Class otpscreen
         cn = New SqlConnection
         cn.ConnectionString = CN15
         If LoginForm1.UsernameTextBox.Text <> "SOLRENOR" Then
-            cmd = New SqlCommand("select otp from sovereignotps where datepart(d,validtill)=datepart(d,getdate()) and replace(username,' ','') in (select username+'-'+sname from [192.168.182.11,21443].[sovereign].[dbo].[passpass] where username=@username)", cn)
+            cmd = New SqlCommand("select otp from sovereignotps where datediff(d,validtill,getdate())=0 and replace(username,' ','') in (select username+'-'+sname from [192.168.182.11,21443].[sovereign].[dbo].[passpass] where username=@username)", cn)
         Else
-            cmd = New SqlCommand("select otp from sovereignotps where datepart(d,validtill)=datepart(d,getdate()) and replace(username,' ','') in (select username+'-'+sname from [PassPass] where username=@username)", cn)
+            cmd = New SqlCommand("select otp from sovereignotps where datediff(d,validtill,getdate())=0 and replace(username,' ','') in (select username+'-'+sname from [PassPass] where username=@username)", cn)
         End If
         cmd.Parameters.AddWithValue("@username", LoginForm1.UsernameTextBox.Text)
         cn.Open()
@@ -170,10 +173,12 @@ Public Class otpscreen
         otpread = ""
         Try
             otpread = dr(0).ToString
-            flag = 3
+            If flag <> 1 Then flag = 3
         Catch ex As Exception
             flag = 2
         End Try
+        dr.Close()
+        cn.Close()
 
 
         Return flag
@@ -199,15 +204,17 @@ Public Class otpscreen
             Dim otc As Object
             cn = New SqlConnection
             cn.ConnectionString = CN15
-            cmd = New SqlCommand("select count(*) from sovereignotps where datepart(d,validtill)=datepart(d,getdate()) and replace(username,' ','') in (select username+'-'+sname from [192.168.182.11,21443].[sovereign].[dbo].[passpass] where username=@username)", cn)
+            cmd = New SqlCommand("select count(*) from sovereignotps where datediff(d,validtill,getdate())=0 and replace(username,' ','') in (select username+'-'+sname from [192.168.182.11,21443].[sovereign].[dbo].[passpass] where username=@username)", cn)
             cmd.Parameters.AddWithValue("@username", LoginForm1.UsernameTextBox.Text)
             cn.Open()
             dr = cmd.ExecuteReader()
             dr.Read()
             otc = dr(0).ToString
+            dr.Close()
+            cn.Close()
             If Val(otc) > 0 Then
                 If cn.State = ConnectionState.Open Then cn.Close()
-                cmd = New SqlCommand("SELECT otp from sovereignotps where username=@uname and  datepart(d,validtill)=datepart(d,getdate()) ", cn)
+                cmd = New SqlCommand("SELECT otp from sovereignotps where username=@uname and  datediff(d,validtill,getdate())=0 ", cn)
                 cmd.Parameters.AddWithValue("@uname", uname)
                 cn.Open()
                 dr = cmd.ExecuteReader()
@@ -219,6 +226,9 @@ Public Class otpscreen
                 Catch ex As Exception
                     otpval = 3
                     Exit Sub
+                Finally
+                    dr.Close()
+                    cn.Close()
                 End Try
                 GroupBox2.Visible = True
                 GroupBox1.Visible = False
