@@ -31,6 +31,7 @@ Public Class printscr
         ev.HasMorePages = False
 
         brush.Dispose()
+        printFont.Dispose()
 
     End Sub
 
@@ -138,7 +139,9 @@ Public Class printscr
         p = "!" + testcentre.regno + "!"
         ' The text is drawn with a barcode font. If that font is not installed, GDI+ substitutes a
         ' default font and the value prints as plain text.
-        ev.Graphics.DrawString(p, New Font("IDAutomationHC39M", 8), brush, p2, y)
+        Using barFont As New Font("IDAutomationHC39M", 8)
+            ev.Graphics.DrawString(p, barFont, brush, p2, y)
+        End Using
 
         ' A five-row gap separates the upper block from the lower one.
         y = y + (16 * 5)
@@ -167,15 +170,23 @@ Public Class printscr
 
         'barcode
         y = y + 16
-        ev.Graphics.DrawString(p, New Font("IDAutomationHC39M", 8), brush, p1, y)
+        Using barFont As New Font("IDAutomationHC39M", 8)
+            ev.Graphics.DrawString(p, barFont, brush, p1, y)
+        End Using
 
         y = y + (16 * 4)
         ev.Graphics.DrawString("Registration No.", printFont, brush, p1, y)
-        ev.Graphics.DrawString(msg, New Font("Tahoma", 12), brush, p2, y)
+        Using regFont As New Font("Tahoma", 12)
+            ev.Graphics.DrawString(msg, regFont, brush, p2, y)
+        End Using
         y = y + 16
-        ev.Graphics.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", New Font("Tahoma", 8), brush, p1, y)
+        Using smallFont As New Font("Tahoma", 8)
+            ev.Graphics.DrawString("( NB:    Space provided in the Registration Number is only to ease readability )", smallFont, brush, p1, y)
+        End Using
         y = y + 16
-        ev.Graphics.DrawString("( Web Access Code is  " & webcode(testcentre.regno) & " )", New Font("Tahoma", 8), brush, p1, y)
+        Using smallFont As New Font("Tahoma", 8)
+            ev.Graphics.DrawString("( Web Access Code is  " & webcode(testcentre.regno) & " )", smallFont, brush, p1, y)
+        End Using
         y = y + 16
         ev.Graphics.DrawString("Name of the Student", printFont, brush, p1, y)
         y = y + 16
@@ -218,7 +229,7 @@ Public Class printscr
 
         ' Single quotes in the codes are doubled so they stay inside the SQL literals. The date is
         ' formatted dd/MM/yyyy to match SQL Server's convert style 103 on testdate.
-        q = "Select remarks from schedules where testcentrecode = '" & Replace(testcentre.ttcc.Text, "'", "''") & "' and programcode= '" & Replace(testcentre.tpc.Text, "'", "''") & "' and convert(varchar(10),testdate,103)= '" & Convert.ToDateTime(testcentre.cmbtd.Text).ToString("dd/MM/yyyy") & "'"
+        q = "Select remarks from schedules where testcentrecode = '" & Replace(testcentre.ttcc.Text, "'", "''") & "' and programcode= '" & Replace(testcentre.tpc.Text, "'", "''") & "' and convert(varchar(10),testdate,103)= '" & Convert.ToDateTime(testcentre.cmbtd.Text).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "'"
         cc = AssignTableServer(q, "Schedules")
         Dim spxxxx As Integer
         If Trim(cc) <> "" Then
@@ -250,14 +261,16 @@ Public Class printscr
         If InStr(UCase(Trim(testcentre.ttype.Text)), "FTRE") > 0 Or InStr(UCase(testcentre.ttype.Text), "ELBEVO TALENT REWARD") > 0 Or InStr(UCase(testcentre.ttype.Text), "F.T.R.E") > 0 Then
             Dim tem As Object = "To download Free Sample Papers Log on to www.solrenor.com/regupdate.htm with your Registration Number and Web Access Code as printed here. Please ensure that you enter your correct details on the website.          "
             y = y + (16 * 2)
-            ev.Graphics.DrawString("FTRE Sample Papers :", New Font("Tahoma", 8, FontStyle.Bold), brush, p1, y)
+            Using boldFont As New Font("Tahoma", 8, FontStyle.Bold)
+                ev.Graphics.DrawString("FTRE Sample Papers :", boldFont, brush, p1, y)
+            End Using
             y = y + 16
-            ' The message is cut into fixed slices: characters 0 to 99, then 104 characters
-            ' starting at index 101. Editing the message means keeping it at least 205 characters
+            ' The message is cut at the space at index 101: characters 0 to 100, then 104 characters
+            ' starting at index 102. Editing the message means keeping it at least 206 characters
             ' long, or Substring throws.
-            ev.Graphics.DrawString(tem.ToString().Substring(0, 100), printFont, brush, p1, y)
+            ev.Graphics.DrawString(tem.ToString().Substring(0, 101), printFont, brush, p1, y)
             y = y + 16
-            ev.Graphics.DrawString(tem.ToString().Substring(101, 104), printFont, brush, p1, y)
+            ev.Graphics.DrawString(tem.ToString().Substring(102, 104), printFont, brush, p1, y)
         Else
 
             y = y + (16 * 2)
@@ -269,6 +282,7 @@ Public Class printscr
 
 
         brush.Dispose()
+        printFont.Dispose()
 
     End Sub
     ''' <summary>
@@ -282,6 +296,7 @@ Public Class printscr
         ' Draw image in graphic area of PrintPage 
         ' Adjust the size of image using 0.5f factor
         e.Graphics.DrawImage(Img, 0.1F, 0.1F, Img.Width * 0.5F, Img.Height * 0.5F)
+        Img.Dispose()
 
         e.HasMorePages = False
     End Sub
