@@ -32,6 +32,8 @@ Public Class printview
                     response = request.GetResponse
                     Dim streamReader As StreamReader = New StreamReader(response.GetResponseStream)
                     Dim content As Object = streamReader.ReadLine
+                    streamReader.Close()
+                    response.Close()
 
                     ' Reads the number after "credit" in the gateway's first reply line. InStr is
                     ' 1-based, so +6 lands one character past the word: "credit:250" gives 250.
@@ -53,6 +55,8 @@ Public Class printview
                             response = request.GetResponse
                             streamReader = New StreamReader(response.GetResponseStream)
                             content = streamReader.ReadLine
+                            streamReader.Close()
+                            response.Close()
                         Catch ex As Exception
                             MsgBox("Sms could not be send.")
                         End Try
