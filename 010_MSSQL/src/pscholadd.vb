@@ -88,6 +88,7 @@ Public Class pscholadd
         myds = New DataSet
         mydataAdapter = New OleDb.OleDbDataAdapter("select * from pfeedues where eno='" & sqlText(scholc.Text) & "'  and feecategory='" & sqlText(cfeecat.Text) & "' and (scholtype is not null and scholtype<>'')", myconnection)
         mydataAdapter.Fill(myds, "schols")
+        myconnection.Close()
         ' Any row with a non-empty scholtype for this student and category blocks the whole grant,
         ' so nothing partial is written.
         If myds.Tables(0).Rows.Count > 0 Then
@@ -169,6 +170,7 @@ Public Class pscholadd
                             End If
                         Next
                     End If
+                    myconnection1.Close()
                 Case Else
             End Select
 
