@@ -45,7 +45,7 @@ Public Class pschols
                                 ' without a message. UCase and Trim make the match ignore case and
                                 ' outer spaces.
                                 If stype = "PER" Then
-                                    Dim feeCon As New OleDb.OleDbConnection
+                                    Using feeCon As New OleDb.OleDbConnection
                                     feeCon.ConnectionString = CN2
                                     feeCon.Open()
 
@@ -79,9 +79,10 @@ Public Class pschols
                                         ' stay saved even if a later one fails.
                                         Call DW.Update(DW2, "feedues")
                                     End If
+                                    End Using
                                 End If
                             Else
-                                MsgBox(dsMaster.Tables(0).Rows(l).Item(1).ToString & " - Can not apply this scholarship, because already it is 100%")
+                                MsgBox(dsMaster.Tables(0).Rows(l).Item(0).ToString & " - Can not apply this scholarship, because already it is 100%")
                             End If
 
                         Else
@@ -95,6 +96,8 @@ Public Class pschols
                 End If
             Else
                 If dsMaster1.Tables(0).Rows.Count > 1 Then
+                    Call mastersql("select feehead,sum(amt) as amountdue,max(st) 'ST',duedate,mode,feecategory,[favour],refundable from pfeedues " & _
+                                 "where eno='" & Replace(feechange.Label8.Text, "'", "''") & "'  group by duedate,feecategory,feehead,mode,refundable,favour,st", "fi1")
                     ' Every row of the group is applied in turn, so the same head can receive
                     ' several discounts.
                     For k = 0 To dsMaster1.Tables(0).Rows.Count - 1
@@ -106,7 +109,7 @@ Public Class pschols
                                     If CDbl(dsMaster.Tables(0).Rows(l).Item(2).ToString) > 0 Then
                                         Dim stype As String = UCase(Trim(dsMaster1.Tables(0).Rows(k).Item(4)))
                                         If stype = "PER" Then
-                                            Dim feeCon As New OleDb.OleDbConnection
+                                            Using feeCon As New OleDb.OleDbConnection
                                             feeCon.ConnectionString = CN2
                                             feeCon.Open()
 
@@ -125,15 +128,16 @@ Public Class pschols
                                                 ndr(5) = dsMaster.Tables(0).Rows(l).Item(3).ToString
                                                 ndr(6) = dsMaster.Tables(0).Rows(l).Item(4).ToString
                                                 ndr(7) = dsMaster.Tables(0).Rows(l).Item(5).ToString
-                                                ndr(8) = dsMaster.Tables(0).Rows(l).Item(6).ToString
-                                                ndr(9) = dsMaster.Tables(0).Rows(l).Item(7).ToString
-                                                ndr(10) = dsMaster.Tables(0).Rows(l).Item(8).ToString
+                                                ndr(8) = dsMaster1.Tables(0).Rows(k).Item(5)
+                                                ndr(9) = dsMaster.Tables(0).Rows(l).Item(6).ToString
+                                                ndr(10) = dsMaster.Tables(0).Rows(l).Item(7).ToString
                                                 DW2.Tables("feedues").Rows.Add(ndr)
                                                 Call DW.Update(DW2, "feedues")
                                             End If
+                                            End Using
                                         End If
                                     Else
-                                        MsgBox(dsMaster.Tables(0).Rows(l).Item(1).ToString & " - Can not apply this scholarship, because already it is 100%")
+                                        MsgBox(dsMaster.Tables(0).Rows(l).Item(0).ToString & " - Can not apply this scholarship, because already it is 100%")
                                     End If
 
                                 Else
