@@ -5,7 +5,7 @@ Public Class ptransfer2
         ' Existing dues for this eno are deleted first, so each Calculate rebuilds the set instead
         ' of adding duplicates.
         mastersql("delete from pfeedues where eno='" + Replace(Label1.Text, "'", "''") + "'", "feedues")
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         cn.ConnectionString = CN2
         cn.Open()
         Dim ds As New DataSet
@@ -35,6 +35,7 @@ Public Class ptransfer2
             ' it while the earlier dues are already deleted.
             da.Update(ds, "feedues")
         Next
+        End Using
         viewTableMaster2("select * from pfeedues where eno='" + Replace(Label1.Text, "'", "''") + "'", "feedetails2", feecaldg)
         ' Rows sharing duedate, feehead, favour, st and refundable are merged: 1000 and 500 under
         ' one head and date show as one row of 1500.
