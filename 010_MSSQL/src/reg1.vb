@@ -63,6 +63,7 @@ Public Class reg1
         Dim rec1 As New Rectangle(0, 0, sender.Width, sender.Height)
         Dim b1 As New Drawing2D.LinearGradientBrush(rec1, Color.FromArgb(240, 224, 224), Color.FromArgb(240, 218, 218), Drawing2D.LinearGradientMode.ForwardDiagonal)
         grfx.FillRectangle(b1, rec1)
+        b1.Dispose()
     End Sub
     ''' <summary>
     ''' Repaints after a resize so the gradient covers the new size.
@@ -277,9 +278,9 @@ Public Class reg1
                             sflag = "R"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            ' Subtraction binds tighter than &, so the count shown is one less
-                            ' than the rows returned; 5 rows display "Displaying 4 records".
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            ' The count shown is the number of rows returned; 5 rows display
+                            ' "Displaying 5 records".
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No records found for mobile number.")
@@ -353,7 +354,7 @@ Public Class reg1
                             sflag = "R"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         End If
                     Else
@@ -381,7 +382,7 @@ Public Class reg1
                             sflag = "R"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No details found")
@@ -397,7 +398,7 @@ Public Class reg1
                             sflag = "R"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No details found for Mobile number")
@@ -493,11 +494,11 @@ Public Class reg1
                             sflag = "E"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No details found for Mobile number")
-                            Return
+                            If sflag = "" Then Return
                         End If
                     End If
                 Case "110"
@@ -584,11 +585,11 @@ Public Class reg1
                             sflag = "E"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No details found for Mobile number")
-                            Return
+                            If sflag = "" Then Return
                         End If
                     End If
                 Case "011"
@@ -613,11 +614,11 @@ Public Class reg1
                             sflag = "E"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No details found for Mobile number")
-                            Return
+                            If sflag = "" Then Return
                         End If
 
                     End If
@@ -629,7 +630,7 @@ Public Class reg1
                             sflag = "E"
                             selectstudent.Show()
                             selectstudent.DataGridView1.DataSource = dtc
-                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count - 1 & " records"
+                            selectstudent.Label2.Text = "Displaying " & dtc.Rows.Count & " records"
                             Return
                         Else
                             MsgBox("No details found for Mobile number")
