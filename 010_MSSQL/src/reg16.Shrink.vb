@@ -3,12 +3,12 @@ Partial Class reg16
 
     Private Sub resize2(ByRef obj As Object)
 #Region "Resize"
-        ' 66/100 shrinks every measure to 66%; e.g. Left 150 becomes 99. Each result is rounded
-        ' back into the Integer property, so a repeated call compounds both the shrink and the
-        ' rounding.
-        Dim cX As Object = 66 / 100
-        Dim cY As Object = 66 / 100
-        Dim f As Object = 66 / 100
+        ' 1 / 1.5 shrinks every measure to two thirds, undoing a 1.5 enlargement; e.g. Left 150
+        ' becomes 100. Each result is rounded back into the Integer property, so a repeated call
+        ' compounds the rounding.
+        Dim cX As Object = 1 / 1.5
+        Dim cY As Object = 1 / 1.5
+        Dim f As Object = 1 / 1.5
         Dim i As Object
         With obj
             For i = 0 To .Controls.Count - 1
@@ -36,8 +36,8 @@ Partial Class reg16
                     .Controls(i).Width *= cX
                     .Controls(i).Height *= cY
                 End If
-                ' Every control gets Calibri at 66% of its current size in regular style, e.g.
-                ' 12pt becomes 7.92pt.
+                ' Every control gets Calibri at two thirds of its current size in regular style, e.g.
+                ' 12pt becomes 8pt.
                 .Controls(i).Font = New Font("calibri", .Controls(i).Font.Size * f)
             Next
         End With
