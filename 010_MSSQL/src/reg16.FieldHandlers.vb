@@ -62,6 +62,8 @@ Partial Public Class reg16
         End If
     End Sub
 
+    Private feeBeforeRecommend As String = Nothing
+
     Private Sub CheckBox7_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox7.CheckedChanged
         Dim cf As Object
         remaks = ""
@@ -70,6 +72,7 @@ Partial Public Class reg16
             If (UCase(Trim(cf)) = "Y") Then
                 ' The zero fee and the remaks marker are set only after an explicit Y. Case and
                 ' surrounding spaces are ignored, so " y " counts as Y.
+                feeBeforeRecommend = testfee.Text
                 testfee.Text = 0
                 remaks = "School Reccommeded"
             Else
@@ -80,6 +83,10 @@ Partial Public Class reg16
             End If
         ElseIf (CheckBox7.Checked = False) Then
             remaks = ""
+            If feeBeforeRecommend IsNot Nothing Then
+                testfee.Text = feeBeforeRecommend
+                feeBeforeRecommend = Nothing
+            End If
         End If
     End Sub
 
