@@ -68,11 +68,11 @@ Partial Public Class regedit
             Call DisconnectMasterDatabase()
 
             Call modGlob.connectMasterDatabase()          ' check for the Existing student by Name and Date of Birth
-            ' Style 103 formats the date as dd/mm/yyyy, so @dob matches only when the short date
-            ' format is the same. Rows with no date of birth match on name alone.
-            modGlob.sqlMaster = New SqlClient.SqlCommand("select * from studentid where candidatename like '%' + @name + ' %' and (convert(varchar,dateofbirth,103) = @dob or dateofbirth is null )", modGlob.conMaster)
+            ' Style 103 formats the date as dd/mm/yyyy, so @dob is sent in that same
+            ' format. Rows with no date of birth match on name alone.
+            modGlob.sqlMaster = New SqlClient.SqlCommand("select * from studentid where (candidatename like '%' + @name + ' %' or candidatename like '%' + @name) and (convert(varchar,dateofbirth,103) = @dob or dateofbirth is null )", modGlob.conMaster)
             modGlob.sqlMaster.Parameters.AddWithValue("@name", Convert.ToString(name))
-            modGlob.sqlMaster.Parameters.AddWithValue("@dob", Convert.ToString(dob.ToShortDateString))
+            modGlob.sqlMaster.Parameters.AddWithValue("@dob", CDate(dob).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             modGlob.daMaster = New SqlClient.SqlDataAdapter
             modGlob.daMaster.SelectCommand = modGlob.sqlMaster
             modGlob.dsMaster.Clear()
