@@ -99,12 +99,11 @@ Partial Public Class regedit
         If Val(txtAmt.Text) = Val(txtFee.Text) + Val(txtCD.Text) And CmbMode.Text <> "" Then
 
 
-' The BSYREG flag is set before the transaction opens and cleared after commit or in the catch.
+' The BSYREG flag is set once the transaction opens and cleared after commit or in the catch.
 ' This loop waits while another registration holds it.
 Lock:   If BSYREG = True Then
                 GoTo Lock
             ElseIf BSYREG = False Then
-                BSYREG = True
                 con = New SqlConnection
                 con.ConnectionString = CN3
             con.Open()
@@ -113,6 +112,7 @@ Lock:   If BSYREG = True Then
             ' stored sequence move together. A rollback leaves the sequence unchanged and clears
             ' the shown number.
             trans = con.BeginTransaction("updatesequence")
+            BSYREG = True
             Try
                 com.Connection = con
                 com.Transaction = trans
@@ -140,6 +140,8 @@ Lock:   If BSYREG = True Then
                 trans.Rollback("updatesequence")
                 save.Enabled = True
                 Exit Sub
+            Finally
+                con.Close()
             End Try
             BSYREG = False
             Button10.Enabled = True
@@ -163,12 +165,12 @@ Lock1:
                     If BSYREG = True Then
                         GoTo Lock1
                     ElseIf BSYREG = False Then
-                        BSYREG = True
                         con = New SqlConnection
                         con.ConnectionString = CN3
                     con.Open()
                     com = con.CreateCommand()
                     trans = con.BeginTransaction("updatesequence")
+                    BSYREG = True
                     Try
                         com.Connection = con
                         com.Transaction = trans
@@ -189,6 +191,8 @@ Lock1:
                         trans.Rollback("updatesequence")
                         save.Enabled = True
                         Exit Sub
+                    Finally
+                        con.Close()
                     End Try
                     BSYREG = False
                     Button10.Enabled = True
@@ -313,7 +317,7 @@ Lock1:
                     temp = Replace(temp, ",", "", 1, 1)
                 End Try
                 Try
-                    ' An unparsable date falls back to today's day, month number and year.
+                    ' An unparsable date falls back to today's day, month abbreviation and year.
                     cmbDt.Text = Convert.ToDateTime(temp.Substring(0, InStr(temp, ",") - 1)).Day.ToString
                     CmbMnth.Text = Format(Convert.ToDateTime(temp.Substring(0, InStr(temp, ",") - 1)), "MMM").ToString
                     CmbYr.Text = Convert.ToDateTime(temp.Substring(0, InStr(temp, ",") - 1)).Year.ToString
@@ -321,7 +325,7 @@ Lock1:
                     temp = Replace(temp, temp.Substring(0, InStr(temp, ",") - 1) & ",", "")
                 Catch se As Exception
                     cmbDt.Text = Now.Day
-                    CmbMnth.Text = Now.Month
+                    CmbMnth.Text = Format(Now, "MMM").ToString
                     CmbYr.Text = Now.Year
                     temp = Replace(temp, ",", "", 1, 1)
                 End Try
