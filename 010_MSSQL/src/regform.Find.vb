@@ -74,9 +74,9 @@ Partial Public Class regform
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(7)) Then
                     Dim mob As New Object
                     ' Only the last 10 characters are kept, so a 13-character value keeps
-                    ' characters 4 to 13. A value shorter than 10 characters gives Substring a
-                    ' negative start and throws.
-                    mob = dsMaster2.Tables(0).Rows(0).Item(7).ToString.Substring(dsMaster2.Tables(0).Rows(0).Item(7).ToString.Length - 10)
+                    ' characters 4 to 13. A value shorter than 10 characters is padded on the
+                    ' left with spaces.
+                    mob = dsMaster2.Tables(0).Rows(0).Item(7).ToString.PadLeft(10).Substring(dsMaster2.Tables(0).Rows(0).Item(7).ToString.PadLeft(10).Length - 10)
                     ' Trim only catches ten spaces. Any other ten characters are split one per
                     ' box.
                     If Trim(mob) <> "" Then
@@ -97,8 +97,8 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(10)) Then
                     Dim zip As New Object
-                    zip = dsMaster2.Tables(0).Rows(0).Item(10).ToString
-                    ' A non-blank PIN code must have at least 6 characters or Substring throws.
+                    zip = dsMaster2.Tables(0).Rows(0).Item(10).ToString.PadRight(6)
+                    ' A non-blank PIN code shorter than 6 characters is padded with spaces.
                     ' Characters after the sixth are dropped.
                     If Trim(zip) <> "" Then
                         sp1.Text = zip.ToString.Substring(0, 1)
@@ -228,8 +228,11 @@ Partial Public Class regform
                 ' before this call.
                 tempsql("select * from studentid where studid='" & Replace(CStr(sid), "'", "''") & "'", "enox")
 
-                ' No row count is checked after the second query, so a student ID with no matching
-                ' studentid row makes Rows(0) throw here.
+                ' A student ID with no matching studentid row is reported as not found.
+                If dsMaster2.Tables(0).Rows.Count = 0 Then
+                    MsgBox("SID not found.")
+                    Exit Sub
+                End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(1)) Then
                     cname.Text = dsMaster2.Tables(0).Rows(0).Item(1).ToString
                 End If
@@ -262,7 +265,7 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(7)) Then
                     Dim mob As New Object
-                    mob = dsMaster2.Tables(0).Rows(0).Item(7).ToString.Substring(dsMaster2.Tables(0).Rows(0).Item(7).ToString.Length - 10)
+                    mob = dsMaster2.Tables(0).Rows(0).Item(7).ToString.PadLeft(10).Substring(dsMaster2.Tables(0).Rows(0).Item(7).ToString.PadLeft(10).Length - 10)
                     If Trim(mob) <> "" Then
                         mob1.Text = mob.ToString.Substring(0, 1)
                         mob2.Text = mob.ToString.Substring(1, 1)
