@@ -226,8 +226,8 @@ Partial Public Class regform
     Private Sub ttelno_LostFocus(sender As Object, e As EventArgs) Handles ttelno.LostFocus
         ' A blank entry or the placeholder skips the check, so this number is optional.
         If Trim(ttelno.Text) <> "" And Trim(ttelno.Text) <> "Res / Other Tel Nos." Then
-            ' IsNumeric rejects spaces, dashes and other separators.
-            If IsNumeric(Trim(ttelno.Text)) Then
+            ' Only the digits 0-9 are accepted; any other character is rejected.
+            If Not (Trim(ttelno.Text) Like "*[!0-9]*") Then
 
             Else
                 MsgBox("Enter valid telephone number (no space or other characters except number) or leave it blank")
