@@ -64,9 +64,6 @@ Public Class NotSelected
             intCol = 0
             For Each dmc In mytable.Columns
                 intCol = intCol + 1
-                If UCase(dmc.ColumnName.ToString) = "REGNO" Then
-                    dm(dmc.ColumnName) = "'" & dm(dmc.ColumnName)
-                End If
                 xlapp.Cells(intRow + 1, intCol) = "'" & dm(dmc.ColumnName)
             Next
         Next
@@ -462,9 +459,6 @@ Public Class NotSelected
             intCol = 0
             For Each dc In mytable.Columns
                 intCol = intCol + 1
-                If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                    mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                End If
                 xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -492,9 +486,6 @@ Public Class NotSelected
                 intCol = 0
                 For Each dc In mytable.Columns
                     intCol = intCol + 1
-                    If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                        mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                    End If
                     xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -1051,13 +1042,8 @@ Public Class NotSelected
             intCol = 0
             For Each dc In mytable.Columns
                 intCol = intCol + 1
-                If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                    mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                End If
                 ' The leading apostrophe makes Excel keep the value as text, so codes with leading
-                ' zeros and date-like strings are not converted. REGNO values already got one
-                ' apostrophe in the table above, so they are written with two and one stays
-                ' visible in the cell.
+                ' zeros and date-like strings are not converted.
                 xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -1087,9 +1073,6 @@ Public Class NotSelected
                 intCol = 0
                 For Each dc In mytable.Columns
                     intCol = intCol + 1
-                    If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                        mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                    End If
                     xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
