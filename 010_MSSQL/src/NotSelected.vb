@@ -604,7 +604,7 @@ Public Class NotSelected
 
         ' Dates come back as dd/mm/yyyy text (style 103). The parsing in the export and focus
         ' handlers expects this format.
-        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", con)
+        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", con)
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(dtp)
         con.Close()

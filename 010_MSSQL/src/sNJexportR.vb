@@ -584,7 +584,7 @@ Public Class sNJexportR
         ' Dates are listed as dd/MM/yyyy (style 103), and the handlers parse checked items with
         ' exactly that pattern. Changing the style here breaks every ParseExact that reads them.
         ' Both ends of the picker range are inclusive.
-        dadapter1 = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", conn)
+        dadapter1 = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", conn)
         dadapter1.SelectCommand.CommandType = CommandType.Text
         dadapter1.Fill(dtable1)
         ltestdate.Items.Clear()

@@ -609,7 +609,7 @@ Public Class snjexport
 
         ' Style 103 returns dd/mm/yyyy strings. The export buttons and the GotFocus handlers parse
         ' that exact format. Dates are listed newest first.
-        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", cn)
+        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", cn)
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(dtt)
         Dim drT As DataRow
