@@ -245,7 +245,7 @@ Public Class MISF1
         params(1).Value = td2
         Dim t As New DataTable
         t = enrcheckF("spf_ZaldedorSales", params)
-        If InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
+        If t.Rows.Count > 0 AndAlso InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
             MsgBox(Microsoft.VisualBasic.Left(t.Rows(0).Item(0).ToString(), InStr(t.Rows(0).Item(0).ToString(), " at ")))
             Exit Sub
         End If
@@ -289,7 +289,7 @@ Public Class MISF1
         params(1).Value = td2
         Dim t As New DataTable
         t = enrcheckF("spf_tabCollection", params)
-        If InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
+        If t.Rows.Count > 0 AndAlso InStr(t.Rows(0).Item(0).ToString(), "Error") > 0 Then
             MsgBox(Microsoft.VisualBasic.Left(t.Rows(0).Item(0).ToString(), InStr(t.Rows(0).Item(0).ToString(), " at ")))
             Exit Sub
         End If
