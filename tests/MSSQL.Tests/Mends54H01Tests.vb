@@ -132,4 +132,28 @@ Public Class Mends54H01Tests
                                      End Sub)
         Assert.Equal({"Date Error"}, boxes.ToArray())
     End Sub
+
+    ' Goal Setting: a centre with no open batch, picked after one with a batch, leaves no batch of the
+    ' first centre to report on.
+    <Fact>
+    Public Sub GoalSettingDropsTheBatchesOfTheCentrePickedBefore()
+        Sql("delete from studycentres where studycentrecode in ('54', '55')")
+        Sql("insert into studycentres (studycentrecode, shortname) values ('54', 'T54'), ('55', 'T55')")
+        Sql("delete from batchassociation where cstudy in ('54', '55')")
+        Sql("insert into batchassociation (eno, batchcode, cstudy) values ('E5400000000G1', 'B54G', '54')")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuReportsGoalSetting.PerformClick()
+                                         Dim g = MSSQL.My.MyProject.Forms.Goals
+                                         g.lstudy.SetItemChecked(g.lstudy.Items.IndexOf("54 T54"), True)
+                                         MassRegistrationTests.Raise(g.lstudy, "OnLostFocus")
+                                         Assert.Equal({"B54G"}, g.CLBATCH.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+                                         g.lstudy.SetItemChecked(g.lstudy.Items.IndexOf("54 T54"), False)
+                                         g.lstudy.SetItemChecked(g.lstudy.Items.IndexOf("55 T55"), True)
+                                         MassRegistrationTests.Raise(g.lstudy, "OnLostFocus")
+                                         Assert.Empty(g.CLBATCH.Items)
+                                         Assert.False(g.CLBATCH.Enabled)
+                                     End Sub)
+        Assert.Equal({"Sorry, No batch details available"}, boxes.ToArray())
+    End Sub
 End Class
