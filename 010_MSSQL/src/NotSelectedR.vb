@@ -720,8 +720,9 @@ Public Class NotSelectedR
         If morerows = 1 Then
             rowindex = 0
             colindex = 0
-            ' Relies on the new workbook having at least two sheets. rowindex was reset, so sheet
-            ' 2 gets its own header in row 1.
+            ' A second sheet is added when the new workbook has only one. rowindex was reset, so
+            ' sheet 2 gets its own header in row 1.
+            If xlWorkBook.Sheets.Count < 2 Then xlWorkBook.Sheets.Add(After:=xlWorkSheet)
             xlWorkSheet = xlApp.Sheets(2)
             xlWorkSheet.Activate()
 
@@ -1000,6 +1001,7 @@ Public Class NotSelectedR
         If morerows = 1 Then
             rowindex = 0
             colindex = 0
+            If xlWorkBook.Sheets.Count < 2 Then xlWorkBook.Sheets.Add(After:=xlWorkSheet)
             xlWorkSheet = xlApp.Sheets(2)
             xlWorkSheet.Activate()
 

@@ -468,6 +468,7 @@ Public Class sNJexportR
             intIntColumn = 0
             intColumn1 = 0
             ' TO CHANGE TO SECOND SHEET
+            If m_xlBook.Sheets.Count < 2 Then m_xlBook.Sheets.Add(After:=m_xlSheet)
             m_xlSheet = m_xlApp.Sheets(2)
             m_xlSheet.Activate()
             '-----------------------------writing headers for the fields in the dataset -----
@@ -1001,6 +1002,7 @@ Public Class sNJexportR
             intIntColumn = 0
             intColumn1 = 0
             ' TO CHANGE TO SECOND SHEET
+            If m_xlBook.Sheets.Count < 2 Then m_xlBook.Sheets.Add(After:=m_xlSheet)
             m_xlSheet = m_xlApp.Sheets(2)
             m_xlSheet.Activate()
             '-----------------------------writing headers for the fields in the dataset -----

@@ -476,6 +476,7 @@ Public Class snjexport
 
             ' The second sheet starts its own header and data rows at row 1. Its rows are read
             ' from index ub onward.
+            If xlw.Sheets.Count < 2 Then xlw.Sheets.Add(After:=xls)
             xls = xla.Sheets(2)
             xls.Activate()
             For Each col In tb.Columns
@@ -985,6 +986,7 @@ Public Class snjexport
             rowIndex2 = 0
             colIndex2 = 0
 
+            If xlw.Sheets.Count < 2 Then xlw.Sheets.Add(After:=xls)
             xls = xla.Sheets(2)
             xls.Activate()
             For Each col In tb.Columns
