@@ -317,10 +317,10 @@ Public Class sNJexportR
                 ' Each checked date goes from dd/MM/yyyy to yyyy-MM-dd, joined by commas.
                 ' ParseExact throws FormatException on any other shape. With no date checked,
                 ' @testdates is sent as an empty string, not DBNull.
-                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             Else
-                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             End If
 
@@ -690,7 +690,7 @@ Public Class sNJexportR
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i = 0 To ltestdate.CheckedItems.Count - 1
-                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "','"
+                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
                 tds = tds.ToString.TrimEnd(",")
@@ -846,10 +846,10 @@ Public Class sNJexportR
 
                 ' Same conversion as the live export: dd/MM/yyyy in, yyyy-MM-dd out, comma-joined.
                 ' An empty string is sent when no date is checked.
-                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             Else
-                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             End If
 
@@ -1073,7 +1073,7 @@ Public Class sNJexportR
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i = 0 To ltestdate.CheckedItems.Count - 1
-                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "','"
+                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
                 tds = tds.ToString.TrimEnd(",")

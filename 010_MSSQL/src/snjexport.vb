@@ -329,10 +329,10 @@ Public Class snjexport
             If Trim(ltd) = "" Then
                 ' Date items come from convert(...,103) in Proceed, so they arrive as dd/MM/yyyy.
                 ' If that format changes, ParseExact will throw here.
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = d1.ToString("yyyy-MM-dd")
             Else
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = ltd & "," & d1.ToString("yyyy-MM-dd")
             End If
 
@@ -701,7 +701,7 @@ Public Class snjexport
 
             If ltestdate.CheckedItems.Count > 0 Then
                 For i As Object = 0 To ltestdate.CheckedItems.Count - 1
-                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     tds = tds & testd.ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
@@ -850,10 +850,10 @@ Public Class snjexport
 
         For Each rname In ltestdate.CheckedItems
             If Trim(ltd) = "" Then
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = d1.ToString("yyyy-MM-dd")
             Else
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = ltd & "," & d1.ToString("yyyy-MM-dd")
             End If
 
@@ -1054,7 +1054,7 @@ Public Class snjexport
 
             If ltestdate.CheckedItems.Count > 0 Then
                 For i As Object = 0 To ltestdate.CheckedItems.Count - 1
-                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     tds = tds & testd.ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
