@@ -67,9 +67,6 @@ Public Class sNJexportR
             For Each oColumn In dtTemp.Columns
                 intcolumns = intcolumns + 1
 
-                If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                    oRow(oColumn.ColumnName) = "'" & oRow(oColumn.ColumnName)
-                End If
                 ' The leading apostrophe makes Excel store each value as text. Codes keep their
                 ' leading zeros and date-like values are not reformatted.
                 m_xlApp.Cells(intRows + 1, intcolumns) = "'" & oRow(oColumn.ColumnName)
@@ -455,9 +452,6 @@ Public Class sNJexportR
             intColumn1 = 0
             For Each oColumn In dt.Columns
                 intColumn1 = intColumn1 + 1
-                If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                    dt.Rows(i)(oColumn.ColumnName) = "'" & dt.Rows(i)(oColumn.ColumnName)
-                End If
                 m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & dt.Rows(i)(oColumn.ColumnName)
             Next
         Next
@@ -484,9 +478,6 @@ Public Class sNJexportR
                 intColumn1 = 0
                 For Each oColumn In dt.Columns
                     intColumn1 = intColumn1 + 1
-                    If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                        dt.Rows(i)(oColumn.ColumnName) = "'" & dt.Rows(i)(oColumn.ColumnName)
-                    End If
                     m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & dt.Rows(i)(oColumn.ColumnName)
                 Next
             Next
@@ -989,9 +980,6 @@ Public Class sNJexportR
             intColumn1 = 0
             For Each oColumn In d.Columns
                 intColumn1 = intColumn1 + 1
-                If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                    d.Rows(i)(oColumn.ColumnName) = "'" & d.Rows(i)(oColumn.ColumnName)
-                End If
                 m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & d.Rows(i)(oColumn.ColumnName)
             Next
         Next
@@ -1018,9 +1006,6 @@ Public Class sNJexportR
                 intColumn1 = 0
                 For Each oColumn In d.Columns
                     intColumn1 = intColumn1 + 1
-                    If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                        d.Rows(i)(oColumn.ColumnName) = "'" & d.Rows(i)(oColumn.ColumnName)
-                    End If
                     m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & d.Rows(i)(oColumn.ColumnName)
                 Next
             Next

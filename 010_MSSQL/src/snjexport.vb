@@ -63,9 +63,6 @@ Public Class snjexport
             colIndex2 = 0
             For Each col In tb.Columns
                 colIndex2 = colIndex2 + 1
-                If UCase(col.ColumnName.ToString) = "REGNO" Then
-                    r(col.ColumnName) = "'" & r(col.ColumnName)
-                End If
                 ' A leading apostrophe makes Excel store the cell as text, so codes keep leading
                 ' zeros and are not turned into numbers or dates.
                 xla.Cells(rowIndex2 + 1, colIndex2) = "'" & r(col.ColumnName)
@@ -462,9 +459,6 @@ Public Class snjexport
             colIndex2 = 0
             For Each col In tb.Columns
                 colIndex2 = colIndex2 + 1
-                If UCase(col.ColumnName.ToString) = "REGNO" Then
-                    tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                End If
                 xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
             Next
         Next
@@ -491,9 +485,6 @@ Public Class snjexport
                 colIndex2 = 0
                 For Each col In tb.Columns
                     colIndex2 = colIndex2 + 1
-                    If UCase(col.ColumnName.ToString) = "REGNO" Then
-                        tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                    End If
                     xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
                 Next
             Next
@@ -974,9 +965,6 @@ Public Class snjexport
             colIndex2 = 0
             For Each col In tb.Columns
                 colIndex2 = colIndex2 + 1
-                If UCase(col.ColumnName.ToString) = "REGNO" Then
-                    tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                End If
                 xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
             Next
         Next
@@ -1001,9 +989,6 @@ Public Class snjexport
                 colIndex2 = 0
                 For Each col In tb.Columns
                     colIndex2 = colIndex2 + 1
-                    If UCase(col.ColumnName.ToString) = "REGNO" Then
-                        tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                    End If
                     xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
                 Next
             Next
