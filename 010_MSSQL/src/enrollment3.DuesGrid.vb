@@ -65,7 +65,7 @@ Partial Public Class enrollment3
                 splitid = New SqlClient.SqlParameter("@splitid", SqlDbType.VarChar)
                 cmd1.Parameters.Add(splitid)
 
-                If IsDBNull(dgdetails.Item(9, y)) = False Then
+                If dgdetails.Item(9, y).Value IsNot Nothing AndAlso IsDBNull(dgdetails.Item(9, y).Value) = False Then
                     ' An empty split id is saved as a database null, not as an empty string.
                     If dgdetails.Item(9, y).Value.ToString <> "" Then
                         splitid.value = dgdetails.Item(9, y).Value
