@@ -153,4 +153,32 @@ Public Class Mends54EnrollmentTests
         Assert.Contains("Finalised.", boxes)
         Assert.Equal(Eno & "|1|1", CStr(Sql("select concat(enrolmentno, '|', status1, '|', resolvedon is not null) from pending_enrs where regno='16R1165405'")))
     End Sub
+
+    ' Collecting more dues of an enrollment (cdues 1, xit 3, as its opener sets them) numbers the
+    ' payments after the highest id: after eno:10, eno:11, and no id twice.
+    <Fact>
+    Public Sub FurtherDuesArePaidUnderTheNextPaymentIdAfterTen()
+        Const Eno = "16P0011165406"
+        FeesTests.DueOf(Eno)
+        For n = 0 To 10
+            Sql("insert into payments (enrollmentno, paymentsid, receiptno, insamount) values (@p0, @p1, 'R54', 0)", Eno, Eno & ":" & n)
+        Next
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         Dim s = FeesTests.FeeDues(Eno)
+                                         MSSQL.modGlob.cdues = 1
+                                         MSSQL.tg.xit = 3
+                                         Try
+                                             s.Button6.PerformClick()
+                                             Fill(s, 0, "1180", "123456")
+                                             s.Button7.PerformClick()
+                                         Finally
+                                             MSSQL.modGlob.cdues = 0
+                                             MSSQL.tg.xit = 0
+                                         End Try
+                                     End Sub)
+        Assert.Contains("Finalised.", boxes)
+        Assert.Equal(Eno & ":11", CStr(Sql("select paymentsid from payments where enrollmentno=@p0 and insamount=1180", Eno)))
+        Assert.Equal(12L, CLng(Sql("select count(distinct paymentsid) from payments where enrollmentno=@p0", Eno)))
+    End Sub
 End Class
