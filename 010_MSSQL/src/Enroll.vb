@@ -138,7 +138,7 @@ Partial Public Class Enroll
             End Try
             newreg.CloseConnection(sqlComm.Connection)
             clcentres.Items.Clear()
-            If dt.Rows.Count > 0 Then
+            If dt.Rows.Count > 0 And dt.Columns.Count > 1 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
                     clcentres.Items.Add(dt.Rows(i).Item(1).ToString)
                 Next
@@ -176,7 +176,7 @@ Partial Public Class Enroll
             End Try
             newreg.CloseConnection(sqlComm.Connection)
             clcentres.Items.Clear()
-            If dt.Rows.Count > 0 Then
+            If dt.Rows.Count > 0 And dt.Columns.Count > 1 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
                     clcentres.Items.Add(dt.Rows(i).Item(1).ToString)
                 Next
@@ -214,7 +214,7 @@ Partial Public Class Enroll
             End Try
             newreg.CloseConnection(sqlComm.Connection)
             clcentres.Items.Clear()
-            If dt.Rows.Count > 0 Then
+            If dt.Rows.Count > 0 And dt.Columns.Count > 1 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
                     clcentres.Items.Add(dt.Rows(i).Item(1).ToString)
                 Next
