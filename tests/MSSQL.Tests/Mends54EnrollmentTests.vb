@@ -181,4 +181,27 @@ Public Class Mends54EnrollmentTests
         Assert.Equal(Eno & ":11", CStr(Sql("select paymentsid from payments where enrollmentno=@p0 and insamount=1180", Eno)))
         Assert.Equal(12L, CLng(Sql("select count(distinct paymentsid) from payments where enrollmentno=@p0", Eno)))
     End Sub
+
+    ' A row's bank is taken from the row above only while it is blank: editing the amount of a row
+    ' whose bank was typed keeps that bank.
+    <Fact>
+    Public Sub EditingARowKeepsTheBankTypedInIt()
+        Const Eno = "16D0011165407"
+        FeesTests.DueOf(Eno)
+        Sql("insert into feedues (eno, scholtype, feehead, amt, st, duedate, mode, feecategory, favour, refundable) values (@p0, 'Books', 'BS', 1000, 18, @p1, 'DD', 'Books', 'SOLRENOR Limited', '')", Eno, Today.ToString("yyyy-MM-dd"))
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             Dim s = FeesTests.FeeDues(Eno)
+                             s.Button6.PerformClick()
+                             Dim beginEdit = s.GetType().GetMethod("dgdetails1_CellBeginEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                             s.dgdetails1.Item(9, 0).Value = "BANK 16"
+                             s.dgdetails1.CurrentCell = s.dgdetails1.Item(9, 1)
+                             beginEdit.Invoke(s, {s.dgdetails1, New DataGridViewCellCancelEventArgs(9, 1)})
+                             Assert.Equal("BANK 16", s.dgdetails1.Item(9, 1).Value)
+                             s.dgdetails1.Item(9, 1).Value = "Axis Bank"
+                             s.dgdetails1.CurrentCell = s.dgdetails1.Item(5, 1)
+                             beginEdit.Invoke(s, {s.dgdetails1, New DataGridViewCellCancelEventArgs(5, 1)})
+                             Assert.Equal("Axis Bank", s.dgdetails1.Item(9, 1).Value)
+                         End Sub)
+    End Sub
 End Class
