@@ -204,4 +204,24 @@ Public Class Mends54EnrollmentTests
                              Assert.Equal("Axis Bank", s.dgdetails1.Item(9, 1).Value)
                          End Sub)
     End Sub
+
+    ' NEFT with no credit for the registration asks for an account number; one with no open credit
+    ' either finds no matching fee, and the row goes back to PDC.
+    <Fact>
+    Public Sub NeftAccountNumberWithoutCreditFindsNoMatchingFee()
+        Const Eno = "16N0011165408"
+        FeesTests.DueOf(Eno)
+        TestDb.Sql("agent", "delete from nefttransactions where regno='16R1165408' or acno='165408'")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         Dim a = Answer("Enter Account Number", "165408")
+                                         LoginTests.Login("13983", "reg2010")
+                                         Dim s = FeesTests.FeeDues(Eno)
+                                         s.Button6.PerformClick()
+                                         s.dgdetails1.Item(6, 0).Value = "NEFT"
+                                         EndEdit(s, 6, 0)
+                                         a.Stop()
+                                         Assert.Equal("PDC", s.dgdetails1.Item(6, 0).Value)
+                                     End Sub)
+        Assert.Contains("No matching fee found.", boxes)
+    End Sub
 End Class
