@@ -1,0 +1,72 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue 54's mends of Address, reg1, Reg15 and Quick, each on a job a user does from the start
+' screen or Form1's menu (the databases of services.sh through the SQL Server stand-in).
+Public Class Mends54H03Tests
+
+    ' The box's LostFocus, as leaving it raises (focus does not move under Xvfb).
+    Private Shared Sub Leave(ByVal c As Control)
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub AddressSaysACentreTypedOutsideTheListIsInvalid()
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         Dim a = MSSQL.My.MyProject.Forms.Address
+                                         a.Show()
+                                         ' The user has moved on to Proceed (the box's message takes no focus from it).
+                                         a.ActiveControl = a.Button2
+                                         a.cmbrc.Text = "No Such Centre"
+                                         Leave(a.cmbrc)
+                                     End Sub)
+        Assert.Equal({"Invalid Centre"}, boxes.ToArray())
+    End Sub
+
+    ' Enrolled candidate: the student ID is confirmed, the mobile finds nobody; Reg15 opens on the
+    ' student, who has no registration yet (no class, no year of it).
+    <Fact>
+    Public Sub EnrolledCandidateConfirmedByStudentIdOpensTheFormThoughTheMobileFindsNone()
+        TestDb.Sql("sovereign", "delete from StudentID where studid='770301'")
+        TestDb.Sql("sovereign", "delete from registration where sid='770301' or candidatemobile='9811170301'")
+        TestDb.Sql("sovereign", "insert into StudentID (studid, candidatename, fathername, dateofbirth, sex) values ('770301', 'Ira Mehta', 'Ravi Mehta', @p0, 0)", New Date(2010, 4, 2))
+        Dim name As String = Nothing
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationType.PerformClick()
+                                         Dim r = MSSQL.My.MyProject.Forms.reg1
+                                         r.rbenr.Checked = True
+                                         r.tesid.Text = "770301"
+                                         r.temobile.Text = "9811170301"
+                                         r.Button1.PerformClick()
+                                         Assert.True(MSSQL.My.MyProject.Forms.Reg15.Visible)
+                                         name = MSSQL.My.MyProject.Forms.Reg15.sname1.Text
+                                     End Sub, answerYes:=True)
+        Assert.Equal({"Candidate name is Ira Mehta", "No details found for Mobile number"}, boxes.ToArray())
+        Assert.Equal("E", MSSQL.reg1.sflag)
+        Assert.Equal("Ira Mehta", name)
+    End Sub
+
+    ' A one-word name with the picked date of birth lists the stored student of that name and birth.
+    <Fact>
+    Public Sub RegistrationScreenListsTheStudentOfAOneWordNameAndTheBirthDate()
+        TestDb.Sql("sovereign", "delete from StudentID where studid='770302'")
+        TestDb.Sql("sovereign", "insert into StudentID (studid, candidatename, dateofbirth, candidatemailid) values ('770302', 'Zarqavati', @p0, 'zq@example.org')", New Date(2010, 3, 5))
+        Dim found As String() = Nothing
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
+                             Dim q = MSSQL.My.MyProject.Forms.Quick
+                             q.ActiveControl = q.cmbDt
+                             q.cmbDt.SelectedItem = "05"
+                             q.CmbMnth.SelectedItem = "Mar"
+                             q.CmbYr.SelectedItem = "2010"
+                             q.sname.Text = "Zarqavati"
+                             Leave(q.sname)
+                             found = q.cmbsid.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray()
+                         End Sub)
+        Assert.Equal(1, found.Length)
+        Assert.StartsWith("Zarqavati,", found(0))
+        Assert.EndsWith(",zq@example.org,770302", found(0))
+    End Sub
+End Class
