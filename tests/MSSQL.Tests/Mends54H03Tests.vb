@@ -11,7 +11,8 @@ Public Class Mends54H03Tests
     End Sub
 
     <Fact>
-    Public Sub AddressSaysACentreTypedOutsideTheListIsInvalid()
+    Public Sub AddressTakesACentreTypedInFullAndSaysOneOutsideTheListIsInvalid()
+        Dim strno As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
                                          Dim a = MSSQL.My.MyProject.Forms.Address
                                          a.Show()
@@ -19,8 +20,13 @@ Public Class Mends54H03Tests
                                          a.ActiveControl = a.Button2
                                          a.cmbrc.Text = "No Such Centre"
                                          Leave(a.cmbrc)
+                                         ' The seeded centre's name typed in full (not picked from the list).
+                                         a.cmbrc.Text = "New Delhi Registration Centre"
+                                         Leave(a.cmbrc)
+                                         strno = a.tstr.Text
                                      End Sub)
         Assert.Equal({"Invalid Centre"}, boxes.ToArray())
+        Assert.Equal("07AAAAA0000A1Z5", strno)
     End Sub
 
     ' Enrolled candidate: the student ID is confirmed, the mobile finds nobody; Reg15 opens on the
