@@ -53,6 +53,40 @@ Public Class Mends54H03Tests
         Assert.Equal("Ira Mehta", name)
     End Sub
 
+    ' The amount collected differs from the fee and the user answers No: nothing is numbered and
+    ' Save can be pressed again.
+    <Fact>
+    Public Sub RegistrationScreenKeepsSaveForAnotherTryWhenAMismatchIsNotAccepted()
+        Dim td As Date = Today.AddDays(16)
+        TestDb.Sql("sovereign", "delete from programs where programcode='7104'")
+        TestDb.Sql("sovereign", "delete from testcentres where testcentrecode='714'")
+        TestDb.Sql("sovereign", "delete from schedules where programcode='7104'")
+        TestDb.Sql("sovereign", "insert into programs (programcode, programname) values ('7104', 'Mismatch Test Programme')")
+        TestDb.Sql("sovereign", "insert into testcentres (testcentrecode, testcentrename, controlcentre) values ('714', 'Mismatch Test Centre', '11')")
+        TestDb.Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7104', '714', @p0, 3, 500, 0)", td)
+        Dim saveEnabled As Boolean, reno As String = Nothing
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
+                                         Dim q = MSSQL.My.MyProject.Forms.Quick
+                                         q.Button9.PerformClick()
+                                         q.CmbProgram.Text = "Mismatch Test Programme"
+                                         q.CmbTestCentre.Text = "Mismatch Test Centre"
+                                         q.CmbTestDate.Items.Add(td.ToString("yyyy-MM-dd"))
+                                         q.CmbTestDate.SelectedIndex = 0
+                                         q.Button8.PerformClick()
+                                         q.txtAmt.Text = "400"
+                                         q.CmbMode.Text = "Cash"
+                                         q.save.PerformClick()
+                                         saveEnabled = q.save.Enabled
+                                         reno = q.txtRENO.Text
+                                     End Sub)
+        Assert.Equal({"Total Amount Collected is not Matching. Do you want to continue?"}, boxes.ToArray())
+        Assert.True(saveEnabled)
+        Assert.Equal("", reno)
+        Assert.Equal(3, CInt(TestDb.Sql("sovereign", "select sequence from schedules where programcode='7104'")))
+    End Sub
+
     ' A one-word name with the picked date of birth lists the stored student of that name and birth.
     <Fact>
     Public Sub RegistrationScreenListsTheStudentOfAOneWordNameAndTheBirthDate()
