@@ -71,7 +71,10 @@ Partial Public Class Vital
         schid = Val(szonecode.Text)
         insno = n1.Text & n2.Text & n3.Text & n4.Text & n5.Text & n6.Text
         Dim idate As String = i1.Text & i2.Text & i3.Text & i4.Text & i5.Text & i6.Text & i7.Text & i8.Text
-        If idate.Length = 8 Then insdt = Date.ParseExact(idate, "ddMMyyyy", System.Globalization.CultureInfo.CurrentCulture)
+        If idate.Length = 8 AndAlso Not Date.TryParseExact(idate, "ddMMyyyy", System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None, insdt) Then
+            MsgBox("Please input a valid Instrument Date")
+            ecode = True
+        End If
         acname = ""
         reason = ""
         If Trim(pc).Length <> 4 Or Trim(cname.Text) = "" Then
