@@ -109,4 +109,42 @@ Public Class Mends54H03Tests
         Assert.StartsWith("Zarqavati,", found(0))
         Assert.EndsWith(",zq@example.org,770302", found(0))
     End Sub
+    ' Offline Registration Entry: a test date and then an instrument date that are no dates (31 February)
+    ' are asked for again, and the entry saves once they are right.
+    <Fact>
+    Public Sub OfflineEntryAsksAgainForADateThatIsNoDate()
+        Dim td As Date = Today.AddDays(25)
+        TestDb.Sql("sovereign", "delete from schedules where programcode='7105'")
+        TestDb.Sql("sovereign", "delete from registration where regno like '7105%'")
+        TestDb.Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7105', '715', @p0, 0, 500, 0)", td)
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
+                                         Dim v = MSSQL.My.MyProject.Forms.Vital
+                                         Dim d() As TextBox = {v.d1, v.d2, v.m1, v.m2, v.y1, v.y2, v.y3, v.y4}
+                                         Dim i() As TextBox = {v.i1, v.i2, v.i3, v.i4, v.i5, v.i6, v.i7, v.i8}
+                                         Dim p() As TextBox = {v.p1, v.p2, v.p3, v.p4, v.t1, v.t2, v.t3, v.s1, v.s2}
+                                         For k = 0 To 8
+                                             p(k).Text = "710571511".Substring(k, 1)
+                                         Next
+                                         v.szonename.Text = "Model School"
+                                         v.cname.Text = "uma das"
+                                         v.famount.Text = "500"
+                                         For k = 0 To 7
+                                             d(k).Text = ("3102" & (td.Year + 1)).Substring(k, 1)
+                                             i(k).Text = ("3102" & td.Year).Substring(k, 1)
+                                         Next
+                                         v.Button1.PerformClick()
+                                         For k = 0 To 7
+                                             d(k).Text = td.ToString("ddMMyyyy").Substring(k, 1)
+                                         Next
+                                         v.Button1.PerformClick()
+                                         For k = 0 To 7
+                                             i(k).Text = Today.ToString("ddMMyyyy").Substring(k, 1)
+                                         Next
+                                         v.Button1.PerformClick()
+                                     End Sub)
+        Assert.Equal({"Please input a valid Test Date", "Please input a valid Instrument Date"}, boxes.ToArray())
+        Assert.Equal(Today, CDate(TestDb.Sql("sovereign", "select instrumentdate from registration where regno=@p0", "7105" & "04" & "715" & td.ToString("ddMMyy") & "0001")))
+    End Sub
 End Class
