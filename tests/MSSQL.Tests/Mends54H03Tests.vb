@@ -147,4 +147,44 @@ Public Class Mends54H03Tests
         Assert.Equal({"Please input a valid Test Date", "Please input a valid Instrument Date"}, boxes.ToArray())
         Assert.Equal(Today, CDate(TestDb.Sql("sovereign", "select instrumentdate from registration where regno=@p0", "7105" & "04" & "715" & td.ToString("ddMMyy") & "0001")))
     End Sub
+    ' Answers the next input box (any modal form but a message box that holds a text box) with text, as
+    ' a user types it and presses OK.
+    Private Shared Sub AnswerInputBoxes(ByVal text As String)
+        Dim timer As New Timer With {.Interval = 150}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                                           Dim all As New Stack(Of Control)(f.Controls.Cast(Of Control))
+                                           While all.Count > 0
+                                               Dim c = all.Pop()
+                                               For Each inner As Control In c.Controls
+                                                   all.Push(inner)
+                                               Next
+                                               If TypeOf c Is TextBox Then c.Text = text
+                                           End While
+                                           If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.DialogResult = DialogResult.OK
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ' Registration: the school recommendation ticked (answered Y) makes the fee zero; unticked, the
+    ' fee typed before is back.
+    <Fact>
+    Public Sub RegistrationGivesTheFeeBackWhenTheSchoolRecommendationIsUnticked()
+        Dim fees As New List(Of String)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistration.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.reg16
+                             r.testfee.Text = "500"
+                             AnswerInputBoxes("Y")
+                             r.CheckBox7.Checked = True
+                             fees.Add(r.testfee.Text)
+                             r.CheckBox7.Checked = False
+                             fees.Add(r.testfee.Text)
+                         End Sub)
+        Assert.Equal({"0", "500"}, fees.ToArray())
+    End Sub
 End Class
