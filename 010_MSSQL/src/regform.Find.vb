@@ -123,7 +123,7 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(21)) Then
                     Dim zip As New Object
-                    zip = dsMaster2.Tables(0).Rows(0).Item(21).ToString
+                    zip = dsMaster2.Tables(0).Rows(0).Item(21).ToString.PadRight(6)
                     If Trim(zip) <> "" Then
                         ap1.Text = zip.ToString.Substring(0, 1)
                         ap2.Text = zip.ToString.Substring(1, 1)
@@ -151,7 +151,7 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(27)) Then
                     Dim zip As New Object
-                    zip = dsMaster2.Tables(0).Rows(0).Item(27).ToString
+                    zip = dsMaster2.Tables(0).Rows(0).Item(27).ToString.PadRight(6)
                     If Trim(zip) <> "" Then
                         pp1.Text = zip.ToString.Substring(0, 1)
                         pp2.Text = zip.ToString.Substring(1, 1)
@@ -284,7 +284,7 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(10)) Then
                     Dim zip As New Object
-                    zip = dsMaster2.Tables(0).Rows(0).Item(10).ToString
+                    zip = dsMaster2.Tables(0).Rows(0).Item(10).ToString.PadRight(6)
                     If Trim(zip) <> "" Then
                         sp1.Text = zip.ToString.Substring(0, 1)
                         sp2.Text = zip.ToString.Substring(1, 1)
@@ -308,7 +308,7 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(21)) Then
                     Dim zip As New Object
-                    zip = dsMaster2.Tables(0).Rows(0).Item(21).ToString
+                    zip = dsMaster2.Tables(0).Rows(0).Item(21).ToString.PadRight(6)
                     If Trim(zip) <> "" Then
                         ap1.Text = zip.ToString.Substring(0, 1)
                         ap2.Text = zip.ToString.Substring(1, 1)
@@ -336,7 +336,7 @@ Partial Public Class regform
                 End If
                 If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(27)) Then
                     Dim zip As New Object
-                    zip = dsMaster2.Tables(0).Rows(0).Item(27).ToString
+                    zip = dsMaster2.Tables(0).Rows(0).Item(27).ToString.PadRight(6)
                     If Trim(zip) <> "" Then
                         pp1.Text = zip.ToString.Substring(0, 1)
                         pp2.Text = zip.ToString.Substring(1, 1)
