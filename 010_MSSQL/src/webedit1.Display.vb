@@ -32,13 +32,13 @@ Partial Public Class webedit1
 
                             ' Removes the consumed item and its comma so the loop can advance to
                             ' the next item.
-                            t = Replace(t, t.ToString.Substring(0, InStr(t, ",")), "")
+                            t = t.ToString.Substring(InStr(t, ","))
 
                         Else
                             a = a & " or rc = '" & (t.ToString.Substring(0, InStr(t, ",") - 1)) & "'"
                             PASSCENTRES = PASSCENTRES & " or centres like '%" & (t.ToString.Substring(0, InStr(t, ",") - 1) & "%'")
 
-                            t = Replace(t, t.ToString.Substring(0, InStr(t, ",")), "")
+                            t = t.ToString.Substring(InStr(t, ","))
 
                         End If
                     Loop

@@ -23,11 +23,11 @@ Public Class webedit2
                         ' effect.
                         our = "rc = '" & t.ToString.Substring(0, (InStr(t, ",") - 1)) & "'"
                         PASSCENTRES = "centres like '%" & t.ToString.Substring(0, (InStr(t, ",") - 1)) & "%'"
-                        t = Replace(t, t.ToString.Substring(0, InStr(t, ",")), "")
+                        t = t.ToString.Substring(InStr(t, ","))
                     Else
                         our = our & " or rc = '" & t.ToString.Substring(0, (InStr(t, ",") - 1)) & "'"
                         PASSCENTRES = PASSCENTRES & " or centres like '%" & t.ToString.Substring(0, (InStr(t, ",") - 1)) & "%'"
-                        t = Replace(t, t.ToString.Substring(0, InStr(t, ",")), "")
+                        t = t.ToString.Substring(InStr(t, ","))
                     End If
                 End While
                
