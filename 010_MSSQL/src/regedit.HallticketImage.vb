@@ -322,6 +322,7 @@ Partial Public Class regedit
         ' The image is named after the registration number, so printing the same number again
         ' overwrites the earlier file.
         bmp.Save(App_Path() + txtRENO.Text + ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        g.Dispose() : bmp.Dispose() : forebrush.Dispose() : backbrush.Dispose() : baseFont.Dispose() : WSf7.Dispose()
     End Sub
 
     ''' <summary>
