@@ -16,8 +16,14 @@ Partial Public Class axis
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         If crec >= 1 Then
             crec = crec - 1
-            ' Column 1 is never shown. A null column leaves its text box holding the previous
-            ' row's value rather than clearing it.
+            ' Column 1 is never shown. A null column leaves its text box empty.
+            tbid.Text = ""
+            ttid.Text = ""
+            ttdt.Text = ""
+            tamt.Text = ""
+            tfno.Text = ""
+            tfna.Text = ""
+            tslip.Text = ""
             If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
                 tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
             End If
@@ -86,6 +92,13 @@ Partial Public Class axis
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         If rcnt1 < 1 Then Exit Sub
         crec = rcnt1 - 1
+        tbid.Text = ""
+        ttid.Text = ""
+        ttdt.Text = ""
+        tamt.Text = ""
+        tfno.Text = ""
+        tfna.Text = ""
+        tslip.Text = ""
         If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
             tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
         End If
