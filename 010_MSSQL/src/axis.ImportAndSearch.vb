@@ -297,9 +297,13 @@ Partial Public Class axis
 
                 ListBox4.Visible = True
                 ListBox4.Items.Clear()
+                itemFields4.Clear()
 
                 For Each item In ListBox3.SelectedItems
                     LoadTableServerax2(item, "sheet1", ListBox4)
+                    Do While itemFields4.Count < ListBox4.Items.Count
+                        itemFields4.Add(item)
+                    Loop
                 Next
 
             Else

@@ -7,6 +7,7 @@ Partial Public Class axis
     Inherits System.Windows.Forms.Form
 
     Dim rcnt
+    Dim itemFields4 As New System.Collections.Generic.List(Of String)
 
     Friend WithEvents tmail As System.Windows.Forms.TextBox
     Friend WithEvents tdob As System.Windows.Forms.TextBox
@@ -29,6 +30,9 @@ Partial Public Class axis
 
     Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox4.SelectedIndexChanged
         If ListBox4.Text <> "" Then
+            If ListBox4.SelectedIndex >= 0 AndAlso ListBox4.SelectedIndex < itemFields4.Count Then
+                item = itemFields4(ListBox4.SelectedIndex)
+            End If
             If InStr(item, "DATEREGD") > 0 Then
                 ' This branch is taken whenever item contains DATEREGD. The selected text must
                 ' parse as a date, or Convert.ToDateTime throws.
