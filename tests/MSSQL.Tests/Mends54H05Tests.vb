@@ -1,0 +1,99 @@
+Imports Xunit
+
+' Issue 54, group h05: Axis Bank Applications (axis), Fee Collection Approval (feeapprove1) and
+' Batch Association (batchassociate3), each opened from Form1's menu after the login.
+Public Class Mends54H05Tests
+
+    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Return TestDb.Sql("sovereign", text, values)
+    End Function
+
+    Private Shared Function OpenAxis() As MSSQL.axis
+        LoginTests.Login("13983", "reg2010")
+        MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankApplications.PerformClick()
+        Return MSSQL.My.MyProject.Forms.axis
+    End Function
+
+    ' Three bank rows of one form name, the middle one alone with a pay-in slip: Next, Previous and
+    ' Last show a row without a slip with an empty slip box, not the slip of the row shown before.
+    <Fact>
+    Public Sub AxisBankRowButtonsShowAnEmptyBoxForARowWithoutThatColumn()
+        Sql("delete from axisbank where formname='AXIS TEST 54'")
+        Sql("insert into axisbank (brid, tranid, formnumber, formname, payinslipnumber) values ('B54A', 'T1', 'F54A', 'AXIS TEST 54', null), ('B54B', 'T2', 'F54B', 'AXIS TEST 54', 'S54B'), ('B54C', 'T3', 'F54C', 'AXIS TEST 54', null)")
+        LoginTests.RunUi(Sub()
+                             Dim s = OpenAxis()
+                             s.ListBox2.SelectedItem = "FORMNAME"
+                             s.TextBox1.Text = "AXIS TEST 54"
+                             s.ListBox1.SelectedItem = "AXIS TEST 54"
+                             s.Button16.PerformClick()
+                             s.Button14.PerformClick()
+                             Assert.Equal({"B54B", "S54B"}, {s.tbid.Text, s.tslip.Text})
+                             s.Button14.PerformClick()
+                             Assert.Equal({"B54C", ""}, {s.tbid.Text, s.tslip.Text})
+                             s.Button15.PerformClick()
+                             s.Button15.PerformClick()
+                             Assert.Equal({"B54A", ""}, {s.tbid.Text, s.tslip.Text})
+                             s.Button14.PerformClick()
+                             s.Button13.PerformClick()
+                             Assert.Equal({"B54C", ""}, {s.tbid.Text, s.tslip.Text})
+                         End Sub)
+    End Sub
+
+    ' The applications search by registration date: the day listed picks that day's application.
+    <Fact>
+    Public Sub AxisApplicationSearchByRegistrationDateShowsThatDaysApplication()
+        Sql("delete from aapps where candidatename='APP TEST FIFTYFOUR'")
+        Sql("insert into aapps (candidatename, tregno, dateregd) values ('APP TEST FIFTYFOUR', 'T541', '2031-03-04')")
+        LoginTests.RunUi(Sub()
+                             Dim s = OpenAxis()
+                             s.Button20.PerformClick()
+                             s.ListBox3.SelectedItem = "DATEREGD"
+                             s.TextBox9.Text = "20310304"
+                             s.ListBox4.SelectedIndex = 0
+                             Assert.Equal({"App Test Fiftyfour", "T541"}, {s.tcname.Text, s.treg.Text})
+                         End Sub)
+    End Sub
+
+    ' Two pending requests: Last shows the second as record 2 of 2; approving the one raised by a
+    ' user code shorter than five characters updates it and says so.
+    <Fact>
+    Public Sub FeeApprovalCountsRecordsFromOneAndApprovesARequestOfAShortRaiser()
+        Sql("delete from fee_approval")
+        Sql("exec feeapprovalreq @eno='54R0001', @centrecode='11', @programcode='JE16', @feeplancode='FP1', @raiserremark='first', @raisedby='13983-ADMIN'")
+        Sql("exec feeapprovalreq @eno='54R0002', @centrecode='11', @programcode='JE16', @feeplancode='FP1', @raiserremark='second', @raisedby='ADM'")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentFeeCollectionApproval.PerformClick()
+                                         Dim a = MSSQL.My.MyProject.Forms.feeapprove1
+                                         a.Button6.PerformClick()
+                                         a.Button5.PerformClick()
+                                         Assert.Equal("54R0002", a.Leno.Text)
+                                         Assert.Equal("You are in  record 2 / 2", a.Lstatus.Text)
+                                         a.RadioButton1.Checked = True
+                                         a.tremark.Text = "approved"
+                                         a.Button1.PerformClick()
+                                     End Sub)
+        Assert.Equal({"Status Updated."}, boxes.ToArray())
+        Assert.Equal(1, CInt(Sql("select approvalstatus from fee_approval where eno='54R0002'")))
+    End Sub
+
+    ' A centre checked and then unchecked: Proceed with no centre hides the entry group again.
+    <Fact>
+    Public Sub BatchAssociationHidesTheEntryWhenNoCentreIsChecked()
+        Sql("delete from studycentres where studycentrecode='54'")
+        Sql("insert into studycentres (studycentrecode, shortname) values ('54', 'T54')")
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentBatchAssociation.PerformClick()
+                             Dim b = MSSQL.My.MyProject.Forms.batchassociate3
+                             Dim i = b.lstudy.Items.IndexOf("54 T54")
+                             b.lstudy.SetItemChecked(i, True)
+                             b.Button3.PerformClick()
+                             Assert.Equal("54", b.tstudy.Text)
+                             b.lstudy.SetItemChecked(i, False)
+                             b.Button3.PerformClick()
+                             Assert.Equal("", b.tstudy.Text)
+                             Assert.False(b.GroupBox1.Visible)
+                         End Sub)
+    End Sub
+End Class
