@@ -96,4 +96,35 @@ Public Class Mends54H05Tests
                              Assert.False(b.GroupBox1.Visible)
                          End Sub)
     End Sub
+    ' Axis Bank Transactions: a type checked and then dropped by a reload of the types (the dates
+    ' changed) no longer filters Proceed, nor does a filter ticked with no value typed.
+    <Fact>
+    Public Sub AxisTransactionsProceedListsAllWhenNoTypeIsCheckedAndNoFilterValueTyped()
+        TestDb.Sql("solrenor_com", "delete from axisbtxn where pickuplocation='P54'")
+        TestDb.Sql("institute_com", "delete from pickupview where piccode='P54'")
+        TestDb.Sql("institute_com", "insert into pickupview values ('54', 'P54', '54')")
+        TestDb.Sql("solrenor_com", "insert into axisbtxn (pickuplocation, txntype, txndate, realdate, instrumentamount, dataflag) values ('P54', 'Col', @p0, @p0, '100.00', 'Match'), ('P54', 'Col', @p0, @p0, '200.00', 'NoMatch')", Today)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankTransactions.PerformClick()
+                             Dim s = MSSQL.My.MyProject.Forms.Axisb
+                             s.clstudy.SetItemChecked(s.clstudy.Items.IndexOf("54$P54"), True)
+                             Invoke(s, "clstudy_LostFocus")
+                             s.cltype.SetItemChecked(s.cltype.Items.Cast(Of Object).ToList().FindIndex(Function(t) t.ToString().Trim() = "Match"), True)
+                             Invoke(s, "cltype_LostFocus")
+                             s.Button10.PerformClick()
+                             Assert.Equal(1, s.DataGridView1.RowCount)
+                             s.crdate1.Value = s.crdate1.Value.AddDays(-1)
+                             s.Button10.PerformClick()
+                             Assert.Equal(2, s.DataGridView1.RowCount)
+                             s.clfilter.SetItemChecked(s.clfilter.Items.IndexOf("Slipno"), True)
+                             Invoke(s, "clfilter_LostFocus")
+                             s.Button10.PerformClick()
+                             Assert.Equal(2, s.DataGridView1.RowCount)
+                         End Sub)
+    End Sub
+
+    Private Shared Sub Invoke(ByVal target As Object, ByVal handler As String)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
+    End Sub
 End Class
