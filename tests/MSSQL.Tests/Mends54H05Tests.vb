@@ -124,6 +124,24 @@ Public Class Mends54H05Tests
                          End Sub)
     End Sub
 
+    ' Search Registration for a user whose control centres hold no test centre: the search finds
+    ' nothing, with no error.
+    <Fact>
+    Public Sub SearchRegistrationOfAUserWithoutTestCentresFindsNothing()
+        Sql("delete from registration where regno='54S0000001'")
+        Sql("insert into registration (regno, testcentre, candidatename) values ('54S0000001', '101', 'SEARCH FIFTYFOUR')")
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.LoginForm1.controlcentres = "rc like 'Z54'"
+                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationSearchRegistration.PerformClick()
+                                         Dim s = MSSQL.My.MyProject.Forms.Search
+                                         s.tnum.Text = "54S0000001"
+                                         s.Button1.PerformClick()
+                                         Assert.Equal("0 Record(s) Found", s.Label4.Text)
+                                     End Sub)
+        Assert.Empty(boxes)
+    End Sub
+
     Private Shared Sub Invoke(ByVal target As Object, ByVal handler As String)
         target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
     End Sub
