@@ -266,7 +266,7 @@ Partial Public Class offreg
         ' cc now holds the schedule remark, not the centre name. Quotes are doubled so the values
         ' stay inside the string literals. The date is formatted dd/MM/yyyy to match the text that
         ' style 103 produces on the other side.
-        cc = AssignTableServer("Select remarks from schedules where testcentrecode = '" & Replace(tc, "'", "''") & "' and programcode= '" & Replace(pc, "'", "''") & "' and convert(varchar(10),testdate,103)= '" & Format(tdate, "dd/MM/yyyy") & "'", "Schedules")
+        cc = AssignTableServer("Select remarks from schedules where testcentrecode = '" & Replace(tc, "'", "''") & "' and programcode= '" & Replace(pc, "'", "''") & "' and convert(varchar(10),testdate,103)= '" & tdate.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "'", "Schedules")
         ' Nothing is drawn when no remark comes back. The 85-character wrap works the same way as
         ' the centre-name wrap above.
         If Trim(cc) <> "" Then
