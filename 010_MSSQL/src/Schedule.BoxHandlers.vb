@@ -17,10 +17,10 @@ Partial Public Class Schedule
             MsgBox("Error in getting Test Centre code")
             Exit Sub
         End If
-        ' Throws if the date text cannot be parsed. The "/" in a custom format prints the
-        ' culture's date separator.
-        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
-        ' Forces dashes whatever that separator was.
+        ' Throws if the date text cannot be parsed. The invariant culture prints the "/" as
+        ' "/", whatever the machine's date separator.
+        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
+        ' The slashes become dashes: yyyy-MM-dd.
         td = Replace(td, "/", "-")
         Call fill()
         mastersql("select * from cntlsheet where testdate='" & td & "' and testcentre ='" & SqlText(cmbtest.Text) & "' order by sno", "cntlsheet")

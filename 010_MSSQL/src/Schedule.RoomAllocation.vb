@@ -16,7 +16,7 @@ Partial Public Class Schedule
                 MsgBox("Error in getting Test Centre code")
                 Exit Sub
             End If
-            td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
+            td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
             td = Replace(td, "/", "-")
             Dim csha As OleDb.OleDbConnection
             Dim cdad As OleDb.OleDbDataAdapter
@@ -150,7 +150,7 @@ Partial Public Class Schedule
             MsgBox("Error in getting Test Centre code")
             Exit Sub
         End If
-        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
+        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
         td = Replace(td, "/", "-")
         board.RowCount = 1
         board.ColumnCount = 1

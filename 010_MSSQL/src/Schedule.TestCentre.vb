@@ -19,7 +19,7 @@ Partial Public Class Schedule
         End If
         ' Convert.ToDateTime throws if the date box holds text that is not a date, so an unparsed
         ' entry stops the handler here.
-        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
+        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
         ' This leaves the date in yyyy-MM-dd form as text for the queries.
         td = Replace(td, "/", "-")
         exportReg.strFileName = "c:\schedule" & Trim(tccode) & ".xls"
@@ -34,7 +34,7 @@ Partial Public Class Schedule
             MsgBox("Error in getting Test Centre code")
             Exit Sub
         End If
-        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd")
+        td = Convert.ToDateTime(cmbtdate.Text).ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
         td = Replace(td, "/", "-")
         fill()
         For i = 0 To dgfoot.Columns.Count - 1
