@@ -62,6 +62,30 @@ Public Class Mends54H06Tests
         Assert.Equal("|" & newslno, CStr(Sql("select concat(ifnull(debitlink, ''), '|', creditlink) from paymentsdummyv where instrumentid='MK1'")))
     End Sub
 
+    ' Test Schedules > Edit: Import of a sheet that also lists a candidate not yet seated (no room,
+    ' seat or sheet numbers) seats the others and leaves that one as it is, with no error.
+    <Fact>
+    Public Sub ScheduleImportPassesOverACandidateWithoutASeat()
+        Sql("delete from registration where testcentre='101' and testdate='2031-05-14'")
+        Sql("insert into registration (regno, testcentre, testdate, class, live) values ('SU0401', '101', '2031-05-14', '04', 1), ('SU0402', '101', '2031-05-14', '04', 1)")
+        Dim xls = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(Environment.CurrentDirectory, "c:")).FullName, "schedule101.xls")
+        IO.File.Delete(xls)
+        SelectionObjectsTests.Workbook(xls, {"regno", "roomno", "seatno", "omrno", "omrno1", "omrno2"},
+                                       {"SU0401", "R9", "1", "9001", Nothing, Nothing},
+                                       {"SU0402", Nothing, Nothing, Nothing, Nothing, Nothing})
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         LoginTests.Login("13983", "reg2010")
+                                         MSSQL.My.MyProject.Forms.Form1.mnuTestSchedulesEdit.PerformClick()
+                                         Dim s = MSSQL.My.MyProject.Forms.Schedule
+                                         s.cmbtest.Text = "New Delhi Test Centre"
+                                         s.cmbtdate.Text = "2031-05-14"
+                                         s.Button7.PerformClick()
+                                     End Sub)
+        Assert.DoesNotContain(boxes, Function(b) b.EndsWith("LF1.1"))
+        Assert.Contains("Seating Arrangement Imported.", boxes)
+        Assert.Equal("R9 1 9001", CStr(Sql("select concat(roomno, ' ', seatno, ' ', omrno) from registration where regno='SU0401'")))
+    End Sub
+
     ' Fee Plans' Search: a record found in testresultsnew is the one shown.
     <Fact>
     Public Sub SearchShowsTheRecordFoundInTestResultsNew()
