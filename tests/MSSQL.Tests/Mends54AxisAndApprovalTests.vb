@@ -1,8 +1,8 @@
 Imports Xunit
 
-' Issue 54, group h05: Axis Bank Applications (axis), Fee Collection Approval (feeapprove1) and
+' Issue 54: Axis Bank Applications (axis), Fee Collection Approval (feeapprove1) and
 ' Batch Association (batchassociate3), each opened from Form1's menu after the login.
-Public Class Mends54H05Tests
+Public Class Mends54AxisAndApprovalTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)
