@@ -64,9 +64,6 @@ Public Class NotSelected
             intCol = 0
             For Each dmc In mytable.Columns
                 intCol = intCol + 1
-                If UCase(dmc.ColumnName.ToString) = "REGNO" Then
-                    dm(dmc.ColumnName) = "'" & dm(dmc.ColumnName)
-                End If
                 xlapp.Cells(intRow + 1, intCol) = "'" & dm(dmc.ColumnName)
             Next
         Next
@@ -315,10 +312,10 @@ Public Class NotSelected
         Dim dates As Object = ""
         For Each h In ltestdate.CheckedItems
             If Trim(dates) = "" Then
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = t.ToString("yyyy-MM-dd")
             Else
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = dates & "," & t.ToString("yyyy-MM-dd")
             End If
         Next
@@ -462,9 +459,6 @@ Public Class NotSelected
             intCol = 0
             For Each dc In mytable.Columns
                 intCol = intCol + 1
-                If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                    mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                End If
                 xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -477,6 +471,7 @@ Public Class NotSelected
             rnumber = 0
             intCol = 0
 
+            If xlworkbook.Sheets.Count < 2 Then xlworkbook.Sheets.Add(After:=xlworksheet)
             xlworksheet = xlapp.Sheets(2)
             xlworksheet.Activate()
 
@@ -491,9 +486,6 @@ Public Class NotSelected
                 intCol = 0
                 For Each dc In mytable.Columns
                     intCol = intCol + 1
-                    If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                        mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                    End If
                     xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -521,6 +513,9 @@ Public Class NotSelected
 
             xlapp.Workbooks.Open(strFileName)
             xlapp.Visible = True
+        Else
+            xlworkbook.Close(False)
+            xlapp.Quit()
         End If
         ' Apostrophes are dropped from sqlst and doubled in the user id so both fit inside quoted
         ' literals. The time is kept to the minute.
@@ -609,9 +604,10 @@ Public Class NotSelected
 
         ' Dates come back as dd/mm/yyyy text (style 103). The parsing in the export and focus
         ' handlers expects this format.
-        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", con)
+        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", con)
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(dtp)
+        con.Close()
         Dim mljcrows As DataRow
         ltestdate.Items.Clear()
         For Each mljcrows In dtp.Rows
@@ -720,10 +716,9 @@ Public Class NotSelected
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i = 0 To ltestdate.CheckedItems.Count - 1
-                    ' Items come as dd/mm/yyyy (style 103) from Button1_Click_1. The "/" in the
-                    ' format stands for the current culture's date separator, so parsing relies on
-                    ' that separator being "/".
-                    Dim t As Date = Date.ParseExact(ltestdate.CheckedItems.Item(i), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                    ' Items come as dd/mm/yyyy (style 103) from Button1_Click_1. They are parsed
+                    ' with the invariant culture, whose date separator is "/".
+                    Dim t As Date = Date.ParseExact(ltestdate.CheckedItems.Item(i), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     tds = tds & t.ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
@@ -908,10 +903,10 @@ Public Class NotSelected
         Dim dates As Object = ""
         For Each h In ltestdate.CheckedItems
             If Trim(dates) = "" Then
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = t.ToString("yyyy-MM-dd")
             Else
-                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim t As Date = Date.ParseExact(h, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 dates = dates & "," & t.ToString("yyyy-MM-dd")
             End If
         Next
@@ -1047,13 +1042,8 @@ Public Class NotSelected
             intCol = 0
             For Each dc In mytable.Columns
                 intCol = intCol + 1
-                If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                    mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                End If
                 ' The leading apostrophe makes Excel keep the value as text, so codes with leading
-                ' zeros and date-like strings are not converted. REGNO values already got one
-                ' apostrophe in the table above, so they are written with two and one stays
-                ' visible in the cell.
+                ' zeros and date-like strings are not converted.
                 xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -1066,8 +1056,9 @@ Public Class NotSelected
             rnumber = 0
             intCol = 0
 
-            ' Relies on the new workbook having a second sheet. The header row is written again
-            ' there so each sheet stands alone.
+            ' A second sheet is added when the new workbook has only one. The header row is
+            ' written again there so each sheet stands alone.
+            If xlworkbook.Sheets.Count < 2 Then xlworkbook.Sheets.Add(After:=xlworksheet)
             xlworksheet = xlapp.Sheets(2)
             xlworksheet.Activate()
 
@@ -1082,9 +1073,6 @@ Public Class NotSelected
                 intCol = 0
                 For Each dc In mytable.Columns
                     intCol = intCol + 1
-                    If UCase(dc.ColumnName.ToString) = "REGNO" Then
-                        mytable.Rows(i).Item(dc.ColumnName) = "'" & mytable.Rows(i).Item(dc.ColumnName)
-                    End If
                     xlapp.Cells(rnumber + 1, intCol) = "'" & mytable.Rows(i).Item(dc.ColumnName)
 
 
@@ -1112,6 +1100,9 @@ Public Class NotSelected
 
             xlapp.Workbooks.Open(strFileName)
             xlapp.Visible = True
+        Else
+            xlworkbook.Close(False)
+            xlapp.Quit()
         End If
 
     End Sub

@@ -7,6 +7,7 @@ Partial Public Class axis
     Inherits System.Windows.Forms.Form
 
     Dim rcnt
+    Dim itemFields4 As New System.Collections.Generic.List(Of String)
 
     Friend WithEvents tmail As System.Windows.Forms.TextBox
     Friend WithEvents tdob As System.Windows.Forms.TextBox
@@ -29,10 +30,13 @@ Partial Public Class axis
 
     Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox4.SelectedIndexChanged
         If ListBox4.Text <> "" Then
+            If ListBox4.SelectedIndex >= 0 AndAlso ListBox4.SelectedIndex < itemFields4.Count Then
+                item = itemFields4(ListBox4.SelectedIndex)
+            End If
             If InStr(item, "DATEREGD") > 0 Then
                 ' This branch is taken whenever item contains DATEREGD. The selected text must
                 ' parse as a date, or Convert.ToDateTime throws.
-                tempPub11("select * from aapps where convert(varchar,[DATEREGD],112) = '" & Convert.ToDateTime(ListBox4.Text).ToString("yyyy-MM-dd") & "'", "show2")
+                tempPub11("select * from aapps where convert(varchar,[DATEREGD],112) = '" & Convert.ToDateTime(ListBox4.Text).ToString("yyyyMMdd") & "'", "show2")
             Else
                 ' item is placed inside brackets as a column name. Any single quote in the
                 ' selected value is doubled so the value still forms one SQL string literal.
@@ -53,7 +57,14 @@ Partial Public Class axis
 
                 ' Columns are read by position (4, 5, 6, 10, 11, 74, 75), so these reads depend on
                 ' the column order of aapps; adding or reordering columns there shifts what each
-                ' box shows. A null column leaves that box's previous text in place.
+                ' box shows. A null column leaves that box empty.
+                tfather.Text = ""
+                tdtr.Text = ""
+                tdob.Text = ""
+                tmail.Text = ""
+                tcname.Text = ""
+                tmob.Text = ""
+                treg.Text = ""
                 If Not IsDBNull(dsMaster11.Tables(0).Rows(0).Item(4)) Then
                     ' Trimmed and set to proper case, so "  SAMPLE NAME " shows as "Sample Name".
                     tcname.Text = StrConv(Trim(dsMaster11.Tables(0).Rows(0).Item(4).ToString), VbStrConv.ProperCase)

@@ -67,9 +67,6 @@ Public Class sNJexportR
             For Each oColumn In dtTemp.Columns
                 intcolumns = intcolumns + 1
 
-                If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                    oRow(oColumn.ColumnName) = "'" & oRow(oColumn.ColumnName)
-                End If
                 ' The leading apostrophe makes Excel store each value as text. Codes keep their
                 ' leading zeros and date-like values are not reformatted.
                 m_xlApp.Cells(intRows + 1, intcolumns) = "'" & oRow(oColumn.ColumnName)
@@ -317,10 +314,10 @@ Public Class sNJexportR
                 ' Each checked date goes from dd/MM/yyyy to yyyy-MM-dd, joined by commas.
                 ' ParseExact throws FormatException on any other shape. With no date checked,
                 ' @testdates is sent as an empty string, not DBNull.
-                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             Else
-                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             End If
 
@@ -455,9 +452,6 @@ Public Class sNJexportR
             intColumn1 = 0
             For Each oColumn In dt.Columns
                 intColumn1 = intColumn1 + 1
-                If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                    dt.Rows(i)(oColumn.ColumnName) = "'" & dt.Rows(i)(oColumn.ColumnName)
-                End If
                 m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & dt.Rows(i)(oColumn.ColumnName)
             Next
         Next
@@ -468,6 +462,7 @@ Public Class sNJexportR
             intIntColumn = 0
             intColumn1 = 0
             ' TO CHANGE TO SECOND SHEET
+            If m_xlBook.Sheets.Count < 2 Then m_xlBook.Sheets.Add(After:=m_xlSheet)
             m_xlSheet = m_xlApp.Sheets(2)
             m_xlSheet.Activate()
             '-----------------------------writing headers for the fields in the dataset -----
@@ -483,9 +478,6 @@ Public Class sNJexportR
                 intColumn1 = 0
                 For Each oColumn In dt.Columns
                     intColumn1 = intColumn1 + 1
-                    If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                        dt.Rows(i)(oColumn.ColumnName) = "'" & dt.Rows(i)(oColumn.ColumnName)
-                    End If
                     m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & dt.Rows(i)(oColumn.ColumnName)
                 Next
             Next
@@ -584,7 +576,7 @@ Public Class sNJexportR
         ' Dates are listed as dd/MM/yyyy (style 103), and the handlers parse checked items with
         ' exactly that pattern. Changing the style here breaks every ParseExact that reads them.
         ' Both ends of the picker range are inclusive.
-        dadapter1 = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", conn)
+        dadapter1 = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", conn)
         dadapter1.SelectCommand.CommandType = CommandType.Text
         dadapter1.Fill(dtable1)
         ltestdate.Items.Clear()
@@ -689,7 +681,7 @@ Public Class sNJexportR
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i = 0 To ltestdate.CheckedItems.Count - 1
-                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "','"
+                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
                 tds = tds.ToString.TrimEnd(",")
@@ -845,10 +837,10 @@ Public Class sNJexportR
 
                 ' Same conversion as the live export: dd/MM/yyyy in, yyyy-MM-dd out, comma-joined.
                 ' An empty string is sent when no date is checked.
-                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             Else
-                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd")
+                [cdate] = [cdate] & "," & Date.ParseExact(item, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
 
             End If
 
@@ -988,9 +980,6 @@ Public Class sNJexportR
             intColumn1 = 0
             For Each oColumn In d.Columns
                 intColumn1 = intColumn1 + 1
-                If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                    d.Rows(i)(oColumn.ColumnName) = "'" & d.Rows(i)(oColumn.ColumnName)
-                End If
                 m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & d.Rows(i)(oColumn.ColumnName)
             Next
         Next
@@ -1001,6 +990,7 @@ Public Class sNJexportR
             intIntColumn = 0
             intColumn1 = 0
             ' TO CHANGE TO SECOND SHEET
+            If m_xlBook.Sheets.Count < 2 Then m_xlBook.Sheets.Add(After:=m_xlSheet)
             m_xlSheet = m_xlApp.Sheets(2)
             m_xlSheet.Activate()
             '-----------------------------writing headers for the fields in the dataset -----
@@ -1016,9 +1006,6 @@ Public Class sNJexportR
                 intColumn1 = 0
                 For Each oColumn In d.Columns
                     intColumn1 = intColumn1 + 1
-                    If UCase(oColumn.ColumnName.ToString) = "REGNO" Then
-                        d.Rows(i)(oColumn.ColumnName) = "'" & d.Rows(i)(oColumn.ColumnName)
-                    End If
                     m_xlApp.Cells(intIntColumn + 1, intColumn1) = "'" & d.Rows(i)(oColumn.ColumnName)
                 Next
             Next
@@ -1071,7 +1058,7 @@ Public Class sNJexportR
             tds = "('"
             If ltestdate.CheckedItems.Count > 0 Then
                 For i = 0 To ltestdate.CheckedItems.Count - 1
-                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "','"
+                    tds &= Date.ParseExact(CStr(ltestdate.CheckedItems(i)), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
                 tds = tds.ToString.TrimEnd(",")

@@ -63,9 +63,6 @@ Public Class snjexport
             colIndex2 = 0
             For Each col In tb.Columns
                 colIndex2 = colIndex2 + 1
-                If UCase(col.ColumnName.ToString) = "REGNO" Then
-                    r(col.ColumnName) = "'" & r(col.ColumnName)
-                End If
                 ' A leading apostrophe makes Excel store the cell as text, so codes keep leading
                 ' zeros and are not turned into numbers or dates.
                 xla.Cells(rowIndex2 + 1, colIndex2) = "'" & r(col.ColumnName)
@@ -329,10 +326,10 @@ Public Class snjexport
             If Trim(ltd) = "" Then
                 ' Date items come from convert(...,103) in Proceed, so they arrive as dd/MM/yyyy.
                 ' If that format changes, ParseExact will throw here.
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = d1.ToString("yyyy-MM-dd")
             Else
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = ltd & "," & d1.ToString("yyyy-MM-dd")
             End If
 
@@ -462,9 +459,6 @@ Public Class snjexport
             colIndex2 = 0
             For Each col In tb.Columns
                 colIndex2 = colIndex2 + 1
-                If UCase(col.ColumnName.ToString) = "REGNO" Then
-                    tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                End If
                 xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
             Next
         Next
@@ -476,6 +470,7 @@ Public Class snjexport
 
             ' The second sheet starts its own header and data rows at row 1. Its rows are read
             ' from index ub onward.
+            If xlw.Sheets.Count < 2 Then xlw.Sheets.Add(After:=xls)
             xls = xla.Sheets(2)
             xls.Activate()
             For Each col In tb.Columns
@@ -490,9 +485,6 @@ Public Class snjexport
                 colIndex2 = 0
                 For Each col In tb.Columns
                     colIndex2 = colIndex2 + 1
-                    If UCase(col.ColumnName.ToString) = "REGNO" Then
-                        tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                    End If
                     xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
                 Next
             Next
@@ -609,7 +601,7 @@ Public Class snjexport
 
         ' Style 103 returns dd/mm/yyyy strings. The export buttons and the GotFocus handlers parse
         ' that exact format. Dates are listed newest first.
-        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by testdate desc", cn)
+        da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", cn)
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(dtt)
         Dim drT As DataRow
@@ -700,7 +692,7 @@ Public Class snjexport
 
             If ltestdate.CheckedItems.Count > 0 Then
                 For i As Object = 0 To ltestdate.CheckedItems.Count - 1
-                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     tds = tds & testd.ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
@@ -849,10 +841,10 @@ Public Class snjexport
 
         For Each rname In ltestdate.CheckedItems
             If Trim(ltd) = "" Then
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = d1.ToString("yyyy-MM-dd")
             Else
-                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                Dim d1 As DateTime = DateTime.ParseExact(rname, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                 ltd = ltd & "," & d1.ToString("yyyy-MM-dd")
             End If
 
@@ -973,9 +965,6 @@ Public Class snjexport
             colIndex2 = 0
             For Each col In tb.Columns
                 colIndex2 = colIndex2 + 1
-                If UCase(col.ColumnName.ToString) = "REGNO" Then
-                    tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                End If
                 xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
             Next
         Next
@@ -985,6 +974,7 @@ Public Class snjexport
             rowIndex2 = 0
             colIndex2 = 0
 
+            If xlw.Sheets.Count < 2 Then xlw.Sheets.Add(After:=xls)
             xls = xla.Sheets(2)
             xls.Activate()
             For Each col In tb.Columns
@@ -999,9 +989,6 @@ Public Class snjexport
                 colIndex2 = 0
                 For Each col In tb.Columns
                     colIndex2 = colIndex2 + 1
-                    If UCase(col.ColumnName.ToString) = "REGNO" Then
-                        tb.Rows(i)(col.ColumnName) = "'" & tb.Rows(i)(col.ColumnName)
-                    End If
                     xla.Cells(rowIndex2 + 1, colIndex2) = "'" & tb.Rows(i)(col.ColumnName)
                 Next
             Next
@@ -1052,7 +1039,7 @@ Public Class snjexport
 
             If ltestdate.CheckedItems.Count > 0 Then
                 For i As Object = 0 To ltestdate.CheckedItems.Count - 1
-                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
+                    Dim testd As DateTime = DateTime.ParseExact(ltestdate.CheckedItems(i), "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     tds = tds & testd.ToString("yyyy-MM-dd") & "','"
                 Next
                 tds = tds.ToString.TrimEnd("'")
