@@ -472,14 +472,9 @@ Public Class Axisb
                 i = 0
                 For Each Column In dataset.Columns
                     i += 1
-                    If UCase(Column.ColumnName.ToString) = "REGNO" Then
-                        ' This changes the local table only. REGNO then already carries the text
-                        ' prefix, so no second one is added below.
-                        dataset.Rows(rw).Item(Column.ColumnName) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
-                    End If
                     ' The leading apostrophe makes Excel store the value as text, keeping leading
                     ' zeros and long digit strings.
-                    xlApp.Cells(j + 1, i) = IIf(UCase(Column.ColumnName.ToString) = "REGNO", "", "'") & dataset.Rows(rw).Item(Column.ColumnName)
+                    xlApp.Cells(j + 1, i) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
                 Next
             Next
             Try
@@ -505,10 +500,7 @@ Public Class Axisb
                     i = 0
                     For Each Column In dataset.Columns
                         i += 1
-                        If UCase(Column.ColumnName.ToString) = "REGNO" Then
-                            dataset.Rows(rw).Item(Column.ColumnName) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
-                        End If
-                        xlApp.Cells(j + 1, i) = IIf(UCase(Column.ColumnName.ToString) = "REGNO", "", "'") & dataset.Rows(rw).Item(Column.ColumnName)
+                        xlApp.Cells(j + 1, i) = "'" & dataset.Rows(rw).Item(Column.ColumnName)
                     Next
                 Next
                 Try

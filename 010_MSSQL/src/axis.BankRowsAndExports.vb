@@ -10,6 +10,18 @@ Partial Public Class axis
     Dim crec
 
     ''' <summary>
+    ''' Empties the bank-row boxes before a row is shown, so a null column leaves its box empty.
+    ''' </summary>
+    Private Sub ClearBankRow()
+        tbid.Text = ""
+        ttid.Text = ""
+        ttdt.Text = ""
+        tamt.Text = ""
+        tfno.Text = ""
+        tfna.Text = ""
+        tslip.Text = ""
+    End Sub
+    ''' <summary>
     ''' Steps back one row. The guard keeps crec from going below 0, so pressing it on the first row
     ''' does nothing.
     ''' </summary>
@@ -17,13 +29,7 @@ Partial Public Class axis
         If crec >= 1 Then
             crec = crec - 1
             ' Column 1 is never shown. A null column leaves its text box empty.
-            tbid.Text = ""
-            ttid.Text = ""
-            ttdt.Text = ""
-            tamt.Text = ""
-            tfno.Text = ""
-            tfna.Text = ""
-            tslip.Text = ""
+            ClearBankRow()
             If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
                 tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
             End If
@@ -55,13 +61,7 @@ Partial Public Class axis
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If crec < (rcnt1 - 1) Then
             crec = crec + 1
-            tbid.Text = ""
-            ttid.Text = ""
-            ttdt.Text = ""
-            tamt.Text = ""
-            tfno.Text = ""
-            tfna.Text = ""
-            tslip.Text = ""
+            ClearBankRow()
             If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
                 tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
             End If
@@ -92,13 +92,7 @@ Partial Public Class axis
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         If rcnt1 < 1 Then Exit Sub
         crec = rcnt1 - 1
-        tbid.Text = ""
-        ttid.Text = ""
-        ttdt.Text = ""
-        tamt.Text = ""
-        tfno.Text = ""
-        tfna.Text = ""
-        tslip.Text = ""
+        ClearBankRow()
         If IsDBNull(dsMaster13.Tables(0).Rows(crec).Item(0)) = False Then
             tbid.Text = dsMaster13.Tables(0).Rows(crec).Item(0)
         End If

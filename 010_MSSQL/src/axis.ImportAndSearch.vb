@@ -177,13 +177,7 @@ Partial Public Class axis
                 Button14.Enabled = False
                 Button15.Enabled = False
                 Button16.Enabled = False
-                tbid.Text = ""
-                ttid.Text = ""
-                ttdt.Text = ""
-                tamt.Text = ""
-                tfno.Text = ""
-                tfna.Text = ""
-                tslip.Text = ""
+                ClearBankRow()
                 If Not IsDBNull(dsMaster13.Tables(0).Rows(0)(0)) Then
                     tbid.Text = dsMaster13.Tables(0).Rows(0)(0)
                 End If
