@@ -185,6 +185,9 @@ Public Class Mends54RegistrationTests
                              r.CheckBox7.Checked = False
                              fees.Add(r.testfee.Text)
                          End Sub)
+        ' The school-name flag lives for the whole session and a new start has it 0, so the next
+        ' test's Registration loads its school names as a first opening does.
+        MSSQL.newreg.namelstcnt = 0
         Assert.Equal({"0", "500"}, fees.ToArray())
     End Sub
 End Class
