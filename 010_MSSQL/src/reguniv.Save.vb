@@ -494,6 +494,99 @@ Partial Public Class reguniv
         End If
 
 
+        'Long Usa Univ Data
+
+        If IsDBNull(Trim(tfname.Text)) = False Then
+
+            ussql3 = ussql3 & "[fahername],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfname.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfqual.Text)) = False Then
+
+            ussql3 = ussql3 & "[fatheracademic],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfqual.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfoccu.Text)) = False Then
+
+            ussql3 = ussql3 & "[fatheroccupation],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfoccu.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfdesig.Text)) = False Then
+
+            ussql3 = ussql3 & "[fatherdesignation],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfdesig.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfcompany.Text)) = False Then
+
+            ussql3 = ussql3 & "[fatherorganization],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfcompany.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfoadd.Text)) = False Then
+
+            ussql3 = ussql3 & "[fatherofficeaddress1],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfoadd.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfotel.Text)) = False Then
+
+            ussql3 = ussql3 & "[fatheroffphone],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfotel.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfmobile.Text)) = False Then
+
+            ussql3 = ussql3 & "[fathermobile],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfmobile.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tfmail.Text)) = False Then
+
+            ussql3 = ussql3 & "[fathermail],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tfmail.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmname.Text)) = False Then
+
+            ussql3 = ussql3 & "[mohername],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmname.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmqual.Text)) = False Then
+
+            ussql3 = ussql3 & "[motheracademic],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmqual.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmocc.Text)) = False Then
+
+            ussql3 = ussql3 & "[motheroccupation],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmocc.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmdesig.Text)) = False Then
+
+            ussql3 = ussql3 & "[motherdesignation],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmdesig.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmcomp.Text)) = False Then
+
+            ussql3 = ussql3 & "[motherorganization],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmcomp.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmoadd.Text)) = False Then
+
+            ussql3 = ussql3 & "[motherofficeaddress1],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmoadd.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmotel.Text)) = False Then
+
+            ussql3 = ussql3 & "[motheroffphone],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmotel.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmmobile.Text)) = False Then
+
+            ussql3 = ussql3 & "[mothermobile],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmmobile.Text)) & "','"
+        End If
+        If IsDBNull(Trim(tmmail.Text)) = False Then
+
+            ussql3 = ussql3 & "[mothermail],"
+            ussql4 = ussql4 & EscapeQuotes(Trim(tmmail.Text)) & "','"
+        End If
+
         ussql3 = ussql3.ToString.TrimEnd(",") & ")"
         ussql4 = ussql4.ToString().TrimEnd("'")
         ussql4 = ussql4.ToString().TrimEnd(",") & ")"
@@ -507,98 +600,6 @@ Partial Public Class reguniv
         End If
         sql3 = sql3 & "[field2],"
         sql5 = sql5 & ussql2.ToString & "','"
-        'Long Usa Univ Data
-
-        If IsDBNull(Trim(tfname.Text)) = False Then
-
-            ussql3 = ussql3 & "[fahername],"
-            ussql4 = ussql4 & Trim(tfname.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfqual.Text)) = False Then
-
-            ussql3 = ussql3 & "[fatheracademic],"
-            ussql4 = ussql4 & Trim(tfqual.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfoccu.Text)) = False Then
-
-            ussql3 = ussql3 & "[fatheroccupation],"
-            ussql4 = ussql4 & Trim(tfoccu.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfdesig.Text)) = False Then
-
-            ussql3 = ussql3 & "[fatherdesignation],"
-            ussql4 = ussql4 & Trim(tfdesig.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfcompany.Text)) = False Then
-
-            ussql3 = ussql3 & "[fatherorganization],"
-            ussql4 = ussql4 & Trim(tfcompany.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfoadd.Text)) = False Then
-
-            ussql3 = ussql3 & "[fatherofficeaddress1],"
-            ussql4 = ussql4 & Trim(tfoadd.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfotel.Text)) = False Then
-
-            ussql3 = ussql3 & "[fatheroffphone],"
-            ussql4 = ussql4 & Trim(tfotel.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfmobile.Text)) = False Then
-
-            ussql3 = ussql3 & "[fathermobile],"
-            ussql4 = ussql4 & Trim(tfmobile.Text) & "','"
-        End If
-        If IsDBNull(Trim(tfmail.Text)) = False Then
-
-            ussql3 = ussql3 & "[fathermail],"
-            ussql4 = ussql4 & Trim(tfmail.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmname.Text)) = False Then
-
-            ussql3 = ussql3 & "[mohername],"
-            ussql4 = ussql4 & Trim(tmname.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmqual.Text)) = False Then
-
-            ussql3 = ussql3 & "[motheracademic],"
-            ussql4 = ussql4 & Trim(tmqual.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmocc.Text)) = False Then
-
-            ussql3 = ussql3 & "[motheroccupation],"
-            ussql4 = ussql4 & Trim(tmocc.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmdesig.Text)) = False Then
-
-            ussql3 = ussql3 & "[motherdesignation],"
-            ussql4 = ussql4 & Trim(tmdesig.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmcomp.Text)) = False Then
-
-            ussql3 = ussql3 & "[motherorganization],"
-            ussql4 = ussql4 & Trim(tmcomp.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmoadd.Text)) = False Then
-
-            ussql3 = ussql3 & "[motherofficeaddress1],"
-            ussql4 = ussql4 & Trim(tmoadd.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmotel.Text)) = False Then
-
-            ussql3 = ussql3 & "[motheroffphone],"
-            ussql4 = ussql4 & Trim(tmotel.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmmobile.Text)) = False Then
-
-            ussql3 = ussql3 & "[mothermobile],"
-            ussql4 = ussql4 & Trim(tmmobile.Text) & "','"
-        End If
-        If IsDBNull(Trim(tmmail.Text)) = False Then
-
-            ussql3 = ussql3 & "[mothermail],"
-            ussql4 = ussql4 & Trim(tmmail.Text) & "','"
-        End If
 
         sql3 = sql3.ToString.TrimEnd(",") & ")"
         sql5 = sql5.ToString().TrimEnd("'")
@@ -615,7 +616,7 @@ Partial Public Class reguniv
                 daMaster2.Dispose()
             End If
         Catch ex As Exception
-
+            MsgBox("Error in saving school details.")
         End Try
         If Trim(sid) <> "" Then
             Form1.copysid1(Trim(regno), sid)

@@ -90,7 +90,13 @@ CREATE TABLE IF NOT EXISTS usauniv (
   sib1_name varchar(100), sib1_class varchar(10), sib2_name varchar(100), sib2_class varchar(10),
   fincome varchar(50), mincome varchar(50), sat_reason_score varchar(10), sat_subj_score varchar(10),
   toefl_score varchar(10), ap_score varchar(10), since_yr varchar(10), other_coaching varchar(100),
-  other_rank varchar(50), regno varchar(20), PRIMARY KEY (uno)
+  other_rank varchar(50), regno varchar(20),
+  fahername varchar(100), fatheracademic varchar(100), fatheroccupation varchar(100),
+  fatherdesignation varchar(100), fatherorganization varchar(100), fatherofficeaddress1 varchar(200),
+  fatheroffphone varchar(20), fathermobile varchar(20), fathermail varchar(100),
+  mohername varchar(100), motheracademic varchar(100), motheroccupation varchar(100),
+  motherdesignation varchar(100), motherorganization varchar(100), motherofficeaddress1 varchar(200),
+  motheroffphone varchar(20), mothermobile varchar(20), mothermail varchar(100), PRIMARY KEY (uno)
 );
 CREATE TABLE IF NOT EXISTS cform (applicationno varchar(50));
 -- eapps: the online applications; saveeapps marks the one it registered taken (centdown).
