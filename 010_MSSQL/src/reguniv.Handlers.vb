@@ -139,9 +139,9 @@ Partial Public Class reguniv
     End Sub
 
     Private Sub ts1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Only numeric text of the wrong length is rejected. "199" is flagged, but an empty field
-        ' or non-numeric text such as "abcd" passes.
-        If Len(Trim(ts1.Text)) <> 4 And IsNumeric(ts1.Text) = True Then
+        ' Text of the wrong length or non-numeric text is rejected. "199" and "abcd" are flagged,
+        ' but an empty field or the placeholder "YYYY" (not saved) passes.
+        If Trim(ts1.Text) <> "" And Trim(ts1.Text) <> "YYYY" And (Len(Trim(ts1.Text)) <> 4 Or IsNumeric(ts1.Text) = False) Then
             MsgBox("Enter 4 digit year.")
             ts1.Focus()
         End If
