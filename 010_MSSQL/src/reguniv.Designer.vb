@@ -444,7 +444,7 @@ Partial Class reguniv
         '
         Me.tothercoach.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tothercoach.Location = New System.Drawing.Point(755, 18)
-        Me.tothercoach.MaxLength = 13
+        Me.tothercoach.MaxLength = 32767
         Me.tothercoach.Name = "tothercoach"
         Me.tothercoach.Size = New System.Drawing.Size(215, 21)
         Me.tothercoach.TabIndex = 131
@@ -634,7 +634,7 @@ Partial Class reguniv
         '
         Me.tmmail.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmmail.Location = New System.Drawing.Point(513, 256)
-        Me.tmmail.MaxLength = 13
+        Me.tmmail.MaxLength = 32767
         Me.tmmail.Name = "tmmail"
         Me.tmmail.Size = New System.Drawing.Size(221, 21)
         Me.tmmail.TabIndex = 127
@@ -643,7 +643,7 @@ Partial Class reguniv
         '
         Me.tfmail.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfmail.Location = New System.Drawing.Point(164, 256)
-        Me.tfmail.MaxLength = 13
+        Me.tfmail.MaxLength = 32767
         Me.tfmail.Name = "tfmail"
         Me.tfmail.Size = New System.Drawing.Size(221, 21)
         Me.tfmail.TabIndex = 114
@@ -736,7 +736,7 @@ Partial Class reguniv
         '
         Me.tfoadd.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfoadd.Location = New System.Drawing.Point(164, 175)
-        Me.tfoadd.MaxLength = 13
+        Me.tfoadd.MaxLength = 32767
         Me.tfoadd.Name = "tfoadd"
         Me.tfoadd.Size = New System.Drawing.Size(221, 21)
         Me.tfoadd.TabIndex = 111
