@@ -140,14 +140,14 @@ Partial Public Class reguniv
 
 
             Else
-                If Trim(dsMaster.Tables(0).Rows(0)(9)).ToString = "FTRE" And Trim(szonecode.Text) = "" Then
+                If Trim(dsMaster.Tables(0).Rows(0)(9).ToString) = "FTRE" And Trim(szonecode.Text) = "" Then
                     MsgBox("School Zone is mandatory.  Please specify School Pincode or click in Search Zone button")
                     ecode = True
                     Exit Sub
 
                 End If
 
-                If Trim(dsMaster.Tables(0).Rows(0)(9)) = "FTRE" And (Trim(sname.Text) = "" Or Trim(sname.Text) = "Name") Then
+                If Trim(dsMaster.Tables(0).Rows(0)(9).ToString) = "FTRE" And (Trim(sname.Text) = "" Or Trim(sname.Text) = "Name") Then
                     MsgBox("School Name is mandatory")
                     ecode = True
                     Exit Sub
@@ -156,18 +156,19 @@ Partial Public Class reguniv
             End If
 
             tf = 0
+            tamt = 0
 
             ' Fee tiers are tried in order. If column 16 is today or later, fee column 5 applies,
             ' then column 18 with fee 17, then column 20 with fee 19. Column 4 is always added.
             ' For example, a fee of 500 plus 100 gives tamt 600 and tf 500. If every tier date has
-            ' passed, tf stays 0 and tamt keeps its previous value.
-            If dsMaster.Tables(0).Rows(0)(16) >= Today Then
+            ' passed, tf and tamt stay 0. A null tier date is skipped.
+            If Not IsDBNull(dsMaster.Tables(0).Rows(0)(16)) AndAlso dsMaster.Tables(0).Rows(0)(16) >= Today Then
                 tamt = dsMaster.Tables(0).Rows(0)(5) + dsMaster.Tables(0).Rows(0)(4)
                 tf = CType(dsMaster.Tables(0).Rows(0)(5), Integer)
-            ElseIf dsMaster.Tables(0).Rows(0)(18) >= Today Then
+            ElseIf Not IsDBNull(dsMaster.Tables(0).Rows(0)(18)) AndAlso dsMaster.Tables(0).Rows(0)(18) >= Today Then
                 tamt = dsMaster.Tables(0).Rows(0)(17) + dsMaster.Tables(0).Rows(0)(4)
                 tf = CType(dsMaster.Tables(0).Rows(0)(17), Integer)
-            ElseIf dsMaster.Tables(0).Rows(0)(20) >= Today Then
+            ElseIf Not IsDBNull(dsMaster.Tables(0).Rows(0)(20)) AndAlso dsMaster.Tables(0).Rows(0)(20) >= Today Then
                 tamt = dsMaster.Tables(0).Rows(0)(19) + dsMaster.Tables(0).Rows(0)(4)
                 tf = CType(dsMaster.Tables(0).Rows(0)(19), Integer)
             End If
@@ -218,7 +219,7 @@ Partial Public Class reguniv
         Dim str
 
 
-        Dim sqlconnection1 As New SqlConnection()
+        Using sqlconnection1 As New SqlConnection()
         sqlconnection1.ConnectionString = MSSQL.m1.CN3
 
         sqlconnection1.Open()
@@ -237,7 +238,7 @@ Partial Public Class reguniv
             sqlcommand1.Parameters.AddWithValue("@pc", If(pc, ""))
             sqlcommand1.Parameters.AddWithValue("@tc", If(tc, ""))
             sqlcommand1.Parameters.AddWithValue("@testdate", tdate.ToString("yyyy-MM-dd"))
-            sqlcommand1.CommandText = "Select sequence from schedules where ProgramCode=@pc and TestCentreCode=@tc and testdate = @testdate"
+            sqlcommand1.CommandText = "Select sequence from schedules with (updlock) where ProgramCode=@pc and TestCentreCode=@tc and testdate = @testdate"
             reader = sqlcommand1.ExecuteReader()
             ' If several schedule rows match, the last row read sets sq1. If none match, sq1 keeps
             ' its earlier value and is not incremented.
@@ -260,6 +261,7 @@ Partial Public Class reguniv
             sqlcommand1.Connection.Close()
             Exit Sub
         End Try
+        End Using
 
         r1.Text = p1.Text : r2.Text = p2.Text : r3.Text = p3.Text : r4.Text = p4.Text
         ' Button 1 puts the digits 0 and 4 in positions five and six. Any other button puts 0 and
