@@ -28,6 +28,9 @@ Public Class regupr
         Catch ex As Exception
             MsgBox("Sorry! You do not have the right to execute this option")
             Return
+        Finally
+            SR1.Close()
+            CN1.Dispose()
         End Try
 
         report1.Refresh()
