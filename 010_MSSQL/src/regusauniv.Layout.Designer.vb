@@ -559,7 +559,7 @@ Partial Class regusauniv
         'TextBox32
         Me.TextBox32.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox32.Location = New System.Drawing.Point(751, 20)
-        Me.TextBox32.MaxLength = 13
+        Me.TextBox32.MaxLength = 32767
         Me.TextBox32.Name = "TextBox32"
         Me.TextBox32.Size = New System.Drawing.Size(235, 21)
         Me.TextBox32.TabIndex = 2
@@ -762,7 +762,7 @@ Partial Class regusauniv
         'TextBox25
         Me.TextBox25.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox25.Location = New System.Drawing.Point(523, 256)
-        Me.TextBox25.MaxLength = 13
+        Me.TextBox25.MaxLength = 32767
         Me.TextBox25.Name = "TextBox25"
         Me.TextBox25.Size = New System.Drawing.Size(221, 21)
         Me.TextBox25.TabIndex = 127
@@ -843,7 +843,7 @@ Partial Class regusauniv
         'TextBox19
         Me.TextBox19.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox19.Location = New System.Drawing.Point(523, 175)
-        Me.TextBox19.MaxLength = 13
+        Me.TextBox19.MaxLength = 32767
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(221, 21)
         Me.TextBox19.TabIndex = 118
