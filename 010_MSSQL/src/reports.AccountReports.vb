@@ -11,7 +11,7 @@ Partial Public Class reports
         If Not accountcat.Text = "" Then
             If InStr(accountcat.Text, "/") > 0 Then
                 transbill = accountcat.Text.ToString.Substring(InStr(accountcat.Text, "/"))
-                transbill = transbill.ToString.Substring(0, InStr(transbill, "/") - 1)
+                If InStr(transbill, "/") > 0 Then transbill = transbill.ToString.Substring(0, InStr(transbill, "/") - 1)
             End If
 
         End If
@@ -22,7 +22,7 @@ Partial Public Class reports
             Dim regno As Object
             report21.Refresh()
             regno = Trim(accountcat.Text).Length
-            If Trim(accountcat.Text).Substring(regno - 5, 1) = "A" Then
+            If regno >= 5 AndAlso Trim(accountcat.Text).Substring(regno - 5, 1) = "A" Then
 
                 report21.DataSourceConnections.Item(0).SetConnection(m1.Ip, m1.Db, m1.Usr, m1.Pas)
                 report21.RecordSelectionFormula = "{enrollments.enrollmentno}= '" & enrollment.ENO & "' and {payments.receiptno}='" & accountcat.Text & "' "
@@ -36,7 +36,7 @@ Partial Public Class reports
         If Not Trim(accountcat.Text) = "" Then
             If REPORTNO = 18 Then
                 report18.Refresh()
-                If InStr(accountcat.Text, transbill) > 0 Then
+                If transbill.ToString <> "" AndAlso InStr(accountcat.Text, transbill) > 0 Then
                     report18.DataSourceConnections.Item(0).SetConnection(m1.Ip, m1.Db, m1.Usr, m1.Pas)
                     report18.RecordSelectionFormula = "{enrollments.enrollmentno}= '" & enrollment.ENO & "' and {payments.receiptno}='" & accountcat.Text & "' and  {payments.accountcat}='" & transbill & "'"
                     CrystalReportViewer1.ReportSource = report18
@@ -69,7 +69,8 @@ Partial Public Class reports
                     mindate = AssignTableServer("Select  convert(varchar(10),min(isnull(collectedon,insdated)),101) from payments where enrollmentno='" & enrollment.ENO & "'  ", "XXyy")
                     report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                    tempsql("select convert(varchar(10),min(isnull(collectedon,insdated)),101) from payments where  enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text & "'", "xc")
+                    report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "'"
+                    tempsql("select convert(varchar(10),min(isnull(collectedon,insdated)),101) from payments where  enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc")
                     If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                         If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
@@ -82,7 +83,7 @@ Partial Public Class reports
 
                                 End If
 
-                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             Else
                                 If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
                                     report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "'  "
@@ -107,7 +108,7 @@ Partial Public Class reports
                         report10.DataDefinition.FormulaFields.Item("cd").Text = Convert.ToDateTime(Testresult.enrollment_date).ToString("dd/MM/yyyy")
                     End If
                     duedt = AssignTableServer("select distinct refundable  from feedues where refundable is not null and  eno='" & enrollment.ENO & "'", "XXyy")
-                    report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.duedate}> '" & duedt & "'"
+                    report10.Subreports.Item(0).RecordSelectionFormula = report10.Subreports.Item(0).RecordSelectionFormula & " and {feedues.duedate}> '" & duedt & "'"
                     report10.RecordSelectionFormula = "{enrollments.enrollmentno}= '" & enrollment.ENO & "'"
                     CrystalReportViewer1.ReportSource = report10
                     CrystalReportViewer1.Refresh()
