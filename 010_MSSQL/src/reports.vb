@@ -155,7 +155,7 @@ Partial Public Class reports
     End Function
 
     Private Sub scname_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scname.LostFocus
-        If Me.scname.Text <> "" Then
+        If Me.scname.Text <> "" AndAlso Me.scname.SelectedIndex >= 0 Then
             ' sccode's items must line up index for index with scname's.
             Me.sccode.Text = Me.sccode.Items(Me.scname.SelectedIndex)
         End If
