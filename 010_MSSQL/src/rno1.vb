@@ -46,6 +46,9 @@ Public Class rno1
         Catch ex As Exception
             MsgBox("Sorry! You do not have the right to execute this option")
             Exit Sub
+        Finally
+            rdr1.Close()
+            cnn1.Close()
         End Try
 
         Dim cnn As SqlConnection
@@ -160,32 +163,37 @@ Public Class rno1
         'Make a filestream to check that file is not in use by some other process.
 
         Dim blnFileOpen As Boolean = False
-        Try
-            strFN = "RegNoUpdate.xls"
-            strFileName = "\" & strFN
-            Dim fileTemp As System.IO.FileStream
-            fileTemp = System.IO.File.OpenWrite(strFileName)
-            fileTemp.Close()
-        Catch ex As Exception
-            blnFileOpen = False
-        End Try
 
         Dim saveFileDialog1 As SaveFileDialog
         saveFileDialog1 = exportmailid.SaveFileDialog1
 
         If saveFileDialog1.ShowDialog() = DialogResult.OK Then
             strFileName = saveFileDialog1.FileName
-            ' The old file is deleted first so SaveAs does not stop on Excel's overwrite prompt.
-            If System.IO.File.Exists(strFileName) Then
-                System.IO.File.Delete(strFileName)
+            strFN = System.IO.Path.GetFileName(strFileName)
+            Try
+                If System.IO.File.Exists(strFileName) Then
+                    Dim fileTemp As System.IO.FileStream
+                    fileTemp = System.IO.File.OpenWrite(strFileName)
+                    fileTemp.Close()
+                End If
+            Catch ex As Exception
+                blnFileOpen = True
+            End Try
+            If blnFileOpen Then
+                MsgBox("The file " & strFN & " is in use by another process. Please close it and try again")
+            Else
+                ' The old file is deleted first so SaveAs does not stop on Excel's overwrite prompt.
+                If System.IO.File.Exists(strFileName) Then
+                    System.IO.File.Delete(strFileName)
+                End If
+                wb.SaveAs(strFileName)
+                appEXL.Workbooks.Open(Filename:=strFileName)
+                appEXL.Visible = True
+                MsgBox("You have successfully exported under the FileName: " & strFN & ".Click OK to view your exported data")
             End If
-            wb.SaveAs(strFileName)
-            appEXL.Workbooks.Open(Filename:=strFileName)
-            appEXL.Visible = True
         End If
         saveFileDialog1 = Nothing
 
-        MsgBox("You have successfully exported under the FileName: " & strFN & ".Click OK to view your exported data")
         appEXL.Visible = True
     End Sub
 
@@ -219,21 +227,24 @@ Public Class rno1
     End Sub
 
     Private Sub chk1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk1.CheckedChanged
-        chk1.Checked = True
-        chk3.Checked = False
-        chk2.Checked = False
+        If chk1.Checked Then
+            chk3.Checked = False
+            chk2.Checked = False
+        End If
     End Sub
 
     Private Sub chk2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk2.CheckedChanged
-        chk1.Checked = False
-        chk2.Checked = True
-        chk3.Checked = False
+        If chk2.Checked Then
+            chk1.Checked = False
+            chk3.Checked = False
+        End If
     End Sub
 
     Private Sub chk3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk3.CheckedChanged
-        chk1.Checked = False
-        chk2.Checked = False
-        chk3.Checked = True
+        If chk3.Checked Then
+            chk1.Checked = False
+            chk2.Checked = False
+        End If
     End Sub
 
     Private Sub rno1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
