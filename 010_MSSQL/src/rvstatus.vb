@@ -94,6 +94,10 @@ Public Class rvstatus
         Catch ex As Exception
             TestFileOpen = False
             'This file is already open by another user
+            MsgBox("The file is open in another program: " & filename)
+            oWB.Close(False)
+            oExcel.Quit()
+            Exit Sub
         End Try
 
         'Save this Office document, overwrite existing file
