@@ -23,13 +23,13 @@ Partial Public Class schedules1
             vtjlength = board(16, vtj).Value.ToString.Length
             ' Splits the code into its digits and its non-digit prefix, and keeps the digit width.
             ' For example, "AB0042" gives 42, "AB" and width 4.
-            vtjnum = Integer.Parse(Regex.Replace(board(16, vtj).Value.ToString, "[^\d]", ""))
+            vtjnum = Integer.Parse("0" & Regex.Replace(board(16, vtj).Value.ToString, "[^\d]", ""))
             vtjpref = Regex.Replace(board(16, vtj).Value.ToString, "[\d]", "")
             vtjlength -= vtjpref.ToString.Length
         End If
         If board(17, vtj).Value <> "" Then
             vtplength = board(17, vtj).Value.ToString.Length
-            vtpnum = Integer.Parse(Regex.Replace(board(17, vtj).Value.ToString, "[^\d]", ""))
+            vtpnum = Integer.Parse("0" & Regex.Replace(board(17, vtj).Value.ToString, "[^\d]", ""))
             vtppref = Regex.Replace(board(17, vtj).Value.ToString, "[\d]", "")
             vtplength -= vtppref.ToString.Length
         End If
@@ -42,7 +42,7 @@ Partial Public Class schedules1
                         vtjnum += board(12, j - 1).Value
                         ' Each later row starts at the previous row's start plus the previous
                         ' row's total in column 12. For example, 42 + 15 becomes "AB0057".
-                        board(16, j).Value = vtjpref & ("00000" & vtjnum.ToString).ToString.Substring(("00000" & vtjnum.ToString).ToString.Length - vtjlength)
+                        board(16, j).Value = vtjpref & vtjnum.ToString.PadLeft(vtjlength, "0"c)
                     Next
 
                 End If
@@ -55,7 +55,7 @@ Partial Public Class schedules1
                         vtpnum += board(12, k - 1).Value - (Val(board(3, k - 1).Value) + Val(board(4, k - 1).Value) + Val(board(5, k - 1).Value))
 
 
-                        board(17, k).Value = vtppref & ("00000" & vtpnum.ToString).ToString.Substring(("00000" & vtpnum.ToString).ToString.Length - vtplength)
+                        board(17, k).Value = vtppref & vtpnum.ToString.PadLeft(vtplength, "0"c)
                     Next
                 End If
             Case 1, 3, 4, 5, 6, 7, 8, 9, 10, 11
@@ -95,12 +95,12 @@ Partial Public Class schedules1
                     End If
 
 
+                    dgstatus.Item(10, 2).Value = Val(dgstatus.Item(1, 2).Value) + Val(dgstatus.Item(2, 2).Value) + Val(dgstatus.Item(3, 2).Value) + Val(dgstatus.Item(4, 2).Value) + Val(dgstatus.Item(5, 2).Value) + Val(dgstatus.Item(6, 2).Value) + Val(dgstatus.Item(7, 2).Value) + Val(dgstatus.Item(8, 2).Value) + Val(dgstatus.Item(9, 2).Value)
+
+
                     For j = 1 To dgstatus.Columns.Count - 1
                         dgstatus.Item(j, 3).Value = Val(dgstatus.Item(j, 0).Value) - (Val(dgstatus.Item(j, 1).Value) + Val(dgstatus.Item(j, 2).Value))
                     Next
-
-
-                    dgstatus.Item(10, 2).Value = Val(dgstatus.Item(1, 2).Value) + Val(dgstatus.Item(2, 2).Value) + Val(dgstatus.Item(3, 2).Value) + Val(dgstatus.Item(4, 2).Value) + Val(dgstatus.Item(5, 2).Value) + Val(dgstatus.Item(6, 2).Value) + Val(dgstatus.Item(7, 2).Value) + Val(dgstatus.Item(8, 2).Value) + Val(dgstatus.Item(9, 2).Value)
 
                 End If
         End Select
@@ -158,6 +158,23 @@ Partial Public Class schedules1
                             If ds.Rows(i)(0).ToString = "11" Then board(9, vtj).Value = ds.Rows(i)(1)
                             If ds.Rows(i)(0).ToString = "12" Then board(10, vtj).Value = ds.Rows(i)(1)
                             If ds.Rows(i)(0).ToString = "13" Then board(11, vtj).Value = ds.Rows(i)(1)
+                        Next
+                        board(12, vtj).Value = Val(board(3, vtj).Value) + Val(board(4, vtj).Value) + Val(board(5, vtj).Value) + Val(board(6, vtj).Value) + Val(board(7, vtj).Value) + Val(board(8, vtj).Value) + Val(board(9, vtj).Value) + Val(board(10, vtj).Value) + Val(board(11, vtj).Value)
+                        board(13, vtj).Value = Val(board(1, vtj).Value) - Val(board(12, vtj).Value)
+                        For c = 3 To 11
+                            Dim summer As Object = 0
+                            For j = 0 To board.Rows.Count - 1
+                                summer += Val(board.Item(c, j).Value)
+                            Next
+                            If summer <= Val(dgstatus.Item(c - 2, 0).Value) - Val(dgstatus.Item(c - 2, 1).Value) Then
+                                dgstatus.Item(c - 2, 2).Value = summer
+                            Else
+                                board.Item(c, vtj).Style.ForeColor = Color.Red
+                            End If
+                        Next
+                        dgstatus.Item(10, 2).Value = Val(dgstatus.Item(1, 2).Value) + Val(dgstatus.Item(2, 2).Value) + Val(dgstatus.Item(3, 2).Value) + Val(dgstatus.Item(4, 2).Value) + Val(dgstatus.Item(5, 2).Value) + Val(dgstatus.Item(6, 2).Value) + Val(dgstatus.Item(7, 2).Value) + Val(dgstatus.Item(8, 2).Value) + Val(dgstatus.Item(9, 2).Value)
+                        For j = 1 To dgstatus.Columns.Count - 1
+                            dgstatus.Item(j, 3).Value = Val(dgstatus.Item(j, 0).Value) - (Val(dgstatus.Item(j, 1).Value) + Val(dgstatus.Item(j, 2).Value))
                         Next
                     End If
             End Select
