@@ -51,12 +51,14 @@ Partial Public Class schedules1
             cmd.Connection = OpenConnection()
 
             Try
-                ' A failure here is stored as a single "desc" row in the table instead of being
-                ' raised.
+                ' A failure here is shown to the user and the save stops.
                 da.Fill(dt)
             Catch ex As Exception
                 dt.Columns.Add("desc", Type.GetType("System.String"))
                 dt.Rows.Add("Error " & ex.ToString)
+                newreg.CloseConnection(cmd.Connection)
+                MsgBox("Error " & ex.Message)
+                Return
             End Try
 
             ' The connection is closed after each procedure call and reopened for the next one.
@@ -280,6 +282,9 @@ Partial Public Class schedules1
                 Catch ex As Exception
                     dt.Columns.Add("desc", Type.GetType("System.String"))
                     dt.Rows.Add("Error " & ex.ToString)
+                    newreg.CloseConnection(cmd.Connection)
+                    MsgBox("Error " & ex.Message)
+                    Return
                 End Try
 
                 newreg.CloseConnection(cmd.Connection)
