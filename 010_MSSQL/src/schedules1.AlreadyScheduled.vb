@@ -46,9 +46,11 @@ Partial Public Class schedules1
             Try
                 sd.Fill(datatable)
             Catch ex As Exception
-                ' The error row has one column, so the copy loop runs zero times.
                 datatable.Columns.Add("desc", Type.GetType("System.String"))
                 datatable.Rows.Add("Error " & ex.ToString)
+                MsgBox("Error " & ex.Message)
+                newreg.CloseConnection(cmd.Connection)
+                Exit Sub
             End Try
             newreg.CloseConnection(cmd.Connection)
             If datatable.Rows.Count >= 1 Then
@@ -105,18 +107,18 @@ Partial Public Class schedules1
                                 If total <= Val(dgstatus.Item(r - 2, 0).value) - Val(dgstatus.Item(r - 2, 1).value) Then
                                     dgstatus.Item(r - 2, 2).Value = total
                                     For v = 0 To board.Rows.Count - 1
-                                        board.Item(r, i).Style.ForeColor = Color.Black
+                                        board.Item(r, v).Style.ForeColor = Color.Black
                                     Next
                                 Else
                                     board.Item(r, c).Style.ForeColor = Color.Red
                                 End If
+                                ' Status column 10 totals the allocations in columns 1 to 9.
+                                dgstatus(10, 2).Value = Val(dgstatus(1, 2).Value) + Val(dgstatus(2, 2).Value) + Val(dgstatus(3, 2).Value) + Val(dgstatus(4, 2).Value) + Val(dgstatus(5, 2).Value) + Val(dgstatus(6, 2).Value) + Val(dgstatus(7, 2).Value) + Val(dgstatus(8, 2).Value) + Val(dgstatus(9, 2).Value)
                                 For v = 1 To dgstatus.Columns.Count - 1
                                     ' Remaining is row 0 minus rows 1 and 2, e.g. 100 - (20 + 50)
                                     ' = 30.
                                     dgstatus.Item(v, 3).Value = Val(dgstatus.Item(v, 0).Value) - (Val(dgstatus.Item(v, 1).Value) + Val(dgstatus.Item(v, 2).Value))
                                 Next
-                                ' Status column 10 totals the allocations in columns 1 to 9.
-                                dgstatus(10, 2).Value = Val(dgstatus(1, 2).Value) + Val(dgstatus(2, 2).Value) + Val(dgstatus(3, 2).Value) + Val(dgstatus(4, 2).Value) + Val(dgstatus(5, 2).Value) + Val(dgstatus(6, 2).Value) + Val(dgstatus(7, 2).Value) + Val(dgstatus(8, 2).Value) + Val(dgstatus(9, 2).Value)
                         End Select
                     Next
                 Next
