@@ -50,6 +50,7 @@ Partial Public Class schedules1
         End Try
         ' This runs after the Try block, so it is reached whether Fill succeeded or not.
         newreg.CloseConnection(cmdget.Connection)
+        If res <> "" Then Return res
         Dim setno = 0
 
         ' The next set number is the first column of the first returned row plus one. For example,
