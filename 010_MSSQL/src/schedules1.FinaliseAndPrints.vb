@@ -24,7 +24,6 @@ Partial Public Class schedules1
 
             ' The form stays disabled while the procedure runs. Both the success path and the
             ' Catch path turn it back on.
-            Me.Enabled = False
             Dim dts As New DataTable
             Dim myCommand = New SqlCommand("sp_plan1")
             myCommand.CommandType = CommandType.StoredProcedure
@@ -51,6 +50,7 @@ Partial Public Class schedules1
 
             myCommand.Connection = OpenConnection()
             Try
+                Me.Enabled = False
                 report.Fill(dts)
                 MsgBox("Finalised.")
                 Me.Enabled = True
@@ -80,6 +80,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim dial As New seatlabels
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -108,6 +109,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim dial As New attendancen2
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -133,6 +135,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim dial As New cntlsheetn
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -157,6 +160,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim dial As New attendancen1
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -181,6 +185,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim dial As New Maindoorn
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -205,6 +210,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim dial As New Maindoorn1
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -252,6 +258,7 @@ Partial Public Class schedules1
             reports1.Show()
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
+            ReleaseReport()
             Dim dial As New verifyn
             dial.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -266,6 +273,15 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Show()
         End If
         Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub ReleaseReport()
+        Dim old As ReportDocument = TryCast(reports1.CrystalReportViewer1.ReportSource, ReportDocument)
+        If old IsNot Nothing Then
+            reports1.CrystalReportViewer1.ReportSource = Nothing
+            old.Close()
+            old.Dispose()
+        End If
     End Sub
 
 End Class
