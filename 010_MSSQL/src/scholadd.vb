@@ -60,6 +60,7 @@ Public Class scholadd
             da3.SelectCommand.Parameters.AddWithValue("?", scholt.Text)
             da3.Fill(ds3, "schols")
             If ds3.Tables(0).Rows.Count > 0 Then
+                cn3.Close()
                 MsgBox("Scholarship Code already exists.")
                 Exit Sub
             End If
@@ -73,7 +74,7 @@ Public Class scholadd
             dr3(3) = scholf.Text
             dr3(4) = scholp.Text
             dr3(5) = scholv.Text
-            dr3(6) = scholc.Text.Substring(0, 4)
+            dr3(6) = Mid(scholc.Text, 1, 4)
             If enrollment.TextBox3.Text <> "" Then
                 dr3(7) = enrollment.TextBox3.Text
             Else
@@ -88,6 +89,7 @@ Public Class scholadd
             daSchol.SelectCommand.Parameters.AddWithValue("?", scholc.Text)
             daSchol.SelectCommand.Parameters.AddWithValue("?", scholt.Text)
             daSchol.Fill(dsSchol, "Schols")
+            cn3.Close()
 
             If dsSchol.Tables(0).Rows.Count = 1 Then
                 Dim s4 As Object
@@ -101,7 +103,7 @@ Public Class scholadd
                     Dim u = enrollment1.dgcollections.RowCount
                     Dim flag = 0
                     While i < enrollment1.dgcollections.RowCount
-                        If InStr(enrollment1.dgcollections.Item(1, i).Value, UCase(s4)) > 0 And InStr(enrollment1.dgcollections.Item(6, i).Value, cfeecat.Text) > 0 Then
+                        If UCase(Trim(enrollment1.dgcollections.Item(1, i).Value)) = UCase(Trim(s4)) And InStr(enrollment1.dgcollections.Item(6, i).Value, cfeecat.Text) > 0 Then
 
                             If enrollment1.dgcollections.Item(2, i).Value > 0 Then
 
@@ -121,6 +123,7 @@ Public Class scholadd
                                         da51.SelectCommand.Parameters.AddWithValue("?", s4)
                                         da51.SelectCommand.Parameters.AddWithValue("?", Trim(cfeecat.Text))
                                         da51.Fill(ds51, "feedues")
+                                        cn51.Close()
                                         If ds51.Tables(0).Rows.Count > 0 Then
 
                                             Dim cb51 As New System.Data.OleDb.OleDbCommandBuilder(da51)
@@ -181,6 +184,7 @@ Public Class scholadd
                                         da51.SelectCommand.Parameters.AddWithValue("?", s4)
                                         da51.SelectCommand.Parameters.AddWithValue("?", Trim(cfeecat.Text))
                                         da51.Fill(ds51, "feedues")
+                                        cn51.Close()
                                         If ds51.Tables(0).Rows.Count > 0 And flag = 0 Then
                                             Dim cb51 As New System.Data.OleDb.OleDbCommandBuilder(da51)
 
@@ -191,7 +195,7 @@ Public Class scholadd
                                             dr51(1) = dsSchol.Tables(0).Rows(0).Item(0) & "-" & dsSchol.Tables(0).Rows(0).Item(1)
                                             dr51(2) = UCase(Trim(s4))
                                             If (UCase(Trim(dsSchol.Tables(0).Rows(0).Item(4))) = "NET") Then
-                                                dr51(3) = (-1 * Val(scholv.Text))
+                                                dr51(3) = (-1 * Val(amt))
                                                 flag = 1
                                             End If
                                             dr51(4) = enrollment1.dgcollections.Item(3, i).Value
