@@ -107,6 +107,7 @@ Public Class schols
                                             da6.Update(ds6, "feedues")
                                             enrollment1.dgcollections.Refresh()
                                         End If
+                                        cn6.Close()
 
                                     Case "NET"
 
@@ -147,6 +148,7 @@ Public Class schols
                                             da6.Update(ds6, "feedues")
                                             enrollment1.dgcollections.Refresh()
                                         End If
+                                        cn6.Close()
 
                                 End Select
 
@@ -217,6 +219,7 @@ Public Class schols
                                                 da6.Update(ds6, "feedues")
                                                 enrollment1.dgcollections.Refresh()
                                             End If
+                                            cn6.Close()
 
 
                                     End Select
