@@ -34,7 +34,7 @@ Public Class searcheno
 
     End Sub
     Private Function sqltext(ByVal s As String) As String
-        Return Replace(Replace(s, "\", "\\"), "'", "''")
+        Return Replace(s, "'", "''")
     End Function
     Private Sub searcheno_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Change_Resolution(Me, True)
