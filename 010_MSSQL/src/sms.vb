@@ -40,6 +40,8 @@ Public Class sms
                 oResponse = oRequest.GetResponse()
                 oReader = New StreamReader(oResponse.GetResponseStream())
                 sHTML = oReader.ReadLine()
+                oReader.Close()
+                oResponse.Close()
                 ' The gateway's first reply line is expected to be the prefix text followed by a
                 ' number. Val reads the leading number of what remains and gives 0 if there is
                 ' none. This first balance fills the Promotional box.
@@ -49,6 +51,8 @@ Public Class sms
                 oResponse = oRequest.GetResponse()
                 oReader = New StreamReader(oResponse.GetResponseStream())
                 sHTML = oReader.ReadLine()
+                oReader.Close()
+                oResponse.Close()
                 tcreditt.Text = Val(Replace(sHTML.ToString, "Your available credits is ", ""))
                 ' Both lists are ordered by shortname, so an index in cmbstudy matches the centre
                 ' code at the same index in cmbscc. The LostFocus handler depends on this.
@@ -165,10 +169,10 @@ Public Class sms
         If dsMaster2.Tables("cr").Rows.Count = 1 Then
             Try
                 tempsql("update registration set live=0 where regno ='" + Replace(TextBox1.Text, "'", "''") + "'", "cr1")
+                MsgBox("Registration Cancelled in old table.")
             Catch ex As Exception
                 MsgBox("Registration not cancelled in oldtable." + ex.ToString)
             End Try
-            MsgBox("Registration Cancelled in old table.")
         Else
 
             MsgBox("Registration number is invalid or Registration is already cancelled in old table.")
@@ -183,7 +187,8 @@ Public Class sms
         Try
             conn.Open()
         Catch myerror As Exception
-
+            MsgBox("Registration not cancelled in new table." + myerror.ToString)
+            Exit Sub
         End Try
 
         Dim dtatble As New DataTable
@@ -205,7 +210,8 @@ Public Class sms
             da2.Fill(dtatble)
             MsgBox("Registration Cancelled in new table.")
         Catch myerror As Exception
-
+            MsgBox("Registration not cancelled in new table." + myerror.ToString)
+            conn.Close()
             Exit Sub
         End Try
         newreg.CloseConnection(mycommand.Connection)
@@ -237,6 +243,7 @@ Public Class sms
                 tempsql("update eschedule set opentill='" + Convert.ToDateTime(TextBox5.Text).ToString("yyyy-MM-dd") + "' where centrecode='" + Replace(TextBox2.Text, "'", "''") + "' and programcode='" + Replace(TextBox3.Text, "'", "''") + "' and years='" + Replace(TextBox4.Text, "'", "''") + "'", "es")
             Catch ex As Exception
                 MsgBox("Error in Updation." + ex.ToString)
+                Exit Sub
             End Try
             MsgBox("Completed.")
             ' Unlocks the key boxes so another schedule can be looked up.
@@ -304,7 +311,7 @@ Public Class sms
                     End If
                     Dim fi1 As Object
                     fi1 = ds.Tables(0).Columns(0).ColumnName
-                    If UCase(ds.Tables(0).Columns(1).ColumnName) <> "WEBCODE" Then
+                    If ds.Tables(0).Columns.Count < 2 OrElse UCase(ds.Tables(0).Columns(1).ColumnName) <> "WEBCODE" Then
                         MessageBox.Show("Second Column Name should be WEBCODE.")
                         csdata.Close()
                         Exit Sub
@@ -342,8 +349,8 @@ Public Class sms
 
 
                         ' An Excel instance started through interop stays hidden until the saved
-                        ' workbook is reopened below. If the save dialog is cancelled, it is never
-                        ' shown.
+                        ' workbook is reopened below. If the save dialog is cancelled, it is closed
+                        ' without being shown.
                         Dim myapp = New Microsoft.Office.Interop.Excel.ApplicationClass
                         Dim mybook As Microsoft.Office.Interop.Excel.Workbook = myapp.Workbooks.Add
                         Dim mysheet As Microsoft.Office.Interop.Excel.Worksheet = mybook.ActiveSheet
@@ -405,6 +412,9 @@ Public Class sms
                                 mybook.SaveAs(fname)
                                 myapp.Workbooks.Open(fname)
                                 myapp.Visible = True
+                            Else
+                                mybook.Close(False)
+                                myapp.Quit()
                             End If
                         End With
 
@@ -633,6 +643,7 @@ Public Class sms
                     End If
                     If UCase(ds.Tables(0).Columns(8).ColumnName) <> UCase("PlanCode") Then
                         MessageBox.Show("9th Column Name should be PlanCode.")
+                        csdata.Close()
                         Exit Sub
                     End If
                     If UCase(ds.Tables(0).Columns(9).ColumnName) <> UCase("typeoftest") Then
@@ -705,6 +716,7 @@ Public Class sms
                         csdata.Close()
                         Exit Sub
                     End If
+                    csdata.Close()
 
                     Dim s = "Are you going to import " & ds.Tables(0).Rows.Count & " records? If the number shown is greater than the number of records you are intended to import. Please open the sheet, delete the unwanted rows and columns and then retry."
                     Dim msgstr As Object
@@ -762,6 +774,8 @@ Public Class sms
                                 MsgBox("Error in row " + (i + 2).ToString + ". PC/TCC/TD ::" + ds.Tables(0).Rows(i).Item(0).ToString + "/" + ds.Tables(0).Rows(i).Item(1).ToString + "/" + ds.Tables(0).Rows(i).Item(2).ToString)
                                 csdata.Close()
                                 Exit Sub
+                            Finally
+                                sConn9.Close()
                             End Try
                         Next
 
@@ -813,6 +827,7 @@ Public Class sms
 
                     Catch exa As Exception
                         MessageBox.Show(" Sheet Name should be sheet2.")
+                        csdata.Close()
                         Exit Sub
                     End Try
                     Dim dsmaster1 As New DataSet
@@ -820,6 +835,7 @@ Public Class sms
                     Dim Item As Object
                     If UCase(ds.Tables(0).Columns(0).ColumnName) <> UCase("ProgramCode") Then
                         MessageBox.Show("First Column Name should be Programcode.")
+                        csdata.Close()
                         Exit Sub
                     End If
                     If UCase(ds.Tables(0).Columns(1).ColumnName) <> UCase("TestCentreCode") Then
@@ -961,6 +977,7 @@ Public Class sms
                         csdata.Close()
                         Exit Sub
                     End If
+                    csdata.Close()
 
 
                     Dim s = "Are you going to import " & ds.Tables(0).Rows.Count & " records? If the number shown is greater than the number of records you are intended to import. Please open the sheet, delete the unwanted rows and columns and then retry."
@@ -1008,6 +1025,8 @@ Public Class sms
                                 MsgBox("Error in row " + (i + 2).ToString + ". PC/TCC/TD ::" + ds.Tables(0).Rows(i).Item(0).ToString + "/" + ds.Tables(0).Rows(i).Item(1).ToString + "/" + ds.Tables(0).Rows(i).Item(2).ToString)
                                 csdata.Close()
                                 Exit Sub
+                            Finally
+                                sConn9.Close()
                             End Try
                         Next
 
