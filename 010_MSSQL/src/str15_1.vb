@@ -93,7 +93,7 @@ Public Class str15_1
                 cstudy = tstudy.Text
                 myform.Show()
             Catch ex As Exception
-
+                MsgBox("Error in opening form: " & ex.Message)
             End Try
         End If
 
@@ -120,7 +120,7 @@ Public Class str15_1
             Try
                 myform.Show()
             Catch ex As Exception
-
+                MsgBox("Error in opening form: " & ex.Message)
             End Try
         End If
     End Sub
