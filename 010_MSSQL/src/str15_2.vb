@@ -110,7 +110,7 @@ Public Class str15_2
 
         If Not tdated.Text = "ddMMyyyy" Then
             Try
-                Dim mydatevar As Date = Date.ParseExact(Trim(tdated.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
+                Dim mydatevar As Date = Date.ParseExact(Trim(tdated.Text), New String() {"ddMMyyyy", "yyyy-MM-dd"}, System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None)
                 tdated.Text = Convert.ToDateTime(mydatevar).ToString("yyyy-MM-dd")
             Catch ex As Exception
                 MsgBox("Invalid Instrument Date")
@@ -124,9 +124,6 @@ Public Class str15_2
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Disabled first so a second click cannot start another insert while this one runs;
-        ' nothing in this handler enables it again.
-        Button1.Enabled = False
         If cmbbank.Text = "" Then MsgBox("Please select a bank name.") : Exit Sub
         If cmbmode.Text = "" Then MsgBox("Please select Mode.") : Exit Sub
         If Trim(tinsno.Text) = "" Then MsgBox("Please enter Instrument Number.") : Exit Sub
@@ -187,6 +184,9 @@ Public Class str15_2
             MsgBox("Can not determine the minimum date for collection.")
             Exit Sub
         End If
+        ' Disabled once the checks pass so a second click cannot start another insert while this
+        ' one runs; it is enabled again only if the insert fails.
+        Button1.Enabled = False
         Dim idtr As New DataTable
         Dim selectcmd As New SqlCommand("st2015_insertfull")
         selectcmd.CommandType = CommandType.StoredProcedure
@@ -251,11 +251,14 @@ Public Class str15_2
 
         Dim dta As Object = New SqlDataAdapter(selectcmd)
         selectcmd.Connection = openconnection()
-        ' The acknowledgement below is generated whether or not this insert succeeds.
+        ' The acknowledgement below is generated only when this insert succeeds.
         Try
             dta.Fill(idtr)
         Catch ex As Exception
             MsgBox("Error in saving details")
+            newreg.CloseConnection(selectcmd.Connection)
+            Button1.Enabled = True
+            Exit Sub
         End Try
         newreg.CloseConnection(selectcmd.Connection)
 
