@@ -131,7 +131,7 @@ Partial Public Class str15_each
         ' Together with myt0 below, this covers rows 0 to 44 exactly once, split at 40 - duecont.
         ' For example, duecont 5 sends rows 0-35 to myt0 and rows 36-44 here. This table has no
         ' heading row.
-        For i = (40 - duecont) + 1 To 44
+        For i = Math.Max(0, CInt((40 - duecont) + 1)) To 44
             For j = 0 To rowtot.Length - 1
                 If j = 5 Then
                     cell = New PdfPCell(New Phrase(dt.Rows(i)(j).ToString, FontFactory.GetFont("calibri", 6, iTextSharp.text.Font.NORMAL, Color.DARK_GRAY)))
