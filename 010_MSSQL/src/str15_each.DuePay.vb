@@ -119,11 +119,12 @@ Partial Class str15_each
                 ftable.AddCell(cell1)
             Next
         End If
-        ' Adds one blank cell for each payment row beyond the due rows, e.g. 5 payments against 3
-        ' dues adds 2 cells.
+        ' Adds one full-width blank row for each payment row beyond the due rows, e.g. 5 payments
+        ' against 3 dues adds 2 rows.
         If duecont < paycont Then
             For ce As Short = 1 To paycont - duecont
                 cell1 = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(" ", iTextSharp.text.FontFactory.GetFont("calibri", 7, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLUE)))
+                cell1.Colspan = 2
                 cell1.Border = 0
                 cell1.BorderWidth = 0
                 cell1.BorderWidthBottom = 0
