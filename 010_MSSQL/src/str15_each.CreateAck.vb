@@ -145,6 +145,9 @@ Partial Public Class str15_each
                         ' to PNG only when no encoder exists. The .png name therefore does not
                         ' force PNG bytes.
                         i1.Save(Path_str1)
+                        i2.Image.Dispose()
+                        i2.Dispose()
+                        ms.Dispose()
                     End If
 
 
@@ -176,12 +179,18 @@ Partial Public Class str15_each
                         Dim pg_dtl4 As Object = New DataSet()
                         pg_dtl4.Tables.Add(New DataTable)
                         ' This institution's payment rows, unsorted. If the student has payments
-                        ' with other institutions but none here, CopyToDataTable throws and the
-                        ' outer Catch skips the reference line and the schedule for this section.
+                        ' with other institutions but none here, dt1 is an empty table and
+                        ' cnt_df_pg is 0, so the reference line is skipped and the schedule drawn.
                         ' The header and logo are already on the page by then.
-                        dt1 = dt4.Select("cn = 'FF'").CopyToDataTable()
+                        Dim pay_rows() As DataRow = dt4.Select("cn = 'FF'")
+                        If pay_rows.Length > 0 Then
+                            dt1 = pay_rows.CopyToDataTable()
+                        Else
+                            dt1 = New Data.DataTable
+                            cnt_df_pg = 0
+                        End If
                         If dt1.Rows.Count > 0 Then
-                            ' cnt_df_pg and dt1 are only replaced when this institution has
+                            ' cnt_df_pg is set from dt1 only when this institution has
                             ' payments. With no payment rows at all, cnt_df_pg stays 0 from its
                             ' initial value and dt1 keeps its earlier table.
                             cnt_df_pg = (dt1.Rows.Count - 1)
@@ -250,6 +259,9 @@ Partial Public Class str15_each
                         i2.Image = Drawing.Image.FromStream(ms)
                         i1 = i2.Image
                         i1.Save(Path_str1)
+                        i2.Image.Dispose()
+                        i2.Dispose()
+                        ms.Dispose()
                     End If
 
                     Dim p As Object = iTextSharp.text.Image.GetInstance(Path_str1)
@@ -272,7 +284,13 @@ Partial Public Class str15_each
                     If (dt4.Rows.Count > 0) Then
                         Dim pg_dtl4 As Object = New DataSet()
                         pg_dtl4.Tables.Add(New DataTable)
-                        dt1 = dt4.Select("cn = 'SU'").CopyToDataTable()
+                        Dim pay_rows() As DataRow = dt4.Select("cn = 'SU'")
+                        If pay_rows.Length > 0 Then
+                            dt1 = pay_rows.CopyToDataTable()
+                        Else
+                            dt1 = New Data.DataTable
+                            cnt_df_pg = 0
+                        End If
                         If dt1.Rows.Count > 0 Then
                             cnt_df_pg = (dt1.Rows.Count - 1)
                             table.FlushContent()
@@ -331,6 +349,9 @@ Partial Public Class str15_each
                         i2.Image = Drawing.Image.FromStream(ms)
                         i1 = i2.Image
                         i1.Save(Path_str1)
+                        i2.Image.Dispose()
+                        i2.Dispose()
+                        ms.Dispose()
                     End If
 
                     Dim p As Object = iTextSharp.text.Image.GetInstance(Path_str1)
@@ -351,7 +372,13 @@ Partial Public Class str15_each
                     If (dt4.Rows.Count > 0) Then
                         Dim pg_dtl4 As Object = New DataSet()
                         pg_dtl4.Tables.Add(New DataTable)
-                        dt1 = dt4.Select("cn = 'HC'").CopyToDataTable()
+                        Dim pay_rows() As DataRow = dt4.Select("cn = 'HC'")
+                        If pay_rows.Length > 0 Then
+                            dt1 = pay_rows.CopyToDataTable()
+                        Else
+                            dt1 = New Data.DataTable
+                            cnt_df_pg = 0
+                        End If
                         If dt1.Rows.Count > 0 Then
                             cnt_df_pg = (dt1.Rows.Count - 1)
                             table.FlushContent()
@@ -406,6 +433,9 @@ Partial Public Class str15_each
                         i2.Image = Drawing.Image.FromStream(ms)
                         i1 = i2.Image
                         i1.Save(Path_str1)
+                        i2.Image.Dispose()
+                        i2.Dispose()
+                        ms.Dispose()
                     End If
 
                     Dim p As Object = iTextSharp.text.Image.GetInstance(Path_str1)
@@ -426,7 +456,13 @@ Partial Public Class str15_each
                     If (dt4.Rows.Count > 0) Then
                         Dim pg_dtl4 As Object = New DataSet()
                         pg_dtl4.Tables.Add(New DataTable)
-                        dt1 = dt4.Select("cn = 'RC'").CopyToDataTable()
+                        Dim pay_rows() As DataRow = dt4.Select("cn = 'RC'")
+                        If pay_rows.Length > 0 Then
+                            dt1 = pay_rows.CopyToDataTable()
+                        Else
+                            dt1 = New Data.DataTable
+                            cnt_df_pg = 0
+                        End If
                         If dt1.Rows.Count > 0 Then
                             cnt_df_pg = (dt1.Rows.Count - 1)
                             table.FlushContent()
@@ -483,6 +519,9 @@ Partial Public Class str15_each
                         i2.Image = Drawing.Image.FromStream(ms)
                         i1 = i2.Image
                         i1.Save(Path_str1)
+                        i2.Image.Dispose()
+                        i2.Dispose()
+                        ms.Dispose()
                     End If
 
                     Dim p As Object = iTextSharp.text.Image.GetInstance(Path_str1)
@@ -503,7 +542,13 @@ Partial Public Class str15_each
                     If (dt4.Rows.Count > 0) Then
                         Dim pg_dtl4 As Object = New DataSet()
                         pg_dtl4.Tables.Add(New DataTable)
-                        dt1 = dt4.Select("cn = 'UQ'").CopyToDataTable()
+                        Dim pay_rows() As DataRow = dt4.Select("cn = 'UQ'")
+                        If pay_rows.Length > 0 Then
+                            dt1 = pay_rows.CopyToDataTable()
+                        Else
+                            dt1 = New Data.DataTable
+                            cnt_df_pg = 0
+                        End If
                         If dt1.Rows.Count > 0 Then
                             cnt_df_pg = (dt1.Rows.Count - 1)
                             table.FlushContent()
@@ -558,6 +603,9 @@ Partial Public Class str15_each
                         i2.Image = Drawing.Image.FromStream(ms)
                         i1 = i2.Image
                         i1.Save(Path_str1)
+                        i2.Image.Dispose()
+                        i2.Dispose()
+                        ms.Dispose()
                     End If
 
                     Dim p As Object = iTextSharp.text.Image.GetInstance(Path_str1)
@@ -578,7 +626,13 @@ Partial Public Class str15_each
                     If (dt4.Rows.Count > 0) Then
                         Dim pg_dtl4 As Object = New DataSet()
                         pg_dtl4.Tables.Add(New DataTable)
-                        dt1 = dt4.Select("cn = 'FL'").CopyToDataTable()
+                        Dim pay_rows() As DataRow = dt4.Select("cn = 'FL'")
+                        If pay_rows.Length > 0 Then
+                            dt1 = pay_rows.CopyToDataTable()
+                        Else
+                            dt1 = New Data.DataTable
+                            cnt_df_pg = 0
+                        End If
                         If dt1.Rows.Count > 0 Then
                             cnt_df_pg = (dt1.Rows.Count - 1)
                             table.FlushContent()
@@ -611,7 +665,12 @@ Partial Public Class str15_each
 
         ' Close is needed to finish the PDF. It is skipped when no section opened the document,
         ' which leaves the file created above empty. The writer leaves the file's stream open.
-        If doc.IsOpen Then doc.Close()
+        If doc.IsOpen Then
+            doc.Close()
+        Else
+            fs.Close()
+            Exit Sub
+        End If
         fs.Close()
         ' With a file path as FileName, .NET Framework's default shell execution opens the PDF in
         ' the program associated with .pdf.

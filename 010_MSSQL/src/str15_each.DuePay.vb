@@ -155,8 +155,8 @@ Partial Class str15_each
             dtable.AddCell(cell1)
         Next
         ' The last row of dt is the total row and is rendered separately below. When the loop
-        ' ends, c equals dt.Rows.Count - 1, e.g. 4 rows gives c = 3. dt must have at least one row
-        ' and six columns, ordered as in hh.
+        ' ends, c equals dt.Rows.Count - 1, e.g. 4 rows gives c = 3. Each row of dt has six columns,
+        ' ordered as in hh.
         For c = 0 To dt.Rows.Count - 2
             For cc As Integer = 0 To hh.Length - 1
                 If cc = 5 Then
@@ -182,29 +182,32 @@ Partial Class str15_each
                 dtable.AddCell(cell1)
             Next
         Next
-        ' The last row's column 4 holds the total label. It spans the first five columns,
-        ' right-aligned next to the amount.
-        cell1 = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(dt.Rows(c).Item(4).ToString, iTextSharp.text.FontFactory.GetFont("calibri", 7, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLUE)))
+        ' With no payment rows (none with this institution) only the headings are drawn.
+        If dt.Rows.Count > 0 Then
+            ' The last row's column 4 holds the total label. It spans the first five columns,
+            ' right-aligned next to the amount.
+            cell1 = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(dt.Rows(c).Item(4).ToString, iTextSharp.text.FontFactory.GetFont("calibri", 7, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLUE)))
 
-        cell1.Colspan = 5
+            cell1.Colspan = 5
 
-        cell1.Border = 1
-        cell1.BorderWidth = 0.25
-        cell1.BorderWidthBottom = 0.25
-        cell1.BorderWidthRight = 0.25
-        cell1.BorderWidthLeft = 0.25
-        cell1.HorizontalAlignment = 2
-        dtable.AddCell(cell1)
+            cell1.Border = 1
+            cell1.BorderWidth = 0.25
+            cell1.BorderWidthBottom = 0.25
+            cell1.BorderWidthRight = 0.25
+            cell1.BorderWidthLeft = 0.25
+            cell1.HorizontalAlignment = 2
+            dtable.AddCell(cell1)
 
-        cell1 = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(dt.Rows(c).Item(5).ToString, iTextSharp.text.FontFactory.GetFont("calibri", 7, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLUE)))
+            cell1 = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(dt.Rows(c).Item(5).ToString, iTextSharp.text.FontFactory.GetFont("calibri", 7, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLUE)))
 
-        cell1.Border = 1
-        cell1.BorderWidth = 0.25
-        cell1.BorderWidthBottom = 0.25
-        cell1.BorderWidthRight = 0.25
-        cell1.BorderWidthLeft = 0.25
-        cell1.HorizontalAlignment = 2
-        dtable.AddCell(cell1)
+            cell1.Border = 1
+            cell1.BorderWidth = 0.25
+            cell1.BorderWidthBottom = 0.25
+            cell1.BorderWidthRight = 0.25
+            cell1.BorderWidthLeft = 0.25
+            cell1.HorizontalAlignment = 2
+            dtable.AddCell(cell1)
+        End If
 
         ' The loop starts at 0, so it adds one more full-width row than the difference, e.g. 5
         ' dues against 3 payments adds 3 rows. Because the counter is Short, the difference must
