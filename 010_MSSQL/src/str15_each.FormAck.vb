@@ -523,6 +523,9 @@ Partial Public Class str15_each
                     PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
                     Dim bit As Object = PictureBox1.Image
                     bit.Save(imageName)
+                    bit.Dispose()
+                    PictureBox1.Dispose()
+                    mstream.Dispose()
                 End If
 
                 Dim image As Object = iTextSharp.text.Image.GetInstance(imageName)
@@ -641,6 +644,7 @@ Partial Public Class str15_each
         Prog.StartInfo.FileName = filePath
         Prog.StartInfo.CreateNoWindow = True
         Prog.Start()
+        Prog.Dispose()
 
         'PDF Doc Ends
     End Sub
