@@ -188,7 +188,7 @@ Partial Public Class str15_each
         PdfPhrase = New iTextSharp.text.Phrase("          This is an acknowledgement of the revised Service Tax collection with following details. ", FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
-        PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_CENTER
+        PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
         PdfCell.HorizontalAlignment = 3
         PdfCell.Border = 0
         tabl2.AddCell(PdfCell)
