@@ -18,6 +18,8 @@ nesttable:   'from here
             ' Any first cell containing "Error" is shown and the method leaves before adding
             ' anything to the outer table.
             If InStr(dt.Rows(0).Item(0).ToString, "Error") > 0 Then MsgBox(dt.Rows(0).Item(0).ToString) : Exit Sub
+        Else
+            Exit Sub
         End If
         Dim nestedTable As Object = New PdfPTable(3) 'define this table as 3 columns
         ' The widths total 10 + 95 + 280 = 385 points. LockedWidth keeps that width fixed instead
