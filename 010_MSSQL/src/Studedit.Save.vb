@@ -4,9 +4,9 @@ Partial Public Class studedit
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         If MREC >= -1 Then
 
+            Dim cn As New OleDb.OleDbConnection
             Try
 
-                Dim cn As New OleDb.OleDbConnection
                 cn.ConnectionString = CN2
                 cn.Open()
 
@@ -205,6 +205,8 @@ Partial Public Class studedit
                 ' snapshot taken before the failure stays in studdetailchanged.
                 MsgBox("Error in saving the data.")
                 Exit Sub
+            Finally
+                cn.Dispose()
             End Try
 
         End If
