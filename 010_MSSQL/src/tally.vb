@@ -149,11 +149,13 @@ Partial Public Class tally
         fs = CreateObject("Scripting.FileSystemObject")
         fl = fs.OpenTextFile(fin, 1)
         str = fl.ReadAll
+        fl.Close()
         ' Only this exact text is removed. Any other spacing or quoting of the namespace attribute
         ' stays in the file.
         str = Replace(str, "/TALLYMESSAGE xmlns:UDF=""TallyUDF""", "/TALLYMESSAGE")
         ' Passing True overwrites the file that was just read.
         fw = fs.CreateTextFile(fin, True)
         fw.Write(str)
+        fw.Close()
     End Sub
 End Class
