@@ -2,6 +2,7 @@ Public Class testcents
 
     Private Sub testcents_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Change_Resolution(Me, True)
+        Me.DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
         If offline = False Then
 
