@@ -53,9 +53,14 @@ Public Class testexport1
         strparam = New SqlClient.SqlParameter(1) {}
         strparam(0) = New SqlClient.SqlParameter("@testdate", SqlDbType.VarChar, 10)
         strparam(0).Direction = ParameterDirection.Input
-        ' A day the chosen month lacks, such as 31 with month 02, makes Convert.ToDateTime throw.
+        ' A day the chosen month lacks, such as 31 with month 02, fails to parse and stops the search.
         ' Otherwise the value is reformatted to exactly the 10 characters the parameter allows.
-        strparam(0).Value = Convert.ToDateTime(fromdate).ToString("yyyy-MM-dd")
+        Dim parseddate As DateTime
+        If Not DateTime.TryParse(CStr(fromdate), parseddate) Then
+            Label5.Text = "Invalid date"
+            Exit Sub
+        End If
+        strparam(0).Value = parseddate.ToString("yyyy-MM-dd")
         strparam(1) = New SqlClient.SqlParameter("@status", SqlDbType.VarChar, 10)
         strparam(1).Direction = ParameterDirection.Input
         ' If none of the three status options is checked, the @status value stays Nothing.
