@@ -29,18 +29,18 @@ Partial Public Class transmenu
             programtransfer = True
         End If
 
-        If dsMaster1.Tables(0).Rows(0)(6) <> dsMaster1.Tables(0).Rows(0)(7) Then
+        If dsMaster1.Tables(0).Rows(0)(6).ToString <> dsMaster1.Tables(0).Rows(0)(7).ToString Then
             ' A new fee plan counts only when it is non-null and non-empty, so a blank target plan
             ' never triggers the dues rebuild.
-            If Not IsDBNull(dsMaster1.Tables(0).Rows(0)(7)) And dsMaster1.Tables(0).Rows(0)(7) <> "" Then
+            If Not IsDBNull(dsMaster1.Tables(0).Rows(0)(7)) AndAlso dsMaster1.Tables(0).Rows(0)(7) <> "" Then
                 cbfeeplan = True
             End If
 
         End If
 
-        If dsMaster1.Tables(0).Rows(0)(8) <> dsMaster1.Tables(0).Rows(0)(9) Then
+        If dsMaster1.Tables(0).Rows(0)(8).ToString <> dsMaster1.Tables(0).Rows(0)(9).ToString Then
             ' The same rule applies to the admission batch: a blank target batch is not applied.
-            If Not IsDBNull(dsMaster1.Tables(0).Rows(0)(9)) And dsMaster1.Tables(0).Rows(0)(9) <> "" Then
+            If Not IsDBNull(dsMaster1.Tables(0).Rows(0)(9)) AndAlso dsMaster1.Tables(0).Rows(0)(9) <> "" Then
                 cbadmission = True
             End If
 
@@ -258,7 +258,9 @@ Partial Public Class transmenu
             ' if the number is shorter than 9 characters.
             tempsql("select * from adminbatches where  batchname='" & SqlText(dsMaster1.Tables(0).Rows(0)(9)) & "' and centrecode='" & SqlText(dsMaster1.Tables(0).Rows(0)(3)) & "' and programcode='" & SqlText(dsMaster1.Tables(0).Rows(0)(5)) & "' and years='" & Replace(teno.Text.ToString.Substring(6, 3), "'", "''") & "'", "sq")
 
-            tempsql("select * from adminbatches where  batchname = '" & SqlText(dsMaster1.Tables(0).Rows(0)(9)) & "' and centrecode = '" & SqlText(dsMaster1.Tables(0).Rows(0)(3)) & "' and programcode = '" & SqlText(dsMaster1.Tables(0).Rows(0)(5)) & "'", "sq")
+            If dsMaster2.Tables(0).Rows.Count = 0 Then
+                tempsql("select * from adminbatches where  batchname = '" & SqlText(dsMaster1.Tables(0).Rows(0)(9)) & "' and centrecode = '" & SqlText(dsMaster1.Tables(0).Rows(0)(3)) & "' and programcode = '" & SqlText(dsMaster1.Tables(0).Rows(0)(5)) & "'", "sq")
+            End If
             If dsMaster2.Tables(0).Rows.Count > 0 Then
                 Dim newtppterm = ""
 
