@@ -19,9 +19,9 @@ Partial Public Class transmenuc
         If teno.Text <> "" Then
             mastersql1("select * from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and status='W' and valid<>7", "tcheck")
             ' Column 13 is where a new request stores Form1.regby, so only the staff member who
-            ' raised it gets past this check. The query must return at least one waiting row, or
-            ' Rows(0) fails.
-            If dsMaster1.Tables(0).Rows(0)(13) = Form1.regby.Text Then
+            ' raised it gets past this check. If the query returns no waiting row, the check
+            ' fails.
+            If dsMaster1.Tables(0).Rows.Count > 0 AndAlso dsMaster1.Tables(0).Rows(0)(13) = Form1.regby.Text Then
                 If MsgBox("Do you really want to cancel the Transfer request.", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
                     ' These deletes match on enrolment number alone. They remove every ptransfers,
                     ' pfeedues and pfeedues1 row for the student, not just the waiting request.
@@ -118,6 +118,7 @@ Partial Public Class transmenuc
             CN21.ConnectionString = CN2
 
             CN21.Open()
+            Try
 
             Dim ds21 As DataSet = New DataSet
             Dim da21 As OleDbDataAdapter = New OleDbDataAdapter("select * from ptransfers where enrollmentno='" & Replace(teno.Text, "'", "''") & "' and finalised=0", CN21)
@@ -155,6 +156,9 @@ Partial Public Class transmenuc
             ' branches).
             ds21.Tables("feedues").Rows.Add(newrow1)
             da21.Update(ds21, "feedues")
+            Finally
+                CN21.Dispose()
+            End Try
 
             ' The order of these checks decides the outcome. A centre change wins over a fee plan
             ' change, then batch, then program.
