@@ -18,14 +18,14 @@ Partial Public Class transmenuc
             ispromotion = True
         End If
 
-        If (dsMaster1.Tables(0).Rows(0).Item(6) <> dsMaster1.Tables(0).Rows(0).Item(7)) Then
-            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(7)) And dsMaster1.Tables(0).Rows(0).Item(7) <> "" Then
+        If (dsMaster1.Tables(0).Rows(0).Item(6).ToString <> dsMaster1.Tables(0).Rows(0).Item(7).ToString) Then
+            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(7)) AndAlso dsMaster1.Tables(0).Rows(0).Item(7) <> "" Then
                 ispromotionwithoutenrollment = True
             End If
         End If
 
-        If (dsMaster1.Tables(0).Rows(0).Item(8) <> dsMaster1.Tables(0).Rows(0).Item(9)) Then
-            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(9)) And dsMaster1.Tables(0).Rows(0).Item(9) <> "" Then
+        If (dsMaster1.Tables(0).Rows(0).Item(8).ToString <> dsMaster1.Tables(0).Rows(0).Item(9).ToString) Then
+            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(9)) AndAlso dsMaster1.Tables(0).Rows(0).Item(9) <> "" Then
                 isadmissionbatch = True
             End If
         End If
