@@ -9,7 +9,8 @@ Partial Public Class transmenuc
         Cmbplan.Items.Clear()
         Dim i
         ' The last four characters of the programme text serve as its code, so shorter text
-        ' throws. LIKE with % on both sides matches the centre or code anywhere in the column.
+        ' lists no plans. LIKE with % on both sides matches the centre or code anywhere in the column.
+        If Len(Me.cmbprog.Text) < 4 Then Exit Sub
         tempsql("select distinct feeplancode from feedetails where centres like '%" & Replace(cccode, "'", "''") & "%' and programcode like '%" & Replace(Me.cmbprog.Text.ToString.Substring(Me.cmbprog.Text.ToString.Length - 4), "'", "''") & "%' and donotshow is null", "studys")
         For i = 0 To dsMaster2.Tables(0).Rows.Count - 1
             Cmbplan.Items.Add(dsMaster2.Tables(0).Rows(i)(0))
