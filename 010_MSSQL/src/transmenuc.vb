@@ -83,14 +83,16 @@ Partial Public Class transmenuc
         ' tempsql having loaded that table.
         tempsql(sql, "eexq")
 
-        ' With no matching row, every label keeps whatever it showed before, including details of
-        ' a previously loaded student.
+        ' Every label is set back to the designer's "Not Available" first, so with no matching
+        ' row none keeps details of a previously loaded student.
+        For Each lbl As System.Windows.Forms.Label In New System.Windows.Forms.Label() {Label28, Label27, Label26, Label25, Label24, Label23, Label22, Label46, Label45, Label44, Label43, Label42, Label41, Label40, Label39, loldfeeplan, Label63}
+            lbl.Text = "Not Available"
+        Next
         If dsMaster2.Tables(0).Rows.Count > 0 Then
             With dsMaster2.Tables(0)
                 ' Columns are taken by position from select *, so adding or reordering columns in
                 ' eexportqq moves values into the wrong labels. If the number matches several
-                ' rows, only the first is read. A null column leaves that label's earlier text in
-                ' place rather than clearing it.
+                ' rows, only the first is read. A null column leaves that label "Not Available".
                 If Not IsDBNull(.Rows(0).Item(33)) Then Label28.Text = .Rows(0).Item(33).ToString
                 If Not IsDBNull(.Rows(0).Item(34)) Then Label27.Text = .Rows(0).Item(34).ToString
                 If Not IsDBNull(.Rows(0).Item(48)) Then Label26.Text = .Rows(0).Item(48).ToString
