@@ -154,6 +154,11 @@ Public Class transrep
             fs.Close()
         Catch ex As Exception
             chk1 = False
+            MsgBox("The selected file cannot be written. Close it in other programs and try again.")
+            xlwbk.Close(False)
+            xlapp.Quit()
+            Me.Cursor = Cursors.Default
+            Return
         End Try
         ' The old file is removed first so SaveAs does not meet an existing file.
         If File.Exists(filename) Then
