@@ -5,6 +5,7 @@ Partial Public Class webedit
         Dim conn As New OleDb.OleDbConnection
         conn.ConnectionString = CN2
         conn.Open()
+        Try
         Dim dscmdaco As OleDb.OleDbDataAdapter
         Dim dsaco As DataSet = New DataSet()
         dscmdaco = New OleDb.OleDbDataAdapter("select * from studentid where studid=?", conn)
@@ -177,12 +178,15 @@ Partial Public Class webedit
             dscmdaco.Update(dsaco, "student")
             foa.AcceptChanges()
 
-            temppub1("update fiitonlinetab set status='UPDATED ON " & Now.ToString & " " & Form1.regby.Text & "' where rno= '" & dsMaster7.Tables(0).Rows(x).Item(0).ToString & "' and  rownum1= '" & dsMaster7.Tables(0).Rows(x).Item(1).ToString & "'", "tee")
+            temppub1("update fiitonlinetab set status='UPDATED ON " & Now.ToString & " " & Replace(Form1.regby.Text, "'", "''") & "' where rno= '" & Replace(dsMaster7.Tables(0).Rows(x).Item(0).ToString, "'", "''") & "' and  rownum1= '" & Replace(dsMaster7.Tables(0).Rows(x).Item(1).ToString, "'", "''") & "'", "tee")
 
             MsgBox("Updated Successfully.")
         Else
             MsgBox("Error in Retrieving the Student Details.")
         End If
+        Finally
+            conn.Dispose()
+        End Try
     End Sub
     Private Sub mover()
         Label13.Text = ""
@@ -212,6 +216,7 @@ Partial Public Class webedit
         Dim conn As New OleDb.OleDbConnection
         conn.ConnectionString = CN13
         conn.Open()
+        Try
         Dim dscmdaco As OleDb.OleDbDataAdapter
         Dim dsaco As DataSet = New DataSet()
         dscmdaco = New OleDb.OleDbDataAdapter("select * from fiitonlinetab where rno=? and rownum1=?", conn)
@@ -245,7 +250,9 @@ Partial Public Class webedit
         ntfma.Text = dsaco.Tables(0).Rows(RECD).Item(50).ToString
         ntmma.Text = dsaco.Tables(0).Rows(RECD).Item(51).ToString
 
-
+        Finally
+            conn.Dispose()
+        End Try
     End Sub
 
 
