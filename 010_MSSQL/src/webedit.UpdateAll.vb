@@ -7,7 +7,7 @@ Partial Public Class webedit
     ''' applies the filled-in boxes, then marks the matching online request as updated.
     ''' </summary>
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim CN1 As New System.Data.OleDb.OleDbConnection
+        Using CN1 As New System.Data.OleDb.OleDbConnection
         CN1.ConnectionString = CN2
         CN1.Open()
         Dim CM1 As OleDbDataAdapter
@@ -68,6 +68,7 @@ Partial Public Class webedit
         Else
             MsgBox("Error in Retrieving the Student Details.")
         End If
+        End Using
 
 
     End Sub
