@@ -102,8 +102,10 @@ Partial Public Class webedit1
         tmma.Text = dsMaster.Tables(0).Rows(RECD)(59).ToString
 
         ' Keeps only the text before the first space, dropping the time part. If there is no
-        ' space, IndexOf returns -1 and Remove throws.
-        tdob.Text = dsMaster.Tables(0).Rows(RECD)(3).ToString.Remove(dsMaster.Tables(0).Rows(RECD)(3).ToString.IndexOf(" "))
+        ' space, the text is shown whole.
+        Dim sdob As String = dsMaster.Tables(0).Rows(RECD)(3).ToString
+        If sdob.IndexOf(" ") >= 0 Then sdob = sdob.Remove(sdob.IndexOf(" "))
+        tdob.Text = sdob
 
         ' Sex is stored as a boolean. Only "True" shows as M, and anything else, including an
         ' empty value, shows as F.
