@@ -164,15 +164,15 @@ Partial Public Class webedit1
         Dim ss
 
         If cntlcentre = "*" Then
-            temppub1("select count(*) from fiitonlinetab where rno= '" & Replace(dsMaster7.Tables(0).Rows(x).Item(0).ToString(), "'", "''") & "' and status is null and centrecode='" & DEFAULTRCCODE & "'", "tee")
+            temppub1("select count(*) from fiitonlinetab where rno= '" & Replace(dsMaster7.Tables(0).Rows(Math.Max(x - 1, 0)).Item(0).ToString(), "'", "''") & "' and status is null and centrecode='" & DEFAULTRCCODE & "'", "tee")
 
         ElseIf Len(cntlcentre) >= 4 Then
-            temppub1("select count(*) from fiitonlinetab where rno= '" & Replace(dsMaster7.Tables(0).Rows(x).Item(0).ToString(), "'", "''") & "' and status is null and centrecode in (" & cntlcentre & ")", "tee")
+            temppub1("select count(*) from fiitonlinetab where rno= '" & Replace(dsMaster7.Tables(0).Rows(Math.Max(x - 1, 0)).Item(0).ToString(), "'", "''") & "' and status is null and centrecode in (" & cntlcentre & ")", "tee")
         End If
 
         ss = dsMaster9.Tables(0).Rows(0).Item(0)
 
-        ' x is a row index into dsMaster7 and moves by the pending-row count of the rno at x. This
+        ' x is a row index into dsMaster7 and moves by the pending-row count of the rno before x. This
         ' guard keeps it from going below zero.
         If x - ss >= 0 Then
             lsid.Text = ""
@@ -225,6 +225,9 @@ Partial Public Class webedit1
         End If
         ' Same query as Button2, so the last row index here is also the last row of dsMaster7.
         ss = dsMaster9.Tables(0).Rows.Count - 1
+        While ss > 0 AndAlso dsMaster9.Tables(0).Rows(ss - 1).Item(0).ToString() = dsMaster9.Tables(0).Rows(ss).Item(0).ToString()
+            ss = ss - 1
+        End While
         lsid.Text = ""
         ClearAll(GroupBox1)
         checksall()
