@@ -16,6 +16,7 @@ Partial Public Class webedit1
         dtr = New OleDbConnection()
         dtr.ConnectionString = CN2
         dtr.Open()
+        Try
         Dim dataSet1 As New DataSet()
         myCommand = New OleDbDataAdapter("select * from studentid where studid=?", dtr)
         ' OleDb binds parameters by position, so the "@studid" name is ignored. The order of
@@ -214,6 +215,9 @@ Partial Public Class webedit1
         Else
             MsgBox("Error in Retrieving the Student Details.")
         End If
+        Finally
+            dtr.Close()
+        End Try
     End Sub
     Private Sub edisplay()
         mastersql1("Select * from studbatch where enrollmentno='" & SqlLiteral(dsMaster7.Tables(0).Rows(x).Item(0).ToString) & "'", "se1")
@@ -243,6 +247,7 @@ Partial Public Class webedit1
         myCommand = New OleDbDataAdapter("select * from newstuddata where eno=? and status is null", dtr)
         myCommand.SelectCommand.Parameters.AddWithValue("@eno", dsMaster7.Tables(0).Rows(x).Item(0).ToString)
         myCommand.Fill(dataSet1, "studentr")
+        dtr.Close()
         If dataSet1.Tables(0).Rows.Count > 0 Then
             ' RECD is reset to 0 here and is read as a row index of dsMaster15 in edisplay.
             RECD = 0
