@@ -7,7 +7,7 @@ Partial Public Class webedit1
     ''' studentdata twice, then marks the registration as updated.
     ''' </summary>
     Private Sub insnow(ByVal sid)
-        Dim cnu As New OleDbConnection
+        Using cnu As New OleDbConnection
         cnu.ConnectionString = CN2
         cnu.Open()
         Dim dau As OleDbDataAdapter
@@ -101,13 +101,14 @@ Partial Public Class webedit1
         ' plus Form1.regby.
         temppub1("update fiitonlinetab set status='UPDATED ON " & Now.ToString & " " & Replace(Form1.regby.Text, "'", "''") & "' where rno= '" & Replace(dsMaster7.Tables(0).Rows(x)(0).ToString, "'", "''") & "' and  rownum1= '" & Replace(dsMaster7.Tables(0).Rows(x)(62).ToString, "'", "''") & "'", "tee")
         MsgBox("Updated Successfully.")
+        End Using
     End Sub
     ''' <summary>
     ''' Loads the registration for row x into the fields and unticks the check for each key field
     ''' that is blank.
     ''' </summary>
     Private Sub display1()
-        Dim con13 As New OleDbConnection
+        Using con13 As New OleDbConnection
         con13.ConnectionString = CN13
         con13.Open()
         Dim da13 As OleDbDataAdapter
@@ -241,6 +242,7 @@ Partial Public Class webedit1
         If Trim(ntprog.Text) = "" Then
             CheckBox22.Checked = False
         End If
+        End Using
 
 
     End Sub
