@@ -12,8 +12,8 @@ Partial Public Class webedit1
         Dim tem As Object
         tem = 1
         Me.Cursor = Cursors.WaitCursor
+        Dim tCONN As New OleDbConnection
         Try
-            Dim tCONN As New OleDbConnection
             tCONN.ConnectionString = CN2
             tCONN.Open()
             Dim tDA As OleDbDataAdapter
@@ -233,9 +233,12 @@ Partial Public Class webedit1
                 MsgBox("Error in Retrieving the Student Details.")
                 Exit Sub
             End If
-        Catch
-            MsgBox("Error in saving the data.")
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox("Error in saving the data. " & ex.Message)
             Exit Sub
+        Finally
+            tCONN.Dispose()
         End Try
         ' "*" reloads the default centre's open requests. Otherwise cntlcentre is placed as-is
         ' inside IN (...). A value shorter than four characters leaves dsMaster7 unreloaded. Only
