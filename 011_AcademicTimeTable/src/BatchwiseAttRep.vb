@@ -131,6 +131,8 @@ Public Class BatchwiseAttRep
                         mastersql6(sql6, "StudentData")
                         If dsMaster6.Tables(0).Rows.Count > 0 Then
                             candname = dsMaster6.Tables(0).Rows(0)(0)
+                        Else
+                            candname = ""
                         End If
                         ' This query does not depend on the student, so every pass gets the same
                         ' result. If there are no classes, the sub exits on the first student
@@ -143,7 +145,7 @@ Public Class BatchwiseAttRep
                         attperpr = 0
                         If dsMaster8.Tables(0).Rows.Count > 0 Then
                             For j As Integer = 0 To dsMaster8.Tables(0).Rows.Count - 1
-                                sql1 = "select * From TimeTable where Dates='" & Format(dsMaster8.Tables(0).Rows(j)(0), "yyyy-MM-dd") & "' AND BATCHCODE='" & Replace(cmbBC.Text, "'", "''") & "' AND TimeStart IS NOT NULL"
+                                sql1 = "select * From TimeTable where Dates='" & Format(dsMaster8.Tables(0).Rows(j)(0), "yyyy-MM-dd") & "' AND BATCHCODE='" & Replace(cmbBC.Text, "'", "''") & "' AND TimeStart IS NOT NULL AND TimeStart<>''"
                                 mastersql0(sql1, "TimeTable")
                                 ' Scheduled classes are counted as timetable rows for the date,
                                 ' not as distinct class ids.
