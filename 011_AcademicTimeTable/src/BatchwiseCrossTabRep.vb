@@ -138,12 +138,12 @@ Public Class BatchwiseCrossTabRep
         If dsMaster2.Tables(0).Rows.Count > 0 Then
             PBox1.Visible = True
             ' Each result row adds one term to bc and one to FDV. For example, rows (B1,F1) and
-            ' (B2,F2) give bc = "...='B1' OR ...='B2'". Repeated rows repeat their terms.
+            ' (B2,F2) give bc = "(...='B1' AND ...='F1') OR (...='B2' AND ...='F2')". Repeated rows repeat their terms.
             For k = 0 To dsMaster2.Tables(0).Rows.Count - 1
                 If bc <> "" Then
-                    bc = bc + " OR " + "{TTCrossTab2.BatchCode}=" + "'" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(0)) + "'"
+                    bc = bc + " OR " + "({TTCrossTab2.BatchCode}=" + "'" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(0)) + "' AND {TTCrossTab2.FDV}='" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(1)) + "')"
                 Else
-                    bc = "{TTCrossTab2.BatchCode}=" + "'" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(0)) + "'"
+                    bc = "({TTCrossTab2.BatchCode}=" + "'" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(0)) + "' AND {TTCrossTab2.FDV}='" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(1)) + "')"
                 End If
                 If FDV <> "" Then
                     FDV = FDV + " OR " + "{TTCrossTab2.FDV}=" + "'" + QuoteText(dsMaster2.Tables(0).Rows(k).Item(1)) + "'"
@@ -159,9 +159,9 @@ Public Class BatchwiseCrossTabRep
 
         Report19.Refresh()
         Report19.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
-        ' bc and FDV are joined with AND as two separate OR lists. A record passes when its batch
-        ' matches any row and its FDV matches any row, even if those are different rows.
-        Report19.RecordSelectionFormula = "({TTCrossTab2.Dates} >= #" + Format(Calendar1.Value, "yyyy-MM-dd") + "# And {TTCrossTab2.Dates} <= #" + Format(Calendar2.Value, "yyyy-MM-dd") + "#)  AND ({TTCrossTab2.CentCode}='" + QuoteText(cmbCC.Text) + "' or {TTCrossTab2.CentCode} like '*" + QuoteText(cmbCC.Text) + "*') AND (" + bc + ") AND (" + FDV + ")"
+        ' bc is an OR list of batch and FDV pairs. A record passes when its batch and its FDV
+        ' both match the same row.
+        Report19.RecordSelectionFormula = "({TTCrossTab2.Dates} >= #" + Format(Calendar1.Value, "yyyy-MM-dd") + "# And {TTCrossTab2.Dates} <= #" + Format(Calendar2.Value, "yyyy-MM-dd") + "#)  AND ({TTCrossTab2.CentCode}='" + QuoteText(cmbCC.Text) + "' or {TTCrossTab2.CentCode} like '*" + QuoteText(cmbCC.Text) + "*') AND (" + bc + ")"
         CRViewer91.ReportSource = Report19
         CRViewer91.RefreshReport()
         PBox1.Visible = False
