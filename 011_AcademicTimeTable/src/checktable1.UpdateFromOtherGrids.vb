@@ -14,8 +14,9 @@ Partial Public Class checktable1
         lupdate.Text = ""
         Lupdate1.Text = ""
         Dim sqlst As Object = ""
-        ' Only the first checked item picks the lookup, so at least one item must be checked
-        ' before this runs. Button31 stays disabled when that item has no case below.
+        ' Only the first checked item picks the lookup. With nothing checked no lookup runs.
+        ' Button31 stays disabled when that item has no case below.
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
             Case "Batchlot"
                 remtabs1()
@@ -293,6 +294,7 @@ Partial Public Class checktable1
         lupdate.Text = ""
         Lupdate1.Text = ""
         Dim sqlst As Object = ""
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
             Case "Batchlot"
                 remtabs1()
