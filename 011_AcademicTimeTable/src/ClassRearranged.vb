@@ -150,9 +150,13 @@ Public Class ClassRearranged
         chkCancel.Checked = False
         txtPh.Text = ""
         Panel2.Visible = False
+        If DataGrid1.SelectedRows.Count = 0 Then
+            txtCID.Text = ""
+            cmdConfirm.Enabled = False
+            Exit Sub
+        End If
         On Error Resume Next
-        ' If no row is selected, SelectedRows(0) throws and the error is skipped. txtCID then
-        ' keeps its old value while Confirm is still enabled.
+        ' A whole row is selected at this point, so txtCID takes that row's class ID.
         txtCID.Text = DataGrid1.SelectedRows(0).Cells(0).Value
         cmdConfirm.Enabled = True
         lblAlready.Visible = False
@@ -217,9 +221,9 @@ Public Class ClassRearranged
 
     ' Handles cmdSave.Click
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        ' Save needs both Venue and RearrangedTo filled, or Cancel ticked. With only one of the
-        ' two filled and Cancel clear, no branch matches and nothing happens.
-        If cmbVenue.Text = "" And cmbRA.Text = "" And chkCancel.Checked = False Then
+        ' Save needs both Venue and RearrangedTo filled, or Cancel ticked. With either one empty
+        ' and Cancel clear, a message asks for them.
+        If (cmbVenue.Text = "" Or cmbRA.Text = "") And chkCancel.Checked = False Then
             MsgBox("Either Venue/RearrangedTo fields can't be empty or Cancel should have been Ticked.")
             cmbRA.Focus()
         ElseIf cmbVenue.Text <> "" And cmbRA.Text <> "" And chkCancel.Checked = False Then
@@ -242,17 +246,18 @@ Public Class ClassRearranged
         ' culture and throws on an empty box.
         dat = CDate(txtDat.Text)
         sqlConn.Open()
+        Dim tran As SqlTransaction = sqlConn.BeginTransaction()
+        Try
         ' Deleting before inserting means this form leaves one TimeTableReArr row per ClassID
         ' however many times the class is saved.
         Me.str = "Delete From TimeTableReArr Where ClassID=@ClassID"
         cmd.CommandText = str
         cmd.Connection = sqlConn
+        cmd.Transaction = tran
         cmd.Parameters.Clear()
         cmd.Parameters.AddWithValue("@ClassID", txtCID.Text)
         cmd.ExecuteNonQuery()
-        sqlConn.Close()
 
-        sqlConn.Open()
         Me.str = "Insert Into TimeTableReArr(ClassID,BatchCode,TimeStart,TimeEnd,Dates,FacultyID,Descriptions,Venue,RearrangedTo,Reason,IfCancelled,Phase,CentCode,LogBy,AccessTime)Values(" & _
        "@ClassID,@BatchCode,@TimeStart,@TimeEnd,@Dates,@FacultyID,@Descriptions,@Venue,@RearrangedTo,@Reason,@IfCancelled,@Phase,@CentCode,@LogBy,@AccessTime)"
         cmd.CommandText = str
@@ -277,12 +282,10 @@ Public Class ClassRearranged
         ' Logged with the client's own clock in 24-hour form.
         cmd.Parameters.AddWithValue("@AccessTime", Format(Now(), "yyyy-MM-dd HH:mm:ss"))
         cmd.ExecuteNonQuery()
-        sqlConn.Close()
 
         ' Both branches overwrite Venue and RearrangedTo in TimeTable, so cancelling blanks the
         ' venue held there.
         If chkCancel.Checked = True Then
-            sqlConn.Open()
             Me.str1 = "Update TimeTable set Descriptions=@Descriptions,Reason=@Reason,Venue=@Venue,RearrangedTo=@RearrangedTo,IfCancelled='1' where classid=@ClassID"
             cmd.CommandText = str1
             cmd.Connection = sqlConn
@@ -293,9 +296,7 @@ Public Class ClassRearranged
             cmd.Parameters.AddWithValue("@RearrangedTo", cmbRA.Text)
             cmd.Parameters.AddWithValue("@ClassID", txtCID.Text)
             cmd.ExecuteNonQuery()
-            sqlConn.Close()
         Else
-            sqlConn.Open()
             Me.str1 = "Update TimeTable set Descriptions=@Descriptions,Reason=@Reason,Venue=@Venue,RearrangedTo=@RearrangedTo,IfCancelled='' where classid=@ClassID"
             cmd.CommandText = str1
             cmd.Connection = sqlConn
@@ -306,8 +307,14 @@ Public Class ClassRearranged
             cmd.Parameters.AddWithValue("@RearrangedTo", cmbRA.Text)
             cmd.Parameters.AddWithValue("@ClassID", txtCID.Text)
             cmd.ExecuteNonQuery()
-            sqlConn.Close()
         End If
+        tran.Commit()
+        Catch
+            tran.Rollback()
+            Throw
+        Finally
+            sqlConn.Close()
+        End Try
 
         MsgBox("Success!!!")
         If sqlConn.State = ConnectionState.Open Then sqlConn.Close()
