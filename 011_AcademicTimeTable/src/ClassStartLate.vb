@@ -71,6 +71,7 @@ Public Class ClassStartLate
                 da.SelectCommand.Parameters.AddWithValue("@Dates", Format(Calendar1.Value, "yyyy-MM-dd"))
                 da.SelectCommand.Parameters.AddWithValue("@BatchCode", cmbBC.Text)
                 da.Fill(ds, "TimeTable")
+                sqlConn.Close()
                 If ds.Tables(0).Rows.Count > 0 Then
                     ProgressBar1.Visible = True
                     ProgressBar1.Minimum = 0
@@ -216,7 +217,9 @@ Public Class ClassStartLate
                     df = DateDiff(DateInterval.Minute, dt1, dt2)
                 Catch ex As Exception
                     MsgBox("Invalid Actual Time Start: Time part should not exceed 23Hrs and 60 Secs.")
+                    txtLSB.Text = ""
                     txtATS.Focus()
+                    Exit Sub
                 End Try
 
                 If df >= 0 Then
@@ -307,7 +310,9 @@ Public Class ClassStartLate
                     df = DateDiff(DateInterval.Minute, dt1, dt2)
                 Catch ex As Exception
                     MsgBox("Invalid Actual Time End: Time part should not exceed 23Hrs and 60 Secs.")
+                    txtLEB.Text = ""
                     txtATE.Focus()
+                    Exit Sub
                 End Try
                 ' Same sign rule as the start time. For example, scheduled 10:00 and actual 10:05
                 ' gives "5 Mins late.".
