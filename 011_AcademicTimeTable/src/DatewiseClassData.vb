@@ -80,6 +80,8 @@ Public Class DatewiseClassData
                     mastersql1_1(str1, "SatffDetails")
                     If dsMaster1_1.Tables(0).Rows.Count > 0 Then
                         c = dsMaster1_1.Tables(0).Rows(0)(0)
+                    Else
+                        Continue For
                     End If
                     ' Type is always "Class", which matches the delete filter, so rows written
                     ' here are the ones cleared when the same range is submitted again.

@@ -305,7 +305,7 @@ Public Class ReportTests
                              v.Calendar1.Value = New Date(2030, 1, 1)
                              v.Calendar2.Value = New Date(2030, 1, 31)
                              v.cmbSubmit.PerformClick()
-                             Assert.Equal(2, v.DataGrid1.Rows.Cast(Of DataGridViewRow)().Count(Function(x) Not x.IsNewRow))
+                             Assert.Equal(1, v.DataGrid1.Rows.Cast(Of DataGridViewRow)().Count(Function(x) Not x.IsNewRow)) ' F2 has no staff row: its class is not written
                              main.StaffInAndOutReportToolStripMenuItem.PerformClick()
                              Dim r = Screens.StaffIORep
                              r.cmbCC.Text = "SC01"
