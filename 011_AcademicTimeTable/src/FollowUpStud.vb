@@ -182,6 +182,7 @@ Public Class FollowUpStud
                     DataGrid2.Columns(4).Width = 120
                     lblCntAbsent.Text = dtAbsent.Rows.Count
                 Else
+                    DataGrid2.DataSource = Nothing
                     lblCntAbsent.Text = 0
                 End If
                 ss2 = "select Dates,ClassId,FacID,TimeStart,TimeEnd,FollowUp  from AbsentView1 where EnrollNo=@p0 AND Dates<=@p1 order by classid desc"
@@ -191,6 +192,7 @@ Public Class FollowUpStud
                     DataGrid3.Columns(5).Width = 450
                     lblHistoryCnt.Text = dtHistory.Rows.Count
                 Else
+                    DataGrid3.DataSource = Nothing
                     lblHistoryCnt.Text = 0
                 End If
                 Panel2.Visible = True
@@ -270,7 +272,7 @@ Public Class FollowUpStud
                 DataGrid4.DataSource = Nothing
                 DataGrid1.DataSource = Nothing
                 d1 = Format(Calendar1.Value, "yyyy-MM-dd")
-                ss = "select Distinct BatchCode  from Attendance where Dates='" & d1 & "' AND (Followup IS NOT NULL or FollowUp<>'') AND Attendance='A' AND (" & bc & ")"
+                ss = "select Distinct BatchCode  from Attendance where Dates='" & d1 & "' AND (Followup IS NOT NULL AND FollowUp<>'') AND Attendance='A' AND (" & bc & ")"
                 mastersqlBat(ss, "Attendance")
                 If dsMasterBat.Tables(0).Rows.Count > 0 Then
                     DataGrid4.Visible = True
@@ -287,7 +289,7 @@ Public Class FollowUpStud
                     lblAlreadyBat.Visible = True
                     lblAlready.Visible = True
                 End If
-                s = "select Distinct BatchCode  from Attendance where Dates='" & d1 & "' AND (Followup IS NULL or FollowUp='') AND (" & bc & ")"
+                s = "select Distinct BatchCode  from Attendance where Dates='" & d1 & "' AND (Followup IS NULL or FollowUp='') AND Attendance='A' AND (" & bc & ")"
                 mastersql3(s, "Attendance")
                 If dsMaster3.Tables(0).Rows.Count > 0 Then
                     DataGrid1.Visible = True
@@ -383,6 +385,7 @@ Public Class FollowUpStud
             Command.Parameters.AddWithValue("@CCentre" & i, "%" + Temp(i) + "%")
         Next
         Dim dr As SqlDataReader = Command.ExecuteReader
+        str2 = txtFollowup.Text
         While dr.Read
             str1 = dr(0).ToString
             str2 = txtFollowup.Text + " / " + str1
