@@ -74,11 +74,11 @@ Public Class FollowupRep2
             For j = 0 To dsMaster2.Tables(0).Rows.Count - 1
                 ' Formatting and assigning back to a Date keeps only the day, at midnight.
                 UniqueDt = Format(dsMaster2.Tables(0).Rows(j)(0), "yyyy-MM-dd")
-                sqlstr2 = "select distinct FollowedBy from Attendance where FollowedOn='" & Format(UniqueDt, "yyyy-MM-dd") & "'"
+                sqlstr2 = "select distinct FollowedBy from Attendance where FollowedOn='" & Format(UniqueDt, "yyyy-MM-dd") & "' AND (" & CenCode & ")"
                 mastersql3(sqlstr2, "Attendance")
                 For i = 0 To dsMaster3.Tables(0).Rows.Count - 1
                     user = Replace(CStr(dsMaster3.Tables(0).Rows(i)(0)), "'", "''")
-                    str1 = "select count(Followup) AS CNT from Attendance where followedby='" & user & "' AND followedon='" & Format(UniqueDt, "yyyy-MM-dd") & "'"
+                    str1 = "select count(Followup) AS CNT from Attendance where followedby='" & user & "' AND followedon='" & Format(UniqueDt, "yyyy-MM-dd") & "' AND (" & CenCode & ")"
                     mastersql4(str1, "Attendance")
                     If dsMaster4.Tables(0).Rows.Count > 0 Then
                         CntTotalF = dsMaster4.Tables(0).Rows(0)(0)
@@ -88,7 +88,7 @@ Public Class FollowupRep2
 
                     ' count(Followup) skips NULL follow-ups, while this counts distinct students.
                     ' Three rows for two students give TotFollowup 3 and TotEnos 2.
-                    sqlstr5 = "select count(distinct enrollno) AS CNT1 from Attendance where " & " followedby='" & user & "' AND followedon='" & Format(UniqueDt, "yyyy-MM-dd") & "'"
+                    sqlstr5 = "select count(distinct enrollno) AS CNT1 from Attendance where " & " followedby='" & user & "' AND followedon='" & Format(UniqueDt, "yyyy-MM-dd") & "' AND (" & CenCode & ")"
                     mastersql5(sqlstr5, "Attendance")
                     CntTotalE = dsMaster5.Tables(0).Rows(0)(0)
                     str1 = "insert into FollowUpRep2(FollowedBy,TotFollowup,Followedon,TotEnos) values('" & user & "'," & CntTotalF & ",'" & Format(UniqueDt, "yyyy-MM-dd") & "'," & CntTotalE & ")"
@@ -102,7 +102,7 @@ Public Class FollowupRep2
             mastersql1_1(sqlstr2, "GeneralFollowup")
             For i = 0 To dsMaster1_1.Tables(0).Rows.Count - 1
                 UniqueDt = Format(dsMaster1_1.Tables(0).Rows(i)(0), "yyyy-MM-dd")
-                sqlstr2 = "select distinct FollowedBy from GeneralFollowup where DatOfFollow='" & Format(UniqueDt, "yyyy-MM-dd") & "'"
+                sqlstr2 = "select distinct FollowedBy from GeneralFollowup where DatOfFollow='" & Format(UniqueDt, "yyyy-MM-dd") & "' AND (" & CenCode1 & ")"
                 mastersql1_2(sqlstr2, "GeneralFollowup")
                 For j = 0 To dsMaster1_2.Tables(0).Rows.Count - 1
                     user = Replace(CStr(dsMaster1_2.Tables(0).Rows(j)(0)), "'", "''")
@@ -110,11 +110,11 @@ Public Class FollowupRep2
                     ' person and day.
                     user1 = user & "(G)"
                     ' count(*) counts every row, unlike count(Followup) above.
-                    str1 = "select count(*) AS CNT from GeneralFollowup where followedby='" & user & "' AND DatOfFollow='" & Format(UniqueDt, "yyyy-MM-dd") & "'"
+                    str1 = "select count(*) AS CNT from GeneralFollowup where followedby='" & user & "' AND DatOfFollow='" & Format(UniqueDt, "yyyy-MM-dd") & "' AND (" & CenCode1 & ")"
                     mastersql1_3(str1, "GeneralFollowup")
                     CntTotalF = dsMaster1_3.Tables(0).Rows(0)(0)
 
-                    str1 = "select count(distinct eno) AS CNT from GeneralFollowup where " & " followedby='" & user & "' AND DatOfFollow='" & Format(UniqueDt, "yyyy-MM-dd") & "'"
+                    str1 = "select count(distinct eno) AS CNT from GeneralFollowup where " & " followedby='" & user & "' AND DatOfFollow='" & Format(UniqueDt, "yyyy-MM-dd") & "' AND (" & CenCode1 & ")"
                     mastersql1_4(str1, "GeneralFollowup")
                     CntTotalE = dsMaster1_4.Tables(0).Rows(0)(0)
                     str1 = "insert into FollowUpRep2(FollowedBy,TotFollowup,Followedon,TotEnos) values('" & user1 & "'," & CntTotalF & ",'" & Format(UniqueDt, "yyyy-MM-dd") & "'," & CntTotalE & ")"
