@@ -54,7 +54,10 @@ Public Class FollowupRep3
         ' requested.
         st = "delete From FollowupCons"
         mastersql(st, "FollowupCons")
-        ' The range comes from the picker values, not the text boxes, so typed dates are ignored.
+        ' The range comes from the picker values, which are first set from any dates typed in the text boxes.
+        Dim sd, ed As Date
+        If Date.TryParse(txtSD.Text, sd) Then Calendar1.Value = sd
+        If Date.TryParse(txtED.Text, ed) Then Calendar2.Value = ed
         st1 = "select distinct dates From Attendance where (Dates>='" + Format(Calendar1.Value, "yyyy-MM-dd") + "' And dates<='" + Format(Calendar2.Value, "yyyy-MM-dd") + "') AND DATES IS NOT NULL"
         mastersql1(st1, "Attendance")
         If dsMaster1.Tables(0).Rows.Count > 0 Then
