@@ -45,18 +45,20 @@ Public Class ImportBatchAssociation
                     filename = fn(i1)
                 End If
             Next
-            cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & filename & ";Extended Properties=""Excel 8.0;HDR=Yes and IMEX=1"""
+            cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & filename & ";Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1"""
             cn.Open()
 
             Try
                 cmd = New OleDbCommand("Select * from [sheet1$]", cn)
                 da.SelectCommand = cmd
                 ds.Clear()
-                ' Any failure of this query is reported as a wrong sheet name.
+                ' Any failure of this query is reported with its own error message.
                 da.Fill(ds, "sheet1")
             Catch ex As Exception
-                MessageBox.Show(" Sheet Name should be sheet1.")
+                MessageBox.Show(" Could not read sheet1: " & ex.Message)
                 Exit Sub
+            Finally
+                cn.Close()
             End Try
             ProgressBar1.Visible = True
             lblPercent.Visible = True
