@@ -27,7 +27,7 @@ Public Class ImportPerformanceInterviewRep
                     sfilen = path(j)
                 End If
             Next
-            cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sfilen & ";Extended Properties=""Excel 8.0;HDR=Yes and IMEX=1"""
+            cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sfilen & ";Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1"""
             cn.Open()
             Try
                 cmd = New OleDb.OleDbCommand("Select * from [sheet1$]", cn)
@@ -37,6 +37,8 @@ Public Class ImportPerformanceInterviewRep
             Catch ex As Exception
                 MessageBox.Show(" Sheet Name should be sheet1.")
                 Exit Sub
+            Finally
+                cn.Close()
             End Try
             ProgressBar1.Visible = True
             lblPercent.Visible = True
