@@ -35,7 +35,7 @@ Public Class ImportStaffInAndOut
                     SS = Arr(j)
                 End If
             Next
-            myConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SS & ";Extended Properties=""Excel 8.0;HDR=Yes and IMEX=1"""
+            myConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SS & ";Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1"""
 
             myConnection.Open()
             Try
@@ -47,6 +47,8 @@ Public Class ImportStaffInAndOut
             Catch ex As Exception
                 MessageBox.Show(" Sheet Name should be sheet1.")
                 Exit Sub
+            Finally
+                myConnection.Close()
             End Try
 
             ProgressBar1.Visible = True
