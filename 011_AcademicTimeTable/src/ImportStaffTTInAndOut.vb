@@ -54,11 +54,11 @@ Public Class ImportStaffTTInAndOut
 
             For i = 0 To dsMaster1.Tables(0).Rows.Count - 1
                 FacultyID = dsMaster1.Tables(0).Rows(i).Item(0)
-                FN = dsMaster1.Tables(0).Rows(i).Item(1)
+                FN = dsMaster1.Tables(0).Rows(i).Item(1).ToString()
 
                 ' A ReArrangedTo of one character or less counts as not rearranged, so the class
                 ' is logged under FacultyID.
-                If Len(FN) > 1 Then
+                If Len(FN) > 1 AndAlso Not String.Equals(FN, "Null", StringComparison.OrdinalIgnoreCase) Then
                     sq1 = "Select ECode from StaffDetailsView where EmpId='" & Replace(FN, "'", "''") & "'"
                 Else
                     sq1 = "Select ECode from StaffDetailsView where EmpId='" & Replace(FacultyID, "'", "''") & "'"
@@ -72,7 +72,7 @@ Public Class ImportStaffTTInAndOut
                     For j = 0 To dsMaster2.Tables(0).Rows.Count - 1
 
                         FName = dsMaster2.Tables(0).Rows(j).Item(0)
-                        If Len(FN) > 1 Then
+                        If Len(FN) > 1 AndAlso Not String.Equals(FN, "Null", StringComparison.OrdinalIgnoreCase) Then
                             sq2 = "Select CentCode+'A' as CCode,BatchCode,Dates,TimeStart,CentCode+'B' as CCode1,TimeEnd from TimeTable where dates>='" & Format(Calendar1.Value, "yyyy-MM-dd") & "' And dates<='" & Format(Calendar2.Value, "yyyy-MM-dd") & "' and CentCode LIKE '%" & Replace(cmbCC.Text, "'", "''") & "%' And (BatchCode IS NOT NULL And BatchCode<>'') And (TimeStart IS NOT NULL And TimeStart<>'') AND (TimeEnd IS NOT NULL And TimeEnd<>'') And FacultyID='" & Replace(FacultyID, "'", "''") & "' AND ReArrangedTo='" & Replace(FN, "'", "''") & "'"
                         Else
                             ' Takes only the lecturer's own classes. Empty values, NULL and the
