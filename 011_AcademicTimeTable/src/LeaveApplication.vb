@@ -33,9 +33,12 @@ Public Class LeaveApplication
                 cmd.Parameters.AddWithValue("@ApproveBy", cmbApproveBy.Text)
                 cmd.Parameters.AddWithValue("@ApprName", txtApproveName.Text)
                 cmd.Parameters.AddWithValue("@CentCode", cmbCC.Text)
-                sqlConn.Open()
-                cmd.ExecuteNonQuery()
-                sqlConn.Close()
+                Try
+                    sqlConn.Open()
+                    cmd.ExecuteNonQuery()
+                Finally
+                    sqlConn.Close()
+                End Try
                 MsgBox("Successfully Submitted")
                 ' Centre code and both dates are kept, so several applications from one centre can
                 ' be entered in a row.
@@ -72,6 +75,8 @@ Public Class LeaveApplication
             If dr.HasRows = False Then
                 MsgBox("Sorry. The EnrollmentNo:" + txtENo.Text + " does not exist in " + cmbCC.Text + " centre.")
                 cmbCC.Focus()
+                cmdSubmit.Enabled = False
+            Else
                 cmdSubmit.Enabled = True
             End If
             sqlConn.Close()
@@ -101,8 +106,8 @@ Public Class LeaveApplication
                 ' The colon test uses the box text, so input already in hh:mm form is not
                 ' converted again.
                 If txtTF.Text.Contains(":") = False And Len(timest) = 4 Then
-                    ' The range applies to the four digits read as one number.
-                    If Val(timest) >= 0.0 And Val(timest) <= 2459 Then
+                    ' The first two digits are the hour and the last two the minutes.
+                    If Val(timest) >= 0.0 And Val(timest.Substring(0, 2)) <= 23 And Val(timest.Substring(2, 2)) <= 59 Then
                         ' Puts a colon before the third digit, e.g. 0930 gives 09:30 and 1745
                         ' gives 17:45.
                         For j As Integer = 1 To Len(timest)
@@ -145,7 +150,7 @@ Public Class LeaveApplication
                     timest = "0" + timest
                 End If
                 If txtTT.Text.Contains(":") = False And Len(timest) = 4 Then
-                    If Val(timest) >= 0.0 And Val(timest) <= 2459 Then
+                    If Val(timest) >= 0.0 And Val(timest.Substring(0, 2)) <= 23 And Val(timest.Substring(2, 2)) <= 59 Then
                         For j As Integer = 1 To Len(timest)
                             i = Mid(timest, j, 1)
                             If j = 3 Then
