@@ -8,12 +8,11 @@ Public Class LeaveApplicationRep
         If CheckCtr = 1 Then
             If cmbCC.Text <> "" Then
                 ' Doubling single quotes keeps a centre code from closing the SQL string literal.
-                Str = "Select * from LeaveApps where CentCode='" & Replace(cmbCC.Text, "'", "''") & "'"
+                Str = "Select * from LeaveApps where CentCode='" & Replace(cmbCC.Text, "'", "''") & "' and DatF >= '" & Format(DF.Value, "yyyyMMdd") & "' and DatT <= '" & Format(DT.Value, "yyyyMMdd") & "'"
                 mastersql(Str, "BatchDetails")
                 Me.CRViewer91.Visible = False
                 Me.PBox1.Visible = True
-                ' This count covers every date for the centre; the date range is applied only by
-                ' the selection formula.
+                ' This count covers only the chosen date range, matching the selection formula.
                 If dsMaster.Tables(0).Rows.Count > 0 Then
                     Report1.Refresh()
                     Report1.DataSourceConnections.Item(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "<db-user>", "<db-password>")
