@@ -72,7 +72,10 @@ Public Class Login
             cmd.Parameters.AddWithValue("@password", txtPass.Text)
             CNCheck.Open()
             Dim rsCheck As SqlDataReader = cmd.ExecuteReader
-            If rsCheck.HasRows Then
+            Dim checkHasRows As Boolean = rsCheck.HasRows
+            rsCheck.Close()
+            CNCheck.Close()
+            If checkHasRows Then
 
                 Dim CNCheckpass As New SqlConnection
                 CNCheckpass.ConnectionString = CN2
@@ -83,7 +86,10 @@ Public Class Login
 
                 CNCheckpass.Open()
                 Dim rsCheckpass As SqlDataReader = cmd1.ExecuteReader
-                If rsCheckpass.HasRows Then
+                Dim checkpassHasRows As Boolean = rsCheckpass.HasRows
+                rsCheckpass.Close()
+                CNCheckpass.Close()
+                If checkpassHasRows Then
                     Dim CNCheckEAppr As New SqlConnection
                     CNCheckEAppr.ConnectionString = CN2
                     Dim CheckEAppr As String = "select distinct centres  from passpass where username=@username and Password=@password and Active='1' AND TimeTable='1'"
@@ -99,12 +105,16 @@ Public Class Login
                         While rsCheckEAppr.Read()
                             Mainfrm.txtCC.Text = rsCheckEAppr(0)
                         End While
+                        rsCheckEAppr.Close()
+                        CNCheckEAppr.Close()
                         Me.Hide()
 
                         Mainfrm.Show()
                         Mainfrm.txtCC.Enabled = False
                     Else
                         MsgBox("Sorry, You are not authorised to enter into TimeTable Module.")
+                        rsCheckEAppr.Close()
+                        CNCheckEAppr.Close()
                         Exit Sub
                     End If
                     Assign()
@@ -134,9 +144,10 @@ Public Class Login
                     strnavversion = True
                 Else
                     strnavversion = False
-                    updater.Show()
                     updater.gpcritical.Visible = True
                     updater.gpnoncritical.Visible = False
+                    ' Modal, so the user has the updater before the close below ends the program.
+                    updater.ShowDialog()
                     Me.Close()
 
                 End If
@@ -173,7 +184,10 @@ Public Class Login
             cmd.Parameters.AddWithValue("@password", txtPass.Text)
             CNCheck.Open()
             Dim rsCheck As SqlDataReader = cmd.ExecuteReader
-            If rsCheck.HasRows Then
+            Dim checkHasRows As Boolean = rsCheck.HasRows
+            rsCheck.Close()
+            CNCheck.Close()
+            If checkHasRows Then
 
                 Dim CNCheckpass As New SqlConnection
                 CNCheckpass.ConnectionString = CN2
@@ -184,7 +198,10 @@ Public Class Login
 
                 CNCheckpass.Open()
                 Dim rsCheckpass As SqlDataReader = cmd1.ExecuteReader
-                If rsCheckpass.HasRows Then
+                Dim checkpassHasRows As Boolean = rsCheckpass.HasRows
+                rsCheckpass.Close()
+                CNCheckpass.Close()
+                If checkpassHasRows Then
                     Dim CNCheckEAppr As New SqlConnection
                     CNCheckEAppr.ConnectionString = CN2
                     Dim CheckEAppr As String = "select distinct centres  from passpass where username=@username and Password=@password and Active='1' AND TimeTable='1'"
@@ -199,12 +216,16 @@ Public Class Login
                         While rsCheckEAppr.Read()
                             Mainfrm.txtCC.Text = rsCheckEAppr(0)
                         End While
+                        rsCheckEAppr.Close()
+                        CNCheckEAppr.Close()
                         Me.Hide()
 
                         Mainfrm.Show()
                         Mainfrm.txtCC.Enabled = False
                     Else
                         MsgBox("Sorry, You are not authorised to enter into TimeTable Module.")
+                        rsCheckEAppr.Close()
+                        CNCheckEAppr.Close()
                         Exit Sub
                     End If
                     Assign()
@@ -281,7 +302,8 @@ Public Class Login
             Mainfrm.ClassStartingLateToolStripMenuItem.Enabled = False
             Mainfrm.AttendanceNotEnteredReportToolStripMenuItem.Enabled = False
         End If
-        CN22.Close()
+        reader6.Close()
+        CN33.Close()
 
         '----CRT for Transfer Centre
         Dim CRTTOCen As Integer
@@ -349,6 +371,8 @@ Public Class Login
                 Mainfrm.StaffTransferToolStripMenuItem.Enabled = False
             End If
         End While
+        reader8.Close()
+        CN4.Close()
         '-----------------------------------------------------------------
         '-------------------------------ecampaign-----------------------
         Dim QueryECamp As String
