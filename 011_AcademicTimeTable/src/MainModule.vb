@@ -38,6 +38,7 @@ Module MainModule
         ' across the sender's full client size.
         Dim b As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(r, Color.FromArgb(240, 155, 0), Color.FromArgb(180, 180, 180), Drawing2D.LinearGradientMode.ForwardDiagonal)
         g.FillRectangle(b, r)
+        b.Dispose()
 
     End Sub
     ''' <summary>
@@ -208,6 +209,8 @@ Public Class MyRenderer
             ' giving the highlight a standard button look.
             b.DrawToBitmap(bitmap, rc)
             e.Graphics.DrawImage(bitmap, Point.Empty)
+            bitmap.Dispose()
+            b.Dispose()
 
         End If
     End Sub
