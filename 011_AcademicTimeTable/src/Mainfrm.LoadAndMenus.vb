@@ -60,27 +60,31 @@ Partial Public Class Mainfrm
                 ' server returns.
                 cmdtext = "select distinct studycentrecode from studycentres"
                 MyAcCmd = New SqlCommand(cmdtext, MyAcCn)
-                ' Open and the reader sit outside any Try. A connection or query failure raises
+                ' Open and the reader have no Catch. A connection or query failure raises
                 ' out of Centres into Main_Load, which calls Centres before the rights check, so
                 ' that check is then skipped.
                 MyAcCn.Open()
 
-                MyAcRead = MyAcCmd.ExecuteReader()
-                ' i marks the first row so the list gets no leading comma. Rows A, B and C give
-                ' "A,B,C".
-                i = 1
-                ' With no rows, txtCC keeps the literal "*".
-                If MyAcRead.HasRows = True Then
-                    While MyAcRead.Read
-                        If i = 1 Then
-                            txtCC.Text = MyAcRead(0)
-                        Else
-                            txtCC.Text = txtCC.Text & "," & MyAcRead(0)
-                        End If
-                        i = i + 1
-                    End While
-                End If
-                MyAcCn.Close()
+                Try
+                    MyAcRead = MyAcCmd.ExecuteReader()
+                    ' i marks the first row so the list gets no leading comma. Rows A, B and C give
+                    ' "A,B,C".
+                    i = 1
+                    ' With no rows, txtCC keeps the literal "*".
+                    If MyAcRead.HasRows = True Then
+                        While MyAcRead.Read
+                            If i = 1 Then
+                                txtCC.Text = MyAcRead(0)
+                            Else
+                                txtCC.Text = txtCC.Text & "," & MyAcRead(0)
+                            End If
+                            i = i + 1
+                        End While
+                    End If
+                    MyAcRead.Close()
+                Finally
+                    MyAcCn.Close()
+                End Try
             End If
         End If
     End Sub
@@ -88,9 +92,8 @@ Partial Public Class Mainfrm
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
         Get
             Dim p As CreateParams = MyBase.CreateParams
-            ' This assignment replaces the base class styles instead of adding to them, so
-            ' CS_NOCLOSE becomes the only class style of this window.
-            p.ClassStyle = CS_NOCLOSE
+            ' CS_NOCLOSE is added to the base class styles, which are kept.
+            p.ClassStyle = p.ClassStyle Or CS_NOCLOSE
             Return p
         End Get
     End Property
@@ -142,8 +145,11 @@ Partial Public Class Mainfrm
             Else
                 StaffShiftTimingMechanismToolStripMenuItem.Enabled = False
             End If
+            myCCreader2.Close()
         Catch ex As Exception
 
+        Finally
+            MyCC.Close()
         End Try
 
 
