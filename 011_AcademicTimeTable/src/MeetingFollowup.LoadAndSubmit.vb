@@ -22,7 +22,7 @@ Partial Public Class MeetingFollowup
 
         ' Only dates from today onward are offered. They are shown as dd-MMM-yyyy, and that text
         ' is later converted back to a Date wherever dat is assigned from cmbMD.Text.
-        st = "select Distinct SchedDat from WebConTT where scheddat>=getdate()"
+        st = "select Distinct SchedDat from WebConTT where scheddat>=cast(getdate() as date)"
         mastersql0(st, "WebConTT")
 
         If dsMaster0.Tables(0).Rows.Count > 0 Then
@@ -125,6 +125,7 @@ Partial Public Class MeetingFollowup
         End If
         txtMob.BackColor = Color.Cyan
 
+        If cnn3 IsNot Nothing Then cnn3.Close()
         cnn3 = New SqlConnection
         cnn3.ConnectionString = CN3
         cnn3.Open()
@@ -246,8 +247,10 @@ Partial Public Class MeetingFollowup
                     End If
                     If (txtConfirm.Text = "Yes") Or (txtConfirm.Text = "Y") Then
                         txtConfirm.BackColor = Color.Cyan
+                        cmdReply.Enabled = True
                     Else
                         txtConfirm.BackColor = Color.White
+                        cmdReply.Enabled = False
                     End If
 
                     ' This must stay after txtMT and txtType are filled, because their values
@@ -368,6 +371,7 @@ Partial Public Class MeetingFollowup
         Disab()
         cmbMT.Items.Clear()
         cmbType.Items.Clear()
+        If cmbMD.Text = "" Then Exit Sub
         dat = cmbMD.Text
         st = "select Distinct TS from WebConTT where scheddat>=getdate() and scheddat='" & Format(dat, "yyyy-MM-dd") & "'"
         mastersql0(st, "WebConTT")
