@@ -138,6 +138,7 @@ Partial Public Class MeetingFollowup
                 lblCnt.Text = 0
                 MsgBox("No registration is found for your Search parameter")
             End If
+            cnn4.Close()
             ' The message is built from the fields as they stand after the search. With no match,
             ' the date, number and seats are empty here.
             txtMsg.Text = vbCrLf & vbCrLf & "        Thank you for registering for specialised PERSONAL PTM on " & txtMD.Text & " at The Auditorium - Example Towers, 12 Sample Lane, Main Road (Opp City Park - Side Gate) Springfield - 100001. Your Registration Number is " & txtRN.Text & " and you have registered for " & txtSeat.Text & " seats. You are requested to occupy your seats atleast 10 mins before the commencement of your session. We look forward to a prolific interactive session with you."
@@ -251,7 +252,8 @@ Partial Public Class MeetingFollowup
         If txtCN.Text = "" Then MsgBox("Contact No can't be empty")
         If txtEMail.Text = "" Then MsgBox("EMail can't be empty")
         If txtMD.Text = "" Then MsgBox("Meeting Date can't be empty")
-        If txtMT.Text = "" Then MsgBox("Meeting Type can't be empty")
+        If txtMT.Text = "" Then MsgBox("Meeting Time can't be empty")
+        If txtType.Text = "" Then MsgBox("Meeting Type can't be empty")
         If txtSeat.Text = "" Then MsgBox("Seat can't be empty")
     End Sub
 
