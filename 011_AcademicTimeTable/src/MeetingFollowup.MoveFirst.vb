@@ -80,21 +80,20 @@ Partial Public Class MeetingFollowup
                     stt2 = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf And TypeConf=@TypeConf"
                     con = New SqlConnection
                     con.ConnectionString = CN3
-                    ' From here ds holds only the confirmed-seats result, no longer the booking
-                    ' list, so any later read of ds.Tables(0) sees a single seats column instead
-                    ' of the 18 booking columns.
-                    ds = New DataSet
-                    da = New SqlDataAdapter(stt2, con)
-                    da.SelectCommand.Parameters.AddWithValue("@DateConf", Format(dat, "yyyy-MM-dd"))
-                    da.SelectCommand.Parameters.AddWithValue("@TimeConf", txtMT.Text)
-                    da.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
+                    ' The confirmed-seats result goes into ds1, so ds keeps the booking list with
+                    ' its 18 booking columns for later navigation.
+                    ds1 = New DataSet
+                    da1 = New SqlDataAdapter(stt2, con)
+                    da1.SelectCommand.Parameters.AddWithValue("@DateConf", Format(dat, "yyyy-MM-dd"))
+                    da1.SelectCommand.Parameters.AddWithValue("@TimeConf", txtMT.Text)
+                    da1.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
                     ' Fill opens the closed connection itself and closes it again afterwards, so
                     ' no explicit Open or Close is needed.
-                    da.Fill(ds, "webconference")
-                    For i = 0 To ds.Tables(0).Rows.Count - 1
+                    da1.Fill(ds1, "webconference")
+                    For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val reads the leading number of each value, so seats of 2, 3 and a
                         ' non-numeric entry add up to 5.
-                        tot = tot + Val(ds.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -107,10 +106,9 @@ Partial Public Class MeetingFollowup
                     ' and type of the booking shown. If only some of them are filled, no branch
                     ' runs and the count label keeps its old value.
                     If cmbMD.Text <> "" And cmbMT.Text <> "" And cmbType.Text <> "" Then
-                        ' dat is read from txtMD before the fields below are refilled, so this
-                        ' count uses the date already on screen, while time and type come from the
-                        ' combos.
-                        dat = txtMD.Text
+                        ' dat is read from cmbMD, so this count uses the date, time and type
+                        ' chosen in the combos.
+                        dat = cmbMD.Text
                         ' RefNo<>'' drops rows with an empty RefNo, and also rows where RefNo is
                         ' NULL, because a comparison with NULL is never true in SQL.
                         stt = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf and TypeConf = @TypeConf and RefNo<>''"
