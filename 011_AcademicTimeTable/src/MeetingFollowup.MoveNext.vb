@@ -39,7 +39,7 @@ Partial Public Class MeetingFollowup
                     txtMD.Text = ds.Tables(0).Rows(inc).Item(12)
                     txtMT.Text = ds.Tables(0).Rows(inc).Item(13)
                     txtType.Text = ds.Tables(0).Rows(inc).Item(14)
-                    ' Only columns 15 and 17 are checked for DBNull. A null in any other column
+                    ' Only columns 15 to 17 are guarded against DBNull. A null in any other column
                     ' makes the assignment to Text raise InvalidCastException, and by then inc has
                     ' already been advanced.
                     If Not IsDBNull(ds.Tables(0).Rows(inc).Item(15)) Then
@@ -48,7 +48,7 @@ Partial Public Class MeetingFollowup
                         txtSeat.Text = ""
                     End If
 
-                    txtRN.Text = ds.Tables(0).Rows(inc).Item(16)
+                    txtRN.Text = ds.Tables(0).Rows(inc).Item(16).ToString()
                     If Not IsDBNull(ds.Tables(0).Rows(inc).Item(17)) Then
                         txtConfirm.Text = ds.Tables(0).Rows(inc).Item(17)
                     Else
@@ -93,7 +93,7 @@ Partial Public Class MeetingFollowup
                     ' Shared by both combo-driven branches, so each move starts the count at zero.
                     cnt = 0
                     If cmbMD.Text <> "" And cmbMT.Text <> "" And cmbType.Text <> "" Then
-                        dat = CDate(txtMD.Text)
+                        dat = CDate(cmbMD.Text)
                         ' Unlike the query in the tmp = 1 path, this one also drops rows whose
                         ' RefNo is empty or null, and it takes time and type from the combo boxes
                         ' rather than from the record. With confirmed rows of 2, 3 and 4 seats,
