@@ -68,7 +68,7 @@ Partial Public Class MeetingFollowup
                     stt2 = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf And TypeConf=@TypeConf"
                     con = New SqlConnection
                     con.ConnectionString = CN3
-                    ds = New DataSet
+                    ds1 = New DataSet
                     da = New SqlDataAdapter(stt2, con)
                     ' The date is sent as yyyy-MM-dd text, so the SQL comparison does not depend
                     ' on the desktop's regional date format.
@@ -77,13 +77,13 @@ Partial Public Class MeetingFollowup
                     da.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
                     ' Fill opens the connection when it is closed and closes it again afterwards,
                     ' so no explicit Open or Close is needed.
-                    da.Fill(ds, "webconference")
+                    da.Fill(ds1, "webconference")
                     ' With no confirmed rows, Count - 1 is -1, so the loop is skipped and the
                     ' total stays 0.
-                    For i = 0 To ds.Tables(0).Rows.Count - 1
+                    For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val takes the leading number and yields 0 for text that is not numeric.
                         ' For example, seats "3", "2" and "x" give a total of 5.
-                        tot = tot + Val(ds.Tables(0).Rows(i).Item(0))
+                        tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -99,14 +99,14 @@ Partial Public Class MeetingFollowup
                         stt = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf and TypeConf = @TypeConf and RefNo<>''"
                         con = New SqlConnection
                         con.ConnectionString = CN3
-                        ds = New DataSet
+                        ds1 = New DataSet
                         da = New SqlDataAdapter(stt, con)
                         da.SelectCommand.Parameters.AddWithValue("@DateConf", Format(cmbMD.Text, "yyyy-MM-dd"))
                         da.SelectCommand.Parameters.AddWithValue("@TimeConf", cmbMT.Text)
                         da.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
-                        da.Fill(ds, "webconference")
-                        For i = 0 To ds.Tables(0).Rows.Count - 1
-                            cnt = cnt + Val(ds.Tables(0).Rows(i).Item(0))
+                        da.Fill(ds1, "webconference")
+                        For i = 0 To ds1.Tables(0).Rows.Count - 1
+                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
