@@ -73,20 +73,20 @@ Partial Public Class MeetingFollowup
                 stt2 = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf And TypeConf=@TypeConf"
                 con = New SqlConnection
                 con.ConnectionString = CN3
-                ' From here ds holds only the seats rows of the matching slot, no longer the
+                ' ds1 holds only the seats rows of the matching slot; ds keeps the
                 ' registration list.
-                ds = New DataSet
-                da = New SqlDataAdapter(stt2, con)
+                ds1 = New DataSet
+                da1 = New SqlDataAdapter(stt2, con)
                 ' The date is sent as a yyyy-MM-dd string, so the parameter value does not depend
                 ' on the client culture.
-                da.SelectCommand.Parameters.AddWithValue("@DateConf", Format(dat, "yyyy-MM-dd"))
-                da.SelectCommand.Parameters.AddWithValue("@TimeConf", txtMT.Text)
-                da.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
-                da.Fill(ds, "webconference")
-                For i = 0 To ds.Tables(0).Rows.Count - 1
+                da1.SelectCommand.Parameters.AddWithValue("@DateConf", Format(dat, "yyyy-MM-dd"))
+                da1.SelectCommand.Parameters.AddWithValue("@TimeConf", txtMT.Text)
+                da1.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
+                da1.Fill(ds1, "webconference")
+                For i = 0 To ds1.Tables(0).Rows.Count - 1
                     ' Val reads the leading number and gives 0 for non-numeric text. Seats of "2",
                     ' "3" and "x" total 5.
-                    tot = tot + Val(ds.Tables(0).Rows(i).Item(0))
+                    tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                 Next i
                 lblNo.Visible = True
                 lblCnt.Visible = True
@@ -105,14 +105,14 @@ Partial Public Class MeetingFollowup
                     stt = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf and TypeConf = @TypeConf and RefNo<>''"
                     con = New SqlConnection
                     con.ConnectionString = CN3
-                    ds = New DataSet
-                    da = New SqlDataAdapter(stt, con)
-                    da.SelectCommand.Parameters.AddWithValue("@DateConf", Format(cmbMD.Text, "yyyy-MM-dd"))
-                    da.SelectCommand.Parameters.AddWithValue("@TimeConf", cmbMT.Text)
-                    da.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
-                    da.Fill(ds, "webconference")
-                    For i = 0 To ds.Tables(0).Rows.Count - 1
-                        cnt = cnt + Val(ds.Tables(0).Rows(i).Item(0))
+                    ds1 = New DataSet
+                    da1 = New SqlDataAdapter(stt, con)
+                    da1.SelectCommand.Parameters.AddWithValue("@DateConf", Format(cmbMD.Text, "yyyy-MM-dd"))
+                    da1.SelectCommand.Parameters.AddWithValue("@TimeConf", cmbMT.Text)
+                    da1.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
+                    da1.Fill(ds1, "webconference")
+                    For i = 0 To ds1.Tables(0).Rows.Count - 1
+                        cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next i
                     lblNo.Visible = True
                     lblCnt.Visible = True
