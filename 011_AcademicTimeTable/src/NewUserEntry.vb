@@ -7,7 +7,7 @@ Public Class NewUserEntry
     Dim conStr As String = CN1
 
     Private Sub cmdCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCreate.Click
-        If txtEmpCode.Text <> "" And txtPass.Text <> "" And txtConPass.Text <> "" And txtDept.Text <> "" And txtCC.Text <> "" Then
+        If txtEmpCode.Text <> "" And txtPass.Text <> "" And txtConPass.Text <> "" And txtName.Text <> "" And txtDept.Text <> "" And txtCC.Text <> "" And txtPass.Text = txtConPass.Text Then
             s1 = "Select count(*) as cnt from LoginTimetable where UserId=@UserId"
             ds = New DataSet
             con = New SqlConnection()
@@ -23,6 +23,7 @@ Public Class NewUserEntry
             Else
                 s2 = "INSERT INTO LoginTimeTable(UserID,Pass,eName,Dept,Centre) values(@UserID,@Pass,@eName,@Dept,@Centre)"
                 ds = New DataSet
+                con.Close()
                 con = New SqlConnection()
                 con.ConnectionString = conStr
                 da = New SqlDataAdapter(s2, con)
@@ -37,6 +38,7 @@ Public Class NewUserEntry
                 clear()
             End If
             ds.Clear()
+            con.Close()
         Else
             checkAll()
         End If
@@ -81,6 +83,11 @@ Public Class NewUserEntry
         If txtCC.Text = "" Then
             MsgBox("CentreCode can't be empty.")
             txtCC.Focus()
+            Exit Sub
+        End If
+        If txtPass.Text <> txtConPass.Text Then
+            MsgBox("Sorry, Your Confirm Password doesn't match with your password")
+            txtConPass.Focus()
             Exit Sub
         End If
     End Sub
