@@ -37,14 +37,14 @@ Public Class NoticeBoardRep
         Dim splitword1() = Split(Replace(Trim(cmbCC.Text), "'", "''"), ",")
         If UBound(splitword1) = 0 Then
             ' The * wildcards match the code anywhere in CentCode, so "AB" also selects "XAB1".
-            cc1 = cc1 & "'*" & splitword1(0) & "*'"
+            cc1 = cc1 & "'*" & Trim(splitword1(0)) & "*'"
         Else
             For j = 0 To UBound(splitword1)
                 ' The last code gets no trailing OR, which keeps the formula well formed.
                 If j = UBound(splitword1) Then
-                    cc1 = cc1 & "'*" & splitword1(j) & "*'"
+                    cc1 = cc1 & "'*" & Trim(splitword1(j)) & "*'"
                 Else
-                    cc1 = cc1 & "'*" & splitword1(j) & "*' OR {TimeTable.CentCode} LIKE  "
+                    cc1 = cc1 & "'*" & Trim(splitword1(j)) & "*' OR {TimeTable.CentCode} LIKE  "
                 End If
             Next
         End If
@@ -62,10 +62,10 @@ Public Class NoticeBoardRep
     End Sub
 
     Private Sub cmdProceed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProceed.Click
-        Dim ccheck As Integer
+        Dim ccheck As Integer = 1
         Dim splitword() = Split(cmbCC.Text, ",")
         For i = 0 To splitword.Length - 1
-            ccheck = CentreChecking(splitword(i))
+            If ccheck = 1 Then ccheck = CentreChecking(splitword(i))
         Next
         If (ccheck = 1) Then
             ' txtSD and txtED are filled only by the pickers' ValueChanged events, so both dates
