@@ -68,10 +68,16 @@ Public Class PhasePlanEntryForm
                 cmd.Parameters.AddWithValue("@ConceptCodeB", txtBCC.Text)
                 cmd.Parameters.AddWithValue("@ConceptCodeS", txtSCC.Text)
                 cmd.Parameters.AddWithValue("@CentCode", cmbCC.Text)
-                sqlConn.Open()
-                cmd.ExecuteNonQuery()
-                MsgBox("Successfully Submitted.")
-                sqlConn.Close()
+                Try
+                    sqlConn.Open()
+                    cmd.ExecuteNonQuery()
+                    MsgBox("Successfully Submitted.")
+                Catch ex As SqlException
+                    MsgBox(ex.Message)
+                    Exit Sub
+                Finally
+                    sqlConn.Close()
+                End Try
                 ' Fields are cleared only after the insert returns, so a failed insert keeps the
                 ' entry on screen.
                 txtPC.Text = ""
