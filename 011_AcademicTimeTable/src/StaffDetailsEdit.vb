@@ -28,7 +28,7 @@ Partial Public Class StaffDetailsEdit
     ''' </summary>
     Private Sub cmdView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdView.Click
 
-        Dim sI As String
+        Dim sI As String = "1=0"
         Dim xC As String, q1 As Integer
         Dim St1 As String() ' Into varible 
         ' Each View restarts at the first record.
@@ -80,10 +80,10 @@ Partial Public Class StaffDetailsEdit
 
         Disable()
         cmdFirst.Enabled = False
-        cmdNext.Enabled = True
+        cmdNext.Enabled = dsMaster1_1.Tables(0).Rows.Count > 1
         cmdPrevious.Enabled = False
-        cmdLast.Enabled = True
-        cmdEdit.Enabled = True
-        cmdDelete.Enabled = True
+        cmdLast.Enabled = dsMaster1_1.Tables(0).Rows.Count > 1
+        cmdEdit.Enabled = dsMaster1_1.Tables(0).Rows.Count > 0
+        cmdDelete.Enabled = dsMaster1_1.Tables(0).Rows.Count > 0
     End Sub
 End Class
