@@ -57,13 +57,15 @@ Partial Public Class StaffDetailsEditInd
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(9)) Then
             ' 01/01/1900 marks a date that was never entered, so it shows as an empty box. A null
-            ' date leaves the box unchanged rather than cleared, so the value from an earlier call
-            ' stays visible. Every date block below follows the same rule.
+            ' date clears the box as well, so no value from an earlier call stays visible.
+            ' Every date block below follows the same rule.
             If dsMaster1_1.Tables(0).Rows(cnt).Item(9) = "01/01/1900" Then
                 txtDoJC.Text = ""
             Else
                 txtDoJC.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(9)
             End If
+        Else
+            txtDoJC.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(10)) Then
             txtCDesign.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(10)
@@ -79,6 +81,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtDobA.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(11)
             End If
+        Else
+            txtDobA.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(12)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(12) = "01/01/1900" Then
@@ -86,6 +90,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtDobP.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(12)
             End If
+        Else
+            txtDobP.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(13)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(13) = "01/01/1900" Then
@@ -93,6 +99,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtDoJF.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(13)
             End If
+        Else
+            txtDoJF.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(14)) Then
             ' Like cmbCat, the stored text is shown even when it is not one of the combo box's
@@ -128,6 +136,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtLTO.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(17)
             End If
+        Else
+            txtLTO.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(18)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(18) = "01/01/1900" Then
@@ -135,6 +145,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtDueProb.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(18)
             End If
+        Else
+            txtDueProb.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(19)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(19) = "01/01/1900" Then
@@ -142,6 +154,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtActProb.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(19)
             End If
+        Else
+            txtActProb.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(20)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(20) = "01/01/1900" Then
@@ -149,6 +163,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtDueCon.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(20)
             End If
+        Else
+            txtDueCon.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(21)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(21) = "01/01/1900" Then
@@ -156,6 +172,8 @@ Partial Public Class StaffDetailsEditInd
             Else
                 txtActCon.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(21)
             End If
+        Else
+            txtActCon.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(22)) Then
             txtMA.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(22)
