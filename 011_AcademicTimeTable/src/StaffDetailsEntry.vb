@@ -410,6 +410,7 @@ Partial Public Class StaffDetailsEntry
 
 
             '----- HH VALIDATION
+            If InStr(txtSSA.Text, ":") = 2 Then txtSSA.Text = "0" & txtSSA.Text 'h:mm -> hh:mm
             If Mid(txtSSA.Text, 1, 2) > 23 Then 'hours should be no more than 23 and cannot be more than 2 digits long
                 MsgBox("Sorry, HOUR part is not valid.")
                 txtSSA.Focus()
