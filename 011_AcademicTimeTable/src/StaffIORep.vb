@@ -24,15 +24,20 @@ Public Class StaffIORep
             ' The text boxes are filled only when a calendar value changes, so each date must be
             ' picked at least once.
             If txtSD.Text <> "" And txtED.Text <> "" And cmbCC.Text <> "" Then
+                Dim sd, ed As Date
+                If Not Date.TryParse(txtSD.Text, sd) Or Not Date.TryParse(txtED.Text, ed) Then
+                    MsgBox("Please enter a valid Start Date and End Date")
+                    Exit Sub
+                End If
                 CRViewer91.Visible = False
                 PBox1.Visible = True
                 Report23.Refresh()
                 Report23.DataSourceConnections(0).SetConnection(My.Settings.SqlServerHost, "TimeTable", "admuser", "<db-password>")
 
-                ' The filter reads the calendar values, not the text boxes, so a typed date is
-                ' ignored. Single quotes are doubled to keep the centre code inside the formula's
+                ' The filter reads the dates shown in the text boxes, so a typed date is
+                ' used. Single quotes are doubled to keep the centre code inside the formula's
                 ' string literal, and a centre matches exactly or as a substring.
-                Report23.RecordSelectionFormula = "({Attr4.Dates} >= #" & Format(Calendar1.Value, "yyyy-MM-dd") & "# And {Attr4.Dates} <= #" & Format(Calendar2.Value, "yyyy-MM-dd") & "#)" _
+                Report23.RecordSelectionFormula = "({Attr4.Dates} >= #" & Format(sd, "yyyy-MM-dd") & "# And {Attr4.Dates} <= #" & Format(ed, "yyyy-MM-dd") & "#)" _
                                                     & " AND ({Attr4.CCentre}='" & Replace(cmbCC.Text, "'", "''") & "' or {Attr4.CCentre} like '*" & Replace(cmbCC.Text, "'", "''") & "*')"
 
                 CRViewer91.ReportSource = Report23
