@@ -21,6 +21,7 @@ Public Class StaffShiftTime
 
                 sqlCon.Open()
                 da.SelectCommand = cmd
+                dsMaster.Clear()
                 ' Only the first table in dsMaster is read when the sheet is written.
                 da.Fill(dsMaster, "Tab1")
 
@@ -35,7 +36,6 @@ Public Class StaffShiftTime
                 dsMaster.Dispose()
             End Try
         End If
-        End
     End Sub
     Dim filename As String
     Private Sub GenerateExcel()
@@ -82,7 +82,14 @@ Public Class StaffShiftTime
 
             filename = My.Settings.StaffIOFile
             ' The file is saved to the path of the StaffIOFile setting before Excel is made visible.
-            .ActiveCell.Worksheet.SaveAs(filename)
+            Try
+                .ActiveCell.Worksheet.SaveAs(filename)
+            Catch
+                .DisplayAlerts = False
+                .Quit()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(objexcel)
+                Throw
+            End Try
 
             ProgressBar1.Visible = False
 
