@@ -53,6 +53,7 @@ Public Class StaffTransfer
             da = New SqlDataAdapter(Str, sqlCon)
             da.SelectCommand.Parameters.AddWithValue("@ECode", txtEC.Text)
             da.Fill(ds, "staffdetails")
+            sqlCon.Close()
             ' If several rows match, only the first is used.
             If ds.Tables(0).Rows.Count > 0 Then
                 ' EName and CC stay in fields because the confirmation and success messages in
@@ -86,7 +87,7 @@ Public Class StaffTransfer
             Dim msg As String
             msg = MsgBox("Do you really want to transfer Mr/Ms " & EName & " - (" & txtEC.Text & ") to " & txtTCC.Text & " Centre.", MsgBoxStyle.YesNo)
             If msg = vbYes Then
-                On Error Resume Next
+                On Error GoTo TransferFailed
                 sqlCon.Open()
 
                 Str = "Update StaffDetails set CCentre=@CCentre,DOJC=@DOJC Where ECode=@ECode"
@@ -119,5 +120,10 @@ Public Class StaffTransfer
             MsgBox("Please Check your Employee Code / Centre Code.")
             Exit Sub
         End If
+        Exit Sub
+TransferFailed:
+        MsgBox("The transfer could not be completed: " & Err.Description)
+        sqlCon.Close()
+        If sqlCon1 IsNot Nothing Then sqlCon1.Close()
     End Sub
 End Class
