@@ -170,7 +170,7 @@ Public Class StaffWkOffEntry
                     view()
 
                 Else
-                    s1 = "select distinct WeekOff from staffdetails where (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%') and WeekOff<>'' and WeekOff IS NOT NULL and ContinueF='Yes'"
+                    s1 = "select distinct WeekOff from staffdetails where (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%') and WeekOff<>'' and WeekOff IS NOT NULL and ContinueF='Yes'"
                     mastersql1_2(s1, "staffdetails")
                     If dsMaster1_2.Tables(0).Rows.Count > 0 Then
                         Dim l As Integer
@@ -181,27 +181,27 @@ Public Class StaffWkOffEntry
                             ' Day names are compared in upper case, and spaced spellings such as
                             ' "MON DAY" are also accepted.
                             If dsMaster1_2.Tables(0).Rows(l).Item(0) = "MONDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "MON DAY" Then
-                                s2 = "Select EmpId,cat from staffdetails where weekoff='Monday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%' ) and ContinueF='Yes'"
+                                s2 = "Select EmpId,cat from staffdetails where weekoff='Monday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%' ) and ContinueF='Yes'"
                                 d1 = d1
                             ElseIf dsMaster1_2.Tables(0).Rows(l).Item(0) = "TUESDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "TUES DAY" Then
-                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Tuesday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%' ) and ContinueF='Yes'"
+                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Tuesday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%' ) and ContinueF='Yes'"
                                 ' Offset from the Monday is 0 for Monday up to 6 for Sunday; for a
                                 ' week starting 05-Feb-2024, Thursday gives 08-Feb-2024.
                                 d1 = d1.AddDays(1)
                             ElseIf dsMaster1_2.Tables(0).Rows(l).Item(0) = "WEDNESDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "WEDNES DAY" Then
-                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Wednesday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%' ) and ContinueF='Yes'"
+                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Wednesday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%' ) and ContinueF='Yes'"
                                 d1 = d1.AddDays(2)
                             ElseIf dsMaster1_2.Tables(0).Rows(l).Item(0) = "THURSDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "THURS DAY" Then
-                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Thursday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%' ) and ContinueF='Yes'"
+                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Thursday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%' ) and ContinueF='Yes'"
                                 d1 = d1.AddDays(3)
                             ElseIf dsMaster1_2.Tables(0).Rows(l).Item(0) = "FRIDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "FRI DAY" Then
-                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Friday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%') and ContinueF='Yes'"
+                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Friday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%') and ContinueF='Yes'"
                                 d1 = d1.AddDays(4)
                             ElseIf dsMaster1_2.Tables(0).Rows(l).Item(0) = "SATURDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "SATUR DAY" Then
-                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Saturday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%') and ContinueF='Yes'"
+                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Saturday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%') and ContinueF='Yes'"
                                 d1 = d1.AddDays(5)
                             ElseIf dsMaster1_2.Tables(0).Rows(l).Item(0) = "SUNDAY" Or dsMaster1_2.Tables(0).Rows(l).Item(0) = "SUN DAY" Then
-                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Sunday' and (CCentre='" & SqlText(cmbCC.Text) & "' or CCentre LIKE '%" & SqlText(cmbCC.Text) & "%') and ContinueF='Yes'"
+                                s2 = "Select EmpId,Cat from staffdetails where weekoff='Sunday' and (CCentre='" & SqlText(cmbCC.Text) & "' or ','+REPLACE(CCentre,' ','')+',' LIKE '%," & SqlText(cmbCC.Text) & ",%') and ContinueF='Yes'"
                                 d1 = d1.AddDays(6)
                             End If
                             ' Written as yyyy-MM-dd, for example 2024-02-08, while WkStartOn keeps
