@@ -47,7 +47,11 @@ Public Class StudentFBMail
         da.SelectCommand.Parameters.AddWithValue("@fbid", CStr(fbid))
         da.SelectCommand.Parameters.AddWithValue("@eno", If(eno, ""))
         con.Open()
-        da.Fill(ds, "fbthread")
+        Try
+            da.Fill(ds, "fbthread")
+        Finally
+            con.Close()
+        End Try
         If ds.Tables(0).Rows.Count > 0 Then
             For i = 0 To ds.Tables(0).Rows.Count - 1
                 ' thdat is a Date, so the formatted string is turned back into a Date. When it is
@@ -177,6 +181,7 @@ Public Class StudentFBMail
 
         Dim smtp As System.Net.Mail.SmtpClient
         smtp = New System.Net.Mail.SmtpClient(SMTPServer)
+        Try
 
         ' msg is built as HTML, so the body must be marked as HTML.
         MyMailMessage.IsBodyHtml = True 'Set this to ' True' if you are sending an 'HTML' message
@@ -187,6 +192,10 @@ Public Class StudentFBMail
         Dim nwl As New System.Net.NetworkCredential("SMTP_USERNAME", "SMTP_PASSWORD")
         smtp.Credentials = nwl
         smtp.Send(MyMailMessage)
+        Finally
+            smtp.Dispose()
+            MyMailMessage.Dispose()
+        End Try
 
     End Sub
     Private Sub txtRepMsg_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRepMsg.LostFocus
