@@ -62,14 +62,17 @@ Public Class StudentFBNAO
                     ' The first record is shown, so only forward movement is enabled.
                     inc = 1
                     cmdFirst.Enabled = False
-                    cmdNext.Enabled = True
+                    cmdNext.Enabled = dsMaster.Tables(0).Rows.Count > 1
                     cmdPrevious.Enabled = False
-                    cmdLast.Enabled = True
+                    cmdLast.Enabled = dsMaster.Tables(0).Rows.Count > 1
                     lblMove.Text = inc & "/" & dsMaster.Tables(0).Rows.Count
                     Panel1.Visible = True
                     Panel2.Visible = True
                     GB2.Visible = True
                 Else
+                    Panel1.Visible = False
+                    Panel2.Visible = False
+                    GB2.Visible = False
                     MsgBox("Sorry, No feedback is available for  your request criteria.")
                 End If
 
@@ -290,14 +293,12 @@ Public Class StudentFBNAO
 
     Private Sub cmdSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSub.Click
         ' Both texts are converted to dates before the empty check below runs.
-        Dim dt1 As Date = txtActOn.Text
-        Dim dt2 As Date = txtDat.Text
+        Dim dt1 As Date = Date.ParseExact(txtActOn.Text, "dd-MM-yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        Dim dt2 As Date = Date.ParseExact(txtDat.Text, "dd-MM-yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         If txtActOn.Text <> "" And txtActBy.Text <> "" And txtActMsg.Text <> "" Then
-            ' The row is matched on enrolment number, name, centre, subject and date to the
-            ' second, not on fbid. Name and subject boxes are editable, so changing them before
-            ' Submit changes which rows match. The centre comes from the combo's current text, not
-            ' the loaded record.
-            ss = "Update SFeedBack set actionOn='" & Format(dt1, "yyyy-MM-dd HH:mm:ss") & "', actionBy='" & Replace(txtActBy.Text, "'", "''") & "',actionMsg='" & Replace(txtActMsg.Text, "'", "''") & "' Where eno='" & Replace(txtENo.Text, "'", "''") & "' AND sname='" & Replace(txtName.Text, "'", "''") & "' AND centcode='" & Replace(cmbCC.Text, "'", "''") & "' AND Subject='" & Replace(txtSubject.Text, "'", "''") & "' AND Dates='" & Format(dt2, "yyyy-MM-dd HH:mm:ss") & "'"
+            ' The row is matched on the fbid of the loaded record, so edits to the name, subject
+            ' or centre boxes do not change which row is updated.
+            ss = "Update SFeedBack set actionOn='" & Format(dt1, "yyyy-MM-dd HH:mm:ss") & "', actionBy='" & Replace(txtActBy.Text, "'", "''") & "',actionMsg='" & Replace(txtActMsg.Text, "'", "''") & "' Where fbid='" & Replace(txtfbid.Text, "'", "''") & "'"
             mastersql3(ss, "SFeedback")
             ' This message shows after every update call, however many rows matched.
             MsgBox("Action has successfully been taken.")
