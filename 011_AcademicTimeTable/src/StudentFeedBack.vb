@@ -12,8 +12,8 @@ Public Class StudentFeedBack
             cmbCC.Items.Add(arr(j))
         Next
         txtActBy.Text = Mainfrm.txtLogby.Text
-        ' Filled once at load and not refreshed per record, so every action submitted in this
-        ' session carries the time the form was opened.
+        ' Filled at load and refreshed on each submit, so every action carries the time it was
+        ' submitted.
         txtActOn.Text = Format(Now, "dd-MM-yyyy HH:mm:ss")
         txtActOn.Enabled = False
         ' The navigation handlers index dsMaster without a count check, so these stay hidden until
@@ -79,6 +79,9 @@ Public Class StudentFeedBack
                     cmdLast.Enabled = True
                     lblMove.Text = inc & "/" & dsMaster.Tables(0).Rows.Count
                 Else
+                    Panel2.Visible = False
+                    Panel1.Visible = False
+                    GB2.Visible = False
                     MsgBox("Sorry, No feedback is available for  your request criteria.")
                 End If
             Else
@@ -166,9 +169,6 @@ Public Class StudentFeedBack
             cmdPrevious.Enabled = True
             cmdFirst.Enabled = True
             cmdLast.Enabled = False
-            ' Leaves inc one below the count so that Previous, which reads Rows(inc) after
-            ' decrementing, lands on the row before the last.
-            inc = inc - 1
         Else
             lblMove.Text = inc & "/" & dsMaster.Tables(0).Rows.Count
             cmdNext.Enabled = False
@@ -217,14 +217,14 @@ Public Class StudentFeedBack
     End Sub
 
     ''' <summary>
-    ''' After the decrement, inc is used as a zero-based row index and the label shows inc + 1.
-    ''' Example with 5 rows: Last leaves inc at 4, Previous makes it 3, shows Rows(3) and labels it
-    ''' 4/5.
+    ''' After the decrement, inc is used as a zero-based row index and the label shows inc + 1;
+    ''' it is turned back into the 1-based position at the end. Example with 5 rows: Last leaves
+    ''' inc at 5, Previous makes it 3, shows Rows(3), labels it 4/5 and leaves inc at 4.
     ''' </summary>
     Private Sub cmdPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrevious.Click
-        inc = inc - 1
+        inc = inc - 2
         txtActMsg.Text = ""
-        If inc >= 1 Then
+        If inc >= 0 Then
             txtENo.Text = dsMaster.Tables(0).Rows(inc).Item(0)
             txtName.Text = dsMaster.Tables(0).Rows(inc).Item(1)
             txtBC.Text = dsMaster.Tables(0).Rows(inc).Item(2)
@@ -247,7 +247,7 @@ Public Class StudentFeedBack
 
             txtfbid.Text = dsMaster.Tables(0).Rows(inc).Item(11)
             lblMove.Text = inc + 1 & "/" & dsMaster.Tables(0).Rows.Count
-            If inc = 1 Then
+            If inc = 0 Then
                 cmdPrevious.Enabled = False
                 cmdFirst.Enabled = False
                 cmdNext.Enabled = True
@@ -267,6 +267,7 @@ Public Class StudentFeedBack
                 cmdLast.Enabled = True
             End If
         End If
+        inc = inc + 1
     End Sub
 
     ''' <summary>
@@ -278,15 +279,13 @@ Public Class StudentFeedBack
     Private Sub cmdSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSub.Click
         Dim temp As Date
         Dim temporignal As Date
+        txtActOn.Text = Format(Now, "dd-MM-yyyy HH:mm:ss")
         temp = CType(txtActOn.Text, Date)
         temporignal = CType(txtDat.Text, Date)
 
         If txtActOn.Text <> "" And txtActBy.Text <> "" And txtActMsg.Text <> "" Then
-            ' The row is matched on eno, sname, centcode, subject and the date to the second, not
-            ' on fbid, so every row sharing all five values is updated. centcode comes from the
-            ' combo's current text, which may differ from the code used at Proceed if it was
-            ' changed since.
-            ss = "Update SFeedBack set actionOn='" & Format(temp, "yyyy-MM-dd HH:mm:ss") & "', actionBy='" & txtActBy.Text.Replace("'", "''") & "',actionMsg='" & txtActMsg.Text.Replace("'", "''") & "' Where eno='" & txtENo.Text.Replace("'", "''") & "' AND sname='" & txtName.Text.Replace("'", "''") & "' AND centcode='" & cmbCC.Text.Replace("'", "''") & "' AND Subject='" & txtSubject.Text.Replace("'", "''") & "' AND Dates='" & Format(temporignal, "yyyy-MM-dd HH:mm:ss") & "'"
+            ' The row is matched on the fbid of the displayed record.
+            ss = "Update SFeedBack set actionOn='" & Format(temp, "yyyy-MM-dd HH:mm:ss") & "', actionBy='" & txtActBy.Text.Replace("'", "''") & "',actionMsg='" & txtActMsg.Text.Replace("'", "''") & "' Where fbid='" & txtfbid.Text.Replace("'", "''") & "'"
             Call mastersql3(ss, "SFeedback")
             ' No count of updated rows is checked before this message is shown.
             MsgBox("Action has successfully been taken.")
