@@ -51,7 +51,7 @@ Partial Class ttc1
                 Exit Sub
             End If
         Else
-            dgv.SelectedCells(0).Value = toolStripButton.Text.Substring(0, InStr(toolStripButton.Text, "-") - 1)
+            dgv.SelectedCells(0).Value = Trim(toolStripButton.Text.Substring(0, InStr(toolStripButton.Text, "-") - 1))
         End If
         ' The cell takes the button's text colour, so each program keeps its colour in the grid.
         dgv.SelectedCells(0).Style.ForeColor = toolStripButton.ForeColor
