@@ -28,7 +28,7 @@ Public Class TimeTableWebAndApp_NotReq
                 MsgBox("Please select a Start Date.")
                 Calendar1.Focus()
             End If
-            If Calendar1.Value = "" Then
+            If Calendar2.Value = "" Then
                 MsgBox("Please select an End Date.")
                 Calendar2.Focus()
             End If
@@ -68,7 +68,11 @@ Public Class TimeTableWebAndApp_NotReq
         da = New SqlDataAdapter(cmd)
         Dim com As New SqlCommandBuilder(da)
         ds = New DataSet
-        da.Fill(ds, "TimeTableWeb")
+        Try
+            da.Fill(ds, "TimeTableWeb")
+        Finally
+            sqlConn.Close()
+        End Try
         ' This appends the count to the label, for example "Total Records (Web): 12". It runs only
         ' once per opening because Submit is disabled below.
         lblWebCnt.Text = lblWebCnt.Text & ": " & ds.Tables(0).Rows.Count.ToString
@@ -78,7 +82,7 @@ Public Class TimeTableWebAndApp_NotReq
         ' These indexes expect the procedure to return at least 12 columns; with fewer, the column
         ' lookup throws.
         DataGrid1.Columns(0).Width = 40
-        DataGrid1.Columns(0).Width = 70
+        DataGrid1.Columns(1).Width = 70
         DataGrid1.Columns(2).Width = 40
         DataGrid1.Columns(3).Width = 40
         DataGrid1.Columns(5).Width = 40
@@ -101,7 +105,7 @@ Public Class TimeTableWebAndApp_NotReq
         End If
         sqlConn1.ConnectionString = conn
         Str1 = "sp_GetTimeTableApp"
-        Dim cmd As SqlCommand = New SqlCommand(Str1, sqlConn)
+        Dim cmd As SqlCommand = New SqlCommand(Str1, sqlConn1)
         cmd.CommandType = CommandType.StoredProcedure
         cmd.Parameters.AddWithValue("@CentCode", cmbCC.Text.ToString.Trim)
         cmd.Parameters.AddWithValue("@SD", Format(Calendar1.Value, "yyyy-MM-dd"))
@@ -110,13 +114,17 @@ Public Class TimeTableWebAndApp_NotReq
         da1 = New SqlDataAdapter(cmd)
         Dim com As New SqlCommandBuilder(da)
         ds1 = New DataSet
-        da1.Fill(ds1, "TimeTableApp")
+        Try
+            da1.Fill(ds1, "TimeTableApp")
+        Finally
+            sqlConn1.Close()
+        End Try
         lblAppCnt.Text = lblAppCnt.Text & ": " & ds1.Tables(0).Rows.Count.ToString
         Me.DataGrid2.DataSource = ds1.Tables("TimeTableApp").DefaultView
         DataGrid2.Visible = True
         DataGrid2.AllowUserToAddRows = False
         DataGrid2.Columns(0).Width = 40
-        DataGrid2.Columns(0).Width = 70
+        DataGrid2.Columns(1).Width = 70
         DataGrid2.Columns(2).Width = 40
         DataGrid2.Columns(3).Width = 40
         DataGrid2.Columns(5).Width = 40
