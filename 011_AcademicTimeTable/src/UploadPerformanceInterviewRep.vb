@@ -48,6 +48,8 @@ Public Class UploadPerformanceInterviewRep
             Catch ex As Exception
                 MessageBox.Show(" Sheet Name should be sheet1.")
                 Exit Sub
+            Finally
+                OleCon.Close()
             End Try
             ProgressBar1.Visible = True
             lblPercent.Visible = True
@@ -69,6 +71,7 @@ Public Class UploadPerformanceInterviewRep
                 Me.ds = New DataSet
                 da = New SqlDataAdapter(Str, SqlConn)
                 da.Fill(Me.ds, "Table1")
+                SqlConn.Close()
                 If IsDBNull(Me.ds.Tables(0).Rows(0)(0)) = False Then
                     FolderName = Val(Me.ds.Tables(0).Rows(0)(0)) + 1
                 Else
@@ -78,6 +81,8 @@ Public Class UploadPerformanceInterviewRep
                     For i As Integer = 0 To ds.Tables(0).Columns.Count - 1
                         If i = 0 Then
                             Dim StrA As Array = Split(ds.Tables(0).Rows(j)(i), "/")
+                            SubName = ""
+                            DesCr = ""
                             For k As Integer = 0 To StrA.Length - 1
                                 If k = 0 Then
                                     Enroll = StrA(k)
@@ -126,6 +131,7 @@ Public Class UploadPerformanceInterviewRep
         ds = New DataSet
         da = New SqlDataAdapter(Str, SqlConn)
         da.Fill(ds, "Table1")
+        SqlConn.Close()
         DOImport = ds.Tables(0).Rows(0)(0)
         lblPercent.Visible = False
         lblP.Visible = False
@@ -149,7 +155,7 @@ Public Class UploadPerformanceInterviewRep
                 End Using
             Catch errord As WebException
                 Dim responde As FtpWebResponse = DirectCast(errord.Response, FtpWebResponse)
-                If responde.StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable Then
+                If responde IsNot Nothing AndAlso responde.StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable Then
                     Try
                         requestDir = DirectCast(FtpWebRequest.Create(New Uri(My.Settings.StaffFtpServer & "/PerformanceIntRep/" + FolderName.ToString())), FtpWebRequest)
                         requestDir.Method = "MKD"
@@ -166,6 +172,9 @@ Public Class UploadPerformanceInterviewRep
                         End If
                         Throw New Exception(ex.Message.ToString())
                     End Try
+                Else
+                    Call MsgBox("Sorry, Unable to Import your file. " + errord.Message)
+                    Exit Sub
                 End If
             End Try
 
@@ -186,7 +195,7 @@ Public Class UploadPerformanceInterviewRep
                     ftprequest.Credentials = New NetworkCredential("ftp_user", "ftp_password")
                     ftprequest.Method = WebRequestMethods.Ftp.UploadFile
                     Dim bytes As Byte() = File.ReadAllBytes(foundfile)
-                    Dim rs As Stream = ftprequest.GetRequestStream()
+                    Using rs As Stream = ftprequest.GetRequestStream()
                     If (Convert.ToInt16(bytes.Length / (1024 * 1024)) > 0) Then
                         Dim k As Object
                         For k = 0 To Convert.ToInt16((bytes.Length / (1024 * 1024))) - 1
@@ -205,6 +214,7 @@ Public Class UploadPerformanceInterviewRep
                         rs.Close()
                         rs.Dispose()
                     End If
+                    End Using
                 Next
 
                 If (errorcheck = True) Then
