@@ -119,6 +119,7 @@ Public Class sNJexportR
                 Dim i, ij As Object
                 mastersql("Select regcentrecode + ' ' + shortname from regaddresses order by shortname asc", "studys")
                 For i = 0 To dsMaster.Tables(0).Rows.Count - 1
+                    lregcentre.Items.Add(dsMaster.Tables(0).Rows(i)(0))
                     tempsql("select empcode + ' ' + sname from passpass where centres like '%" & Replace(dsMaster.Tables(0).Rows(i)(0).ToString.Substring(0, 2), "'", "''") & "%'", "leby")
                     For ij = 0 To dsMaster2.Tables(0).Rows.Count - 1
 
@@ -556,7 +557,11 @@ Public Class sNJexportR
         dadapter = New SqlClient.SqlDataAdapter("SELECT * FROM f_aidcontrol(@userid) ", conn)
         dadapter.SelectCommand.CommandType = CommandType.Text
         dadapter.SelectCommand.Parameters.AddWithValue("@userid", stat(0))
-        dadapter.Fill(dtable)
+        Try
+            dadapter.Fill(dtable)
+        Finally
+            conn.Close()
+        End Try
         lregcentre.Items.Clear()
         Dim dr As DataRow
         For Each dr In dtable.Rows
@@ -578,7 +583,11 @@ Public Class sNJexportR
         ' Both ends of the picker range are inclusive.
         dadapter1 = New SqlClient.SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", conn)
         dadapter1.SelectCommand.CommandType = CommandType.Text
-        dadapter1.Fill(dtable1)
+        Try
+            dadapter1.Fill(dtable1)
+        Finally
+            conn.Close()
+        End Try
         ltestdate.Items.Clear()
         Dim dr1 As DataRow
         For Each dr1 In dtable1.Rows
@@ -903,6 +912,7 @@ Public Class sNJexportR
         Dim dt2 As New DataTable
 
         command2.CommandType = System.Data.CommandType.StoredProcedure
+        command2.CommandTimeout = command.CommandTimeout
         command2.Parameters.Clear()
         ' The five parameters were created without being added to command, so they can be added to
         ' command2 here. A SqlParameter that already sits in another command's collection throws
@@ -923,6 +933,10 @@ Public Class sNJexportR
 
         End Try
         newreg.CloseConnection(command2.Connection)
+        If dt2.Rows.Count > 0 Then
+            MsgBox(dt2.Rows(0)(0).ToString)
+            Exit Sub
+        End If
         Dim rowl As New Object
         rowl = 0
         ' Same split rule as the live export: above 65000 rows, 50000 go on sheet 1 and the rest
