@@ -604,6 +604,9 @@ Public Class snjexport
         da = New SqlDataAdapter("SELECT distinct convert(varchar(10),testdate,103) as testdate, convert(varchar(8),testdate,112) as sortdate from schedules where testdate>='" & Convert.ToDateTime(DateTimePicker1.Value).ToString("yyyy-MM-dd") & "' and testdate<='" & Convert.ToDateTime(DateTimePicker2.Value).ToString("yyyy-MM-dd") & "' order by sortdate desc", cn)
         da.SelectCommand.CommandType = CommandType.Text
         da.Fill(dtt)
+        If cn.State = ConnectionState.Open Then
+            cn.Close()
+        End If
         Dim drT As DataRow
 
         ltestdate.Items.Clear()
@@ -896,6 +899,7 @@ Public Class snjexport
         Dim cmd1 = New SqlCommand("snjqp1")
         Dim dal As SqlDataAdapter
         cmd1.CommandType = CommandType.StoredProcedure
+        cmd1.CommandTimeout = cmd.CommandTimeout
         cmd1.Parameters.Clear()
         cmd1.Parameters.Add(p1)
         cmd1.Parameters.Add(p2)
@@ -907,9 +911,12 @@ Public Class snjexport
         Try
             dal.Fill(ds)
         Catch ex As Exception
-            ' A failed Fill is caught and its text goes into dtt. dtt is not shown anywhere.
+            ' A failed Fill is caught and its text goes into dtt, and the export stops with it.
             dtt.Columns.Add("desc", System.Type.GetType("System.String"))
             dtt.Rows.Add("Error " & ex.ToString)
+            con.Close()
+            MsgBox("Error " & ex.Message)
+            Exit Sub
 
         End Try
 
