@@ -2,6 +2,7 @@ Public Class programs
 
     Private Sub programs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Change_Resolution(Me, True)
+        DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         If offline = False Then
             Me.ProgramsQTableAdapter.Fill(Me.ProgramsDataSet.programsQ)
         Else
