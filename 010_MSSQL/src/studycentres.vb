@@ -7,6 +7,7 @@ Public Class studycentres
 
     Private Sub studycentres_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Change_Resolution(Me, True)
+        Me.DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
         If offline = False Then
             Me.StudycentresQTableAdapter.Fill(Me.SovereignDataSet9.studycentresQ)
