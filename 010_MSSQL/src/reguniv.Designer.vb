@@ -727,7 +727,7 @@ Partial Class reguniv
         '
         Me.tmoadd.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmoadd.Location = New System.Drawing.Point(513, 175)
-        Me.tmoadd.MaxLength = 13
+        Me.tmoadd.MaxLength = 32767
         Me.tmoadd.Name = "tmoadd"
         Me.tmoadd.Size = New System.Drawing.Size(221, 21)
         Me.tmoadd.TabIndex = 121
