@@ -770,7 +770,7 @@ Partial Class regusauniv
         'TextBox24
         Me.TextBox24.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox24.Location = New System.Drawing.Point(168, 256)
-        Me.TextBox24.MaxLength = 13
+        Me.TextBox24.MaxLength = 32767
         Me.TextBox24.Name = "TextBox24"
         Me.TextBox24.Size = New System.Drawing.Size(221, 21)
         Me.TextBox24.TabIndex = 126
@@ -851,7 +851,7 @@ Partial Class regusauniv
         'TextBox18
         Me.TextBox18.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox18.Location = New System.Drawing.Point(168, 175)
-        Me.TextBox18.MaxLength = 13
+        Me.TextBox18.MaxLength = 32767
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(221, 21)
         Me.TextBox18.TabIndex = 117
