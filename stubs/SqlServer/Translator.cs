@@ -498,6 +498,14 @@ namespace SqlServerStandIn
 
             public override void Visit(BooleanComparisonExpression b) => t.DateLiteral(b.FirstExpression, b.SecondExpression);
 
+            // LIKE with no ESCAPE: SQL Server takes a backslash in the pattern as itself, MariaDB's LIKE
+            // escapes with it (even under NO_BACKSLASH_ESCAPES), so the pattern's backslashes are doubled.
+            public override void Visit(LikePredicate p)
+            {
+                if (p.EscapeExpression == null)
+                    t.Add(p.SecondExpression, () => "REPLACE(" + t.Emit(p.SecondExpression) + ", '\\', '\\\\')");
+            }
+
             public override void Visit(BooleanTernaryExpression b)
             {
                 t.DateLiteral(b.SecondExpression, t.IsDate(b.FirstExpression));
