@@ -229,7 +229,9 @@ Partial Public Class transmenuc
         ElseIf isadmissionbatch = True Then
             m1.tempsql50("Update enrollments set admissionbatch='" & dsMaster1.Tables(0).Rows(0).Item(9) & "',transdate='" & Convert.ToDateTime(Now).ToString("yyyy-MM-dd HH:mm") & "' where enrollmentno='" & SqlLiteral(teno.Text) & "'", "xy")
             m1.tempsql("select * from adminbatches where  batchname='" & dsMaster1.Tables(0).Rows(0).Item(9) & "' and centrecode='" & dsMaster1.Tables(0).Rows(0).Item(3) & "' and programcode='" & dsMaster1.Tables(0).Rows(0).Item(5) & "' and years='" & SqlLiteral(teno.Text.ToString.Substring(6, 3)) & "'", "sq")
-            m1.tempsql("select * from adminbatches where  batchname = '" & dsMaster1.Tables(0).Rows(0).Item(9) & "' and centrecode = '" & dsMaster1.Tables(0).Rows(0).Item(3) & "' and programcode = '" & dsMaster1.Tables(0).Rows(0).Item(5) & "'", "sq")
+            If dsMaster2.Tables(0).Rows.Count = 0 Then
+                m1.tempsql("select * from adminbatches where  batchname = '" & dsMaster1.Tables(0).Rows(0).Item(9) & "' and centrecode = '" & dsMaster1.Tables(0).Rows(0).Item(3) & "' and programcode = '" & dsMaster1.Tables(0).Rows(0).Item(5) & "'", "sq")
+            End If
             If dsMaster2.Tables(0).Rows.Count > 0 Then
                 tsql5 = ""
 
