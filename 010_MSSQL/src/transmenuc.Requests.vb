@@ -60,7 +60,7 @@ Partial Public Class transmenuc
 
   
     Private Sub cmbprog_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbprog.LostFocus
-        If cmbstudy.Text <> "" And cmbprog.Text <> "" Then
+        If cmbstudy.Text <> "" And Len(cmbprog.Text) >= 4 Then
             Cmbplan.Items.Clear()
             ' The LIKE patterns match substrings, so a centre or program code contained in a
             ' longer one also matches.
@@ -193,7 +193,7 @@ Partial Public Class transmenuc
         End If
     End Sub
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        If teno.Text <> "" And Cmbplan.Text <> "" And cmbprog.Text <> "" Then
+        If teno.Text <> "" And Cmbplan.Text <> "" And Len(cmbprog.Text) >= 4 Then
             ' Button8 sets retry to False after saving a new request. Here it is True and no row
             ' is saved.
             feechange.retry = True
@@ -208,7 +208,7 @@ Partial Public Class transmenuc
    
     Private Sub cmbbatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbbatch.Click
         cmbbatch.Items.Clear()
-        If Trim(cmbprog.Text) <> "" Then
+        If Trim(cmbprog.Text) <> "" And Len(cmbprog.Text) >= 4 Then
             ' Only batches from the latest year for this centre and program are listed. The inner
             ' query matches exactly, while the outer one uses LIKE.
             LoadTableServer("select distinct batchname from adminbatches where centrecode like '%" & Replace(cccode, "'", "''") & "%' and programcode like '%" & Replace(cmbprog.Text.ToString.Substring(cmbprog.Text.ToString.Length - 4), "'", "''") & "%' and years in (Select distinct Max(years) from adminbatches where centrecode = '" & Replace(cccode, "'", "''") & "' and programcode = '" & Replace(cmbprog.Text.ToString.Substring(cmbprog.Text.ToString.Length - 4), "'", "''") & "')", "studys", cmbbatch)
