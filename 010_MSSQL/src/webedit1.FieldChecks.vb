@@ -14,7 +14,7 @@ Partial Public Class webedit1
             ' Mobiles, addresses, city, state and pin below must match exactly. Mail-ids are
             ' compared case-insensitively.
             If Replace(tsname.Text, " ", "") = Replace(ntsname.Text, " ", "") Then
-                f = f & "Student Name"
+                f = f & ", Student Name"
 
                 ntsname.BackColor = Color.LightGreen
 
@@ -25,7 +25,7 @@ Partial Public Class webedit1
         End If
         If Trim(tfname.Text) <> "" Then
             If Replace(tfname.Text, " ", "") = Replace(ntfname.Text, " ", "") Then
-                f = f & "Father Name"
+                f = f & ", Father Name"
                 ntfname.BackColor = Color.LightGreen
             Else
                 ntfname.BackColor = Color.White
@@ -33,7 +33,7 @@ Partial Public Class webedit1
         End If
         If Trim(tmname.Text) <> "" Then
             If Replace(tmname.Text, " ", "") = Replace(ntmname.Text, " ", "") Then
-                f = f & "Mother Name"
+                f = f & ", Mother Name"
                 ntmname.BackColor = Color.LightGreen
             Else
                 ntmname.BackColor = Color.White
@@ -137,9 +137,9 @@ Partial Public Class webedit1
 
         End If
 
-        ' Labels are appended in field order. The three names carry no leading comma, and every
-        ' later field carries one.
-        lsuggest.Text = f & " Matches"
+        ' Labels are appended in field order. Every label carries a leading comma, and the first
+        ' one is dropped here.
+        lsuggest.Text = Mid(f, 3) & " Matches"
 
         o1 = countkeys1()
         o3 = countkeys2()
