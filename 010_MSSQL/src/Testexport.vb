@@ -124,6 +124,10 @@ Public Class Testexport
             ers.Close()
         Catch err
             aa = False
+            MsgBox("The selected file cannot be written. Close it in other programs and try again.")
+            xlWorkBook.Close(False)
+            xlApp.Quit()
+            Exit Sub
         End Try
 
         ' An existing file is deleted first, so SaveAs writes a new workbook at that path.
