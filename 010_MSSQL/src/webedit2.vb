@@ -197,6 +197,7 @@ Public Class webedit2
         DbAdapter1 = New OleDb.OleDbDataAdapter("select * from newstuddata where eno=?", CN)
         DbAdapter1.SelectCommand.Parameters.AddWithValue("eno", dsMaster16.Tables(0).Rows(x).Item(0).ToString)
         DbAdapter1.Fill(DSnews, "studentr")
+        CN.Close()
 
         ' The eno came from newstuddata in Load, so at least one row is expected.
         RECD = 0
@@ -241,8 +242,8 @@ Public Class webedit2
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Dim CN As New OleDb.OleDbConnection
         Try
-            Dim CN As New OleDb.OleDbConnection
             Dim DA As OleDb.OleDbDataAdapter
 
             CN.ConnectionString = CN8
@@ -307,6 +308,8 @@ Public Class webedit2
             ' Any failure lands here, including one after the archive steps have already
             ' committed.
             MsgBox("Error in saving the data.")
+        Finally
+            CN.Close()
         End Try
     End Sub
 
