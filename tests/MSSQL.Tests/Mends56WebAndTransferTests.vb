@@ -102,4 +102,24 @@ Public Class Mends56WebAndTransferTests
                          End Sub)
         Assert.Equal("Student Name, Father Name Matches", summary)
     End Sub
+
+    ' Online Update Requests (Review): the record of a student with no birth date recorded is shown.
+    <Fact>
+    Public Sub OnlineUpdateReviewShowsAStudentWithNoBirthDate()
+        Sql("delete from studentid where studid='56101'")
+        Sql("insert into studentid (studid, candidatename) values ('56101', 'Neha Sen')")
+        Sql("delete from studentdata where enrollmentno='E561010000001'")
+        Sql("insert into studentdata (studid, enrollmentno, candidatename) values ('56101', 'E561010000001', 'Neha Sen')")
+        TestDb.Sql("coachingdb", "delete from fiitonlinetab where status is null")
+        TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, centrecode, rownum1) values ('E561010000001', 'Neha Sen', '11', 1)")
+        Dim shown As String = Nothing
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
+                             Dim w = MSSQL.My.MyProject.Forms.webedit1
+                             w.Button2.PerformClick()
+                             shown = String.Join("|", w.lsid.Text, w.tsname.Text, w.tdob.Text)
+                         End Sub)
+        Assert.Equal("56101|Neha Sen|", shown)
+    End Sub
 End Class
