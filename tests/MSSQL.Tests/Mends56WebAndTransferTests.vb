@@ -57,7 +57,7 @@ Public Class Mends56WebAndTransferTests
     End Sub
 
     ' Proceed on an enrollment that eexportqq does not hold, after another one was shown, shows
-    ' none of the other one's details.
+    ' none of the other one's details: the labels read "Not Available", as before any Proceed.
     <Fact>
     Public Sub TransferShowsNoDetailsOfTheEnrollmentBefore()
         Sql("delete from eexportqq where enrollmentno in ('JE16111856003', 'JE16111856004')")
@@ -77,8 +77,8 @@ Public Class Mends56WebAndTransferTests
                              name = s.Label28.Text
                              plan = s.loldfeeplan.Text
                          End Sub)
-        Assert.Equal("", name)
-        Assert.Equal("", plan)
+        Assert.Equal("Not Available", name)
+        Assert.Equal("Not Available", plan)
     End Sub
 
     ' Online Update Requests: the request's student and father names both match the record, and
