@@ -122,4 +122,28 @@ Public Class Mends56WebAndTransferTests
                          End Sub)
         Assert.Equal("56101|Neha Sen|", shown)
     End Sub
+
+    ' Online Update Requests (Review) steps through the students of the requests, one or more a
+    ' student: Prev goes back a student, and Last goes to the last one, from which Prev and Next step.
+    <Fact>
+    Public Sub OnlineUpdateReviewStepsBackAndFromTheLastStudent()
+        Sql("delete from studentid where studid in ('56201', '56202', '56203')")
+        Sql("insert into studentid (studid, candidatename, dateofbirth) values ('56201', 'Asha A', '2008-01-01'), ('56202', 'Binu B', '2008-01-02'), ('56203', 'Chitra C', '2008-01-03')")
+        Sql("delete from studentdata where enrollmentno in ('E562010000001', 'E562020000001', 'E562030000001')")
+        Sql("insert into studentdata (studid, enrollmentno, candidatename) values ('56201', 'E562010000001', 'Asha A'), ('56202', 'E562020000001', 'Binu B'), ('56203', 'E562030000001', 'Chitra C')")
+        TestDb.Sql("coachingdb", "delete from fiitonlinetab where status is null")
+        TestDb.Sql("coachingdb", "insert into fiitonlinetab (rno, candidatename, centrecode, rownum1) values ('E562010000001', 'Asha A', '11', 1), " &
+                   "('E562020000001', 'Binu B', '11', 1), ('E562020000001', 'Binu B', '11', 2), ('E562020000001', 'Binu B', '11', 3), ('E562030000001', 'Chitra C', '11', 1), ('E562030000001', 'Chitra C', '11', 2)")
+        Dim seen As New List(Of String)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentOnlineUpdateRequestsReview.PerformClick()
+                             Dim w = MSSQL.My.MyProject.Forms.webedit1
+                             For Each b In {w.Button2, w.Button4, w.Button4, w.Button3, w.Button3, w.Button5, w.Button3, w.Button4}
+                                 b.PerformClick()
+                                 seen.Add(w.lsid.Text)
+                             Next
+                         End Sub)
+        Assert.Equal({"56201", "56202", "56203", "56202", "56201", "56203", "56202", "56203"}, seen.ToArray())
+    End Sub
 End Class
