@@ -93,8 +93,8 @@ Partial Public Class reports
 
                                 End If
 
-                                report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
-                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             End If
 
                         Else
@@ -138,7 +138,7 @@ Partial Public Class reports
                                 End If
 
                                 report28.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat  like '%SOLRENOR Limited%' and receiptno not like '%foundation%'", "XXyy") & "'"
-                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat  like '%SOLRENOR Limited%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat  like '%SOLRENOR Limited%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             Else
                                 If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and receiptno like '%SOLRENOR Limited%'", "XXyy") = "" Then
                                     report28.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} <> '" & transbill & "'"
@@ -149,7 +149,7 @@ Partial Public Class reports
                                 End If
 
                                 report28.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and receiptno like '%SOLRENOR Limited%'", "XXyy") & "'"
-                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             End If
 
                         Else
@@ -196,7 +196,7 @@ Partial Public Class reports
                             End If
 
                             report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
                             If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} like '*Books*' "
@@ -207,7 +207,7 @@ Partial Public Class reports
                             End If
 
                             report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         End If
 
                     Else
@@ -246,7 +246,7 @@ Partial Public Class reports
                             End If
 
                             report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
                             If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'SOLRENOR Foundation' "
@@ -255,7 +255,7 @@ Partial Public Class reports
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.duestatus}=0 and {feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = '" & transbill & "' "
 
                             End If
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
 
                             report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
                         End If
@@ -296,7 +296,7 @@ Partial Public Class reports
                             End If
 
                             report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
                             If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'Course Fee' "
@@ -307,7 +307,7 @@ Partial Public Class reports
                             End If
 
                             report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         End If
 
                     Else
