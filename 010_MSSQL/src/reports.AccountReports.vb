@@ -75,7 +75,7 @@ Partial Public Class reports
 
                         If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
                             If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                     report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = '" & transbill & "' "
 
                                 Else
@@ -85,7 +85,7 @@ Partial Public Class reports
 
                                 report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             Else
-                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                     report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "'  "
 
                                 Else
@@ -181,13 +181,13 @@ Partial Public Class reports
                 mindate = AssignTableServer("Select  convert(varchar(10),min(collectedon),101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%'", "XXyy")
                 report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                tempsql("select convert(varchar(10), min(collectedon), 101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "xc")
+                tempsql("select convert(varchar(10), min(collectedon), 101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                     If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
 
                         If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} like '*Books*' "
 
                             Else
@@ -195,10 +195,10 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                             report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} like '*Books*' "
 
                             Else
@@ -206,7 +206,7 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                             report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         End If
 
@@ -232,12 +232,12 @@ Partial Public Class reports
                 mindate = AssignTableServer("Select  convert(varchar(10),min(collectedon),101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%'", "XXyy")
                 report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc")
+                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                     If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
                         If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = '" & transbill & "' "
 
                             Else
@@ -245,10 +245,10 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                             report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'SOLRENOR Foundation' "
 
                             Else
@@ -257,7 +257,7 @@ Partial Public Class reports
                             End If
                             report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                         End If
 
                     Else
@@ -282,12 +282,12 @@ Partial Public Class reports
                 mindate = AssignTableServer("Select  convert(varchar(10),min(collectedon),101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%'", "XXyy")
                 report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "' ", "xc")
+                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "' ", "xc")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                     If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
                         If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'Course Fee' "
 
                             Else
@@ -295,10 +295,10 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                             report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'Course Fee' "
 
                             Else
@@ -306,7 +306,7 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                             report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         End If
 
