@@ -553,6 +553,9 @@ Partial Public Class str15_each
                     PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
                     Dim bit As Object = PictureBox1.Image
                     bit.Save(imageName)
+                    bit.Dispose()
+                    PictureBox1.Dispose()
+                    mstream.Dispose()
                 End If
 
                 Dim image As Object = iTextSharp.text.Image.GetInstance(imageName)
@@ -577,6 +580,9 @@ Partial Public Class str15_each
                     PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
                     Dim bit As Object = PictureBox1.Image
                     bit.Save(imageName)
+                    bit.Dispose()
+                    PictureBox1.Dispose()
+                    mstream.Dispose()
                 End If
 
                 Dim image As Object = iTextSharp.text.Image.GetInstance(imageName)
@@ -600,6 +606,9 @@ Partial Public Class str15_each
                     PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
                     Dim bit As Object = PictureBox1.Image
                     bit.Save(imageName)
+                    bit.Dispose()
+                    PictureBox1.Dispose()
+                    mstream.Dispose()
                 End If
 
                 Dim image As Object = iTextSharp.text.Image.GetInstance(imageName)
@@ -623,6 +632,9 @@ Partial Public Class str15_each
                     PictureBox1.Image = System.Drawing.Image.FromStream(mstream)
                     Dim bit As Object = PictureBox1.Image
                     bit.Save(imageName)
+                    bit.Dispose()
+                    PictureBox1.Dispose()
+                    mstream.Dispose()
                 End If
 
                 Dim image As Object = iTextSharp.text.Image.GetInstance(imageName)
