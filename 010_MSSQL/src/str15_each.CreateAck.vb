@@ -678,6 +678,7 @@ Partial Public Class str15_each
         p1.StartInfo.FileName = file_path
         p1.StartInfo.CreateNoWindow = True
         p1.Start()
+        p1.Dispose()
     End Sub
 
 End Class
