@@ -26,6 +26,7 @@ Partial Public Class checktable1
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
             Case "Batchlot"
 
@@ -49,6 +50,7 @@ Partial Public Class checktable1
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
             Case "Batchlot"
 
@@ -79,6 +81,7 @@ Partial Public Class checktable1
 
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
             Case "Batchlot"
 
@@ -291,6 +294,7 @@ Partial Public Class checktable1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
             Case "Batchlot"
                 If dgbatch3.Rows.Count > 0 Then

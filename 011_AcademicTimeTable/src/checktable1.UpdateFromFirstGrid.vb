@@ -25,6 +25,7 @@ Partial Public Class checktable1
         Dim sqlstring As Object = ""
         ' At least one item must be checked, since only the first checked item decides which
         ' record type is searched. Any other checked items are ignored.
+        If CheckedListBox1.CheckedItems.Count = 0 Then Exit Sub
         Select Case CheckedListBox1.CheckedItems(0)
 
             Case "Batchlot"
