@@ -108,8 +108,12 @@ Public Class ClassStartLate
         End If
     End Sub
     Private Sub DataGrid1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
-        ' With no selected row, each failing line is skipped, but Confirm is still enabled and the
-        ' text boxes keep their old values.
+        ' With no whole row selected there is no class to confirm.
+        If DataGrid1.SelectedRows.Count = 0 Then
+            txtCID.Text = ""
+            cmdConfirm.Enabled = False
+            Exit Sub
+        End If
         On Error Resume Next
         Me.txtCID.Text = DataGrid1.SelectedRows(0).Cells(0).Value
         cmdConfirm.Enabled = True
