@@ -175,7 +175,7 @@ Public Class FollowUpStud
                     txtMP.BackColor = Color.White
                     lblBL.Visible = False
                 End If
-                s2 = "select ClassId,FacID,TimeStart,TimeEnd,BatchCode  from AbsentView1 where EnrollNo=@p0 AND Dates=@p1 AND Followup is null"
+                s2 = "select ClassId,FacID,TimeStart,TimeEnd,BatchCode  from AbsentView1 where EnrollNo=@p0 AND Dates=@p1 AND (Followup is null or Followup='')"
                 Dim dtAbsent As DataTable = FillTable(s2, cmbENo.Text, d1)
                 If dtAbsent.Rows.Count > 0 Then
                     DataGrid2.DataSource = dtAbsent.DefaultView
