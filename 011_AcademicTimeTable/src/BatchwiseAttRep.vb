@@ -98,6 +98,10 @@ Public Class BatchwiseAttRep
         ' The date boxes are not compared, so a start date after the end date gets through. It
         ' then finds no classes.
         If cmbCC.Text <> "" And cmbBC.Text <> "" And txtSD.Text <> "" And txtED.Text <> "" Then
+            ' Dates typed into the text boxes are taken, as FollowupRep3 does.
+            Dim sd, ed As Date
+            If Date.TryParse(txtSD.Text, sd) Then Calendar1.Value = sd
+            If Date.TryParse(txtED.Text, ed) Then Calendar2.Value = ed
             CRViewer91.Visible = False
             CRViewer92.Visible = False
             CRViewer93.Visible = False

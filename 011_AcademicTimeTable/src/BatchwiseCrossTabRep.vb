@@ -172,6 +172,10 @@ Public Class BatchwiseCrossTabRep
         Dim i As Integer = CentreChecking(cmbCC.Text)
         If i = 1 Then
             If txtSD.Text <> "" And txtED.Text <> "" And cmbCC.Text <> "" Then
+                ' Dates typed into the text boxes are taken, as FollowupRep3 does.
+                Dim sd, ed As Date
+                If Date.TryParse(txtSD.Text, sd) Then Calendar1.Value = sd
+                If Date.TryParse(txtED.Text, ed) Then Calendar2.Value = ed
                 ' The "All" caption overrides any department text and always leads to Datewise.
                 If cmdSubmit.Text = "All" Then
                     txtDept.Text = "Depts"

@@ -150,6 +150,10 @@ Public Class FollowupRep2
             ' All three fields must be non-empty, and the text boxes are filled only by the
             ' pickers' ValueChanged handlers.
             If txtSD.Text <> "" And txtED.Text <> "" And cmbCC.Text <> "" Then
+                ' Dates typed into the text boxes are taken, as FollowupRep3 does.
+                Dim sd, ed As Date
+                If Date.TryParse(txtSD.Text, sd) Then Calendar1.Value = sd
+                If Date.TryParse(txtED.Text, ed) Then Calendar2.Value = ed
                 Call Datewise()
             Else
                 MsgBox("Please check your CentreCode, Start Date and End Date")

@@ -71,6 +71,10 @@ Public Class NoticeBoardRep
             ' txtSD and txtED are filled only by the pickers' ValueChanged events, so both dates
             ' must be picked or typed first.
             If ((txtSD.Text <> "") And (txtED.Text <> "") And (cmbCC.Text <> "")) Then
+                ' Dates typed into the text boxes are taken, as FollowupRep3 does.
+                Dim sd, ed As Date
+                If Date.TryParse(txtSD.Text, sd) Then Calendar1.Value = sd
+                If Date.TryParse(txtED.Text, ed) Then Calendar2.Value = ed
                 Call Datewise()
             Else
                 MsgBox("Please enter CentreCode(s), Start Date and End Date")
