@@ -74,9 +74,9 @@ Public Class StudentFeedBack
                     txtfbid.Text = dsMaster.Tables(0).Rows(0).Item(11)
                     inc = 1
                     cmdFirst.Enabled = False
-                    cmdNext.Enabled = True
+                    cmdNext.Enabled = dsMaster.Tables(0).Rows.Count > 1
                     cmdPrevious.Enabled = False
-                    cmdLast.Enabled = True
+                    cmdLast.Enabled = dsMaster.Tables(0).Rows.Count > 1
                     lblMove.Text = inc & "/" & dsMaster.Tables(0).Rows.Count
                 Else
                     Panel2.Visible = False
@@ -272,16 +272,15 @@ Public Class StudentFeedBack
 
     ''' <summary>
     ''' Both dates are converted before the emptiness check, so empty or unparseable text raises a
-    ''' conversion error instead of reaching the message below. CType reads the text with the
-    ''' current culture, which must accept the day-first "dd-MM-yyyy HH:mm:ss" layout written by
-    ''' this form.
+    ''' conversion error instead of reaching the message below. Both are read in the day-first
+    ''' "dd-MM-yyyy HH:mm:ss" layout written by this form, whatever the culture.
     ''' </summary>
     Private Sub cmdSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSub.Click
         Dim temp As Date
         Dim temporignal As Date
         txtActOn.Text = Format(Now, "dd-MM-yyyy HH:mm:ss")
-        temp = CType(txtActOn.Text, Date)
-        temporignal = CType(txtDat.Text, Date)
+        temp = Date.ParseExact(txtActOn.Text, "dd-MM-yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        temporignal = Date.ParseExact(txtDat.Text, "dd-MM-yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
 
         If txtActOn.Text <> "" And txtActBy.Text <> "" And txtActMsg.Text <> "" Then
             ' The row is matched on the fbid of the displayed record.
