@@ -277,8 +277,7 @@ Public Class StudentFBNAO
             cmbCC.Items.Add(arr(x))
         Next
         txtActBy.Text = Mainfrm.txtLogby.Text
-        ' The action time is fixed when the form opens, not when Submit is pressed. Every action
-        ' saved in this session carries this time.
+        ' Shown from the form's opening; each Submit takes its own time.
         txtActOn.Text = Format(Now(), "dd-MM-yyyy HH:mm:ss")
         txtActOn.Enabled = False
         Panel1.Visible = False
@@ -292,7 +291,9 @@ Public Class StudentFBNAO
     End Sub
 
     Private Sub cmdSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSub.Click
-        ' Both texts are converted to dates before the empty check below runs.
+        ' Both texts are converted to dates before the empty check below runs. The action
+        ' time is the time of this submit.
+        txtActOn.Text = Format(Now(), "dd-MM-yyyy HH:mm:ss")
         Dim dt1 As Date = Date.ParseExact(txtActOn.Text, "dd-MM-yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Dim dt2 As Date = Date.ParseExact(txtDat.Text, "dd-MM-yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         If txtActOn.Text <> "" And txtActBy.Text <> "" And txtActMsg.Text <> "" Then
