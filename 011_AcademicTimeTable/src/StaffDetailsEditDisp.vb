@@ -141,13 +141,15 @@ Partial Public Class StaffDetailsEdit
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(9)) Then
             ' 01/01/1900 marks a date that was never entered, so it shows as an empty box. A null
-            ' date leaves the box unchanged rather than cleared, so the value from an earlier call
-            ' stays visible. Every date block below follows the same rule.
+            ' date clears the box as well, so no value from an earlier call stays visible.
+            ' Every date block below follows the same rule.
             If dsMaster1_1.Tables(0).Rows(cnt).Item(9) = "01/01/1900" Then
                 txtDoJC.Text = ""
             Else
                 txtDoJC.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(9)
             End If
+        Else
+            txtDoJC.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(10)) Then
             txtCDesign.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(10)
@@ -163,6 +165,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtDobA.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(11)
             End If
+        Else
+            txtDobA.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(12)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(12) = "01/01/1900" Then
@@ -170,6 +174,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtDobP.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(12)
             End If
+        Else
+            txtDobP.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(13)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(13) = "01/01/1900" Then
@@ -177,6 +183,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtDoJF.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(13)
             End If
+        Else
+            txtDoJF.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(14)) Then
             ' Like cmbCat, the stored text is shown even when it is not one of the combo box's
@@ -212,6 +220,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtLTO.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(17)
             End If
+        Else
+            txtLTO.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(18)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(18) = "01/01/1900" Then
@@ -219,6 +229,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtDueProb.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(18)
             End If
+        Else
+            txtDueProb.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(19)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(19) = "01/01/1900" Then
@@ -226,6 +238,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtActProb.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(19)
             End If
+        Else
+            txtActProb.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(20)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(20) = "01/01/1900" Then
@@ -233,6 +247,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtDueCon.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(20)
             End If
+        Else
+            txtDueCon.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(21)) Then
             If dsMaster1_1.Tables(0).Rows(cnt).Item(21) = "01/01/1900" Then
@@ -240,6 +256,8 @@ Partial Public Class StaffDetailsEdit
             Else
                 txtActCon.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(21)
             End If
+        Else
+            txtActCon.Text = ""
         End If
         If Not IsDBNull(dsMaster1_1.Tables(0).Rows(cnt).Item(22)) Then
             txtMA.Text = dsMaster1_1.Tables(0).Rows(cnt).Item(22)
