@@ -35,7 +35,7 @@ Public Class UploadPerformanceInterviewRep
             Dim ds As New DataSet
             Dim OleCon As New OleDbConnection
 
-            OleCon.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FName & ";Extended Properties=""Excel 8.0;HDR=Yes and IMEX=1"""
+            OleCon.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FName & ";Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1"""
             OleCon.Open()
             Dim oleDa As New OleDbDataAdapter
             Dim OleCmd As New OleDbCommand
