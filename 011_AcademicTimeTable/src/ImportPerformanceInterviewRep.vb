@@ -35,7 +35,7 @@ Public Class ImportPerformanceInterviewRep
                 ds.Clear()
                 da.Fill(ds, "sheet1")
             Catch ex As Exception
-                MessageBox.Show(" Sheet Name should be sheet1.")
+                MessageBox.Show(" Could not read sheet1: " & ex.Message)
                 Exit Sub
             Finally
                 cn.Close()

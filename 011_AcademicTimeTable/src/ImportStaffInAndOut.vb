@@ -45,7 +45,7 @@ Public Class ImportStaffInAndOut
                 myAdapter.Fill(dtSet, "sheet1")
 
             Catch ex As Exception
-                MessageBox.Show(" Sheet Name should be sheet1.")
+                MessageBox.Show(" Could not read sheet1: " & ex.Message)
                 Exit Sub
             Finally
                 myConnection.Close()

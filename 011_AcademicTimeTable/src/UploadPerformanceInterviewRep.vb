@@ -46,7 +46,7 @@ Public Class UploadPerformanceInterviewRep
                 ds.Clear()
                 oleDa.Fill(ds, "sheet1")
             Catch ex As Exception
-                MessageBox.Show(" Sheet Name should be sheet1.")
+                MessageBox.Show(" Could not read sheet1: " & ex.Message)
                 Exit Sub
             Finally
                 OleCon.Close()
