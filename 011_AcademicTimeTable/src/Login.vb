@@ -157,9 +157,9 @@ Public Class Login
                     strnavversion = True
                 Else
                     strnavversion = False
-                    updater.Show()
                     updater.gpnoncritical.Visible = True
                     updater.gpcritical.Visible = False
+                    updater.ShowDialog()
                     Me.Close()
 
                 End If
