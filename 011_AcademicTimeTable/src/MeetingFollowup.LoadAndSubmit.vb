@@ -373,7 +373,7 @@ Partial Public Class MeetingFollowup
         cmbType.Items.Clear()
         If cmbMD.Text = "" Then Exit Sub
         dat = cmbMD.Text
-        st = "select Distinct TS from WebConTT where scheddat>=getdate() and scheddat='" & Format(dat, "yyyy-MM-dd") & "'"
+        st = "select Distinct TS from WebConTT where scheddat>=cast(getdate() as date) and scheddat='" & Format(dat, "yyyy-MM-dd") & "'"
         mastersql0(st, "WebConTT")
 
         If dsMaster0.Tables(0).Rows.Count > 0 Then
@@ -391,7 +391,7 @@ Partial Public Class MeetingFollowup
     Private Sub cmbType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbType.GotFocus
         cmbType.Items.Clear()
         Disab()
-        st = "select Distinct MeetType from WebConTT where scheddat>=getdate() and scheddat='" & Format(dat, "yyyy-MM-dd") & "' and TS='" & cmbMT.Text.Replace("'", "''") & "'"
+        st = "select Distinct MeetType from WebConTT where scheddat>=cast(getdate() as date) and scheddat='" & Format(dat, "yyyy-MM-dd") & "' and TS='" & cmbMT.Text.Replace("'", "''") & "'"
         mastersql2(st, "WebConTT")
 
         If dsMaster2.Tables(0).Rows.Count > 0 Then
