@@ -9,10 +9,10 @@ Partial Public Class MeetingFollowup
         If txtSearch.Text <> "" Then
             Dim stt1 As String
             txtMob.BackColor = Color.Cyan
-            ' Only upcoming sessions (dateconf not before now) are listed, and the keyword is
+            ' Only upcoming sessions (dateconf not before today) are listed, and the keyword is
             ' matched as a substring of any listed column. The keyword goes in as a parameter
             ' rather than being joined into the text.
-            stt1 = "select nameofstudent,class,nameofschool,schooladdress,fathername,mailingadd1,city,pin,state1,mobile,contactno,email,dateconf,TimeConf,TypeConf,Seats,refno,confirm from webconference where (dateconf>=getdate()) AND(nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%') order by mobile desc"
+            stt1 = "select nameofstudent,class,nameofschool,schooladdress,fathername,mailingadd1,city,pin,state1,mobile,contactno,email,dateconf,TimeConf,TypeConf,Seats,refno,confirm from webconference where (dateconf>=cast(getdate() as date)) AND(nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%') order by mobile desc"
             cnn4 = New SqlClient.SqlConnection
             cnn4.ConnectionString = CN3
             cnn4.Open()
@@ -199,7 +199,7 @@ Partial Public Class MeetingFollowup
             tot = 0
             ' After a search, this sums confirmed seats across all upcoming rows that match the
             ' search keyword, not per session as the search itself does.
-            stt11 = "select seats from webconference where (dateconf>=getdate()) AND (Confirm='Yes' OR Confirm='Y') AND (nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR DateConf LIKE '%' + @d + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%')"
+            stt11 = "select seats from webconference where (dateconf>=cast(getdate() as date)) AND (Confirm='Yes' OR Confirm='Y') AND (nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR DateConf LIKE '%' + @d + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%')"
             ds1 = New DataSet
             da1 = New SqlClient.SqlDataAdapter(stt11, con)
             da1.SelectCommand.Parameters.AddWithValue("@s", txtSearch.Text)
