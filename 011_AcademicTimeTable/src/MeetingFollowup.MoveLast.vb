@@ -107,7 +107,7 @@ Partial Public Class MeetingFollowup
                     con.ConnectionString = CN3
                     ds1 = New DataSet
                     da1 = New SqlDataAdapter(stt, con)
-                    da1.SelectCommand.Parameters.AddWithValue("@DateConf", Format(cmbMD.Text, "yyyy-MM-dd"))
+                    da1.SelectCommand.Parameters.AddWithValue("@DateConf", Format(CDate(cmbMD.Text), "yyyy-MM-dd"))
                     da1.SelectCommand.Parameters.AddWithValue("@TimeConf", cmbMT.Text)
                     da1.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
                     da1.Fill(ds1, "webconference")
