@@ -101,7 +101,7 @@ Partial Public Class MeetingFollowup
                         con.ConnectionString = CN3
                         ds1 = New DataSet
                         da = New SqlDataAdapter(stt, con)
-                        da.SelectCommand.Parameters.AddWithValue("@DateConf", Format(cmbMD.Text, "yyyy-MM-dd"))
+                        da.SelectCommand.Parameters.AddWithValue("@DateConf", Format(CDate(cmbMD.Text), "yyyy-MM-dd"))
                         da.SelectCommand.Parameters.AddWithValue("@TimeConf", cmbMT.Text)
                         da.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
                         da.Fill(ds1, "webconference")
