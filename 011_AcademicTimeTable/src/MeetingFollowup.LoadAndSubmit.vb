@@ -167,7 +167,7 @@ Partial Public Class MeetingFollowup
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val reads the leading number of the text: seats "2" and "3" give cnt 5,
                         ' and text without a leading number adds 0.
-                        cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
 
                     lblNo.Visible = True
@@ -263,7 +263,7 @@ Partial Public Class MeetingFollowup
                     ds2 = New DataSet
                     da2.Fill(ds2, "webconference")
                     For j = 0 To ds2.Tables(0).Rows.Count - 1
-                        cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
+                        If Not IsDBNull(ds2.Tables(0).Rows(j).Item(0)) Then cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
                     Next
 
                     lblNo.Visible = True
