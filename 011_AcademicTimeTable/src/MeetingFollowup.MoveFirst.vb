@@ -121,7 +121,7 @@ Partial Public Class MeetingFollowup
                         da1.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
                         da1.Fill(ds1, "webconference")
                         For i = 0 To ds1.Tables(0).Rows.Count - 1
-                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                            If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
@@ -206,7 +206,7 @@ Partial Public Class MeetingFollowup
                         da1.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
                         da1.Fill(ds1, "webconference")
                         For i = 0 To ds1.Tables(0).Rows.Count - 1
-                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                            If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
