@@ -86,7 +86,7 @@ Partial Public Class MeetingFollowup
                 For i = 0 To ds1.Tables(0).Rows.Count - 1
                     ' Val reads the leading number and gives 0 for non-numeric text. Seats of "2",
                     ' "3" and "x" total 5.
-                    tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
+                    If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                 Next i
                 lblNo.Visible = True
                 lblCnt.Visible = True
@@ -112,7 +112,7 @@ Partial Public Class MeetingFollowup
                     da1.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
                     da1.Fill(ds1, "webconference")
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
-                        cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next i
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -198,7 +198,7 @@ Partial Public Class MeetingFollowup
                     da1.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
                     da1.Fill(ds1, "webconference")
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
-                        cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next i
                     lblNo.Visible = True
                     lblCnt.Visible = True
