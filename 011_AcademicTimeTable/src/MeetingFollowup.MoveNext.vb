@@ -83,7 +83,7 @@ Partial Public Class MeetingFollowup
                     For Me.i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val reads only a leading number. "2" adds 2, and text that does not
                         ' start with a digit adds 0.
-                        tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -108,7 +108,7 @@ Partial Public Class MeetingFollowup
                         da1.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
                         da1.Fill(ds1, "webconference")
                         For Me.i = 0 To ds1.Tables(0).Rows.Count - 1
-                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                            If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
@@ -197,7 +197,7 @@ Partial Public Class MeetingFollowup
                         da1.SelectCommand.Parameters.AddWithValue("@TypeConf", txtType.Text)
                         da1.Fill(ds1, "webconference")
                         For Me.i = 0 To ds1.Tables(0).Rows.Count - 1
-                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                            If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
