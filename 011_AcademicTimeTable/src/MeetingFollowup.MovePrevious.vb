@@ -83,7 +83,7 @@ Partial Public Class MeetingFollowup
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val takes the leading number and yields 0 for text that is not numeric.
                         ' For example, seats "3", "2" and "x" give a total of 5.
-                        tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -106,7 +106,7 @@ Partial Public Class MeetingFollowup
                         da.SelectCommand.Parameters.AddWithValue("@TypeConf", cmbType.Text)
                         da.Fill(ds1, "webconference")
                         For i = 0 To ds1.Tables(0).Rows.Count - 1
-                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                            If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
@@ -191,7 +191,7 @@ Partial Public Class MeetingFollowup
                         da1.Fill(ds1, "webconference")
                         For i = 0 To ds1.Tables(0).Rows.Count - 1
                             ' This adds onto cnt, which was reset to 0 above for this step.
-                            cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                            If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                         Next
                         lblNo.Visible = True
                         lblCnt.Visible = True
