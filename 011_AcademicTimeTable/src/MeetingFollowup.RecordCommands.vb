@@ -98,7 +98,7 @@ Partial Public Class MeetingFollowup
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val turns a non-numeric seats value into 0, so such rows add nothing to
                         ' the total.
-                        tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -207,7 +207,7 @@ Partial Public Class MeetingFollowup
             da1.SelectCommand.Parameters.AddWithValue("@d", Format(txtSearch.Text, "yyyy-MM-dd"))
             da1.Fill(ds1, "webconference")
             For j = 0 To ds1.Tables(0).Rows.Count - 1
-                tot = tot + Val(ds1.Tables(0).Rows(j).Item(0))
+                If Not IsDBNull(ds1.Tables(0).Rows(j).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(j).Item(0))
             Next
             lblNo.Visible = True
             lblCnt.Visible = True
@@ -226,7 +226,7 @@ Partial Public Class MeetingFollowup
             da2.SelectCommand.Parameters.AddWithValue("@type", cmbType.Text)
             da2.Fill(ds2, "webconference")
             For j = 0 To ds2.Tables(0).Rows.Count - 1
-                cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
+                If Not IsDBNull(ds2.Tables(0).Rows(j).Item(0)) Then cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
             Next
             lblNo.Visible = True
             lblCnt.Visible = True
