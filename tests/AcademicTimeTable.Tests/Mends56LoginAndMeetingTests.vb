@@ -77,13 +77,15 @@ Public Class Mends56LoginAndMeetingTests
     End Sub
 
     ' Date, time and type chosen: Last, Previous, Next and First move through the registrations
-    ' found (the seat count no longer replaces them), each with the date's confirmed seats.
+    ' found (the seat count no longer replaces them), each with the date's confirmed seats, which
+    ' pass over a confirmed registration without seats.
     <Fact>
     Public Sub MeetingFollowUpNavigatesWithDateTimeAndTypeChosen()
         Run(Mod1.CN3, "Delete from webconference where dateconf='2030-11-06'")
         Run(Mod1.CN3, "Insert into webconference(nameofstudent,class,nameofschool,schooladdress,fathername,mailingadd1,city,pin,state1,mobile,contactno,email,dateconf,TimeConf,TypeConf,Seats,confirm) values" &
             "('Chitra','10','GHS','Main Rd','Ravi','1 Main Rd','Pune','411001','MH','93','20','chitra@parents.test','2030-11-06','10:00','PTM',3,'No')," &
-            "('Deepa','9','GHS','Main Rd','Mohan','2 Main Rd','Pune','411001','MH','94','21','deepa@parents.test','2030-11-06','10:00','PTM',2,'Yes')")
+            "('Deepa','9','GHS','Main Rd','Mohan','2 Main Rd','Pune','411001','MH','94','21','deepa@parents.test','2030-11-06','10:00','PTM',2,'Yes')," &
+            "('Esha','9','GHS','Main Rd','Gopal','3 Main Rd','Pune','411001','MH','92','22','esha@parents.test','2030-11-06','10:00','PTM',NULL,'Yes')")
         Dim names As New List(Of String)
         LoginTests.RunUi(Sub()
                              LoginTests.OpenMainfrm().FollowUpToolStripMenuItem1.PerformClick()
@@ -102,6 +104,6 @@ Public Class Mends56LoginAndMeetingTests
                              f.cmdFirst.PerformClick()
                              names.Add(f.txtName.Text & " " & f.txtMoveCnt.Text & " " & f.lblCnt.Text)
                          End Sub)
-        Assert.Equal({"Deepa 2", "Chitra 2/2 2", "Deepa 1/2 2", "Chitra 2/2 2", "Deepa 1/2 2"}, names.ToArray())
+        Assert.Equal({"Deepa 2", "Esha 3/3 2", "Chitra 2/3 2", "Esha 3/3 2", "Deepa 1/3 2"}, names.ToArray())
     End Sub
 End Class
