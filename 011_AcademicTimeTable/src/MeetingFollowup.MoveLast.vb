@@ -50,7 +50,7 @@ Partial Public Class MeetingFollowup
                 Else
                     txtSeat.Text = ""
                 End If
-                txtRN.Text = ds.Tables(0).Rows(inc).Item(16)
+                txtRN.Text = ds.Tables(0).Rows(inc).Item(16).ToString()
                 If Not IsDBNull(ds.Tables(0).Rows(inc).Item(17)) Then
                     txtConfirm.Text = ds.Tables(0).Rows(inc).Item(17)
                 Else
