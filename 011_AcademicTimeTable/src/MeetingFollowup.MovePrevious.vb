@@ -44,7 +44,7 @@ Partial Public Class MeetingFollowup
                         ' "registered for  seats".
                         txtSeat.Text = ""
                     End If
-                    txtRN.Text = ds.Tables(0).Rows(inc).Item(16)
+                    txtRN.Text = ds.Tables(0).Rows(inc).Item(16).ToString()
                     If (IsDBNull(ds.Tables(0).Rows(inc).Item(17)) = False) Then
                         txtConfirm.Text = ds.Tables(0).Rows(inc).Item(17)
                     Else
