@@ -63,7 +63,7 @@ Partial Public Class MeetingFollowup
                         txtSeat.Text = ""
                     End If
 
-                    txtRN.Text = ds.Tables(0).Rows(0).Item(16)
+                    txtRN.Text = ds.Tables(0).Rows(0).Item(16).ToString()
 
                     ' A missing confirmation is shown as the literal text "Null", the same word
                     ' cmdConfirm_Click writes for an undecided record.
