@@ -32,16 +32,16 @@ Public Class Mends56LoginAndMeetingTests
         Dim seen As String = Nothing
         Try
             LoginTests.RunUi(Sub()
+                                 Dim login = Screens.Login
                                  Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
                                  AddHandler t.Tick, Sub()
                                                         Dim u = Application.OpenForms.OfType(Of updater)().FirstOrDefault()
                                                         If u Is Nothing Then Return
                                                         t.Stop()
-                                                        seen = u.Modal & "," & u.gpcritical.Visible & "," & Screens.Login.IsDisposed
+                                                        seen = u.Modal & "," & u.gpcritical.Visible & "," & login.IsDisposed
                                                         u.Close()
                                                     End Sub
                                  t.Start()
-                                 Dim login = Screens.Login
                                  login.txtLogin.Text = "ttadmin"
                                  login.txtPass.Text = "tt2012"
                                  Mod1.CritUpdt = "2"
