@@ -57,11 +57,11 @@ Partial Class enquiry
     End Sub
 
     ''' <summary>
-    ''' Trims the value, then doubles backslashes and single quotes so it can sit between the quotes
-    ''' of a SQL literal. For example, " O'Neil\x " becomes "O''Neil\\x".
+    ''' Trims the value, then doubles single quotes so it can sit between the quotes of a SQL
+    ''' literal. For example, " O'Neil\x " becomes "O''Neil\x".
     ''' </summary>
     Private Function sqltext(ByVal value As String) As String
-        Return Replace(Replace(Trim(value), "\", "\\"), "'", "''")
+        Return Replace(Trim(value), "'", "''")
     End Function
 
     ''' <summary>

@@ -129,9 +129,8 @@ Partial Public Class regform
                     Exit Sub
                 End If
                 disable()
-                ' Backslashes and single quotes are doubled so that regno stays inside the MySQL
-                ' string literal.
-                tempsql("Select * from registration where regno='" & Replace(Replace(regno, "\", "\\"), "'", "''") & "'", "Check")
+                ' Single quotes are doubled so that regno stays inside the string literal.
+                tempsql("Select * from registration where regno='" & Replace(regno, "'", "''") & "'", "Check")
                 ' Printing goes ahead only if exactly one saved row is read back. No row, or a
                 ' duplicate regno, closes the form without a receipt.
                 If dsMaster2.Tables(0).Rows.Count <> 1 Then
@@ -149,7 +148,7 @@ Partial Public Class regform
 
                 ' Reprint path: the existing record is reloaded for the receipt with no new save
                 ' and no validation.
-                tempsql("Select * from registration where regno='" & Replace(Replace(regno, "\", "\\"), "'", "''") & "'", "Check")
+                tempsql("Select * from registration where regno='" & Replace(regno, "'", "''") & "'", "Check")
                 Form1.PrintDialog1.Document = PrintDocument1
                 If Form1.PrintDialog1.ShowDialog = DialogResult.OK Then
                     PrintDocument1.PrintController = New Printing.StandardPrintController
