@@ -559,7 +559,7 @@ Partial Class regusauniv
         'TextBox32
         Me.TextBox32.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox32.Location = New System.Drawing.Point(751, 20)
-        Me.TextBox32.MaxLength = 13
+        Me.TextBox32.MaxLength = 32767
         Me.TextBox32.Name = "TextBox32"
         Me.TextBox32.Size = New System.Drawing.Size(235, 21)
         Me.TextBox32.TabIndex = 2
@@ -762,7 +762,7 @@ Partial Class regusauniv
         'TextBox25
         Me.TextBox25.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox25.Location = New System.Drawing.Point(523, 256)
-        Me.TextBox25.MaxLength = 13
+        Me.TextBox25.MaxLength = 32767
         Me.TextBox25.Name = "TextBox25"
         Me.TextBox25.Size = New System.Drawing.Size(221, 21)
         Me.TextBox25.TabIndex = 127
@@ -770,7 +770,7 @@ Partial Class regusauniv
         'TextBox24
         Me.TextBox24.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox24.Location = New System.Drawing.Point(168, 256)
-        Me.TextBox24.MaxLength = 13
+        Me.TextBox24.MaxLength = 32767
         Me.TextBox24.Name = "TextBox24"
         Me.TextBox24.Size = New System.Drawing.Size(221, 21)
         Me.TextBox24.TabIndex = 126
@@ -843,7 +843,7 @@ Partial Class regusauniv
         'TextBox19
         Me.TextBox19.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox19.Location = New System.Drawing.Point(523, 175)
-        Me.TextBox19.MaxLength = 13
+        Me.TextBox19.MaxLength = 32767
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Size = New System.Drawing.Size(221, 21)
         Me.TextBox19.TabIndex = 118
@@ -851,7 +851,7 @@ Partial Class regusauniv
         'TextBox18
         Me.TextBox18.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.TextBox18.Location = New System.Drawing.Point(168, 175)
-        Me.TextBox18.MaxLength = 13
+        Me.TextBox18.MaxLength = 32767
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Size = New System.Drawing.Size(221, 21)
         Me.TextBox18.TabIndex = 117

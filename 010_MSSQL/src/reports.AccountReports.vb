@@ -11,7 +11,7 @@ Partial Public Class reports
         If Not accountcat.Text = "" Then
             If InStr(accountcat.Text, "/") > 0 Then
                 transbill = accountcat.Text.ToString.Substring(InStr(accountcat.Text, "/"))
-                transbill = transbill.ToString.Substring(0, InStr(transbill, "/") - 1)
+                If InStr(transbill, "/") > 0 Then transbill = transbill.ToString.Substring(0, InStr(transbill, "/") - 1)
             End If
 
         End If
@@ -22,7 +22,7 @@ Partial Public Class reports
             Dim regno As Object
             report21.Refresh()
             regno = Trim(accountcat.Text).Length
-            If Trim(accountcat.Text).Substring(regno - 5, 1) = "A" Then
+            If regno >= 5 AndAlso Trim(accountcat.Text).Substring(regno - 5, 1) = "A" Then
 
                 report21.DataSourceConnections.Item(0).SetConnection(m1.Ip, m1.Db, m1.Usr, m1.Pas)
                 report21.RecordSelectionFormula = "{enrollments.enrollmentno}= '" & enrollment.ENO & "' and {payments.receiptno}='" & accountcat.Text & "' "
@@ -36,7 +36,7 @@ Partial Public Class reports
         If Not Trim(accountcat.Text) = "" Then
             If REPORTNO = 18 Then
                 report18.Refresh()
-                If InStr(accountcat.Text, transbill) > 0 Then
+                If transbill.ToString <> "" AndAlso InStr(accountcat.Text, transbill) > 0 Then
                     report18.DataSourceConnections.Item(0).SetConnection(m1.Ip, m1.Db, m1.Usr, m1.Pas)
                     report18.RecordSelectionFormula = "{enrollments.enrollmentno}= '" & enrollment.ENO & "' and {payments.receiptno}='" & accountcat.Text & "' and  {payments.accountcat}='" & transbill & "'"
                     CrystalReportViewer1.ReportSource = report18
@@ -69,12 +69,13 @@ Partial Public Class reports
                     mindate = AssignTableServer("Select  convert(varchar(10),min(isnull(collectedon,insdated)),101) from payments where enrollmentno='" & enrollment.ENO & "'  ", "XXyy")
                     report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                    tempsql("select convert(varchar(10),min(isnull(collectedon,insdated)),101) from payments where  enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text & "'", "xc")
+                    report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "'"
+                    tempsql("select convert(varchar(10),min(isnull(collectedon,insdated)),101) from payments where  enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc")
                     If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                         If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
                             If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'   and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                     report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = '" & transbill & "' "
 
                                 Else
@@ -82,9 +83,9 @@ Partial Public Class reports
 
                                 End If
 
-                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             Else
-                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                                If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                     report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "'  "
 
                                 Else
@@ -92,8 +93,8 @@ Partial Public Class reports
 
                                 End If
 
-                                report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
-                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and convert(Varchar(10),collectedon,120) = '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             End If
 
                         Else
@@ -107,7 +108,7 @@ Partial Public Class reports
                         report10.DataDefinition.FormulaFields.Item("cd").Text = Convert.ToDateTime(Testresult.enrollment_date).ToString("dd/MM/yyyy")
                     End If
                     duedt = AssignTableServer("select distinct refundable  from feedues where refundable is not null and  eno='" & enrollment.ENO & "'", "XXyy")
-                    report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.duedate}> '" & duedt & "'"
+                    report10.Subreports.Item(0).RecordSelectionFormula = report10.Subreports.Item(0).RecordSelectionFormula & " and {feedues.duedate}> '" & duedt & "'"
                     report10.RecordSelectionFormula = "{enrollments.enrollmentno}= '" & enrollment.ENO & "'"
                     CrystalReportViewer1.ReportSource = report10
                     CrystalReportViewer1.Refresh()
@@ -137,7 +138,7 @@ Partial Public Class reports
                                 End If
 
                                 report28.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat  like '%SOLRENOR Limited%' and receiptno not like '%foundation%'", "XXyy") & "'"
-                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat  like '%SOLRENOR Limited%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat  like '%SOLRENOR Limited%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             Else
                                 If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and receiptno like '%SOLRENOR Limited%'", "XXyy") = "" Then
                                     report28.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} <> '" & transbill & "'"
@@ -148,7 +149,7 @@ Partial Public Class reports
                                 End If
 
                                 report28.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and receiptno like '%SOLRENOR Limited%'", "XXyy") & "'"
-                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                                report28.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select  ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "' and accountcat not like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                             End If
 
                         Else
@@ -180,13 +181,13 @@ Partial Public Class reports
                 mindate = AssignTableServer("Select  convert(varchar(10),min(collectedon),101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%'", "XXyy")
                 report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                tempsql("select convert(varchar(10), min(collectedon), 101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "xc")
+                tempsql("select convert(varchar(10), min(collectedon), 101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                     If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
 
                         If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} like '*Books*' "
 
                             Else
@@ -194,10 +195,10 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} like '*Books*' "
 
                             Else
@@ -205,8 +206,8 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat not like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         End If
 
                     Else
@@ -231,12 +232,12 @@ Partial Public Class reports
                 mindate = AssignTableServer("Select  convert(varchar(10),min(collectedon),101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%'", "XXyy")
                 report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc")
+                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                     If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
                         If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = '" & transbill & "' "
 
                             Else
@@ -244,19 +245,19 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "xc") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "xc") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'SOLRENOR Foundation' "
 
                             Else
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.duestatus}=0 and {feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = '" & transbill & "' "
 
                             End If
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%" & transbill & "%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
                         End If
 
                     Else
@@ -281,12 +282,12 @@ Partial Public Class reports
                 mindate = AssignTableServer("Select  convert(varchar(10),min(collectedon),101) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%'", "XXyy")
                 report10.DataDefinition.FormulaFields.Item("mindate").Text = "'" & mindate & "'"
 
-                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "' ", "xc")
+                tempsql("select convert(varchar(10),min(collectedon),101) from payments where  enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "' ", "xc")
                 If dsMaster2.Tables(0).Rows.Count > 0 Then
 
                     If Not IsDBNull(dsMaster2.Tables(0).Rows(0).Item(0)) Then
                         If mindate = dsMaster2.Tables(0).Rows(0).Item(0) Then
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'Course Fee' "
 
                             Else
@@ -294,10 +295,10 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         Else
-                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") = "" Then
+                            If Not AssignTableServer("Select distinct changedby from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") = "" Then
                                 report10.Subreports.Item(0).RecordSelectionFormula = "{feedues.eno}= '" & enrollment.ENO & "' and {feedues.feecategory} = 'Course Fee' "
 
                             Else
@@ -305,8 +306,8 @@ Partial Public Class reports
 
                             End If
 
-                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text & "'", "XXyy") & "'"
-                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.CurrentCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("cpay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and receiptno='" & accountcat.Text.Replace("'", "''") & "'", "XXyy") & "'"
+                            report10.DataDefinition.FormulaFields.Item("ppay").Text = "'" & AssignTableServer("Select ISNULL(sum(insamount), 0) from payments where enrollmentno='" & enrollment.ENO & "'  and accountcat like '%Course Fee%' and collectedon < '" & Date.ParseExact(dsMaster2.Tables(0).Rows(0).Item(0), "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd") & "' and receiptno not like '%/R%' and receiptno not like '%/A%'", "XXyy") & "'"
                         End If
 
                     Else

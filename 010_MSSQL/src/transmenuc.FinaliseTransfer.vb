@@ -18,14 +18,14 @@ Partial Public Class transmenuc
             ispromotion = True
         End If
 
-        If (dsMaster1.Tables(0).Rows(0).Item(6) <> dsMaster1.Tables(0).Rows(0).Item(7)) Then
-            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(7)) And dsMaster1.Tables(0).Rows(0).Item(7) <> "" Then
+        If (dsMaster1.Tables(0).Rows(0).Item(6).ToString <> dsMaster1.Tables(0).Rows(0).Item(7).ToString) Then
+            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(7)) AndAlso dsMaster1.Tables(0).Rows(0).Item(7) <> "" Then
                 ispromotionwithoutenrollment = True
             End If
         End If
 
-        If (dsMaster1.Tables(0).Rows(0).Item(8) <> dsMaster1.Tables(0).Rows(0).Item(9)) Then
-            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(9)) And dsMaster1.Tables(0).Rows(0).Item(9) <> "" Then
+        If (dsMaster1.Tables(0).Rows(0).Item(8).ToString <> dsMaster1.Tables(0).Rows(0).Item(9).ToString) Then
+            If Not IsDBNull(dsMaster1.Tables(0).Rows(0).Item(9)) AndAlso dsMaster1.Tables(0).Rows(0).Item(9) <> "" Then
                 isadmissionbatch = True
             End If
         End If
@@ -229,7 +229,9 @@ Partial Public Class transmenuc
         ElseIf isadmissionbatch = True Then
             m1.tempsql50("Update enrollments set admissionbatch='" & dsMaster1.Tables(0).Rows(0).Item(9) & "',transdate='" & Convert.ToDateTime(Now).ToString("yyyy-MM-dd HH:mm") & "' where enrollmentno='" & SqlLiteral(teno.Text) & "'", "xy")
             m1.tempsql("select * from adminbatches where  batchname='" & dsMaster1.Tables(0).Rows(0).Item(9) & "' and centrecode='" & dsMaster1.Tables(0).Rows(0).Item(3) & "' and programcode='" & dsMaster1.Tables(0).Rows(0).Item(5) & "' and years='" & SqlLiteral(teno.Text.ToString.Substring(6, 3)) & "'", "sq")
-            m1.tempsql("select * from adminbatches where  batchname = '" & dsMaster1.Tables(0).Rows(0).Item(9) & "' and centrecode = '" & dsMaster1.Tables(0).Rows(0).Item(3) & "' and programcode = '" & dsMaster1.Tables(0).Rows(0).Item(5) & "'", "sq")
+            If dsMaster2.Tables(0).Rows.Count = 0 Then
+                m1.tempsql("select * from adminbatches where  batchname = '" & dsMaster1.Tables(0).Rows(0).Item(9) & "' and centrecode = '" & dsMaster1.Tables(0).Rows(0).Item(3) & "' and programcode = '" & dsMaster1.Tables(0).Rows(0).Item(5) & "'", "sq")
+            End If
             If dsMaster2.Tables(0).Rows.Count > 0 Then
                 tsql5 = ""
 

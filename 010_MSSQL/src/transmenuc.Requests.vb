@@ -19,9 +19,9 @@ Partial Public Class transmenuc
         If teno.Text <> "" Then
             mastersql1("select * from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and status='W' and valid<>7", "tcheck")
             ' Column 13 is where a new request stores Form1.regby, so only the staff member who
-            ' raised it gets past this check. The query must return at least one waiting row, or
-            ' Rows(0) fails.
-            If dsMaster1.Tables(0).Rows(0)(13) = Form1.regby.Text Then
+            ' raised it gets past this check. If the query returns no waiting row, the check
+            ' fails.
+            If dsMaster1.Tables(0).Rows.Count > 0 AndAlso dsMaster1.Tables(0).Rows(0)(13) = Form1.regby.Text Then
                 If MsgBox("Do you really want to cancel the Transfer request.", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
                     ' These deletes match on enrolment number alone. They remove every ptransfers,
                     ' pfeedues and pfeedues1 row for the student, not just the waiting request.
@@ -60,7 +60,7 @@ Partial Public Class transmenuc
 
   
     Private Sub cmbprog_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbprog.LostFocus
-        If cmbstudy.Text <> "" And cmbprog.Text <> "" Then
+        If cmbstudy.Text <> "" And Len(cmbprog.Text) >= 4 Then
             Cmbplan.Items.Clear()
             ' The LIKE patterns match substrings, so a centre or program code contained in a
             ' longer one also matches.
@@ -118,6 +118,7 @@ Partial Public Class transmenuc
             CN21.ConnectionString = CN2
 
             CN21.Open()
+            Try
 
             Dim ds21 As DataSet = New DataSet
             Dim da21 As OleDbDataAdapter = New OleDbDataAdapter("select * from ptransfers where enrollmentno='" & Replace(teno.Text, "'", "''") & "' and finalised=0", CN21)
@@ -155,6 +156,9 @@ Partial Public Class transmenuc
             ' branches).
             ds21.Tables("feedues").Rows.Add(newrow1)
             da21.Update(ds21, "feedues")
+            Finally
+                CN21.Dispose()
+            End Try
 
             ' The order of these checks decides the outcome. A centre change wins over a fee plan
             ' change, then batch, then program.
@@ -189,7 +193,7 @@ Partial Public Class transmenuc
         End If
     End Sub
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        If teno.Text <> "" And Cmbplan.Text <> "" And cmbprog.Text <> "" Then
+        If teno.Text <> "" And Cmbplan.Text <> "" And Len(cmbprog.Text) >= 4 Then
             ' Button8 sets retry to False after saving a new request. Here it is True and no row
             ' is saved.
             feechange.retry = True
@@ -204,7 +208,7 @@ Partial Public Class transmenuc
    
     Private Sub cmbbatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbbatch.Click
         cmbbatch.Items.Clear()
-        If Trim(cmbprog.Text) <> "" Then
+        If Trim(cmbprog.Text) <> "" And Len(cmbprog.Text) >= 4 Then
             ' Only batches from the latest year for this centre and program are listed. The inner
             ' query matches exactly, while the outer one uses LIKE.
             LoadTableServer("select distinct batchname from adminbatches where centrecode like '%" & Replace(cccode, "'", "''") & "%' and programcode like '%" & Replace(cmbprog.Text.ToString.Substring(cmbprog.Text.ToString.Length - 4), "'", "''") & "%' and years in (Select distinct Max(years) from adminbatches where centrecode = '" & Replace(cccode, "'", "''") & "' and programcode = '" & Replace(cmbprog.Text.ToString.Substring(cmbprog.Text.ToString.Length - 4), "'", "''") & "')", "studys", cmbbatch)

@@ -71,6 +71,7 @@ Public Class ClassStartLate
                 da.SelectCommand.Parameters.AddWithValue("@Dates", Format(Calendar1.Value, "yyyy-MM-dd"))
                 da.SelectCommand.Parameters.AddWithValue("@BatchCode", cmbBC.Text)
                 da.Fill(ds, "TimeTable")
+                sqlConn.Close()
                 If ds.Tables(0).Rows.Count > 0 Then
                     ProgressBar1.Visible = True
                     ProgressBar1.Minimum = 0
@@ -107,8 +108,12 @@ Public Class ClassStartLate
         End If
     End Sub
     Private Sub DataGrid1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
-        ' With no selected row, each failing line is skipped, but Confirm is still enabled and the
-        ' text boxes keep their old values.
+        ' With no whole row selected there is no class to confirm.
+        If DataGrid1.SelectedRows.Count = 0 Then
+            txtCID.Text = ""
+            cmdConfirm.Enabled = False
+            Exit Sub
+        End If
         On Error Resume Next
         Me.txtCID.Text = DataGrid1.SelectedRows(0).Cells(0).Value
         cmdConfirm.Enabled = True
@@ -216,7 +221,9 @@ Public Class ClassStartLate
                     df = DateDiff(DateInterval.Minute, dt1, dt2)
                 Catch ex As Exception
                     MsgBox("Invalid Actual Time Start: Time part should not exceed 23Hrs and 60 Secs.")
+                    txtLSB.Text = ""
                     txtATS.Focus()
+                    Exit Sub
                 End Try
 
                 If df >= 0 Then
@@ -307,7 +314,9 @@ Public Class ClassStartLate
                     df = DateDiff(DateInterval.Minute, dt1, dt2)
                 Catch ex As Exception
                     MsgBox("Invalid Actual Time End: Time part should not exceed 23Hrs and 60 Secs.")
+                    txtLEB.Text = ""
                     txtATE.Focus()
+                    Exit Sub
                 End Try
                 ' Same sign rule as the start time. For example, scheduled 10:00 and actual 10:05
                 ' gives "5 Mins late.".

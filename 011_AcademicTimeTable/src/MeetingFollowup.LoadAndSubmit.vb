@@ -22,7 +22,7 @@ Partial Public Class MeetingFollowup
 
         ' Only dates from today onward are offered. They are shown as dd-MMM-yyyy, and that text
         ' is later converted back to a Date wherever dat is assigned from cmbMD.Text.
-        st = "select Distinct SchedDat from WebConTT where scheddat>=getdate()"
+        st = "select Distinct SchedDat from WebConTT where scheddat>=cast(getdate() as date)"
         mastersql0(st, "WebConTT")
 
         If dsMaster0.Tables(0).Rows.Count > 0 Then
@@ -125,6 +125,7 @@ Partial Public Class MeetingFollowup
         End If
         txtMob.BackColor = Color.Cyan
 
+        If cnn3 IsNot Nothing Then cnn3.Close()
         cnn3 = New SqlConnection
         cnn3.ConnectionString = CN3
         cnn3.Open()
@@ -166,7 +167,7 @@ Partial Public Class MeetingFollowup
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val reads the leading number of the text: seats "2" and "3" give cnt 5,
                         ' and text without a leading number adds 0.
-                        cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then cnt = cnt + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
 
                     lblNo.Visible = True
@@ -246,8 +247,10 @@ Partial Public Class MeetingFollowup
                     End If
                     If (txtConfirm.Text = "Yes") Or (txtConfirm.Text = "Y") Then
                         txtConfirm.BackColor = Color.Cyan
+                        cmdReply.Enabled = True
                     Else
                         txtConfirm.BackColor = Color.White
+                        cmdReply.Enabled = False
                     End If
 
                     ' This must stay after txtMT and txtType are filled, because their values
@@ -260,7 +263,7 @@ Partial Public Class MeetingFollowup
                     ds2 = New DataSet
                     da2.Fill(ds2, "webconference")
                     For j = 0 To ds2.Tables(0).Rows.Count - 1
-                        cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
+                        If Not IsDBNull(ds2.Tables(0).Rows(j).Item(0)) Then cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
                     Next
 
                     lblNo.Visible = True
@@ -368,8 +371,9 @@ Partial Public Class MeetingFollowup
         Disab()
         cmbMT.Items.Clear()
         cmbType.Items.Clear()
+        If cmbMD.Text = "" Then Exit Sub
         dat = cmbMD.Text
-        st = "select Distinct TS from WebConTT where scheddat>=getdate() and scheddat='" & Format(dat, "yyyy-MM-dd") & "'"
+        st = "select Distinct TS from WebConTT where scheddat>=cast(getdate() as date) and scheddat='" & Format(dat, "yyyy-MM-dd") & "'"
         mastersql0(st, "WebConTT")
 
         If dsMaster0.Tables(0).Rows.Count > 0 Then
@@ -387,7 +391,7 @@ Partial Public Class MeetingFollowup
     Private Sub cmbType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbType.GotFocus
         cmbType.Items.Clear()
         Disab()
-        st = "select Distinct MeetType from WebConTT where scheddat>=getdate() and scheddat='" & Format(dat, "yyyy-MM-dd") & "' and TS='" & cmbMT.Text.Replace("'", "''") & "'"
+        st = "select Distinct MeetType from WebConTT where scheddat>=cast(getdate() as date) and scheddat='" & Format(dat, "yyyy-MM-dd") & "' and TS='" & cmbMT.Text.Replace("'", "''") & "'"
         mastersql2(st, "WebConTT")
 
         If dsMaster2.Tables(0).Rows.Count > 0 Then

@@ -9,10 +9,10 @@ Partial Public Class MeetingFollowup
         If txtSearch.Text <> "" Then
             Dim stt1 As String
             txtMob.BackColor = Color.Cyan
-            ' Only upcoming sessions (dateconf not before now) are listed, and the keyword is
+            ' Only upcoming sessions (dateconf not before today) are listed, and the keyword is
             ' matched as a substring of any listed column. The keyword goes in as a parameter
             ' rather than being joined into the text.
-            stt1 = "select nameofstudent,class,nameofschool,schooladdress,fathername,mailingadd1,city,pin,state1,mobile,contactno,email,dateconf,TimeConf,TypeConf,Seats,refno,confirm from webconference where (dateconf>=getdate()) AND(nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%') order by mobile desc"
+            stt1 = "select nameofstudent,class,nameofschool,schooladdress,fathername,mailingadd1,city,pin,state1,mobile,contactno,email,dateconf,TimeConf,TypeConf,Seats,refno,confirm from webconference where (dateconf>=cast(getdate() as date)) AND(nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%') order by mobile desc"
             cnn4 = New SqlClient.SqlConnection
             cnn4.ConnectionString = CN3
             cnn4.Open()
@@ -63,7 +63,7 @@ Partial Public Class MeetingFollowup
                         txtSeat.Text = ""
                     End If
 
-                    txtRN.Text = ds.Tables(0).Rows(0).Item(16)
+                    txtRN.Text = ds.Tables(0).Rows(0).Item(16).ToString()
 
                     ' A missing confirmation is shown as the literal text "Null", the same word
                     ' cmdConfirm_Click writes for an undecided record.
@@ -98,7 +98,7 @@ Partial Public Class MeetingFollowup
                     For i = 0 To ds1.Tables(0).Rows.Count - 1
                         ' Val turns a non-numeric seats value into 0, so such rows add nothing to
                         ' the total.
-                        tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
+                        If Not IsDBNull(ds1.Tables(0).Rows(i).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(i).Item(0))
                     Next
                     lblNo.Visible = True
                     lblCnt.Visible = True
@@ -138,6 +138,7 @@ Partial Public Class MeetingFollowup
                 lblCnt.Text = 0
                 MsgBox("No registration is found for your Search parameter")
             End If
+            cnn4.Close()
             ' The message is built from the fields as they stand after the search. With no match,
             ' the date, number and seats are empty here.
             txtMsg.Text = vbCrLf & vbCrLf & "        Thank you for registering for specialised PERSONAL PTM on " & txtMD.Text & " at The Auditorium - Example Towers, 12 Sample Lane, Main Road (Opp City Park - Side Gate) Springfield - 100001. Your Registration Number is " & txtRN.Text & " and you have registered for " & txtSeat.Text & " seats. You are requested to occupy your seats atleast 10 mins before the commencement of your session. We look forward to a prolific interactive session with you."
@@ -198,7 +199,7 @@ Partial Public Class MeetingFollowup
             tot = 0
             ' After a search, this sums confirmed seats across all upcoming rows that match the
             ' search keyword, not per session as the search itself does.
-            stt11 = "select seats from webconference where (dateconf>=getdate()) AND (Confirm='Yes' OR Confirm='Y') AND (nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR DateConf LIKE '%' + @d + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%')"
+            stt11 = "select seats from webconference where (dateconf>=cast(getdate() as date)) AND (Confirm='Yes' OR Confirm='Y') AND (nameofstudent LIKE '%' + @s + '%' OR Class LIKE '%' + @s + '%' OR Nameofschool LIKE '%' + @s + '%' OR SchoolAddress LIKE  '%' + @s + '%' OR FatherName LIKE  '%' + @s + '%' OR City LIKE  '%' + @s + '%' OR PIN LIKE  '%' + @s + '%' OR State1 LIKE  '%' + @s + '%' OR Mobile LIKE  '%' + @s + '%' OR ContactNo LIKE  '%' + @s + '%' OR Email LIKE  '%' + @s + '%' OR DateConf LIKE '%' + @d + '%' OR TimeConf LIKE '%' + @s + '%' OR TypeConf LIKE '%' + @s + '%' OR RefNo LIKE '%' + @s + '%')"
             ds1 = New DataSet
             da1 = New SqlClient.SqlDataAdapter(stt11, con)
             da1.SelectCommand.Parameters.AddWithValue("@s", txtSearch.Text)
@@ -206,7 +207,7 @@ Partial Public Class MeetingFollowup
             da1.SelectCommand.Parameters.AddWithValue("@d", Format(txtSearch.Text, "yyyy-MM-dd"))
             da1.Fill(ds1, "webconference")
             For j = 0 To ds1.Tables(0).Rows.Count - 1
-                tot = tot + Val(ds1.Tables(0).Rows(j).Item(0))
+                If Not IsDBNull(ds1.Tables(0).Rows(j).Item(0)) Then tot = tot + Val(ds1.Tables(0).Rows(j).Item(0))
             Next
             lblNo.Visible = True
             lblCnt.Visible = True
@@ -225,7 +226,7 @@ Partial Public Class MeetingFollowup
             da2.SelectCommand.Parameters.AddWithValue("@type", cmbType.Text)
             da2.Fill(ds2, "webconference")
             For j = 0 To ds2.Tables(0).Rows.Count - 1
-                cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
+                If Not IsDBNull(ds2.Tables(0).Rows(j).Item(0)) Then cnt = cnt + Val(ds2.Tables(0).Rows(j).Item(0))
             Next
             lblNo.Visible = True
             lblCnt.Visible = True
@@ -251,7 +252,8 @@ Partial Public Class MeetingFollowup
         If txtCN.Text = "" Then MsgBox("Contact No can't be empty")
         If txtEMail.Text = "" Then MsgBox("EMail can't be empty")
         If txtMD.Text = "" Then MsgBox("Meeting Date can't be empty")
-        If txtMT.Text = "" Then MsgBox("Meeting Type can't be empty")
+        If txtMT.Text = "" Then MsgBox("Meeting Time can't be empty")
+        If txtType.Text = "" Then MsgBox("Meeting Type can't be empty")
         If txtSeat.Text = "" Then MsgBox("Seat can't be empty")
     End Sub
 
