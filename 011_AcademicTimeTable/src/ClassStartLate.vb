@@ -112,6 +112,8 @@ Public Class ClassStartLate
         If DataGrid1.SelectedRows.Count = 0 Then
             txtCID.Text = ""
             cmdConfirm.Enabled = False
+            Panel2.Visible = False
+            Panel3.Visible = False
             Exit Sub
         End If
         On Error Resume Next
@@ -161,6 +163,8 @@ Public Class ClassStartLate
 
             Catch ex As Exception
                 MsgBox("Exception Err:" + ex.Message)
+            Finally
+                sqlConn.Close()
             End Try
         Else
             MsgBox("Enter the Actual Time Start and Actual Time End", 64)
