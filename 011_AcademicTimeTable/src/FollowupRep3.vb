@@ -37,7 +37,7 @@ Public Class FollowupRep3
         ' date counts twice. For example, 40 present, 5 absent and 2 on leave gives 47.
         TotStud = TotP + TotA + TotL
         st6 = "select count(distinct EnrollNo) as cnt From Attendance where " + _
-            "Dates='" + Format(dat, "yyyy-MM-dd") + "' AND BatchCode LIKE '" & start & "%' AND Attendance='A' AND Followup IS NOT Null AND Followup<>''"
+            "Dates='" + Format(dat, "yyyy-MM-dd") + "' AND BatchCode LIKE '" & start & "%' AND Attendance='A' AND Followup IS NOT Null AND Followup<>'' AND Followup<>'NULL'"
         mastersql6(st6, "Attendance")
         FolComp = dsMaster6.Tables(0).Rows(0).Item(0)
         ' Pending treats null, empty and the text 'NULL' alike.
