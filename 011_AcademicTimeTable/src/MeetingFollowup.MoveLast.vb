@@ -99,7 +99,7 @@ Partial Public Class MeetingFollowup
                 ' other mix leaves the fields and total unchanged.
                 If cmbMD.Text <> "" And cmbMT.Text <> "" And cmbType.Text <> "" Then
                     stt = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf and TypeConf = @TypeConf and RefNo<>''"
-                    dat = txtMD.Text
+                    dat = cmbMD.Text
                     ' Unlike the other two totals, this query also skips rows whose RefNo is
                     ' empty.
                     stt = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf and TypeConf = @TypeConf and RefNo<>''"

@@ -93,7 +93,7 @@ Partial Public Class MeetingFollowup
                     ' All three filters (date, time and type) must be chosen for this branch. The
                     ' branch below handles a date alone.
                     If cmbMD.Text <> "" And cmbMT.Text <> "" And cmbType.Text <> "" Then
-                        dat = txtMD.Text
+                        dat = cmbMD.Text
                         ' Under SQL comparison rules, RefNo<>'' drops rows whose RefNo is empty
                         ' and also rows where it is NULL. Only those seats are counted.
                         stt = "select seats from webconference where (Confirm='Yes' OR Confirm='Y') AND DateConf=@DateConf and TimeConf=@TimeConf and TypeConf = @TypeConf and RefNo<>''"
