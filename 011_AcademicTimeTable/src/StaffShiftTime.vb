@@ -87,7 +87,7 @@ Public Class StaffShiftTime
             Catch
                 .DisplayAlerts = False
                 .Quit()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(objexcel)
+                ProgressBar1.Visible = False
                 Throw
             End Try
 
