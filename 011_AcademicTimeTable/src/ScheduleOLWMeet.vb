@@ -95,6 +95,7 @@ Public Class ScheduleOLWMeet
                     txtTS.Focus()
                 End If
             End If
+            If InStr(txtTS.Text, ":") = 2 Then txtTS.Text = "0" & txtTS.Text 'h:mm -> hh:mm
             ' Assumes hh:mm layout, with hours in characters 1-2 and minutes in characters 4-5.
             If CDbl(Mid(txtTS.Text, 1, 2)) > 23 Then
                 MsgBox("Sorry, HOUR part is not valid.")
