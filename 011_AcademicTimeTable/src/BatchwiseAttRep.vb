@@ -25,8 +25,8 @@ Public Class BatchwiseAttRep
     End Sub
 
     Private Sub Calendar1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Calendar1.ValueChanged
-        ' The text boxes are filled only here. Submit requires them non-empty, so each picker has
-        ' to be changed once, but the queries read the picker values, not this text.
+        ' The text boxes are filled here or typed into. Submit requires them non-empty and sets the
+        ' pickers from a typed date, as the queries read the picker values.
         txtSD.Text = Format(Calendar1.Value, "dd-MMM-yyyy")
     End Sub
 

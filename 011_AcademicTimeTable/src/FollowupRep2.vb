@@ -147,8 +147,8 @@ Public Class FollowupRep2
         ' hidden.
         st = CentreChecking(cmbCC.Text)
         If st = 1 Then
-            ' All three fields must be non-empty, and the text boxes are filled only by the
-            ' pickers' ValueChanged handlers.
+            ' All three fields must be non-empty; the text boxes are filled by the pickers'
+            ' ValueChanged handlers or typed into.
             If txtSD.Text <> "" And txtED.Text <> "" And cmbCC.Text <> "" Then
                 ' Dates typed into the text boxes are taken, as FollowupRep3 does.
                 Dim sd, ed As Date

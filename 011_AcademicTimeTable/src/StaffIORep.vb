@@ -21,8 +21,7 @@ Public Class StaffIORep
         exists = CentreChecking(cmbCC.Text)
         ' Any result other than 1 leaves the screen unchanged and shows no message.
         If exists = 1 Then
-            ' The text boxes are filled only when a calendar value changes, so each date must be
-            ' picked at least once.
+            ' The text boxes are filled when a calendar value changes, or typed into.
             If txtSD.Text <> "" And txtED.Text <> "" And cmbCC.Text <> "" Then
                 Dim sd, ed As Date
                 If Not Date.TryParse(txtSD.Text, sd) Or Not Date.TryParse(txtED.Text, ed) Then
