@@ -758,7 +758,7 @@ Partial Class reguniv
         '
         Me.tmcomp.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmcomp.Location = New System.Drawing.Point(513, 148)
-        Me.tmcomp.MaxLength = 13
+        Me.tmcomp.MaxLength = 32767
         Me.tmcomp.Name = "tmcomp"
         Me.tmcomp.Size = New System.Drawing.Size(221, 21)
         Me.tmcomp.TabIndex = 120
@@ -767,7 +767,7 @@ Partial Class reguniv
         '
         Me.tfcompany.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfcompany.Location = New System.Drawing.Point(164, 148)
-        Me.tfcompany.MaxLength = 13
+        Me.tfcompany.MaxLength = 32767
         Me.tfcompany.Name = "tfcompany"
         Me.tfcompany.Size = New System.Drawing.Size(221, 21)
         Me.tfcompany.TabIndex = 114
@@ -789,7 +789,7 @@ Partial Class reguniv
         '
         Me.tmdesig.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmdesig.Location = New System.Drawing.Point(513, 122)
-        Me.tmdesig.MaxLength = 13
+        Me.tmdesig.MaxLength = 32767
         Me.tmdesig.Name = "tmdesig"
         Me.tmdesig.Size = New System.Drawing.Size(221, 21)
         Me.tmdesig.TabIndex = 119
@@ -798,7 +798,7 @@ Partial Class reguniv
         '
         Me.tfdesig.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfdesig.Location = New System.Drawing.Point(164, 122)
-        Me.tfdesig.MaxLength = 13
+        Me.tfdesig.MaxLength = 32767
         Me.tfdesig.Name = "tfdesig"
         Me.tfdesig.Size = New System.Drawing.Size(221, 21)
         Me.tfdesig.TabIndex = 110
@@ -820,7 +820,7 @@ Partial Class reguniv
         '
         Me.tmocc.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmocc.Location = New System.Drawing.Point(513, 96)
-        Me.tmocc.MaxLength = 13
+        Me.tmocc.MaxLength = 32767
         Me.tmocc.Name = "tmocc"
         Me.tmocc.Size = New System.Drawing.Size(221, 21)
         Me.tmocc.TabIndex = 118
@@ -829,7 +829,7 @@ Partial Class reguniv
         '
         Me.tfoccu.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfoccu.Location = New System.Drawing.Point(164, 96)
-        Me.tfoccu.MaxLength = 13
+        Me.tfoccu.MaxLength = 32767
         Me.tfoccu.Name = "tfoccu"
         Me.tfoccu.Size = New System.Drawing.Size(221, 21)
         Me.tfoccu.TabIndex = 109
@@ -851,7 +851,7 @@ Partial Class reguniv
         '
         Me.tmqual.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmqual.Location = New System.Drawing.Point(513, 66)
-        Me.tmqual.MaxLength = 13
+        Me.tmqual.MaxLength = 32767
         Me.tmqual.Name = "tmqual"
         Me.tmqual.Size = New System.Drawing.Size(221, 21)
         Me.tmqual.TabIndex = 117
@@ -860,7 +860,7 @@ Partial Class reguniv
         '
         Me.tfqual.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfqual.Location = New System.Drawing.Point(164, 66)
-        Me.tfqual.MaxLength = 13
+        Me.tfqual.MaxLength = 32767
         Me.tfqual.Name = "tfqual"
         Me.tfqual.Size = New System.Drawing.Size(221, 21)
         Me.tfqual.TabIndex = 108
@@ -869,7 +869,7 @@ Partial Class reguniv
         '
         Me.tfname.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tfname.Location = New System.Drawing.Point(164, 39)
-        Me.tfname.MaxLength = 13
+        Me.tfname.MaxLength = 32767
         Me.tfname.Name = "tfname"
         Me.tfname.Size = New System.Drawing.Size(221, 21)
         Me.tfname.TabIndex = 107
@@ -943,7 +943,7 @@ Partial Class reguniv
         '
         Me.tmname.ForeColor = System.Drawing.SystemColors.ControlDark
         Me.tmname.Location = New System.Drawing.Point(513, 39)
-        Me.tmname.MaxLength = 13
+        Me.tmname.MaxLength = 32767
         Me.tmname.Name = "tmname"
         Me.tmname.Size = New System.Drawing.Size(221, 21)
         Me.tmname.TabIndex = 116
