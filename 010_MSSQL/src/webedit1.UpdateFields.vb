@@ -234,10 +234,10 @@ Partial Public Class webedit1
                 Exit Sub
             End If
         Catch ex As Exception
-            Me.Cursor = Cursors.Default
             MsgBox("Error in saving the data. " & ex.Message)
             Exit Sub
         Finally
+            Me.Cursor = Cursors.Default
             tCONN.Dispose()
         End Try
         ' "*" reloads the default centre's open requests. Otherwise cntlcentre is placed as-is
