@@ -10,6 +10,7 @@ Partial Public Class schedules1
             reports1.CrystalReportViewer1.Visible = True
             reports1.CrystalReportViewer1.Dock = DockStyle.Fill
 
+            ReleaseReport()
             Dim pro As New RoomDoor
 
             pro.Refresh()

@@ -594,6 +594,7 @@ Public Class sms
 
                     Catch exa As Exception
                         MessageBox.Show(" Sheet Name should be sheet1.")
+                        csdata.Close()
                         Exit Sub
                     End Try
                     Dim dsmaster1 As New DataSet
