@@ -191,8 +191,7 @@ Partial Public Class str15_each
                         End If
                         If dt1.Rows.Count > 0 Then
                             ' cnt_df_pg is set from dt1 only when this institution has
-                            ' payments. With no payment rows at all, cnt_df_pg stays 0 from its
-                            ' initial value and dt1 keeps its earlier table.
+                            ' payments. With no payment rows, dt1 is empty and cnt_df_pg is 0.
                             cnt_df_pg = (dt1.Rows.Count - 1)
                             table.FlushContent()
                             ' WriteSelectedRows needs an explicit total width. LockedWidth makes
@@ -205,7 +204,7 @@ Partial Public Class str15_each
                             iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
-                            iTextCell.VerticalAlignment = Element.ALIGN_CENTER
+                            iTextCell.VerticalAlignment = Element.ALIGN_MIDDLE
                             table.AddCell(iTextCell)
                             Try
                                 ' Rows 0 to -1 means all rows. The table's top-left corner is
@@ -299,7 +298,7 @@ Partial Public Class str15_each
                             iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
-                            iTextCell.VerticalAlignment = Element.ALIGN_CENTER
+                            iTextCell.VerticalAlignment = Element.ALIGN_MIDDLE
                             table.AddCell(iTextCell)
                             Try
                                 table.WriteSelectedRows(0, -1, 400, 798, writer.DirectContent)
@@ -387,7 +386,7 @@ Partial Public Class str15_each
                             iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
-                            iTextCell.VerticalAlignment = Element.ALIGN_CENTER
+                            iTextCell.VerticalAlignment = Element.ALIGN_MIDDLE
                             table.AddCell(iTextCell)
                             Try
                                 table.WriteSelectedRows(0, -1, 400, 798, writer.DirectContent)
@@ -471,7 +470,7 @@ Partial Public Class str15_each
                             iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
-                            iTextCell.VerticalAlignment = Element.ALIGN_CENTER
+                            iTextCell.VerticalAlignment = Element.ALIGN_MIDDLE
                             table.AddCell(iTextCell)
                             Try
                                 table.WriteSelectedRows(0, -1, 400, 798, writer.DirectContent)
@@ -557,7 +556,7 @@ Partial Public Class str15_each
                             iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
-                            iTextCell.VerticalAlignment = Element.ALIGN_CENTER
+                            iTextCell.VerticalAlignment = Element.ALIGN_MIDDLE
                             table.AddCell(iTextCell)
                             Try
                                 table.WriteSelectedRows(0, -1, 400, 798, writer.DirectContent)
@@ -641,7 +640,7 @@ Partial Public Class str15_each
                             iTextCell = New PdfPCell(New Phrase("Ref : " & dt1.Rows(0).Item(6).ToString, FontFactory.GetFont("calibri", 5, iTextSharp.text.Font.NORMAL, Color.BLACK)))
                             iTextCell.HorizontalAlignment = Element.ALIGN_LEFT
                             iTextCell.Border = 0
-                            iTextCell.VerticalAlignment = Element.ALIGN_CENTER
+                            iTextCell.VerticalAlignment = Element.ALIGN_MIDDLE
                             table.AddCell(iTextCell)
                             Try
                                 table.WriteSelectedRows(0, -1, 400, 798, writer.DirectContent)
