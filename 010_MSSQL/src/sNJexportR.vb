@@ -568,7 +568,6 @@ Public Class sNJexportR
             lregcentre.Items.Add(dr(0).ToString)
         Next
 
-        If conn.State = ConnectionState.Open Then conn.Close()
         conn = New SqlClient.SqlConnection(CN3)
         Try
             conn.Open()
