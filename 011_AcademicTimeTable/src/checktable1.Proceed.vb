@@ -115,23 +115,23 @@ Partial Public Class checktable1
                 ' The "is not null" filter in each NOT IN subquery matters. If the subquery
                 ' returned a NULL, NOT IN would match no rows, and every missing key would be
                 ' hidden.
-                sqlstring1 = "select distinct batchdetailsv.[batch lot] from batchlotdetailv,batchdetailsv where  batchdetailsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchdetailsv.[batch lot] not in   ( select distinct [batch lot] from batchlotdetailv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
+                sqlstring1 = "select distinct batchdetailsv.[batch lot] from batchdetailsv where  batchdetailsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchdetailsv.[batch lot] not in   ( select distinct [batch lot] from batchlotdetailv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
                 ' UNION also removes duplicates, so a lot missing from both source tables is
                 ' listed once.
                 sqlstring1 = sqlstring1 & " UNION "
-                ' The comma join repeats each row once per row of the other table. DISTINCT
-                ' collapses these repeats back to one row per lot.
-                sqlstring1 = sqlstring1 & "select distinct batchcontrolsv.[batch lot] from batchlotdetailv,batchcontrolsv where batchcontrolsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchcontrolsv.[batch lot] not in   ( select distinct [batch lot] from batchlotdetailv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
+                ' Each branch reads only its own table. DISTINCT
+                ' returns one row per lot.
+                sqlstring1 = sqlstring1 & "select distinct batchcontrolsv.[batch lot] from batchcontrolsv where batchcontrolsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchcontrolsv.[batch lot] not in   ( select distinct [batch lot] from batchlotdetailv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
                 editTable(sqlstring1, "edit1", dgbatch1)
                 GroupBox1.Text = "Not in Batch  Lot -table"
-                sqlstring2 = "select distinct batchlotdetailv.[batch lot] from batchlotdetailv,batchdetailsv where  batchlotdetailv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchlotdetailv.[batch lot] not in   ( select distinct [batch lot] from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
+                sqlstring2 = "select distinct batchlotdetailv.[batch lot] from batchlotdetailv where  batchlotdetailv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchlotdetailv.[batch lot] not in   ( select distinct [batch lot] from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
                 sqlstring2 = sqlstring2 & " UNION "
-                sqlstring2 = sqlstring2 & "select distinct batchcontrolsv.[batch lot] from batchdetailsv,batchcontrolsv where batchcontrolsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchcontrolsv.[batch lot] not in   ( select distinct [batch lot] from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
+                sqlstring2 = sqlstring2 & "select distinct batchcontrolsv.[batch lot] from batchcontrolsv where batchcontrolsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchcontrolsv.[batch lot] not in   ( select distinct [batch lot] from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
                 editTable1(sqlstring2, "edit2", dgbatch2)
                 GroupBox2.Text = "Not in Batch  Details -table"
-                sqlstring3 = "select distinct batchlotdetailv.[batch lot] from batchlotdetailv,batchcontrolsv where  batchlotdetailv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchlotdetailv.[batch lot] not in   ( select distinct [batch lot] from batchcontrolsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
+                sqlstring3 = "select distinct batchlotdetailv.[batch lot] from batchlotdetailv where  batchlotdetailv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchlotdetailv.[batch lot] not in   ( select distinct [batch lot] from batchcontrolsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
                 sqlstring3 = sqlstring3 & " UNION "
-                sqlstring3 = sqlstring3 & "select distinct batchdetailsv.[batch lot] from batchdetailsv,batchcontrolsv where batchdetailsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchdetailsv.[batch lot] not in   ( select distinct [batch lot] from batchcontrolsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
+                sqlstring3 = sqlstring3 & "select distinct batchdetailsv.[batch lot] from batchdetailsv where batchdetailsv.[study centre code]='" & SqlText(Main.sccode.Text) & "' and  batchdetailsv.[batch lot] not in   ( select distinct [batch lot] from batchcontrolsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [batch lot] is not null)"
                 editTable2(sqlstring3, "edit3", dgbatch3)
                 GroupBox3.Text = "Not in Calendar -table"
 
@@ -184,9 +184,9 @@ Partial Public Class checktable1
                 editTable1(sqlstring2, "edit7", dgbatch2)
                 GroupBox2.Text = "Not in Topics -table"
                 ' Uses programsv with no category filter, unlike the two queries above.
-                sqlstring3 = "select distinct class from phaseplancodev where class not in  (select distinct  convert(int,replace(replace(eligibility,'th',''),'12 Pass','13')) from programsv )"
+                sqlstring3 = "select distinct class from phaseplancodev where class not in  (select distinct  convert(int,replace(replace(eligibility,'th',''),'12 Pass','13')) from programsv where eligibility is not null)"
                 sqlstring3 = sqlstring3 & " union "
-                sqlstring3 = sqlstring3 & "select distinct class from topicsv where class not in  (select distinct  convert(int,replace(replace(eligibility,'th',''),'12 Pass','13')) from programsv )"
+                sqlstring3 = sqlstring3 & "select distinct class from topicsv where class not in  (select distinct  convert(int,replace(replace(eligibility,'th',''),'12 Pass','13')) from programsv where eligibility is not null)"
                 editTable2(sqlstring3, "edit8", dgbatch3)
                 GroupBox3.Text = "Not in Programs -table"
             Case "Phasename"
@@ -312,11 +312,11 @@ Partial Public Class checktable1
                 GroupBox2.Visible = True
                 sccodepresent = True
                 keyfield1 = "[venue]"
-                ' Unlike the other items, these NOT IN subqueries have no "is not null" filter.
-                sqlstring1 = "select distinct venue from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [venue] not in ( select distinct venue from venuesv where [study centre code]='" & SqlText(Main.sccode.Text) & "')"
+                ' As with the other items, these NOT IN subqueries have an "is not null" filter.
+                sqlstring1 = "select distinct venue from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [venue] not in ( select distinct venue from venuesv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and venue is not null)"
                 editTable(sqlstring1, "edit20", dgbatch1)
                 GroupBox1.Text = "Not in Venue -table"
-                sqlstring2 = "select distinct venue from venuesv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [venue] not in ( select distinct venue from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "')"
+                sqlstring2 = "select distinct venue from venuesv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and [venue] not in ( select distinct venue from batchdetailsv where [study centre code]='" & SqlText(Main.sccode.Text) & "' and venue is not null)"
                 editTable1(sqlstring2, "edit21", dgbatch2)
                 GroupBox2.Text = "Not in Batchdetails -table"
 
