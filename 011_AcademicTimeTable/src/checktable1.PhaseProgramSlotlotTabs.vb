@@ -289,10 +289,10 @@ Partial Public Class checktable1
 
     End Sub
     ''' <summary>
-    ''' This refill is tied to a change of this box's own selection, not to a click. It needs a day
+    ''' This refill is tied to a click on this box, not to a change of its own selection. It needs a day
     ''' code first.
     ''' </summary>
-    Private Sub cslotlot3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cslotlot3.SelectedIndexChanged
+    Private Sub cslotlot3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cslotlot3.Click
         If Trim(cdaycode.Text) <> "" Then
             Loadcontrol("select distinct [slot lot] from  slotsv where [day code]='" & Replace(Trim(cdaycode.Text), "'", "''") & "'", "l4", cslotlot3)
         Else
