@@ -218,7 +218,7 @@ Partial Public Class controltable1
 
     End Sub
 
-    Private Sub cvenue1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cvenue1.SelectedIndexChanged
+    Private Sub cvenue1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cvenue1.Click
         Loadcontrol("Select distinct [venue] from venuesv  order by [venue]", "l3", cvenue1)
     End Sub
 
