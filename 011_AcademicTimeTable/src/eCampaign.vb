@@ -126,6 +126,7 @@ Public Class eCampaign
             SqlCon = New SqlConnection()
             SqlCon.ConnectionString = con
             SqlCon.Open()
+            Try
             ' The range runs from 00:00 on the start date to 21:59 on the end date, so responses
             ' after 21:59 on the end date are left out. Both bounds are sent as text in yyyy-MM-dd
             ' HH:mm form.
@@ -168,6 +169,7 @@ Public Class eCampaign
                     cmd1.Parameters.AddWithValue("@EMailID", EMailID)
                     dr = cmd1.ExecuteReader()
                     SName = ""
+                    FName = ""
                     SPhone = ""
                     FPhone = ""
                     MPhone = ""
@@ -263,8 +265,8 @@ Public Class eCampaign
                     ' run a second command.
                     cmd = New SqlCommand(str2, SqlCon)
                     cmd.Parameters.AddWithValue("@SName", SName)
-                    ' If() sends "" when the field has never been assigned. FName is not reset for
-                    ' each address.
+                    ' If() sends "" when the field has never been assigned. FName is reset with the
+                    ' other fields for each address.
                     cmd.Parameters.AddWithValue("@FName", If(FName, ""))
                     cmd.Parameters.AddWithValue("@SPhone", SPhone)
                     cmd.Parameters.AddWithValue("@FPhone", FPhone)
@@ -304,8 +306,12 @@ Public Class eCampaign
             Else
                 MsgBox("Sorry, No data available for the specified date parameters")
             End If
-            SqlCon.Close()
-            SqlCon.Dispose()
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                If SqlCon1 IsNot Nothing Then SqlCon1.Close()
+                SqlCon.Close()
+                SqlCon.Dispose()
+            End Try
         Else
             MsgBox("Select atleast one of the Email Subject from the table.")
         End If
@@ -341,6 +347,7 @@ Public Class eCampaign
         SqlCon = New SqlConnection()
         SqlCon.ConnectionString = con
         SqlCon.Open()
+        Try
         str = "select distinct CallBackMsg " & _
                 "" & _
                 " from  ECampaignCallBack where accessTime>='" & Format(Calendar1.Value, "yyyy-MM-dd 00:00") & _
@@ -359,7 +366,10 @@ Public Class eCampaign
         str = "Delete ECampaignStudentDetails"
         cmd = New SqlCommand(str, SqlCon)
         cmd.ExecuteNonQuery()
-        SqlCon.Close()
+        Finally
+            SqlCon.Close()
+            SqlCon.Dispose()
+        End Try
 
     End Sub
 
