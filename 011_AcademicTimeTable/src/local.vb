@@ -60,7 +60,7 @@ Public Class local
         Dim f As Object
         ' Any answer other than Yes leaves the central data untouched.
         f = MsgBox("This will erase all the related information available centrally and you will loose all the data that are already uploaded to central server. Do you really want to do it?", MsgBoxStyle.YesNo, "WARNING!!!!")
-        If f = MsgBoxResult.Yes Then
+        If f = MsgBoxResult.Yes AndAlso cbcentraltolocal.CheckedItems.Count > 0 Then
             ' Only the first checked table is acted on; any other checked tables are ignored.
             Dim a As String = cbcentraltolocal.CheckedItems(0).ToString
             Dim cols, cols2 As Object
@@ -115,6 +115,7 @@ Public Class local
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If cbcentraltolocal.CheckedItems.Count = 0 Then Exit Sub
         ' Only the first checked table is acted on; any other checked tables are ignored.
         Dim a As String = cbcentraltolocal.CheckedItems(0).ToString
         Dim centreCode As String = Replace(Main.sccode.Text, "'", "''")
