@@ -87,8 +87,14 @@ Partial Public Class ttblack
             objFileStream = File.OpenWrite(strfilename)
             objFileStream.Close()
         Catch ex As Exception
-            blnFileOpen = False
+            blnFileOpen = True
         End Try
+        If blnFileOpen Then
+            MessageBox.Show("The file " & strfilename & " cannot be written. Close it in the other program and try again.")
+            wb.Close(False)
+            app.Quit()
+            Exit Sub
+        End If
 
         ' The old file is removed first so SaveAs does not stop on an existing file.
         If File.Exists(strfilename) Then
@@ -184,9 +190,9 @@ Partial Public Class ttblack
                             iColumnCount = 2
                             app.Cells(rowcount, iColumnCount).value = ttc1.dsMaster1.Tables(0).Rows(i).Item(0).ToString
 
-                            ' Batches are listed per date, not per slot, and each one is then
-                            ' looked up for the current slot.
-                            ttc1.mastersql2("select distinct batchcode from timestemp1 where centcode='" + sqltext(Main.sccode.Text) + "' and dates='" + Convert.ToDateTime(ttc1.dsMaster.Tables(0).Rows(m).Item(0)).ToString("yyyy-MM-dd") + "' order by batchcode", "XL2")
+                            ' Batches are listed for the whole range, in the same order as the
+                            ' header row, and each one is then looked up for the current slot.
+                            ttc1.mastersql2("select distinct batchcode from timestemp1 where centcode='" + sqltext(Main.sccode.Text) + "' and dates>='" + Convert.ToDateTime(ttfrom).ToString("yyyy-MM-dd") & "' and  dates<='" + Convert.ToDateTime(ttto).ToString("yyyy-MM-dd") & "' order by batchcode", "XL2")
 
                             'batches,rooms,invigilator
                             If ttc1.dsMaster2.Tables(0).Rows.Count > 0 Then
@@ -197,13 +203,12 @@ Partial Public Class ttblack
                                         If iColumnCount < 3 Then
                                             iColumnCount = 3
                                         End If
+                                        iColumnCount = iColumnCount + 1
                                         'Batccode is there
                                         clientsql2("Select * from timestemp1 where centcode='" + sqltext(Main.sccode.Text) + "' and dates='" + Convert.ToDateTime(ttc1.dsMaster.Tables(0).Rows(m).Item(0)).ToString("yyyy-MM-dd") & "' and slotlot='" & sqltext(ttc1.dsMaster1.Tables(0).Rows(i).Item(0).ToString) & "' and batchcode='" & sqltext(ttc1.dsMaster2.Tables(0).Rows(ir).Item(0).ToString) & "'", "abc")
                                         If dsClient2.Tables(0).Rows.Count > 0 Then
-                                            ' The column moves on only when this batch has a row
-                                            ' for this date and slot. A batch with no booking here
-                                            ' takes no cell in this row.
-                                            iColumnCount = iColumnCount + 1
+                                            ' The column moves on for every batch, so a batch with
+                                            ' no booking here leaves its cell in this row empty.
 
                                             ' A non-null value in field 3 always wins. Only when
                                             ' it is null is the cell built from the staff or room
@@ -238,13 +243,15 @@ Partial Public Class ttblack
                                             ' Several are joined with " , ", e.g. "A for B"
                                             ' becomes "A for B , C for D".
                                             iColumnCount = 3
-                                            If IsDBNull(dsClient2.Tables(0).Rows(0).Item(3)) = False Then
+                                            For k As Integer = 0 To dsClient2.Tables(0).Rows.Count - 1
+                                            If IsDBNull(dsClient2.Tables(0).Rows(k).Item(3)) = False Then
                                                 If app.Cells(rowcount, iColumnCount).value <> "" Then
-                                                    app.Cells(rowcount, iColumnCount).value = app.Cells(rowcount, iColumnCount).value & " , " & dsClient2.Tables(0).Rows(0).Item(6) & " for " & dsClient2.Tables(0).Rows(0).Item(3)
+                                                    app.Cells(rowcount, iColumnCount).value = app.Cells(rowcount, iColumnCount).value & " , " & dsClient2.Tables(0).Rows(k).Item(6) & " for " & dsClient2.Tables(0).Rows(k).Item(3)
                                                 Else
-                                                    app.Cells(rowcount, iColumnCount).value = dsClient2.Tables(0).Rows(0).Item(6) & " for " & dsClient2.Tables(0).Rows(0).Item(3)
+                                                    app.Cells(rowcount, iColumnCount).value = dsClient2.Tables(0).Rows(k).Item(6) & " for " & dsClient2.Tables(0).Rows(k).Item(3)
                                                 End If
                                             End If
+                                            Next
                                         End If
                                     End If
                                 Next
@@ -265,22 +272,32 @@ Partial Public Class ttblack
 
         Dim objFileStream As System.IO.FileStream
         Dim blnFileOpen As Boolean = False
-        Try
-            objFileStream = File.OpenWrite(strfilename)
-            objFileStream.Close()
-        Catch ex As Exception
-            blnFileOpen = False
-        End Try
-        ' On cancel nothing is saved and Excel is not made visible.
+        ' The chosen file is tried for writing first; a file open in another program is reported
+        ' and nothing is saved. On cancel nothing is saved and the hidden Excel is closed.
         With SaveFileDialog1
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 strfilename = .FileName
+                Try
+                    objFileStream = File.OpenWrite(strfilename)
+                    objFileStream.Close()
+                Catch ex As Exception
+                    blnFileOpen = True
+                End Try
+                If blnFileOpen Then
+                    MessageBox.Show("The file " & strfilename & " cannot be written. Close it in the other program and try again.")
+                    wb.Close(False)
+                    app.Quit()
+                    Exit Sub
+                End If
                 If File.Exists(strfilename) Then
                     File.Delete(strfilename)
                 End If
                 wb.SaveAs(strfilename)
                 app.Workbooks.Open(strfilename)
                 app.Visible = True
+            Else
+                wb.Close(False)
+                app.Quit()
             End If
         End With
     End Sub
