@@ -428,7 +428,7 @@ Partial Public Class ttblack
     ''' </summary>
     Private Sub dgfac1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dgfac1.Scroll
         syncvscroll1(dgfac1)
-        syncscroll(dgfac1, dgslot1, dgfac1)
+        syncscroll(dgfac1, dgslot1, dgbatch1)
     End Sub
 
     ''' <summary>
