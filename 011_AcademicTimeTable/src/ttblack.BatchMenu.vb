@@ -41,9 +41,10 @@ Partial Public Class ttblack
                 dgfname = dgfac7
                 edate = Convert.ToDateTime(DateAdd(DateInterval.Day, 6, ttfrom)).ToString("yyyy-MM-dd")
         End Select
-        ' This return comes before CurrentCell is read. The menu keeps whatever items it had from
-        ' the last opening.
+        ' This return comes before CurrentCell is read. The menu is emptied and not shown.
         If dgname.RowCount = 0 Then
+            ContextMenuStrip2.Items().Clear()
+            e.Cancel = True
             Return
         End If
 
@@ -158,6 +159,7 @@ Partial Public Class ttblack
         drops(dcount).Text = "Change Venue"
         drops(dcount).Name = "changev"
         ContextMenuStrip2.Items().Add(drops(dcount))
+        drops(dcount).DropDown.Items().Clear()
         ttc1.mastersql("Select venue from venuesv where [study centre code]='" & Replace(Main.sccode.Text, "'", "''") & "'", "tre")
         For a = 0 To ttc1.dsMaster.Tables(0).Rows.Count - 1
             ' Venue items share the buttons pool with teachers, so bcount keeps counting on from
