@@ -63,8 +63,8 @@ Partial Public Class ttblack
                 For j = 0 To dgbname.Columns.Count - 1
                     For p = 0 To dgbname.RowCount - 1
                         ' A batch turns red when the selected faculty column's header text appears
-                        ' in any cell of the paired batch grid. Otherwise it is green.
-                        If dgbname.Item(j, p).value = dgfname.Columns(dgfname.CurrentCell.ColumnIndex).HeaderText Then
+                        ' in that batch's column of the paired batch grid. Otherwise it is green.
+                        If dgbname.Columns(j).HeaderText = ttc1.dsMaster.Tables(0).Rows(i)(0) AndAlso dgbname.Item(j, p).value = dgfname.Columns(dgfname.CurrentCell.ColumnIndex).HeaderText Then
                             buttons(bcount).ForeColor = Color.Red
                             test = True
                         End If
@@ -297,6 +297,7 @@ Partial Public Class ttblack
     Private Sub dgbatch1_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgbatch1.CellMouseClick
         If dgbatch1.SelectedCells.Count > 0 Then
             batchname = dgbatch1.Columns(dgbatch1.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch1.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
@@ -343,9 +344,9 @@ Partial Public Class ttblack
             pbar.Minimum = 0
             pbar.Maximum = 100
             ' The value is 10 divided by the required hours, as a percentage. For example, 40
-            ' hours gives 25. The value stays within 0 to 100 only when the sum is at least 10. A
-            ' zero sum cannot produce a usable value.
-            pbar.Value = (10 / dsClient2.Tables(0).Rows(0).Item(0)) * 100
+            ' hours gives 25. The value is kept within 0 to 100, so a sum below 10, including
+            ' zero, fills the bar.
+            pbar.Value = CInt(Math.Max(0, Math.Min(100, (10 / Convert.ToDouble(dsClient2.Tables(0).Rows(0).Item(0))) * 100)))
         End If
         pbar.visible = True
         labels(lcount).Text = sc
