@@ -140,6 +140,7 @@ Partial Public Class ttblack
                 End If
             Next
         Next
+        batchclearence = True
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
