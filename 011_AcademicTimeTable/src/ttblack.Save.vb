@@ -53,7 +53,9 @@ Partial Public Class ttblack
             l1 = dayLabel.text.ToString.Substring(dayLabel.text.ToString.Length - 9)
             For i = 0 To (slotGrid.rowcount - 1)
                 For k = 0 To (batchGrid.Columns.Count - 1)
-                    clientsql1("Select Distinct [venue],activity from calview where [study centre code]='" & Main.sccode.Text & "' " & " and [Batch Code]='" & batchGrid.columns(k).headertext & "' and ([start date(p)]<='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "' and [End date (p)]>='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "')", "f2")
+                    clientsql1("Select Distinct [venue],activity from calview where [study centre code]='" & Replace(Main.sccode.Text, "'", "''") & "' " & " and [Batch Code]='" & Replace(CStr(batchGrid.columns(k).headertext), "'", "''") & "' and ([start date(p)]<='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "' and [End date (p)]>='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "')", "f2")
+                    cl3 = ""
+                    m = ""
                     If dsClient1.Tables("f2").Rows.Count > 0 Then
                         If IsDBNull(dsClient1.Tables("f2").Rows(0).Item(0)) = False Then
                             cl3 = dsClient1.Tables("f2").Rows(0).Item(0)
