@@ -188,9 +188,10 @@ Partial Public Class ttblack
                     ' That case adds a new staff column.
                     Dim z As Object = 0
                     Dim k
+                    Dim fk As Integer = 0
                     For k = 0 To dgfname.Columns.Count - 1
                         If dgfname.Columns.Item(k).headertext = Sbut.Text Then
-                            z = k
+                            fk = k
                             If dgfname.Item(k, ind).value = Nothing Then
                                 dgfname.Item(k, ind).value = dgbname.Columns.Item(dgbname.SelectedCells(0).ColumnIndex).HeaderText
                                 z = 1
@@ -234,7 +235,7 @@ Partial Public Class ttblack
                         dgfac7.Columns.Add(Sbut.Text, Sbut.Text)
                         dgfname.Item(dgfname.Columns.Count - 1, ind).Value = dgbname.Columns.Item(dgbname.SelectedCells(0).ColumnIndex).HeaderText
                     Else
-                        k = z
+                        k = fk
                         z = 0
                     End If
                     ' a = 2 is the leave flag from above. It is reset here so the next click
@@ -271,24 +272,26 @@ Partial Public Class ttblack
             Dim cel As New DataGridViewTextBoxCell
             cel.Value = ""
             nrow.Cells.Add(cel)
-            dgsname.Rows.Insert(dgsname.CurrentCell.RowIndex, nrow)
+            Dim rix As Integer = dgsname.CurrentCell.RowIndex
+            dgsname.Rows.Insert(rix, nrow)
 
             Dim nrowb As New DataGridViewRow()
             Dim celb As New DataGridViewTextBoxCell
             nrowb.Cells.Add(celb)
-            dgbname.Rows.Add(nrowb)
+            dgbname.Rows.Insert(rix, nrowb)
 
             Dim nrowf As New DataGridViewRow()
             Dim celf As New DataGridViewTextBoxCell
             nrowf.Cells.Add(celf)
-            dgfname.Rows.Add(nrowf)
+            dgfname.Rows.Insert(rix, nrowf)
 
         ElseIf sender.ToString = "Delete" Then ' Delete the staff from staff List.
 
             For b = 0 To dgs.SelectedCells.Count - 1
-                dgs.Rows.RemoveAt(dgs.SelectedCells(0).RowIndex)
-                dgb.Rows.RemoveAt(dgs.SelectedCells(0).RowIndex)
-                dgf.Rows.RemoveAt(dgs.SelectedCells(0).RowIndex)
+                Dim rdx As Integer = dgs.SelectedCells(0).RowIndex
+                dgs.Rows.RemoveAt(rdx)
+                dgb.Rows.RemoveAt(rdx)
+                dgf.Rows.RemoveAt(rdx)
 
             Next
 
