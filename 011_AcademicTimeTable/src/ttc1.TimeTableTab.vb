@@ -4,10 +4,9 @@ Partial Public Class ttc1
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
         GroupBox43.Visible = True
         mastersql1("Select distinct [Batch Lot] from batchlotdetailv where [Study Centre Code]='" & Replace(Trim(sccode.Text), "'", "''") & "'", "a1")
-        ' Items are cleared only when rows come back, so an empty result leaves the previous list
-        ' in place.
+        ' Items are cleared before the result is checked, so an empty result leaves an empty list.
+        cblot.Items.Clear()
         If dsMaster1.Tables(0).Rows.Count > 0 Then
-            cblot.Items.Clear()
             For i As Object = 0 To dsMaster1.Tables(0).Rows.Count - 1
                 cblot.Items.Add(dsMaster1.Tables(0).Rows(i)(0).ToString)
             Next
@@ -120,7 +119,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
-        If Trim(TextBox7.Text) <> "" Then
+        If Trim(TextBox7.Text) <> "" AndAlso ListBox14.SelectedItem IsNot Nothing Then
             edittablename = ListBox14.SelectedItem.ToString
 
             Me.DataGridView7.Refresh()
@@ -258,7 +257,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub cpc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cpc.LostFocus
-        If cpc.SelectedItem.ToString <> "" Then
+        If cpc.SelectedItem IsNot Nothing AndAlso cpc.SelectedItem.ToString <> "" Then
             ' The phase list is the same for every code chosen; the choice only triggers the
             ' reload.
             mastersql("Select distinct [phase name] from phasenamesv", "cl2")
@@ -275,7 +274,7 @@ Partial Public Class ttc1
 
     Private Sub cpn_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cpn.LostFocus
         Try
-            If cpn.SelectedItem.ToString <> "" Then
+            If cpn.SelectedItem IsNot Nothing AndAlso cpn.SelectedItem.ToString <> "" Then
                 Dim tl As Object = 0
                 ctl.Items.Clear()
                 ' Topic lots are sorted so the list reads in order.
