@@ -31,7 +31,12 @@ Partial Public Class ttc1
         ds.Clear()
         ' Reset drops the old schema so table x takes the columns of the new query.
         ds.Reset()
-        daedit.Fill(ds, "x")
+        Try
+            daedit.Fill(ds, "x")
+        Catch ex As Exception
+            MessageBox.Show("Error retrieving data from the Central Server. " & ex.Message, "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
         dg.DataSource = ds
         dg.DataMember = "x"
         dg.AlternatingRowsDefaultCellStyle.BackColor = Color.Beige
@@ -49,9 +54,9 @@ Partial Public Class ttc1
                 ' The header must equal Start At or End At exactly. HH gives 24-hour time.
                 dg.Columns(i).DefaultCellStyle.Format = "HH:mm"
             End If
-            ' Date format goes to any header containing Start Date or End Date, or containing "on"
-            ' once the header is lowercased.
-            If InStr(dg.Columns(i).headertext, "Start Date") > 0 Or InStr(dg.Columns(i).headertext, "End Date") > 0 Or InStr(LCase(dg.Columns(i).headertext), "on") > 0 Then
+            ' Date format goes to any header containing Start Date or End Date, or to a date column
+            ' whose header contains "on" once the header is lowercased.
+            If InStr(dg.Columns(i).headertext, "Start Date") > 0 Or InStr(dg.Columns(i).headertext, "End Date") > 0 Or (InStr(LCase(dg.Columns(i).headertext), "on") > 0 And dg.Columns(i).ValueType Is GetType(Date)) Then
                 dg.Columns(i).DefaultCellStyle.Format = "dd-MMM-yyyy"
             End If
         Next i
