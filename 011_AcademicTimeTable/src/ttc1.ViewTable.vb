@@ -30,7 +30,13 @@ Partial Public Class ttc1
         ds11 = New DataSet
         ds11.Clear()
 
-        daedit.Fill(ds11, tn)
+        Try
+            daedit.Fill(ds11, tn)
+        Catch ex As Exception
+            MessageBox.Show("Error retrieving data from the Central Server. " & ex.Message, "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ' On failure the grid keeps whatever it showed before.
+            Exit Sub
+        End Try
         dg.DataSource = ds11
         dg.DataMember = tn
         dg.readonly = True
@@ -44,9 +50,9 @@ Partial Public Class ttc1
             If UCase(dg.Columns(s).headertext) = UCase("Start At") Or UCase(dg.Columns(s).headertext) = UCase("End At") Then
                 dg.Columns(s).DefaultCellStyle.Format = "HH:mm"
             End If
-            ' This runs after the time check and overrides it; any header containing "on", in any
-            ' case, gets the date format.
-            If InStr(dg.Columns(s).headertext, "Start Date") > 0 Or InStr(dg.Columns(s).headertext, "End Date") > 0 Or InStr(LCase(dg.Columns(s).headertext), "on") > 0 Then
+            ' This runs after the time check and overrides it; a date column whose header contains
+            ' "on", in any case, gets the date format.
+            If InStr(dg.Columns(s).headertext, "Start Date") > 0 Or InStr(dg.Columns(s).headertext, "End Date") > 0 Or (InStr(LCase(dg.Columns(s).headertext), "on") > 0 And dg.Columns(s).ValueType Is GetType(Date)) Then
                 dg.Columns(s).DefaultCellStyle.Format = "dd-MMM-yyyy"
             End If
         Next
