@@ -36,7 +36,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
-        If Trim(TextBox1.Text) <> "" Then
+        If Trim(TextBox1.Text) <> "" AndAlso ListBox1.SelectedItem IsNot Nothing Then
             edittablename = ListBox1.SelectedItem.ToString
             DataGridView1.Refresh()
             Me.Cursor = Cursors.WaitCursor
