@@ -5,14 +5,14 @@ Partial Public Class ttc1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
             Me.Cursor = Cursors.WaitCursor
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView1.Refresh()
             S4.Text = "Displaying " & DataGridView1.Rows.Count - 1 & " record(s)"
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             errormessages(ex)
-
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -160,7 +160,7 @@ Partial Public Class ttc1
     ''' querying.
     ''' </summary>
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
-        If Trim(TextBox2.Text) <> "" Then
+        If Trim(TextBox2.Text) <> "" AndAlso ListBox4.SelectedItem IsNot Nothing Then
             edittablename = ListBox4.SelectedItem.ToString
             DataGridView2.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -246,14 +246,13 @@ Partial Public Class ttc1
     End Sub
 
     ''' <summary>
-    ''' The Update call takes edittablename as the source table name in dsedit. Changing the list
-    ''' selection after loading rewrites edittablename, so it must still name the table that was
-    ''' loaded for editing.
+    ''' The Update call names the table that the last edit loaded into dsedit, so choosing another
+    ''' entry in the list after loading does not change what is saved.
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
             Me.Cursor = Cursors.WaitCursor
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView2.Refresh()
             ' Subtracts one so the grid's blank new-row line is not counted while row adding is
@@ -343,7 +342,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged
-        If Trim(TextBox3.Text) <> "" Then
+        If Trim(TextBox3.Text) <> "" AndAlso ListBox6.SelectedItem IsNot Nothing Then
             edittablename = ListBox6.SelectedItem.ToString
             DataGridView3.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -423,7 +422,7 @@ Partial Public Class ttc1
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Try
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView3.Refresh()
         Catch ex As Exception
@@ -513,7 +512,7 @@ Partial Public Class ttc1
     ''' dsMaster's first table.
     ''' </summary>
     Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
-        If Trim(TextBox5.Text) <> "" Then
+        If Trim(TextBox5.Text) <> "" AndAlso ListBox10.SelectedItem IsNot Nothing Then
             edittablename = ListBox10.SelectedItem.ToString
             DataGridView5.Refresh()
             Me.Cursor = Cursors.WaitCursor
