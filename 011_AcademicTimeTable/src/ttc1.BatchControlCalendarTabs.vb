@@ -78,7 +78,7 @@ Partial Public Class ttc1
     Private Sub ListBox12_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox12.LostFocus
         If Trim(ListBox12.Text) <> "" Then
             edittablename = ListBox12.SelectedItem.ToString
-            If edittablename = "Calendar" Then
+            If edittablename = "Calendars" Then
                 Button23.Enabled = False
             Else
                 Button23.Enabled = True
@@ -127,7 +127,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
-        If Trim(TextBox6.Text) <> "" Then
+        If Trim(TextBox6.Text) <> "" AndAlso ListBox12.SelectedItem IsNot Nothing Then
             edittablename = ListBox12.SelectedItem.ToString
             DataGridView6.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -227,8 +227,8 @@ Partial Public Class ttc1
         GroupBox45.Visible = True
 
         mastersql("Select distinct batchlot from " + "batchdetails0" + " where centrecode='" & Replace(Trim(sccode.Text), "'", "''") & "'", "works1")
+        cblot1.Items.Clear()
         If dsMaster.Tables(0).Rows.Count > 0 Then
-            cblot1.Items.Clear()
             Dim i
             For i = 0 To dsMaster.Tables(0).Rows.Count - 1
                 cblot1.Items.Add(dsMaster.Tables(0).Rows(i).Item(0).ToString)
