@@ -10,9 +10,9 @@ Partial Public Class ttc1
     Private Sub Button37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button37.Click
         Dim flag1 As Boolean
         Dim sqlc
-        ' VB "And" does not short-circuit, so all three combos are read and each needs a selected
-        ' item.
-        flag1 = (Not cpc.SelectedItem.ToString = "") And (Not cpn.SelectedItem.ToString = "") And (Not ctl.SelectedItem.ToString = "")
+        ' VB "And" does not short-circuit, so AndAlso first makes sure each of the three combos
+        ' has a selected item.
+        flag1 = Not cpc.SelectedItem Is Nothing AndAlso Not cpn.SelectedItem Is Nothing AndAlso Not ctl.SelectedItem Is Nothing AndAlso ((Not cpc.SelectedItem.ToString = "") And (Not cpn.SelectedItem.ToString = "") And (Not ctl.SelectedItem.ToString = ""))
         If flag1 Then
             sqlc = "[Program Code],[Phase Name],[Topic Lot],[Phase Plan Lot],[Phase Plan Code],[Hrs. Required]"
             ' Val reads the leading number and gives 0 for text that does not start with one, so
@@ -78,7 +78,12 @@ Partial Public Class ttc1
                     "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
                     strPath & _
                     ";Extended Properties=""Excel 8.0;HDR=Yes"""
-                    objConn.Open()
+                    Try
+                        objConn.Open()
+                    Catch ex As Exception
+                        MsgBox(ex.Message)
+                        Exit Sub
+                    End Try
                     Try
                         objCmd = New OleDb.OleDbCommand("Select * from [sheet1$]", objConn)
                         objDataAdp.SelectCommand = objCmd
@@ -90,6 +95,7 @@ Partial Public Class ttc1
                         objConn.Close()
                         Exit Sub
                     End Try
+                    objConn.Close()
                     Dim ds As New DataSet
                     ' The count includes every row Jet reads as used, so formatted but empty rows
                     ' at the end make it larger.
@@ -104,7 +110,7 @@ Partial Public Class ttc1
                             ' Range 0..3 stands for the three validation passes.
                             ProgressBar1.Maximum = 3
                             ProgressBar1.Minimum = 0
-                            ProgressBar1.Value = 1
+                            ProgressBar1.Value = 0
                             Dim i
                             For i = 0 To dsEXL.Tables(0).Rows.Count - 1
                                 ' The three checks finish before any insert, so one bad value
@@ -117,6 +123,7 @@ Partial Public Class ttc1
                                     Exit Sub
                                 End If
                             Next
+                            ProgressBar1.Value = 1
                             For i = 0 To dsEXL.Tables(0).Rows.Count - 1
                                 mastersql("Select count(*) from Phasenamesv where [Phase Name]='" & Replace(Trim(dsEXL.Tables(0).Rows(i)(1).ToString), "'", "''") & "'", "s1")
                                 If dsMaster.Tables(0).Rows(0)(0) > 0 Then
@@ -126,7 +133,7 @@ Partial Public Class ttc1
                                     Exit Sub
                                 End If
                             Next
-                            ProgressBar1.Value = 3
+                            ProgressBar1.Value = 2
                             For i = 0 To dsEXL.Tables(0).Rows.Count - 1
                                 mastersql("Select count(*) from topicsv where [Topic Lot]='" & Replace(Trim(dsEXL.Tables(0).Rows(i)(2).ToString), "'", "''") & "'", "s1")
                                 If dsMaster.Tables(0).Rows(0)(0) > 0 Then
@@ -251,7 +258,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
-        If Trim(TextBox4.Text) <> "" Then
+        If Trim(TextBox4.Text) <> "" AndAlso Not ListBox8.SelectedItem Is Nothing Then
             edittablename = ListBox8.SelectedItem.ToString
             DataGridView4.Refresh()
             Me.Cursor = Cursors.WaitCursor
