@@ -123,7 +123,7 @@ Partial Public Class checktable1
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Button11.Enabled = False
         Try
-            clientsql3("Select * from facultybatchassociationv where [employee code]='" & Trim(ceid.Text) & "'", "f1")
+            clientsql3("Select * from facultybatchassociationv where [employee code]='" & Replace(Trim(ceid.Text), "'", "''") & "'", "f1")
             cbc3 = New SqlClient.SqlCommandBuilder(daClient3)
             dsrClient3 = dsClient3.Tables(0).NewRow
 
@@ -133,11 +133,11 @@ Partial Public Class checktable1
             dsrClient3.Item(4) = Trim(ceid.Text)
 
             If dtp10.Text <> "" Then
-                dsrClient3.Item(5) = Convert.ToDateTime(dtp10.Text).ToString("HH:mm")
+                dsrClient3.Item(5) = Convert.ToDateTime(dtp10.Text).ToString("yyyy-MM-dd")
             End If
 
             If dtp11.Text <> "" Then
-                dsrClient3.Item(6) = Convert.ToDateTime(dtp11.Text).ToString("HH:mm")
+                dsrClient3.Item(6) = Convert.ToDateTime(dtp11.Text).ToString("yyyy-MM-dd")
             End If
 
             dsrClient3.Item(7) = Trim(tchange.Text)
@@ -175,7 +175,7 @@ Partial Public Class checktable1
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Button13.Enabled = False
         Try
-            clientsql3("Select * from batchdetailsv where [batch lot]='" & Trim(Tblot5.Text) & "' and [study centre code]='" & lstudy5.Text & "'", "f1")
+            clientsql3("Select * from batchdetailsv where [batch lot]='" & Replace(Trim(Tblot5.Text), "'", "''") & "' and [study centre code]='" & lstudy5.Text & "'", "f1")
             cbc3 = New SqlClient.SqlCommandBuilder(daClient3)
             dsrClient3 = dsClient3.Tables(0).NewRow
 
@@ -218,7 +218,7 @@ Partial Public Class checktable1
 
     Private Sub csccode1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles csccode1.Click
         If Trim(cclass1.Text) <> "" Then
-            Loadcontrol("select distinct [subject code] from  phaseplancodev where class='" & Trim(cclass1.Text) & "'", "l4", csccode1)
+            Loadcontrol("select distinct [subject code] from  phaseplancodev where class='" & Replace(Trim(cclass1.Text), "'", "''") & "'", "l4", csccode1)
         Else
             MsgBox("Please selet the class first.")
         End If
@@ -230,7 +230,7 @@ Partial Public Class checktable1
 
     Private Sub cplot1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cplot1.Click
         If Trim(csccode1.Text) <> "" Then
-            Loadcontrol("select distinct [topic lot] from  phaseplancodev where class='" & Trim(cclass1.Text) & "' and  [subject code]='" & Trim(csccode1.Text) & "'", "l4", cplot1)
+            Loadcontrol("select distinct [topic lot] from  phaseplancodev where class='" & Replace(Trim(cclass1.Text), "'", "''") & "' and  [subject code]='" & Trim(csccode1.Text) & "'", "l4", cplot1)
         Else
             MsgBox("Please fill in the above details first.")
         End If
@@ -242,7 +242,7 @@ Partial Public Class checktable1
 
     Private Sub cpname_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cpname.Click
         If Trim(cplot1.Text) <> "" Then
-            Loadcontrol("select distinct [phase name] from  phaseplancodev where class='" & Trim(cclass1.Text) & "' and  [subject code]='" & Trim(csccode1.Text) & "' and [topic lot]='" & Trim(cplot1.Text) & "'", "l4", cpname)
+            Loadcontrol("select distinct [phase name] from  phaseplancodev where class='" & Replace(Trim(cclass1.Text), "'", "''") & "' and  [subject code]='" & Trim(csccode1.Text) & "' and [topic lot]='" & Trim(cplot1.Text) & "'", "l4", cpname)
         Else
             MsgBox("Please fill in the above details first.")
         End If
@@ -254,7 +254,7 @@ Partial Public Class checktable1
 
     Private Sub cpplot1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cpplot1.Click
         If Trim(cpname.Text) <> "" Then
-            Loadcontrol("select distinct [phase plan lot] from  phaseplancodev where class='" & Trim(cclass1.Text) & "' and  [subject code]='" & Trim(csccode1.Text) & "' and [topic lot]='" & Trim(cplot1.Text) & "' and [phase name]='" & Trim(cpname.Text) & "'", "l4", cpplot1)
+            Loadcontrol("select distinct [phase plan lot] from  phaseplancodev where class='" & Replace(Trim(cclass1.Text), "'", "''") & "' and  [subject code]='" & Trim(csccode1.Text) & "' and [topic lot]='" & Trim(cplot1.Text) & "' and [phase name]='" & Trim(cpname.Text) & "'", "l4", cpplot1)
         Else
             MsgBox("Please fill in the above details first.")
         End If
