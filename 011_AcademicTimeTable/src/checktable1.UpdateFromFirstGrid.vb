@@ -247,11 +247,13 @@ Partial Public Class checktable1
     End Sub
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
+        Dim saved As Boolean = False
         Try
             Me.Cursor = Cursors.WaitCursor
             ' Only the DataSet table named by updatetablename is written back. If the name differs
             ' from the one editTable5 filled, nothing is saved.
             daedit5.Update(dsedit5, updatetablename)
+            saved = True
             MsgBox("Successfully saved")
             dgupdate.Refresh()
             ' One is subtracted for the blank new-row line the grid shows while adding rows is
@@ -262,7 +264,11 @@ Partial Public Class checktable1
             ' message instead.
             fillroutine()
         Catch ex As Exception
-            MsgBox("Not Saved.")
+            If saved Then
+                MsgBox(ex.Message)
+            Else
+                MsgBox("Not Saved. " & ex.Message)
+            End If
         End Try
         Me.Cursor = Cursors.Default
     End Sub
