@@ -165,11 +165,11 @@ Partial Public Class checktable1
             dsrClient3.Item(2) = Trim(cbcode6.Text)
             dsrClient3.Item(3) = Trim(cscode7.Text)
             dsrClient3.Item(4) = Trim(csid6.Text)
-            ' Convert.ToDateTime reads the picker text using the current culture. Only the 24-hour
-            ' time is stored, e.g. 2:05 PM becomes "14:05". When the picker text is empty the
-            ' column is left unset.
-            If dtp17.Text <> "" Then dsrClient3.Item(5) = Convert.ToDateTime(dtp17.Text).ToString("HH:mm")
-            If dtp18.Text <> "" Then dsrClient3.Item(6) = Convert.ToDateTime(dtp18.Text).ToString("HH:mm")
+            ' Convert.ToDateTime reads the picker text using the current culture. The date is
+            ' written as yyyy-MM-dd, as controltable1's insert does. When the picker text is empty
+            ' the column is left unset.
+            If dtp17.Text <> "" Then dsrClient3.Item(5) = Convert.ToDateTime(dtp17.Text).ToString("yyyy-MM-dd")
+            If dtp18.Text <> "" Then dsrClient3.Item(6) = Convert.ToDateTime(dtp18.Text).ToString("yyyy-MM-dd")
             dsrClient3.Item(7) = Trim(tchange6.Text)
             dsrClient3.Item(8) = Trim(tclass6.Text)
             dsClient3.Tables(0).Rows.Add(dsrClient3)
