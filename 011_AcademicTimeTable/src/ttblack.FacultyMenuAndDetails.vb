@@ -142,8 +142,8 @@ Partial Public Class ttblack
             Dim tothrs1 As Object
             tothrs = 0
             tothrs1 = 0
-            ' Sums minutes across all seven days. ccindex comes from dgbatch1, so each day's batch
-            ' grid must have the same column layout.
+            ' Sums minutes across all seven days. ccindex is the column of the batch grid last
+            ' clicked or entered, so each day's batch grid must have the same column layout.
             For j = 1 To 7
                 Select Case j
                     Case Is = 1

@@ -198,6 +198,7 @@ Partial Public Class ttblack
             ' The column header text is the batch key passed to stat1, so header captions must
             ' match the batch names that stat1 looks up.
             batchname = dgbatch2.Columns(dgbatch2.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch2.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
@@ -208,8 +209,6 @@ Partial Public Class ttblack
         ' pointer. They show the last selected batch until a new click.
         If dgbatch2.SelectedCells.Count > 0 Then
             batchname = dgbatch2.Columns(dgbatch2.CurrentCell.ColumnIndex).HeaderText
-            ' Only the entry path records ccindex. A click updates batchname but leaves ccindex at
-            ' the column from the last entry.
             ccindex = dgbatch2.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
@@ -240,6 +239,7 @@ Partial Public Class ttblack
     Private Sub dgbatch3_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgbatch3.CellMouseClick
         If dgbatch3.SelectedCells.Count > 0 Then
             batchname = dgbatch3.Columns(dgbatch3.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch3.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
@@ -274,6 +274,7 @@ Partial Public Class ttblack
     Private Sub dgbatch4_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgbatch4.CellMouseClick
         If dgbatch4.SelectedCells.Count > 0 Then
             batchname = dgbatch4.Columns(dgbatch4.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch4.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
@@ -308,6 +309,7 @@ Partial Public Class ttblack
     Private Sub dgbatch5_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgbatch5.CellMouseClick
         If dgbatch5.SelectedCells.Count > 0 Then
             batchname = dgbatch5.Columns(dgbatch5.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch5.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
@@ -342,6 +344,7 @@ Partial Public Class ttblack
     Private Sub dgbatch6_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgbatch6.CellMouseClick
         If dgbatch6.SelectedCells.Count > 0 Then
             batchname = dgbatch6.Columns(dgbatch6.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch6.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
@@ -375,6 +378,7 @@ Partial Public Class ttblack
     Private Sub dgbatch7_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgbatch7.CellMouseClick
         If dgbatch7.SelectedCells.Count > 0 Then
             batchname = dgbatch7.Columns(dgbatch7.CurrentCell.ColumnIndex).HeaderText
+            ccindex = dgbatch7.CurrentCell.ColumnIndex
             stat1(batchname)
         End If
     End Sub
