@@ -53,7 +53,7 @@ Partial Public Class ttc1
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Try
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView5.Refresh()
         Catch ex As Exception
@@ -202,7 +202,7 @@ Partial Public Class ttc1
 
     Private Sub Button21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button21.Click
         Try
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView6.Refresh()
         Catch ex As Exception

@@ -373,7 +373,7 @@ Partial Public Class ttc1
         Try
             ' The dataset table name passed here matches the name given to editTable when the grid
             ' was loaded.
-            daedit.Update(dsedit, (edittablename))
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView4.Refresh()
         Catch ex As Exception
