@@ -43,7 +43,7 @@ Partial Public Class ttblack
         ' The grid's own vertical sync runs first, and its batch and slot grids are brought in
         ' line after it.
         syncvscroll1(dgfac3)
-        syncscroll(dgbatch3, dgslot3, dgfac3)
+        syncscroll(dgfac3, dgslot3, dgbatch3)
     End Sub
     Private Sub dgfac4_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgfac4.CellMouseClick
         If dgfac4.SelectedCells.Count > 0 Then
@@ -68,7 +68,7 @@ Partial Public Class ttblack
     End Sub
     Private Sub dgfac4_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dgfac4.Scroll
         syncvscroll1(dgfac4)
-        syncscroll(dgbatch4, dgslot4, dgfac4)
+        syncscroll(dgfac4, dgslot4, dgbatch4)
     End Sub
     Private Sub dgfac5_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgfac5.CellContentClick
 

@@ -468,7 +468,7 @@ Partial Public Class ttblack
 
     Private Sub dgfac2_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dgfac2.Scroll
         syncvscroll1(dgfac2)
-        syncscroll(dgbatch2, dgslot2, dgfac2)
+        syncscroll(dgfac2, dgslot2, dgbatch2)
     End Sub
 
 End Class
