@@ -53,7 +53,7 @@ Partial Public Class ttc1
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Try
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView5.Refresh()
         Catch ex As Exception
@@ -78,7 +78,7 @@ Partial Public Class ttc1
     Private Sub ListBox12_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox12.LostFocus
         If Trim(ListBox12.Text) <> "" Then
             edittablename = ListBox12.SelectedItem.ToString
-            If edittablename = "Calendar" Then
+            If edittablename = "Calendars" Then
                 Button23.Enabled = False
             Else
                 Button23.Enabled = True
@@ -127,7 +127,7 @@ Partial Public Class ttc1
     End Sub
 
     Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
-        If Trim(TextBox6.Text) <> "" Then
+        If Trim(TextBox6.Text) <> "" AndAlso ListBox12.SelectedItem IsNot Nothing Then
             edittablename = ListBox12.SelectedItem.ToString
             DataGridView6.Refresh()
             Me.Cursor = Cursors.WaitCursor
@@ -202,7 +202,7 @@ Partial Public Class ttc1
 
     Private Sub Button21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button21.Click
         Try
-            daedit.Update(dsedit, edittablename)
+            daedit.Update(dsedit, dsedit.Tables(0).TableName)
             MsgBox("Successfully saved")
             DataGridView6.Refresh()
         Catch ex As Exception
@@ -227,8 +227,8 @@ Partial Public Class ttc1
         GroupBox45.Visible = True
 
         mastersql("Select distinct batchlot from " + "batchdetails0" + " where centrecode='" & Replace(Trim(sccode.Text), "'", "''") & "'", "works1")
+        cblot1.Items.Clear()
         If dsMaster.Tables(0).Rows.Count > 0 Then
-            cblot1.Items.Clear()
             Dim i
             For i = 0 To dsMaster.Tables(0).Rows.Count - 1
                 cblot1.Items.Add(dsMaster.Tables(0).Rows(i).Item(0).ToString)
