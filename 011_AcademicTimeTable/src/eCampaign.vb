@@ -127,185 +127,185 @@ Public Class eCampaign
             SqlCon.ConnectionString = con
             SqlCon.Open()
             Try
-            ' The range runs from 00:00 on the start date to 21:59 on the end date, so responses
-            ' after 21:59 on the end date are left out. Both bounds are sent as text in yyyy-MM-dd
-            ' HH:mm form.
-            str = "select distinct EMailID,AccessTime,CallBackMsg " & _
-                "" & _
-                " from  ECampaignCallBack where accessTime>='" & Format(Calendar1.Value, "yyyy-MM-dd 00:00") & _
-                "' and  accessTime<='" & Format(Calendar2.Value, "yyyy-MM-dd 21:59") & "' and (" & subjects & ") AND  EMailID IS NOT NULL and EMailID<>''"
-            ds = New DataSet
-            da = New SqlDataAdapter(str, SqlCon)
-            For i = 0 To EMailSubjects.CheckedItems.Count - 1
-                da.SelectCommand.Parameters.AddWithValue("@Subject" & i, EMailSubjects.CheckedItems(i))
-            Next
-            da.Fill(ds, "table1")
-            If ds.Tables(0).Rows.Count > 0 Then
-                cmdExport.Visible = True
-                ' Export stays disabled until every matched address has been inserted and the grid
-                ' has been refilled.
-                cmdExport.Enabled = False
-                PB1.Visible = True
-                PB1.Maximum = ds.Tables(0).Rows.Count
-                PB1.Minimum = 0
-                PB1.Value = 1
-
-                lblCnt.Text = "Total Number of records : " & ds.Tables(0).Rows.Count
-
-                ' There is one pass per distinct EMailID, AccessTime and CallBackMsg. An address
-                ' that responded at several times is looked up and inserted once for each of those
-                ' times.
-                For i = 0 To ds.Tables(0).Rows.Count - 1
-                    EMailID = ds.Tables(0).Rows(i)(0)
-                    VisitedOn = ds.Tables(0).Rows(i)(1)
-                    eCampaignSubject = ds.Tables(0).Rows(i)(2)
-                    SqlCon1 = New SqlConnection
-                    SqlCon1.ConnectionString = con1
-                    SqlCon1.Open()
-                    str1 = "select CandidateName,FatherName,CandidatePhone,FatherPhone,MotherPhone,CandidateMobile,FatherMobile,MotherMobile" & _
-                            " from  studentid" & _
-                            " Where (CandidateMailID=@EMailID OR FatherMail=@EMailID OR MotherMail=@EMailID) "
-                    cmd1 = New SqlCommand(str1, SqlCon1)
-                    cmd1.Parameters.AddWithValue("@EMailID", EMailID)
-                    dr = cmd1.ExecuteReader()
-                    SName = ""
-                    FName = ""
-                    SPhone = ""
-                    FPhone = ""
-                    MPhone = ""
-                    SMob = ""
-                    FMob = ""
-                    MMob = ""
-                    ' One address can match several studentid rows through the candidate, father
-                    ' or mother mail. Names are joined with "," and phones with "-", so phones
-                    ' "111" and "222" become "111-222". FName keeps only the last row's value. A
-                    ' null in any row sets that field back to "".
-                    While dr.Read()
-                        If IsDBNull(dr(0)) Then
-                            SName = ""
-                        Else
-                            If SName <> "" Then
-                                SName = SName & "," & dr(0)
-                            Else
-                                SName = dr(0)
-                            End If
-                        End If
-                        If IsDBNull(dr(1)) Then
-                            FName = ""
-                        Else
-                            FName = dr(1)
-                        End If
-                        If IsDBNull(dr(2)) Then
-                            SPhone = ""
-                        Else
-                            If SPhone <> "" Then
-                                SPhone = SPhone & "-" & dr(2)
-                            Else
-                                SPhone = dr(2)
-                            End If
-                        End If
-                        If IsDBNull(dr(3)) Then
-                            FPhone = ""
-                        Else
-                            If FPhone <> "" Then
-                                FPhone = FPhone & "-" & dr(3)
-                            Else
-                                FPhone = dr(3)
-                            End If
-                        End If
-                        If IsDBNull(dr(4)) Then
-                            MPhone = ""
-                        Else
-                            If MPhone <> "" Then
-                                MPhone = MPhone & "-" & dr(4)
-                            Else
-                                MPhone = dr(4)
-                            End If
-                        End If
-                        If IsDBNull(dr(5)) Then
-                            SMob = ""
-                        Else
-                            If SMob <> "" Then
-                                SMob = SMob & "-" & dr(5)
-                            Else
-                                SMob = dr(5)
-                            End If
-                        End If
-                        If IsDBNull(dr(6)) Then
-                            FMob = ""
-                        Else
-                            If FMob <> "" Then
-                                FMob = FMob & "-" & dr(6)
-                            Else
-                                FMob = dr(6)
-                            End If
-                        End If
-
-                        If IsDBNull(dr(7)) Then
-                            MMob = ""
-                        Else
-                            If MMob <> "" Then
-                                MMob = MMob & "-" & dr(7)
-                            Else
-                                MMob = dr(7)
-                            End If
-                        End If
-
-                        ' The bar steps once per matching studentid row, while Maximum counts
-                        ' e-mail rows. PerformStep stops at Maximum.
-                        PB1.Step = 1
-                        PB1.PerformStep()
-                    End While
-                    str2 = "Insert Into ECampaignStudentDetails" & _
-                            "(SName,FName,SPhone,FPhone,MPhone,SMob,FMob,MMob,EMailID,PageVisitedOn,Subject_Message)" & _
-                            " Values " & _
-                            "(@SName,@FName,@SPhone,@FPhone,@MPhone,@SMob,@FMob,@MMob,@EMailID,@PageVisitedOn,@Subject_Message)"
-                    ' The insert runs on SqlCon rather than SqlCon1 because dr still holds SqlCon1
-                    ' open until SqlCon1 is closed below. A connection with an open reader cannot
-                    ' run a second command.
-                    cmd = New SqlCommand(str2, SqlCon)
-                    cmd.Parameters.AddWithValue("@SName", SName)
-                    ' If() sends "" when the field has never been assigned. FName is reset with the
-                    ' other fields for each address.
-                    cmd.Parameters.AddWithValue("@FName", If(FName, ""))
-                    cmd.Parameters.AddWithValue("@SPhone", SPhone)
-                    cmd.Parameters.AddWithValue("@FPhone", FPhone)
-                    cmd.Parameters.AddWithValue("@MPhone", MPhone)
-                    cmd.Parameters.AddWithValue("@SMob", SMob)
-                    cmd.Parameters.AddWithValue("@FMob", FMob)
-                    cmd.Parameters.AddWithValue("@MMob", MMob)
-                    cmd.Parameters.AddWithValue("@EMailID", If(EMailID, ""))
-                    ' Only the date of the access is stored; the time of day is dropped.
-                    cmd.Parameters.AddWithValue("@PageVisitedOn", Format(VisitedOn, "yyyy-MM-dd"))
-                    cmd.Parameters.AddWithValue("@Subject_Message", If(eCampaignSubject, ""))
-                    cmd.ExecuteNonQuery()
-
-                    SqlCon1.Close()
+                ' The range runs from 00:00 on the start date to 21:59 on the end date, so responses
+                ' after 21:59 on the end date are left out. Both bounds are sent as text in yyyy-MM-dd
+                ' HH:mm form.
+                str = "select distinct EMailID,AccessTime,CallBackMsg " & _
+                    "" & _
+                    " from  ECampaignCallBack where accessTime>='" & Format(Calendar1.Value, "yyyy-MM-dd 00:00") & _
+                    "' and  accessTime<='" & Format(Calendar2.Value, "yyyy-MM-dd 21:59") & "' and (" & subjects & ") AND  EMailID IS NOT NULL and EMailID<>''"
+                ds = New DataSet
+                da = New SqlDataAdapter(str, SqlCon)
+                For i = 0 To EMailSubjects.CheckedItems.Count - 1
+                    da.SelectCommand.Parameters.AddWithValue("@Subject" & i, EMailSubjects.CheckedItems(i))
                 Next
-                lblCnt.Visible = True
-                PB1.Visible = False
-                cmdExport.Enabled = True
-                ' Shows the whole ECampaignStudentDetails table. Rows from earlier Proceed clicks
-                ' stay in it until cmdSubject_Click deletes them.
-                str = "select *  from  ECampaignStudentDetails"
-                ds1 = New DataSet
-                da1 = New SqlDataAdapter(str, SqlCon)
-                da1.Fill(ds1, "table2")
-                If ds1.Tables(0).Rows.Count > 0 Then
-                    DG1.DataSource = ds1.Tables(0).DefaultView
-                    DG1.Visible = True
-                    DG1.ReadOnly = True
-                    DG1.AllowUserToAddRows = False
-                    DG1.AllowUserToDeleteRows = False
-                Else
-                    DG1.Visible = False
-                    cmdExport.Visible = False
-                    MsgBox("There is no data to be downloaded.")
-                End If
+                da.Fill(ds, "table1")
+                If ds.Tables(0).Rows.Count > 0 Then
+                    cmdExport.Visible = True
+                    ' Export stays disabled until every matched address has been inserted and the grid
+                    ' has been refilled.
+                    cmdExport.Enabled = False
+                    PB1.Visible = True
+                    PB1.Maximum = ds.Tables(0).Rows.Count
+                    PB1.Minimum = 0
+                    PB1.Value = 1
 
-            Else
-                MsgBox("Sorry, No data available for the specified date parameters")
-            End If
+                    lblCnt.Text = "Total Number of records : " & ds.Tables(0).Rows.Count
+
+                    ' There is one pass per distinct EMailID, AccessTime and CallBackMsg. An address
+                    ' that responded at several times is looked up and inserted once for each of those
+                    ' times.
+                    For i = 0 To ds.Tables(0).Rows.Count - 1
+                        EMailID = ds.Tables(0).Rows(i)(0)
+                        VisitedOn = ds.Tables(0).Rows(i)(1)
+                        eCampaignSubject = ds.Tables(0).Rows(i)(2)
+                        SqlCon1 = New SqlConnection
+                        SqlCon1.ConnectionString = con1
+                        SqlCon1.Open()
+                        str1 = "select CandidateName,FatherName,CandidatePhone,FatherPhone,MotherPhone,CandidateMobile,FatherMobile,MotherMobile" & _
+                                " from  studentid" & _
+                                " Where (CandidateMailID=@EMailID OR FatherMail=@EMailID OR MotherMail=@EMailID) "
+                        cmd1 = New SqlCommand(str1, SqlCon1)
+                        cmd1.Parameters.AddWithValue("@EMailID", EMailID)
+                        dr = cmd1.ExecuteReader()
+                        SName = ""
+                        FName = ""
+                        SPhone = ""
+                        FPhone = ""
+                        MPhone = ""
+                        SMob = ""
+                        FMob = ""
+                        MMob = ""
+                        ' One address can match several studentid rows through the candidate, father
+                        ' or mother mail. Names are joined with "," and phones with "-", so phones
+                        ' "111" and "222" become "111-222". FName keeps only the last row's value. A
+                        ' null in any row sets that field back to "".
+                        While dr.Read()
+                            If IsDBNull(dr(0)) Then
+                                SName = ""
+                            Else
+                                If SName <> "" Then
+                                    SName = SName & "," & dr(0)
+                                Else
+                                    SName = dr(0)
+                                End If
+                            End If
+                            If IsDBNull(dr(1)) Then
+                                FName = ""
+                            Else
+                                FName = dr(1)
+                            End If
+                            If IsDBNull(dr(2)) Then
+                                SPhone = ""
+                            Else
+                                If SPhone <> "" Then
+                                    SPhone = SPhone & "-" & dr(2)
+                                Else
+                                    SPhone = dr(2)
+                                End If
+                            End If
+                            If IsDBNull(dr(3)) Then
+                                FPhone = ""
+                            Else
+                                If FPhone <> "" Then
+                                    FPhone = FPhone & "-" & dr(3)
+                                Else
+                                    FPhone = dr(3)
+                                End If
+                            End If
+                            If IsDBNull(dr(4)) Then
+                                MPhone = ""
+                            Else
+                                If MPhone <> "" Then
+                                    MPhone = MPhone & "-" & dr(4)
+                                Else
+                                    MPhone = dr(4)
+                                End If
+                            End If
+                            If IsDBNull(dr(5)) Then
+                                SMob = ""
+                            Else
+                                If SMob <> "" Then
+                                    SMob = SMob & "-" & dr(5)
+                                Else
+                                    SMob = dr(5)
+                                End If
+                            End If
+                            If IsDBNull(dr(6)) Then
+                                FMob = ""
+                            Else
+                                If FMob <> "" Then
+                                    FMob = FMob & "-" & dr(6)
+                                Else
+                                    FMob = dr(6)
+                                End If
+                            End If
+
+                            If IsDBNull(dr(7)) Then
+                                MMob = ""
+                            Else
+                                If MMob <> "" Then
+                                    MMob = MMob & "-" & dr(7)
+                                Else
+                                    MMob = dr(7)
+                                End If
+                            End If
+
+                            ' The bar steps once per matching studentid row, while Maximum counts
+                            ' e-mail rows. PerformStep stops at Maximum.
+                            PB1.Step = 1
+                            PB1.PerformStep()
+                        End While
+                        str2 = "Insert Into ECampaignStudentDetails" & _
+                                "(SName,FName,SPhone,FPhone,MPhone,SMob,FMob,MMob,EMailID,PageVisitedOn,Subject_Message)" & _
+                                " Values " & _
+                                "(@SName,@FName,@SPhone,@FPhone,@MPhone,@SMob,@FMob,@MMob,@EMailID,@PageVisitedOn,@Subject_Message)"
+                        ' The insert runs on SqlCon rather than SqlCon1 because dr still holds SqlCon1
+                        ' open until SqlCon1 is closed below. A connection with an open reader cannot
+                        ' run a second command.
+                        cmd = New SqlCommand(str2, SqlCon)
+                        cmd.Parameters.AddWithValue("@SName", SName)
+                        ' If() sends "" when the field has never been assigned. FName is reset with the
+                        ' other fields for each address.
+                        cmd.Parameters.AddWithValue("@FName", If(FName, ""))
+                        cmd.Parameters.AddWithValue("@SPhone", SPhone)
+                        cmd.Parameters.AddWithValue("@FPhone", FPhone)
+                        cmd.Parameters.AddWithValue("@MPhone", MPhone)
+                        cmd.Parameters.AddWithValue("@SMob", SMob)
+                        cmd.Parameters.AddWithValue("@FMob", FMob)
+                        cmd.Parameters.AddWithValue("@MMob", MMob)
+                        cmd.Parameters.AddWithValue("@EMailID", If(EMailID, ""))
+                        ' Only the date of the access is stored; the time of day is dropped.
+                        cmd.Parameters.AddWithValue("@PageVisitedOn", Format(VisitedOn, "yyyy-MM-dd"))
+                        cmd.Parameters.AddWithValue("@Subject_Message", If(eCampaignSubject, ""))
+                        cmd.ExecuteNonQuery()
+
+                        SqlCon1.Close()
+                    Next
+                    lblCnt.Visible = True
+                    PB1.Visible = False
+                    cmdExport.Enabled = True
+                    ' Shows the whole ECampaignStudentDetails table. Rows from earlier Proceed clicks
+                    ' stay in it until cmdSubject_Click deletes them.
+                    str = "select *  from  ECampaignStudentDetails"
+                    ds1 = New DataSet
+                    da1 = New SqlDataAdapter(str, SqlCon)
+                    da1.Fill(ds1, "table2")
+                    If ds1.Tables(0).Rows.Count > 0 Then
+                        DG1.DataSource = ds1.Tables(0).DefaultView
+                        DG1.Visible = True
+                        DG1.ReadOnly = True
+                        DG1.AllowUserToAddRows = False
+                        DG1.AllowUserToDeleteRows = False
+                    Else
+                        DG1.Visible = False
+                        cmdExport.Visible = False
+                        MsgBox("There is no data to be downloaded.")
+                    End If
+
+                Else
+                    MsgBox("Sorry, No data available for the specified date parameters")
+                End If
             Finally
                 If dr IsNot Nothing Then dr.Close()
                 If SqlCon1 IsNot Nothing Then SqlCon1.Close()
@@ -348,24 +348,24 @@ Public Class eCampaign
         SqlCon.ConnectionString = con
         SqlCon.Open()
         Try
-        str = "select distinct CallBackMsg " & _
-                "" & _
-                " from  ECampaignCallBack where accessTime>='" & Format(Calendar1.Value, "yyyy-MM-dd 00:00") & _
-                "' and  accessTime<='" & Format(Calendar2.Value, "yyyy-MM-dd 21:59") & "' and EMailID IS NOT NULL and EMailID<>''"
-        ds = New DataSet
-        da = New SqlDataAdapter(str, SqlCon)
-        da.Fill(ds, "table0")
-        If ds.Tables(0).Rows.Count > 0 Then
-            For i = 0 To ds.Tables(0).Rows.Count - 1
-                EMailSubjects.Items.Add(ds.Tables(0).Rows(i)(0))
-            Next
-        End If
+            str = "select distinct CallBackMsg " & _
+                    "" & _
+                    " from  ECampaignCallBack where accessTime>='" & Format(Calendar1.Value, "yyyy-MM-dd 00:00") & _
+                    "' and  accessTime<='" & Format(Calendar2.Value, "yyyy-MM-dd 21:59") & "' and EMailID IS NOT NULL and EMailID<>''"
+            ds = New DataSet
+            da = New SqlDataAdapter(str, SqlCon)
+            da.Fill(ds, "table0")
+            If ds.Tables(0).Rows.Count > 0 Then
+                For i = 0 To ds.Tables(0).Rows.Count - 1
+                    EMailSubjects.Items.Add(ds.Tables(0).Rows(i)(0))
+                Next
+            End If
 
-        ' Empties the staging table each time subjects are listed, so the next Proceed starts from
-        ' an empty table.
-        str = "Delete ECampaignStudentDetails"
-        cmd = New SqlCommand(str, SqlCon)
-        cmd.ExecuteNonQuery()
+            ' Empties the staging table each time subjects are listed, so the next Proceed starts from
+            ' an empty table.
+            str = "Delete ECampaignStudentDetails"
+            cmd = New SqlCommand(str, SqlCon)
+            cmd.ExecuteNonQuery()
         Finally
             SqlCon.Close()
             SqlCon.Dispose()

@@ -244,13 +244,13 @@ Partial Public Class ttblack
                                             ' becomes "A for B , C for D".
                                             iColumnCount = 3
                                             For k As Integer = 0 To dsClient2.Tables(0).Rows.Count - 1
-                                            If IsDBNull(dsClient2.Tables(0).Rows(k).Item(3)) = False Then
-                                                If app.Cells(rowcount, iColumnCount).value <> "" Then
-                                                    app.Cells(rowcount, iColumnCount).value = app.Cells(rowcount, iColumnCount).value & " , " & dsClient2.Tables(0).Rows(k).Item(6) & " for " & dsClient2.Tables(0).Rows(k).Item(3)
-                                                Else
-                                                    app.Cells(rowcount, iColumnCount).value = dsClient2.Tables(0).Rows(k).Item(6) & " for " & dsClient2.Tables(0).Rows(k).Item(3)
+                                                If IsDBNull(dsClient2.Tables(0).Rows(k).Item(3)) = False Then
+                                                    If app.Cells(rowcount, iColumnCount).value <> "" Then
+                                                        app.Cells(rowcount, iColumnCount).value = app.Cells(rowcount, iColumnCount).value & " , " & dsClient2.Tables(0).Rows(k).Item(6) & " for " & dsClient2.Tables(0).Rows(k).Item(3)
+                                                    Else
+                                                        app.Cells(rowcount, iColumnCount).value = dsClient2.Tables(0).Rows(k).Item(6) & " for " & dsClient2.Tables(0).Rows(k).Item(3)
+                                                    End If
                                                 End If
-                                            End If
                                             Next
                                         End If
                                     End If
