@@ -3,9 +3,9 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 56's mends of 011's Login and Meeting Follow Up (Mainfrm's menu Follow Up), on rows each
+' Cases of 011's Login and Meeting Follow Up (Mainfrm's menu Follow Up), on rows each
 ' test puts in through the SQL Server stand-in.
-Public Class Mends56LoginAndMeetingTests
+Public Class LoginAndMeetingFollowUpTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
