@@ -3,9 +3,9 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 56's mends of the class, report and feedback screens of 011, each run from Mainfrm's menu
+' Cases of the class, report and feedback screens of 011, each run from Mainfrm's menu
 ' on rows the test puts in.
-Public Class Mends56ReportsTests
+Public Class ClassReportAndFeedbackTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
