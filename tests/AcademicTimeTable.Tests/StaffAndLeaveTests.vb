@@ -2,9 +2,9 @@ Imports System.Data.SqlClient
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 56's mends of the staff and leave screens of 011, each opened from Mainfrm's menu as a
+' Cases of the staff and leave screens of 011, each opened from Mainfrm's menu as a
 ' user with the centres SC01 and MW would, on rows each test puts in.
-Public Class Mends56StaffTests
+Public Class StaffAndLeaveTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
