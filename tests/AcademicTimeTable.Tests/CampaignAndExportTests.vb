@@ -3,10 +3,10 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 58's mends of the eCampaign download, the Update Local screen and ttblack's Excel export
+' Cases of the eCampaign download, the Update Local screen and ttblack's Excel export
 ' of 011, each opened from Mainfrm's menu as a user with the centres SC01 and SC02 would, on rows
 ' each test puts in.
-Public Class Mends58CampaignAndExportTests
+Public Class CampaignAndExportTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
