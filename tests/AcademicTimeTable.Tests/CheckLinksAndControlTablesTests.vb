@@ -3,9 +3,9 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 58's mends of Check Links (checktable1) and Control Tables (controltable1) of 011, each
+' Cases of Check Links (checktable1) and Control Tables (controltable1) of 011, each
 ' opened from Mainfrm's menu as a user of SC01 would, on rows each test puts in.
-Public Class Mends58CheckTablesTests
+Public Class CheckLinksAndControlTablesTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
