@@ -3,11 +3,11 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 58's mends of the Creation Module's week (ttblack): the batch and staff context menus and
+' Cases of the Creation Module's week (ttblack): the batch and staff context menus and
 ' the batch figures, on a week of two batches that the wizard opens from Mainfrm's menu, as a user
 ' would. (The grids' scroll sync reads FirstDisplayedScrollingRowIndex, which Mono's grid does not
 ' move on a scroll, so no case here can show it.)
-Public Class Mends58TimetableGridsTests
+Public Class TimetableGridsTests
 
     Private Shared Sub Local(ByVal sql As String)
         Using con As New SqlConnection(MainModule.CON1)
