@@ -3,11 +3,11 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 58's mends of ttblack, the week's time-table grid: the Creation Module's wizard opens the
+' Cases of ttblack, the week's time-table grid: the Creation Module's wizard opens the
 ' week starting on Wednesday 5 May 2027 for the batches TM1 (lot TML1, with a calendar for May,
 ' venue RM1) and TM2 (lot TML2, no calendar), whose staff are E71 and E72 (TM1) and E73 (TM2).
 ' The Wednesday has the slots 09:00-10:00 and 10:00-11:00.
-Public Class Mends58TimetableSaveTests
+Public Class TimetableSaveTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
