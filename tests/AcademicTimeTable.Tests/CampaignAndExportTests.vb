@@ -30,26 +30,26 @@ Public Class CampaignAndExportTests
     ' father name, not the one of the address before it.
     <Fact>
     Public Sub ECampaignGivesAnUnmatchedAddressNoFatherName()
-        Run(Mod1.CN1, "Delete from ECampaignCallBack where EMailID like '%@campaign58.test'")
-        Run(Mod1.CN1, "Insert into ECampaignCallBack(EMailID,AccessTime,CallBackMsg) values('dad@campaign58.test','2030-11-05 10:00','Mends58 course'),('none@campaign58.test','2030-11-05 11:00','Mends58 course')")
-        Run(Mod1.CN2, "Delete from StudentID where studID='EC58'")
-        Run(Mod1.CN2, "Insert into StudentID(studID,CandidateName,FatherName,FatherMail) values('EC58','Nila','Raman','dad@campaign58.test')")
+        Run(Mod1.CN1, "Delete from ECampaignCallBack where EMailID like '%@callback.test'")
+        Run(Mod1.CN1, "Insert into ECampaignCallBack(EMailID,AccessTime,CallBackMsg) values('dad@callback.test','2030-11-05 10:00','Evening course'),('none@callback.test','2030-11-05 11:00','Evening course')")
+        Run(Mod1.CN2, "Delete from StudentID where studID='ECF1'")
+        Run(Mod1.CN2, "Insert into StudentID(studID,CandidateName,FatherName,FatherMail) values('ECF1','Nila','Raman','dad@callback.test')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          OpenMainfrm().DownloadToolStripMenuItem.PerformClick()
                                          Dim f = Screens.eCampaign
                                          f.Calendar1.Value = New Date(2030, 11, 5)
                                          f.Calendar2.Value = New Date(2030, 11, 5)
                                          f.cmdSubject.PerformClick()
-                                         f.EMailSubjects.SetItemChecked(f.EMailSubjects.Items.IndexOf("Mends58 course"), True)
+                                         f.EMailSubjects.SetItemChecked(f.EMailSubjects.Items.IndexOf("Evening course"), True)
                                          f.cmdSubmit.PerformClick()
                                          Assert.Equal(2, f.DG1.RowCount)
                                      End Sub)
         Assert.Empty(boxes)
-        Assert.Equal("Raman", Run(Mod1.CN1, "Select FName from ECampaignStudentDetails where EMailID='dad@campaign58.test'"))
-        Assert.Equal("", Run(Mod1.CN1, "Select FName from ECampaignStudentDetails where EMailID='none@campaign58.test'"))
-        Run(Mod1.CN1, "Delete from ECampaignCallBack where EMailID like '%@campaign58.test'")
-        Run(Mod1.CN1, "Delete from ECampaignStudentDetails where EMailID like '%@campaign58.test'")
-        Run(Mod1.CN2, "Delete from StudentID where studID='EC58'")
+        Assert.Equal("Raman", Run(Mod1.CN1, "Select FName from ECampaignStudentDetails where EMailID='dad@callback.test'"))
+        Assert.Equal("", Run(Mod1.CN1, "Select FName from ECampaignStudentDetails where EMailID='none@callback.test'"))
+        Run(Mod1.CN1, "Delete from ECampaignCallBack where EMailID like '%@callback.test'")
+        Run(Mod1.CN1, "Delete from ECampaignStudentDetails where EMailID like '%@callback.test'")
+        Run(Mod1.CN2, "Delete from StudentID where studID='ECF1'")
     End Sub
 
     ' Upload and Replace with no table checked: nothing is sent and the screen stays.
@@ -82,7 +82,7 @@ Public Class CampaignAndExportTests
               "('TMX2','09:00','10:00','2032-03-02','F3','Physics','R8','SC01')," &
               "(NULL,'09:00','10:00','2032-03-02','F4','Invigilation',NULL,'SC01'),(NULL,'09:00','10:00','2032-03-02','F5','Seminar',NULL,'SC01')")
         ' A folder of its own, as the Creation Module test has, for Mono's save dialog.
-        Dim xls = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "tmx58")).FullName, "tmx58.xls")
+        Dim xls = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "tmxweek")).FullName, "tmxweek.xls")
         IO.File.Delete(xls)
         Dim boxes = LoginTests.RunUi(Sub()
                                          OpenMainfrm().CreationModuleToolStripMenuItem.PerformClick()
