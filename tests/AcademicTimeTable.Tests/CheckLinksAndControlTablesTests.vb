@@ -43,30 +43,30 @@ Public Class CheckLinksAndControlTablesTests
     ' A batch of SC01 saved without a venue (null), and a venue of SC01 that no batch uses.
     <Fact>
     Public Sub VenueCheckListsTheUnusedVenueWhileABatchHasNone()
-        Run("Delete from batchdetailsv where [batch code]='TTB58'")
-        Run("Delete from venuesv where venue='TV58'")
-        Run("Insert into batchdetailsv([study centre code],[batch lot],[batch code]) values('SC01','TL58','TTB58')")
-        Run("Insert into venuesv([study centre code],venue) values('SC01','TV58')")
+        Run("Delete from batchdetailsv where [batch code]='TTBCL'")
+        Run("Delete from venuesv where venue='TVCL'")
+        Run("Insert into batchdetailsv([study centre code],[batch lot],[batch code]) values('SC01','TLCL','TTBCL')")
+        Run("Insert into venuesv([study centre code],venue) values('SC01','TVCL')")
         Dim unused As List(Of String) = Nothing
         LoginTests.RunUi(Sub() unused = Values(CheckLinks("Venue").dgbatch2))
-        Assert.Contains("TV58", unused)
-        Run("Delete from batchdetailsv where [batch code]='TTB58'")
-        Run("Delete from venuesv where venue='TV58'")
+        Assert.Contains("TVCL", unused)
+        Run("Delete from batchdetailsv where [batch code]='TTBCL'")
+        Run("Delete from venuesv where venue='TVCL'")
     End Sub
 
     ' A subject no faculty is linked to, linked from the Subject tab with the dates picked.
     <Fact>
     Public Sub SubjectTabLinksAFacultyWithTheDatesPicked()
-        Run("Delete from facultybatchassociationv where [subject code]='TS58'")
-        Run("Delete from subjectsv where [subject code]='TS58'")
-        Run("Insert into subjectsv([name of the subject],[subject code]) values('Botany','TS58')")
+        Run("Delete from facultybatchassociationv where [subject code]='TSCL'")
+        Run("Delete from subjectsv where [subject code]='TSCL'")
+        Run("Insert into subjectsv([name of the subject],[subject code]) values('Botany','TSCL')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          Dim f = CheckLinks("Subjectcode")
                                          Dim g = f.dgbatch3
-                                         g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "TS58").Cells(0)
+                                         g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "TSCL").Cells(0)
                                          f.Button4.PerformClick()
-                                         f.cbcode6.Text = "TTB58"
-                                         f.csid6.Text = "E58"
+                                         f.cbcode6.Text = "TTBCL"
+                                         f.csid6.Text = "ECL"
                                          f.dtp17.Value = New Date(2030, 6, 2)
                                          f.dtp18.Value = New Date(2030, 9, 30)
                                          f.tchange6.Text = "0"
@@ -74,27 +74,27 @@ Public Class CheckLinksAndControlTablesTests
                                          f.Button27.PerformClick()
                                      End Sub)
         Assert.Equal({"Inserted."}, boxes.ToArray())
-        Assert.Equal(New Date(2030, 6, 2), CDate(Run("Select [allotted on] from facultybatchassociationv where [subject code]='TS58'")))
-        Assert.Equal(New Date(2030, 9, 30), CDate(Run("Select [ended on] from facultybatchassociationv where [subject code]='TS58'")))
-        Run("Delete from facultybatchassociationv where [subject code]='TS58'")
-        Run("Delete from subjectsv where [subject code]='TS58'")
+        Assert.Equal(New Date(2030, 6, 2), CDate(Run("Select [allotted on] from facultybatchassociationv where [subject code]='TSCL'")))
+        Assert.Equal(New Date(2030, 9, 30), CDate(Run("Select [ended on] from facultybatchassociationv where [subject code]='TSCL'")))
+        Run("Delete from facultybatchassociationv where [subject code]='TSCL'")
+        Run("Delete from subjectsv where [subject code]='TSCL'")
     End Sub
 
     ' Another centre's venue, picked from the Venue tab's list and added to SC01.
     <Fact>
     Public Sub VenueTabOffersTheVenuesAndAddsThePickedOne()
-        Run("Delete from venuesv where venue='TV58B'")
-        Run("Insert into venuesv([study centre code],venue) values('SC02','TV58B')")
+        Run("Delete from venuesv where venue='TVCLB'")
+        Run("Insert into venuesv([study centre code],venue) values('SC02','TVCLB')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.OpenMainfrm().VenuesToolStripMenuItem.PerformClick()
                                          Dim f = Screens.controltable1
                                          Click(f.cvenue1)
-                                         f.cvenue1.SelectedItem = "TV58B"
-                                         Assert.Equal("TV58B", f.cvenue1.Text)
+                                         f.cvenue1.SelectedItem = "TVCLB"
+                                         Assert.Equal("TVCLB", f.cvenue1.Text)
                                          f.Button12.PerformClick()
                                      End Sub)
         Assert.Equal({"Inserted."}, boxes.ToArray())
-        Assert.Equal(1L, CLng(Run("Select count(*) from venuesv where [study centre code]='SC01' and venue='TV58B'")))
-        Run("Delete from venuesv where venue='TV58B'")
+        Assert.Equal(1L, CLng(Run("Select count(*) from venuesv where [study centre code]='SC01' and venue='TVCLB'")))
+        Run("Delete from venuesv where venue='TVCLB'")
     End Sub
 End Class
