@@ -59,8 +59,8 @@ Public Class LoginAndMeetingFollowUpTests
     ' A meeting of today (a date column, so midnight) is offered with its time.
     <Fact>
     Public Sub MeetingFollowUpOffersTodaysMeetingAndItsTime()
-        Run(Mod1.CN1, "Delete from WebConTT where Class='M56'")
-        Run(Mod1.CN1, "Insert into WebConTT(SchedDat,TS,Class,MeetType) values('" & Format(Date.Today, "yyyy-MM-dd") & "','07:45','M56','PTM')")
+        Run(Mod1.CN1, "Delete from WebConTT where Class='MFU'")
+        Run(Mod1.CN1, "Insert into WebConTT(SchedDat,TS,Class,MeetType) values('" & Format(Date.Today, "yyyy-MM-dd") & "','07:45','MFU','PTM')")
         Try
             LoginTests.RunUi(Sub()
                                  LoginTests.OpenMainfrm().FollowUpToolStripMenuItem1.PerformClick()
@@ -72,7 +72,7 @@ Public Class LoginAndMeetingFollowUpTests
                                  Assert.Contains("07:45", f.cmbMT.Items.Cast(Of Object).Select(Function(o) CStr(o)))
                              End Sub)
         Finally
-            Run(Mod1.CN1, "Delete from WebConTT where Class='M56'")
+            Run(Mod1.CN1, "Delete from WebConTT where Class='MFU'")
         End Try
     End Sub
 
