@@ -34,16 +34,16 @@ Public Class ClassReportAndFeedbackTests
     ' "2575" is no time of day: the late-by stays empty and Save refuses, as for an empty box.
     <Fact>
     Public Sub ClassStartingLateSavesNoLatenessForAnActualStartThatIsNoTime()
-        Run("Delete from ClassStartLate where ClassID in (Select ClassID from TimeTable where BatchCode='M56L')")
-        Run("Delete from TimeTable where BatchCode='M56L'")
-        Run("Delete from BatchDetails where BatchCode='M56L'")
-        Run("Insert into BatchDetails(BatchCode,CentCode) values('M56L','SC01')")
-        Run("Insert into TimeTable(BatchCode,TimeStart,TimeEnd,Dates,FacultyID,Descriptions,Venue,CentCode) values('M56L','09:00','10:00','2031-05-05','F1','Maths','R1','SC01')")
+        Run("Delete from ClassStartLate where ClassID in (Select ClassID from TimeTable where BatchCode='CSLB')")
+        Run("Delete from TimeTable where BatchCode='CSLB'")
+        Run("Delete from BatchDetails where BatchCode='CSLB'")
+        Run("Insert into BatchDetails(BatchCode,CentCode) values('CSLB','SC01')")
+        Run("Insert into TimeTable(BatchCode,TimeStart,TimeEnd,Dates,FacultyID,Descriptions,Venue,CentCode) values('CSLB','09:00','10:00','2031-05-05','F1','Maths','R1','SC01')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          OpenMainfrm().ClassStartingLateToolStripMenuItem.PerformClick()
                                          Dim f = Screens.ClassStartLate
                                          f.cmbCC.SelectedItem = "SC01"
-                                         f.cmbBC.SelectedItem = "M56L"
+                                         f.cmbBC.SelectedItem = "CSLB"
                                          f.Calendar1.Value = New Date(2031, 5, 5)
                                          f.cmdProceed.PerformClick()
                                          f.DataGrid1.Rows(0).Selected = True
@@ -56,43 +56,43 @@ Public Class ClassReportAndFeedbackTests
                                          f.cmdSave.PerformClick()
                                      End Sub)
         Assert.Contains("Enter the Actual Time Start and Actual Time End", boxes)
-        Assert.Equal(0, CInt(Run("Select count(*) from ClassStartLate where ClassID in (Select ClassID from TimeTable where BatchCode='M56L')")))
+        Assert.Equal(0, CInt(Run("Select count(*) from ClassStartLate where ClassID in (Select ClassID from TimeTable where BatchCode='CSLB')")))
     End Sub
 
     ' A blank entry beside the date's class is no class; a student without StudentData has no name.
     <Fact>
     Public Sub AttendancePercentileCountsOnlyClassesWithAStartTime()
-        Run("Delete from TimeTable where BatchCode='M56B'")
-        Run("Delete from Attendance where BatchCode='M56B'")
-        Run("Delete from BatchAssociation where batchcode='M56B'")
-        Run("Delete from BatchDetails where BatchCode='M56B'")
-        Run("Delete from StudentData where EnrollmentNo in ('M56S0','M56S1')")
-        Run("Insert into BatchDetails(BatchCode,CentCode) values('M56B','SC01')")
-        Run("Insert into BatchAssociation(eno,batchcode) values('M56S0','M56B'),('M56S1','M56B')")
-        Run("Insert into StudentData(EnrollmentNo,CandidateName,cstudycentre) values('M56S0','Anu','SC01')")
-        Run("Insert into TimeTable(ClassID,BatchCode,TimeStart,TimeEnd,Dates,CentCode) values(9961,'M56B','09:00','10:00','2030-06-03','SC01'),(9962,'M56B','','','2030-06-03','SC01')")
-        Run("Insert into Attendance(ClassID,EnrollNo,Attendance,BatchCode,Dates) values(9961,'M56S0','P','M56B','2030-06-03'),(9961,'M56S1','P','M56B','2030-06-03')")
+        Run("Delete from TimeTable where BatchCode='APCB'")
+        Run("Delete from Attendance where BatchCode='APCB'")
+        Run("Delete from BatchAssociation where batchcode='APCB'")
+        Run("Delete from BatchDetails where BatchCode='APCB'")
+        Run("Delete from StudentData where EnrollmentNo in ('APCS0','APCS1')")
+        Run("Insert into BatchDetails(BatchCode,CentCode) values('APCB','SC01')")
+        Run("Insert into BatchAssociation(eno,batchcode) values('APCS0','APCB'),('APCS1','APCB')")
+        Run("Insert into StudentData(EnrollmentNo,CandidateName,cstudycentre) values('APCS0','Anu','SC01')")
+        Run("Insert into TimeTable(ClassID,BatchCode,TimeStart,TimeEnd,Dates,CentCode) values(9961,'APCB','09:00','10:00','2030-06-03','SC01'),(9962,'APCB','','','2030-06-03','SC01')")
+        Run("Insert into Attendance(ClassID,EnrollNo,Attendance,BatchCode,Dates) values(9961,'APCS0','P','APCB','2030-06-03'),(9961,'APCS1','P','APCB','2030-06-03')")
         LoginTests.RunUi(Sub()
                              OpenMainfrm().AttendancePercentileToolStripMenuItem1.PerformClick()
                              Dim f = Screens.BatchwiseAttRep
                              f.cmbCC.Focus()
                              f.cmbCC.Text = "SC01"
                              f.cmbBC.Focus()
-                             f.cmbBC.Text = "M56B"
+                             f.cmbBC.Text = "APCB"
                              f.Calendar1.Value = New Date(2030, 6, 1)
                              f.Calendar2.Value = New Date(2030, 6, 30)
                              f.cmbSubmit.PerformClick()
                          End Sub)
-        Assert.Equal(100D, CDec(Run("Select AttPer from BatchwiseRep where eno='M56S1'")))
-        Assert.Equal("", Run("Select sname from BatchwiseRep where eno='M56S1'"))
+        Assert.Equal(100D, CDec(Run("Select AttPer from BatchwiseRep where eno='APCS1'")))
+        Assert.Equal("", Run("Select sname from BatchwiseRep where eno='APCS1'"))
     End Sub
 
-    ' U56 followed up a student of MD and one of SC on the same day: the MD report counts one.
+    ' UFE followed up a student of MD and one of SC on the same day: the MD report counts one.
     <Fact>
     Public Sub FollowUpEntrywiseCountsOnlyTheCentresStudents()
-        Run("Delete from Attendance where FollowedBy='U56'")
+        Run("Delete from Attendance where FollowedBy='UFE'")
         Run("Insert into Attendance(ClassID,EnrollNo,Attendance,BatchCode,Dates,FollowUp,FollowedBy,FollowedOn) values" &
-            "(9971,'2030MD56','A','MDR56','2030-03-15','Sick','U56','2030-03-16'),(9972,'2030SC56','A','SCR56','2030-03-15','Away','U56','2030-03-16')")
+            "(9971,'2030MDFE','A','MDRFE','2030-03-15','Sick','UFE','2030-03-16'),(9972,'2030SCFE','A','SCRFE','2030-03-15','Away','UFE','2030-03-16')")
         LoginTests.RunUi(Sub()
                              OpenMainfrm().EntrywiseToolStripMenuItem.PerformClick()
                              Dim p = Screens.FollowupRep2
@@ -101,7 +101,7 @@ Public Class ClassReportAndFeedbackTests
                              p.Calendar2.Value = New Date(2030, 3, 16)
                              p.cmdProceed.PerformClick()
                          End Sub)
-        Assert.Equal("1 1", Run("Select concat(TotFollowup,' ',TotEnos) from FollowUpRep2 where FollowedBy='U56'"))
+        Assert.Equal("1 1", Run("Select concat(TotFollowup,' ',TotEnos) from FollowUpRep2 where FollowedBy='UFE'"))
     End Sub
 
     ' Next then Previous comes back to the first feedback; the action is saved on the feedback shown
@@ -110,8 +110,8 @@ Public Class ClassReportAndFeedbackTests
     Public Sub FeedbackActionIsSavedOnTheFeedbackShown()
         Run("Delete from SFeedBack where centcode='SC02'")
         Run("Insert into SFeedBack(eno,sname,batchcode,centcode,subject,dates,email,fbmsg,ToNationalAO) values" &
-            "('M56F1','Asha','RB1','SC02','Classes','2030-03-04 10:15:00','asha@students.test','More tests','0')," &
-            "('M56F2','Bala','RB1','SC02','Library','2030-03-05 11:00:00','bala@students.test','Longer hours','0')")
+            "('FBAC1','Asha','RB1','SC02','Classes','2030-03-04 10:15:00','asha@students.test','More tests','0')," &
+            "('FBAC2','Bala','RB1','SC02','Library','2030-03-05 11:00:00','bala@students.test','Longer hours','0')")
         LoginTests.RunUi(Sub()
                              OpenMainfrm().ToCentreToolStripMenuItem.PerformClick()
                              Dim f = Screens.StudentFeedBack
@@ -124,6 +124,6 @@ Public Class ClassReportAndFeedbackTests
                              f.txtActMsg.Text = "Called the parent"
                              f.cmdSub.PerformClick()
                          End Sub)
-        Assert.Equal("Called the parent", Run("Select actionMsg from SFeedBack where eno='M56F1'"))
+        Assert.Equal("Called the parent", Run("Select actionMsg from SFeedBack where eno='FBAC1'"))
     End Sub
 End Class
