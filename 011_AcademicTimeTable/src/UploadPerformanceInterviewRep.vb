@@ -239,7 +239,7 @@ Public Class UploadPerformanceInterviewRep
         Try
             Dim path As String = My.Settings.InstituteFtpServer & "/PerformanceIntRep/PerformIntRep.xls"
 
-            Dim request As FtpWebRequest = DirectCast(DirectCast(FtpWebRequest.Create(path), FtpWebRequest), FtpWebRequest)
+            Dim request As FtpWebRequest = DirectCast(FtpWebRequest.Create(path), FtpWebRequest)
             request.Credentials = New NetworkCredential("ftp_user", "ftp_password")
             request.KeepAlive = False
             request.UseBinary = True
