@@ -105,7 +105,7 @@ Public Class ImportStaffTTInAndOut
                 End If
                 ProgressBar1.Value = ProgressBar1.Value + 1
                 ' For example, 3 of 8 pairs gives 300 / 8 = 37.5, shown as 37.
-                lblPercent.Text = Int(CInt(ProgressBar1.Value * 100) / ProgressBar1.Maximum)
+                lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum)
                 ' The loop runs on the UI thread, so the label repaints only when forced.
                 Me.lblPercent.Refresh()
             Next
