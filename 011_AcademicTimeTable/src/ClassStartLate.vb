@@ -217,8 +217,8 @@ Public Class ClassStartLate
                 Dim df As Long
 
                 Try
-                    dt1 = CDate(txtTS.Text.ToString())
-                    dt2 = CDate(txtATS.Text.ToString())
+                    dt1 = CDate(txtTS.Text)
+                    dt2 = CDate(txtATS.Text)
                     ' The result is minutes from scheduled to actual start. For example, 09:00 to
                     ' 09:15 gives 15 ("15 Mins late."), and 09:00 to 08:50 gives -10 ("10 Mins
                     ' Early.").
@@ -239,7 +239,7 @@ Public Class ClassStartLate
 
                 ' This is a text comparison, so "09:00" against "9:00" does not match and shows "0
                 ' Mins late." instead.
-                If txtATS.Text.ToString() = txtTS.Text.ToString() Then
+                If txtATS.Text = txtTS.Text Then
                     txtLSB.Text = "Sheduled Time."
                 End If
             End If
@@ -313,8 +313,8 @@ Public Class ClassStartLate
                 Dim dt1, dt2 As DateTime
                 Dim df As Long
                 Try
-                    dt1 = CDate(txtTE.Text.ToString())
-                    dt2 = CDate(txtATE.Text.ToString())
+                    dt1 = CDate(txtTE.Text)
+                    dt2 = CDate(txtATE.Text)
                     df = DateDiff(DateInterval.Minute, dt1, dt2)
                 Catch ex As Exception
                     MsgBox("Invalid Actual Time End: Time part should not exceed 23Hrs and 60 Secs.")
@@ -330,7 +330,7 @@ Public Class ClassStartLate
                     df = df * -1
                     txtLEB.Text = df.ToString() & " Mins Early."
                 End If
-                If txtATE.Text.ToString() = txtTE.Text.ToString() Then
+                If txtATE.Text = txtTE.Text Then
                     txtLEB.Text = "Sheduled Time."
                 End If
             ElseIf txtATE.Text = "" Then

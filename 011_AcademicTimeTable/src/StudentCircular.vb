@@ -71,8 +71,8 @@ Error1:
         Dim b As Integer = CentreChecking(txtCC.Text)
         If b = 1 Then
             If txtCC.Text <> "" And txtBC.Text <> "" And txtCircular.Text <> "" And cmbSubject.Text <> "" Then
-                If txtFile.Text.ToString <> "" Then
-                    FilePath = txtFile.Text.ToString
+                If txtFile.Text <> "" Then
+                    FilePath = txtFile.Text
                     FileName = FilePath
                     ' Each pass drops everything up to the first backslash: "C:\Docs\a.pdf"
                     ' becomes "Docs\a.pdf", then "a.pdf".
