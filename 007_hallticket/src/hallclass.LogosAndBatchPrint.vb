@@ -37,8 +37,8 @@ Partial Public Class hallclass
         tablecell.FixedHeight = 29
         tablecell.PaddingTop = 2
         tablecell.PaddingLeft = 2
-        ' Value 2 right-aligns the logo against the text column.
-        tablecell.HorizontalAlignment = 2
+        ' Right-aligns the logo against the text column.
+        tablecell.HorizontalAlignment = Element.ALIGN_RIGHT
         tablecell.VerticalAlignment = 2
         tablecell.Border = Rectangle.NO_BORDER
         subtable.AddCell(tablecell)

@@ -79,7 +79,7 @@ Partial Public Class hallclass
         c1.BorderWidthLeft = 0.2
         c1.BorderWidthRight = 0.2
         c1.BorderWidth = 0.2
-        c1.HorizontalAlignment = 1
+        c1.HorizontalAlignment = Element.ALIGN_CENTER
         table.AddCell(c1)
 
         Dim arr As String()
@@ -109,7 +109,7 @@ Partial Public Class hallclass
             phx = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c2 = New PdfPCell(phx)
             c2.Border = 0
-            c2.HorizontalAlignment = 0
+            c2.HorizontalAlignment = Element.ALIGN_LEFT
             tab7.AddCell(c2)
             p7 = New Phrase()
             ' Index 6 is the registration number, shown bold at 11 pt instead of 8.
@@ -120,7 +120,7 @@ Partial Public Class hallclass
             End If
 
             c1 = New PdfPCell(p7)
-            c1.HorizontalAlignment = 0
+            c1.HorizontalAlignment = Element.ALIGN_LEFT
             c1.Border = 0
             tab7.AddCell(c1)
         Next
@@ -202,10 +202,10 @@ Partial Public Class hallclass
             phw = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c2 = New PdfPCell(phw)
             c2.Border = 0
-            c2.HorizontalAlignment = 0
+            c2.HorizontalAlignment = Element.ALIGN_LEFT
             tab2.AddCell(c2)
             c9 = New iTextSharp.text.pdf.PdfPCell(New Phrase(arr1(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
-            c9.HorizontalAlignment = 0
+            c9.HorizontalAlignment = Element.ALIGN_LEFT
             c9.Border = 0
             tab2.AddCell(c9)
         Next
@@ -236,7 +236,7 @@ Partial Public Class hallclass
             c133.BorderWidthBottom = 0.2
             c133.BorderWidthRight = 0.2
             c133.BorderWidthTop = 0.2
-            c133.HorizontalAlignment = 0
+            c133.HorizontalAlignment = Element.ALIGN_LEFT
             tab3.AddCell(c133)
         Next
 
@@ -258,8 +258,8 @@ Partial Public Class hallclass
 
         Dim p1 As New Phrase("Important Instructions", FontFactory.GetFont("calibri", 8, Font.NORMAL, iTextSharp.text.Color.BLACK))
         Dim co As New PdfPCell(p1)
-        co.HorizontalAlignment = 0
-        co.HorizontalAlignment = 0
+        co.HorizontalAlignment = Element.ALIGN_LEFT
+        co.HorizontalAlignment = Element.ALIGN_LEFT
         co.Border = 0
         tab4.AddCell(co)
         table.AddCell(tab4)
@@ -292,15 +292,15 @@ Partial Public Class hallclass
             ph11 = New iTextSharp.text.Phrase(arrm(i), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.ITALIC, iTextSharp.text.Color.BLACK))
             c11 = New iTextSharp.text.pdf.PdfPCell(ph11)
             c11.Border = 0
-            ' Alignment 1 centres the item letter.
-            c11.HorizontalAlignment = 1
+            ' Centres the item letter.
+            c11.HorizontalAlignment = Element.ALIGN_CENTER
             tab5.AddCell(c11)
 
             ph10 = New iTextSharp.text.Phrase(arrn(i), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK))
             c10 = New iTextSharp.text.pdf.PdfPCell(ph10)
-            c10.HorizontalAlignment = 0
-            ' Alignment 3 justifies the text and replaces the value set on the line above.
-            c10.HorizontalAlignment = 3
+            c10.HorizontalAlignment = Element.ALIGN_LEFT
+            ' Justifies the text, replacing the value set on the line above.
+            c10.HorizontalAlignment = Element.ALIGN_JUSTIFIED
             c10.Border = 0
             tab5.AddCell(c10)
         Next
@@ -311,15 +311,15 @@ Partial Public Class hallclass
         Dim ph4 As New iTextSharp.text.Phrase("By writing this test you agree to the terms and conditions of the online / offline registration available on SOLRENOR website and brochure. The registered office of SOLRENOR is in New Delhi and all disputes, if any, would be vested in the courts of Delhi / New Delhi only." & Chr(13) & Chr(13), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK))
         Dim c17 As iTextSharp.text.pdf.PdfPCell
         c17 = New iTextSharp.text.pdf.PdfPCell(ph4)
-        c17.HorizontalAlignment = 0
-        c17.HorizontalAlignment = 3
+        c17.HorizontalAlignment = Element.ALIGN_LEFT
+        c17.HorizontalAlignment = Element.ALIGN_JUSTIFIED
         c17.Border = 0
         tab7.AddCell(c17)
 
         ph4 = New iTextSharp.text.Phrase(Chr(13) & "Date                          Place                                        Signature of the Student                                                Signature of the Parent/Guardian" & Chr(13) & Chr(13), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK))
         c17 = New iTextSharp.text.pdf.PdfPCell(ph4)
-        c17.HorizontalAlignment = 0
-        c17.HorizontalAlignment = 3
+        c17.HorizontalAlignment = Element.ALIGN_LEFT
+        c17.HorizontalAlignment = Element.ALIGN_JUSTIFIED
         c17.Border = 0
         tab7.AddCell(c17)
 

@@ -56,7 +56,7 @@ Partial Public Class hallclass
             cell_4.BorderWidthLeft = 1.0F
             cell_4.BorderWidthRight = 1.0F
             cell_4.BorderWidth = 1.0F
-            cell_4.HorizontalAlignment = 1
+            cell_4.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_4)
 
             phrase2 = New Phrase("Please take 2 printouts of this hallticket and paste your recent passport size colored photograph on both the copies. Submit one copy to the examination controller during the test and get the 2nd copy validated by the examination controller. Student will not be allowed to write the examination without 2 copies and photographs on both copies.", FontFactory.GetFont("calibri", 8, Font.NORMAL, New iTextSharp.text.Color(196, 23, 27)))
@@ -67,7 +67,7 @@ Partial Public Class hallclass
             cell_4.BorderWidthLeft = 1.0F
             cell_4.BorderWidthRight = 1.0F
             cell_4.BorderWidth = 1.0F
-            cell_4.HorizontalAlignment = 3
+            cell_4.HorizontalAlignment = Element.ALIGN_JUSTIFIED
             supertable.AddCell(cell_4)
 
             phrase1 = New Phrase
@@ -85,7 +85,7 @@ Partial Public Class hallclass
             cell.BorderWidthTop = 0.0F
             cell.BorderWidthLeft = 1.0F
             cell.BorderWidthRight = 1.0F
-            cell.HorizontalAlignment = 1
+            cell.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell)
 
             'first table
@@ -96,49 +96,49 @@ Partial Public Class hallclass
             phrase2 = New Phrase("GSTIN : " & dt.Rows(0)("strno").ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase("Invoice Date : " & dt.Rows(0)("dateregd").ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase(dt.Rows(0)("cname").ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase("Invoice No. : " & dt.Rows(0)("ackno").ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10.0F, 0.0F)
             table.AddCell(cell_4)
             table.SpacingAfter = 0.0F
@@ -147,7 +147,7 @@ Partial Public Class hallclass
             cell.BorderWidthTop = 0.0F
             cell.BorderWidthLeft = 1.0F
             cell.BorderWidthRight = 1.0F
-            cell.HorizontalAlignment = 1
+            cell.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell)
 
             'second table
@@ -161,21 +161,21 @@ Partial Public Class hallclass
             phrase2 = New Phrase(dt.Rows(0)("taddress").ToString(), FontFactory.GetFont("calibri", 9, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell2 = New PdfPCell(phrase2)
             cell2.Border = 0
-            cell2.HorizontalAlignment = 0
+            cell2.HorizontalAlignment = Element.ALIGN_LEFT
             cell2.SetLeading(10, 1.1F)
             table1.AddCell(cell2)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 9, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell2 = New PdfPCell(phrase2)
             cell2.Border = 0
-            cell2.HorizontalAlignment = 0
+            cell2.HorizontalAlignment = Element.ALIGN_LEFT
             cell2.SetLeading(10, 1.1F)
             table1.AddCell(cell2)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 9, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell2 = New PdfPCell(phrase2)
             cell2.Border = 0
-            cell2.HorizontalAlignment = 0
+            cell2.HorizontalAlignment = Element.ALIGN_LEFT
             cell2.SetLeading(10, 1.1F)
             table1.AddCell(cell2)
 
@@ -185,7 +185,7 @@ Partial Public Class hallclass
             cell.BorderWidthTop = 0.0F
             cell.BorderWidthLeft = 1.0F
             cell.BorderWidthRight = 1.0F
-            cell.HorizontalAlignment = 1
+            cell.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell)
 
             'third table
@@ -198,42 +198,42 @@ Partial Public Class hallclass
             phrase2 = New Phrase("Description", FontFactory.GetFont("calibri", 10, Font.BOLD, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("Amount      ", FontFactory.GetFont("calibri", 10, Font.BOLD, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 2
+            cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.BOLD, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("Registration Fee - HSN 9992 Place of supply -" & dt.Rows(0)("tcsname").ToString(), FontFactory.GetFont("calibri", 9, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase(dt.Rows(0)("feepart").ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 2
+            cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
@@ -241,7 +241,7 @@ Partial Public Class hallclass
                 phrase2 = New Phrase("CGST @ 9%", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
@@ -249,14 +249,14 @@ Partial Public Class hallclass
                 phrase2 = New Phrase(System.Math.Round(dt.Rows(0)("taxpart") / 2, 2).ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 2
+                cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
                 phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
             End If
@@ -264,7 +264,7 @@ Partial Public Class hallclass
                 phrase2 = New Phrase("SGST @ 9%", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
@@ -272,14 +272,14 @@ Partial Public Class hallclass
                 phrase2 = New Phrase(System.Math.Round(dt.Rows(0)("taxpart") / 2, 2).ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 2
+                cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
                 phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
             End If
@@ -288,7 +288,7 @@ Partial Public Class hallclass
                 phrase2 = New Phrase("UGST @ 9%", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
@@ -296,14 +296,14 @@ Partial Public Class hallclass
                 phrase2 = New Phrase(System.Math.Round(dt.Rows(0)("taxpart") / 2, 2).ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 2
+                cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
                 phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
             End If
@@ -311,21 +311,21 @@ Partial Public Class hallclass
                 phrase2 = New Phrase("IGST @ 18%", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
                 phrase2 = New Phrase(System.Math.Round(dt.Rows(0)("taxpart"), 2).ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 2
+                cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
 
                 phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
                 cell_4 = New PdfPCell(phrase2)
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_4.SetLeading(10, 0.0F)
                 table_1.AddCell(cell_4)
             End If
@@ -333,42 +333,42 @@ Partial Public Class hallclass
             phrase2 = New Phrase("Total", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase(System.Math.Round(dt.Rows(0)("testfee"), 2).ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 2
+            cell_4.HorizontalAlignment = Element.ALIGN_RIGHT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("Payment Mode : " & dt.Rows(0)("mode").ToString(), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 1
+            cell_4.HorizontalAlignment = Element.ALIGN_CENTER
             table_1.AddCell(cell_4)
             table_1.SpacingAfter = 0.0F
 
@@ -376,21 +376,21 @@ Partial Public Class hallclass
             phrase2 = New Phrase("Whether Tax is payable under reverse charge : No", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 0
+            cell_4.HorizontalAlignment = Element.ALIGN_LEFT
             cell_4.SetLeading(10, 0.0F)
             table_1.AddCell(cell_4)
 
             phrase2 = New Phrase("", FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_4 = New PdfPCell(phrase2)
             cell_4.Border = 0
-            cell_4.HorizontalAlignment = 1
+            cell_4.HorizontalAlignment = Element.ALIGN_CENTER
             table_1.AddCell(cell_4)
             table_1.SpacingAfter = 0.0F
 
@@ -400,7 +400,7 @@ Partial Public Class hallclass
             cell_3.BorderWidthTop = 0.0F
             cell_3.BorderWidthLeft = 1.0F
             cell_3.BorderWidthRight = 1.0F
-            cell_3.HorizontalAlignment = 1
+            cell_3.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_3)
 
 
@@ -413,11 +413,11 @@ Partial Public Class hallclass
             For i = 0 To colarr.Length - 1
                 cell_4 = New PdfPCell(New Phrase(colarr(i), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK)))
                 cell_4.Border = 0
-                cell_4.HorizontalAlignment = 0
+                cell_4.HorizontalAlignment = Element.ALIGN_LEFT
                 table_3.AddCell(cell_4)
 
                 cell_5 = New PdfPCell(New Phrase(vals(i), FontFactory.GetFont("calibri", 12, Font.BOLD, iTextSharp.text.Color.BLACK)))
-                cell_5.HorizontalAlignment = 0
+                cell_5.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_5.Border = 0
                 table_3.AddCell(cell_5)
             Next
@@ -426,7 +426,7 @@ Partial Public Class hallclass
             cell_3.BorderWidthTop = 0.0F
             cell_3.BorderWidthLeft = 1.0F
             cell_3.BorderWidthRight = 1.0F
-            cell_3.HorizontalAlignment = 1
+            cell_3.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_3)
 
             ' table one
@@ -491,11 +491,11 @@ Partial Public Class hallclass
             For p = 0 To j
                 cell_6 = New PdfPCell(New Phrase(colarr1(p), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK)))
                 cell_6.Border = 0
-                cell_6.HorizontalAlignment = 0
+                cell_6.HorizontalAlignment = Element.ALIGN_LEFT
                 table_4.AddCell(cell_6)
 
                 cell_7 = New PdfPCell(New Phrase(valss1(p), FontFactory.GetFont("calibri", 10, Font.NORMAL, iTextSharp.text.Color.BLACK)))
-                cell_7.HorizontalAlignment = 0
+                cell_7.HorizontalAlignment = Element.ALIGN_LEFT
                 cell_7.Border = 0
                 table_4.AddCell(cell_7)
 
@@ -505,15 +505,15 @@ Partial Public Class hallclass
             cell_3.BorderWidthTop = 0.0F
             cell_3.BorderWidthLeft = 1.0F
             cell_3.BorderWidthRight = 1.0F
-            cell_3.HorizontalAlignment = 1
+            cell_3.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_3)
 
             'fourth
             table_5 = New PdfPTable(1)
             phrase2 = New Phrase("Important Instructions", FontFactory.GetFont("calibri", 8, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_8 = New PdfPCell(phrase2)
-            cell_8.HorizontalAlignment = 0
-            cell_8.HorizontalAlignment = 0
+            cell_8.HorizontalAlignment = Element.ALIGN_LEFT
+            cell_8.HorizontalAlignment = Element.ALIGN_LEFT
             cell_8.Border = 0
             table_5.AddCell(cell_8)
 
@@ -522,7 +522,7 @@ Partial Public Class hallclass
             cell_3.BorderWidthTop = 0.0F
             cell_3.BorderWidthLeft = 1.0F
             cell_3.BorderWidthRight = 1.0F
-            cell_3.HorizontalAlignment = 1
+            cell_3.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_3)
 
             'table
@@ -543,11 +543,11 @@ Partial Public Class hallclass
             For k = 0 To numcolarr.Length - 1
                 cell_9 = New PdfPCell(New Phrase(numcolarr(k), FontFactory.GetFont("calibri", 8, Font.ITALIC, iTextSharp.text.Color.BLACK)))
                 cell_9.Border = 0
-                cell_9.HorizontalAlignment = 1
+                cell_9.HorizontalAlignment = Element.ALIGN_CENTER
                 table_4.AddCell(cell_9)
                 cell_10 = New PdfPCell(New Phrase(numvals(k), FontFactory.GetFont("calibri", 8, Font.NORMAL, iTextSharp.text.Color.BLACK)))
-                cell_10.HorizontalAlignment = 0
-                cell_10.HorizontalAlignment = 3
+                cell_10.HorizontalAlignment = Element.ALIGN_LEFT
+                cell_10.HorizontalAlignment = Element.ALIGN_JUSTIFIED
                 cell_10.Border = 0
                 table_4.AddCell(cell_10)
             Next
@@ -556,21 +556,21 @@ Partial Public Class hallclass
             cell_3.BorderWidthTop = 0.0F
             cell_3.BorderWidthLeft = 1.0F
             cell_3.BorderWidthRight = 1.0F
-            cell_3.HorizontalAlignment = 1
+            cell_3.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_3)
 
             'fifth table
             table_2 = New PdfPTable(1)
             phrase2 = New Phrase("By writing this test you agree to the terms and conditions of the online / offline registration available on SOLRENOR website and brochure. The registered office of SOLRENOR is in New Delhi and all disputes, if any, would be vested in the courts of Delhi / New Delhi only." & Chr(13) & Chr(13) & Chr(13) & Chr(13), FontFactory.GetFont("calibri", 8, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_13 = New PdfPCell(phrase2)
-            cell_13.HorizontalAlignment = 0
-            cell_13.HorizontalAlignment = 3
+            cell_13.HorizontalAlignment = Element.ALIGN_LEFT
+            cell_13.HorizontalAlignment = Element.ALIGN_JUSTIFIED
             cell_13.Border = 0
             table_2.AddCell(cell_13)
             phrase2 = New Phrase(Chr(13) & "Date                          Place                                        Signature of the Student                                                Signature of the Parent/Guardian" & Chr(13) & Chr(13), FontFactory.GetFont("calibri", 8, Font.NORMAL, iTextSharp.text.Color.BLACK))
             cell_13 = New PdfPCell(phrase2)
-            cell_13.HorizontalAlignment = 0
-            cell_13.HorizontalAlignment = 3
+            cell_13.HorizontalAlignment = Element.ALIGN_LEFT
+            cell_13.HorizontalAlignment = Element.ALIGN_JUSTIFIED
             cell_13.Border = 0
             table_2.AddCell(cell_13)
 
@@ -579,7 +579,7 @@ Partial Public Class hallclass
             cell_3.BorderWidthTop = 0.0F
             cell_3.BorderWidthLeft = 1.0F
             cell_3.BorderWidthRight = 1.0F
-            cell_3.HorizontalAlignment = 1
+            cell_3.HorizontalAlignment = Element.ALIGN_CENTER
             supertable.AddCell(cell_3)
         End If
     End Sub
