@@ -136,7 +136,7 @@ Public Class Otsfunctions
 
                 Dim hdncell As PdfPCell
                 hdncell = New PdfPCell(hdngValue)
-                hdncell.HorizontalAlignment = 0
+                hdncell.HorizontalAlignment = Element.ALIGN_LEFT
                 hdncell.Border = 0
                 hdncell.Colspan = fieldcolspan
                 NstedTable.AddCell(hdncell)
@@ -161,7 +161,7 @@ Public Class Otsfunctions
                 End If
 
                 Dim hdncell As New PdfPCell(hdngValue)
-                hdncell.HorizontalAlignment = 0
+                hdncell.HorizontalAlignment = Element.ALIGN_LEFT
                 hdncell.Border = 0
                 hdncell.Colspan = fieldcolspan
                 NstedTable.AddCell(hdncell)
@@ -530,7 +530,7 @@ Public Class Otsfunctions
                     Tbloffice.AddCell(fieldcell)
                     phrase = New Phrase(fvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
                     fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = 0
+                    fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
                     fiedlvalue.Border = 0
                     Tbloffice.AddCell(fiedlvalue)
                 Next
@@ -551,7 +551,7 @@ Public Class Otsfunctions
                     TblReg.AddCell(fieldcell)
                     phrase = New Phrase(rvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
                     fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = 0
+                    fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
                     fiedlvalue.Border = 0
                     TblReg.AddCell(fiedlvalue)
                 Next
@@ -585,7 +585,7 @@ Public Class Otsfunctions
                     Tblhead.AddCell(fieldcell)
                     phrase = New Phrase(svalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
                     fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = 0
+                    fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
                     fiedlvalue.Border = 0
                     Tblhead.AddCell(fiedlvalue)
                 Next
