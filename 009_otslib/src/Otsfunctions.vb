@@ -507,7 +507,7 @@ Public Class Otsfunctions
             Dim phrase As Phrase = New Phrase
             Dim field As Phrase = New Phrase
             Dim fieldcell As PdfPCell = New PdfPCell(field)
-            Dim fiedlvalue As PdfPCell = New PdfPCell(phrase)
+            Dim fieldvalue As PdfPCell = New PdfPCell(phrase)
             If cf = True Then
                 Dim Tbloffice As PdfPTable = New PdfPTable(4)
                 Tbloffice.SetTotalWidth(New Single() {20.0F, 45.0F, 15.0F, 20.0F})
@@ -529,10 +529,10 @@ Public Class Otsfunctions
                     fieldcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbloffice.AddCell(fieldcell)
                     phrase = New Phrase(fvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                    fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                    fiedlvalue.Border = 0
-                    Tbloffice.AddCell(fiedlvalue)
+                    fieldvalue = New PdfPCell(phrase)
+                    fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                    fieldvalue.Border = 0
+                    Tbloffice.AddCell(fieldvalue)
                 Next
                 table.AddCell(Tbloffice)
 
@@ -550,10 +550,10 @@ Public Class Otsfunctions
                     fieldcell.HorizontalAlignment = Element.ALIGN_LEFT
                     TblReg.AddCell(fieldcell)
                     phrase = New Phrase(rvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                    fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                    fiedlvalue.Border = 0
-                    TblReg.AddCell(fiedlvalue)
+                    fieldvalue = New PdfPCell(phrase)
+                    fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                    fieldvalue.Border = 0
+                    TblReg.AddCell(fieldvalue)
                 Next
                 table.AddCell(TblReg)
             End If
@@ -584,10 +584,10 @@ Public Class Otsfunctions
                     fieldcell.HorizontalAlignment = Element.ALIGN_CENTER
                     Tblhead.AddCell(fieldcell)
                     phrase = New Phrase(svalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                    fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                    fiedlvalue.Border = 0
-                    Tblhead.AddCell(fiedlvalue)
+                    fieldvalue = New PdfPCell(phrase)
+                    fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                    fieldvalue.Border = 0
+                    Tblhead.AddCell(fieldvalue)
                 Next
                 table.AddCell(Tblhead)
             End If
@@ -596,10 +596,10 @@ Public Class Otsfunctions
                 Dim Tbl3 As PdfPTable = New PdfPTable(1)
                 Tbl3.SetTotalWidth(New Single() {100})
                 phrase = New Phrase("Please take 2 printouts of this Hallticket and paste your recent passport size photograph on both the copies. Submit one copy to the examination controller during the test and get the 2nd copy validated by the examination controller. Only students who bring both copies of the Hallticket with photographs will be allowed to write the exams.", FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_JUSTIFIED
-                fiedlvalue.Border = 0
-                Tbl3.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_JUSTIFIED
+                fieldvalue.Border = 0
+                Tbl3.AddCell(fieldvalue)
                 table.AddCell(Tbl3)
             End If
             'Hallticket receipt fee tbl start
@@ -633,10 +633,10 @@ Public Class Otsfunctions
                         phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
                     End If
                 End If
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = PdfPCell.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl2.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = PdfPCell.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl2.AddCell(fieldvalue)
             Next
             Dim imgi As Image = CreateBarcodeImage(Replace(dt.Rows(0)("regno").ToString, " ", ""))
 
@@ -728,10 +728,10 @@ Public Class Otsfunctions
                     Tbl4.AddCell(hdcell)
                     phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
                 End If
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl4.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl4.AddCell(fieldvalue)
             Next
 
 
@@ -748,19 +748,19 @@ Public Class Otsfunctions
                     phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
                 End If
 
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl4.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl4.AddCell(fieldvalue)
                 If cf = True Then
                     phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize + 2, 0, Color.BLACK))
                 Else
                     phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
                 End If
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl4.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl4.AddCell(fieldvalue)
             End If
             table.AddCell(Tbl4)
             If inst = True Then
