@@ -528,7 +528,7 @@ Public Class Otsfunctions
                     fieldcell.Border = 0
                     fieldcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbloffice.AddCell(fieldcell)
-                    phrase = New Phrase(fvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
+                    phrase = New Phrase(fvalues(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
                     fieldvalue = New PdfPCell(phrase)
                     fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
                     fieldvalue.Border = 0
@@ -549,7 +549,7 @@ Public Class Otsfunctions
                     fieldcell.Border = 0
                     fieldcell.HorizontalAlignment = Element.ALIGN_LEFT
                     TblReg.AddCell(fieldcell)
-                    phrase = New Phrase(rvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
+                    phrase = New Phrase(rvalues(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
                     fieldvalue = New PdfPCell(phrase)
                     fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
                     fieldvalue.Border = 0
@@ -583,7 +583,7 @@ Public Class Otsfunctions
                     fieldcell.Border = 0
                     fieldcell.HorizontalAlignment = Element.ALIGN_CENTER
                     Tblhead.AddCell(fieldcell)
-                    phrase = New Phrase(svalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
+                    phrase = New Phrase(svalues(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
                     fieldvalue = New PdfPCell(phrase)
                     fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
                     fieldvalue.Border = 0
@@ -595,7 +595,7 @@ Public Class Otsfunctions
             If page2 = True Then
                 Dim Tbl3 As PdfPTable = New PdfPTable(1)
                 Tbl3.SetTotalWidth(New Single() {100})
-                phrase = New Phrase("Please take 2 printouts of this Hallticket and paste your recent passport size photograph on both the copies. Submit one copy to the examination controller during the test and get the 2nd copy validated by the examination controller. Only students who bring both copies of the Hallticket with photographs will be allowed to write the exams.", FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
+                phrase = New Phrase("Please take 2 printouts of this Hallticket and paste your recent passport size photograph on both the copies. Submit one copy to the examination controller during the test and get the 2nd copy validated by the examination controller. Only students who bring both copies of the Hallticket with photographs will be allowed to write the exams.", FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
                 fieldvalue = New PdfPCell(phrase)
                 fieldvalue.HorizontalAlignment = Element.ALIGN_JUSTIFIED
                 fieldvalue.Border = 0
@@ -1029,7 +1029,7 @@ Public Class Otsfunctions
         c.Border = 0
         Tblbar.AddCell(c)
         Dim fbphrase As Phrase = New Phrase
-        fbphrase = New Phrase("/SOLRENORIndia123 - Public announcements regarding this test will be done through our Facebook page. Follow us for regular updates.", FontFactory.GetFont("calibri", 9, 0, Color.BLACK))
+        fbphrase = New Phrase("/SOLRENORIndia123 - Public announcements regarding this test will be done through our Facebook page. Follow us for regular updates.", FontFactory.GetFont("calibri", 9, Font.NORMAL, Color.BLACK))
         Dim fbcell As PdfPCell = New PdfPCell(fbphrase)
         fbcell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
         fbcell.VerticalAlignment = PdfPCell.ALIGN_RIGHT
@@ -1044,7 +1044,7 @@ Public Class Otsfunctions
         Dim nxtvalues() As String = New String() {""}
         AddNestedTableu(Tblnst, 2, nxtname, nxtvalues, 8, 0, 0)
         Dim phrase As Phrase = New Phrase
-        phrase = New Phrase("Visit www.solrenorlogin.com and create an online Student / Parent account. Use Add Registration Link on the web page and add your Registration Number mentioned here with the help of web access code. Once you are done with this, update your user profile online. If you already have an account at www.solrenorlogin.com, you need to only add your Registration No. Parents can add Registration / Enrollment numbers of more than one child in the same account.", FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
+        phrase = New Phrase("Visit www.solrenorlogin.com and create an online Student / Parent account. Use Add Registration Link on the web page and add your Registration Number mentioned here with the help of web access code. Once you are done with this, update your user profile online. If you already have an account at www.solrenorlogin.com, you need to only add your Registration No. Parents can add Registration / Enrollment numbers of more than one child in the same account.", FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
         Dim pxcell As PdfPCell = New PdfPCell(phrase)
         pxcell.HorizontalAlignment = Element.ALIGN_JUSTIFIED
         pxcell.VerticalAlignment = Element.ALIGN_RIGHT
