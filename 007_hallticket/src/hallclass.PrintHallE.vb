@@ -104,9 +104,9 @@ Partial Public Class hallclass
         Dim p2 As PdfPCell
         Dim i As Integer
         Dim j As Integer
-        Dim fontsice As Integer = 8
+        Dim fontsize As Integer = 8
         For i = 0 To clm.Length - 1
-            phx = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+            phx = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c2 = New PdfPCell(phx)
             c2.Border = 0
             c2.HorizontalAlignment = Element.ALIGN_LEFT
@@ -114,9 +114,9 @@ Partial Public Class hallclass
             p7 = New Phrase()
             ' Index 6 is the registration number, shown bold at 11 pt instead of 8.
             If i = 6 Then
-                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsice + 3, Font.BOLD, iTextSharp.text.Color.BLACK))
+                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsize + 3, Font.BOLD, iTextSharp.text.Color.BLACK))
             Else
-                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             End If
 
             c1 = New PdfPCell(p7)
@@ -199,12 +199,12 @@ Partial Public Class hallclass
         End If
 
         For i = 0 To bbs
-            phw = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+            phw = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c2 = New PdfPCell(phw)
             c2.Border = 0
             c2.HorizontalAlignment = Element.ALIGN_LEFT
             tab2.AddCell(c2)
-            c9 = New iTextSharp.text.pdf.PdfPCell(New Phrase(arr1(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+            c9 = New iTextSharp.text.pdf.PdfPCell(New Phrase(arr1(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
             c9.HorizontalAlignment = Element.ALIGN_LEFT
             c9.Border = 0
             tab2.AddCell(c9)
@@ -217,7 +217,7 @@ Partial Public Class hallclass
         tab3.SetTotalWidth(New Single() {19, 27, 27, 27})
 
 
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Details for making the fee payment through NEFT for Enrollment in SOLRENOR ( After the Test Result is declared)", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Details for making the fee payment through NEFT for Enrollment in SOLRENOR ( After the Test Result is declared)", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.Colspan = 4
         c1.Border = 0
         tab3.AddCell(c1)
@@ -229,7 +229,7 @@ Partial Public Class hallclass
         Dim p133 As Phrase
         Dim c133 As PdfPCell
         For i = 0 To clm.Length - 1
-            p133 = New Phrase(clm(i).ToString, FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+            p133 = New Phrase(clm(i).ToString, FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c133 = New PdfPCell(p133)
             c133.Border = 1
             c133.BorderWidthLeft = 0.2
@@ -241,14 +241,14 @@ Partial Public Class hallclass
         Next
 
         ' Each label cell plus a value spanning 3 columns completes one four-column row.
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("IFSC Code and Bank Details", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("IFSC Code and Bank Details", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         tab3.AddCell(c1)
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("UTIB0CCH274 (Axis Bank, Centralized collection Hub, Mumbai). The alphabet in the  IFSC code after UTIB is number zero and not the English alphabet - O", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("UTIB0CCH274 (Axis Bank, Centralized collection Hub, Mumbai). The alphabet in the  IFSC code after UTIB is number zero and not the English alphabet - O", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.Colspan = 3
         tab3.AddCell(c1)
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Note", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Note", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         tab3.AddCell(c1)
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("If you are executing this NEFT from Axis Bank portal / App, still choose Funds Transfer to other Bank A/C | Never use IMPS/Cash Deposit or RTGS in place of NEFT | If you do not have online / Mobile banking facility for your Bank AC, you can request your Bank Branch (any Bank) to execute NEFT | For more queries on Fee payment through NEFT visit www.solrenor.com/neft", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("If you are executing this NEFT from Axis Bank portal / App, still choose Funds Transfer to other Bank A/C | Never use IMPS/Cash Deposit or RTGS in place of NEFT | If you do not have online / Mobile banking facility for your Bank AC, you can request your Bank Branch (any Bank) to execute NEFT | For more queries on Fee payment through NEFT visit www.solrenor.com/neft", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.Colspan = 3
         tab3.AddCell(c1)
 
