@@ -20,11 +20,11 @@ Partial Public Class hallclass
         End If
         Dim doc As New Document(PageSize.A4, 5, 5, 25, 5)
         Dim myfilestream As FileStream
-        Dim PdfCopy As Object
+        Dim writer As Object
         ' If the file cannot be created, the method exits here and nothing else is built.
         Try
             myfilestream = New FileStream(finalpdf, FileMode.Create, FileAccess.Write)
-            PdfCopy = PdfWriter.GetInstance(doc, myfilestream)
+            writer = PdfWriter.GetInstance(doc, myfilestream)
         Catch ex As Exception
             msg = "Error in opening file for writing. Please close pdf file if it is already open."
             Exit Sub
@@ -332,7 +332,7 @@ Partial Public Class hallclass
         doc.Add(table)
 
         ' DirectContent is held as Object, so the calls that follow are late-bound.
-        Dim cb As Object = PdfCopy.DirectContent
+        Dim cb As Object = writer.DirectContent
 
         ' The path outlines a 115 by 149 point photo box near the top right of the A4 page. Stroke
         ' further down draws it.
