@@ -114,10 +114,10 @@ Public Class Otsfunctions
     End Sub
     Private Sub AddNestedTable1(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal IsLastFieldIsBarcode As Boolean, ByVal Headings() As String, ByVal headingcolspan As Integer _
         , ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
-        Dim NstedTable As New PdfPTable(numberOfColumns)
+        Dim NestedTable As New PdfPTable(numberOfColumns)
         Dim cell As PdfPCell
         Dim widths() As Integer = New Integer() {18, 82}
-        NstedTable.SetWidths(widths)
+        NestedTable.SetWidths(widths)
         If IsLastFieldIsBarcode.Equals(False) Then
             For n As Integer = 0 To Headings.Length - 1
 
@@ -126,7 +126,7 @@ Public Class Otsfunctions
                 listcell.Border = 0
                 listcell.HorizontalAlignment = style
                 listcell.Colspan = headingcolspan
-                NstedTable.AddCell(listcell)
+                NestedTable.AddCell(listcell)
                 Dim hdngValue As Phrase
                 If style = Element.ALIGN_LEFT Then
                     hdngValue = New Phrase(fields(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
@@ -139,7 +139,7 @@ Public Class Otsfunctions
                 hdncell.HorizontalAlignment = Element.ALIGN_LEFT
                 hdncell.Border = 0
                 hdncell.Colspan = fieldcolspan
-                NstedTable.AddCell(hdncell)
+                NestedTable.AddCell(hdncell)
             Next
         Else
             For n As Integer = 0 To Headings.Length - 2
@@ -149,7 +149,7 @@ Public Class Otsfunctions
                 listcell.Border = 0
                 listcell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
                 listcell.Colspan = headingcolspan
-                NstedTable.AddCell(listcell)
+                NestedTable.AddCell(listcell)
 
 
                 Dim hdngValue As Phrase
@@ -164,13 +164,13 @@ Public Class Otsfunctions
                 hdncell.HorizontalAlignment = Element.ALIGN_LEFT
                 hdncell.Border = 0
                 hdncell.Colspan = fieldcolspan
-                NstedTable.AddCell(hdncell)
+                NestedTable.AddCell(hdncell)
             Next
-            AddBarCode(NstedTable, fields(fields.Length - 1), 3, 0)
+            AddBarCode(NestedTable, fields(fields.Length - 1), 3, 0)
         End If
 
 
-        Dim cell1 As New PdfPCell(NstedTable)
+        Dim cell1 As New PdfPCell(NestedTable)
         cell1.Padding = 0
         cell1.Colspan = colspan
         cell1.Border = cellboder
@@ -181,47 +181,47 @@ Public Class Otsfunctions
                ByVal fields() As String, _
                ByVal fontsize As Single, _
                ByVal style As Integer, ByVal cellboder As Integer)
-        Dim NstedTable As New PdfPTable(numberOfColumns)
+        Dim NestedTable As New PdfPTable(numberOfColumns)
         For n As Integer = 0 To Headings.Length - 1
             Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize, 7, Color.BLACK))
             Dim listcell As New PdfPCell(listField)
             listcell.Border = 0
             listcell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
-            NstedTable.AddCell(listcell)
+            NestedTable.AddCell(listcell)
 
 
             Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", 9, Font.NORMAL, Color.BLACK))
             Dim hdncell As New PdfPCell(hdngValue)
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
             hdncell.Border = 0
-            NstedTable.AddCell(hdncell)
+            NestedTable.AddCell(hdncell)
 
         Next
-        Dim cell As New PdfPCell(NstedTable)
+        Dim cell As New PdfPCell(NestedTable)
         cell.Padding = 0
         cell.Border = cellboder
         table.AddCell(cell)
     End Sub
     Private Sub Addlist(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, ByVal fields() As String, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
-        Dim NstedTable As New PdfPTable(numberOfColumns)
-        NstedTable.SetTotalWidth(New Single() {5, 95})
+        Dim NestedTable As New PdfPTable(numberOfColumns)
+        NestedTable.SetTotalWidth(New Single() {5, 95})
         For n As Integer = 0 To Headings.Length - 1
 
             Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize - 1, 2, Color.BLACK))
             Dim listcell As New PdfPCell(listField)
             listcell.Border = 0
             listcell.HorizontalAlignment = Element.ALIGN_RIGHT
-            NstedTable.AddCell(listcell)
+            NestedTable.AddCell(listcell)
             Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
             Dim hdncell As New PdfPCell(hdngValue)
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
 
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_JUSTIFIED
             hdncell.Border = 0
-            NstedTable.AddCell(hdncell)
+            NestedTable.AddCell(hdncell)
 
         Next
-        Dim cell1 As New PdfPCell(NstedTable)
+        Dim cell1 As New PdfPCell(NestedTable)
         cell1.Padding = 0
         cell1.Border = cellboder
         table.AddCell(cell1)
