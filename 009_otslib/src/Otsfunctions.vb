@@ -113,7 +113,7 @@ Public Class Otsfunctions
         table.AddCell(BarcodeCell)
     End Sub
     Private Sub AddNestedTable1(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal IsLastFieldIsBarcode As Boolean, ByVal Headings() As String, ByVal headingcolspan As Integer _
-        , ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
+        , ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
         Dim NestedTable As New PdfPTable(numberOfColumns)
         Dim cell As PdfPCell
         Dim widths() As Integer = New Integer() {18, 82}
@@ -173,14 +173,14 @@ Public Class Otsfunctions
         Dim cell1 As New PdfPCell(NestedTable)
         cell1.Padding = 0
         cell1.Colspan = colspan
-        cell1.Border = cellboder
+        cell1.Border = cellborder
         table.AddCell(cell1)
 
     End Sub
     Private Sub AddNestedTableu(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, _
                ByVal fields() As String, _
                ByVal fontsize As Single, _
-               ByVal style As Integer, ByVal cellboder As Integer)
+               ByVal style As Integer, ByVal cellborder As Integer)
         Dim NestedTable As New PdfPTable(numberOfColumns)
         For n As Integer = 0 To Headings.Length - 1
             Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize, 7, Color.BLACK))
@@ -199,10 +199,10 @@ Public Class Otsfunctions
         Next
         Dim cell As New PdfPCell(NestedTable)
         cell.Padding = 0
-        cell.Border = cellboder
+        cell.Border = cellborder
         table.AddCell(cell)
     End Sub
-    Private Sub Addlist(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, ByVal fields() As String, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
+    Private Sub Addlist(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, ByVal fields() As String, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
         Dim NestedTable As New PdfPTable(numberOfColumns)
         NestedTable.SetTotalWidth(New Single() {5, 95})
         For n As Integer = 0 To Headings.Length - 1
@@ -223,7 +223,7 @@ Public Class Otsfunctions
         Next
         Dim cell1 As New PdfPCell(NestedTable)
         cell1.Padding = 0
-        cell1.Border = cellboder
+        cell1.Border = cellborder
         table.AddCell(cell1)
 
     End Sub
