@@ -653,7 +653,7 @@ Public Class Otsfunctions
             Tbl2.AddCell(ic)
 
             Dim webcde As String = ""
-            If regno.ToString.Length <> 19 Then
+            If regno.Length <> 19 Then
 
 
                 Dim dt5 As DataTable
