@@ -13,7 +13,7 @@ Partial Friend Class Form1
         rstqpcodes = New ADOR.Recordset
         ' Every distinct paper code in the answer key is evaluated in turn. The 2 and 3 are the
         ' ADO cursor type and lock type, which allow rows to be added through the recordset.
-        rstqpcodes.Open("Select distinct qpcode from correctanswers", con4, 2, 3)
+        rstqpcodes.Open("Select distinct qpcode from correctanswers", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
         Dim rstselmarks As Object
         Dim rstcorrectans As ADOR.Recordset
@@ -38,8 +38,8 @@ Partial Friend Class Form1
                 qpc = New ADOR.Recordset
                 ' A client-side cursor (3) gives an exact RecordCount, which sets the progress bar
                 ' maximum and the repeat-run check.
-                qpc.CursorLocation = 3
-                qpc.Open("Select * from final where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, 2, 3)
+                qpc.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+                qpc.Open("Select * from final where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                 If qpc.EOF Then
                     ' A code with no answer sheets is skipped and the loop moves on to the next
@@ -48,9 +48,9 @@ Partial Friend Class Form1
                 End If
 
                 rstqpc = New ADOR.Recordset
-                rstqpc.CursorLocation = 3
+                rstqpc.CursorLocation = ADOR.CursorLocationEnum.adUseClient
 
-                rstqpc.Open("Select distinct qpcode from MarkingScheme where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, 2, 3)
+                rstqpc.Open("Select distinct qpcode from MarkingScheme where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                 ' LIKE 'code%' also matches every set of the paper, such as code.1 and code.2. The
                 ' paper is marked only when exactly one distinct MarkingScheme code matches.
                 ' Otherwise the message is shown and the loop moves on to the next paper code.
@@ -61,11 +61,11 @@ Partial Friend Class Form1
                     If rstqpc.State = 1 Then
                         rstqpc.Close()
                     End If
-                    rstqpc.Open("Select * from MarkingScheme where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, 2, 3)
+                    rstqpc.Open("Select * from MarkingScheme where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
 
                     rstcorrectans = New ADOR.Recordset
-                    rstcorrectans.Open("Select * from CorrectAnswers where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, 2, 3)
+                    rstcorrectans.Open("Select * from CorrectAnswers where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                     If rstcorrectans.EOF Then
                         MsgBox("Correct Answers table is empty.")
                         ' An empty answer key ends the whole run, and any codes after this one are
@@ -75,7 +75,7 @@ Partial Friend Class Form1
 
 
                     rstmarks = New ADOR.Recordset
-                    rstmarks.Open("Select * from marks where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, 2, 3)
+                    rstmarks.Open("Select * from marks where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                     ' Existing marks rows mean this code was evaluated before. Answering No stops
                     ' the whole run, not just this code.
@@ -89,13 +89,13 @@ Partial Friend Class Form1
                             End If
                             ' On a repeat run only students who have no marks row yet are read, so
                             ' earlier results are not added again.
-                            qpc.Open("Select final.* from final where final.Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'" & " and final.studentid NOT IN ( Select studentid from marks where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%')", con4, 2, 3)
+                            qpc.Open("Select final.* from final where final.Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'" & " and final.studentid NOT IN ( Select studentid from marks where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%')", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                             If qpc.RecordCount = 0 Then
                                 MsgBox("There are no new records for fresh evaluation. Please try Re Evaluation.")
                                 Exit Sub
                             End If
                             rstmarks.Close()
-                            rstmarks.Open("Select * from  marks where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, 2, 3)
+                            rstmarks.Open("Select * from  marks where Qpcode like '" & EscapeSqlText(UCase(Trim(str))) & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                         End If
 
                     End If
@@ -126,7 +126,7 @@ Partial Friend Class Form1
                         ' Each student is marked against the set recorded on their own sheet
                         ' (field 1). The match is exact here, unlike the prefix match used to find
                         ' the sheets.
-                        rstqpc.Open("Select * from MarkingScheme where Qpcode='" & EscapeSqlText(qpc.Fields(1).Value) & "'", con4, 2, 3)
+                        rstqpc.Open("Select * from MarkingScheme where Qpcode='" & EscapeSqlText(qpc.Fields(1).Value) & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                         If rstqpc.EOF Then
                             MsgBox("Error in finding Qpcode in MarkingScheme.")
                             Exit Sub
@@ -136,7 +136,7 @@ Partial Friend Class Form1
                             rstcorrectans.Close()
                         End If
 
-                        rstcorrectans.Open("Select * from CorrectAnswers where Qpcode='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'", con4, 2, 3)
+                        rstcorrectans.Open("Select * from CorrectAnswers where Qpcode='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                         If rstcorrectans.EOF Then
                             MsgBox("Error in finding the Correct answers for the Qpcode")
                             Exit Sub
@@ -180,7 +180,7 @@ Partial Friend Class Form1
 
                                     ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                    rstqpc.Open(ss, con4, 2, 3)
+                                    rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                                     rstmarks.Fields(3 + i).Value = rstqpc.Fields(3).Value
 
                                 ElseIf IsDBNull(qpc.Fields(11 + i).Value) OrElse Trim(qpc.Fields(11 + i).Value) = "" Then
@@ -217,7 +217,7 @@ Partial Friend Class Form1
                                         ' these checks.
                                         ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                        rstqpc.Open(ss, con4, 2, 3)
+                                        rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                                         If Not IsDBNull(rstqpc.Fields(3).Value) Then
                                             arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(3).Value), " ", CompareMethod.Binary)
                                         End If
@@ -242,7 +242,7 @@ Partial Friend Class Form1
                                             End If
                                             ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                            rstqpc.Open(ss, con4, 2, 3)
+                                            rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
 
                                             If Not IsDBNull(rstqpc.Fields(4).Value) Then
@@ -292,7 +292,7 @@ Partial Friend Class Form1
 
                                         ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                        rstqpc.Open(ss, con4, 2, 3)
+                                        rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                                         If Not IsDBNull(rstqpc.Fields(3).Value) Then
                                             arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(3).Value), " ", CompareMethod.Binary)
                                         End If
@@ -312,7 +312,7 @@ Partial Friend Class Form1
                                             End If
                                             ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                            rstqpc.Open(ss, con4, 2, 3)
+                                            rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                                             If Not IsDBNull(rstqpc.Fields(4).Value) Then
                                                 arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(4).Value), " ", CompareMethod.Binary)
@@ -396,7 +396,7 @@ Partial Friend Class Form1
 
                                         ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                        rstqpc.Open(ss, con4, 2, 3)
+                                        rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                                         If Not IsDBNull(rstqpc.Fields(3).Value) Then
                                             arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(3).Value), " ", CompareMethod.Binary)
                                         End If
@@ -418,7 +418,7 @@ Partial Friend Class Form1
                                             End If
                                             ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                            rstqpc.Open(ss, con4, 2, 3)
+                                            rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                                             If Not IsDBNull(rstqpc.Fields(4).Value) Then
                                                 arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(4).Value), " ", CompareMethod.Binary)
@@ -509,7 +509,7 @@ Partial Friend Class Form1
 
                                         ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                        rstqpc.Open(ss, con4, 2, 3)
+                                        rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                                         If Not IsDBNull(rstqpc.Fields(3).Value) Then
                                             arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(3).Value), " ", CompareMethod.Binary)
                                         End If
@@ -528,7 +528,7 @@ Partial Friend Class Form1
                                             End If
                                             ss = "select * from MarkingScheme where " & i & " >= FromQn  AND " & i & "<= ToQn AND Qpcode ='" & EscapeSqlText(Trim(qpc.Fields(1).Value)) & "'"
 
-                                            rstqpc.Open(ss, con4, 2, 3)
+                                            rstqpc.Open(ss, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                                             If Not IsDBNull(rstqpc.Fields(4).Value) Then
                                                 arrwithcomma1 = InStr(1, Trim(rstqpc.Fields(4).Value), " ", CompareMethod.Binary)

@@ -229,15 +229,15 @@ Partial Friend Class Form1
 
     Public Sub iat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles iat.Click
         rsper = New ADOR.Recordset
-        rsper.CursorLocation = 2
+        rsper.CursorLocation = ADOR.CursorLocationEnum.adUseServer
 
         rsper.Open("Select * from performance where studentid='9999999999'", pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         rsresult = New ADOR.Recordset
-        rsresult.CursorLocation = 3
+        rsresult.CursorLocation = ADOR.CursorLocationEnum.adUseClient
         rsbatch = New ADOR.Recordset
         ' A client-side cursor (3) makes RecordCount return the real row count rather than -1, and
         ' that count sets the progress bar maximum.
-        rsbatch.CursorLocation = 3
+        rsbatch.CursorLocation = ADOR.CursorLocationEnum.adUseClient
 
         rsbatch.Open("Select * from batchassociation where valid = 1", pmodule.con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         ProgressBar1.Visible = True

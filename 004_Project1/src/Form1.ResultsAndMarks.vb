@@ -70,7 +70,7 @@ Partial Friend Class Form1
                     ' The leading wildcard matches any subject ending in the item, such as
                     ' "Paper1Maths" for "Maths". Doubling single quotes keeps a quote inside the
                     ' SQL string literal.
-                    rsper.Open("Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode='" & defaultsccode & "1000.0' and subject like '%" & Replace(ins, "'", "''") & "'", con4, 2, 3)
+                    rsper.Open("Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode='" & defaultsccode & "1000.0' and subject like '%" & Replace(ins, "'", "''") & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
                     If (rsper.EOF = True) Then
 
                         rsper.AddNew()
@@ -119,7 +119,7 @@ Partial Friend Class Form1
                 ' Items are not checked for being empty here. An empty item still opens and
                 ' updates the row without changing it.
                 f1 = "Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode ='" & defaultsccode & "1000.0' and subject like 'Paper" & A & "%'"
-                rsper.Open(f1, con4, 2, 3)
+                rsper.Open(f1, con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                 If rsper.EOF = False Then
 
@@ -154,7 +154,7 @@ Partial Friend Class Form1
                 If rsper.State = 1 Then
                     rsper.Close()
                 End If
-                rsper.Open("Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode='" & defaultsccode & "1000.0' and subject like 'Paper" & A & "%'", con4, 2, 3)
+                rsper.Open("Select * from performance where studentid='" & Replace(rsbatch.Fields(0).Value & "", "'", "''") & "' and qpcode='" & defaultsccode & "1000.0' and subject like 'Paper" & A & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
                 If rsper.EOF = False Then
 
@@ -189,7 +189,7 @@ Partial Friend Class Form1
         rs = New ADOR.Recordset
         On Error GoTo err_read
         ' This is a prefix match, so the code "AB" also exports rows for "AB1" and "ABC".
-        rs.Open("Select * from marks where Qpcode like '" & Replace(UCase(Trim(strsearch)), "'", "''") & "%' order by Qpcode", con4, 2, 3)
+        rs.Open("Select * from marks where Qpcode like '" & Replace(UCase(Trim(strsearch)), "'", "''") & "%' order by Qpcode", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
         If rs.EOF = True Then
             MsgBox("No data available to copy.")
@@ -264,7 +264,7 @@ err_read:
         BD = True
         Dim rs As ADOR.Recordset
         rs = New ADOR.Recordset
-        rs.Open("Select distinct batchcode from batchassociation", con4, 2, 3)
+        rs.Open("Select distinct batchcode from batchassociation", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         ' When there are no batches, Form38 is not shown and its list is left as it was.
         If rs.EOF Then
             MsgBox("Sorry, No Batch Details available.")
@@ -290,7 +290,7 @@ err_read:
         BD = False
         Dim rs As ADOR.Recordset
         rs = New ADOR.Recordset
-        rs.Open("Select distinct batchcode from batchassociation", con4, 2, 3)
+        rs.Open("Select distinct batchcode from batchassociation", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rs.EOF Then
             MsgBox("Sorry, No Batch Details available.")
             Exit Sub
@@ -335,8 +335,8 @@ err_read:
 
         rs = New ADOR.Recordset
         ' 3 is adUseClient. The 2 and 3 passed to Open are adOpenDynamic and adLockOptimistic.
-        rs.CursorLocation = 3
-        rs.Open("Select qpcode from markingscheme group by qpcode order by qpcode", con4, 2, 3)
+        rs.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+        rs.Open("Select qpcode from markingscheme group by qpcode order by qpcode", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rs.EOF = True Then
             MsgBox("Marking Scheme is Empty.")
         Else

@@ -113,12 +113,12 @@ Partial Friend Class Form1
         ts.CursorLocation = ADOR.CursorLocationEnum.adUseClient
         ' Cursor type 2 (dynamic) and lock type 3 (optimistic) allow ts.Update on the rows being
         ' walked.
-        ts.Open("select * from final", con4, 2, 3)
+        ts.Open("select * from final", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
         Do While ts.EOF = False
             ' rs is reused for every row and must be closed before it is opened again.
             If rs.State = 1 Then rs.Close()
-            rs.Open("Select qpshort from classes where class='" & Replace(Convert.ToString(ts.Fields(5).Value), "'", "''") & "'", con4, 2, 3)
+            rs.Open("Select qpshort from classes where class='" & Replace(Convert.ToString(ts.Fields(5).Value), "'", "''") & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             If rs.RecordCount > 0 Then
                 ' The first two characters of the registration number must equal the class's
                 ' qpshort. Notes are appended with a leading space so several can build up in
@@ -134,7 +134,7 @@ Partial Friend Class Form1
         ts.MoveFirst()
         Do While ts.EOF = False
             If rs.State = 1 Then rs.Close()
-            rs.Open("Select class from classes where qpshort='" & Replace(Microsoft.VisualBasic.Left(ts.Fields(1).Value, 2), "'", "''") & "'", con4, 2, 3)
+            rs.Open("Select class from classes where qpshort='" & Replace(Microsoft.VisualBasic.Left(ts.Fields(1).Value, 2), "'", "''") & "'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
 
             If rs.RecordCount > 0 Then
                 ' This is a text comparison of two-character prefixes, not a numeric one.
@@ -154,7 +154,7 @@ Partial Friend Class Form1
     End Sub
     Public Sub abc_Click()
         Dim rsts As New ADOR.Recordset, rst As ADOR.Recordset
-        rsts.Open("Select distinct level1 from concept", con4, 2, 3)
+        rsts.Open("Select distinct level1 from concept", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         Form42.level.Items.Clear()
         Do While rsts.EOF = False
             ' Null values are skipped so they never appear in the list.
@@ -163,7 +163,7 @@ Partial Friend Class Form1
         Loop
         rsts.Close()
         rst = New ADOR.Recordset
-        rst.Open("Select distinct batchcode from batchassociation", con4, 2, 3)
+        rst.Open("Select distinct batchcode from batchassociation", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         ' The form is still shown when the table is empty, with an empty bc list.
         If rst.EOF = True Then MsgBox("Batch Association Table is Empty.")
         Form42.bc.Items.Clear()
@@ -218,7 +218,7 @@ Partial Friend Class Form1
     Public Sub caa_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles caa.Click
         Dim rst As New ADOR.Recordset
         rst.CursorLocation = ADOR.CursorLocationEnum.adUseClient
-        rst.Open("Select distinct qpcode from correctanswers", con4, 2, 3)
+        rst.Open("Select distinct qpcode from correctanswers", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rst.EOF = True Then
             MsgBox("Correct Answers table is Empty.")
         Else
@@ -252,7 +252,7 @@ Partial Friend Class Form1
         rst.CursorLocation = ADOR.CursorLocationEnum.adUseClient
         If rst.State = 1 Then rst.Close()
         ' Apostrophes are doubled so they stay inside the SQL string literal.
-        rst.Open("Select distinct subject from performance where qpcode like '" & Replace(qp, "'", "''") & "%'", con4, 2, 3)
+        rst.Open("Select distinct subject from performance where qpcode like '" & Replace(qp, "'", "''") & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         Do While rst.EOF = False
             If i > UBound(s) Then ReDim Preserve s(i)
             s(i) = rst.Fields(0).Value
@@ -264,7 +264,7 @@ Partial Friend Class Form1
         ' loop does not run.
         For i = i - 1 To 0 Step -1
             If rst.State = 1 Then rst.Close()
-            rst.Open("Select * from performance where qpcode like '" & Replace(qp, "'", "''") & "%' and subject like '" & Replace(s(i), "'", "''") & "%' and remarks is null", con4, 2, 3)
+            rst.Open("Select * from performance where qpcode like '" & Replace(qp, "'", "''") & "%' and subject like '" & Replace(s(i), "'", "''") & "%' and remarks is null", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             If rst.EOF = True Then MsgBox(qp & "   " & s(i) & "Not available in the table")
             ' -999 is below any real mark, so the first non-null mark replaces it. If every mark
             ' is null, -999 is written.
@@ -285,7 +285,7 @@ Partial Friend Class Form1
             If rst.State = 1 Then rst.Close()
             ' Rows with remarks are left out of the figures above, but this update writes to them
             ' as well.
-            rst.Open("Update Performance set avg1 = " & Val(avg) & " , high = " & high & " where qpcode like '" & Replace(qp, "'", "''") & "%'  and subject like '" & Replace(s(i), "'", "''") & "%'", con4, 2, 3)
+            rst.Open("Update Performance set avg1 = " & Val(avg) & " , high = " & high & " where qpcode like '" & Replace(qp, "'", "''") & "%'  and subject like '" & Replace(s(i), "'", "''") & "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         Next
         MsgBox("completed")
     End Sub
@@ -301,7 +301,7 @@ Partial Friend Class Form1
 
     Public Sub cc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cc.Click
         Dim rst As New ADOR.Recordset
-        rst.Open("Select distinct qpcode from conceptcodes", con4, 2, 3)
+        rst.Open("Select distinct qpcode from conceptcodes", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rst.EOF = True Then
             MsgBox("Conceptcodes table is Empty.")
         Else

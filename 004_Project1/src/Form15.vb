@@ -42,7 +42,7 @@ Friend Class Form15
         Dim stn As String
         ' Both the response set and the final set are opened updatable because rows are added to
         ' final and deleted from response while the loop walks through them.
-        rseresp.Open("select * from response where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
+        rseresp.Open("select * from response where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rseresp.EOF = True Then
             MsgBox("Response table is empty.")
             CloseRecordsets(rseresp)
@@ -51,40 +51,40 @@ Friend Class Form15
         totrec = rseresp.RecordCount
         ' CursorLocation 3 is a client-side cursor, so RecordCount and Filter work on the fetched
         ' rows.
-        rsesel.CursorLocation = 3
-        rsesel.Open("select * from studeval", con4, 2, 3)
+        rsesel.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+        rsesel.Open("select * from studeval", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rsesel.EOF = True Then
             MsgBox("student details are not found. Please check cTable.")
             CloseRecordsets(rseresp, rsesel)
             Exit Sub
         End If
 
-        rseinsert.Open("Select * from final where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
-        rseins.CursorLocation = 3
-        rseins.Open("Select * from CorrectAnswers where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
+        rseinsert.Open("Select * from final where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
+        rseins.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+        rseins.Open("Select * from CorrectAnswers where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rseins.EOF = True Then
             MsgBox("Correct Answers are not found. Please check.")
             CloseRecordsets(rseresp, rsesel, rseinsert, rseins)
             Exit Sub
         End If
         Dim rsems As New ADOR.Recordset
-        rsems.CursorLocation = 3
-        rsems.Open("Select * from MarkingScheme where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, 2, 3)
+        rsems.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+        rsems.Open("Select * from MarkingScheme where qpcode like '" + SqlText(Trim(Text2.Text)) + "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rsems.EOF = True Then
             MsgBox("Marking Schemes are not found. Please check.")
             CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems)
             Exit Sub
         End If
         Dim rses As New ADOR.Recordset
-        rses.CursorLocation = 3
-        rses.Open("Select * from testschedules where qpcode like '" + SqlText(Microsoft.VisualBasic.Left(Trim(Text2.Text), 6)) + "%'", con4, 2, 3)
+        rses.CursorLocation = ADOR.CursorLocationEnum.adUseClient
+        rses.Open("Select * from testschedules where qpcode like '" + SqlText(Microsoft.VisualBasic.Left(Trim(Text2.Text), 6)) + "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         If rses.EOF = True Then
             MsgBox("Test Schedules are not found. Please check.")
             CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems, rses)
             Exit Sub
         End If
         Dim rseba As New ADOR.Recordset
-        rseba.CursorLocation = 3
+        rseba.CursorLocation = ADOR.CursorLocationEnum.adUseClient
         ' k adds one code per box: batch filled 1 or empty 2, QP filled 4 or empty 3. Both filled
         ' gives 1 + 4 = 5, which selects the first copy loop.
         k = 0
@@ -99,7 +99,7 @@ Friend Class Form15
             End If
 
             ' The batch code is upper-cased and matched as a prefix.
-            rseba.Open("Select * from batchassociation where batchcode like '" + SqlText(UCase(Trim(Text1.Text))) + "%'", con4, 2, 3)
+            rseba.Open("Select * from batchassociation where batchcode like '" + SqlText(UCase(Trim(Text1.Text))) + "%'", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
             If rseba.RecordCount = 0 Then
                 MsgBox(" Batch Details not available.")
                 CloseRecordsets(rseresp, rsesel, rseinsert, rseins, rsems, rses, rseba)
@@ -306,10 +306,10 @@ Friend Class Form15
 
         MsgBox("PASS Process Completed ...")
 
-        rsefinalcount.Open("select count(*) from final", con4, 2, 3)
+        rsefinalcount.Open("select count(*) from final", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         After_Final_Cnt = Val(rsefinalcount.Fields(0).Value)
         ' The pending count covers every row left in response, not only rows for this QP code.
-        rscalculate.Open("select count(*) from response", con4, 2, 3)
+        rscalculate.Open("select count(*) from response", con4, ADOR.CursorTypeEnum.adOpenDynamic, ADOR.LockTypeEnum.adLockOptimistic)
         tot = Val(rscalculate.Fields(0).Value)
         ' The message is singular only when exactly one row remains.
         If tot = 1 Then
