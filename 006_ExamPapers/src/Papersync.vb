@@ -16,7 +16,7 @@ Public Class PaperSync
     Dim cmd, cmd1, cmd2 As New SqlCommand
 
     Private Sub cmdSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSubmit.Click
-        Dim id, lot, ProgType, papertype, testno, testnum, Subject, Author, DatOfAllot, DueDos, ActDos, Validator, DatOfAllotV, DueDOSV, ActDOSV, CentCode, Near, SQL, SQL2, ScheduleDatOfExam, Descriptauthor, Descriptvalidator, ppl As String
+        Dim id, lot, paperClass, subject, paperType, testNo, programType, Author, DatOfAllot, DueDos, ActDos, Validator, DatOfAllotV, DueDOSV, ActDOSV, CentCode, DOInsert, SQL, SQL2, ScheduleDatOfExam, Descriptauthor, Descriptvalidator, ppl As String
         Dim ChkCent As Integer
         ' The sync runs only when CentreChecking returns 1. Any other value ends the click with no
         ' message.
@@ -73,29 +73,29 @@ Public Class PaperSync
                             lot = ""
                         End If
                         If Not IsDBNull(dr(1)) Then
-                            ProgType = CType(dr(1), String)
+                            paperClass = CType(dr(1), String)
                         Else
-                            ProgType = ""
+                            paperClass = ""
                         End If
                         If Not IsDBNull(dr(2)) Then
-                            Subject = CType(dr(2), String)
+                            programType = CType(dr(2), String)
                         Else
-                            Subject = ""
+                            programType = ""
                         End If
                         If Not IsDBNull(dr(3)) Then
-                            testno = CType(dr(3), String)
+                            paperType = CType(dr(3), String)
                         Else
-                            testno = ""
+                            paperType = ""
                         End If
                         If Not IsDBNull(dr(4)) Then
-                            testnum = CType(dr(4), String)
+                            testNo = CType(dr(4), String)
                         Else
-                            testnum = ""
+                            testNo = ""
                         End If
                         If Not IsDBNull(dr(5)) Then
-                            papertype = CType(dr(5), String)
+                            subject = CType(dr(5), String)
                         Else
-                            papertype = ""
+                            subject = ""
                         End If
                         If Not IsDBNull(dr(6)) Then
                             Author = CType(dr(6), String)
@@ -154,9 +154,9 @@ Public Class PaperSync
                         End If
 
                         If Not IsDBNull(dr(15)) Then
-                            Near = Format(dr(15), "yyyy-MM-dd")
+                            DOInsert = Format(dr(15), "yyyy-MM-dd")
                         Else
-                            Near = Nothing
+                            DOInsert = Nothing
                         End If
 
                         If Not IsDBNull(dr(16)) Then
@@ -189,9 +189,8 @@ Public Class PaperSync
                         End If
 
                         ' Values stay in reader order, so vals(i) is reader column i for i = 0 to
-                        ' 20, whatever the variable names say. The logged user and the current
-                        ' time are added as @p21 and @p22.
-                        Dim vals() As String = {lot, ProgType, Subject, testno, testnum, papertype, Author, DatOfAllot, DueDos, ActDos, Validator, DatOfAllotV, DueDOSV, ActDOSV, CentCode, Near, id, ScheduleDatOfExam, Descriptauthor, Descriptvalidator, ppl, Mainfrm.txtLogby.Text, Format(Now, "yyyy-MM-dd HH:mm:ss")}
+                        ' 20. The logged user and the current time are added as @p21 and @p22.
+                        Dim vals() As String = {lot, paperClass, programType, paperType, testNo, subject, Author, DatOfAllot, DueDos, ActDos, Validator, DatOfAllotV, DueDOSV, ActDOSV, CentCode, DOInsert, id, ScheduleDatOfExam, Descriptauthor, Descriptvalidator, ppl, Mainfrm.txtLogby.Text, Format(Now, "yyyy-MM-dd HH:mm:ss")}
                         ' The insert has no column list, so these 23 values must match the column
                         ' order of the target Papers table.
                         SQL = "Insert Into Papers Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15,@p16,@p17,@p18,@p19,@p20,@p21,@p22)"
