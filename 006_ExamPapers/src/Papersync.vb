@@ -123,7 +123,7 @@ Public Class PaperSync
                         End If
 
                         If Not IsDBNull(dr(10).ToString) Then
-                            Validator = CType(dr(10).ToString, String)
+                            Validator = dr(10).ToString
                         Else
                             Validator = ""
                         End If
