@@ -256,16 +256,12 @@ Public Class PaperSync
         ' "A, B" gives "A" and "B".
         If Mainfrm.txtCC.Text <> "" Then
             If Mainfrm.txtCC.Text <> "*" Then
-                Dim ary As String
-                Dim Sdate As String
                 Dim CentCode As String
                 Dim I As Integer
                 CentCode = Mainfrm.txtCC.Text
-                ary = CentCode
-                Sdate = ary
                 Dim c As Char() = {","c}
 
-                Dim s As String() = Sdate.Split(c)
+                Dim s As String() = CentCode.Split(c)
                 For I = 0 To UBound(s)
                     Me.cmbCC.Items.Add(s(I).Trim)
                 Next
