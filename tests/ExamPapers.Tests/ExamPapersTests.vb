@@ -89,14 +89,13 @@ Public Class ExamPapersTests
             screen.cmdInsert.PerformClick()
             Assert.Contains("Success", dialogs.Texts)
         End Using
-        Dim rows = Query(Exam_Papers.My.MySettings.Default.Sovereign, "select Class, Subject, Author, CentCode from Papers where Lot = 'LOT-OT-1'")
+        Dim rows = Query(Sovereign, "select Class, Subject, Author, CentCode from Papers where Lot = 'LOT-OT-1'")
         Assert.Equal("PHYSICS", rows.Rows(rows.Rows.Count - 1)("Subject"))
     End Sub
 
     <Fact>
     Public Sub PaperSyncCopiesTheCentresPapersToTheWebDatabase()
-        Dim sovereign = Exam_Papers.My.MySettings.Default.Sovereign
-        Using cn As New SqlConnection(sovereign)
+        Using cn As New SqlConnection(Sovereign)
             cn.Open()
             Call New SqlCommand("insert into Papers (Lot, Class, PaperType, TESTNo, Subject, CentCode) values ('LOT-SY-1', '12', 'Phase', 2, 'CHEMISTRY', 'SC02')", cn).ExecuteNonQuery()
         End Using
@@ -105,7 +104,7 @@ Public Class ExamPapersTests
             Forms.PaperSync.cmbCC.Text = "SC02"
             Forms.PaperSync.cmdSubmit.PerformClick()
         End Using
-        Dim rows = Query(Exam_Papers.My.MySettings.Default.TimeTable, "select Subject, LogBy from Papers where Lot = 'LOT-SY-1'")
+        Dim rows = Query(TimeTable, "select Subject, LogBy from Papers where Lot = 'LOT-SY-1'")
         Assert.Equal("CHEMISTRY", rows.Rows(0)("Subject"))
         Assert.Equal("epadmin", rows.Rows(0)("LogBy"))
     End Sub
