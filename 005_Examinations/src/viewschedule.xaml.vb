@@ -77,9 +77,7 @@ Module fmodule
     Public applicablecentres As String
     Public Function getsdata(ByVal sp_name As Object) As DataTable
         Dim scd As New Sovereign
-        Dim dt As New DataTable
-        dt = scd.getSovereignEData(sp_name)
-        Return dt
+        Return scd.getSovereignEData(sp_name)
     End Function
     ''' <summary>
     ''' cmd is late-bound. The caller adds the parameters; this sets the type, text, connection and
