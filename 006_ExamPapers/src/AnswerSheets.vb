@@ -6,8 +6,8 @@ Public Class AnswerSheets
     Dim da2 As New SqlDataAdapter
     Dim ds2 As New DataSet
     Dim selVal As String = ""
-    Public Shared ReadOnly conn As String = My.Settings.TimeTable
-    Private connStr As New SqlConnection
+    Public Shared ReadOnly connString As String = My.Settings.TimeTable
+    Private connection As New SqlConnection
     Private stt As String
 
     Private Sub AnswerSheets_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
@@ -24,10 +24,10 @@ Public Class AnswerSheets
 
     Private Sub cmbFN_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbFN.SelectedIndexChanged
         Dim cn As New SqlConnection
-        cn.ConnectionString = conn
+        cn.ConnectionString = connString
         Dim rs As SqlDataReader
         Dim con As New SqlConnection
-        con.ConnectionString = conn
+        con.ConnectionString = connString
         lst2.Items.Clear()
         cmdShow.Enabled = False
         If Not cmbFN.Text = "" Then
@@ -118,22 +118,22 @@ Public Class AnswerSheets
             cmdShow.Enabled = False
             DataGrid3.DataSource = Nothing
             ds2.Clear()
-            ' ConnectionString cannot be changed while the connection is open, so connStr is
+            ' ConnectionString cannot be changed while the connection is open, so connection is
             ' closed first if it is still open.
-            If connStr.State = ConnectionState.Open Then
-                connStr.Close()
+            If connection.State = ConnectionState.Open Then
+                connection.Close()
             End If
-            connStr.ConnectionString = conn
+            connection.ConnectionString = connString
             stt = "Select FID,Programcode,PaperType,TestNo,BatchCode,AllotedOn,DueDate,ActualDateOfSumission,NoofCopies,Remarks,TestID,AllotID from CopyCollections where  (" & selVal & ")"
-            Dim cmd As New SqlCommand(stt, connStr)
-            connStr.Open()
+            Dim cmd As New SqlCommand(stt, connection)
+            connection.Open()
             Try
                 da2 = New SqlDataAdapter(cmd)
                 Dim cb As New SqlCommandBuilder(da2)
                 ds2 = New DataSet
                 da2.Fill(ds2, "CopyCollections")
             Finally
-                connStr.Close()
+                connection.Close()
             End Try
             DataGrid3.DataSource = ds2.Tables("CopyCollections").DefaultView
             DataGrid3.Visible = True
@@ -176,8 +176,8 @@ Public Class AnswerSheets
             ' The load is this FID's rows where AllotedOn is set but DueDate is still NULL.
             Dim loadQry As String = "Select * from CopyCollections where  (FID='" & txtLoad.Text.Replace("'", "''") & "' AND DueDate IS NULL  AND AllotedOn IS NOT NULL)"
             ds1 = New DataSet
-            ' GB2 is shown only after cmdShow_Click, which sets connStr's connection string.
-            da1 = New SqlDataAdapter(loadQry, connStr)
+            ' GB2 is shown only after cmdShow_Click, which sets connection's connection string.
+            da1 = New SqlDataAdapter(loadQry, connection)
             da1.Fill(ds1, "CopyCollections")
             DataGrid2.DataSource = ds1.Tables(0).DefaultView
             DataGrid2.AllowUserToAddRows = False
@@ -193,7 +193,7 @@ Public Class AnswerSheets
 
         If ds2.HasChanges() = True Then
 
-            Dim da As New SqlDataAdapter(stt, connStr)
+            Dim da As New SqlDataAdapter(stt, connection)
             ' ds2 was filled into a table named CopyCollections, so the default source table
             ' "Table" is mapped to it. Without the mapping, Update looks for a DataTable named
             ' "Table".
