@@ -25,7 +25,7 @@ Public Class ExampaperInsert
     ''' Shared by cmdShow and cmdUpdate so the save uses the same connection as the grid fill; it is
     ''' closed when the form closes.
     ''' </summary>
-    Dim connStr As New SqlConnection
+    Dim connection As New SqlConnection
     Dim Report1 As New CrystalReport1
     Dim Report2 As New CrystalReport2
 
@@ -38,7 +38,7 @@ Public Class ExampaperInsert
     End Function
 
     Private Sub ExampaperInsert_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        connStr.Close()
+        connection.Close()
     End Sub
 
     Private Sub ExampaperInsert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -359,11 +359,11 @@ Public Class ExampaperInsert
         Dim myConnection5 As New SqlConnection
         Dim myConnection6 As New SqlConnection
         myConnection5.ConnectionString = connString1
-        Dim commandStr As New SqlCommand(strRead, myConnection5)
-        commandStr.Parameters.AddWithValue("@CentCode", cmbCC.Text)
+        Dim command As New SqlCommand(strRead, myConnection5)
+        command.Parameters.AddWithValue("@CentCode", cmbCC.Text)
         Dim ReadStr As SqlDataReader
         myConnection5.Open()
-        ReadStr = commandStr.ExecuteReader
+        ReadStr = command.ExecuteReader
         Dim cmdInsert2 As SqlCommand
         If ReadStr.HasRows Then
             While ReadStr.Read
@@ -468,8 +468,8 @@ Public Class ExampaperInsert
             cmdShow.Enabled = False
             DataGrid3.DataSource = Nothing
             ds2.Clear()
-            If connStr.State = ConnectionState.Open Then connStr.Close()
-            connStr.ConnectionString = connString1
+            If connection.State = ConnectionState.Open Then connection.Close()
+            connection.ConnectionString = connString1
             Dim queryStr As String
             Dim paramVal As String = Nothing
             ' In this branch selVal can only be "NULL" or "NOT NULL", so the concatenated text is
@@ -495,11 +495,11 @@ Public Class ExampaperInsert
                     paramVal = selVal
                 End If
             End If
-            Dim commandStr As New SqlCommand(queryStr, connStr)
-            commandStr.Parameters.AddWithValue("@CentCode", cmbCC.Text)
-            If paramVal IsNot Nothing Then commandStr.Parameters.AddWithValue("@Value", paramVal)
-            connStr.Open()
-            da2 = New SqlDataAdapter(commandStr)
+            Dim command As New SqlCommand(queryStr, connection)
+            command.Parameters.AddWithValue("@CentCode", cmbCC.Text)
+            If paramVal IsNot Nothing Then command.Parameters.AddWithValue("@Value", paramVal)
+            connection.Open()
+            da2 = New SqlDataAdapter(command)
             ' The builder derives insert, update and delete commands from da2's select for this
             ' filter.
             Dim objCB As New SqlCommandBuilder(da2)
@@ -568,7 +568,7 @@ Public Class ExampaperInsert
             Else
                 str = "Select ID, Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV from Papers where centcode=@CentCode AND " & QuoteName(cmbFN.Text) & "=@Value"
             End If
-            da2 = New SqlDataAdapter(str, connStr)
+            da2 = New SqlDataAdapter(str, connection)
             da2.SelectCommand.Parameters.AddWithValue("@CentCode", cmbCC.Text)
             da2.SelectCommand.Parameters.AddWithValue("@Value", selVal)
             ' Update writes the source table "Table", so it is mapped to ds2's "Papers" table to
