@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Public Class FilterOn
-    Public Shared ReadOnly conn As String = My.Settings.TimeTable
-    Public Shared ReadOnly conn1 As String = My.Settings.Sovereign
+    Public Shared ReadOnly connString As String = My.Settings.TimeTable
+    Public Shared ReadOnly connString1 As String = My.Settings.Sovereign
     Dim da1 As New SqlDataAdapter
     Dim ds1 As New DataSet
     Dim da2 As New SqlDataAdapter
@@ -22,14 +22,14 @@ Public Class FilterOn
         cmdValid.Enabled = False
         cmdShow.Enabled = False
     End Sub
-    Dim connStr As New SqlConnection
+    Dim connection As New SqlConnection
     Private Sub cmbFN_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         cmbFN.SelectedIndexChanged
         Dim sqlCon, sqlcon2 As New SqlConnection
-        sqlCon.ConnectionString = conn1
+        sqlCon.ConnectionString = connString1
         Dim sqlDR As SqlDataReader
 
-        sqlcon2.ConnectionString = conn1
+        sqlcon2.ConnectionString = connString1
        
         lst2.Items.Clear()
         cmdShow.Enabled = False
@@ -143,16 +143,16 @@ Public Class FilterOn
             DataGrid3.DataSource = Nothing
             ds2.Clear()
             Dim cmd2 As SqlCommand
-            ' connStr is shared across handlers, so it is closed before its connection string is
+            ' connection is shared across handlers, so it is closed before its connection string is
             ' replaced.
-            If connStr.State = ConnectionState.Open Then connStr.Close()
-            connStr.ConnectionString = conn1
+            If connection.State = ConnectionState.Open Then connection.Close()
+            connection.ConnectionString = connString1
             ' Column order here is fixed. The width loop and the cell indexes in DataGrid3_Click
             ' depend on it: 0 Lot, 2 PROGRAMTYPE, 3 PaperType, 4 TESTNo, 5 Subject, 13 ActDOSV, 14
             ' ID. Adding or moving a column shifts all of them.
             stt = "Select Lot,Class,PROGRAMTYPE,PaperType,TESTNo,Subject,Author,DatofAllot,DueDOS,ActDOS,Validator,DatOfAllotV,DueDOSV,ActDOSV,ID,ScheduleDatOfExam,DescripAuthor,DescripValidator from Papers where  (" + selVal + ")"
-            cmd2 = New SqlCommand(stt, connStr)
-            connStr.Open()
+            cmd2 = New SqlCommand(stt, connection)
+            connection.Open()
             Try
                 da2 = New SqlDataAdapter(cmd2)
                 Dim m As New SqlCommandBuilder(da2)
@@ -160,7 +160,7 @@ Public Class FilterOn
 
                 da2.Fill(ds2, "Papers")
             Finally
-                connStr.Close()
+                connection.Close()
             End Try
             DataGrid3.DataSource = ds2.Tables("Papers").DefaultView
             DataGrid3.Visible = True
@@ -270,10 +270,10 @@ Public Class FilterOn
         Dim cn As String
         Dim sqlCon As SqlConnection
         Dim sqlDR As SqlDataReader
-        ' This fills cmbPPL from conn. The Syllabus button needs a PhasePlanLot chosen here.
+        ' This fills cmbPPL from connString. The Syllabus button needs a PhasePlanLot chosen here.
         cn = "Select distinct PhasePlanLot from Papers  where PhasePlanLot<>'' and PhasePlanLot IS NOT NULL   order by PhasePlanLot Asc"
         sqlCon = New SqlConnection
-        sqlCon.ConnectionString = conn
+        sqlCon.ConnectionString = connString
         sqlcmd = New SqlCommand(cn, sqlCon)
         sqlCon.Open()
         sqlDR = sqlcmd.ExecuteReader
@@ -307,9 +307,9 @@ Public Class FilterOn
             ' but ActDOS is empty. txtLoad is upper-cased on entry.
             stt = "Select * from Papers where  (Author='" + txtLoad.Text.Replace("'", "''") + "' AND DueDOS IS NULL ) or (Validator='" + txtLoad.Text.Replace("'", "''") + "' AND DueDOS IS NOT NULL AND ActDOS IS NULL)"
             ds1 = New DataSet
-            ' The load is read from conn1 as Show reads, whatever connection Syllabus left in
-            ' connStr.
-            da1 = New SqlDataAdapter(stt, conn1)
+            ' The load is read from connString1 as Show reads, whatever connection Syllabus left in
+            ' connection.
+            da1 = New SqlDataAdapter(stt, connString1)
             da1.Fill(ds1, "Papers")
             DataGrid2.DataSource = ds1.Tables(0).DefaultView
             DataGrid2.AllowUserToAddRows = False
@@ -325,14 +325,14 @@ Public Class FilterOn
 
     Private Sub cmdSyllabus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSyllabus.Click
         If txtID.Text <> "" And cmbPPL.Text <> "" Then
-            ' Existing syllabus rows are looked up on conn, not conn1, before the syllabus screen
+            ' Existing syllabus rows are looked up on connString, not connString1, before the syllabus screen
             ' opens.
             stt = "Select * from Syllabus  where allotmentid='" + txtID.Text.Replace("'", "''") + "'"
             ds1 = New DataSet
-            If connStr.State = ConnectionState.Open Then connStr.Close()
-            connStr = New SqlConnection
-            connStr.ConnectionString = conn
-            da1 = New SqlDataAdapter(stt, connStr)
+            If connection.State = ConnectionState.Open Then connection.Close()
+            connection = New SqlConnection
+            connection.ConnectionString = connString
+            da1 = New SqlDataAdapter(stt, connection)
             da1.Fill(ds1, "Syllabus")
             Dim msg As String
             If ds1.Tables(0).Rows.Count > 0 Then
