@@ -6,12 +6,12 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class Syllabus
 
-    Dim conn As String = My.Settings.TimeTable
+    Dim connString As String = My.Settings.TimeTable
     Dim connP As String = My.Settings.PhasePlan
     Dim st As String
     Dim st1 As String
-    Dim ConStr As SqlConnection
-    Dim ConStr1 As SqlConnection
+    Dim connection As SqlConnection
+    Dim connection1 As SqlConnection
     Dim dr As SqlDataReader
     ''' <summary>
     ''' Subj, Ph and ChapCode hold WHERE-clause fragments built from the current selections.
@@ -28,12 +28,12 @@ Public Class Syllabus
         GB3.Visible = False
         st = "Select lot,class,ProgramType,PaperType,TestNo,Subject from Papers  where ID=@ID"
 
-        ConStr = New SqlConnection
-        ConStr.ConnectionString = conn
+        connection = New SqlConnection
+        connection.ConnectionString = connString
         Dim cmd As SqlCommand
-        Dim cmd1 As New SqlCommand(st, ConStr)
+        Dim cmd1 As New SqlCommand(st, connection)
         cmd1.Parameters.AddWithValue("@ID", FilterOn.txtID.Text)
-        ConStr.Open()
+        connection.Open()
         dr = cmd1.ExecuteReader
         While dr.Read
             ' Lot is the only column read without a DBNull check, so the Papers row must have a
@@ -47,32 +47,32 @@ Public Class Syllabus
 
 
         End While
-        ConStr.Close()
+        connection.Close()
 
         st = "Select distinct Phase from PhasePlan where PhasePlanLot=@Lot"
-        ConStr = New SqlConnection
-        ConStr.ConnectionString = connP
-        cmd = New SqlCommand(st, ConStr)
+        connection = New SqlConnection
+        connection.ConnectionString = connP
+        cmd = New SqlCommand(st, connection)
         cmd.Parameters.AddWithValue("@Lot", FilterOn.cmbPPL.Text)
-        ConStr.Open()
+        connection.Open()
         dr = cmd.ExecuteReader
         cmbPh.Items.Clear()
         While dr.Read
             cmbPh.Items.Add(dr(0))
         End While
 
-        ' The reader must be closed before ConStr runs a second command.
+        ' The reader must be closed before connection runs a second command.
         dr.Close()
 
         st = "Select distinct Subject from PhasePlan where PhasePlanLot=@Lot"
-        cmd = New SqlCommand(st, ConStr)
+        cmd = New SqlCommand(st, connection)
         cmd.Parameters.AddWithValue("@Lot", FilterOn.cmbPPL.Text)
         dr = cmd.ExecuteReader
         cmbSub.Items.Clear()
         While dr.Read
             cmbSub.Items.Add(dr(0))
         End While
-        ConStr.Close()
+        connection.Close()
 
         cmdSubmit.Enabled = False
         chkCon.Enabled = False
@@ -147,19 +147,19 @@ Public Class Syllabus
             Else
                 st = "Select distinct chapter+'-'+chaptercode as tmp from PhasePlan Where (" & Subj & ") AND (" & Ph & ") AND PhasePlanLot=@Lot"
             End If
-            ConStr = New SqlConnection
-            ConStr.ConnectionString = connP
-            Dim cmd As New SqlCommand(st, ConStr)
+            connection = New SqlConnection
+            connection.ConnectionString = connP
+            Dim cmd As New SqlCommand(st, connection)
             ' txtPPL holds the same lot that Load used to fill the subject and phase lists.
             cmd.Parameters.AddWithValue("@Lot", txtPPL.Text)
-            ConStr.Open()
+            connection.Open()
             dr = cmd.ExecuteReader
             cmbChC.Items.Clear()
             While dr.Read
                 cmbChC.Items.Add(dr(0))
             End While
             dr.Close()
-            ConStr.Close()
+            connection.Close()
 
         Else
             GB3.Visible = False
@@ -221,17 +221,17 @@ Public Class Syllabus
             ' Topics are filtered only by chapter code. The lot and the MidPhase option do not
             ' narrow this list.
             st = "Select distinct Topics from Concepts Where (" & ChapCode & ")"
-            ConStr = New SqlConnection
-            ConStr.ConnectionString = connP
-            Dim cmd As New SqlCommand(st, ConStr)
-            ConStr.Open()
+            connection = New SqlConnection
+            connection.ConnectionString = connP
+            Dim cmd As New SqlCommand(st, connection)
+            connection.Open()
             dr = cmd.ExecuteReader
             cmbCon.Items.Clear()
             While dr.Read
                 cmbCon.Items.Add(dr(0))
             End While
             dr.Close()
-            ConStr.Close()
+            connection.Close()
         Else
             cmdSubmit.Enabled = False
             chkCon.Enabled = False
@@ -247,13 +247,13 @@ Public Class Syllabus
             ' run in one transaction on one connection. A failure later restores the old rows,
             ' and no matching concepts leaves the syllabus empty.
             st1 = "Delete Syllabus where AllotmentID=@ID"
-            ConStr1 = New SqlConnection
-            ConStr1.ConnectionString = conn
+            connection1 = New SqlConnection
+            connection1.ConnectionString = connString
             Dim cmd2 As SqlCommand
-            ConStr1.Open()
-            Dim tr As SqlTransaction = ConStr1.BeginTransaction()
+            connection1.Open()
+            Dim tr As SqlTransaction = connection1.BeginTransaction()
             Try
-            Dim cmd1 As New SqlCommand(st1, ConStr1, tr)
+            Dim cmd1 As New SqlCommand(st1, connection1, tr)
             cmd1.Parameters.AddWithValue("@ID", txtID.Text)
             cmd1.ExecuteNonQuery()
             Dim i As Integer
@@ -268,16 +268,16 @@ Public Class Syllabus
             ' Rows are matched by topic text, not by code. Every Concepts row with a chosen topic
             ' becomes one Syllabus row, so a topic shared by several rows inserts all of them.
             st = "Select Class,[Level],Subject,Chapter,Topics,ConceptCodes From Concepts Where (" & st2 & ")"
-            ConStr = New SqlConnection
-            ConStr.ConnectionString = connP
-            cmd2 = New SqlCommand(st, ConStr)
-            ConStr.Open()
+            connection = New SqlConnection
+            connection.ConnectionString = connP
+            cmd2 = New SqlCommand(st, connection)
+            connection.Open()
             dr = cmd2.ExecuteReader
             While dr.Read
                 st1 = "Insert Into Syllabus(AllotmentID,Class,LEVEL,SUBJECT,CHAPTER,TOPICS,ConceptCodes) Values (@ID,@Class,@Level,@Subject,@Chapter,@Topics,@ConceptCodes)"
                 ' Inserts need their own connection: they target the TimeTable database, and
-                ' ConStr is busy with the open reader until the loop ends.
-                cmd = New SqlCommand(st1, ConStr1, tr)
+                ' connection is busy with the open reader until the loop ends.
+                cmd = New SqlCommand(st1, connection1, tr)
                 cmd.Parameters.AddWithValue("@ID", txtID.Text)
                 cmd.Parameters.AddWithValue("@Class", dr(0).ToString)
                 cmd.Parameters.AddWithValue("@Level", dr(1).ToString)
@@ -288,12 +288,12 @@ Public Class Syllabus
                 cmd.ExecuteNonQuery()
             End While
             tr.Commit()
-            ConStr.Close()
-            ConStr1.Close()
+            connection.Close()
+            connection1.Close()
             dr.Close()
             Catch
                 tr.Rollback()
-                ConStr1.Close()
+                connection1.Close()
                 Throw
             End Try
             MsgBox("You have Successfully Created the Syllabus for the allotment ID:" & txtID.Text)
