@@ -1,8 +1,8 @@
 Imports MiveZa
 Imports Xunit
 
-' Cases of issue 54's mends of MIS (MISF1), from Home's Finance item after the login.
-Public Class Mends54MisReportsTests
+' Cases of MIS reports (MISF1), from Home's Finance item after the login.
+Public Class MisReportsTests
 
     ' A collection report (OTAT-Cash) and a tab report (Tab-Sales) of a range with no rows show zero
     ' rows, not an exception.
