@@ -161,14 +161,14 @@ Partial Public Class Home
             ' Characters 10 to 15 of the 19-character number hold the test date as ddMMyy. For
             ' example, "271215" there parses to 27 Dec 2015, and the two-digit year is read by the
             ' invariant calendar's century rule.
-            Dim dateString = regnum.ToString().Substring(9, 6)
+            Dim dateString = regnum.Substring(9, 6)
             Dim dtDOJ1 As Date
             If Not DateTime.TryParseExact(dateString, "ddMMyy", CultureInfo.InvariantCulture, DateTimeStyles.None, dtDOJ1) Then
                 MsgBox("Invalid test date in Registration Number")
                 Exit Sub
             End If
             Dim st, mydate As String
-            Dim idate As Date = Convert.ToDateTime(dtDOJ1)
+            Dim idate As Date = dtDOJ1
             mydate = idate.ToString("yyyy-MM-dd")
             ' The yyyy-MM-dd form sorts the same as text and as dates, so a plain string compare
             ' against the cutoff works. Any other format would break this test.
@@ -181,7 +181,7 @@ Partial Public Class Home
                 rpt.DataSourceConnections.Item(0).SetConnection(IP, DB1, USER1, PASS1)
                 ' Doubling single quotes keeps the number inside the Crystal string literal of the
                 ' selection formula.
-                rpt.RecordSelectionFormula = "{TestResultsNew.regno} = '" & Replace(CStr(regnum), "'", "''") & "'"
+                rpt.RecordSelectionFormula = "{TestResultsNew.regno} = '" & Replace(regnum, "'", "''") & "'"
                 Cursor = Cursors.WaitCursor
                 Dim DiskOpts As New CrystalDecisions.Shared.DiskFileDestinationOptions()
                 Dim PDF_RTF_XLS_Word_Opts As New CrystalDecisions.Shared.PdfRtfWordFormatOptions()
@@ -230,7 +230,7 @@ Partial Public Class Home
             rpt.Refresh()
 
             rpt.DataSourceConnections.Item(0).SetConnection(IP, DB1, USER1, PASS1)
-            rpt.RecordSelectionFormula = "{feecalct.regno} = '" & Replace(CStr(regnum), "'", "''") & "'"
+            rpt.RecordSelectionFormula = "{feecalct.regno} = '" & Replace(regnum, "'", "''") & "'"
             Cursor = Cursors.WaitCursor
             Dim DiskOpts As New CrystalDecisions.Shared.DiskFileDestinationOptions()
             Dim PDF_RTF_XLS_Word_Opts As New CrystalDecisions.Shared.PdfRtfWordFormatOptions()
@@ -277,7 +277,7 @@ Partial Public Class Home
                 ' fits the 10-character parameter. Any other form shows the message and stops.
                 Dim dtDOJ1 As Date = DateTime.ParseExact(Trim(testdate), "ddMMyyyy", CultureInfo.InvariantCulture)
                 Dim st, mydate As String
-                Dim idate As Date = Convert.ToDateTime(dtDOJ1)
+                Dim idate As Date = dtDOJ1
                 AsOdt = idate.ToString("yyyy-MM-dd")
             Catch ex As Exception
                 MsgBox("Test Date Conversion Error.")
