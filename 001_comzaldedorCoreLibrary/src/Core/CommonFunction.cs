@@ -580,10 +580,10 @@ namespace com.zaldedor.CoreLibrary.Core
         public bool InsertSov_cpdf(SOV_CPDF sovcpdf)
         {
             SqlParameter[] Param = new SqlParameter[5];
-            Param[0] = new SqlParameter("@p_cpdf_full_filename", (object)sovcpdf.cpdf_full_filename);
-            Param[1] = new SqlParameter("@p_form_type_id", (object)sovcpdf.form_type_id);
-            Param[2] = new SqlParameter("@p_status", (object)sovcpdf.sync_status);
-            Param[3] = new SqlParameter("@p_center_name", (object)sovcpdf.center_name);
+            Param[0] = new SqlParameter("@p_cpdf_full_filename", sovcpdf.cpdf_full_filename);
+            Param[1] = new SqlParameter("@p_form_type_id", sovcpdf.form_type_id);
+            Param[2] = new SqlParameter("@p_status", sovcpdf.sync_status);
+            Param[3] = new SqlParameter("@p_center_name", sovcpdf.center_name);
             Param[4] = new SqlParameter("@p_rvalue", "0");
             Param[4].Size = 100;
             Param[4].SqlDbType = SqlDbType.VarChar;
