@@ -501,7 +501,7 @@ namespace com.zaldedor.CoreLibrary.Core
                 // ArgumentOutOfRangeException, so the path needs more than stepback separators.
                 path = path.Substring(0, path.LastIndexOf("\\"));
             }
-            return path = path + "\\";
+            return path + "\\";
         }
 
         public void App_Initialization()

@@ -23,8 +23,7 @@ namespace com.zaldedor.CoreLibrary.Core
             // The lookup uses the formatting culture (CurrentCulture), not CurrentUICulture.
             CultureInfo configCulture = System.Threading.Thread.CurrentThread.CurrentCulture;
             // Returns null when the key is missing from both this culture and its fallbacks.
-            String message = CoreLibrary.Exceptions.ResourceManager.GetString(key, configCulture);
-            return message;
+            return CoreLibrary.Exceptions.ResourceManager.GetString(key, configCulture);
         }
     }
 }
