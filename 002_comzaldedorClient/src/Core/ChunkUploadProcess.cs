@@ -50,7 +50,7 @@ namespace com.zaldedor.Client.Core
         private services.ChunkFiles ConvertToServiceChunkFile(CoreLibrary.Core.ChunkFiles chunkfile)
         {
 
-            services.ChunkFiles cf = new services.ChunkFiles
+            return new services.ChunkFiles
             {
                 chunk_id = chunkfile.chunk_id,
                 queue_id = chunkfile.queue_id,
@@ -61,13 +61,11 @@ namespace com.zaldedor.Client.Core
                 createddate = chunkfile.createddate,
                 modifydate = chunkfile.modifydate
             };
-
-            return cf;
         }
         private CoreLibrary.Core.ChunkFiles ConvertToChunkFile(services.ChunkFiles chunkfile)
         {
 
-            CoreLibrary.Core.ChunkFiles cf = new CoreLibrary.Core.ChunkFiles
+            return new CoreLibrary.Core.ChunkFiles
             {
                 chunk_id = chunkfile.chunk_id,
                 queue_id = chunkfile.queue_id,
@@ -78,8 +76,6 @@ namespace com.zaldedor.Client.Core
                 createddate = chunkfile.createddate,
                 modifydate = chunkfile.modifydate
             };
-
-            return cf;
         }
         private void StartUploading(CoreLibrary.Core.ChunkFiles chunk)
         {
