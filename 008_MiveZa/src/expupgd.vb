@@ -6,10 +6,10 @@ Public Class expupgd
         ' Disabled first so that a date error or a failed fill, which both exit early, leaves Open
         ' off.
         Button3.Enabled = False
-        Dim today As String
-        Dim fromday As String
-        today = ""
-        fromday = ""
+        Dim fromdate As String
+        Dim todate As String
+        fromdate = ""
+        todate = ""
         ' If either box is empty, both strings stay "" and the fill still runs with empty dates.
         ' LostFocus puts the placeholder back, so a box is rarely empty here.
         If t_date1.Text <> "" And t_date2.Text <> "" Then
@@ -20,9 +20,7 @@ Public Class expupgd
                     ' fails here and stops the export.
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
                     Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
-                    ' Despite its name, today holds the From date. It is passed first to
-                    ' prepareexport.
-                    today = Receipt_Date2.ToString("yyyy-MM-dd")
+                    fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -32,8 +30,7 @@ Public Class expupgd
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
                     Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
-                    ' Despite its name, fromday holds the To date. It is passed second.
-                    fromday = Receipt_Date2.ToString("yyyy-MM-dd")
+                    todate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub
@@ -42,7 +39,7 @@ Public Class expupgd
         End If
         Try
             ' A failure here exits before Button3 is re-enabled.
-            global1.prepareexport(today, fromday, "sp_gettrans")
+            global1.prepareexport(fromdate, todate, "sp_gettrans")
         Catch ex As Exception
             MsgBox("Fill Table Error")
             Exit Sub
@@ -126,16 +123,16 @@ Public Class expupgd
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Button4.Enabled = False
-        Dim today As String
-        Dim fromday As String
-        today = ""
-        fromday = ""
+        Dim fromdate As String
+        Dim todate As String
+        fromdate = ""
+        todate = ""
         If t_date1.Text <> "" And t_date2.Text <> "" Then
             If Trim(t_date1.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
                     Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
-                    today = Receipt_Date2.ToString("yyyy-MM-dd")
+                    fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -145,7 +142,7 @@ Public Class expupgd
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
                     Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
-                    fromday = Receipt_Date2.ToString("yyyy-MM-dd")
+                    todate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub
@@ -153,7 +150,7 @@ Public Class expupgd
             End If
         End If
         Try
-            global1.prepareexport(today, fromday, "sp_getupgdue")
+            global1.prepareexport(fromdate, todate, "sp_getupgdue")
         Catch ex As Exception
             MsgBox("Fill Table Error")
             Exit Sub
@@ -188,16 +185,16 @@ Public Class expupgd
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Button5.Enabled = False
-        Dim today As String
-        Dim fromday As String
-        today = ""
-        fromday = ""
+        Dim fromdate As String
+        Dim todate As String
+        fromdate = ""
+        todate = ""
         If t_date1.Text <> "" And t_date2.Text <> "" Then
             If Trim(t_date1.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
                     Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
-                    today = Receipt_Date2.ToString("yyyy-MM-dd")
+                    fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -207,7 +204,7 @@ Public Class expupgd
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
                     Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
-                    fromday = Receipt_Date2.ToString("yyyy-MM-dd")
+                    todate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub
@@ -215,7 +212,7 @@ Public Class expupgd
             End If
         End If
         Try
-            global1.prepareexport(today, fromday, "sp_gettranspay")
+            global1.prepareexport(fromdate, todate, "sp_gettranspay")
         Catch ex As Exception
             MsgBox("Fill Table Error")
             Exit Sub
