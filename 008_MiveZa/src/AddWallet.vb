@@ -41,7 +41,7 @@ Public Class AddWallet
                 Try
                     Dim temp As Date = DateTime.ParseExact(Trim(tinsdate.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
                     Dim d As New DateTime
-                    d = Convert.ToDateTime(temp)
+                    d = temp
 
                     ' Converts the ddMMyyyy entry into the 10-character yyyy-MM-dd text that the
                     ' VarChar(10) @insdate parameter expects.
@@ -68,7 +68,7 @@ Public Class AddWallet
             Try
                 Dim temp As Date = DateTime.ParseExact(Trim(tvalid.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
                 Dim d As New DateTime
-                d = Convert.ToDateTime(temp)
+                d = temp
 
                 vt = d.ToString("yyyy-MM-dd")
             Catch ex As Exception

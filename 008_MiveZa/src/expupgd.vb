@@ -19,7 +19,7 @@ Public Class expupgd
                     ' 05032019 becomes 2019-03-05. The "ddMMyyyy" placeholder left in the box
                     ' fails here and stops the export.
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
+                    Dim Receipt_Date2 As DateTime = x1
                     fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
@@ -29,7 +29,7 @@ Public Class expupgd
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
+                    Dim Receipt_Date2 As DateTime = x1
                     todate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
@@ -131,7 +131,7 @@ Public Class expupgd
             If Trim(t_date1.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
+                    Dim Receipt_Date2 As DateTime = x1
                     fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
@@ -141,7 +141,7 @@ Public Class expupgd
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
+                    Dim Receipt_Date2 As DateTime = x1
                     todate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
@@ -193,7 +193,7 @@ Public Class expupgd
             If Trim(t_date1.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
+                    Dim Receipt_Date2 As DateTime = x1
                     fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
@@ -203,7 +203,7 @@ Public Class expupgd
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = Convert.ToDateTime(x1)
+                    Dim Receipt_Date2 As DateTime = x1
                     todate = Receipt_Date2.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")

@@ -61,7 +61,7 @@ Public Class feecalc
                     ' Input must be exactly ddMMyyyy, matching the 8-character limit. It is
                     ' reformatted to yyyy-MM-dd for the procedure.
                     Dim dt As DateTime = DateTime.ParseExact(Trim(t_testdate.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    td = System.Convert.ToDateTime(dt).ToString("yyyy-MM-dd")
+                    td = dt.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("Date Conversion Error.")
                     Return
@@ -204,7 +204,7 @@ Public Class feecalc
             If Trim(t_testdate.Text) <> "" Then
                 Try
                     Dim dt As DateTime = DateTime.ParseExact(Trim(t_testdate.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    td = System.Convert.ToDateTime(dt).ToString("yyyy-MM-dd")
+                    td = dt.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("Date Conversion Error.")
                     Return
