@@ -197,7 +197,7 @@ Public Class AddWallet
                 MsgBox(dt.Rows(0)(0).ToString)
                 Exit Sub
             ElseIf dt.Rows(0)(0).ToString = "Wallet Not Created" Then
-                MsgBox("The reference id " & Trim(trefno.Text.ToString) & " is already exist. Please check your ref.id")
+                MsgBox("The reference id " & Trim(trefno.Text) & " is already exist. Please check your ref.id")
                 Exit Sub
             Else
                 MsgBox("The wallet is created! Please note down the ID " & dt.Rows(0)(0).ToString)
@@ -218,13 +218,13 @@ Public Class AddWallet
     ''' Clears the placeholder on entry, and LostFocus puts it back when the field is left empty.
     ''' </summary>
     Private Sub tinsdate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tinsdate.GotFocus
-        If tinsdate.Text.ToString = "ddMMyyyy" Then
+        If tinsdate.Text = "ddMMyyyy" Then
             tinsdate.Text = ""
         End If
     End Sub
 
     Private Sub tinsdate_LostFocus(sender As Object, e As System.EventArgs) Handles tinsdate.LostFocus
-        If tinsdate.Text.ToString = "" Then
+        If tinsdate.Text = "" Then
             tinsdate.Text = "ddMMyyyy"
         End If
     End Sub
@@ -263,13 +263,13 @@ Public Class AddWallet
 
 
     Private Sub tvalid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvalid.GotFocus
-        If tvalid.Text.ToString = "ddMMyyyy" Then
+        If tvalid.Text = "ddMMyyyy" Then
             tvalid.Text = ""
         End If
     End Sub
 
     Private Sub tvalid_LostFocus(sender As Object, e As System.EventArgs) Handles tvalid.LostFocus
-        If tvalid.Text.ToString = "" Then
+        If tvalid.Text = "" Then
             tvalid.Text = "ddMMyyyy"
         End If
     End Sub

@@ -47,7 +47,7 @@ Public Class Additional
 
         sqlparam(3) = New SqlClient.SqlParameter("@amount", SqlDbType.BigInt)
         sqlparam(3).Direction = ParameterDirection.Input
-        Dim amt As Double = Val(tamount.Text.ToString)
+        Dim amt As Double = Val(tamount.Text)
         ' The due is the amount without its tax: amt / (1 + STRATE / 100), rounded to a whole
         ' number. With amt 1180 and STRATE 18 it is 1000. Math.Round rounds halves to even.
         ' savepaymentsn repeats this formula for @insdue, so the two must change together.
@@ -164,7 +164,7 @@ Public Class Additional
     Private Sub tamount_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tamount.LostFocus
         ' This only warns. The amount is not cleared and Collect still uses it. Exactly 3000
         ' passes, and Val reads non-numeric text as 0.
-        If Val(tamount.Text.ToString) < 0 Or Val(tamount.Text.ToString) > 3000 Then
+        If Val(tamount.Text) < 0 Or Val(tamount.Text) > 3000 Then
             MsgBox("Invalid Amount, Please enter the amount less than 3000")
 
         Else
@@ -177,13 +177,13 @@ Public Class Additional
     End Sub
 
     Private Sub TextBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tinsdate.GotFocus
-        If tinsdate.Text.ToString = "ddMMyyyy" Then
+        If tinsdate.Text = "ddMMyyyy" Then
             tinsdate.Text = ""
         End If
     End Sub
 
     Private Sub TextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tinsdate.LostFocus
-        If tinsdate.Text.ToString = "" Then
+        If tinsdate.Text = "" Then
             tinsdate.Text = "ddMMyyyy"
         End If
 
@@ -379,7 +379,7 @@ Public Class Additional
 
             sqlparam(6) = New SqlClient.SqlParameter("@insdue", SqlDbType.BigInt)
             sqlparam(6).Direction = ParameterDirection.Input
-            Dim amt As Double = Val(tamount.Text.ToString)
+            Dim amt As Double = Val(tamount.Text)
             Dim insdue = Math.Round(amt / (1 + (STRATE / 100)), 0)
             sqlparam(6).Value = Math.Round(amt / (1 + (STRATE / 100)), 0)
 

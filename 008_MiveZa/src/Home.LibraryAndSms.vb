@@ -251,7 +251,7 @@ Partial Public Class Home
         Dim regno As String = InputBox("Please enter the Registration Number", "Enter Registration Number")
         If Trim(regno) <> "" And Len(Trim(regno)) = "19" Then
             regno = Trim(regno)
-            If regno.ToString.Substring(0, 4) = "3000" Or regno.ToString.Substring(4, 2) = "04" Then
+            If regno.Substring(0, 4) = "3000" Or regno.Substring(4, 2) = "04" Then
                 Dim pms(0) As SqlParameter
                 pms(0) = New SqlParameter("@regno", SqlDbType.NVarChar, 20)
                 pms(0).Direction = ParameterDirection.Input

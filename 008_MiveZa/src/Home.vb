@@ -111,7 +111,7 @@ Partial Public Class Home
         ' Printing goes ahead only when the state is exactly "Exists" or "Available", or contains
         ' "SUCCESS" anywhere. The "NA" that CheckHallTicket returns for no rows falls through to
         ' the message below.
-        If hltstate = "Exists" Or hltstate = "Available" Or hltstate.ToString.Contains("SUCCESS") Then
+        If hltstate = "Exists" Or hltstate = "Available" Or hltstate.Contains("SUCCESS") Then
             If Trim(reg) <> "" Then
                 Dim sqlparams As SqlParameter() = New SqlParameter(0) {}
                 sqlparams(0) = New SqlParameter("@regno", SqlDbType.NVarChar, 20)

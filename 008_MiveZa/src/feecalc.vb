@@ -284,8 +284,8 @@ Public Class feecalc
 
             ' Both arrays have the same length once the comma check passes, so MyArray1(ij) lines
             ' up with MyArray(ij).
-            Dim MyArray() As String = Me.TextBox2.Text.ToString.Split(",")
-            Dim MyArray1() As String = Me.TextBox1.Text.ToString.Split(",")
+            Dim MyArray() As String = Me.TextBox2.Text.Split(",")
+            Dim MyArray1() As String = Me.TextBox1.Text.Split(",")
 
             Dim ij As Short
 
