@@ -40,12 +40,10 @@ Public Class AddWallet
                 'MUST FOR DD,CDC,PDC
                 Try
                     Dim temp As Date = DateTime.ParseExact(Trim(tinsdate.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
-                    Dim d As New DateTime
-                    d = temp
 
                     ' Converts the ddMMyyyy entry into the 10-character yyyy-MM-dd text that the
                     ' VarChar(10) @insdate parameter expects.
-                    insdt = d.ToString("yyyy-MM-dd")
+                    insdt = temp.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("Instrument Date Conversion Error.")
                     Exit Sub
@@ -67,10 +65,8 @@ Public Class AddWallet
             'MAY BE FOR ANY CASES AMOUNT MAY VALIDE UPTO A DATE
             Try
                 Dim temp As Date = DateTime.ParseExact(Trim(tvalid.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
-                Dim d As New DateTime
-                d = temp
 
-                vt = d.ToString("yyyy-MM-dd")
+                vt = temp.ToString("yyyy-MM-dd")
             Catch ex As Exception
                 MsgBox("Validtill Date Conversion Error.")
                 Exit Sub

@@ -19,8 +19,7 @@ Public Class Additional
                 ' The input must be exactly eight digits: day, month, then a four-digit year. It
                 ' is sent on as yyyy-MM-dd text.
                 Dim Idate As DateTime = DateTime.ParseExact(Trim(tinsdate.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                Dim dt As DateTime = Idate
-                insdate = dt.ToString("yyyy-MM-dd")
+                insdate = Idate.ToString("yyyy-MM-dd")
             Catch ex As Exception
                 MsgBox("Date Conversion Error.")
                 Exit Sub
@@ -351,8 +350,7 @@ Public Class Additional
         If Not tinsdate.Text = "" Then
             Try
                 Dim Idate As DateTime = DateTime.ParseExact(Trim(tinsdate.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                Dim dt As DateTime = Idate
-                insdate = dt.ToString("yyyy-MM-dd")
+                insdate = Idate.ToString("yyyy-MM-dd")
             Catch ex As Exception
                 response = "Date Conversion Error."
 
@@ -410,8 +408,7 @@ Public Class Additional
             sqlparam(12) = New SqlClient.SqlParameter("@enteron", SqlDbType.VarChar, 10)
             sqlparam(12).Direction = ParameterDirection.Input
             ' yyyy-MM-dd is exactly 10 characters, which matches the parameter size.
-            Dim dte As DateTime = Today
-            sqlparam(12).Value = dte.ToString("yyyy-MM-dd")
+            sqlparam(12).Value = Today.ToString("yyyy-MM-dd")
 
             sqlparam(13) = New SqlClient.SqlParameter("@payid", SqlDbType.Int)
             sqlparam(13).Direction = ParameterDirection.Input

@@ -168,8 +168,7 @@ Partial Public Class Home
                 Exit Sub
             End If
             Dim st, mydate As String
-            Dim idate As Date = dtDOJ1
-            mydate = idate.ToString("yyyy-MM-dd")
+            mydate = dtDOJ1.ToString("yyyy-MM-dd")
             ' The yyyy-MM-dd form sorts the same as text and as dates, so a plain string compare
             ' against the cutoff works. Any other format would break this test.
             If mydate >= "2015-12-27" Then
@@ -277,8 +276,7 @@ Partial Public Class Home
                 ' fits the 10-character parameter. Any other form shows the message and stops.
                 Dim dtDOJ1 As Date = DateTime.ParseExact(Trim(testdate), "ddMMyyyy", CultureInfo.InvariantCulture)
                 Dim st, mydate As String
-                Dim idate As Date = dtDOJ1
-                AsOdt = idate.ToString("yyyy-MM-dd")
+                AsOdt = dtDOJ1.ToString("yyyy-MM-dd")
             Catch ex As Exception
                 MsgBox("Test Date Conversion Error.")
                 Exit Sub

@@ -19,8 +19,7 @@ Public Class expupgd
                     ' 05032019 becomes 2019-03-05. The "ddMMyyyy" placeholder left in the box
                     ' fails here and stops the export.
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = x1
-                    fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
+                    fromdate = x1.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -29,8 +28,7 @@ Public Class expupgd
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = x1
-                    todate = Receipt_Date2.ToString("yyyy-MM-dd")
+                    todate = x1.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub
@@ -131,8 +129,7 @@ Public Class expupgd
             If Trim(t_date1.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = x1
-                    fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
+                    fromdate = x1.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -141,8 +138,7 @@ Public Class expupgd
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = x1
-                    todate = Receipt_Date2.ToString("yyyy-MM-dd")
+                    todate = x1.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub
@@ -193,8 +189,7 @@ Public Class expupgd
             If Trim(t_date1.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date1.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = x1
-                    fromdate = Receipt_Date2.ToString("yyyy-MM-dd")
+                    fromdate = x1.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -203,8 +198,7 @@ Public Class expupgd
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim x1 As Date = Date.ParseExact(Trim(t_date2.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    Dim Receipt_Date2 As DateTime = x1
-                    todate = Receipt_Date2.ToString("yyyy-MM-dd")
+                    todate = x1.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub

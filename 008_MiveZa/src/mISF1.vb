@@ -26,10 +26,9 @@ Public Class MISF1
                     ' Input must be exactly eight digits, day first. "05032024" parses as 5 March
                     ' 2024; "5032024" and "05/03/2024" both fail.
                     Dim d As Date = DateTime.ParseExact(Trim(t_date1.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
-                    Dim dt1 As DateTime = d
                     ' The yyyy-MM-dd form is exactly 10 characters, matching the VarChar(10)
                     ' parameters, and it sorts as text in date order.
-                    d1 = dt1.ToString("yyyy-MM-dd")
+                    d1 = d.ToString("yyyy-MM-dd")
                 Catch excpt As Exception
                     MsgBox("From Date Conversion Error.")
                     Exit Sub
@@ -38,8 +37,7 @@ Public Class MISF1
             If Trim(t_date2.Text) <> "" Then
                 Try
                     Dim d As Date = DateTime.ParseExact(Trim(t_date2.Text), "ddMMyyyy", CultureInfo.InvariantCulture)
-                    Dim dt1 As DateTime = d
-                    d2 = dt1.ToString("yyyy-MM-dd")
+                    d2 = d.ToString("yyyy-MM-dd")
                 Catch excpt As Exception
                     MsgBox("To Date Conversion Error.")
                     Exit Sub
