@@ -191,16 +191,16 @@ Public Class fcalc1
             Dim sc As Integer = 0
             Dim outpararrayindex As Integer = 0
             Dim rowIndex As Integer = 0
-            Dim outcol As Integer = 0
+            Dim feerow As Integer = 0
             ' New discount rows are appended after the existing rows, so the original fee rows
             ' keep their indexes.
             rowIndex = dgschol.RowCount
             For outpararrayindex = 0 To dtab.Rows.Count - 1 'Test schol/favour
-                For outcol = 0 To dgschol.RowCount - 1 'fee rows
+                For feerow = 0 To dgschol.RowCount - 1 'fee rows
                     ' Only rows whose fee head (column 4) matches the schol's column 3 and whose
                     ' fee is non-zero get a discount row. VB takes the For bound once per schol
                     ' row, so rows inserted for earlier schol rows are scanned by later ones too.
-                    If dgschol.Item(4, outcol).Value.ToString = dtab.Rows(outpararrayindex).Item(3).ToString And Val(dgschol.Item(5, outcol).Value) <> 0 Then
+                    If dgschol.Item(4, feerow).Value.ToString = dtab.Rows(outpararrayindex).Item(3).ToString And Val(dgschol.Item(5, feerow).Value) <> 0 Then
                         dgschol.Rows.Insert(rowIndex, 1)
                         ' This copies columns 0 to 8 from the fee row. Columns 9 and 10 are filled
                         ' only here, when c is 5.
@@ -208,12 +208,12 @@ Public Class fcalc1
                             If c = 5 Then
                                 ' The discount is the negated percentage of the fee. For example,
                                 ' a fee of 10000 at 15 gives -1500.
-                                dgschol.Item(c, rowIndex).Value = -1 * (dgschol.Item(c, outcol).Value * (dtab.Rows(outpararrayindex).Item(4) / 100))
+                                dgschol.Item(c, rowIndex).Value = -1 * (dgschol.Item(c, feerow).Value * (dtab.Rows(outpararrayindex).Item(4) / 100))
                                 dgschol.Item(9, rowIndex).Value = " - Test schol"
                                 dgschol.Item(10, rowIndex).Value = dtab.Rows(outpararrayindex).Item(4)
                                 sc = sc + 1
                             Else
-                                dgschol.Item(c, rowIndex).Value = dgschol.Item(c, outcol).Value
+                                dgschol.Item(c, rowIndex).Value = dgschol.Item(c, feerow).Value
                             End If
                         Next
                         rowIndex = rowIndex + 1
