@@ -33,14 +33,14 @@ Partial Public Class Home
 
             ' A new transfer10 is created on each click and hosted borderless in the left pane of
             ' Eform1's SplitContainer1.
-            Dim Enquiryform As New transfer10
+            Dim transferform As New transfer10
 
-            Enquiryform.TopLevel = False
+            transferform.TopLevel = False
             Eform1.ltitle.Text = "Transfer Request(S) - Waiting for Forward"
-            Eform1.SplitContainer1.Panel1.Controls.Add(Enquiryform)
-            Enquiryform.FormBorderStyle = Windows.Forms.FormBorderStyle.None
-            Enquiryform.Dock = DockStyle.Fill
-            Enquiryform.Show()
+            Eform1.SplitContainer1.Panel1.Controls.Add(transferform)
+            transferform.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            transferform.Dock = DockStyle.Fill
+            transferform.Show()
         Else
             MsgBox("Sorry! You dont have L3 rights")
             Exit Sub
@@ -68,14 +68,14 @@ Partial Public Class Home
             Eform1.Panel8.Dock = DockStyle.Fill
             Eform1.Show()
 
-            Dim Enquiryform As New transfer11
+            Dim transferform As New transfer11
 
-            Enquiryform.TopLevel = False
+            transferform.TopLevel = False
             Eform1.ltitle.Text = "Transfer Request(S) - Waiting for Approval"
-            Eform1.SplitContainer1.Panel1.Controls.Add(Enquiryform)
-            Enquiryform.FormBorderStyle = Windows.Forms.FormBorderStyle.None
-            Enquiryform.Dock = DockStyle.Fill
-            Enquiryform.Show()
+            Eform1.SplitContainer1.Panel1.Controls.Add(transferform)
+            transferform.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            transferform.Dock = DockStyle.Fill
+            transferform.Show()
         Else
             MsgBox("Sorry! You don't have L3/FUP rights.")
             Exit Sub
