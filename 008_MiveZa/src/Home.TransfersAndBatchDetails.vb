@@ -347,14 +347,14 @@ Partial Public Class Home
             retfollow.TopLevel = False
 
             ' A new retfollow is created for each click and is the one placed in the left pane.
-            Dim registration As New retfollow
+            Dim returnfollowup As New retfollow
 
-            registration.TopLevel = False
+            returnfollowup.TopLevel = False
             Eform1.ltitle.Text = "Instrument Return Followup"
-            Eform1.SplitContainer1.Panel1.Controls.Add(registration)
-            registration.FormBorderStyle = Windows.Forms.FormBorderStyle.None
-            registration.Dock = DockStyle.Fill
-            registration.Show()
+            Eform1.SplitContainer1.Panel1.Controls.Add(returnfollowup)
+            returnfollowup.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            returnfollowup.Dock = DockStyle.Fill
+            returnfollowup.Show()
         Else
             MsgBox("Sorry! You need L2A/L3 level access to view this")
             Exit Sub
