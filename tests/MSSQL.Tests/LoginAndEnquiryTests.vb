@@ -2,7 +2,7 @@ Imports Xunit
 
 ' Issue 54: the one-time code of the login (otpscreen), Enquiry's search by mobile and
 ' the application form's load by registration number (regform), on rows the test puts in.
-Public Class Mends54LoginAndEnquiryTests
+Public Class LoginAndEnquiryTests
 
     Private Shared Function Sql(ByVal db As String, ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql(db, text, values)

@@ -2,7 +2,7 @@ Imports Xunit
 
 ' Issue 56's mends of reguniv, testcents, searcheno, rno1 and testexport1, each on a job a user
 ' does from Form1's menu (the databases of services.sh through the SQL Server stand-in).
-Public Class Mends56RegistrationTests
+Public Class RegistrationSearchAndExportTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)

@@ -3,7 +3,7 @@ Imports Xunit
 
 ' Issue 54's mends of Address, reg1, Reg15 and Quick, each on a job a user does from the start
 ' screen or Form1's menu (the databases of services.sh through the SQL Server stand-in).
-Public Class Mends54RegistrationTests
+Public Class RegistrationEntryTests
 
     ' The box's LostFocus, as leaving it raises (focus does not move under Xvfb).
     Private Shared Sub Leave(ByVal c As Control)

@@ -2,7 +2,7 @@ Imports Xunit
 
 ' Issue 54: Axis Bank Applications (axis), Fee Collection Approval (feeapprove1) and
 ' Batch Association (batchassociate3), each opened from Form1's menu after the login.
-Public Class Mends54AxisAndApprovalTests
+Public Class AxisAndApprovalTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)

@@ -2,7 +2,7 @@ Imports Xunit
 
 ' Issue 56: Transfer (transmenuc) and the online update requests (webedit), each opened from
 ' Form1's menu after the login, on rows the test puts in.
-Public Class Mends56WebAndTransferTests
+Public Class TransferAndOnlineUpdateTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)

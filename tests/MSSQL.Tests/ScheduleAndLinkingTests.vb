@@ -3,7 +3,7 @@ Imports Xunit
 
 ' Bank Statement Linking (Insupdate) and Fee Plans' search (controltables), from Form1's menu after
 ' the login, on rows the test puts in.
-Public Class Mends54ScheduleAndLinkingTests
+Public Class ScheduleAndLinkingTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)

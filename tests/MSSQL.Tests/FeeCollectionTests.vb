@@ -2,7 +2,7 @@ Imports Xunit
 
 ' Fee Dues and Collection (enrollment3), the cases of issue 54's mends: each opened as
 ' FeesTests.FeeDues opens it, on the one due of FeesTests.DueOf and the rows the test adds.
-Public Class Mends54EnrollmentTests
+Public Class FeeCollectionTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)

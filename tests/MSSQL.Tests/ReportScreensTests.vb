@@ -2,7 +2,7 @@ Imports Xunit
 
 ' Cases of issue 54's mends of the report screens (Cash MIS, Registration Count, Not Selected and
 ' Selected Not Joined, Faculty Performance), each from Form1's menu after the login.
-Public Class Mends54ReportsTests
+Public Class ReportScreensTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Return TestDb.Sql("sovereign", text, values)
