@@ -1,7 +1,8 @@
 Imports Xunit
 
-' Issue 54: Axis Bank Applications (axis), Fee Collection Approval (feeapprove1) and
-' Batch Association (batchassociate3), each opened from Form1's menu after the login.
+' Axis Bank Applications (axis), Fee Collection Approval (feeapprove1), Batch Association
+' (batchassociate3), Axis Bank Transactions (Axisb) and Search Registration (Search), each opened
+' from Form1's menu after the login.
 Public Class AxisAndApprovalTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Issue 54: the one-time code of the login (otpscreen), Enquiry's search by mobile and
+' The one-time code of the login (otpscreen), Enquiry's search by mobile and
 ' the application form's load by registration number (regform), on rows the test puts in.
 Public Class LoginAndEnquiryTests
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue 54's mends of Address, reg1, Reg15 and Quick, each on a job a user does from the start
+' Address, reg1, Reg15, Quick, Vital and reg16, each on a job a user does from the start
 ' screen or Form1's menu (the databases of services.sh through the SQL Server stand-in).
 Public Class RegistrationEntryTests
 

@@ -1,7 +1,8 @@
 Imports Xunit
 
-' Issue 56's mends of reguniv, testcents, searcheno, rno1 and testexport1, each on a job a user
-' does from Form1's menu (the databases of services.sh through the SQL Server stand-in).
+' USA University Registration (reguniv), the test-centre help (testcents), Search Enrollment
+' (searcheno), Registration Number Export (rno1) and Test Result Export (testexport1), each on a
+' job a user does from Form1's menu (the databases of services.sh through the SQL Server stand-in).
 Public Class RegistrationSearchAndExportTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

@@ -1,7 +1,7 @@
 Imports Xunit
 
-' Cases of issue 54's mends of the report screens (Cash MIS, Registration Count, Not Selected and
-' Selected Not Joined, Faculty Performance), each from Form1's menu after the login.
+' The report screens (Cash MIS, Registration Count, Not Selected and Selected Not Joined, Faculty
+' Performance, Goal Setting), each from Form1's menu after the login.
 Public Class ReportScreensTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

@@ -1,7 +1,7 @@
 Imports Xunit
 
-' Cases of issue 56's mends of the enrollment reports, the scholarship and the service tax 2015
-' screens, each opened as its opener does after the login.
+' The enrollment reports, the scholarship and the service tax 2015 screens, each opened as its
+' opener does after the login.
 Public Class ReportsAndFeesTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

@@ -1,7 +1,7 @@
 Imports Xunit
 
-' Cases of issue 56's mends of the Seating Plan and the Selected Not Joined (Aid) screens, each from
-' Form1's menu after the login.
+' The Seating Plan and the Selected Not Joined (Aid) screens, each from Form1's menu after the
+' login.
 Public Class ScheduleAndExportTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

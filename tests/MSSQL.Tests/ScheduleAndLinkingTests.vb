@@ -1,8 +1,8 @@
 Imports System.Reflection
 Imports Xunit
 
-' Bank Statement Linking (Insupdate) and Fee Plans' search (controltables), from Form1's menu after
-' the login, on rows the test puts in.
+' Bank Statement Linking (Insupdate), Test Schedules' Edit (Schedule) and Fee Plans' search
+' (controltables), from Form1's menu after the login, on rows the test puts in.
 Public Class ScheduleAndLinkingTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

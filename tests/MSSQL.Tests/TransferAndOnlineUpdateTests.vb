@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Issue 56: Transfer (transmenuc) and the online update requests (webedit), each opened from
+' Transfer (transmenuc) and the online update requests (webedit), each opened from
 ' Form1's menu after the login, on rows the test puts in.
 Public Class TransferAndOnlineUpdateTests
 
