@@ -14,7 +14,7 @@ Partial Public Class Vital
         report1.Refresh()
         report1.DataSourceConnections.Item(0).SetConnection(Ip, Db, Usr, Pas)
         report1.RecordSelectionFormula = "{offlinehallview.regno}= '" & Trim(regno) & "' "
-        DirectCast(report1, Halltcket).DataDefinition.FormulaFields("webcode").Text = """" & webcode(Trim(regno)).ToString() & """"
+        report1.DataDefinition.FormulaFields("webcode").Text = """" & webcode(Trim(regno)).ToString() & """"
         reprintbill.CrystalReportViewer1.ReportSource = report1
         reprintbill.Show()
     End Sub

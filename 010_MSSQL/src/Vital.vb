@@ -206,7 +206,7 @@ Partial Public Class Vital
                 report1.RecordSelectionFormula = "{offlinehallview.regno}= '" & Trim(regno) & "' "
                 ' The quotes make Crystal read the webcode as a string literal rather than as a
                 ' formula expression.
-                DirectCast(report1, Halltcket).DataDefinition.FormulaFields("webcode").Text = """" & webcode(Trim(regno)).ToString() & """"
+                report1.DataDefinition.FormulaFields("webcode").Text = """" & webcode(Trim(regno)).ToString() & """"
                 reprintbill.CrystalReportViewer1.ReportSource = report1
                 reprintbill.CrystalReportViewer1.Refresh()
                 ' Crystal page margins are in twips (1440 per inch), so 350 is about 0.24 inch and
@@ -254,7 +254,7 @@ Partial Public Class Vital
                 report1.Refresh()
                 report1.DataSourceConnections.Item(0).SetConnection(Ip, Db, Usr, Pas)
                 report1.RecordSelectionFormula = "{offlinehallview.regno}= '" & Trim(regno) & "' "
-                DirectCast(report1, Halltcket).DataDefinition.FormulaFields("webcode").Text = """" & webcode(Trim(regno)).ToString() & """"
+                report1.DataDefinition.FormulaFields("webcode").Text = """" & webcode(Trim(regno)).ToString() & """"
                 reprintbill.CrystalReportViewer1.ReportSource = report1
                 reprintbill.CrystalReportViewer1.Refresh()
                 Dim schemaObject = report1.PrintOptions.PageMargins

@@ -35,7 +35,7 @@ Module regentry
                        ({"cpin", "ap", "6"}), ({"ppin", "pp", "6"}), ({"lpin", "lp", "6"}), ({"cmob", "mob", "10"}), ({"insno", "n", "6"})}
             put(n(0), Joined(f, n(1), CInt(n(2))))
         Next
-        put("rc", CStr(DEFAULTRCCODE))
+        put("rc", DEFAULTRCCODE)
         Dim ci = Globalization.CultureInfo.InvariantCulture
         Dim d As Date
         For Each n In {({"insdt", "i"}), ({"dob", "b"})}

@@ -192,7 +192,7 @@ Partial Public Class webedit1
         If Trim(ntsex.Text) = "" Then
             CheckBox15.Checked = False
         End If
-        ntph.Text = CStr(ds13.Tables(0).Rows(RECD)(5).ToString)
+        ntph.Text = (ds13.Tables(0).Rows(RECD)(5).ToString)
         If Trim(ntph.Text) = "" Then
             CheckBox13.Checked = False
         End If
