@@ -485,9 +485,7 @@ Public Class Nregcount
     End Sub
 
     Private Function xcentrecheck() As String
-        Dim qrtemp As Object = ""
-
-        Return qrtemp
+        Return ""
     End Function
 
     Private Sub Nregcount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

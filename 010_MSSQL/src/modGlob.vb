@@ -343,8 +343,7 @@ Module modGlob
             Dim i_OrigWidth As Integer = 1024
             Dim i_CurWidth As Integer = objscreens(0).Bounds.Width
             Dim sin_SFX As Single = i_CurWidth / i_OrigWidth
-            Dim str_returnval As String = (i_OrigSize * sin_SFX).ToString()
-            Return str_returnval
+            Return (i_OrigSize * sin_SFX).ToString()
         Catch ex As Exception
         End Try
     End Function
