@@ -361,15 +361,15 @@ Public Class ExampaperInsert
         myConnection5.ConnectionString = connString1
         Dim command As New SqlCommand(strRead, myConnection5)
         command.Parameters.AddWithValue("@CentCode", cmbCC.Text)
-        Dim ReadStr As SqlDataReader
+        Dim reader As SqlDataReader
         myConnection5.Open()
-        ReadStr = command.ExecuteReader
+        reader = command.ExecuteReader
         Dim cmdInsert2 As SqlCommand
-        If ReadStr.HasRows Then
-            While ReadStr.Read
-                centCode = ReadStr(0).ToString
-                BatLot = ReadStr(1).ToString
-                TN = ReadStr(2).ToString
+        If reader.HasRows Then
+            While reader.Read
+                centCode = reader(0).ToString
+                BatLot = reader(1).ToString
+                TN = reader(2).ToString
                 Dim str5 As String = "Insert Into Papers(CentCode,Lot,TestNo,DOInsert) values (@CentCode,@Lot,@TestNo,@DOInsert)"
                 myConnection6.ConnectionString = connString1
                 myConnection6.Open()
