@@ -15,7 +15,7 @@ Partial Public Class Reg15
     ''' cell spanning colspan columns. Headings and fields are paired by index, so fields needs at
     ''' least as many entries as Headings.
     ''' </summary>
-    Public Shared Sub AddNestedTable(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal IsLastFieldIsBarcode As Boolean, ByVal Headings() As String, ByVal headingcolspan As Integer, ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
+    Public Shared Sub AddNestedTable(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal IsLastFieldIsBarcode As Boolean, ByVal Headings() As String, ByVal headingcolspan As Integer, ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
         Dim celltable As New PdfPTable(numberOfColumns)
         Dim columnWidth() As Integer
         ' Widths are relative, e.g. 18/82 gives the heading column 18% and the value column 82%.
@@ -106,7 +106,7 @@ Partial Public Class Reg15
         Dim cellcontact As New PdfPCell(celltable)
         cellcontact.Padding = 0
         cellcontact.Colspan = colspan
-        cellcontact.Border = cellboder
+        cellcontact.Border = cellborder
         table.AddCell(cellcontact)
 
     End Sub
