@@ -93,7 +93,7 @@ Namespace Global.System.Data.OleDb
 
         Friend ReadOnly Property Factory As DbProviderFactory
             Get
-                Return If(IsJet, JetDatabase.Factory, CType(SqlClient.SqlClientFactory.Instance, DbProviderFactory))
+                Return If(IsJet, JetDatabase.Factory, SqlClient.SqlClientFactory.Instance)
             End Get
         End Property
 
