@@ -13,13 +13,13 @@ namespace SqlServerStandIn
     {
         public class FunctionCallRef { public string Db, Name, Temp; public List<string> Args; }
 
-        class Rw { public int First, Last; public Func<string> Render; }
+        class Rewrite { public int First, Last; public Func<string> Render; }
 
         readonly Session session;
         readonly Dictionary<string, object> pars;
         IList<TSqlParserToken> toks;
-        readonly Dictionary<int, List<Rw>> rws = new Dictionary<int, List<Rw>>();
-        readonly HashSet<Rw> active = new HashSet<Rw>();
+        readonly Dictionary<int, List<Rewrite>> rewrites = new Dictionary<int, List<Rewrite>>();
+        readonly HashSet<Rewrite> active = new HashSet<Rewrite>();
         readonly Dictionary<string, (string db, string table)> tables = new Dictionary<string, (string, string)>(StringComparer.OrdinalIgnoreCase);
         public readonly List<FunctionCallRef> Functions = new List<FunctionCallRef>();
         readonly HashSet<Identifier> plain = new HashSet<Identifier>();
@@ -48,8 +48,8 @@ namespace SqlServerStandIn
         void Add(int first, int last, Func<string> render)
         {
             if (first < 0) return;
-            if (!rws.TryGetValue(first, out var l)) rws[first] = l = new List<Rw>();
-            l.Add(new Rw { First = first, Last = last, Render = render });
+            if (!rewrites.TryGetValue(first, out var l)) rewrites[first] = l = new List<Rewrite>();
+            l.Add(new Rewrite { First = first, Last = last, Render = render });
         }
 
         string Emit(TSqlFragment f) => f == null ? "" : Emit(f.FirstTokenIndex, f.LastTokenIndex);
@@ -59,8 +59,8 @@ namespace SqlServerStandIn
             var sb = new System.Text.StringBuilder();
             for (int i = a; i <= b; i++)
             {
-                Rw pick = null;
-                if (rws.TryGetValue(i, out var l))
+                Rewrite pick = null;
+                if (rewrites.TryGetValue(i, out var l))
                     foreach (var r in l)
                         if (r.Last <= b && !active.Contains(r) && (pick == null || r.Last > pick.Last)) pick = r;
                 if (pick == null) { sb.Append(Token(toks[i])); continue; }
