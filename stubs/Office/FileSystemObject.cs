@@ -10,7 +10,7 @@ namespace Scripting
     [ProgId("Scripting.FileSystemObject")]
     public class FileSystemObject
     {
-        public TextStream OpenTextFile(string FileName, int IOMode = 1, bool Create = false, int Format = 0)
+        public TextStream OpenTextFile(string FileName, int IOMode = (int)Scripting.IOMode.ForReading, bool Create = false, int Format = 0)
         {
             if (IOMode == (int)Scripting.IOMode.ForWriting || (Create && !File.Exists(FileName))) File.WriteAllText(FileName, "");
             return new TextStream(FileName);
