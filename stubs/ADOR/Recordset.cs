@@ -81,8 +81,7 @@ namespace ADOR
 
         void ApplyFilter()
         {
-            var f = filter is string s ? s : "";
-            view.RowFilter = f;
+            view.RowFilter = filter is string s ? s : "";
             position = 0;
             pending = null;
             edited = deletedCurrent = false;

@@ -63,8 +63,7 @@ namespace Microsoft.VisualBasic.Compatibility.VB6
                 }
                 int n = 1;
                 while (i + n < style.Length && char.ToLowerInvariant(style[i + n]) == char.ToLowerInvariant(c)) n++;
-                var run = char.ToLowerInvariant(c);
-                switch (run)
+                switch (char.ToLowerInvariant(c))
                 {
                     case 'd': sb.Append(n >= 5 ? "d" : new string('d', n)); afterHour = false; break;
                     case 'y': sb.Append(n >= 3 ? "yyyy" : "yy"); afterHour = false; break;
