@@ -9,10 +9,10 @@ using System.Text;
 
 namespace SqlServerStandIn
 {
-    class Rd
+    class MessageReader
     {
         readonly byte[] b; public int P;
-        public Rd(byte[] bytes, int at) { b = bytes; P = at; }
+        public MessageReader(byte[] bytes, int at) { b = bytes; P = at; }
         public bool More => P < b.Length;
         public byte U8() => b[P++];
         public ushort U16() { var v = BitConverter.ToUInt16(b, P); P += 2; return v; }
@@ -33,7 +33,7 @@ namespace SqlServerStandIn
     {
         static readonly DateTime Base1900 = new DateTime(1900, 1, 1);
 
-        static Param ReadParam(Rd r)
+        static Param ReadParam(MessageReader r)
         {
             var p = new Param { Name = r.Str(r.U8()) };
             p.Output = (r.U8() & 1) != 0;
@@ -118,10 +118,10 @@ namespace SqlServerStandIn
             return p;
         }
 
-        static byte[] Len16(Rd r) { int n = r.U16(); return n == 0xFFFF ? null : r.Bytes(n); }
-        static DateTime DateTime8(Rd r) { int days = r.I32(); uint ticks = (uint)r.I32(); return Base1900.AddDays(days).AddMilliseconds(Math.Round(ticks * 10 / 3.0)); }
-        static DateTime Date3(Rd r) { var b = r.Bytes(3); return new DateTime(1, 1, 1).AddDays(b[0] | (b[1] << 8) | (b[2] << 16)); }
-        static TimeSpan Time(Rd r, int n, int scale)
+        static byte[] Len16(MessageReader r) { int n = r.U16(); return n == 0xFFFF ? null : r.Bytes(n); }
+        static DateTime DateTime8(MessageReader r) { int days = r.I32(); uint ticks = (uint)r.I32(); return Base1900.AddDays(days).AddMilliseconds(Math.Round(ticks * 10 / 3.0)); }
+        static DateTime Date3(MessageReader r) { var b = r.Bytes(3); return new DateTime(1, 1, 1).AddDays(b[0] | (b[1] << 8) | (b[2] << 16)); }
+        static TimeSpan Time(MessageReader r, int n, int scale)
         {
             var b = r.Bytes(n); long v = 0;
             for (int i = n - 1; i >= 0; i--) v = (v << 8) | b[i];
@@ -131,7 +131,7 @@ namespace SqlServerStandIn
 
         void Rpc(byte[] b)
         {
-            var r = new Rd(b, SkipHeaders(b));
+            var r = new MessageReader(b, SkipHeaders(b));
             int nameLen = r.U16();
             string name = nameLen == 0xFFFF ? null : r.Str(nameLen);
             int procId = nameLen == 0xFFFF ? r.U16() : 0;
