@@ -207,12 +207,12 @@ Public Class Otsfunctions
         NestedTable.SetTotalWidth(New Single() {5, 95})
         For n As Integer = 0 To Headings.Length - 1
 
-            Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize - 1, 2, Color.BLACK))
+            Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize - 1, Font.ITALIC, Color.BLACK))
             Dim listcell As New PdfPCell(listField)
             listcell.Border = 0
             listcell.HorizontalAlignment = Element.ALIGN_RIGHT
             NestedTable.AddCell(listcell)
-            Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+            Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
             Dim hdncell As New PdfPCell(hdngValue)
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
 
@@ -612,9 +612,9 @@ Public Class Otsfunctions
             Dim fontsize2 As Integer = 11
             For n As Integer = 0 To fnames2.Length - 1
                 If cf = True Then
-                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize + 2, 1, Color.BLACK))
+                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize + 2, Font.BOLD, Color.BLACK))
                 Else
-                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
                 End If
                 fieldcell = New PdfPCell(field)
                 fieldcell.Border = 0
@@ -622,15 +622,15 @@ Public Class Otsfunctions
                 Tbl2.AddCell(fieldcell)
                 If n = fnames2.Length - 1 Then
                     If cf = True Then
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2 + 2, 1, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2 + 2, Font.BOLD, Color.BLACK))
                     Else
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2, 1, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2, Font.BOLD, Color.BLACK))
                     End If
                 Else
                     If cf = True Then
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize + 1, 0, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize + 1, Font.NORMAL, Color.BLACK))
                     Else
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
                     End If
                 End If
                 fieldvalue = New PdfPCell(phrase)
@@ -714,19 +714,19 @@ Public Class Otsfunctions
             Tbl4.SetTotalWidth(New Single() {20.0F, 80.0F})
             For n As Integer = 0 To sname2.Length - 1
                 If cf = True Then
-                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize + 2, 1, Color.BLACK))
+                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize + 2, Font.BOLD, Color.BLACK))
                     Dim hdcell As PdfPCell = New PdfPCell(hdngs)
                     hdcell.Border = 0
                     hdcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbl4.AddCell(hdcell)
-                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize + 2, 0, Color.BLACK))
+                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize + 2, Font.NORMAL, Color.BLACK))
                 Else
-                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
                     Dim hdcell As PdfPCell = New PdfPCell(hdngs)
                     hdcell.Border = 0
                     hdcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbl4.AddCell(hdcell)
-                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
                 End If
                 fieldvalue = New PdfPCell(phrase)
                 fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
@@ -743,9 +743,9 @@ Public Class Otsfunctions
                 Dim hs() As String = New String() {"Remarks"}
                 Dim hv() As String = New String() {remx}
                 If cf = True Then
-                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize + 2, 1, Color.BLACK))
+                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize + 2, Font.BOLD, Color.BLACK))
                 Else
-                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
                 End If
 
                 fieldvalue = New PdfPCell(phrase)
@@ -753,9 +753,9 @@ Public Class Otsfunctions
                 fieldvalue.Border = 0
                 Tbl4.AddCell(fieldvalue)
                 If cf = True Then
-                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize + 2, 0, Color.BLACK))
+                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize + 2, Font.NORMAL, Color.BLACK))
                 Else
-                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
                 End If
                 fieldvalue = New PdfPCell(phrase)
                 fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
@@ -1090,7 +1090,7 @@ Public Class Otsfunctions
     End Sub
 
     Private Shared Sub AddParagraph(ByVal table As PdfPTable, ByVal Text As String, ByVal Margintop As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
-        Dim phrase As New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+        Dim phrase As New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
         phrase.Alignment = Element.ALIGN_JUSTIFIED
 
         Dim cell As New PdfPCell(phrase)
@@ -1103,9 +1103,9 @@ Public Class Otsfunctions
     Private Shared Sub AddParagraphc(ByVal table As PdfPTable, ByVal Text As String, ByVal Margintop As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
         Dim phrase As New Paragraph
         If style = 1 Then
-            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
         Else
-            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
         End If
 
         phrase.Alignment = Element.ALIGN_MIDDLE

@@ -12,7 +12,7 @@ Partial Public Class str15_each
     ''' </summary>
     Private Sub fillduepay1(ByRef doc1, ByRef writer, ByRef dtd, ByVal duecont, ByVal paycont, ByRef dt)
         Dim i As Object, j As Int32, k As Object, n As Int16
-        Dim cell As Object = New PdfPCell(New Phrase(" ", FontFactory.GetFont("calibri", 11, 1, New Color(196, 23, 27))))
+        Dim cell As Object = New PdfPCell(New Phrase(" ", FontFactory.GetFont("calibri", 11, iTextSharp.text.Font.BOLD, New Color(196, 23, 27))))
         Dim mtxt As Object, rowtot As Object
         ' Cells fill this table left to right, so the order of the four AddCell calls below
         ' decides which nested table sits in which quarter.

@@ -24,7 +24,7 @@ Partial Public Class str15_each
         table.LockedWidth = True
         table.DefaultCell.Border = 0
         table.DefaultCell.BorderWidth = 0
-        Dim c1 As Object = New PdfPCell(New PdfPCell(New Phrase("ENROLMENT  REPORT", FontFactory.GetFont("calibri", 11, 1, New iTextSharp.text.Color(196, 23, 27))))) 'CMYK 11, 96, 79, 5 --> RGB 196 23 27
+        Dim c1 As Object = New PdfPCell(New PdfPCell(New Phrase("ENROLMENT  REPORT", FontFactory.GetFont("calibri", 11, iTextSharp.text.Font.BOLD, New iTextSharp.text.Color(196, 23, 27))))) 'CMYK 11, 96, 79, 5 --> RGB 196 23 27
         c1.BorderWidth = 0.0F
         c1.BorderWidthLeft = 0
         c1.BorderWidthRight = 0
@@ -34,7 +34,7 @@ Partial Public Class str15_each
         c1.Colspan = 4
         c1.HorizontalAlignment = 1
         table.AddCell(c1)
-        c1 = New PdfPCell(New Phrase("Student & Program Details", FontFactory.GetFont("calibri", 9, 0, iTextSharp.text.Color.BLACK)))
+        c1 = New PdfPCell(New Phrase("Student & Program Details", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.HorizontalAlignment = 3
         c1.Border = 0
         c1.PaddingBottom = 5
@@ -314,7 +314,7 @@ Partial Public Class str15_each
         ' Details and photo flow into the document below the title banner.
         doc1.Add(comtable)
         table.FlushContent() 'delete the content of the first table so that the same table can be used again
-        c1 = New PdfPCell(New Phrase("Details of Dues and Collections", FontFactory.GetFont("calibri", 9, 0, iTextSharp.text.Color.BLACK)))
+        c1 = New PdfPCell(New Phrase("Details of Dues and Collections", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.HorizontalAlignment = 3
         c1.Border = 0
         c1.PaddingBottom = 5

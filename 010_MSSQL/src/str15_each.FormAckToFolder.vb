@@ -103,25 +103,25 @@ Partial Public Class str15_each
         Dim hdrline1() As String = {""}
         For i As Integer = 0 To hdrline.Length - 1
             ' The third GetFont argument is the style: 1 is bold and 0 is normal.
-            PdfPhrase1 = New iTextSharp.text.Phrase(hdrline(i), FontFactory.GetFont("calibri", 12, 1, itextsharp.text.Color.RED))
+            PdfPhrase1 = New iTextSharp.text.Phrase(hdrline(i), FontFactory.GetFont("calibri", 12, iTextSharp.text.Font.BOLD, itextsharp.text.Color.RED))
             PdfCell1 = New iTextSharp.text.pdf.PdfPCell(PdfPhrase1)
             PdfCell1.Border = 0
             ' The alignment numbers are 0 = left, 1 = center and 3 = justified.
             PdfCell1.HorizontalAlignment = 1
             tabl3.AddCell(PdfCell1)
-            PdfPhrase = New iTextSharp.text.Phrase(hdrline1(i), FontFactory.GetFont("calibri", 12, 0, itextsharp.text.Color.RED))
+            PdfPhrase = New iTextSharp.text.Phrase(hdrline1(i), FontFactory.GetFont("calibri", 12, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.RED))
             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
             PdfCell.HorizontalAlignment = 0
             PdfCell.Border = 0
             tabl3.AddCell(PdfCell)
         Next
 
-        PdfPhrase1 = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.RED))
+        PdfPhrase1 = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.RED))
         PdfCell1 = New iTextSharp.text.pdf.PdfPCell(PdfPhrase1)
         PdfCell1.Border = 0
         PdfCell1.HorizontalAlignment = 1
         tabl3.AddCell(PdfCell1)
-        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, 0, itextsharp.text.Color.RED))
+        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.RED))
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = 0
         PdfCell.Border = 0
@@ -185,7 +185,7 @@ Partial Public Class str15_each
         tabl2.DefaultCell.BorderWidthTop = 0
 
         ' The leading spaces indent the first line of the justified paragraph.
-        PdfPhrase = New iTextSharp.text.Phrase("          This is an acknowledgement of the revised Service Tax collection with following details. ", FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase("          This is an acknowledgement of the revised Service Tax collection with following details. ", FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
@@ -210,7 +210,7 @@ Partial Public Class str15_each
         logo(4) = studyt
         ' The first two fields share one shaded row as label, value, label, value. That fills all
         ' four columns.
-        PdfPhrase = New iTextSharp.text.Phrase(tbs(0), FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase(tbs(0), FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLACK))
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.VerticalAlignment = Element.ALIGN_MIDDLE
         PdfCell.Border = 0
@@ -221,7 +221,7 @@ Partial Public Class str15_each
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.BackgroundColor = itextsharp.text.Color.LIGHT_GRAY
         tabl1.AddCell(PdfCell)
-        PdfPhrase = New iTextSharp.text.Phrase(logo(0), FontFactory.GetFont("calibri", 8, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase(logo(0), FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
         PdfCell.Border = 0
@@ -232,7 +232,7 @@ Partial Public Class str15_each
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.BackgroundColor = itextsharp.text.Color.LIGHT_GRAY
         tabl1.AddCell(PdfCell)
-        PdfPhrase = New iTextSharp.text.Phrase(tbs(1), FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase(tbs(1), FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLACK))
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
         PdfCell.Border = 0
@@ -243,7 +243,7 @@ Partial Public Class str15_each
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.BackgroundColor = itextsharp.text.Color.LIGHT_GRAY
         tabl1.AddCell(PdfCell)
-        PdfPhrase = New iTextSharp.text.Phrase(logo(1), FontFactory.GetFont("calibri", 8, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase(logo(1), FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
         PdfCell.Border = 0
@@ -259,7 +259,7 @@ Partial Public Class str15_each
         ' four-column row per field. Without the span, the cells would flow into the next row and
         ' misalign.
         For i As Int16 = 2 To 4
-            PdfPhrase = New iTextSharp.text.Phrase(tbs(i), FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLACK))
+            PdfPhrase = New iTextSharp.text.Phrase(tbs(i), FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLACK))
             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
             PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
             PdfCell.Border = 0
@@ -269,7 +269,7 @@ Partial Public Class str15_each
             PdfCell.BorderWidthBottom = 0.25
             PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
             tabl1.AddCell(PdfCell)
-            PdfPhrase = New iTextSharp.text.Phrase(logo(i), FontFactory.GetFont("calibri", 8, 1, itextsharp.text.Color.BLUE))
+            PdfPhrase = New iTextSharp.text.Phrase(logo(i), FontFactory.GetFont("calibri", 8, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
             PdfCell.VerticalAlignment = iTextSharp.text.Element.ALIGN_MIDDLE
             PdfCell.Colspan = 3
@@ -286,21 +286,21 @@ Partial Public Class str15_each
 
         Dim tabl6 As New iTextSharp.text.pdf.PdfPTable(1)
         tabl6.SetTotalWidth({100})
-        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.Border = 0
         tabl6.AddCell(PdfCell)
 
-        PdfPhrase = New iTextSharp.text.Phrase("Dues on Servicetax Revision 2015", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase("Dues on Servicetax Revision 2015", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.Border = 0
         tabl6.AddCell(PdfCell)
 
-        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
@@ -321,14 +321,14 @@ Partial Public Class str15_each
         For i As Int16 = 0 To 8
 
             If (i = 0 Or i = 8) Then
-                PdfPhrase = New iTextSharp.text.Phrase(hdrline4(i), FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLACK))
+                PdfPhrase = New iTextSharp.text.Phrase(hdrline4(i), FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLACK))
                 PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
                 PdfCell.Border = 0
                 PdfCell.HorizontalAlignment = Element.ALIGN_CENTER
                 tabl7.AddCell(PdfCell)
 
             Else
-                PdfPhrase = New iTextSharp.text.Phrase(hdrline4(i), FontFactory.GetFont("calibri", 9, 0, itextsharp.text.Color.BLACK))
+                PdfPhrase = New iTextSharp.text.Phrase(hdrline4(i), FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
                 PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
                 PdfCell.Border = 0
                 PdfCell.BorderWidthLeft = 0.25
@@ -362,14 +362,14 @@ Partial Public Class str15_each
                 For rw As Int16 = 0 To dtGrid.Rows.Count - 1
                     For cn As Int16 = 0 To 8
                         If (cn = 0 Or cn = 8) Then
-                            PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 9, 0, itextsharp.text.Color.BLACK))
+                            PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
                             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
                             PdfCell.Border = 0
                             PdfCell.HorizontalAlignment = Element.ALIGN_CENTER
                             tabl7.AddCell(PdfCell)
 
                         Else
-                            PdfPhrase = New iTextSharp.text.Phrase(dtGrid.Rows(rw).Item(cn - 1).ToString, FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLACK))
+                            PdfPhrase = New iTextSharp.text.Phrase(dtGrid.Rows(rw).Item(cn - 1).ToString, FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLACK))
                             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
                             PdfCell.Border = 0
                             PdfCell.BorderWidthLeft = 0.25
@@ -391,21 +391,21 @@ Partial Public Class str15_each
         Dim tabl9 As New iTextSharp.text.pdf.PdfPTable(1)
         tabl9.SetTotalWidth({100})
 
-        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.Border = 0
         tabl9.AddCell(PdfCell)
 
-        PdfPhrase = New iTextSharp.text.Phrase("Payments on Service Tax Revision 2015", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase("Payments on Service Tax Revision 2015", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
         PdfCell.Border = 0
         tabl9.AddCell(PdfCell)
 
-        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLUE))
+        PdfPhrase = New iTextSharp.text.Phrase(" ", FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLUE))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
@@ -422,7 +422,7 @@ Partial Public Class str15_each
         tbs1 = New String() {"Slno", "Mode", "Inst. Dated", "insamount", "Drawn from", "Instrument No.", "Receipt"}
 
         For i As Int16 = 0 To 6
-            PdfPhrase = New iTextSharp.text.Phrase(tbs1(i), FontFactory.GetFont("calibri", 9, 0, itextsharp.text.Color.BLACK))
+            PdfPhrase = New iTextSharp.text.Phrase(tbs1(i), FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
             PdfCell.Border = 0
             PdfCell.BorderWidthLeft = 0.25
@@ -451,7 +451,7 @@ Partial Public Class str15_each
 
                 For rw As Int16 = 0 To dtGrid.Rows.Count - 1
                     For cn As Int16 = 0 To 6
-                        PdfPhrase = New iTextSharp.text.Phrase(dtGrid.Rows(rw).Item(cn).ToString, FontFactory.GetFont("calibri", 9, 1, itextsharp.text.Color.BLACK))
+                        PdfPhrase = New iTextSharp.text.Phrase(dtGrid.Rows(rw).Item(cn).ToString, FontFactory.GetFont("calibri", 9, iTextSharp.text.Font.BOLD, itextsharp.text.Color.BLACK))
                         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
                         PdfCell.Border = 0
                         PdfCell.BorderWidthLeft = 0.25
@@ -473,7 +473,7 @@ Partial Public Class str15_each
         ' Four empty cells in this two-column table make two spacer rows above the date and
         ' signature line.
         For i As Int16 = 1 To 4
-            PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+            PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
             PdfCell.FixedHeight = 150
             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
             PdfCell.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -483,7 +483,7 @@ Partial Public Class str15_each
 
         ' This prints local time as day, abbreviated month name in the current culture, four-digit
         ' year and 24-hour time.
-        PdfPhrase = New iTextSharp.text.Phrase("Date : " & Convert.ToDateTime(Now).ToString("dd MMM yyyy HH:mm"), FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase("Date : " & Convert.ToDateTime(Now).ToString("dd MMM yyyy HH:mm"), FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_LEFT
@@ -508,7 +508,7 @@ Partial Public Class str15_each
             cour = dtGrid.Rows(0).Item(0).ToString
         End If
 
-        PdfPhrase = New iTextSharp.text.Phrase("For " & LTrim(RTrim(cour)), FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase("For " & LTrim(RTrim(cour)), FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -517,7 +517,7 @@ Partial Public Class str15_each
         tabl13.AddCell(PdfCell)
 
         For i As Int16 = 1 To 4
-            PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+            PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
             PdfCell.FixedHeight = 150
             PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
             PdfCell.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -525,14 +525,14 @@ Partial Public Class str15_each
             tabl13.AddCell(PdfCell)
         Next
 
-        PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase("", FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_RIGHT
         PdfCell.Border = 0
         tabl13.AddCell(PdfCell)
 
-        PdfPhrase = New iTextSharp.text.Phrase("Auto generated by Sovereign", FontFactory.GetFont("calibri", 10, 0, itextsharp.text.Color.BLACK))
+        PdfPhrase = New iTextSharp.text.Phrase("Auto generated by Sovereign", FontFactory.GetFont("calibri", 10, iTextSharp.text.Font.NORMAL, itextsharp.text.Color.BLACK))
         PdfCell.FixedHeight = 150
         PdfCell = New iTextSharp.text.pdf.PdfPCell(PdfPhrase)
         PdfCell.HorizontalAlignment = Element.ALIGN_RIGHT
