@@ -325,8 +325,8 @@ Public Class FilterOn
 
     Private Sub cmdSyllabus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSyllabus.Click
         If txtID.Text <> "" And cmbPPL.Text <> "" Then
-            ' Existing syllabus rows are looked up on connString, not connString1, before the syllabus screen
-            ' opens.
+            ' Existing syllabus rows are looked up on connString, not connString1, before the syllabus
+            ' screen opens.
             stt = "Select * from Syllabus  where allotmentid='" + txtID.Text.Replace("'", "''") + "'"
             ds1 = New DataSet
             If connection.State = ConnectionState.Open Then connection.Close()

@@ -1,8 +1,8 @@
 Imports Xunit
 
 ' Fee Dues and Collection (enrollment3): approval requests, Merge, Excess to Admin, wallet, NEFT,
-' payment ids and the banks of the rows; each opened as FeesTests.FeeDues opens it, on the one due
-' of FeesTests.DueOf and the rows the test adds.
+' payment ids, the banks of the rows and the pending enrollment of a registration; each opened as
+' FeesTests.FeeDues opens it, on the one due of FeesTests.DueOf and the rows the test adds.
 Public Class FeeCollectionTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object

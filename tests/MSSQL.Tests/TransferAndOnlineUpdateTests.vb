@@ -1,7 +1,7 @@
 Imports Xunit
 
-' Transfer (transmenuc) and the online update requests (webedit), each opened from
-' Form1's menu after the login, on rows the test puts in.
+' Transfer (transmenuc), the online update requests (webedit) and their review (webedit1), each
+' opened from Form1's menu after the login, on rows the test puts in.
 Public Class TransferAndOnlineUpdateTests
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
