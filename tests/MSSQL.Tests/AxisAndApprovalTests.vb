@@ -19,13 +19,13 @@ Public Class AxisAndApprovalTests
     ' Last show a row without a slip with an empty slip box, not the slip of the row shown before.
     <Fact>
     Public Sub AxisBankRowButtonsShowAnEmptyBoxForARowWithoutThatColumn()
-        Sql("delete from axisbank where formname='AXIS TEST 54'")
-        Sql("insert into axisbank (brid, tranid, formnumber, formname, payinslipnumber) values ('B54A', 'T1', 'F54A', 'AXIS TEST 54', null), ('B54B', 'T2', 'F54B', 'AXIS TEST 54', 'S54B'), ('B54C', 'T3', 'F54C', 'AXIS TEST 54', null)")
+        Sql("delete from axisbank where formname='AXIS FORM'")
+        Sql("insert into axisbank (brid, tranid, formnumber, formname, payinslipnumber) values ('B54A', 'T1', 'F54A', 'AXIS FORM', null), ('B54B', 'T2', 'F54B', 'AXIS FORM', 'S54B'), ('B54C', 'T3', 'F54C', 'AXIS FORM', null)")
         LoginTests.RunUi(Sub()
                              Dim s = OpenAxis()
                              s.ListBox2.SelectedItem = "FORMNAME"
-                             s.TextBox1.Text = "AXIS TEST 54"
-                             s.ListBox1.SelectedItem = "AXIS TEST 54"
+                             s.TextBox1.Text = "AXIS FORM"
+                             s.ListBox1.SelectedItem = "AXIS FORM"
                              s.Button16.PerformClick()
                              s.Button14.PerformClick()
                              Assert.Equal({"B54B", "S54B"}, {s.tbid.Text, s.tslip.Text})
@@ -43,15 +43,15 @@ Public Class AxisAndApprovalTests
     ' The applications search by registration date: the day listed picks that day's application.
     <Fact>
     Public Sub AxisApplicationSearchByRegistrationDateShowsThatDaysApplication()
-        Sql("delete from aapps where candidatename='APP TEST FIFTYFOUR'")
-        Sql("insert into aapps (candidatename, tregno, dateregd) values ('APP TEST FIFTYFOUR', 'T541', '2031-03-04')")
+        Sql("delete from aapps where candidatename='APP TEST APPLICANT'")
+        Sql("insert into aapps (candidatename, tregno, dateregd) values ('APP TEST APPLICANT', 'T541', '2031-03-04')")
         LoginTests.RunUi(Sub()
                              Dim s = OpenAxis()
                              s.Button20.PerformClick()
                              s.ListBox3.SelectedItem = "DATEREGD"
                              s.TextBox9.Text = "20310304"
                              s.ListBox4.SelectedIndex = 0
-                             Assert.Equal({"App Test Fiftyfour", "T541"}, {s.tcname.Text, s.treg.Text})
+                             Assert.Equal({"App Test Applicant", "T541"}, {s.tcname.Text, s.treg.Text})
                          End Sub)
     End Sub
 
@@ -130,7 +130,7 @@ Public Class AxisAndApprovalTests
     <Fact>
     Public Sub SearchRegistrationOfAUserWithoutTestCentresFindsNothing()
         Sql("delete from registration where regno='54S0000001'")
-        Sql("insert into registration (regno, testcentre, candidatename) values ('54S0000001', '101', 'SEARCH FIFTYFOUR')")
+        Sql("insert into registration (regno, testcentre, candidatename) values ('54S0000001', '101', 'SEARCH CANDIDATE')")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.LoginForm1.controlcentres = "rc like 'Z54'"

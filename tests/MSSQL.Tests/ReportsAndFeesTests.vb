@@ -56,9 +56,9 @@ Public Class ReportsAndFeesTests
                                          MSSQL.modGlob.viewTableMaster2("select eno,feehead ,sum(amt) as amt,st,duedate,min(mode) as mode,min(feecategory) as feecategory,favour,refundable from feedues where eno='" & Eno & "' group by duedate,eno,feehead,st,favour,refundable", "feedetails1", fees.dgcollections)
                                          Dim s = MSSQL.My.MyProject.Forms.scholadd
                                          s.Show()
-                                         s.scholt.Text = "MERIT56"
+                                         s.scholt.Text = "BURSARY"
                                          s.scholc.Text = Eno
-                                         s.schold.Text = "MERIT 56"
+                                         s.schold.Text = "ON MERIT"
                                          s.scholf.Text = "TF,BF"
                                          s.scholp.Text = "net"
                                          s.scholv.Text = "500,300"
@@ -84,8 +84,8 @@ Public Class ReportsAndFeesTests
         Sql("insert into studycentres (studycentrecode, shortname, companycode) values ('56', 'T56', 'SU')")
         Sql("delete from companies where companycode='SU'")
         Sql("insert into companies (companycode, companyname) values ('SU', 'SOLRENOR Services 16')")
-        Sql("delete from banks where bankname='BANK 56'")
-        Sql("insert into banks (bankname) values ('BANK 56')")
+        Sql("delete from banks where bankname='ST BANK'")
+        Sql("insert into banks (bankname) values ('ST BANK')")
         Sql("insert into st15demand (eno, cstudy, candidatename, totins, amount, lastdate) values (@p0, '56', 'KIRAN', 3, 450, @p1)", Eno, Today.AddDays(30))
         Sql("insert into st15companies values ('56', 'Course Fee', 'SOLRENOR Limited')")
         Sql("delete from payments where enrollmentno=@p0", Eno)
@@ -103,11 +103,11 @@ Public Class ReportsAndFeesTests
                                          two.tdated.Text = Today.ToString("yyyy-MM-dd")
                                          two.tamt.Text = "450"
                                          two.Button1.PerformClick()
-                                         two.cmbbank.Text = "BANK 56"
+                                         two.cmbbank.Text = "ST BANK"
                                          two.Button1.PerformClick()
                                      End Sub)
         Assert.Contains("Please select a bank name.", boxes)
-        Assert.Equal("450|BANK 56", CStr(Sql("select concat(insamt, '|', insbank) from st15collections where eno=@p0", Eno)))
+        Assert.Equal("450|ST BANK", CStr(Sql("select concat(insamt, '|', insbank) from st15collections where eno=@p0", Eno)))
     End Sub
 
     ' ST Instruments' Proceed (str15_each) for dues with a company whose payments all went to another
@@ -130,7 +130,7 @@ Public Class ReportsAndFeesTests
         Sql("insert into StudentID (studID, CandidateName, FatherName, sex) values ('S56K', 'RAVI', 'MOHAN', 1)")
         Sql("insert into companies values ('FF', 'SOLRENOR Foundation 16', 'Road 16', @p0)", png.ToArray())
         Sql("insert into feedues (eno, feehead, amt, st, favour) values (@p0, 'TF', 1000, 14, 'SOLRENOR Foundation 16')", Eno)
-        Sql("insert into payments (enrollmentno, mode, instrumentno, insdated, drawnfrom, insamount, accountname, receiptno) values (@p0, 'CHQ', '565656', '2015-07-01', 'BANK 56', 999, 'NONE56', 'R56/1')", Eno)
+        Sql("insert into payments (enrollmentno, mode, instrumentno, insdated, drawnfrom, insamount, accountname, receiptno) values (@p0, 'CHQ', '565656', '2015-07-01', 'ST BANK', 999, 'NOCOMP', 'R56/1')", Eno)
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
                              MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentStCollection.PerformClick()

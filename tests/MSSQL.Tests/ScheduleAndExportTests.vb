@@ -21,7 +21,7 @@ Public Class ScheduleAndExportTests
     Public Sub SeatingPlanNumbersSheetCodesPastTheirWidth()
         Dim td = Today.AddDays(561)
         TestDb.Sql("registration", "delete from testcentres where testcentrecode='T56'")
-        TestDb.Sql("registration", "insert into testcentres (testcentrecode, testcentrename, shortname, controlcentre) values ('T56', 'Test Centre 56', 'S56', '11')")
+        TestDb.Sql("registration", "insert into testcentres (testcentrecode, testcentrename, shortname, controlcentre) values ('T56', 'Seating Centre', 'S56', '11')")
         Sql("delete from registration where regno like '56P%'")
         Sql("insert into registration (regno, testcentre, testdate, class, live) values ('56P0001', 'T56', @p0, '08', 1), ('56P0002', 'T56', @p0, '08', 1)", td)
         LoginTests.RunUi(Sub()
