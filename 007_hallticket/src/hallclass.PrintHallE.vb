@@ -20,11 +20,11 @@ Partial Public Class hallclass
         End If
         Dim doc As New Document(PageSize.A4, 5, 5, 25, 5)
         Dim myfilestream As FileStream
-        Dim PdfCopy As Object
+        Dim writer As Object
         ' If the file cannot be created, the method exits here and nothing else is built.
         Try
             myfilestream = New FileStream(finalpdf, FileMode.Create, FileAccess.Write)
-            PdfCopy = PdfWriter.GetInstance(doc, myfilestream)
+            writer = PdfWriter.GetInstance(doc, myfilestream)
         Catch ex As Exception
             msg = "Error in opening file for writing. Please close pdf file if it is already open."
             Exit Sub
@@ -79,7 +79,7 @@ Partial Public Class hallclass
         c1.BorderWidthLeft = 0.2
         c1.BorderWidthRight = 0.2
         c1.BorderWidth = 0.2
-        c1.HorizontalAlignment = 1
+        c1.HorizontalAlignment = Element.ALIGN_CENTER
         table.AddCell(c1)
 
         Dim arr As String()
@@ -104,23 +104,23 @@ Partial Public Class hallclass
         Dim p2 As PdfPCell
         Dim i As Integer
         Dim j As Integer
-        Dim fontsice As Integer = 8
+        Dim fontsize As Integer = 8
         For i = 0 To clm.Length - 1
-            phx = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+            phx = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c2 = New PdfPCell(phx)
             c2.Border = 0
-            c2.HorizontalAlignment = 0
+            c2.HorizontalAlignment = Element.ALIGN_LEFT
             tab7.AddCell(c2)
             p7 = New Phrase()
             ' Index 6 is the registration number, shown bold at 11 pt instead of 8.
             If i = 6 Then
-                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsice + 3, Font.BOLD, iTextSharp.text.Color.BLACK))
+                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsize + 3, Font.BOLD, iTextSharp.text.Color.BLACK))
             Else
-                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+                p7 = New Phrase(arr(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             End If
 
             c1 = New PdfPCell(p7)
-            c1.HorizontalAlignment = 0
+            c1.HorizontalAlignment = Element.ALIGN_LEFT
             c1.Border = 0
             tab7.AddCell(c1)
         Next
@@ -199,13 +199,13 @@ Partial Public Class hallclass
         End If
 
         For i = 0 To bbs
-            phw = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+            phw = New Phrase(clm(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c2 = New PdfPCell(phw)
             c2.Border = 0
-            c2.HorizontalAlignment = 0
+            c2.HorizontalAlignment = Element.ALIGN_LEFT
             tab2.AddCell(c2)
-            c9 = New iTextSharp.text.pdf.PdfPCell(New Phrase(arr1(i), FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
-            c9.HorizontalAlignment = 0
+            c9 = New iTextSharp.text.pdf.PdfPCell(New Phrase(arr1(i), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+            c9.HorizontalAlignment = Element.ALIGN_LEFT
             c9.Border = 0
             tab2.AddCell(c9)
         Next
@@ -217,7 +217,7 @@ Partial Public Class hallclass
         tab3.SetTotalWidth(New Single() {19, 27, 27, 27})
 
 
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Details for making the fee payment through NEFT for Enrollment in SOLRENOR ( After the Test Result is declared)", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Details for making the fee payment through NEFT for Enrollment in SOLRENOR ( After the Test Result is declared)", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.Colspan = 4
         c1.Border = 0
         tab3.AddCell(c1)
@@ -229,26 +229,26 @@ Partial Public Class hallclass
         Dim p133 As Phrase
         Dim c133 As PdfPCell
         For i = 0 To clm.Length - 1
-            p133 = New Phrase(clm(i).ToString, FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK))
+            p133 = New Phrase(clm(i).ToString, FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK))
             c133 = New PdfPCell(p133)
             c133.Border = 1
             c133.BorderWidthLeft = 0.2
             c133.BorderWidthBottom = 0.2
             c133.BorderWidthRight = 0.2
             c133.BorderWidthTop = 0.2
-            c133.HorizontalAlignment = 0
+            c133.HorizontalAlignment = Element.ALIGN_LEFT
             tab3.AddCell(c133)
         Next
 
         ' Each label cell plus a value spanning 3 columns completes one four-column row.
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("IFSC Code and Bank Details", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("IFSC Code and Bank Details", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         tab3.AddCell(c1)
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("UTIB0CCH274 (Axis Bank, Centralized collection Hub, Mumbai). The alphabet in the  IFSC code after UTIB is number zero and not the English alphabet - O", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("UTIB0CCH274 (Axis Bank, Centralized collection Hub, Mumbai). The alphabet in the  IFSC code after UTIB is number zero and not the English alphabet - O", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.Colspan = 3
         tab3.AddCell(c1)
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Note", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("Note", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         tab3.AddCell(c1)
-        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("If you are executing this NEFT from Axis Bank portal / App, still choose Funds Transfer to other Bank A/C | Never use IMPS/Cash Deposit or RTGS in place of NEFT | If you do not have online / Mobile banking facility for your Bank AC, you can request your Bank Branch (any Bank) to execute NEFT | For more queries on Fee payment through NEFT visit www.solrenor.com/neft", FontFactory.GetFont("calibri", fontsice, Font.NORMAL, iTextSharp.text.Color.BLACK)))
+        c1 = New iTextSharp.text.pdf.PdfPCell(New Phrase("If you are executing this NEFT from Axis Bank portal / App, still choose Funds Transfer to other Bank A/C | Never use IMPS/Cash Deposit or RTGS in place of NEFT | If you do not have online / Mobile banking facility for your Bank AC, you can request your Bank Branch (any Bank) to execute NEFT | For more queries on Fee payment through NEFT visit www.solrenor.com/neft", FontFactory.GetFont("calibri", fontsize, Font.NORMAL, iTextSharp.text.Color.BLACK)))
         c1.Colspan = 3
         tab3.AddCell(c1)
 
@@ -258,8 +258,8 @@ Partial Public Class hallclass
 
         Dim p1 As New Phrase("Important Instructions", FontFactory.GetFont("calibri", 8, Font.NORMAL, iTextSharp.text.Color.BLACK))
         Dim co As New PdfPCell(p1)
-        co.HorizontalAlignment = 0
-        co.HorizontalAlignment = 0
+        co.HorizontalAlignment = Element.ALIGN_LEFT
+        co.HorizontalAlignment = Element.ALIGN_LEFT
         co.Border = 0
         tab4.AddCell(co)
         table.AddCell(tab4)
@@ -292,15 +292,15 @@ Partial Public Class hallclass
             ph11 = New iTextSharp.text.Phrase(arrm(i), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.ITALIC, iTextSharp.text.Color.BLACK))
             c11 = New iTextSharp.text.pdf.PdfPCell(ph11)
             c11.Border = 0
-            ' Alignment 1 centres the item letter.
-            c11.HorizontalAlignment = 1
+            ' Centres the item letter.
+            c11.HorizontalAlignment = Element.ALIGN_CENTER
             tab5.AddCell(c11)
 
             ph10 = New iTextSharp.text.Phrase(arrn(i), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK))
             c10 = New iTextSharp.text.pdf.PdfPCell(ph10)
-            c10.HorizontalAlignment = 0
-            ' Alignment 3 justifies the text and replaces the value set on the line above.
-            c10.HorizontalAlignment = 3
+            c10.HorizontalAlignment = Element.ALIGN_LEFT
+            ' Justifies the text, replacing the value set on the line above.
+            c10.HorizontalAlignment = Element.ALIGN_JUSTIFIED
             c10.Border = 0
             tab5.AddCell(c10)
         Next
@@ -311,15 +311,15 @@ Partial Public Class hallclass
         Dim ph4 As New iTextSharp.text.Phrase("By writing this test you agree to the terms and conditions of the online / offline registration available on SOLRENOR website and brochure. The registered office of SOLRENOR is in New Delhi and all disputes, if any, would be vested in the courts of Delhi / New Delhi only." & Chr(13) & Chr(13), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK))
         Dim c17 As iTextSharp.text.pdf.PdfPCell
         c17 = New iTextSharp.text.pdf.PdfPCell(ph4)
-        c17.HorizontalAlignment = 0
-        c17.HorizontalAlignment = 3
+        c17.HorizontalAlignment = Element.ALIGN_LEFT
+        c17.HorizontalAlignment = Element.ALIGN_JUSTIFIED
         c17.Border = 0
         tab7.AddCell(c17)
 
         ph4 = New iTextSharp.text.Phrase(Chr(13) & "Date                          Place                                        Signature of the Student                                                Signature of the Parent/Guardian" & Chr(13) & Chr(13), FontFactory.GetFont("calibri", 8I, iTextSharp.text.Font.NORMAL, iTextSharp.text.Color.BLACK))
         c17 = New iTextSharp.text.pdf.PdfPCell(ph4)
-        c17.HorizontalAlignment = 0
-        c17.HorizontalAlignment = 3
+        c17.HorizontalAlignment = Element.ALIGN_LEFT
+        c17.HorizontalAlignment = Element.ALIGN_JUSTIFIED
         c17.Border = 0
         tab7.AddCell(c17)
 
@@ -332,7 +332,7 @@ Partial Public Class hallclass
         doc.Add(table)
 
         ' DirectContent is held as Object, so the calls that follow are late-bound.
-        Dim cb As Object = PdfCopy.DirectContent
+        Dim cb As Object = writer.DirectContent
 
         ' The path outlines a 115 by 149 point photo box near the top right of the A4 page. Stroke
         ' further down draws it.

@@ -61,7 +61,7 @@ Public Class feecalc
                     ' Input must be exactly ddMMyyyy, matching the 8-character limit. It is
                     ' reformatted to yyyy-MM-dd for the procedure.
                     Dim dt As DateTime = DateTime.ParseExact(Trim(t_testdate.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    td = System.Convert.ToDateTime(dt).ToString("yyyy-MM-dd")
+                    td = dt.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("Date Conversion Error.")
                     Return
@@ -204,7 +204,7 @@ Public Class feecalc
             If Trim(t_testdate.Text) <> "" Then
                 Try
                     Dim dt As DateTime = DateTime.ParseExact(Trim(t_testdate.Text), "ddMMyyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    td = System.Convert.ToDateTime(dt).ToString("yyyy-MM-dd")
+                    td = dt.ToString("yyyy-MM-dd")
                 Catch ex As Exception
                     MsgBox("Date Conversion Error.")
                     Return
@@ -284,8 +284,8 @@ Public Class feecalc
 
             ' Both arrays have the same length once the comma check passes, so MyArray1(ij) lines
             ' up with MyArray(ij).
-            Dim MyArray() As String = Me.TextBox2.Text.ToString.Split(",")
-            Dim MyArray1() As String = Me.TextBox1.Text.ToString.Split(",")
+            Dim MyArray() As String = Me.TextBox2.Text.Split(",")
+            Dim MyArray1() As String = Me.TextBox1.Text.Split(",")
 
             Dim ij As Short
 

@@ -113,11 +113,11 @@ Public Class Otsfunctions
         table.AddCell(BarcodeCell)
     End Sub
     Private Sub AddNestedTable1(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal IsLastFieldIsBarcode As Boolean, ByVal Headings() As String, ByVal headingcolspan As Integer _
-        , ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
-        Dim NstedTable As New PdfPTable(numberOfColumns)
+        , ByVal fields() As String, ByVal fieldcolspan As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
+        Dim NestedTable As New PdfPTable(numberOfColumns)
         Dim cell As PdfPCell
         Dim widths() As Integer = New Integer() {18, 82}
-        NstedTable.SetWidths(widths)
+        NestedTable.SetWidths(widths)
         If IsLastFieldIsBarcode.Equals(False) Then
             For n As Integer = 0 To Headings.Length - 1
 
@@ -126,7 +126,7 @@ Public Class Otsfunctions
                 listcell.Border = 0
                 listcell.HorizontalAlignment = style
                 listcell.Colspan = headingcolspan
-                NstedTable.AddCell(listcell)
+                NestedTable.AddCell(listcell)
                 Dim hdngValue As Phrase
                 If style = Element.ALIGN_LEFT Then
                     hdngValue = New Phrase(fields(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
@@ -136,10 +136,10 @@ Public Class Otsfunctions
 
                 Dim hdncell As PdfPCell
                 hdncell = New PdfPCell(hdngValue)
-                hdncell.HorizontalAlignment = 0
+                hdncell.HorizontalAlignment = Element.ALIGN_LEFT
                 hdncell.Border = 0
                 hdncell.Colspan = fieldcolspan
-                NstedTable.AddCell(hdncell)
+                NestedTable.AddCell(hdncell)
             Next
         Else
             For n As Integer = 0 To Headings.Length - 2
@@ -149,7 +149,7 @@ Public Class Otsfunctions
                 listcell.Border = 0
                 listcell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
                 listcell.Colspan = headingcolspan
-                NstedTable.AddCell(listcell)
+                NestedTable.AddCell(listcell)
 
 
                 Dim hdngValue As Phrase
@@ -161,69 +161,69 @@ Public Class Otsfunctions
                 End If
 
                 Dim hdncell As New PdfPCell(hdngValue)
-                hdncell.HorizontalAlignment = 0
+                hdncell.HorizontalAlignment = Element.ALIGN_LEFT
                 hdncell.Border = 0
                 hdncell.Colspan = fieldcolspan
-                NstedTable.AddCell(hdncell)
+                NestedTable.AddCell(hdncell)
             Next
-            AddBarCode(NstedTable, fields(fields.Length - 1), 3, 0)
+            AddBarCode(NestedTable, fields(fields.Length - 1), 3, 0)
         End If
 
 
-        Dim cell1 As New PdfPCell(NstedTable)
+        Dim cell1 As New PdfPCell(NestedTable)
         cell1.Padding = 0
         cell1.Colspan = colspan
-        cell1.Border = cellboder
+        cell1.Border = cellborder
         table.AddCell(cell1)
 
     End Sub
     Private Sub AddNestedTableu(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, _
                ByVal fields() As String, _
                ByVal fontsize As Single, _
-               ByVal style As Integer, ByVal cellboder As Integer)
-        Dim NstedTable As New PdfPTable(numberOfColumns)
+               ByVal style As Integer, ByVal cellborder As Integer)
+        Dim NestedTable As New PdfPTable(numberOfColumns)
         For n As Integer = 0 To Headings.Length - 1
             Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize, 7, Color.BLACK))
             Dim listcell As New PdfPCell(listField)
             listcell.Border = 0
             listcell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
-            NstedTable.AddCell(listcell)
+            NestedTable.AddCell(listcell)
 
 
             Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", 9, Font.NORMAL, Color.BLACK))
             Dim hdncell As New PdfPCell(hdngValue)
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
             hdncell.Border = 0
-            NstedTable.AddCell(hdncell)
+            NestedTable.AddCell(hdncell)
 
         Next
-        Dim cell As New PdfPCell(NstedTable)
+        Dim cell As New PdfPCell(NestedTable)
         cell.Padding = 0
-        cell.Border = cellboder
+        cell.Border = cellborder
         table.AddCell(cell)
     End Sub
-    Private Sub Addlist(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, ByVal fields() As String, ByVal fontsize As Single, ByVal style As Integer, ByVal cellboder As Integer)
-        Dim NstedTable As New PdfPTable(numberOfColumns)
-        NstedTable.SetTotalWidth(New Single() {5, 95})
+    Private Sub Addlist(ByVal table As PdfPTable, ByVal numberOfColumns As Integer, ByVal Headings() As String, ByVal fields() As String, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
+        Dim NestedTable As New PdfPTable(numberOfColumns)
+        NestedTable.SetTotalWidth(New Single() {5, 95})
         For n As Integer = 0 To Headings.Length - 1
 
-            Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize - 1, 2, Color.BLACK))
+            Dim listField As Phrase = New Phrase(Headings(n), FontFactory.GetFont("calibri", fontsize - 1, Font.ITALIC, Color.BLACK))
             Dim listcell As New PdfPCell(listField)
             listcell.Border = 0
             listcell.HorizontalAlignment = Element.ALIGN_RIGHT
-            NstedTable.AddCell(listcell)
-            Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+            NestedTable.AddCell(listcell)
+            Dim hdngValue As New Phrase(fields(n), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
             Dim hdncell As New PdfPCell(hdngValue)
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
 
             hdncell.HorizontalAlignment = PdfPCell.ALIGN_JUSTIFIED
             hdncell.Border = 0
-            NstedTable.AddCell(hdncell)
+            NestedTable.AddCell(hdncell)
 
         Next
-        Dim cell1 As New PdfPCell(NstedTable)
+        Dim cell1 As New PdfPCell(NestedTable)
         cell1.Padding = 0
-        cell1.Border = cellboder
+        cell1.Border = cellborder
         table.AddCell(cell1)
 
     End Sub
@@ -507,7 +507,7 @@ Public Class Otsfunctions
             Dim phrase As Phrase = New Phrase
             Dim field As Phrase = New Phrase
             Dim fieldcell As PdfPCell = New PdfPCell(field)
-            Dim fiedlvalue As PdfPCell = New PdfPCell(phrase)
+            Dim fieldvalue As PdfPCell = New PdfPCell(phrase)
             If cf = True Then
                 Dim Tbloffice As PdfPTable = New PdfPTable(4)
                 Tbloffice.SetTotalWidth(New Single() {20.0F, 45.0F, 15.0F, 20.0F})
@@ -528,11 +528,11 @@ Public Class Otsfunctions
                     fieldcell.Border = 0
                     fieldcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbloffice.AddCell(fieldcell)
-                    phrase = New Phrase(fvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                    fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = 0
-                    fiedlvalue.Border = 0
-                    Tbloffice.AddCell(fiedlvalue)
+                    phrase = New Phrase(fvalues(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
+                    fieldvalue = New PdfPCell(phrase)
+                    fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                    fieldvalue.Border = 0
+                    Tbloffice.AddCell(fieldvalue)
                 Next
                 table.AddCell(Tbloffice)
 
@@ -549,11 +549,11 @@ Public Class Otsfunctions
                     fieldcell.Border = 0
                     fieldcell.HorizontalAlignment = Element.ALIGN_LEFT
                     TblReg.AddCell(fieldcell)
-                    phrase = New Phrase(rvalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                    fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = 0
-                    fiedlvalue.Border = 0
-                    TblReg.AddCell(fiedlvalue)
+                    phrase = New Phrase(rvalues(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
+                    fieldvalue = New PdfPCell(phrase)
+                    fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                    fieldvalue.Border = 0
+                    TblReg.AddCell(fieldvalue)
                 Next
                 table.AddCell(TblReg)
             End If
@@ -583,11 +583,11 @@ Public Class Otsfunctions
                     fieldcell.Border = 0
                     fieldcell.HorizontalAlignment = Element.ALIGN_CENTER
                     Tblhead.AddCell(fieldcell)
-                    phrase = New Phrase(svalues(n), FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                    fiedlvalue = New PdfPCell(phrase)
-                    fiedlvalue.HorizontalAlignment = 0
-                    fiedlvalue.Border = 0
-                    Tblhead.AddCell(fiedlvalue)
+                    phrase = New Phrase(svalues(n), FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
+                    fieldvalue = New PdfPCell(phrase)
+                    fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                    fieldvalue.Border = 0
+                    Tblhead.AddCell(fieldvalue)
                 Next
                 table.AddCell(Tblhead)
             End If
@@ -595,11 +595,11 @@ Public Class Otsfunctions
             If page2 = True Then
                 Dim Tbl3 As PdfPTable = New PdfPTable(1)
                 Tbl3.SetTotalWidth(New Single() {100})
-                phrase = New Phrase("Please take 2 printouts of this Hallticket and paste your recent passport size photograph on both the copies. Submit one copy to the examination controller during the test and get the 2nd copy validated by the examination controller. Only students who bring both copies of the Hallticket with photographs will be allowed to write the exams.", FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_JUSTIFIED
-                fiedlvalue.Border = 0
-                Tbl3.AddCell(fiedlvalue)
+                phrase = New Phrase("Please take 2 printouts of this Hallticket and paste your recent passport size photograph on both the copies. Submit one copy to the examination controller during the test and get the 2nd copy validated by the examination controller. Only students who bring both copies of the Hallticket with photographs will be allowed to write the exams.", FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_JUSTIFIED
+                fieldvalue.Border = 0
+                Tbl3.AddCell(fieldvalue)
                 table.AddCell(Tbl3)
             End If
             'Hallticket receipt fee tbl start
@@ -612,9 +612,9 @@ Public Class Otsfunctions
             Dim fontsize2 As Integer = 11
             For n As Integer = 0 To fnames2.Length - 1
                 If cf = True Then
-                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize + 2, 1, Color.BLACK))
+                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize + 2, Font.BOLD, Color.BLACK))
                 Else
-                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+                    field = New Phrase(fnames2(n), FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
                 End If
                 fieldcell = New PdfPCell(field)
                 fieldcell.Border = 0
@@ -622,21 +622,21 @@ Public Class Otsfunctions
                 Tbl2.AddCell(fieldcell)
                 If n = fnames2.Length - 1 Then
                     If cf = True Then
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2 + 2, 1, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2 + 2, Font.BOLD, Color.BLACK))
                     Else
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2, 1, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize2, Font.BOLD, Color.BLACK))
                     End If
                 Else
                     If cf = True Then
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize + 1, 0, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize + 1, Font.NORMAL, Color.BLACK))
                     Else
-                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+                        phrase = New Phrase(fvalues2(n), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
                     End If
                 End If
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = PdfPCell.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl2.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = PdfPCell.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl2.AddCell(fieldvalue)
             Next
             Dim imgi As Image = CreateBarcodeImage(Replace(dt.Rows(0)("regno").ToString, " ", ""))
 
@@ -653,7 +653,7 @@ Public Class Otsfunctions
             Tbl2.AddCell(ic)
 
             Dim webcde As String = ""
-            If regno.ToString.Length <> 19 Then
+            If regno.Length <> 19 Then
 
 
                 Dim dt5 As DataTable
@@ -714,24 +714,24 @@ Public Class Otsfunctions
             Tbl4.SetTotalWidth(New Single() {20.0F, 80.0F})
             For n As Integer = 0 To sname2.Length - 1
                 If cf = True Then
-                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize + 2, 1, Color.BLACK))
+                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize + 2, Font.BOLD, Color.BLACK))
                     Dim hdcell As PdfPCell = New PdfPCell(hdngs)
                     hdcell.Border = 0
                     hdcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbl4.AddCell(hdcell)
-                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize + 2, 0, Color.BLACK))
+                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize + 2, Font.NORMAL, Color.BLACK))
                 Else
-                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+                    Dim hdngs As Phrase = New Phrase(sname2(n), FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
                     Dim hdcell As PdfPCell = New PdfPCell(hdngs)
                     hdcell.Border = 0
                     hdcell.HorizontalAlignment = Element.ALIGN_LEFT
                     Tbl4.AddCell(hdcell)
-                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+                    phrase = New Phrase(svalues2(n), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
                 End If
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl4.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl4.AddCell(fieldvalue)
             Next
 
 
@@ -743,24 +743,24 @@ Public Class Otsfunctions
                 Dim hs() As String = New String() {"Remarks"}
                 Dim hv() As String = New String() {remx}
                 If cf = True Then
-                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize + 2, 1, Color.BLACK))
+                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize + 2, Font.BOLD, Color.BLACK))
                 Else
-                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+                    phrase = New Phrase(hs(0), FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
                 End If
 
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl4.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl4.AddCell(fieldvalue)
                 If cf = True Then
-                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize + 2, 0, Color.BLACK))
+                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize + 2, Font.NORMAL, Color.BLACK))
                 Else
-                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+                    phrase = New Phrase(hv(0), FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
                 End If
-                fiedlvalue = New PdfPCell(phrase)
-                fiedlvalue.HorizontalAlignment = Element.ALIGN_LEFT
-                fiedlvalue.Border = 0
-                Tbl4.AddCell(fiedlvalue)
+                fieldvalue = New PdfPCell(phrase)
+                fieldvalue.HorizontalAlignment = Element.ALIGN_LEFT
+                fieldvalue.Border = 0
+                Tbl4.AddCell(fieldvalue)
             End If
             table.AddCell(Tbl4)
             If inst = True Then
@@ -1029,7 +1029,7 @@ Public Class Otsfunctions
         c.Border = 0
         Tblbar.AddCell(c)
         Dim fbphrase As Phrase = New Phrase
-        fbphrase = New Phrase("/SOLRENORIndia123 - Public announcements regarding this test will be done through our Facebook page. Follow us for regular updates.", FontFactory.GetFont("calibri", 9, 0, Color.BLACK))
+        fbphrase = New Phrase("/SOLRENORIndia123 - Public announcements regarding this test will be done through our Facebook page. Follow us for regular updates.", FontFactory.GetFont("calibri", 9, Font.NORMAL, Color.BLACK))
         Dim fbcell As PdfPCell = New PdfPCell(fbphrase)
         fbcell.HorizontalAlignment = PdfPCell.ALIGN_LEFT
         fbcell.VerticalAlignment = PdfPCell.ALIGN_RIGHT
@@ -1044,7 +1044,7 @@ Public Class Otsfunctions
         Dim nxtvalues() As String = New String() {""}
         AddNestedTableu(Tblnst, 2, nxtname, nxtvalues, 8, 0, 0)
         Dim phrase As Phrase = New Phrase
-        phrase = New Phrase("Visit www.solrenorlogin.com and create an online Student / Parent account. Use Add Registration Link on the web page and add your Registration Number mentioned here with the help of web access code. Once you are done with this, update your user profile online. If you already have an account at www.solrenorlogin.com, you need to only add your Registration No. Parents can add Registration / Enrollment numbers of more than one child in the same account.", FontFactory.GetFont("calibri", 8, 0, Color.BLACK))
+        phrase = New Phrase("Visit www.solrenorlogin.com and create an online Student / Parent account. Use Add Registration Link on the web page and add your Registration Number mentioned here with the help of web access code. Once you are done with this, update your user profile online. If you already have an account at www.solrenorlogin.com, you need to only add your Registration No. Parents can add Registration / Enrollment numbers of more than one child in the same account.", FontFactory.GetFont("calibri", 8, Font.NORMAL, Color.BLACK))
         Dim pxcell As PdfPCell = New PdfPCell(phrase)
         pxcell.HorizontalAlignment = Element.ALIGN_JUSTIFIED
         pxcell.VerticalAlignment = Element.ALIGN_RIGHT
@@ -1090,7 +1090,7 @@ Public Class Otsfunctions
     End Sub
 
     Private Shared Sub AddParagraph(ByVal table As PdfPTable, ByVal Text As String, ByVal Margintop As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
-        Dim phrase As New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+        Dim phrase As New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
         phrase.Alignment = Element.ALIGN_JUSTIFIED
 
         Dim cell As New PdfPCell(phrase)
@@ -1103,9 +1103,9 @@ Public Class Otsfunctions
     Private Shared Sub AddParagraphc(ByVal table As PdfPTable, ByVal Text As String, ByVal Margintop As Integer, ByVal colspan As Integer, ByVal fontsize As Single, ByVal style As Integer, ByVal cellborder As Integer)
         Dim phrase As New Paragraph
         If style = 1 Then
-            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, 1, Color.BLACK))
+            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, Font.BOLD, Color.BLACK))
         Else
-            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, 0, Color.BLACK))
+            phrase = New Paragraph(Text, FontFactory.GetFont("calibri", fontsize, Font.NORMAL, Color.BLACK))
         End If
 
         phrase.Alignment = Element.ALIGN_MIDDLE

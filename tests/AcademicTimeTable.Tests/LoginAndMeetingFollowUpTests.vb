@@ -3,9 +3,9 @@ Imports System.Reflection
 Imports Academic_TimeTable
 Imports Xunit
 
-' Issue 56's mends of 011's Login and Meeting Follow Up (Mainfrm's menu Follow Up), on rows each
+' Cases of 011's Login and Meeting Follow Up (Mainfrm's menu Follow Up), on rows each
 ' test puts in through the SQL Server stand-in.
-Public Class Mends56LoginAndMeetingTests
+Public Class LoginAndMeetingFollowUpTests
     Private Shared ReadOnly Property Screens As Academic_TimeTable.My.MyProject.MyForms
         Get
             Return Academic_TimeTable.My.MyProject.Forms
@@ -59,8 +59,8 @@ Public Class Mends56LoginAndMeetingTests
     ' A meeting of today (a date column, so midnight) is offered with its time.
     <Fact>
     Public Sub MeetingFollowUpOffersTodaysMeetingAndItsTime()
-        Run(Mod1.CN1, "Delete from WebConTT where Class='M56'")
-        Run(Mod1.CN1, "Insert into WebConTT(SchedDat,TS,Class,MeetType) values('" & Format(Date.Today, "yyyy-MM-dd") & "','07:45','M56','PTM')")
+        Run(Mod1.CN1, "Delete from WebConTT where Class='MFU'")
+        Run(Mod1.CN1, "Insert into WebConTT(SchedDat,TS,Class,MeetType) values('" & Format(Date.Today, "yyyy-MM-dd") & "','07:45','MFU','PTM')")
         Try
             LoginTests.RunUi(Sub()
                                  LoginTests.OpenMainfrm().FollowUpToolStripMenuItem1.PerformClick()
@@ -72,7 +72,7 @@ Public Class Mends56LoginAndMeetingTests
                                  Assert.Contains("07:45", f.cmbMT.Items.Cast(Of Object).Select(Function(o) CStr(o)))
                              End Sub)
         Finally
-            Run(Mod1.CN1, "Delete from WebConTT where Class='M56'")
+            Run(Mod1.CN1, "Delete from WebConTT where Class='MFU'")
         End Try
     End Sub
 
