@@ -356,16 +356,24 @@ Module m1
         Catch ex As Exception
         End Try
     End Sub
-    Sub tempsql(ByVal sqlst, ByVal tn)
+    ''' <summary>prm, where given, holds the values of sqlst's parameters by name.</summary>
+    Sub tempsql(ByVal sqlst, ByVal tn, Optional ByVal prm = Nothing)
         Try
             connectMaster2Database()
             daMaster2 = New SqlClient.SqlDataAdapter(sqlst, conMaster2)
+            If prm IsNot Nothing Then AddParams(daMaster2.SelectCommand, prm)
             dsMaster2.Clear()
             dsMaster2.Reset()
             daMaster2.Fill(dsMaster2, tn)
         Catch ex As Exception
             MsgBox(ex.Message + "LF2.2")
         End Try
+    End Sub
+    ''' <summary>Gives cmd each value of prm as the parameter of its name.</summary>
+    Sub AddParams(ByVal cmd As SqlClient.SqlCommand, ByVal prm As Dictionary(Of String, Object))
+        For Each p In prm
+            cmd.Parameters.AddWithValue(p.Key, p.Value)
+        Next
     End Sub
 
     Sub mastersql1(ByVal sqlst, ByVal tn)

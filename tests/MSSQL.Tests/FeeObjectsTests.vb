@@ -52,6 +52,27 @@ Public Class FeeObjectsTests
         Assert.Equal("Ravi Kumar Singh", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
     End Sub
 
+    ' The same Save with a name that has a quote in it (O'Brien) writes it as typed to both copies.
+    <Fact>
+    Public Sub EditRegistrationSaveWritesANameWithAQuote()
+        Const regno As String = "1001041010101263011"
+        Sql("delete from registration where regno=@p0", regno)
+        Sql("insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Ravi Kumar', '101', 1)", regno)
+        TestDb.Sql("agent", "delete from registration where regno=@p0", regno)
+        TestDb.Sql("agent", "insert into registration (regno, candidatename) values (@p0, 'Ravi Kumar')", regno)
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
+                             Dim r = MSSQL.My.MyProject.Forms.RegEditN
+                             r.prno.Text = regno
+                             r.cname.Text = "ravi o'brien"
+                             r.Button11.PerformClick()
+                             Assert.True(MSSQL.My.MyProject.Forms.Form1.Visible)
+                         End Sub)
+        Assert.Equal("Ravi O'brien", Sql("select candidatename from registration where regno=@p0", regno))
+        Assert.Equal("Ravi O'brien", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
+    End Sub
+
     ' Transfer's Cancel Request takes the waiting request and its pending dues away.
     <Fact>
     Public Sub TransferCancelRequestDeletesTheRequestAndItsDues()
