@@ -310,7 +310,7 @@ Partial Public Class Reg15
     Private Sub ftpmove(ByVal fname, ByVal regno)
         Dim request1 As System.Net.FtpWebRequest = System.Net.FtpWebRequest.Create(My.Settings.HallticketFtpUrl & "/Halltickets/" & regno & ".pdf")
 
-        request1.Credentials = New Net.NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
+        request1.Credentials = New Net.NetworkCredential(My.Settings.HallticketFtpUser, My.Settings.HallticketFtpPassword)
         request1.Method = Net.WebRequestMethods.Ftp.UploadFile
 
         Dim byteFile() As Byte = System.IO.File.ReadAllBytes(fname)

@@ -257,6 +257,24 @@ Namespace My
                 Return CType(Me("HallticketFtpUrl"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_FTP_USER")>  _
+        Public ReadOnly Property HallticketFtpUser() As String
+            Get
+                Return CType(Me("HallticketFtpUser"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_FTP_PASSWORD")>  _
+        Public ReadOnly Property HallticketFtpPassword() As String
+            Get
+                Return CType(Me("HallticketFtpPassword"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
