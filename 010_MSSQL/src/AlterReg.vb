@@ -59,7 +59,7 @@ Partial Public Class AlterReg
                 da2.Fill(dt2)
 
                 If dt2.Rows.Count > 0 Then
-                    sid = rno
+                    sid = dt2.Rows(0)(0).ToString
                     eapps_found = True
                     SIDOLD = sid
 
