@@ -32,8 +32,8 @@ CREATE TABLE IF NOT EXISTS axisbtxn (
   sovinstrumentno varchar(30), mappedinstrumentid varchar(40), autoremarks varchar(500),
   dataflag varchar(20), remarktype varchar(20), axisbtxnid int AUTO_INCREMENT PRIMARY KEY
 );
--- Return reasons: represent / representment 0 where the instrument is not presented again.
-CREATE TABLE IF NOT EXISTS rtncodes (rtncode varchar(10), represent int DEFAULT 0, representment int DEFAULT 0);
+-- Return reasons: represent 0 where the instrument is not presented again.
+CREATE TABLE IF NOT EXISTS rtncodes (rtncode varchar(10), represent int DEFAULT 0);
 
 DELIMITER //
 -- The digits of a text ('SLIP-0042' gives '0042'), none: NULL.
