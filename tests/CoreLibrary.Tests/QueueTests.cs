@@ -51,6 +51,16 @@ namespace CoreLibrary.Tests
         }
 
         [Fact]
+        public void GetChunkDataIndividualReadsTheChunkOfThatId()
+        {
+            ChunkFiles[] chunks = Queue("notes.pdf", "a", "b");
+            ChunkFiles chunk = common.GetChunkDataIndividual(chunks[1].chunk_id);
+            Assert.Equal(chunks[1].chunk_id, chunk.chunk_id);
+            Assert.Equal(1, chunk.chunkorder);
+            Assert.Equal(chunks[1].file_path, chunk.file_path);
+        }
+
+        [Fact]
         public void StartFileSavingJoinsTheChunksInOrderAndCompletesTheQueue()
         {
             string name = Guid.NewGuid() + ".txt";
