@@ -319,10 +319,10 @@ Public Class Additional
         End Try
         If dt.Rows.Count > 0 Then
             If InStr(dt.Rows(0).Item(0).ToString, "Error") > 0 Then
-                response = "Error:" & dt.Rows(0).Item(2).ToString & " :: " & dt.Rows(0).Item(3).ToString
+                response = "Error:" & dt.Rows(0).Item(0).ToString
+            Else
+                response = dt.Rows(0).Item(0).ToString
             End If
-        Else
-            response = dt.Rows(0).Item(0).ToString
         End If
         Return response
 

@@ -212,6 +212,26 @@ Public Class HomeTests
         Assert.Contains("Invalid test date in Registration Number", boxes)
     End Sub
 
+    ' An additional fee collected by NEFT whose instrument number is no NEFT transfer: no remark is
+    ' updated and the collection is saved.
+    <Fact>
+    Public Sub AdditionalNeftCollectionWithNoTransferOfThatNumberIsSaved()
+        Sql("sovereign", "DELETE FROM neft WHERE slno = 900001")
+        Sql("sovereign", "DELETE FROM dues WHERE regno = 'E110000000003'")
+        Sql("sovereign", "DELETE FROM payments WHERE enrollmentno = 'E110000000003'")
+        RunUi({}, Sub()
+                      Dim f As New Additional
+                      f.Show()
+                      global1.current_eno = "E110000000003"
+                      f.cmbmode.Text = "NEFT"
+                      f.tinsno.Text = "900001"
+                      f.tinsdate.Text = "05032018"
+                      f.tamount.Text = "1180"
+                      f.bend.PerformClick()
+                  End Sub)
+        Assert.Equal(1, Sql("sovereign", "SELECT * FROM payments WHERE enrollmentno = 'E110000000003' AND mode = 'NEFT'").Rows.Count)
+    End Sub
+
     ' A user holding centre 111 only may not edit an enrollment of centre 11.
     <Fact>
     Public Sub EditRefusesAnEnrollmentOfACentreTheUserDoesNotHold()
