@@ -66,6 +66,8 @@ CREATE TABLE IF NOT EXISTS wallet (id int AUTO_INCREMENT PRIMARY KEY, user varch
 CREATE TABLE IF NOT EXISTS bank (bankname varchar(100));
 CREATE TABLE IF NOT EXISTS additionalfee (company varchar(100), category varchar(100), feehead varchar(15));
 CREATE TABLE IF NOT EXISTS neft (slno bigint, regno varchar(50), amt bigint, usedfor varchar(200));
+-- Logos uploaded from Home's Admin menu, keyed by the file's name.
+CREATE TABLE IF NOT EXISTS images (enrollmentno varchar(30) NOT NULL PRIMARY KEY, image_data longblob);
 
 -- Collections of the MIS-Finance reports (mode Cash/Wallet/Card/NEFT/Tab) and the export tables.
 CREATE TABLE IF NOT EXISTS collections (centre varchar(10), paydate date, mode varchar(20), amount bigint,
@@ -264,6 +266,9 @@ BEGIN
   UPDATE neft n SET n.usedfor = CONCAT('Additional ', regno) WHERE n.slno = slno;
   SELECT 'Updated', n.slno, n.regno, n.amt FROM neft n WHERE n.slno = slno;
 END//
+-- Home's Logo Upload.
+CREATE OR REPLACE PROCEDURE uspInsertImage(IN image_data longblob, IN enrollmentno varchar(30))
+  REPLACE INTO images (enrollmentno, image_data) VALUES (enrollmentno, image_data)//
 -- A row back means failure (the caller stops); nothing back means done. The instrument ids are the
 -- payments' own keys (sno) after the centre.
 CREATE OR REPLACE PROCEDURE sp_generateinsidA(IN regno varchar(25))
