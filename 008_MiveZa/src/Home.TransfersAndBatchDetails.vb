@@ -392,6 +392,9 @@ Partial Public Class Home
                 ' This constructor stretches the image to exactly 110 by 140 pixels without
                 ' keeping the aspect ratio. A 300 by 300 logo comes out 110 by 140.
                 Dim smallImg As Bitmap = New Bitmap(img, 110, 140)
+                ' The resized copy goes to the temp folder under the picked file's name (the name
+                ' is the key uploaded), so the picked file, still open in img, is left as it was.
+                fileName = Path.Combine(Path.GetTempPath(), Path.GetFileName(fileName))
                 smallImg.Save(fileName, System.Drawing.Imaging.ImageFormat.Jpeg)
                 smallImg.Dispose()
             End Using
