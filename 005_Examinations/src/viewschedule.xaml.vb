@@ -13,7 +13,7 @@ Class Viewschedule
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button1.Click
         Dim rscdetails As New testschedule_rpt
-        rscdetails.DataSourceConnections.Item(0).SetConnection(My.Settings.ReportServer, "EExaminations", "examuser", "<db-password>")
+        rscdetails.DataSourceConnections.Item(0).SetConnection(My.Settings.ReportServer, "EExaminations", My.Settings.DbUser, My.Settings.DbPassword)
         ' Parameter values are set after Refresh, because Refresh resets them. The connection is
         ' set before Refresh so the report reads from that server.
         rscdetails.Refresh()
@@ -32,8 +32,8 @@ End Class
 Module fmodule
     Public ip As String = My.Settings.ReportServer
     Public db As String = "eexaminations"
-    Public usr As String = "examuser"
-    Public sec As String = "<db-password>"
+    Public usr As String = My.Settings.DbUser
+    Public sec As String = My.Settings.DbPassword
     Public loginstatus As Integer
     Public sendmail_v As Integer
     Public uname As String
@@ -44,17 +44,17 @@ Module fmodule
 
     Public ip1 As String = My.Settings.ReportServer
     Public db1 As String = "examinations"
-    Public usr1 As String = "admuser"
-    Public sec1 As String = "<admin-password>"
+    Public usr1 As String = My.Settings.AdminDbUser
+    Public sec1 As String = My.Settings.AdminDbPassword
 
     Public ip3 As String = My.Settings.ReportServer
     Public db3 As String = "exam15"
-    Public usr3 As String = "examuser"
-    Public sec3 As String = "<db-password>"
+    Public usr3 As String = My.Settings.DbUser
+    Public sec3 As String = My.Settings.DbPassword
     Public ip4 As String = My.Settings.ReportServer
     Public db4 As String = "sovereign"
-    Public usr4 As String = "admuser"
-    Public sec4 As String = "<admin-password>"
+    Public usr4 As String = My.Settings.AdminDbUser
+    Public sec4 As String = My.Settings.AdminDbPassword
     Public imdstat As Object
 
     Public CN3A As String = My.Settings.Examinations

@@ -94,6 +94,42 @@ Namespace My
                 Return CType(Me("MailPortal"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("examuser")>  _
+        Public ReadOnly Property DbUser() As String
+            Get
+                Return CType(Me("DbUser"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<db-password>")>  _
+        Public ReadOnly Property DbPassword() As String
+            Get
+                Return CType(Me("DbPassword"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("admuser")>  _
+        Public ReadOnly Property AdminDbUser() As String
+            Get
+                Return CType(Me("AdminDbUser"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<admin-password>")>  _
+        Public ReadOnly Property AdminDbPassword() As String
+            Get
+                Return CType(Me("AdminDbPassword"),String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
