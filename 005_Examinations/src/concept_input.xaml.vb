@@ -37,9 +37,11 @@ Partial Public Class concept_input
             daq.SelectCommand.Parameters.AddWithValue("@qpcode", Trim(Textbox1.Text))
             daq.Fill(dtq)
             ' Leaves before loading the grid when concept rows already exist, so insert_concept
-            ' runs only once per QP code.
+            ' runs only once per QP code; the earlier code's section and paging are cleared so
+            ' Previous, Next and edits do not act on it under this code.
             If dtq.Rows.Count > 0 Then
                 MsgBox("Concept code for this test already existing.")
+                icount = 0 : rowcnt = 0 : datagrid1.ItemsSource = Nothing
                 scn.Close()
                 Exit Sub
             Else
@@ -81,6 +83,8 @@ Partial Public Class concept_input
 
         Else
             MsgBox("Please enter marking scheme first.")
+            ' rowcnt is 0 here; the earlier code's section and paging are cleared as above.
+            icount = 0 : datagrid1.ItemsSource = Nothing
 
         End If
         scn.Close()
