@@ -273,11 +273,12 @@ Partial Public Class EvalStatus
 
                         conn22.ConnectionString = CN5
                         If batchcodecon1 = "" Then
+                            ' The student's response rows, as the batch branch reads them.
                             ' Placeholder order is studentid, qpcode, the centres, then the
                             ' batches, which matches the parameters added below.
-                            query33 = "studentid like ? and qpcode  like   ? and " & centrecodecon1
+                            query33 = "select * from response where studentid like ? and qpcode  like   ? and " & centrecodecon1
                         Else
-                            query33 = "studentid like ? and qpcode like  ? and " & centrecodecon1 & " and " & batchcodecon1
+                            query33 = "select * from response where studentid like ? and qpcode like  ? and " & centrecodecon1 & " and " & batchcodecon1
                         End If
                         query22 = New OleDbCommand(query33, conn22)
                         ' Input is trimmed and upper-cased. The trailing % makes this a prefix
