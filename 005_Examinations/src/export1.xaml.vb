@@ -1081,7 +1081,12 @@ er:
                 sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(1)))
                 sqlClientt.Parameters.AddWithValue("?", If(pitem1, ""))
             ElseIf enos_invalid = "" And qpcodes_invalid = "" Then
-
+                ' No invalid list: the grid holds every [passrecord]=0 row (show_dg1), so the row
+                ' is found by its old studentid alone.
+                sqlClientt = New OleDbCommand("Update [Sheet1$]  set studentid=?,qpcode=? where [passrecord]=0 and studentid=?", conClientt)
+                sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(0)))
+                sqlClientt.Parameters.AddWithValue("?", Convert.ToString(drv(1)))
+                sqlClientt.Parameters.AddWithValue("?", If(pitem1, ""))
             End If
 
             daClientt.SelectCommand = sqlClientt

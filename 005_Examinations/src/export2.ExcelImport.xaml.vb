@@ -201,7 +201,12 @@ Partial Public Class export2
                 sqlClientt.Parameters.AddWithValue("?", pitem1 & "")
 
             ElseIf enos_invalid = "" And qpcodes_invalid = "" Then
-
+                ' No invalid list: the grid holds every [passrecord]=0 row (show_dg1), so the row
+                ' is found by its old studentid alone.
+                sqlClientt = New System.Data.OleDb.OleDbCommand("Update [Sheet1$]  set studentid=?,qpcode=? where [passrecord]=0 and studentid=?", conClientt)
+                sqlClientt.Parameters.AddWithValue("?", drv(0) & "")
+                sqlClientt.Parameters.AddWithValue("?", drv(1) & "")
+                sqlClientt.Parameters.AddWithValue("?", pitem1 & "")
             End If
 
             daClientt.SelectCommand = sqlClientt
