@@ -63,6 +63,7 @@ Partial Public Class Subjectivemarkentry
                 Exit Sub
             End If
             batches = ""
+            ' The batch list takes one batch, as sp_subjective and fn_subjective1..5 take one.
             For Each item As String In clbatch.SelectedItems
                 batches = item
             Next
