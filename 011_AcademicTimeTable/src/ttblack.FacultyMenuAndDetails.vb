@@ -365,12 +365,15 @@ Partial Public Class ttblack
     Private cbc2 As SqlClient.SqlCommandBuilder
     Private dsrClient2 As DataRow
     ''' <summary>
-    ''' Fills dsClient1 with sqlst as table tn through daClient1, on the time-table views (CON1).
+    ''' Fills dsClient1 with sqlst (values p in @p0, @p1...) as table tn through daClient1, on the time-table views (CON1).
     ''' </summary>
-    Sub clientsql1(ByVal sqlst, ByVal tn)
+    Sub clientsql1(ByVal sqlst As Object, ByVal tn As Object, ByVal ParamArray p() As Object)
         Try
             conClient1 = New SqlClient.SqlConnection(CStr(CON1))
             daClient1 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient1)
+            For i As Integer = 0 To UBound(p)
+                daClient1.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+            Next
             dsClient1 = New DataSet
             daClient1.Fill(dsClient1, tn)
         Catch ex As Exception
@@ -378,12 +381,15 @@ Partial Public Class ttblack
         End Try
     End Sub
     ''' <summary>
-    ''' Fills dsClient2 with sqlst as table tn through daClient2, on the time-table views (CON1).
+    ''' Fills dsClient2 with sqlst (values p in @p0, @p1...) as table tn through daClient2, on the time-table views (CON1).
     ''' </summary>
-    Sub clientsql2(ByVal sqlst, ByVal tn)
+    Sub clientsql2(ByVal sqlst As Object, ByVal tn As Object, ByVal ParamArray p() As Object)
         Try
             conClient2 = New SqlClient.SqlConnection(CStr(CON1))
             daClient2 = New SqlClient.SqlDataAdapter(CStr(sqlst), conClient2)
+            For i As Integer = 0 To UBound(p)
+                daClient2.SelectCommand.Parameters.AddWithValue("@p" & i, p(i))
+            Next
             dsClient2 = New DataSet
             daClient2.Fill(dsClient2, tn)
         Catch ex As Exception

@@ -71,9 +71,9 @@ Partial Public Class ttblack
 
                     j = InStr(slotGrid(0, i).value, "-")
 
-                    clientsql2("Delete from timestemp  where (batchcode is null or batchcode='" & batchGrid.columns(k).headertext & "') and  timestart='" & slotGrid(0, i).value.ToString.Substring(0, j - 1) & "' and timeend='" & slotGrid(0, i).value.ToString.Substring(j) & "' and dates='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "'", "f1")
+                    clientsql2("Delete from timestemp  where (batchcode is null or batchcode=@p0) and  timestart=@p1 and timeend=@p2 and dates=@p3", "f1", batchGrid.columns(k).headertext, slotGrid(0, i).value.ToString.Substring(0, j - 1), slotGrid(0, i).value.ToString.Substring(j), Convert.ToDateTime(l1).ToString("yyyy-MM-dd"))
 
-                    clientsql2("Select * from timestemp  where batchcode='" & batchGrid.columns(k).headertext & "' and  timestart='" & slotGrid(0, i).value.ToString.Substring(0, j - 1) & "' and timeend='" & slotGrid(0, i).value.ToString.Substring(j) & "' and dates='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "'", "f1")
+                    clientsql2("Select * from timestemp  where batchcode=@p0 and  timestart=@p1 and timeend=@p2 and dates=@p3", "f1", batchGrid.columns(k).headertext, slotGrid(0, i).value.ToString.Substring(0, j - 1), slotGrid(0, i).value.ToString.Substring(j), Convert.ToDateTime(l1).ToString("yyyy-MM-dd"))
 
 
                     If dsClient2.Tables(0).Rows.Count > 0 Then
@@ -84,7 +84,7 @@ Partial Public Class ttblack
                     For o = 0 To (facGrid.columns.count - 1)
                         If UCase(Trim(facGrid.item(o, i).value)) = "INVIGILATION" Then
                             cl1 = cl1 & "I"
-                            clientsql1("Delete from timestemp  where facultyid='" & facGrid.columns(o).Headertext & "' and batchcode is null and  timestart='" & slotGrid(0, i).value.ToString.Substring(0, j - 1) & "' and timeend='" & slotGrid(0, i).value.ToString.Substring(j) & "' and dates='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "'", "f1")
+                            clientsql1("Delete from timestemp  where facultyid=@p0 and batchcode is null and  timestart=@p1 and timeend=@p2 and dates=@p3", "f1", facGrid.columns(o).Headertext, slotGrid(0, i).value.ToString.Substring(0, j - 1), slotGrid(0, i).value.ToString.Substring(j), Convert.ToDateTime(l1).ToString("yyyy-MM-dd"))
 
                             cbc2 = New SqlCommandBuilder(daClient2)
                             dsrClient2 = dsClient2.Tables("f1").NewRow
@@ -137,7 +137,7 @@ Partial Public Class ttblack
 
                         ElseIf InStr(UCase(Trim(facGrid.item(o, i).value)), "$") > 0 Then
                             cl1 = cl1 & "X"
-                            clientsql1("Delete from timestemp  where facultyid='" & facGrid.columns(o).Headertext & "' and batchcode is null and  timestart='" & slotGrid(0, i).value.ToString.Substring(0, j - 1) & "' and timeend='" & slotGrid(0, i).value.ToString.Substring(j) & "' and dates='" & Convert.ToDateTime(l1).ToString("yyyy-MM-dd") & "'", "f1")
+                            clientsql1("Delete from timestemp  where facultyid=@p0 and batchcode is null and  timestart=@p1 and timeend=@p2 and dates=@p3", "f1", facGrid.columns(o).Headertext, slotGrid(0, i).value.ToString.Substring(0, j - 1), slotGrid(0, i).value.ToString.Substring(j), Convert.ToDateTime(l1).ToString("yyyy-MM-dd"))
 
                             cbc2 = New SqlCommandBuilder(daClient2)
                             dsrClient2 = dsClient2.Tables(0).NewRow

@@ -105,6 +105,24 @@ Public Class TimetableSaveTests
         End Try
     End Sub
 
+    ' A slot typed with a quote for its colon (10:00-11'00): the check only warns, and Save writes
+    ' the slot's rows as typed.
+    <Fact>
+    Public Sub SaveWritesASlotTypedWithAQuote()
+        PutTheWeek()
+        Try
+            Dim boxes = LoginTests.RunUi(Sub()
+                                             Dim f = OpenWeek()
+                                             f.dgslot1(0, 1).Value = "10:00-11'00"
+                                             f.Button5.PerformClick()
+                                         End Sub)
+            Assert.Contains("Completed,", boxes)
+            Assert.Equal(2, CInt(Run("Select count(*) from timestemp where BatchCode in ('TM1','TM2') and Dates='2027-05-05' and TimeStart='10:00' and TimeEnd='11''00'")))
+        Finally
+            ClearTheWeek()
+        End Try
+    End Sub
+
     ' A slot added above the first one (the slot grid's menu, Add): E71 stays on 09:00 in all three
     ' grids, and so in what Save writes.
     <Fact>
