@@ -147,7 +147,7 @@ Public Class UploadPerformanceInterviewRep
         If txtBN.Text <> "" Then
             Dim folder As String = My.Settings.StaffFtpServer & "/PerformanceIntRep/" & FolderName.ToString() & "/"
             Dim requestFTP As Object = DirectCast(FtpWebRequest.Create(folder), FtpWebRequest)
-            requestFTP.Credentials = New NetworkCredential("ftp_user", "ftp_password")
+            requestFTP.Credentials = New NetworkCredential(My.Settings.FtpUser, My.Settings.FtpPassword)
             requestFTP.Method = "NLST"
 
             Try
@@ -160,7 +160,7 @@ Public Class UploadPerformanceInterviewRep
                         requestDir = DirectCast(FtpWebRequest.Create(New Uri(My.Settings.StaffFtpServer & "/PerformanceIntRep/" + FolderName.ToString())), FtpWebRequest)
                         requestDir.Method = "MKD"
                         requestDir.UseBinary = True
-                        requestDir.Credentials = New NetworkCredential("ftp_user", "ftp_password")
+                        requestDir.Credentials = New NetworkCredential(My.Settings.FtpUser, My.Settings.FtpPassword)
                         Dim resp As FtpWebResponse = DirectCast(requestDir.GetResponse(), FtpWebResponse)
                         stream = resp.GetResponseStream()
                         stream.Close()
@@ -192,7 +192,7 @@ Public Class UploadPerformanceInterviewRep
                     filename = System.IO.Path.GetFileName(filename)
                     Dim destinationdirectory As String = (My.Settings.StaffFtpServer & "/PerformanceIntRep/" + FolderName.ToString() & "/") & filename
                     Dim ftprequest As FtpWebRequest = DirectCast(FtpWebRequest.Create(destinationdirectory), FtpWebRequest)
-                    ftprequest.Credentials = New NetworkCredential("ftp_user", "ftp_password")
+                    ftprequest.Credentials = New NetworkCredential(My.Settings.FtpUser, My.Settings.FtpPassword)
                     ftprequest.Method = WebRequestMethods.Ftp.UploadFile
                     Dim bytes As Byte() = File.ReadAllBytes(foundfile)
                     Using rs As Stream = ftprequest.GetRequestStream()
@@ -240,7 +240,7 @@ Public Class UploadPerformanceInterviewRep
             Dim path As String = My.Settings.InstituteFtpServer & "/PerformanceIntRep/PerformIntRep.xls"
 
             Dim request As FtpWebRequest = DirectCast(FtpWebRequest.Create(path), FtpWebRequest)
-            request.Credentials = New NetworkCredential("ftp_user", "ftp_password")
+            request.Credentials = New NetworkCredential(My.Settings.FtpUser, My.Settings.FtpPassword)
             request.KeepAlive = False
             request.UseBinary = True
             request.Method = WebRequestMethods.Ftp.DownloadFile

@@ -160,6 +160,24 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp_user")>  _
+        Public ReadOnly Property FtpUser() As String
+            Get
+                Return CType(Me("FtpUser"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp_password")>  _
+        Public ReadOnly Property FtpPassword() As String
+            Get
+                Return CType(Me("FtpPassword"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8081")>  _
         Public ReadOnly Property InstituteWebSite() As String
             Get
