@@ -105,8 +105,7 @@ Public Class TimetableSaveTests
         End Try
     End Sub
 
-    ' A slot typed with a quote for its colon (10:00-11'00): the check only warns, and Save writes
-    ' the slot's rows as typed.
+    ' A slot typed with a quote for its colon (10:00-11'00): Save writes the slot's rows as typed.
     <Fact>
     Public Sub SaveWritesASlotTypedWithAQuote()
         PutTheWeek()

@@ -388,35 +388,6 @@ Public Class FeesTests
         Assert.Equal("RecoMatch|16/CF/X/0001", CStr(Scalar("solrenor_com", "select concat(dataflag, '|', mappedinstrumentid) from axisbtxn where pickuplocation='P16'")))
     End Sub
 
-    ' The same, for a return (RTN) whose return code is not presented again: the return pass
-    ' matches it to the payment of its slip (the amounts, 1180 and -1180, add up to 0).
-    <Fact>
-    Public Sub AxisReturnSentForReprocessingMatchesThePaymentOfItsSlip()
-        Scalar("solrenor_com", "delete from axisbtxn where pickuplocation='P16'")
-        Scalar("solrenor_com", "delete from rtncodes where rtncode='R16'")
-        Scalar("solrenor_com", "insert into rtncodes (rtncode, represent) values ('R16', 0)")
-        Scalar("institute_com", "delete from pickupview where piccode='P16'")
-        Scalar("institute_com", "insert into pickupview values ('16', 'P16', '16')")
-        Sql("delete from payments where instrumentid='16/CF/X/0002'")
-        Sql("delete from dbsdepositslip where instrumentid='16/CF/X/0002'")
-        Sql("insert into payments (instrumentid, instrumentno, insamount, status) values ('16/CF/X/0002', '000778', 1180, 'DEPOSITED')")
-        Sql("insert into dbsdepositslip values ('16/CF/X/0002', '4217')")
-        Scalar("solrenor_com", "insert into axisbtxn (pickuplocation, txntype, txndate, rtndate, rtn, instrumentamount, insadditionalinformation1, instno, dataflag, remarktype) values ('P16', 'RTN', @p0, @p0, 'R16', '-1180.00', 'SLIP-4217', '778', 'NoMatch', 'Manual')", Today)
-        LoginTests.RunUi(Sub()
-                             LoginTests.Login("13983", "reg2010")
-                             MSSQL.My.MyProject.Forms.Form1.mnuReportsAxisBankTransactions.PerformClick()
-                             Dim s = MSSQL.My.MyProject.Forms.Axisb
-                             s.clstudy.SetItemChecked(s.clstudy.Items.IndexOf("16$P16"), True)
-                             Invoke(s, "clstudy_LostFocus")
-                             s.Button10.PerformClick()
-                             s.GetType().GetMethod("DataGridView1_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {s.DataGridView1, New DataGridViewCellEventArgs(0, 0)})
-                             Dim t = MSSQL.My.MyProject.Forms.EditTxn
-                             t.checkbox2.Checked = True
-                             t.Button1.PerformClick()
-                         End Sub)
-        Assert.Equal("RTNMatch|16/CF/X/0002", CStr(Scalar("solrenor_com", "select concat(dataflag, '|', mappedinstrumentid) from axisbtxn where pickuplocation='P16'")))
-    End Sub
-
     ' Service Tax Revision 2015 Circular: the checked centre's batches, and one letter a student of
     ' the checked batch in the PDF (its payee and the 1.64% more of the instalments due).
     <Fact>

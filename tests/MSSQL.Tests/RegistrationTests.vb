@@ -119,7 +119,8 @@ Public Class RegistrationTests
         Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
         Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
     End Sub
-    ' Alter Registration: Find by registration number shows its candidate, the sex (a bit) written as
+    ' Alter Registration: Find by registration number shows its candidate and keeps its SID (sid and
+    ' SIDOLD, not the registration number), the sex (a bit) written as
     ' the offline entry's save writes it ('False' for F), and no mobile when the entry had none ('').
     <Fact>
     Public Sub AlterRegistrationFindsTheCandidateOfARegistration()
@@ -137,26 +138,7 @@ Public Class RegistrationTests
                              Assert.Equal("Kiran Shah|F", a.cname.Text & "|" & a.s.Text)
                              Assert.Equal("Pune", a.ccity.Text)
                              Assert.Equal("", a.mob1.Text)
-                         End Sub)
-    End Sub
-
-    ' Alter Registration: Find by registration number keeps the registration's SID (fn_reg) as the
-    ' SID of the candidate found (sid and SIDOLD), not the registration number.
-    <Fact>
-    Public Sub AlterRegistrationKeepsTheSidOfTheRegistration()
-        Const regno As String = "1001111010101260081"
-        Sql("sovereign", "delete from studentid where studid='77003'")
-        Sql("sovereign", "delete from registration where regno=@p0", regno)
-        Sql("sovereign", "insert into studentid (studid, candidatename, mailingcity) values ('77003', 'Asha Nair', 'Kochi')")
-        Sql("sovereign", "insert into registration (regno, sid, live) values (@p0, '77003', 1)", regno)
-        LoginTests.RunUi(Sub()
-                             LoginTests.Login("13983", "reg2010")
-                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAlterRegistration.PerformClick()
-                             Dim a = MSSQL.My.MyProject.Forms.AlterReg
-                             a.pmob.Text = regno
-                             a.Button1.PerformClick()
-                             Assert.Equal("Asha Nair", a.cname.Text)
-                             Assert.Equal("77003|77003", CStr(MSSQL.QuickMod.SID) & "|" & MSSQL.modGlob.SIDOLD)
+                             Assert.Equal("77001|77001", CStr(MSSQL.QuickMod.SID) & "|" & MSSQL.modGlob.SIDOLD)
                          End Sub)
     End Sub
 End Class
