@@ -107,7 +107,8 @@ Partial Public Class EvalStatus
         Dim batchcodes As New List(Of String)
 
         If clcentres.SelectedItems.Count = 0 Then
-            centrecodecon1 = defaultsccode
+            centrecodecon1 = "centrecode in (?)"
+            centrecodes.Add(defaultsccode)
 
         Else
             centrecodecon1 = "centrecode in ("
@@ -174,8 +175,8 @@ Partial Public Class EvalStatus
         Else
 
 
-            ' With no centres selected, centrecodecon1 holds defaultsccode and no centre
-            ' parameters are added, so only qpcode is bound.
+            ' With no centres selected, centrecodecon1 filters on the default centre
+            ' (defaultsccode), bound after qpcode.
             If clbatch.SelectedItems.Count = 0 And textbox1.Text = "" And Not textbox2.Text = "" Then
 
                 Dim myds As New DataSet
