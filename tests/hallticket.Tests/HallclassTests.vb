@@ -75,6 +75,14 @@ Public Class HallclassTests
         Assert.Contains("1180", text)
     End Sub
 
+    ' The e-hall ticket (one of Print by batch) is written beside the library, its photo box closed.
+    <Fact>
+    Public Sub PrinthalleWritesTheTicketBesideTheLibrary()
+        Register("IGST", "FL")
+        Dim text = Print(Sub() Call New hallticket.hallclass().printhalle(Regno), Path.Combine(Path.GetDirectoryName(New Uri(GetType(hallticket.hallclass).Assembly.CodeBase).LocalPath), Regno & ".pdf"))
+        Assert.Contains("RAVI KUMAR", text)
+    End Sub
+
     ' After a ticket, one of an unknown registration is refused, not printed with the last one.
     <Fact>
     Public Sub PrinthalleaOfAnUnknownRegistrationIsRefused()
