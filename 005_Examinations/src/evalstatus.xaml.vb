@@ -107,7 +107,8 @@ Partial Public Class EvalStatus
         Dim batchcodes As New List(Of String)
 
         If clcentres.SelectedItems.Count = 0 Then
-            centrecodecon1 = defaultsccode
+            centrecodecon1 = "centrecode in (?)"
+            centrecodes.Add(defaultsccode)
 
         Else
             centrecodecon1 = "centrecode in ("
@@ -174,8 +175,8 @@ Partial Public Class EvalStatus
         Else
 
 
-            ' With no centres selected, centrecodecon1 holds defaultsccode and no centre
-            ' parameters are added, so only qpcode is bound.
+            ' With no centres selected, centrecodecon1 filters on the default centre
+            ' (defaultsccode), bound after qpcode.
             If clbatch.SelectedItems.Count = 0 And textbox1.Text = "" And Not textbox2.Text = "" Then
 
                 Dim myds As New DataSet
@@ -273,11 +274,12 @@ Partial Public Class EvalStatus
 
                         conn22.ConnectionString = CN5
                         If batchcodecon1 = "" Then
+                            ' The student's response rows, as the batch branch reads them.
                             ' Placeholder order is studentid, qpcode, the centres, then the
                             ' batches, which matches the parameters added below.
-                            query33 = "studentid like ? and qpcode  like   ? and " & centrecodecon1
+                            query33 = "select * from response where studentid like ? and qpcode  like   ? and " & centrecodecon1
                         Else
-                            query33 = "studentid like ? and qpcode like  ? and " & centrecodecon1 & " and " & batchcodecon1
+                            query33 = "select * from response where studentid like ? and qpcode like  ? and " & centrecodecon1 & " and " & batchcodecon1
                         End If
                         query22 = New OleDbCommand(query33, conn22)
                         ' Input is trimmed and upper-cased. The trailing % makes this a prefix

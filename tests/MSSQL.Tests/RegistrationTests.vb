@@ -119,7 +119,8 @@ Public Class RegistrationTests
         Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
         Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
     End Sub
-    ' Alter Registration: Find by registration number shows its candidate, the sex (a bit) written as
+    ' Alter Registration: Find by registration number shows its candidate and keeps its SID (sid and
+    ' SIDOLD, not the registration number), the sex (a bit) written as
     ' the offline entry's save writes it ('False' for F), and no mobile when the entry had none ('').
     <Fact>
     Public Sub AlterRegistrationFindsTheCandidateOfARegistration()
@@ -137,6 +138,7 @@ Public Class RegistrationTests
                              Assert.Equal("Kiran Shah|F", a.cname.Text & "|" & a.s.Text)
                              Assert.Equal("Pune", a.ccity.Text)
                              Assert.Equal("", a.mob1.Text)
+                             Assert.Equal("77001|77001", CStr(MSSQL.QuickMod.SID) & "|" & MSSQL.modGlob.SIDOLD)
                          End Sub)
     End Sub
 End Class
