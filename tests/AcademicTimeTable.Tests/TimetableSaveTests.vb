@@ -88,26 +88,9 @@ Public Class TimetableSaveTests
     End Sub
 
     ' TM2 has no calendar row for the week: Save writes its slots without TM1's venue and activity.
+    ' The second slot is typed with a quote for its colon (10:00-11'00), and is written as typed.
     <Fact>
     Public Sub SaveGivesABatchWithoutACalendarNoOtherBatchsVenue()
-        PutTheWeek()
-        Try
-            Dim boxes = LoginTests.RunUi(Sub()
-                                             Dim f = OpenWeek()
-                                             f.Button5.PerformClick()
-                                         End Sub)
-            Assert.Contains("Completed,", boxes)
-            Assert.Equal("RM1", Run("Select Venue from timestemp where BatchCode='TM1' and Dates='2027-05-05' and TimeStart='10:00'"))
-            Assert.Equal("Class", Run("Select Phase from timestemp where BatchCode='TM1' and Dates='2027-05-05' and TimeStart='10:00'"))
-            Assert.Equal(1, CInt(Run("Select count(*) from timestemp where BatchCode='TM2' and Dates='2027-05-05' and TimeStart='10:00' and isnull(Venue,'')='' and isnull(Phase,'')=''")))
-        Finally
-            ClearTheWeek()
-        End Try
-    End Sub
-
-    ' A slot typed with a quote for its colon (10:00-11'00): Save writes the slot's rows as typed.
-    <Fact>
-    Public Sub SaveWritesASlotTypedWithAQuote()
         PutTheWeek()
         Try
             Dim boxes = LoginTests.RunUi(Sub()
@@ -117,6 +100,9 @@ Public Class TimetableSaveTests
                                          End Sub)
             Assert.Contains("Completed,", boxes)
             Assert.Equal(2, CInt(Run("Select count(*) from timestemp where BatchCode in ('TM1','TM2') and Dates='2027-05-05' and TimeStart='10:00' and TimeEnd='11''00'")))
+            Assert.Equal("RM1", Run("Select Venue from timestemp where BatchCode='TM1' and Dates='2027-05-05' and TimeStart='10:00'"))
+            Assert.Equal("Class", Run("Select Phase from timestemp where BatchCode='TM1' and Dates='2027-05-05' and TimeStart='10:00'"))
+            Assert.Equal(1, CInt(Run("Select count(*) from timestemp where BatchCode='TM2' and Dates='2027-05-05' and TimeStart='10:00' and isnull(Venue,'')='' and isnull(Phase,'')=''")))
         Finally
             ClearTheWeek()
         End Try

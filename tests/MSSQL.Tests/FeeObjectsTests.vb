@@ -31,7 +31,8 @@ Public Class FeeObjectsTests
         Assert.Contains("Made it as Invalid Request.", boxes)
     End Sub
 
-    ' Edit Registration's Save writes the registration in sovereign and in Agent, and the program goes on.
+    ' Edit Registration's Save writes the registration in sovereign and in Agent, a name with a quote
+    ' in it as typed, and the program goes on.
     <Fact>
     Public Sub EditRegistrationSaveWritesBothCopies()
         Const regno As String = "1001041010101263010"
@@ -44,33 +45,12 @@ Public Class FeeObjectsTests
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.RegEditN
                              r.prno.Text = regno
-                             r.cname.Text = "ravi kumar singh"
+                             r.cname.Text = "ravi o'brien singh"
                              r.Button11.PerformClick()
                              Assert.True(MSSQL.My.MyProject.Forms.Form1.Visible)
                          End Sub)
-        Assert.Equal("Ravi Kumar Singh", Sql("select candidatename from registration where regno=@p0", regno))
-        Assert.Equal("Ravi Kumar Singh", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
-    End Sub
-
-    ' The same Save with a name that has a quote in it (O'Brien) writes it as typed to both copies.
-    <Fact>
-    Public Sub EditRegistrationSaveWritesANameWithAQuote()
-        Const regno As String = "1001041010101263011"
-        Sql("delete from registration where regno=@p0", regno)
-        Sql("insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Ravi Kumar', '101', 1)", regno)
-        TestDb.Sql("agent", "delete from registration where regno=@p0", regno)
-        TestDb.Sql("agent", "insert into registration (regno, candidatename) values (@p0, 'Ravi Kumar')", regno)
-        LoginTests.RunUi(Sub()
-                             LoginTests.Login("13983", "reg2010")
-                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
-                             Dim r = MSSQL.My.MyProject.Forms.RegEditN
-                             r.prno.Text = regno
-                             r.cname.Text = "ravi o'brien"
-                             r.Button11.PerformClick()
-                             Assert.True(MSSQL.My.MyProject.Forms.Form1.Visible)
-                         End Sub)
-        Assert.Equal("Ravi O'brien", Sql("select candidatename from registration where regno=@p0", regno))
-        Assert.Equal("Ravi O'brien", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
+        Assert.Equal("Ravi O'brien Singh", Sql("select candidatename from registration where regno=@p0", regno))
+        Assert.Equal("Ravi O'brien Singh", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
     End Sub
 
     ' Transfer's Cancel Request takes the waiting request and its pending dues away.
