@@ -84,7 +84,7 @@ Public Class Importscr
                         msgd = MsgBox(msg, MsgBoxStyle.YesNo)
                         If msgd = MsgBoxResult.Yes Then
                             For i = 0 To MyDataSet.Tables(0).Rows.Count - 1
-                                If MyDataSet.Tables(0).Rows(i).Item(0).ToString() <> "" Or IsDBNull(MyDataSet.Tables(0).Rows(i).Item(1)) = True Or IsDBNull(MyDataSet.Tables(0).Rows(i).Item(5)) = True Then
+                                If MyDataSet.Tables(0).Rows(i).Item(0).ToString() <> "" And IsDBNull(MyDataSet.Tables(0).Rows(i).Item(1)) = False And IsDBNull(MyDataSet.Tables(0).Rows(i).Item(5)) = False Then
                                     If InStr(tcentre.Text, MyDataSet.Tables(0).Rows(i).Item(5).ToString) > 0 Then
 
                                         If IsDBNull(MyDataSet.Tables(0).Rows(i).Item(2)) = False And IsDBNull(MyDataSet.Tables(0).Rows(i).Item(3)) = False Then

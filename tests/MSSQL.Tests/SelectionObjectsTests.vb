@@ -196,13 +196,14 @@ Public Class SelectionObjectsTests
     End Sub
 
     ' Import Data: a sheet row without an end date associates the enrolment with its batch and copies
-    ' the student's details to the exam server; a row with one ends the association there.
+    ' the student's details to the exam server; a row with one ends the association there; a row
+    ' without its batch code is refused.
     <Fact>
     Public Sub ImportDataAssociatesAndEndsBatchesOnTheExamServer()
         Sql("delete from studycentres where studycentrecode='30'")
         Sql("insert into studycentres (studycentrecode, shortname) values ('30', 'T30')")
         Sql("delete from studentdata where enrollmentno like 'E3000000000I%'")
-        Sql("insert into studentdata (enrollmentno, cstudycentre) values ('E3000000000I1', '30'), ('E3000000000I2', '30')")
+        Sql("insert into studentdata (enrollmentno, cstudycentre) values ('E3000000000I1', '30'), ('E3000000000I2', '30'), ('E3000000000I3', '30')")
         Sql("delete from enrollments where enrollmentno='E3000000000I1'")
         Sql("insert into enrollments (enrollmentno, sid, regno) values ('E3000000000I1', '30I1', '30IR1')")
         Sql("delete from studentid where studid='30I1'")
@@ -215,7 +216,8 @@ Public Class SelectionObjectsTests
         Dim xls = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "import30")).FullName, "batches30.xls")
         Workbook(xls, {"ENO", "BATCHCODE", "ENDDATE", "REASON", "SNO", "CSTUDY"},
                  {"E3000000000I1", "B30I", Nothing, Nothing, Nothing, "30"},
-                 {"E3000000000I2", "B30I", "2031-03-31", "Left", Nothing, "30"})
+                 {"E3000000000I2", "B30I", "2031-03-31", "Left", Nothing, "30"},
+                 {"E3000000000I3", Nothing, Nothing, Nothing, Nothing, "30"})
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuEnrollmentImportData.PerformClick()
@@ -224,6 +226,7 @@ Public Class SelectionObjectsTests
                                          OpenFile(xls, Sub() i.Button7.PerformClick())
                                      End Sub, answerYes:=True)
         Assert.Contains("Completed", boxes)
+        Assert.Contains("Sorry, Enrollmentno, Batchcode, Studycentre are mandatory fields for the record number 3", boxes)
         Assert.Equal(2, CInt(Sql("select count(*) from batchassociation where eno like 'E3000000000I%'")))
         Assert.Equal("Import One", TestDb.Sql("eexaminations", "select candidatename from studentdetailst where enrollmentno='E3000000000I1'"))
         Assert.Equal("E3000000000I1", TestDb.Sql("eexaminations", "select group_concat(eno) from batchassociation where eno like 'E3000000000I%'"))
