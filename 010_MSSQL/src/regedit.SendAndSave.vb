@@ -130,9 +130,9 @@ Partial Public Class regedit
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Button2.Enabled = False
 
-        ' Takes the highest existing number whose first two characters match this centre's code.
-        ' Checking that code for "NO" or blank only happens after this query.
-        bno = Val(AssignTableServer("Select max(field5) from registration where left(field5,2) = '" & Replace(DEFAULTRCCODE, "'", "''") & "'", "Schedules"))
+        ' Takes the highest existing number of this centre: its code as the number keeps it (05 as
+        ' 5), then nine digits. Checking that code for "NO" or blank only happens after this query.
+        bno = Val(AssignTableServer("Select max(field5) from registration where field5 like '" & Val(DEFAULTRCCODE) & "_________'", "Schedules"))
         Dim yr, bsess As String
         Dim csess, malnum, ycount, bcount
         ' The session runs April to March. In March 2024 yr is "0023" and bsess is "0024". In May
@@ -153,13 +153,13 @@ Partial Public Class regedit
             csess = yr.Substring(yr.Length - 2) & bsess.Substring(bsess.Length - 2)
 
             ' A new session, or no earlier number for this centre, starts the serial again at
-            ' 00001. Mid(bno, 3, 4) assumes a two-character centre code comes first.
-            If csess <> Mid(bno, 3, 4) Or bno = 0 Then
+            ' 00001. The session is the four digits before the last five, whatever the code's length.
+            If csess <> Strings.Left(Strings.Right(bno.ToString, 9), 4) Or bno = 0 Then
                 bno = DEFAULTRCCODE & csess & "00001"
             Else
                 ' The last five digits are the serial. 12242500041 gives 41, which becomes 42.
                 ' That is padded to "000042" and cut to "00042", giving 12242500042.
-                malnum = Val(bno.ToString.Substring(6, 5))
+                malnum = Val(Strings.Right(bno.ToString, 5))
                 malnum = malnum + 1
                 ycount = "0000" & Trim(malnum.ToString)
                 bcount = ycount.Length

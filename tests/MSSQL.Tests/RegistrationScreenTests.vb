@@ -22,8 +22,13 @@ Public Class RegistrationScreenTests
     <Fact>
     Public Sub RegistrationWizardSavesTheTestAndBirthDatesOfItsBoxes()
         Dim td = Schedule("3101")
+        ' The last reference number of centre 05 this session (April to March), which keeps no zero.
+        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Sql("delete from registration where field5 like '5_________'")
+        Sql("insert into registration (regno, field5) values ('3101X', @p0)", "5" & sess & "00041")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
+                                         MSSQL.modGlob.DEFAULTRCCODE = "05"
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationWizard.PerformClick()
                                          Dim r = MSSQL.My.MyProject.Forms.regedit
                                          r.sname.Text = "ravi kumar"
@@ -38,12 +43,14 @@ Public Class RegistrationScreenTests
                                          r.TabControl1.SelectedTab = r.TabPage5
                                          r.Button2.PerformClick()
                                      End Sub)
-        Dim regno As String = "3101" & "11" & "311" & td.ToString("ddMMyy") & "0004"
+        Dim regno As String = "3101" & "05" & "311" & td.ToString("ddMMyy") & "0004"
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal(td, CDate(Sql("select testdate from registration where regno=@p0", regno)))
         Assert.Equal(New Date(2010, 4, 5), CDate(Sql("select dateofbirth from registration where regno=@p0", regno)))
         ' Its own programme, test centre and centre code, not those another screen left for the save.
-        Assert.Equal("3101/311/11", Sql("select concat(preference1, '/', testcentre, '/', rc) from registration where regno=@p0", regno))
+        Assert.Equal("3101/311/05", Sql("select concat(preference1, '/', testcentre, '/', rc) from registration where regno=@p0", regno))
+        ' The reference number follows the centre's last one.
+        Assert.Equal("5" & sess & "00042", Sql("select field5 from registration where regno=@p0", regno))
     End Sub
 
     <Fact>
