@@ -341,7 +341,7 @@ Partial Public Class Quick
             CmbYr.Text = Convert.ToDateTime(choice.substring(0, InStr(choice, ",") - 1)).Year.ToString
             choice = Replace(choice, choice.substring(0, InStr(choice, ",") - 1) & ",", "")
             smailid.Text = choice.substring(0, InStr(choice, ",") - 1)
-            choice = Replace(choice, smailid.Text & ",", "")
+            choice = Replace(choice, smailid.Text & ",", "", 1, 1)
             ' Whatever comes before the next comma, with any remaining commas removed, is taken as
             ' the student id. In the example that is "S12".
             If InStr(choice, ",") > 1 Then choice = choice.substring(0, InStr(choice, ",") - 1)

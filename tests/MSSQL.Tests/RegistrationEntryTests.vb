@@ -109,6 +109,26 @@ Public Class RegistrationEntryTests
         Assert.StartsWith("Zarqavati,", found(0))
         Assert.EndsWith(",zq@example.org,770302", found(0))
     End Sub
+
+    ' A student found by the mobile number (with the sex after the id, and no mail), picked and
+    ' confirmed (Found), gives the student id.
+    <Fact>
+    Public Sub RegistrationScreenTakesTheStudentIdOfTheMobileMatchPicked()
+        TestDb.Sql("sovereign", "delete from StudentID where studid='770303'")
+        TestDb.Sql("sovereign", "insert into StudentID (studid, candidatename, dateofbirth, candidatemobile, sex) values ('770303', 'Yashvardhini', @p0, '9811177303', 1)", New Date(2010, 3, 5))
+        Dim sid As String = Nothing
+        LoginTests.RunUi(Sub()
+                             LoginTests.Login("13983", "reg2010")
+                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationRegistrationScreen.PerformClick()
+                             Dim q = MSSQL.My.MyProject.Forms.Quick
+                             q.smobile.Text = "9811177303"
+                             Leave(q.smobile)
+                             q.cmbsid.SelectedIndex = 0
+                             q.Button6.PerformClick()
+                             sid = q.LblSID.Text
+                         End Sub)
+        Assert.Equal("770303", sid)
+    End Sub
     ' Offline Registration Entry: a test date and then an instrument date that are no dates (31 February)
     ' are asked for again, and the entry saves once they are right.
     <Fact>
