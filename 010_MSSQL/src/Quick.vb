@@ -100,6 +100,8 @@ Partial Public Class Quick
         Else
             ev.Graphics.DrawString(Form1.regby.Text, font, brush, scol5, scol1)
         End If
+        scol1 = scol1 + 16
+        ev.Graphics.DrawString("Application No. ", font, brush, scol4, scol1)
         ev.Graphics.DrawString(Applicationno.Text.ToString, font, brush, scol5, scol1)
 
         Dim countryring As Object
