@@ -130,8 +130,8 @@ Partial Public Class regedit
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Button2.Enabled = False
 
-        ' Takes the highest existing number of this centre: its code as the number keeps it (05 as
-        ' 5), then nine digits. Checking that code for "NO" or blank only happens after this query.
+        ' Takes the highest existing number of this centre: its code as a number (05 as 5), then
+        ' nine digits. Checking that code for "NO" or blank only happens after this query.
         bno = Val(AssignTableServer("Select max(field5) from registration where field5 like '" & Val(DEFAULTRCCODE) & "_________'", "Schedules"))
         Dim yr, bsess As String
         Dim csess, malnum, ycount, bcount
