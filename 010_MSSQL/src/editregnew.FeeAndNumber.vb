@@ -195,8 +195,9 @@ Partial Public Class editregnew
                             MsgBox("Enrollment number is mandatory to register for this Program.")
                             txtRENO.Text = ""
                             BSYREG = False
-                            mytrn.Rollback("updatesequence")
+                            mytrn.Rollback("updatesequence2")
                             save.Enabled = True
+                            regnoc = False
                             Exit Sub
                         End If
                     End If
@@ -225,7 +226,7 @@ Partial Public Class editregnew
                 MsgBox("Error in updating the sequence.")
                 txtRENO.Text = ""
                 BSYREG = False
-                mytrn.Rollback("updatesequence")
+                mytrn.Rollback("updatesequence2")
                 save.Enabled = True
                 regnoc = False
                 Exit Sub
@@ -276,7 +277,7 @@ Partial Public Class editregnew
                         MsgBox("Error in updating the sequence.")
                         txtRENO.Text = ""
                         BSYREG = False
-                        mytrn.Rollback("updatesequence")
+                        mytrn.Rollback("updatesequence3")
                         mycom.Connection.Close()
                         save.Enabled = True
                         regnoc = False

@@ -35,6 +35,7 @@ namespace SqlServerStandIn
         readonly TokenWriter tw = new TokenWriter();
         public MySqlConnection My;
         MySqlTransaction tran;
+        string tranName = "";
         public string Db = "", LoginDb = "";
         bool noBrowse, fmtOnly;
         public long LastCount;
@@ -178,14 +179,16 @@ namespace SqlServerStandIn
                 if (req == 5)
                 {
                     tran = My.BeginTransaction();
+                    tranName = Encoding.Unicode.GetString(b, at + 4, b[at + 3]);
                     tranId++;
                     tw.EnvBytes(8, BitConverter.GetBytes(tranId), new byte[0]);
                 }
                 else if (req == 7 || req == 8)
                 {
                     string name = "";
-                    if (b.Length > at + 2) { int n = b[at + 2]; name = Encoding.Unicode.GetString(b, at + 3, n * 2); }
-                    if (req == 8 && name != "") { new MySqlCommand("ROLLBACK TO SAVEPOINT `" + name + "`", My, tran).ExecuteNonQuery(); }
+                    if (b.Length > at + 2) { int n = b[at + 2]; name = Encoding.Unicode.GetString(b, at + 3, n); }
+                    // The name given at the begin rolls back the whole transaction, as SQL Server does.
+                    if (req == 8 && name != "" && name != tranName) { new MySqlCommand("ROLLBACK TO SAVEPOINT `" + name + "`", My, tran).ExecuteNonQuery(); }
                     else
                     {
                         if (req == 7) tran?.Commit(); else tran?.Rollback();
