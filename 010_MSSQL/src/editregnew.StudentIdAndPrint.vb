@@ -102,7 +102,7 @@ Partial Public Class editregnew
 
                     Dim smail
                     smail = a.Substring(0, InStr(a, ",") - 1)
-                    If Not smailid.Text = "" Then
+                    If Not smail = "" Then
                         a = Replace(a, smail & ",", "", , -1)
                     Else
                         a = Replace(a, ",", "", , 1)

@@ -8,9 +8,15 @@ Public Class EnrollmentJobsTests
         Return TestDb.Sql("sovereign", text, values)
     End Function
 
-    ' eApps: a previous enrollment number that neither enrollments nor enrollment holds is reported.
+    ' eApps: a previous enrollment number that neither enrollments nor enrollment holds is reported;
+    ' a known one lists its student, and Found takes the SID past the student's mail.
     <Fact>
     Public Sub EAppsReportsAnUnknownPreviousEnrollmentNumber()
+        Sql("delete from enrollments where enrollmentno='41E0000000042'")
+        Sql("delete from studentid where studid='S4142'")
+        Sql("insert into enrollments (enrollmentno, sid) values ('41E0000000042', 'S4142')")
+        Sql("insert into studentid (candidatename, dateofbirth, candidatemailid, studid, candidatemobile) values ('Asha Roy', '2010-04-05', 'asha@example.in', 'S4142', '9000004142')")
+        Dim sid As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
@@ -18,8 +24,15 @@ Public Class EnrollmentJobsTests
                                          f.enotext.Text = "41X0000000041"
                                          MassRegistrationTests.Raise(f.enotext, "OnLostFocus")
                                          Assert.True(MSSQL.My.MyProject.Forms.Form1.Visible)
+                                         f.enotext.Text = "41E0000000042"
+                                         MassRegistrationTests.Raise(f.enotext, "OnLostFocus")
+                                         f.cmbsid.SelectedIndex = 0
+                                         f.smailid.Text = ""
+                                         MassRegistrationTests.Raise(f.Button6, "OnClick")
+                                         sid = f.LblSID.Text
                                      End Sub)
-        Assert.Contains("Previous enrollment number given, is not found in the database.", boxes)
+        Assert.Equal({"Previous enrollment number given, is not found in the database."}, boxes.ToArray())
+        Assert.Equal("S4142", sid)
     End Sub
 
     ' Form1 reaches the service-tax screens through ST Collection alone.
