@@ -85,12 +85,12 @@ Partial Public Class enrollment2
     End Sub
 
     ''' <summary>
-    ''' Any change to insdue, including the one made by insamt_LostFocus, rewrites insamt as insdue
-    ''' + instax. An entered 1000 at rate 18 therefore becomes 999.
+    ''' A change to insdue recomputes instax. insamt is rebuilt as insdue + instax only after a save
+    ''' (RECEIVE True); before it the entered amount drives the split and stays as typed.
     ''' </summary>
     Private Sub insdue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         instax.Text = Math.Round(Val(stt.Text) / 100 * Val(insdue.Text), 0)
-        insamt.Text = Math.Round(Val(insdue.Text) + Val(instax.Text), 0)
+        If RECEIVE = True Then insamt.Text = Math.Round(Val(insdue.Text) + Val(instax.Text), 0)
     End Sub
 
     Private Sub accname_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
