@@ -287,12 +287,15 @@ Partial Public Class editregnew
                     BSYREG = False
                     Button10.Enabled = True
                     Button11.Enabled = True
+                Else
+                    regnoc = False
                 End If
 
             Else
                 ' Reached when the user answers No to continuing with the mismatch.
                 MsgBox("Please enter a valid reason")
                 save.Enabled = True
+                regnoc = False
 
 
 

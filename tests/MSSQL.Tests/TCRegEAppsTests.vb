@@ -141,10 +141,11 @@ Public Class TCRegEAppsTests
         Assert.Equal(1, CInt(Sql("select centdown from eapps where tregno='0E7601'")))
     End Sub
 
-    ' eApps: a schedule marked ENM draws no number without a previous enrollment number; the
-    ' number's transaction is rolled back, the sequence stays and the screen does not move on.
+    ' eApps: a schedule marked ENM draws no number without a previous enrollment number (the
+    ' number's transaction is rolled back), nor does a mismatched amount the user does not go on
+    ' with; the sequence stays and the screen does not move on.
     <Fact>
-    Public Sub EAppsDrawsNoNumberForAnEnmScheduleWithoutAnEnrollmentNumber()
+    Public Sub EAppsDrawsNoNumberWithoutAnEnmEnrollmentNumberOrAnAcceptedMismatch()
         Dim td = Schedule("7611", "761")
         Sql("update schedules set restrict1='ENM' where programcode='7611'")
         Dim reno As String = Nothing
@@ -158,9 +159,12 @@ Public Class TCRegEAppsTests
                                          Dim tab = f.TabControl1.SelectedTab
                                          MassRegistrationTests.Raise(f.Button11, "OnClick")
                                          reno = f.txtRENO.Text & "/" & (f.TabControl1.SelectedTab Is tab) & "/" & f.Button11.Enabled
+                                         f.txtAmt.Text = "400"
+                                         MassRegistrationTests.Raise(f.Button11, "OnClick")
+                                         reno &= "|" & f.txtRENO.Text & "/" & (f.TabControl1.SelectedTab Is tab) & "/" & f.Button11.Enabled
                                      End Sub)
-        Assert.Equal({"Enrollment number is mandatory to register for this Program."}, boxes.ToArray())
-        Assert.Equal("/True/True", reno)
+        Assert.Equal({"Enrollment number is mandatory to register for this Program.", "Total Amount Collected is not Matching. Do you want to continue?", "Please enter a valid reason"}, boxes.ToArray())
+        Assert.Equal("/True/True|/True/True", reno)
         Assert.Equal(3, CInt(Sql("select sequence from schedules where programcode='7611'")))
     End Sub
 End Class
