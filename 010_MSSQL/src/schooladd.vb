@@ -7,7 +7,7 @@ Public Class schooladd
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
 
         Dim sql1 = " INSERT INTO CLEAN_SCHOOLS ("
-        Dim sql2 = " VALUES ("
+        Dim sql2 = " SELECT "
         Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand
 
         If (Trim(sname.Text) = "" Or Trim(sadd.Text) = "" Or Trim(spin.Text) = "" Or Trim(scity.Text) = "" Or Trim(sboard.Text) = "") Then
@@ -92,24 +92,17 @@ Public Class schooladd
 
             Dim strcon As String = My.Settings.schoolregisterConnectionString
             Dim con As System.Data.SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection
-            If con.State = ConnectionState.Open Then con.Close()
-            con.ConnectionString = strcon
-            con.Open()
-
-            Dim da As Object = New SqlClient.SqlDataAdapter("Select max(id) from clean_schools", con)
-            Dim ds As DataSet = New DataSet
-            da.Fill(ds, "x1")
-            Dim gg = ds.Tables(0).Rows(0).Item(0)
-            con.Close()
+            Dim da As Object
+            Dim ds As DataSet
 
             ' Every optional column above ends in a comma, so these fixed columns close the list.
             ' Columns and values must be added in the same order in sql1 and sql2.
             sql1 = sql1 & " show,id,newentry)"
 
-            ' The new id is the current max(id) plus one, read just before the insert. For
-            ' example, if max(id) is 41 the row gets id 42. The show column is set to null and
-            ' newentry to 'Yes'.
-            sql2 = sql2 & "null," & (gg + 1) & ",'Yes')"
+            ' The new id is max(id) plus one, read by the insert itself under a lock, so two saves
+            ' at once cannot take the same id. For example, if max(id) is 41 the row gets id 42;
+            ' an empty table gives 1. The show column is set to null and newentry to 'Yes'.
+            sql2 = sql2 & "null, isnull(max(id), 0) + 1, 'Yes' from clean_schools with (updlock, holdlock)"
 
             Dim sql = sql1 & sql2
             If con.State = ConnectionState.Open Then con.Close()

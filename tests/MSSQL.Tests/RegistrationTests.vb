@@ -101,23 +101,31 @@ Public Class RegistrationTests
                          End Sub)
     End Sub
 
+    ' On an empty register, as the first school: it takes id 1 (the rows are put back after).
     <Fact>
     Public Sub AddSchoolWritesTheSchoolRegister()
-        Sql("schoolregister", "delete from clean_schools where schoolname='Lake View School'")
-        Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("13983", "reg2010")
-                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAddSchool.PerformClick()
-                                         Dim a = MSSQL.My.MyProject.Forms.schooladd
-                                         a.sname.Text = "lake view school"
-                                         a.sadd.Text = "1 Lake Road"
-                                         a.scity.Text = "delhi"
-                                         a.spin.Text = "110001"
-                                         a.sboard.Text = "CBSE"
-                                         a.sstate.Text = "Delhi"
-                                         a.Button12.PerformClick()
-                                     End Sub)
-        Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
-        Assert.Equal("110001", Sql("schoolregister", "select schoolpin from clean_schools where schoolname='Lake View School'"))
+        Sql("schoolregister", "select * into clean_schools_kept from clean_schools where schoolname<>'Lake View School'")
+        Sql("schoolregister", "delete from clean_schools")
+        Try
+            Dim boxes = LoginTests.RunUi(Sub()
+                                             LoginTests.Login("13983", "reg2010")
+                                             MSSQL.My.MyProject.Forms.Form1.mnuRegistrationAddSchool.PerformClick()
+                                             Dim a = MSSQL.My.MyProject.Forms.schooladd
+                                             a.sname.Text = "lake view school"
+                                             a.sadd.Text = "1 Lake Road"
+                                             a.scity.Text = "delhi"
+                                             a.spin.Text = "110001"
+                                             a.sboard.Text = "CBSE"
+                                             a.sstate.Text = "Delhi"
+                                             a.Button12.PerformClick()
+                                         End Sub)
+            Assert.Contains("Completed. Please close the Registration screen and restart the registration process.", boxes)
+            Assert.Equal("1|110001", Sql("schoolregister", "select concat(id, '|', schoolpin) from clean_schools where schoolname='Lake View School'"))
+        Finally
+            Sql("schoolregister", "delete from clean_schools")
+            Sql("schoolregister", "insert into clean_schools select * from clean_schools_kept")
+            Sql("schoolregister", "drop table clean_schools_kept")
+        End Try
     End Sub
     ' Alter Registration: Find by registration number shows its candidate and keeps its SID (sid and
     ' SIDOLD, not the registration number), the sex (a bit) written as
