@@ -115,29 +115,29 @@ Partial Public Class str15_each
             values(16) = ctable.Rows(0)(9).ToString
             values(17) = ctable.Rows(0)(10).ToString
             values(18) = ctable.Rows(0)(16).ToString
-        End If
-        ' The one-element spara array is reused for every procedure call by replacing spara(0).
-        spara(0) = New SqlParameter()
-        spara(0) = New SqlParameter("@sc", SqlDbType.NVarChar, 20)
-        spara(0).Direction = ParameterDirection.Input
-        ' Column 6 is the study centre code. If the name lookup returns a row, values(13) becomes
-        ' "code-name"; otherwise the bare code from the first query stays.
-        spara(0).Value = ctable.Rows(0)(6).ToString
-        ptable = New DataTable
-        ptable = enrcheck("sp_getscnamef", spara)
-        werdprint = ""
-        If (ptable.Rows.Count > 0) Then
-            values(13) = ctable.Rows(0)(6).ToString & "-" & ptable.Rows(0)(0).ToString
-        End If
-        spara(0) = New SqlParameter("@pc", SqlDbType.NVarChar, 20)
-        spara(0).Direction = ParameterDirection.Input
-        ' Same pattern for the programme: values(12) becomes "code-name" only when sp_getpcnamef
-        ' returns a row.
-        spara(0).Value = ctable.Rows(0)(7).ToString
-        pctable = New DataTable
-        pctable = enrcheck("sp_getpcnamef", spara)
-        If (pctable.Rows.Count > 0) Then
-            values(12) = ctable.Rows(0)(7).ToString & "-" & pctable.Rows(0)(0)
+            ' The one-element spara array is reused for every procedure call by replacing spara(0).
+            spara(0) = New SqlParameter()
+            spara(0) = New SqlParameter("@sc", SqlDbType.NVarChar, 20)
+            spara(0).Direction = ParameterDirection.Input
+            ' Column 6 is the study centre code. If the name lookup returns a row, values(13) becomes
+            ' "code-name"; otherwise the bare code from the first query stays.
+            spara(0).Value = ctable.Rows(0)(6).ToString
+            ptable = New DataTable
+            ptable = enrcheck("sp_getscnamef", spara)
+            werdprint = ""
+            If (ptable.Rows.Count > 0) Then
+                values(13) = ctable.Rows(0)(6).ToString & "-" & ptable.Rows(0)(0).ToString
+            End If
+            spara(0) = New SqlParameter("@pc", SqlDbType.NVarChar, 20)
+            spara(0).Direction = ParameterDirection.Input
+            ' Same pattern for the programme: values(12) becomes "code-name" only when sp_getpcnamef
+            ' returns a row.
+            spara(0).Value = ctable.Rows(0)(7).ToString
+            pctable = New DataTable
+            pctable = enrcheck("sp_getpcnamef", spara)
+            If (pctable.Rows.Count > 0) Then
+                values(12) = ctable.Rows(0)(7).ToString & "-" & pctable.Rows(0)(0)
+            End If
         End If
 
         '............cell sizes 

@@ -303,6 +303,7 @@ Public Class FeesTests
         Dim png As New IO.MemoryStream
         Dim bmp As New Drawing.Bitmap(4, 4)
         bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
+        Dim page As String = Nothing
         For Each t In {"st15demand|eno", "enrollments|enrollmentno", "feedues|eno", "payments|enrollmentno"}
             Sql("delete from " & t.Split("|"c)(0) & " where " & t.Split("|"c)(1) & "=@p0", Eno)
         Next
@@ -324,7 +325,12 @@ Public Class FeesTests
                              s.Button1.PerformClick()
                              CType(s.SplitContainer1.Panel1.Controls(0), MSSQL.str15_1).Button1.PerformClick()
                              ' Proceed twice in the session: the second writes the file again.
-                             For i = 1 To 2
+                             For i = 1 To 3
+                                 ' The third time without the enrollment's row: the details stay blank.
+                                 If i = 3 Then
+                                     page = Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(pdf).GetPageContent(1))
+                                     Sql("delete from enrollments where enrollmentno=@p0", Eno)
+                                 End If
                                  Try
                                      CType(s.SplitContainer2.Panel1.Controls(0), MSSQL.str15_each).Button3.PerformClick()
                                  Catch ex As ComponentModel.Win32Exception
@@ -333,12 +339,15 @@ Public Class FeesTests
                              Next
                          End Sub)
         Assert.Empty(boxes)
-        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
-        Assert.Equal(1, reader.NumberOfPages)
-        Dim page = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
         For Each shown In {"(RAVI)", "(MOHAN)", "(Service Tax @ 14%)", "(210.00)", "(Grand Total)", "(1710.00)", "(BANK 16)", "(Ref : R16/1)", "(Road 16)"}
             Assert.Contains(shown, page)
         Next
+        Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
+        Assert.Equal(1, reader.NumberOfPages)
+        Dim blank = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
+        Assert.DoesNotContain("(RAVI)", blank)
+        Assert.Contains("(Grand Total)", blank)
+        Assert.Contains("(Ref : R16/1)", blank)
     End Sub
 
     <Fact>
