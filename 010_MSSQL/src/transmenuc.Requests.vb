@@ -17,15 +17,15 @@ Partial Public Class transmenuc
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If teno.Text <> "" Then
-            mastersql1("select * from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and status='W' and valid<>7", "tcheck")
+            mastersql1("select * from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and status='W' and valid<>7 and finalised=0", "tcheck")
             ' Column 13 is where a new request stores Form1.regby, so only the staff member who
             ' raised it gets past this check. If the query returns no waiting row, the check
-            ' fails.
+            ' fails. Finalised transfers are not the waiting request, so they are left out.
             If dsMaster1.Tables(0).Rows.Count > 0 AndAlso dsMaster1.Tables(0).Rows(0)(13) = Form1.regby.Text Then
                 If MsgBox("Do you really want to cancel the Transfer request.", MsgBoxStyle.YesNo, "Confirmation") = MsgBoxResult.Yes Then
-                    ' These deletes match on enrolment number alone. They remove every ptransfers,
-                    ' pfeedues and pfeedues1 row for the student, not just the waiting request.
-                    mastersql("delete from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "'", "sample")
+                    ' Only the waiting request goes; finalised transfers stay. pfeedues and pfeedues1
+                    ' hold the open request's dues by enrolment number alone, so they all go.
+                    mastersql("delete from ptransfers where enrollmentno='" & Replace(Trim(teno.Text), "'", "''") & "' and status='W' and valid<>7 and finalised=0", "sample")
                     mastersql("delete from pfeedues where eno='" & Replace(Trim(teno.Text), "'", "''") & "'", "sample")
                     mastersql("delete from pfeedues1 where eno='" & Replace(Trim(teno.Text), "'", "''") & "'", "sample")
                     MsgBox("Successfully Cancelled.")

@@ -53,7 +53,8 @@ Public Class FeeObjectsTests
         Assert.Equal("Ravi O'brien Singh", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
     End Sub
 
-    ' Transfer's Cancel Request takes the waiting request and its pending dues away.
+    ' Transfer's Cancel Request takes the waiting request and its pending dues away; an earlier
+    ' transfer, finalised and raised by someone else, stays.
     <Fact>
     Public Sub TransferCancelRequestDeletesTheRequestAndItsDues()
         Const eno As String = "30E0001"
@@ -62,6 +63,7 @@ Public Class FeeObjectsTests
         Sql("insert into eexportqq (enrollmentno, feeplancode, cstudycentre, cprogram, candidatename) values (@p0, 'FP1', '11', 'JE16', 'MEERA')", eno)
         Sql("delete from enrollments where enrollmentno=@p0", eno)
         Sql("insert into enrollments (enrollmentno, feeplancode, cstudycentre, cprogram) values (@p0, 'FP1', '11', 'JE16')", eno)
+        Sql("insert into ptransfers (enrollmentno, raisedby, status, valid, finalised) values (@p0, '20001-OTHER', 'W', '3', 1)", eno)
         Sql("insert into ptransfers (enrollmentno, raisedby, status, valid) values (@p0, '13983-ADMIN', 'W', '1')", eno)
         For Each t In {"pfeedues", "pfeedues1"}
             Sql("delete from " & t & " where eno=@p0", eno)
@@ -76,7 +78,8 @@ Public Class FeeObjectsTests
                                          s.Button12.PerformClick()
                                      End Sub, answerYes:=True)
         Assert.Equal({"Do you really want to cancel the Transfer request.", "Successfully Cancelled."}, boxes.ToArray())
-        Assert.Equal(0L, CLng(Sql("select (select count(*) from ptransfers where enrollmentno=@p0) + (select count(*) from pfeedues where eno=@p0) + (select count(*) from pfeedues1 where eno=@p0)", eno)))
+        Assert.Equal(0L, CLng(Sql("select (select count(*) from ptransfers where enrollmentno=@p0 and finalised=0) + (select count(*) from pfeedues where eno=@p0) + (select count(*) from pfeedues1 where eno=@p0)", eno)))
+        Assert.Equal("20001-OTHER", Sql("select raisedby from ptransfers where enrollmentno=@p0", eno))
     End Sub
 
     ' SMS Credit Mgmt.'s View ESchedule finds the schedule; Save sets its open-till date.
