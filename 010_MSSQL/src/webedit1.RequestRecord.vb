@@ -207,10 +207,9 @@ Partial Public Class webedit1
             End If
             myCommand.Update(dataSet1, "student")
             r.AcceptChanges()
-            ' The status is set on every request row with this rno, not only on the rownum1 row
-            ' that was applied. That status is what keeps the request out of later searches that
-            ' look for status is null.
-            temppub1("update fiitonlinetab set status='" & SqlLiteral("UPDATED ON " & Now.ToString & " " & Form1.regby.Text) & "'" & " where rno= '" & SqlLiteral(dsMaster7.Tables(0).Rows(x).Item(0).ToString) & "' ", "tee")
+            ' The status is set on the request row that was applied (this rno and rownum1). That
+            ' status is what keeps the request out of later searches that look for status is null.
+            temppub1("update fiitonlinetab set status='" & SqlLiteral("UPDATED ON " & Now.ToString & " " & Form1.regby.Text) & "'" & " where rno= '" & SqlLiteral(dsMaster7.Tables(0).Rows(x).Item(0).ToString) & "' and rownum1= '" & SqlLiteral(dsMaster7.Tables(0).Rows(x).Item(62).ToString()) & "'", "tee")
             MsgBox("Updated Successfully.")
         Else
             MsgBox("Error in Retrieving the Student Details.")
