@@ -78,7 +78,7 @@ Public Class LoginAndMeetingFollowUpTests
 
     ' Date, time and type chosen: Last, Previous, Next and First move through the registrations
     ' found (the seat count no longer replaces them), each with the date's confirmed seats, which
-    ' pass over a confirmed registration without seats.
+    ' pass over a confirmed registration without seats; the same after a search finds them.
     <Fact>
     Public Sub MeetingFollowUpNavigatesWithDateTimeAndTypeChosen()
         Run(Mod1.CN3, "Delete from webconference where dateconf='2030-11-06'")
@@ -103,7 +103,15 @@ Public Class LoginAndMeetingFollowUpTests
                              names.Add(f.txtName.Text & " " & f.txtMoveCnt.Text & " " & f.lblCnt.Text)
                              f.cmdFirst.PerformClick()
                              names.Add(f.txtName.Text & " " & f.txtMoveCnt.Text & " " & f.lblCnt.Text)
+                             Handler(f, "TextBox1_GotFocus", f.txtSearch)
+                             f.txtSearch.Text = "a@parents.test"
+                             f.cmdSearch.PerformClick()
+                             For Each b In {f.cmdNext, f.cmdPrevious, f.cmdLast, f.cmdFirst, f.cmdNext}
+                                 b.PerformClick()
+                                 names.Add(f.txtName.Text & " " & f.txtMoveCnt.Text & " " & f.lblCnt.Text)
+                             Next
                          End Sub)
-        Assert.Equal({"Deepa 2", "Esha 3/3 2", "Chitra 2/3 2", "Esha 3/3 2", "Deepa 1/3 2"}, names.ToArray())
+        Assert.Equal({"Deepa 2", "Esha 3/3 2", "Chitra 2/3 2", "Esha 3/3 2", "Deepa 1/3 2",
+                      "Chitra 2/3 2", "Deepa 1/3 2", "Esha 3/3 2", "Deepa 1/3 2", "Chitra 2/3 2"}, names.ToArray())
     End Sub
 End Class
