@@ -399,15 +399,16 @@ Partial Public Class editregnew
         pre = pre1.Substring(pre1.Length - 2) & pre2.Substring(pre2.Length - 2)
 
 
-        ' A change of year, or no earlier number, restarts the count at 00001.
-        If pre <> Mid(bno, 3, 4) Or bno = 0 Then
+        ' A change of year, or no earlier number, restarts the count at 00001. The year is the four
+        ' digits before the last five, as Val drops the zero of a centre code 01 to 09.
+        If pre <> Strings.Left(Strings.Right(bno.ToString, 9), 4) Or bno = 0 Then
 
             bno = DEFAULTRCCODE & pre & "00001"
         Else
 
             ' The last five characters are the count, which is incremented and padded back to five
             ' digits.
-            suf = Val(bno.ToString.Substring(6, 5))
+            suf = Val(Strings.Right(bno.ToString, 5))
             suf = suf + 1
             suf1 = "0000" & Trim(suf.ToString)
             test = suf1.Length

@@ -123,11 +123,16 @@ Public Class TCRegEAppsTests
     Public Sub EAppsTakesTheOnlineApplicationAndMarksItTaken()
         Application("0E7601", "Arjun Das", "7602", "762", Today.AddDays(10))
         Sql("delete from registration where regno='EA7601'")
+        ' The last reference number of centre 05 this session (April to March).
+        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Sql("delete from registration where field5 like '05%'")
+        Sql("insert into registration (regno, field5) values ('EA7600', @p0)", "05" & sess & "00041")
         Dim f As MSSQL.editregnew = Nothing
         Dim taken As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
+                                         MSSQL.modGlob.DEFAULTRCCODE = "05"
                                          f = MSSQL.My.MyProject.Forms.editregnew
                                          taken = f.ein & "/" & f.sname.Text & "/" & f.smobile.Text
                                          f.mydate = Today.AddDays(10)
@@ -139,6 +144,8 @@ Public Class TCRegEAppsTests
         Assert.Equal("Arjun Das", Sql("select candidatename from registration where regno='EA7601'"))
         Assert.Equal(New Date(2010, 4, 5), CDate(Sql("select dateofbirth from registration where regno='EA7601'")))
         Assert.Equal(1, CInt(Sql("select centdown from eapps where tregno='0E7601'")))
+        ' The reference number follows the centre's last one.
+        Assert.Equal("05" & sess & "00042", Sql("select field5 from registration where regno='EA7601'"))
     End Sub
 
     ' eApps: a schedule marked ENM draws no number without a previous enrollment number (the
