@@ -73,11 +73,11 @@ Partial Public Class RegEditN
             Dim yr As Object = d1.Substring((d1.Length - 2)) & d2.Substring((d2.Length - 2))
 
 
-            If yr <> Mid(bno, 3, 4) Or CDbl(bno) = 0 Then
+            If yr <> Strings.Left(Strings.Right(bno.ToString, 9), 4) Or CDbl(bno) = 0 Then
                 bno = (modGlob.DEFAULTRCCODE & yr & "00001")
             Else
 
-                Dim rty As Object = Val(bno.ToString.Substring(6, 5))
+                Dim rty As Object = Val(Strings.Right(bno.ToString, 5))
 
                 rty = rty + 1
 

@@ -74,12 +74,12 @@ Partial Public Class Vital
             Dim cnof = syer.Substring(syer.Length - 2) & eyer.Substring(eyer.Length - 2)
 
 
-            If cnof <> Mid(bno, 3, 4) Or bno = 0 Then
+            If cnof <> Strings.Left(Strings.Right(bno.ToString, 9), 4) Or bno = 0 Then
                 bno = DEFAULTRCCODE & cnof & "00001"
             Else
 
 
-                Dim noc = Val(bno.ToString.Substring(6, 5))
+                Dim noc = Val(Strings.Right(bno.ToString, 5))
 
                 noc = noc + 1
 

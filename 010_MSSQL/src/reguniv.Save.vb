@@ -50,11 +50,11 @@ Partial Public Class reguniv
         End If
         Dim sn As String
         sn = cyy.Substring(cyy.Length - 2) + cyy1.Substring(cyy1.Length - 2)
-        If (sn <> Mid(bno, 3, 4)) Or bno = 0 Then
+        If (sn <> Strings.Left(Strings.Right(bno.ToString, 9), 4)) Or bno = 0 Then
             bno = DEFAULTRCCODE & sn & "00001"
         Else
             Dim kk, ll As Object
-            kk = Val(bno.ToString().Substring(6, 5))
+            kk = Val(Strings.Right(bno.ToString(), 5))
             kk = kk + 1
             ll = "0000" & Trim(kk.ToString())
             Dim lal As Object

@@ -11,7 +11,7 @@ Public Class EnrollmentJobsTests
     ' eApps: a previous enrollment number that neither enrollments nor enrollment holds is reported;
     ' a known one lists its student, and Found takes the SID past the student's mail.
     <Fact>
-    Public Sub EAppsReportsAnUnknownPreviousEnrollmentNumber()
+    Public Sub EAppsLooksUpThePreviousEnrollmentNumber()
         Sql("delete from enrollments where enrollmentno='41E0000000042'")
         Sql("delete from studentid where studid='S4142'")
         Sql("insert into enrollments (enrollmentno, sid) values ('41E0000000042', 'S4142')")

@@ -303,7 +303,7 @@ Public Class FeesTests
         Dim png As New IO.MemoryStream
         Dim bmp As New Drawing.Bitmap(4, 4)
         bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
-        Dim page As String = Nothing
+        Dim page As String = Nothing, pages As Integer
         For Each t In {"st15demand|eno", "enrollments|enrollmentno", "feedues|eno", "payments|enrollmentno"}
             Sql("delete from " & t.Split("|"c)(0) & " where " & t.Split("|"c)(1) & "=@p0", Eno)
         Next
@@ -324,11 +324,13 @@ Public Class FeesTests
                              s.steno.Text = Eno
                              s.Button1.PerformClick()
                              CType(s.SplitContainer1.Panel1.Controls(0), MSSQL.str15_1).Button1.PerformClick()
-                             ' Proceed twice in the session: the second writes the file again.
+                             ' Proceed three times in the session: the second writes the file again, on one page.
                              For i = 1 To 3
                                  ' The third time without the enrollment's row: the details stay blank.
                                  If i = 3 Then
-                                     page = Text.Encoding.ASCII.GetString(New iTextSharp.text.pdf.PdfReader(pdf).GetPageContent(1))
+                                     Dim second As New iTextSharp.text.pdf.PdfReader(pdf)
+                                     pages = second.NumberOfPages
+                                     page = Text.Encoding.ASCII.GetString(second.GetPageContent(1))
                                      Sql("delete from enrollments where enrollmentno=@p0", Eno)
                                  End If
                                  Try
@@ -339,6 +341,7 @@ Public Class FeesTests
                              Next
                          End Sub)
         Assert.Empty(boxes)
+        Assert.Equal(1, pages)
         For Each shown In {"(RAVI)", "(MOHAN)", "(Service Tax @ 14%)", "(210.00)", "(Grand Total)", "(1710.00)", "(BANK 16)", "(Ref : R16/1)", "(Road 16)"}
             Assert.Contains(shown, page)
         Next

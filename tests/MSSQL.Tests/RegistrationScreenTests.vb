@@ -56,11 +56,13 @@ Public Class RegistrationScreenTests
     <Fact>
     Public Sub EAppsNextAndProceedToPrintSaveTheApplicationAsARegistration()
         Dim td = Schedule("3102")
+        Sql("update schedules set restrict1='ENM' where programcode='3102'")
         Sql("update eapps set centdown=1 where tregno like '0E%'")
         Sql("delete from eapps where tregno='0E3102'")
         Sql("delete from ctablemirror where regno='0E3102'")
         Sql("insert into eapps (tregno, centdown) values ('0E3102', 0)")
         Sql("insert into ctablemirror (regno, candidatename, dateofbirth, candidatemobile) values ('0E3102', 'Meena Das', '2010-06-07', '9876503102')")
+        Dim stayed As String = Nothing
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
@@ -71,10 +73,20 @@ Public Class RegistrationScreenTests
                                          f.TextBox1.Text = td.ToString("dd/MM/yyyy")
                                          f.Button8.PerformClick()
                                          f.CmbMode.Text = "CASH"
+                                         ' A mismatched amount the user does not go on with, then a schedule marked ENM
+                                         ' without an enrollment number, draw no number: the screen stays.
+                                         Dim amount = f.txtAmt.Text
+                                         f.txtAmt.Text = "1"
+                                         f.Button11.PerformClick()
+                                         f.txtAmt.Text = amount
+                                         f.Button11.PerformClick()
+                                         stayed = f.txtRENO.Text & "/" & f.TabControl1.SelectedTab.Name
+                                         Sql("update schedules set restrict1=null where programcode='3102'")
                                          f.Button11.PerformClick()
                                      End Sub)
         Dim regno As String = "3102" & "04" & "311" & td.ToString("ddMMyy") & "0004"
-        Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
+        Assert.Equal({"Total Amount Collected is not Matching. Do you want to continue?", "Please enter a valid reason", "Enrollment number is mandatory to register for this Program."}, boxes.ToArray())
+        Assert.Equal("/TabPage4", stayed)
         Assert.Equal("Meena Das", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.Equal(1, CInt(Sql("select centdown from eapps where tregno='0E3102'")))
     End Sub

@@ -104,6 +104,12 @@ Public Class RegistrationTests
     ' On an empty register, as the first school: it takes id 1 (the rows are put back after).
     <Fact>
     Public Sub AddSchoolWritesTheSchoolRegister()
+        ' Rows that a run ended before its Finally left aside go back first.
+        Try
+            Sql("schoolregister", "insert into clean_schools select * from clean_schools_kept where id not in (select id from clean_schools)")
+            Sql("schoolregister", "drop table clean_schools_kept")
+        Catch ex As Exception
+        End Try
         Sql("schoolregister", "select * into clean_schools_kept from clean_schools where schoolname<>'Lake View School'")
         Sql("schoolregister", "delete from clean_schools")
         Try

@@ -147,31 +147,4 @@ Public Class TCRegEAppsTests
         ' The reference number follows the centre's last one.
         Assert.Equal("05" & sess & "00042", Sql("select field5 from registration where regno='EA7601'"))
     End Sub
-
-    ' eApps: a schedule marked ENM draws no number without a previous enrollment number (the
-    ' number's transaction is rolled back), nor does a mismatched amount the user does not go on
-    ' with; the sequence stays and the screen does not move on.
-    <Fact>
-    Public Sub EAppsDrawsNoNumberWithoutAnEnmEnrollmentNumberOrAnAcceptedMismatch()
-        Dim td = Schedule("7611", "761")
-        Sql("update schedules set restrict1='ENM' where programcode='7611'")
-        Dim reno As String = Nothing
-        Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.Login("13983", "reg2010")
-                                         MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEapps.PerformClick()
-                                         Dim f = MSSQL.My.MyProject.Forms.editregnew
-                                         MSSQL.QuickMod.pc = "7611" : MSSQL.QuickMod.tcc = "761" : MSSQL.QuickMod.rc = "04" : f.etd = td
-                                         f.txtFee.Text = "450" : f.txtCD.Text = "0" : f.txtAmt.Text = "450" : f.CmbMode.Text = "CASH"
-                                         f.enotext.Text = ""
-                                         Dim tab = f.TabControl1.SelectedTab
-                                         MassRegistrationTests.Raise(f.Button11, "OnClick")
-                                         reno = f.txtRENO.Text & "/" & (f.TabControl1.SelectedTab Is tab) & "/" & f.Button11.Enabled
-                                         f.txtAmt.Text = "400"
-                                         MassRegistrationTests.Raise(f.Button11, "OnClick")
-                                         reno &= "|" & f.txtRENO.Text & "/" & (f.TabControl1.SelectedTab Is tab) & "/" & f.Button11.Enabled
-                                     End Sub)
-        Assert.Equal({"Enrollment number is mandatory to register for this Program.", "Total Amount Collected is not Matching. Do you want to continue?", "Please enter a valid reason"}, boxes.ToArray())
-        Assert.Equal("/True/True|/True/True", reno)
-        Assert.Equal(3, CInt(Sql("select sequence from schedules where programcode='7611'")))
-    End Sub
 End Class
