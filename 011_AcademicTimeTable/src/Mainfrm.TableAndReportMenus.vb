@@ -23,7 +23,7 @@ Partial Public Class Mainfrm
         sccodeapplicable = False
         edittablename = "Phasenames"
         ' Both globals are assigned before Show. If controltable1 is already open, Show does not
-        ' raise its Load event again, so the screen keeps what it loaded the first time.
+        ' raise its Load event again; its Paint, as it comes forward, sets it up for the new table.
         controltable1.Show()
         controltable1.Focus()
     End Sub
