@@ -40,8 +40,14 @@ Public Class FeeObjectsTests
         Sql("insert into registration (regno, candidatename, testcentre, live) values (@p0, 'Ravi Kumar', '101', 1)", regno)
         TestDb.Sql("agent", "delete from registration where regno=@p0", regno)
         TestDb.Sql("agent", "insert into registration (regno, candidatename) values (@p0, 'Ravi Kumar')", regno)
+        ' The last reference number of centre 5 this session (April to March): a code 1 to 9 numbers
+        ' in ten digits here.
+        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Sql("delete from registration where field5 like '5%'")
+        Sql("insert into registration (regno, field5) values ('RE3010X', @p0)", "5" & sess & "00041")
         LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
+                             MSSQL.modGlob.DEFAULTRCCODE = "5"
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationEditRegistration.PerformClick()
                              Dim r = MSSQL.My.MyProject.Forms.RegEditN
                              r.prno.Text = regno
@@ -51,6 +57,8 @@ Public Class FeeObjectsTests
                          End Sub)
         Assert.Equal("Ravi O'brien Singh", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.Equal("Ravi O'brien Singh", TestDb.Sql("agent", "select candidatename from registration where regno=@p0", regno))
+        ' The reference number follows the centre's last one.
+        Assert.Equal("5" & sess & "00042", Sql("select field5 from registration where regno=@p0", regno))
     End Sub
 
     ' Transfer's Cancel Request takes the waiting request and its pending dues away; an earlier

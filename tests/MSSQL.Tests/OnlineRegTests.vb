@@ -222,8 +222,13 @@ Public Class OnlineRegTests
         Sql("delete from registration where regno like '7302%'")
         Sql("delete from usauniv where regno like '7302%'")
         Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, cautiondep, testfee, plancode, typeoftest, enddate, enddate2) values ('7302', '732', @p0, 4, 100, 400, 'P1', 'OTHR', @p1, @p1)", td, Today.AddDays(5))
+        ' The last reference number of centre 05 this session (April to March).
+        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Sql("delete from registration where field5 like '05%'")
+        Sql("insert into registration (regno, field5) values ('7302X', @p0)", "05" & sess & "00041")
         Dim boxes = LoginTests.RunUi(Sub()
                                          LoginTests.Login("13983", "reg2010")
+                                         MSSQL.modGlob.DEFAULTRCCODE = "05"
                                          MSSQL.My.MyProject.Forms.Form1.mnuRegistrationUsaUniversityRegistration.PerformClick()
                                          Dim f = MSSQL.My.MyProject.Forms.reguniv
                                          f.p1.Text = "7" : f.p2.Text = "3" : f.p3.Text = "0" : f.p4.Text = "2"
@@ -243,5 +248,7 @@ Public Class OnlineRegTests
         Assert.True(boxes.Count = 0, String.Join(" | ", boxes))
         Assert.Equal("Dev Sharma", Sql("select candidatename from registration where regno=@p0", regno))
         Assert.Equal("91", Sql("select u.mark11 from usauniv u join registration r on r.field2 = u.uno where r.regno=@p0", regno))
+        ' The reference number follows the centre's last one.
+        Assert.Equal("05" & sess & "00042", Sql("select field5 from registration where regno=@p0", regno))
     End Sub
 End Class

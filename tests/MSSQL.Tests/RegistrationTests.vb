@@ -48,8 +48,13 @@ Public Class RegistrationTests
         Sql("sovereign", "delete from schedules where programcode='7001'")
         Sql("sovereign", "delete from registration where regno like '7001%'")
         Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7001', '701', @p0, 41, 500, 0)", td)
+        ' The last reference number of centre 05 this session (April to March).
+        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Sql("sovereign", "delete from registration where field5 like '05%'")
+        Sql("sovereign", "insert into registration (regno, field5) values ('7001X', @p0)", "05" & sess & "00041")
         Dim boxes = LoginTests.RunUi(Sub()
                              LoginTests.Login("13983", "reg2010")
+                             MSSQL.modGlob.DEFAULTRCCODE = "05"
                              MSSQL.My.MyProject.Forms.Form1.mnuRegistrationOfflineRegistrationEntry.PerformClick()
                              Dim v = MSSQL.My.MyProject.Forms.Vital
                              Digits("7001", v.p1, v.p2, v.p3, v.p4)
@@ -66,6 +71,8 @@ Public Class RegistrationTests
         Assert.Equal("Asha Rao", Sql("sovereign", "select candidatename from registration where regno=@p0", regno))
         Assert.Equal(42, CInt(Sql("sovereign", "select sequence from schedules where programcode='7001'")))
         Assert.NotNull(Sql("sovereign", "select studid from studentid where studid=(select sid from registration where regno=@p0)", regno))
+        ' The reference number follows the centre's last one.
+        Assert.Equal("05" & sess & "00042", Sql("sovereign", "select field5 from registration where regno=@p0", regno))
     End Sub
 
     <Fact>
