@@ -195,8 +195,9 @@ Partial Public Class editregnew
                             MsgBox("Enrollment number is mandatory to register for this Program.")
                             txtRENO.Text = ""
                             BSYREG = False
-                            mytrn.Rollback("updatesequence")
+                            mytrn.Rollback("updatesequence2")
                             save.Enabled = True
+                            regnoc = False
                             Exit Sub
                         End If
                     End If
@@ -225,7 +226,7 @@ Partial Public Class editregnew
                 MsgBox("Error in updating the sequence.")
                 txtRENO.Text = ""
                 BSYREG = False
-                mytrn.Rollback("updatesequence")
+                mytrn.Rollback("updatesequence2")
                 save.Enabled = True
                 regnoc = False
                 Exit Sub
@@ -276,7 +277,7 @@ Partial Public Class editregnew
                         MsgBox("Error in updating the sequence.")
                         txtRENO.Text = ""
                         BSYREG = False
-                        mytrn.Rollback("updatesequence")
+                        mytrn.Rollback("updatesequence3")
                         mycom.Connection.Close()
                         save.Enabled = True
                         regnoc = False
@@ -286,12 +287,15 @@ Partial Public Class editregnew
                     BSYREG = False
                     Button10.Enabled = True
                     Button11.Enabled = True
+                Else
+                    regnoc = False
                 End If
 
             Else
                 ' Reached when the user answers No to continuing with the mismatch.
                 MsgBox("Please enter a valid reason")
                 save.Enabled = True
+                regnoc = False
 
 
 
@@ -395,15 +399,16 @@ Partial Public Class editregnew
         pre = pre1.Substring(pre1.Length - 2) & pre2.Substring(pre2.Length - 2)
 
 
-        ' A change of year, or no earlier number, restarts the count at 00001.
-        If pre <> Mid(bno, 3, 4) Or bno = 0 Then
+        ' A change of year, or no earlier number, restarts the count at 00001. The year is the four
+        ' digits before the last five, as Val drops the zero of a centre code 01 to 09.
+        If pre <> Strings.Left(Strings.Right(bno.ToString, 9), 4) Or bno = 0 Then
 
             bno = DEFAULTRCCODE & pre & "00001"
         Else
 
             ' The last five characters are the count, which is incremented and padded back to five
             ' digits.
-            suf = Val(bno.ToString.Substring(6, 5))
+            suf = Val(Strings.Right(bno.ToString, 5))
             suf = suf + 1
             suf1 = "0000" & Trim(suf.ToString)
             test = suf1.Length
