@@ -153,12 +153,16 @@ Partial Public Class controltable1
 
     End Sub
 
+    Dim paintedtable As Object = Nothing
     ''' <summary>
-    ''' This runs on every repaint of the form. Each time it rebuilds phasequery, calls removetabs
-    ''' and changetable, clears the grid's DataSource and adds a tab again.
+    ''' This runs on every repaint of the form. When another table has been named since the last
+    ''' repaint, it rebuilds phasequery, calls removetabs and changetable, clears the grid's
+    ''' DataSource and adds that table's tab; any other repaint keeps the grid as it is.
     ''' </summary>
     Private Sub controltable1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         formback(Me, e)
+        If Glob.edittablename = paintedtable Then Exit Sub
+        paintedtable = Glob.edittablename
         phasequery = Replace(Trim(Glob.edittablename), " ", "") + "v "
 
         removetabs()

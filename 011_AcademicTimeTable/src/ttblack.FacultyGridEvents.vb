@@ -150,11 +150,9 @@ Partial Public Class ttblack
         Label13.Text = ""
     End Sub
 
-    ''' <summary>
-    ''' No batch or slot grid is declared for this set, so only the vertical sync runs here.
-    ''' </summary>
     Private Sub dgfac7_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dgfac7.Scroll
         syncvscroll1(dgfac7)
+        syncscroll(dgfac7, dgslot7, dgbatch7)
 
     End Sub
 End Class

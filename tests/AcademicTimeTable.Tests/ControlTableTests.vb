@@ -25,6 +25,8 @@ Public Class ControlTableTests
                                          Dim g = f.DataGridView1
                                          f.Button2.PerformClick()
                                          f.Button1.PerformClick()
+                                         ' A repaint, as another window passing over it gives, keeps the rows viewed.
+                                         f.Refresh()
                                          Dim r = g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("batch code").Value) = "TTB3")
                                          g.CurrentCell = r.Cells("venue")
                                          Assert.True(g.BeginEdit(True))
