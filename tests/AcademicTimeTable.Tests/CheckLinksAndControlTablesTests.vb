@@ -40,7 +40,8 @@ Public Class CheckLinksAndControlTablesTests
         Return g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList()
     End Function
 
-    ' A batch of SC01 saved without a venue (null), and a venue of SC01 that no batch uses.
+    ' A batch of SC01 saved without a venue (null), and a venue of SC01 that no batch uses;
+    ' then Venue unchecked and the search button clicked, which does nothing.
     <Fact>
     Public Sub VenueCheckListsTheUnusedVenueWhileABatchHasNone()
         Run("Delete from batchdetailsv where [batch code]='TTBCL'")
@@ -48,8 +49,14 @@ Public Class CheckLinksAndControlTablesTests
         Run("Insert into batchdetailsv([study centre code],[batch lot],[batch code]) values('SC01','TLCL','TTBCL')")
         Run("Insert into venuesv([study centre code],venue) values('SC01','TVCL')")
         Dim unused As List(Of String) = Nothing
-        LoginTests.RunUi(Sub() unused = Values(CheckLinks("Venue").dgbatch2))
+        Dim boxes = LoginTests.RunUi(Sub()
+                                         Dim f = CheckLinks("Venue")
+                                         unused = Values(f.dgbatch2)
+                                         f.CheckedListBox1.SetItemChecked(f.CheckedListBox1.Items.IndexOf("Venue"), False)
+                                         f.Button19.PerformClick()
+                                     End Sub)
         Assert.Contains("TVCL", unused)
+        Assert.Empty(boxes)
         Run("Delete from batchdetailsv where [batch code]='TTBCL'")
         Run("Delete from venuesv where venue='TVCL'")
     End Sub
