@@ -155,14 +155,13 @@ Partial Public Class controltable1
 
     Dim paintedtable As Object = Nothing
     ''' <summary>
-    ''' This runs on every repaint of the form. When another table has been named since the last
-    ''' repaint, it rebuilds phasequery, calls removetabs and changetable, clears the grid's
-    ''' DataSource and adds that table's tab; any other repaint keeps the grid as it is.
+    ''' This runs on every repaint of the form. When the table named differs from the one last set
+    ''' up (by a menu or a repaint), it rebuilds phasequery, calls removetabs and changetable,
+    ''' clears the grid's DataSource and adds that table's tab; any other repaint keeps the grid.
     ''' </summary>
     Private Sub controltable1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         formback(Me, e)
         If Glob.edittablename = paintedtable Then Exit Sub
-        paintedtable = Glob.edittablename
         phasequery = Replace(Trim(Glob.edittablename), " ", "") + "v "
 
         removetabs()

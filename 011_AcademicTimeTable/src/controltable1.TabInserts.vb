@@ -541,6 +541,7 @@ Partial Public Class controltable1
         Dim col As DataColumn
         Dim dt As DataTable
         S5.Text = edittablename
+        paintedtable = edittablename
         DataGridView1.Refresh()
         Dim colCount As Integer
         Me.Cursor = Cursors.WaitCursor

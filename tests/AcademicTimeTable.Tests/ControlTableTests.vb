@@ -20,8 +20,9 @@ Public Class ControlTableTests
         Run(MainModule.CON1, "Delete from batchdetailsv where [batch code] in ('TTB3','TTB4')")
         Run(MainModule.CON1, "Insert into batchdetailsv([study centre code],[batch lot],[batch code],venue) values('SC01','TL3','TTB3','Room 1'),('SC01','TL3','TTB4','Room 1')")
         Dim boxes = LoginTests.RunUi(Sub()
-                                         LoginTests.OpenMainfrm().BatchdetailsToolStripMenuItem.PerformClick()
+                                         LoginTests.OpenMainfrm().VenuesToolStripMenuItem.PerformClick()
                                          Dim f = Academic_TimeTable.My.MyProject.Forms.controltable1
+                                         f.BatchDetailsToolStripMenuItem.PerformClick()
                                          Dim g = f.DataGridView1
                                          f.Button2.PerformClick()
                                          f.Button1.PerformClick()
