@@ -42,7 +42,7 @@ Public Class FeeObjectsTests
         TestDb.Sql("agent", "insert into registration (regno, candidatename) values (@p0, 'Ravi Kumar')", regno)
         ' The last reference number of centre 5 this session (April to March): a code 1 to 9 numbers
         ' in ten digits here.
-        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Dim sess As String = TestDb.Session()
         Sql("delete from registration where field5 like '5%'")
         Sql("insert into registration (regno, field5) values ('RE3010X', @p0)", "5" & sess & "00041")
         LoginTests.RunUi(Sub()

@@ -117,4 +117,9 @@ Friend Module TestDb
             Return cmd.ExecuteScalar()
         End Using
     End Function
+
+    ' Today's registration session (April to March) as reference numbers carry it: 2627 in December 2026.
+    Function Session() As String
+        Return If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+    End Function
 End Module

@@ -223,7 +223,7 @@ Public Class OnlineRegTests
         Sql("delete from usauniv where regno like '7302%'")
         Sql("insert into schedules (programcode, testcentrecode, testdate, sequence, cautiondep, testfee, plancode, typeoftest, enddate, enddate2) values ('7302', '732', @p0, 4, 100, 400, 'P1', 'OTHR', @p1, @p1)", td, Today.AddDays(5))
         ' The last reference number of centre 05 this session (April to March).
-        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Dim sess As String = TestDb.Session()
         Sql("delete from registration where field5 like '05%'")
         Sql("insert into registration (regno, field5) values ('7302X', @p0)", "05" & sess & "00041")
         Dim boxes = LoginTests.RunUi(Sub()

@@ -23,7 +23,7 @@ Public Class RegistrationScreenTests
     Public Sub RegistrationWizardSavesTheTestAndBirthDatesOfItsBoxes()
         Dim td = Schedule("3101")
         ' The last reference number of centre 05 this session (April to March), which keeps no zero.
-        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Dim sess As String = TestDb.Session()
         Sql("delete from registration where field5 like '5_________'")
         Sql("insert into registration (regno, field5) values ('3101X', @p0)", "5" & sess & "00041")
         Dim boxes = LoginTests.RunUi(Sub()

@@ -49,7 +49,7 @@ Public Class RegistrationTests
         Sql("sovereign", "delete from registration where regno like '7001%'")
         Sql("sovereign", "insert into schedules (programcode, testcentrecode, testdate, sequence, testfee, cautiondep) values ('7001', '701', @p0, 41, 500, 0)", td)
         ' The last reference number of centre 05 this session (April to March).
-        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Dim sess As String = TestDb.Session()
         Sql("sovereign", "delete from registration where field5 like '05%'")
         Sql("sovereign", "insert into registration (regno, field5) values ('7001X', @p0)", "05" & sess & "00041")
         Dim boxes = LoginTests.RunUi(Sub()

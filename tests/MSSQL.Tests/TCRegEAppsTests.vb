@@ -124,7 +124,7 @@ Public Class TCRegEAppsTests
         Application("0E7601", "Arjun Das", "7602", "762", Today.AddDays(10))
         Sql("delete from registration where regno='EA7601'")
         ' The last reference number of centre 05 this session (April to March).
-        Dim sess As String = If(Today.Month < 4, Today.AddYears(-1).ToString("yy") & Today.ToString("yy"), Today.ToString("yy") & Today.AddYears(1).ToString("yy"))
+        Dim sess As String = TestDb.Session()
         Sql("delete from registration where field5 like '05%'")
         Sql("insert into registration (regno, field5) values ('EA7600', @p0)", "05" & sess & "00041")
         Dim f As MSSQL.editregnew = Nothing
